@@ -1,0 +1,11 @@
+''' <summary>
+''' Implicit values 0 to 5 in order; reordering changes each member's number.
+''' </summary>
+Public Enum OpcaoConsultaVendasEnum
+    VENDAS_TODOS_PRODUTO
+    VENDAS_SEM_OS_ESPECIAIS
+    SOMENTE_AGRUPADOS_POR_VIRGULA
+    CAIXA_DETALHA_BAIXA
+    SOMENTO_NUMERO_PEDIDOS_POR_VIRGULA
+    FISCAL_MESA_NUMERO_PEDIDO
+End Enum

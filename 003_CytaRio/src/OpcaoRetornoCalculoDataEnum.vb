@@ -1,0 +1,8 @@
+''' <summary>
+''' RODAPE_PRE_CONTA is 0 and therefore the default of an unset variable.
+''' </summary>
+Public Enum OpcaoRetornoCalculoDataEnum
+    RODAPE_PRE_CONTA
+    MAPA_SALAO
+    SOMENTE_DIAS
+End Enum

@@ -1,0 +1,12 @@
+''' <summary>
+''' Values 0 to 6 follow declaration order; add new sectors only at the end.
+''' </summary>
+Public Enum SetorEnvioFechamentoEnum
+    FECHAMENTO
+    CADASTROS
+    GERAR_BD
+    ATUALIZACAO
+    DELIVERY
+    LICENCA
+    AGENDAMENTO_EXPORTACAO
+End Enum

@@ -1,0 +1,12 @@
+using System.Windows.Markup;
+using DevExpress.Xpf.Core.TypedStyles.Serialization;
+using System.ComponentModel.Design.Serialization;
+using System.Windows.Controls;
+
+namespace DevExpress.Xpf.Bars.Customization.TypedStyles {
+	/// <summary>
+	/// Empty trigger subclass for ToolbarCaptionEditor.
+	/// </summary>
+	public class ToolbarCaptionEditorTriggerExtension : System.Windows.Controls.TypedStyles.UserControlTriggerExtension {
+	}
+}

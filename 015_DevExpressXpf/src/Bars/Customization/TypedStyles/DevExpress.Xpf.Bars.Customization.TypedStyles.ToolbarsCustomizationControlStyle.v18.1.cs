@@ -1,0 +1,14 @@
+using System;
+using System.Windows;
+using System.ComponentModel.Design.Serialization;
+using DevExpress.Xpf.Core.TypedStyles.Serialization;
+using System.Windows.Controls;
+
+namespace DevExpress.Xpf.Bars.Customization.TypedStyles {
+	/// <summary>
+	/// UserControl style narrowed to ToolbarsCustomizationControl.
+	/// </summary>
+	public class ToolbarsCustomizationControlStyle : System.Windows.Controls.TypedStyles.UserControlStyle {
+		protected override Type GetTargetType() { return typeof(DevExpress.Xpf.Bars.Customization.ToolbarsCustomizationControl); }
+	}
+}

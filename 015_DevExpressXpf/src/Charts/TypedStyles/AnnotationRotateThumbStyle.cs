@@ -1,0 +1,20 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Controls.Primitives;
+using System.Windows.Controls.Primitives.TypedStyles;
+
+
+namespace DevExpress.Xpf.Charts.TypedStyles
+{
+	/// <summary>
+	/// Inherits Annotation from AnnotationThumbStyle and only narrows the target type.
+	/// </summary>
+	public class AnnotationRotateThumbStyle : AnnotationThumbStyle
+	{
+		protected override Type GetTargetType()
+		{
+			return typeof(AnnotationRotateThumb);
+		}
+	}
+}

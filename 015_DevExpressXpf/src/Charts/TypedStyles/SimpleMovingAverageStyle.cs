@@ -1,0 +1,15 @@
+using System;
+
+
+namespace DevExpress.Xpf.Charts.TypedStyles {
+	/// <summary>
+	/// All moving-average settings are inherited; only the target type changes.
+	/// </summary>
+	public class SimpleMovingAverageStyle : MovingAverageStyle {
+		protected override System.Type GetTargetType() {
+			return typeof(SimpleMovingAverage);
+		}
+	}
+	public class SimpleMovingAverageTriggerExtension : MovingAverageTriggerExtension {
+	}
+}

@@ -1,0 +1,29 @@
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Markup;
+using System.Windows.Automation.Peers;
+using DevExpress.Xpf.TypedStyles;
+using DevExpress.Xpf;
+using DevExpress.Xpf.Editors.Settings;
+using DevExpress.Xpf.Editors;
+using DevExpress.Data;
+using DevExpress.Data.Utils;
+using DevExpress.Xpf.Grid;
+using DevExpress.Xpf.Grid.LookUp;
+using DevExpress.Xpf.Base;
+using DevExpress.Xpf.Bars;
+using DevExpress.Xpf.Core;
+using DevExpress.Xpf.Layout;
+using DevExpress.Xpf.Docking;
+using DevExpress.Xpf.Docking.Base;
+using DevExpress.Xpf.Ribbon;
+using DevExpress.Mvvm;
+using DevExpress.Xpf.Charts;
+
+namespace DevExpress.Xpf.Charts.TypedStyles {
+	/// <summary>
+	/// Empty base for the 3D action triggers below, giving them one common parent type.
+	/// </summary>
+	public class Diagram3DAnimationActionTriggerExtension : ChartElementTriggerExtension {
+	}
+}

@@ -1,0 +1,48 @@
+using System;
+using System.ComponentModel;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Markup;
+using System.Windows.Automation.Peers;
+using DevExpress.Xpf.TypedStyles;
+using DevExpress.Xpf;
+using DevExpress.Xpf.Editors.Settings;
+using DevExpress.Xpf.Editors;
+using DevExpress.Data;
+using DevExpress.Data.Utils;
+using DevExpress.Xpf.Grid;
+using DevExpress.Xpf.Grid.LookUp;
+using DevExpress.Xpf.Base;
+using DevExpress.Xpf.Bars;
+using DevExpress.Xpf.Core;
+using DevExpress.Xpf.Layout;
+using DevExpress.Xpf.Docking;
+using DevExpress.Xpf.Docking.Base;
+using DevExpress.Xpf.Ribbon;
+using DevExpress.Mvvm;
+using DevExpress.Xpf.Charts;
+
+namespace DevExpress.Xpf.Charts.TypedStyles {
+	/// <summary>
+	/// Narrows the target to Diagram3DVerticalScrollPercentAction.
+	/// </summary>
+	public class Diagram3DVerticalScrollPercentActionStyle : Diagram3DAnimationActionStyle {
+		protected override Type GetTargetType() {
+			return typeof(Diagram3DVerticalScrollPercentAction);
+		}
+		#region FinalVerticalScrollPercent
+		
+		/// <summary>
+		/// The end value of vertical scroll, paired with InitialVerticalScrollPercent on
+		/// Diagram3DAnimation.
+		/// </summary>
+		[DXTypedStyleDescription(typeof(Diagram3DVerticalScrollPercentAction), "FinalVerticalScrollPercent"), Category("Behavior")]
+		public double FinalVerticalScrollPercent { get { return this.GetValue<double>(Diagram3DVerticalScrollPercentAction.FinalVerticalScrollPercentProperty,typeof(Diagram3DVerticalScrollPercentAction)); } set { SetValue(Diagram3DVerticalScrollPercentAction.FinalVerticalScrollPercentProperty,value); } } 
+		/// <summary>
+		/// Binding or resource form, which sets the same dependency property as the plain setter.
+		/// </summary>
+		[DXTypedStyleDescription(typeof(Diagram3DVerticalScrollPercentAction), "FinalVerticalScrollPercent"), Category("Behavior")]
+		public System.Windows.Markup.MarkupExtension FinalVerticalScrollPercent_Source { get { return GetSource_(Diagram3DVerticalScrollPercentAction.FinalVerticalScrollPercentProperty); } set { SetSource(Diagram3DVerticalScrollPercentAction.FinalVerticalScrollPercentProperty, value); } } 
+		#endregion
+	}
+}

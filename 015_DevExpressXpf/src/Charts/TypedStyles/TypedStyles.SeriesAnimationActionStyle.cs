@@ -1,0 +1,33 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Markup;
+using System.Windows.Automation.Peers;
+using DevExpress.Xpf.TypedStyles;
+using DevExpress.Xpf;
+using DevExpress.Xpf.Editors.Settings;
+using DevExpress.Xpf.Editors;
+using DevExpress.Data;
+using DevExpress.Data.Utils;
+using DevExpress.Xpf.Grid;
+using DevExpress.Xpf.Grid.LookUp;
+using DevExpress.Xpf.Base;
+using DevExpress.Xpf.Bars;
+using DevExpress.Xpf.Core;
+using DevExpress.Xpf.Layout;
+using DevExpress.Xpf.Docking;
+using DevExpress.Xpf.Docking.Base;
+using DevExpress.Xpf.Ribbon;
+using DevExpress.Mvvm;
+using DevExpress.Xpf.Charts;
+
+namespace DevExpress.Xpf.Charts.TypedStyles {
+	/// <summary>
+	/// Base for series action styles; it narrows the target but defines no properties itself.
+	/// </summary>
+	public class SeriesAnimationActionStyle : ChartElementStyle {
+		protected override Type GetTargetType() {
+			return typeof(SeriesAnimationAction);
+		}
+	}
+}

@@ -1,0 +1,12 @@
+using System.ComponentModel;
+
+namespace DevExpress.Xpf.Controls.TypedStyles {
+	/// <summary>
+	/// Hidden from designers; it adds no members.
+	/// </summary>
+	[Browsable(false)]
+	[EditorBrowsable(EditorBrowsableState.Never)]
+	public class MediaButtonTriggerExtension : System.Windows.Controls.TypedStyles.ButtonTriggerExtension {
+
+	}
+}

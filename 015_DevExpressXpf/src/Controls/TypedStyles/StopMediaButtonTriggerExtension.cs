@@ -1,0 +1,12 @@
+using System.ComponentModel;
+
+namespace DevExpress.Xpf.Controls.TypedStyles {
+	/// <summary>
+	/// Hidden from designers; it adds no members.
+	/// </summary>
+	[EditorBrowsable(EditorBrowsableState.Never)]
+	[Browsable(false)]
+	public class StopMediaButtonTriggerExtension : MediaButtonTriggerExtension {
+
+	}
+}

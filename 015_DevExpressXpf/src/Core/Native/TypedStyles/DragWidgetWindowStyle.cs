@@ -1,0 +1,17 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.TypedStyles;
+using DevExpress.Xpf.TypedStyles;
+using DevExpress.Xpf.Core;
+namespace DevExpress.Xpf.Core.Native.TypedStyles {
+	/// <summary>
+	/// Adds nothing beyond the inherited Window properties and only retargets the style to
+	/// DragWidgetWindow.
+	/// </summary>
+	public class DragWidgetWindowStyle : WindowStyle {
+		protected override Type GetTargetType() {
+			return typeof(DragWidgetWindow);
+		}
+	}
+}

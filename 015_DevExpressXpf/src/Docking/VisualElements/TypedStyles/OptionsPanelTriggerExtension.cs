@@ -1,0 +1,10 @@
+namespace DevExpress.Xpf.Docking.VisualElements.TypedStyles {
+	using DevExpress.Xpf.Docking;
+	using DevExpress.Xpf.Docking.Controls.TypedStyles;
+	using DevExpress.Xpf.TypedStyles;
+	/// <summary>
+	/// Adds no conditions beyond the psv control trigger base.
+	/// </summary>
+	public class OptionsPanelTriggerExtension : psvControlTriggerExtension {
+	}
+}

@@ -1,0 +1,7 @@
+namespace DevExpress.Xpf.Editors.TypedStyles {
+    /// <summary>
+    /// Adds nothing beyond the ButtonEditStyleSettings trigger members.
+    /// </summary>
+    public class PopupBaseEditStyleSettingsTriggerExtension : ButtonEditStyleSettingsTriggerExtension {
+    }
+}

@@ -1,0 +1,7 @@
+namespace DevExpress.Xpf.Editors.TypedStyles {
+    /// <summary>
+    /// Adds nothing beyond its base trigger.
+    /// </summary>
+    public class PopupSolidColorBrushEditStyleSettingsTriggerExtension : PopupBrushEditStyleSettingsBaseTriggerExtension {
+    }
+}

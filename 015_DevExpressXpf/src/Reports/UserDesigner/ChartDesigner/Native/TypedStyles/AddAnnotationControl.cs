@@ -1,0 +1,26 @@
+namespace DevExpress.Xpf.Reports.UserDesigner.ChartDesigner.Native.TypedStyles {
+	using System;
+	using DevExpress.XtraReports.UI;
+	using System.Windows;
+	using System.Windows.Markup;
+	using ME = DevExpress.Xpf.Reports.UserDesigner.ChartDesigner.Native.TypedStyles.AddAnnotationControlStyle;
+	using DevExpress.Xpf.TypedStyles;
+	
+	/// <summary>
+	/// Adds no members. All gallery trigger properties come from the base.
+	/// </summary>
+	public class AddAnnotationControlTriggerExtension : ChartDesignerGalleryControlBaseTriggerExtension {
+	}
+
+	#region #ME
+	/// <summary>
+	/// Targets AddAnnotationControl and keeps every gallery base setter.
+	/// </summary>
+	public class AddAnnotationControlStyle : ChartDesignerGalleryControlBaseStyle {
+		protected override Type GetTargetType()
+		{
+			return typeof(AddAnnotationControl);
+		}
+	}
+	#endregion #ME
+}

@@ -1,0 +1,21 @@
+using System;using DevExpress.Xpf.TypedStyles;
+using System.Windows;using DevExpress.Xpf.Reports.UserDesigner.General;using DevExpress.Xpf.Core;using System.Windows.Controls;using System.Windows.Data;using System.Windows.Media.Imaging;using DevExpress.Xpf.Editors;using DevExpress.Xpf.Reports.UserDesigner.Editors;using DevExpress.Xml;using System.Collections.ObjectModel;using DevExpress.Xpf.Reports.UserDesigner.Commands;using System.Reflection;using System.Threading.Tasks;using System.Windows.Automation.Peers;using DevExpress.Xpf.Contexts;using System.Collections;using DevExpress.Xpf.Grid;using System.Collections.Generic;using System.Windows.Media;using System.Windows.Input;using System.Drawing.Design;
+using System.Windows.Controls.TypedStyles;
+
+namespace DevExpress.Xpf.Reports.UserDesigner.XRDiagram.TypedStyles {
+	/// <summary>
+	/// This reuses BandDiagramItemStyle. PageFooterBandDiagramItemStyle derives from this class, so
+	/// any member added here is inherited by the page footer style as well.
+	/// </summary>
+	public class PageHeaderBandDiagramItemStyle : BandDiagramItemStyle{
+		protected override Type GetTargetType() {
+			return typeof(PageHeaderBandDiagramItem);
+		}
+	}
+	/// <summary>
+	/// PageFooterBandDiagramItemTriggerExtension derives from this class, so any member added here
+	/// reaches the page footer trigger too.
+	/// </summary>
+	public class PageHeaderBandDiagramItemTriggerExtension : BandDiagramItemTriggerExtension{
+	}
+}

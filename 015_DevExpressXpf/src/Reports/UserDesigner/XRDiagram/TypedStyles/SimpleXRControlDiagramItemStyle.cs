@@ -1,0 +1,18 @@
+namespace DevExpress.Xpf.Reports.UserDesigner.XRDiagram.TypedStyles {
+    using System.Windows.Diagnostics;
+    using DevExpress.Xpf.Diagram;
+    using DevExpress.XtraReports.UI;
+    using DevExpress.Xpf.TypedStyles;
+    
+    
+    /// <summary>
+    /// Adds no properties; it only narrows the base style's target type to
+    /// SimpleXRControlDiagramItem.
+    /// </summary>
+    public class SimpleXRControlDiagramItemStyle : SimpleXRControlDiagramItemBaseStyle {
+        
+        protected override System.Type GetTargetType() {
+            return typeof(SimpleXRControlDiagramItem);
+        }
+    }
+}

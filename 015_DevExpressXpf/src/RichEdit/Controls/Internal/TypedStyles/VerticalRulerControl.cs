@@ -1,0 +1,24 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using DevExpress.Xpf.RichEdit.Controls.Internal.TypedStyles;
+
+namespace DevExpress.Xpf.RichEdit.Controls.Internal.TypedStyles
+{
+    /// <summary>
+    /// Changes only the target type from RulerControlBase.
+    /// </summary>
+    public class VerticalRulerControlStyle : RulerControlBaseStyle
+    {
+        protected override Type GetTargetType()
+        {
+            return typeof(VerticalRulerControl);
+        }
+    }
+    /// <summary>
+    /// No extra conditions; inherits everything from the ruler base.
+    /// </summary>
+    public class VerticalRulerControlTriggerExtension : RulerControlBaseTriggerExtension
+    {
+    }
+}

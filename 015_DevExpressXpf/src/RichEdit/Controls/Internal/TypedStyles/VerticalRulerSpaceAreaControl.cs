@@ -1,0 +1,25 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Controls.TypedStyles;
+using DevExpress.Xpf.RichEdit.Controls.Internal.TypedStyles;
+
+namespace DevExpress.Xpf.RichEdit.Controls.Internal.TypedStyles
+{
+    /// <summary>
+    /// Style for the vertical ruler space area, with no properties beyond Control's.
+    /// </summary>
+    public class VerticalRulerSpaceAreaControlStyle : ControlStyle
+    {
+        protected override Type GetTargetType()
+        {
+            return typeof(VerticalRulerSpaceAreaControl);
+        }
+    }
+    /// <summary>
+    /// No extra conditions; inherits everything from ControlTriggerExtension.
+    /// </summary>
+    public class VerticalRulerSpaceAreaControlTriggerExtension : ControlTriggerExtension
+    {
+    }
+}

@@ -1,0 +1,53 @@
+Partial Class frm_cadastro_cliente
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgBase As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtNome As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTelefone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDdd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCpf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpAniversario As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtComplemento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtBairro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTaxa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents mcMapa As DevExpress.XtraMap.MapControl
+    Friend WithEvents lciMapa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ImageLayer1 As DevExpress.XtraMap.ImageLayer
+    Friend WithEvents InformationLayer As DevExpress.XtraMap.InformationLayer
+    Friend WithEvents lblLatitude As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciLatitude As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblLongitude As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciLongitude As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblDistancia As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciDistancia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblTempo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciTempo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblIbge As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciIbge As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblTempoComTransito As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciTempoTransito As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tmrConexaoWeb As Timer
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnFechar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents pcDdd As Panel
+    Friend WithEvents lciDdd As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseTitulo As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pcTelefone As Panel
+    Friend WithEvents lciTelefone As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pcNome As Panel
+    Friend WithEvents lciNome As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pcCpf As Panel
+    Friend WithEvents lciCpf As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pcEmail As Panel
+    Friend WithEvents lciEmail As DevExpress.XtraLayout.LayoutControlItem
+End Class

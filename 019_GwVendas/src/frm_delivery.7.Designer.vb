@@ -1,0 +1,56 @@
+Partial Class frm_delivery
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents NvpFrameMenuRodape As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents nvpOperacoes As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents nvpCaixa As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents lciNvpMenuRodape As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkBtnFuncoes As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chkBtnCaixa As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chkBtnOperacoes As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents lciBtnChkOperacoes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciChkBtnCaixa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciChkBtnFuncoes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents nvpFuncoes As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents lcBaseMenuOperacoes As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcBaseGrpMenuOperacoes As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnPizza As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPendura As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarCliente As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnReceber As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnObservacoes As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnConsultarProdutos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPedidos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancelarUltimo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDisconto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnExpedicao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFinalizarPedido As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNovaVenda As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnNovaVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnFinalizarPedido As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnExpedicao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnDisconto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnCancelarUltimo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnPedidos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnConsultarProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnObservacoes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnReceber As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarCliente As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnPendura As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnPizza As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseNvpCaixa As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcBaseGrpNvpCaixa As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnComissoes As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCalculadora As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BtnReimprimirFechamento As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnControlarRepique As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPagamentoRetirada As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFecharCaixa As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BtnZerarNumeroControle As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnTrocoExtra As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnVisualizarCupons As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnVisualizarCupons As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnTrocoExtra As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnZerarNumeroControle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnFecharCaixa As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_mesa_cartao_balcao_teclado
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnControleEsperaBalcao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDeletarProduto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnDeletaProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnControleDeEspera As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnMontagemPizza As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnFecharConta As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseMenuOperacoes As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents btnBloquearCartao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDesbloqueioLancamento As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnTransferencia As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDesaGrupar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnControleDeSenha As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnTrocoExtra As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPagamentoRetirada As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnControleDeRepique As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnControleDePendura As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnVisualizarCupons As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lcGrpBaseMenuOperacoes As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciBtnVisualizarCupons As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnControleDePendura As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnControleDeRepique As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnPagamentoRetirada As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnTrocoExtra As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnControlarSenha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnDesagrupar As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnTransferencia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnDesbloquearLancamento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnBloquearCartao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents vsbBarra As DevExpress.XtraEditors.VScrollBar
+    Friend WithEvents lcBaseMenuUtilitarios As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBaseMenuUtilitarios As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnConsultaConsumo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnMapaConfiguracao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZeraNumeroTerminal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZerarSenhaBalcao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnProcuraProduto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnContadorMoeda As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCalculadora As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnMenuFiscal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnMenuFiscal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnCalculadora As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnContarMoedas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnConsultarProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnZerarSenha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnZerarTerminal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnConfiraMapaSalao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnConsumo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBaseMenuResumo As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lciGrpBaseMenuResumo As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnResumoMovimentoSalao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnResumoComissoesVendas As DevExpress.XtraEditors.SimpleButton
+End Class

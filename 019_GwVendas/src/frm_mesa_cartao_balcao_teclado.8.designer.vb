@@ -1,0 +1,51 @@
+Partial Class frm_mesa_cartao_balcao_teclado
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents tmrHoraAtual As System.Windows.Forms.Timer
+    Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgBase As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtQtd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoAtendente As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMesa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblValorUnitario As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescricaoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdControlProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents lblUnidade As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblEmpresa As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdViewProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblVersao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPosicaoMesa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblOperador As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroCaixa As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblServidor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblHora2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblSubTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciSubTotal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAcrescimo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDesconto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciDesconto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciAcrescimo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTotal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblServico As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciServico As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtEntregarNaMesa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents pcMapaSalao As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents grdControlMesaLancamento As DevExpress.XtraGrid.GridControl
+    Friend WithEvents tvMesaLancamento As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents Mesa As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents Modulo As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents imagem As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents lcBaseRodape As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcBaseGrpRodape As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents chkBtnCaixa As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents lciBtn As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents nvpFrameMenuRodape As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents lciNvpBotoesrodape As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkBtnFechamento As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chkBtnPortaria As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chkBtnTef As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chkBtnResumo As DevExpress.XtraEditors.CheckButton
+End Class

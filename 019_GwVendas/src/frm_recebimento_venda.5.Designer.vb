@@ -1,0 +1,50 @@
+Partial Class frm_recebimento_venda
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBase As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtNumeroPessoas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCpf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumeroPedido As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlFormasPagamento As DevExpress.XtraGrid.GridControl
+    Friend WithEvents lciFormasRecebimentoCadastradas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tvFormasPagamento As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents grdControlLancadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents tvLancadas As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents lciFormasLancadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtIdentificacao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents pcTeclado As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents id As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents lblSubTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciSubTotal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblAcrescimo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDesconto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciDesconto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciAcrescimo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblServico As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciServicoTaxa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblTroco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRecebimento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTotal As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciTotal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciRecebimento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTroco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents idForma As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents descricaoForma As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents valor As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents btnExcluir As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents btnProcuraClientePenduraCortesia As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciProcuraCliente As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblSaldoCliente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciSaldoCliente As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblLimiteCliente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciLimiteCliente As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnGravaPenduraCortesia As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnGravaPenduraCortesia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtNome As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCelular As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMesa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlMesas As DevExpress.XtraGrid.GridControl
+End Class

@@ -1,0 +1,56 @@
+Partial Class frm_touch_subgrupos_produtos_obs
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents lcForm As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgGrupo As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents tcSubGrupos As DevExpress.XtraEditors.TileControl
+    Friend WithEvents lciSubGrupos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tcObservacao As DevExpress.XtraEditors.TileControl
+    Friend WithEvents tcProdutos As DevExpress.XtraEditors.TileControl
+    Friend WithEvents lciProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciObs As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblQtdPadrao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciQtdPadrao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnMais As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciApaga As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnZeraObservacaoProduto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnZeraObservacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnNovaObservacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnNovaObservacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnMenos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnPizza As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pctBtnScrollBaixoVendidos As DevExpress.XtraEditors.PictureEdit
+    Private WithEvents lciBtnBaixoProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtBtnPesquisa As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents spacoQtd1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents spacoQtd2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents pctBtnScrollCimaProdutos As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents lciBtnScroolCima As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents pctBtnScrollBaixoProdutos As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents lciBtnScrollBaixo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pctBtnScrollBaixoObs As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents pctBtnScrollCimaObs As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciBtnScrollObsCima As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciBtnScrollBaixoObs As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pctBtnScrollBaixoSubgrupos As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents pctBtnScrollCimaSubgrupos As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents lciBtnScrollCimaSubGrupos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnScrollBaixoSubGrupo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents pctBtnScrollCimaVendidos As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents lciBtnScrollCimaProdutos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tbMenu As DevExpress.XtraBars.Navigation.TileBar
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnResumoVendas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnResumoVendas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnPosicaoMesa As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciPosicaoMesaCartao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnAlterarQuantidade As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+End Class

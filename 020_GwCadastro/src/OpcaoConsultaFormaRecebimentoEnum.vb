@@ -1,0 +1,9 @@
+''' <summary>
+''' DESCRICAO is 0, the default; ID is 1 and names an option, not a key.
+''' </summary>
+Public Enum OpcaoConsultaFormaRecebimentoEnum
+    DESCRICAO
+    ID
+    IFOOD
+    CODIGO_APP_EXTERNO
+End Enum

@@ -1,0 +1,17 @@
+Public Enum OpcaoPesquisaCliente
+    CODIGO
+    NOME
+    SOBRENOME
+    NOME_COMPLETO
+    TELEFONE
+    IDENTIFICACAO
+    CPF_CNPJ
+    IFOOD_ID
+    TODOS
+    BLOQUEADOS
+    EXTRATO_DATA
+    PENDURA_GRUPO
+    CODIGO_CLIENTE_GW
+    ENDERECO
+    RG
+End Enum

@@ -1,0 +1,6 @@
+Public Enum OpcaoTipoProduto
+    ESTOQUE
+    VENDA
+    TODOS
+    SERVICO
+End Enum

@@ -1,0 +1,6 @@
+Public Enum TipoContratoOperadorEnum
+    CLT
+    TERCEIRIZADO
+    TODOS
+    COMISSIONADO
+End Enum

@@ -1,0 +1,18 @@
+''' <summary>
+''' Values follow declaration order from ESPECIE = 0 to VOUCHER = 12; append new types at the end.
+''' </summary>
+Public Enum TipoPagamentos
+    ESPECIE
+    CHEQUE
+    CORTESIA
+    CREDITO
+    DEBITO
+    PENDURA
+    PROMOCIONAL
+    TICKET
+    BOLETO
+    PICPAY
+    PREPAGO
+    PIX
+    VOUCHER
+End Enum

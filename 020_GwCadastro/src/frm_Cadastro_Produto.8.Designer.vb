@@ -1,0 +1,59 @@
+Partial Class frm_cadastro_produto
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lciTxtCodigoReferencia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbUnidadeVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarUnidadeVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnGrupoSubgrupo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtSubgrupoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbSetorImpressao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarSetorImpressao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cgrpCtrlDadosDoProduto As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpCtrlPesquisar As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBasePerquisaProduto As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents btnBuscarProduto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtdDescricaoPesquisa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbCriterioPesquisa As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lcGrpBasePesquisaProduto As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciCmbCriterioPesquisa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtDescricaoBusca As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnBuscarProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseHistorico As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlHistorico As DevExpress.XtraGrid.GridControl
+    Friend WithEvents tlViewHistorico As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents tlColunaNomeOperador As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents tlColunaCodigoOperador As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents tlColunaDataOperacao As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents tlColunaLog As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents lcBaseGrpHistorico As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciGrdHistorico As DevExpress.XtraLayout.LayoutControlItem
+
+    Friend WithEvents btnObrigatorios As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAdicionais As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtTempoDePreparo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lciTempoDePreparo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnPizzaMontagem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCombo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmbObrigatorios As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbAdicionais As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMontagem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkCombo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPizza As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents appMenu As DevExpress.XtraBars.Ribbon.ApplicationMenu
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBarAdicionais As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBarObrigatorios As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBarPizza As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBarMontagem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtCodigoEtiqueta As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoDepartamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkProdutoBalanca As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents memReceitaInfoExtra As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtDiasVencimento As DevExpress.XtraEditors.TextEdit
+End Class

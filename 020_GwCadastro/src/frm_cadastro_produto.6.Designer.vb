@@ -1,0 +1,57 @@
+Partial Class frm_cadastro_produto
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents rbnPgOperacoes As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents grpBtnNovo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lcGrpBase As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpBtnGravar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grpBtnExcluir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grpBtnVoltar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents pctImagemProduto As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents cmbSetorImpressao As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCodigoBarrasProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSubgrupoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtGrupoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrecoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblDescricao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkEcommerce As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCobrarServico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkServico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkProducao As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkEstoque As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbUnidadeDeVenda As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cgrpCtrlDadosFiscaisNfceSat As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpCtrlDadosFiscaisEcf As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseGrpDadosFiscaisEcf As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBaseGrpDadosFiscaisEcf As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lcBaseGrpDadosFiscaisNfceSat As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBaseGrpDadosFiscaisNfceSat As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtCodigoNcm As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbCfopNfceSat As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGrupoFiscalNfceSat As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbGrupoFiscalNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbCfopNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtNcmNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cmbCodigoCest As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbCodigoCestNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtTextoFiscal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbOrigemDaMercadoria As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbOrigemDaMercadoriaNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtTextoFiscalNfceSat As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtAliquotaEcf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbTributoEcf As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbTributoDadosFiscaisEcf As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtAliquota As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_cadastro_produto
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbIpttEcf As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbIatEcf As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbIatEcf As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbIpttEcf As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grpCtrlIpi As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseGrpIpi As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents txtCodigoBeneficioFiscal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCnpjFabricanteMercadoriaIpi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbIndicadorEscalaRelevanteIpi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCategoriaIpi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCodigoEnquadramentoLegal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtQuantidadeSeloControleIpi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSeloDeControleIpi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCnpjProdutorIpi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtClasseEnquadramentoIpi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lcGrpBaseGrpTabDadosFiscaisIpi As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtClasseEnquadramentoIpi As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciTxtCnpjProdutorIpi As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoSeloDeControle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtQuantidadeSeloControle As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoEnquadramentoLegal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbCategoriaIpi As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciIndicadorEscalaRelevante As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCnpjFabricante As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoBeneficioFiscal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnExcluirFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCamera As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAbrirCaminhoFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnGrupoSubgrupo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOdenarProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpBtnOrdenarProduto As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAdicionarUnidadeVenda As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarSetorImpressao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarCest As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarNcm As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarCfop As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarGrupoFiscal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnAdicionarGrupoFiscal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarCfop As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarNcm As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnAdicionarCest As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents tabCadastroProdutos As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents tabHistorico As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents lcBaseGrpDadosProduto As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBaseGrpDadosProduto As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtGrupoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciDescricaoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtPrecoProduto As DevExpress.XtraLayout.LayoutControlItem
+End Class

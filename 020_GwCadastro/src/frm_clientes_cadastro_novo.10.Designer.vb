@@ -1,0 +1,64 @@
+Partial Class frm_clientes_cadastro_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtCepEnderecosAdicionais As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lcGrpBaseGrpCtrlEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtCepEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtBairroEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnBuscarCepEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtnumeroEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtReferenciaEnderecosAdiconais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtComplementoEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCidadeEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbRegiaoEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoMunicipioEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbEstadoEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnLimparCamposEnderecosAdiconais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciChkAtivoEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtTaxaEnderecosAdiconais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciGrpCtrlEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlEnderecosAdicionais As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewEnderecosAdicionais As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lciGrdEnderecosAdicionais As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbTipoContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtNomeContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtDddContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtTelefoneContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtRamalContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtEmailContato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtRedeSocial As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoEndereco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCep As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnCep As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtEndereco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtNumero As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtReferencia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtComplemento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtBairro As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCidade As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbRegiao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtCodigoMunicipio As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbEstado As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciValorTaxa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciChkEndercoAtivo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tecladoAlfaNumerico As Teclados.Alfanumerico
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTeclado As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTabPnlCadastroClientes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tabGruposPenduras As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents lcBaseGrupoPenduras As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgGrupoPenduras As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnGravarGrupoPendura As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtLimiteGrupoPendura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtGrupoPendura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnGravarGrupoPendura As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlGrupoPendura As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewGrupoPendura As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class frm_clientes_cadastro_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents grpBtnNovo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSair As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpBtnGravar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grpBtnExcluir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grpBtnSair As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBase As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents grpCtrlDadosGerais As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseDadosGerais As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents txtRazao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNome As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lcBaseGrpDadosGerais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtCodigo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtNome As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtRazao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cmbPessoa As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbPessoa As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkDesabilitado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lciChkDesabilitado As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtNumeroIdentificacao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lciTxtNumeroIdentificacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents pctEditFotoCliente As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents chkConsumidorFinal As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtInscricaoEstadualSt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInscricaoMunicipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbIndicadorIE As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtInscricaoEstadual As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCpf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lciTxtCpfCnpj As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtInscricaoEstadual As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbIndicadorIE As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtInscricaoMunicipal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtinscricaoEstadualSt As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciChkConsumidorFinal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciPctEditfotoCliente As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cmbTipoContato As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtRedeSocialContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEmailContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtRamalContato As DevExpress.XtraEditors.TextEdit
+End Class

@@ -1,0 +1,50 @@
+Partial Class frm_clientes_cadastro_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtTelefoneContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDddContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNomeContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoMunicipio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbEstado As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtBairro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbRegiao As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtComplemento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbTitulo As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbTitulo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnRemoverFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnWebCam As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionarFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnAdicionarFoto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnWebCam As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnExcluirFoto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents dtPckAniversario As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lciDtPckAniversario As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnBiometria As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnBiometria As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnCep As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCodigoEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkEnderecoAtivo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtValorTaxa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblBiometria As Label
+    Friend WithEvents lciLblBiometria As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnPesquisaCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpBtnPesquisaCliente As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents tabPnlCadastroClientes As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabCadastroRapido As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabCadastroContatos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents lcBaseTabDadosPrincipais As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpBaseDadosPrincipais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents tabCadastroEnderecos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseTabContatosAdicionais As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcBaseGrpTabContatosAdicionais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grpCtrlContatosAdicionais As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseGrpCtrlContatosAdicionais As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents btnLimparCamposContatosAdicionais As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,69 @@
+Partial Class frm_operadores_cadastro_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grdViewContatos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lciGrdControlContatos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnAdicionarContatos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rbnGrpContatos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+
+
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cmbTipoContrato As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnExcluirContatos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpDadosPessoais As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseGrpDadosPessoais As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpDadosPessoais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtCodigoOperador As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciNomeOperador As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciSobrenomeOperador As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPctFoto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbTipoContrato As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbPerfil As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbCargo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbDataAniversario As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseGrpDocumentos As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpDocumentos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciRg As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCpf As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCmbDataAdmissao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciDataDesligamento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCarteira As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCnh As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grpDocumetos As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lcBaseGrpFinanceiro As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcGrpFinanceiro As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciTxtSlarioProlabore As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtPlano1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grpFinanceiro As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lciTxtPlano2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtPlano3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtPlano4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtPontos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTxtSetorComissao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcBaseEndereco As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents txtCep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtComplemento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtBairro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbEstado As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lcGrpEndereco As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciCep As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciEndereco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciNumero As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciComplemento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBairro As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCidade As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciEstado As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnAbrirCaminhoFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciBtnAbrirCaminhoFoto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnExcluirFoto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCamera As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnBiometria As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnBiometria As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnSenha As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frm_operadores_perfil
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents navBarGrp As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents NavBarControl1 As DevExpress.XtraNavBar.NavBarControl
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents cboNomePerfil As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkPerfilMaster As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grdControlPerfil As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewPerfil As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tabPaneUsuariosHistoricoPerfil As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents tabPerfilUsuarios As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents tlGrdControlUsuarios As DevExpress.XtraGrid.GridControl
+    Friend WithEvents tlGrdViewUsuarios As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents tabPerfilHistorico As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHabilitarTodos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDesabilitarTodos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluirPerfil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNovoPerfil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirHistorico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroupNovo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupSalvar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupExcluir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupHabilita As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupDesabilita As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grpBtnImprimirHistorico As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupSair As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnBarArquivoDigital As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarAssistencia As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarBilheteiro As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarCadastro As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarCompras As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarConfiguracoes As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarDocumentos As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarEmpresas As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarEstoque As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarFianceiro As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarGw As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarImposto As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents btnBarInformacoes As DevExpress.XtraNavBar.NavBarItem
+End Class

@@ -1,0 +1,6 @@
+namespace DevExpress.ExpressApp.Model {
+	public enum ActionContainerOrientation {
+		Horizontal,
+		Vertical
+	}
+}

@@ -1,0 +1,9 @@
+namespace DevExpress.Web.ASPxTreeList {
+	/// <summary>
+	/// Exists so the tree list exposes its own type. All behaviour comes from the grid base.
+	/// </summary>
+	public class TreeListFilterControlPopupSettings : GridFilterControlPopupSettings {
+		public TreeListFilterControlPopupSettings(IPropertiesOwner treeList) : base(treeList) {
+		}
+	}
+}

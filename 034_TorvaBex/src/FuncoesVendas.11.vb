@@ -1,0 +1,4 @@
+Imports System.Data.SqlClient
+Partial Public Class FuncoesVendas
+
+End Class

@@ -1,0 +1,6 @@
+Imports MireVel
+Imports System.Data.SqlClient
+
+Partial Class FuncoesVendas
+
+End Class

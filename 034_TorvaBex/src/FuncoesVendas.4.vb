@@ -1,0 +1,6 @@
+Imports System.Data.SqlClient
+Imports GwEstoque
+Imports GwEstoque.Funcoes
+Partial Public Class FuncoesVendas
+
+End Class

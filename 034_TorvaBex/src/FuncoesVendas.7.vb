@@ -1,0 +1,5 @@
+Imports System.Data.SqlClient
+
+Partial Public Class FuncoesVendas
+
+End Class

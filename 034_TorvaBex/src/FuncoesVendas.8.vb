@@ -1,0 +1,3 @@
+Partial Class FuncoesVendas
+
+End Class

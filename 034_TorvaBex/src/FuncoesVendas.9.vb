@@ -1,0 +1,5 @@
+Imports System.Data.SqlClient
+
+Partial Class FuncoesVendas
+
+End Class

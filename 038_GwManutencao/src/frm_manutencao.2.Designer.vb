@@ -1,0 +1,52 @@
+Partial Class frm_manutencao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents btnAlterarIdLoja As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents btnEnvioCardapio As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnImportacaoProdutos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnIntegracaoVersaoAtual As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAtualizaDashBoard As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents pagProvedor As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnBaixaEstoqueManual As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnMigracaoClientes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage4 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtLog As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents btnAjusteValorServico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage5 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnEditarValoresConciliacaoCaixa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup9 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnModulacaoNovaVersao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup10 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFaturamentoModulacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAberturaModulacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnProdutosExcluidosModulacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModulacaoNfeEmitidas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModulacaoImgProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModulacaoClientes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReenviarFechamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup12 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnModulaHistoricoDelivery As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barEditProgresso As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents pgbProgresso As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
+    Friend WithEvents btnImportacaoBd As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup13 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModulacaoRecebMov As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class frm_manutencao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnModulaRevenda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grpRevenda As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup14 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAjusteAniversario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAtualizarIdRevendaLicenca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup15 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBiExportacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup16 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnDeleteRegistroVersaoAntiga As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup17 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnImpBancoDados As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImpLicenca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeletarFechamentos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup18 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BtnDeletarLoja As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup19 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btn_reparar_extended As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup20 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BtnImportLicenca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup21 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCopiaProdutos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup22 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTaxaDelivery As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup23 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnRecuperarNfe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage6 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup24 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnModularTransferencia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup25 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnRecupararSat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rbRecuperarSat As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Importação As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup26 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnImpPlanoContas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImpEmpresas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup27 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnModulacaoPendura As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSaldoPendura As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnIfood As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSetorCardapio As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnTriggerAtivar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTriggerDesativar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup28 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members, so an instance carries no coordinate values.
+''' </summary>
+Public Class Coordinates
+End Class

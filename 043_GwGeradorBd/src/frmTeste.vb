@@ -1,0 +1,15 @@
+Public Class frmTeste
+
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the generator form modally, blocking this form until it closes.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim gerador As New frm_gerador
+        frm_gerador.ShowDialog()
+    End Sub
+End Class

@@ -1,0 +1,7 @@
+Module mdl_geral
+    ''' <summary>
+    ''' Run error text: emptied when generation starts, shown at the end if not empty.
+    ''' </summary>
+    Public logGerador As String = ""
+
+End Module

@@ -1,0 +1,5 @@
+Public Class ConfigMapaModel
+    Public Property DescricaoZona As String
+    Public Property ValorTaxa As Decimal
+
+End Class

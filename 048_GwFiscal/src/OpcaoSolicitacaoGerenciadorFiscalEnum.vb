@@ -1,0 +1,18 @@
+''' <summary>
+''' Values follow position, SAT_ATIVO 0 to RETORNO 12; append new members to keep them.
+''' </summary>
+Public Enum OpcaoSolicitacaoGerenciadorFiscalEnum
+    SAT_ATIVO
+    SAT_VINCULACAO
+    SAT_STATUS_OPERACIONAL
+    SAT_CUPOM_FISCAL
+    SAT_CANCELAMENTO_CUPOM
+    SAT_OBTER_CODIGO_VINCULACAO
+    GERENCIADOR_ATIVO
+    NFE_SERVICO_ATIVO
+    NFE_EMISSAO_CUPOM
+    NFE_CANCELAMENTO_CUPOM
+    NFE_INUTILIZACAO
+    SAT_EMISSAO_CUPOM_ANTIGA
+    RETORNO
+End Enum

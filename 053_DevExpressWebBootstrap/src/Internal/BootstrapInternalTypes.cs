@@ -1,0 +1,160 @@
+namespace DevExpress.Web.Bootstrap.Internal {
+	/// <summary>
+	/// Tells where a grid panels container is placed: heading, or the top or bottom of the body.
+	/// </summary>
+	public enum BSGridPanelsContainerType {
+		Heading,
+		BodyTop,
+		BodyBottom
+	}
+	public enum BootstrapPosition {
+		Static,
+		Relative,
+		Absolute,
+		Fixed,
+		Sticky
+	}
+	/// <summary>
+	/// Abstract Bootstrap element kinds that are mapped to CSS classes, which lets one render path
+	/// target both Bootstrap 3 and 4 markup.
+	/// </summary>
+	public enum BootstrapRenderElement {
+		Pagination,
+		PageItem,
+		PageLink,
+		PageHeader,
+		ButtonGroup,
+		ButtonGroupVertical,
+		Button,
+		ButtonToolbar,
+		CheckBox,
+		InlineCheckBox,
+		RadioButton,
+		InlineRadioButton,
+		FormCheckInput,
+		FormCheckLabel,
+		InputGroup,
+		InputGroupText,
+		InputGroupAddon,
+		InputGroupPrepend,
+		InputGroupAppend,
+		InputGroupPrependButton,
+		InputGroupAppendButton,
+		FormInline,
+		FormHorizontal,
+		FormGroup,
+		FormControl,
+		FormControlFeedback,
+		FormControlLabel,
+		FormControlStatic,
+		InvalidFormControl,
+		InvalidFeedback,
+		HiddenLabel,
+		HelpBlock,
+		Label,
+		DropDownMenu,
+		DropDownItem,
+		DropDownToggle,
+		Divider,
+		Table,
+		TableBordered,
+		TableStriped,
+		TableActive,
+		TableHover,
+		TableCondensed,
+		PanelGroup,
+		Panel,
+		PanelHeading,
+		PanelTitle,
+		PanelBody,
+		PanelFooter,
+		Modal,
+		ModalBackDrop,
+		ModalBackDropIn,
+		ModalDialog,
+		ModalContent,
+		ModalHeader,
+		ModalFooter,
+		ModalBody,
+		ModalTitle,
+		Nav,
+		NavItem,
+		NavLink,
+		NavPills,
+		NavTabs,
+		NavStacked,
+		NavJustified,
+		NavBar,
+		NavBarCollapse,
+		NavBarNav,
+		NavBarInverse,
+		Row,
+		Column,
+		TabContent,
+		TabPane,
+		Alert,
+		Text,
+		TextWhite,
+		TextMuted,
+		TextCenter,
+		TextLeft,
+		TextRight,
+		PreformattedScrollable,
+		Background,
+		Clearfix,
+		Progress,
+		ProgressBar,
+		ListUnstyled,
+		ListGroup,
+		ListGroupFlush,
+		ListGroupItem,
+		ListGroupItemAction,
+		Badge,
+		Image,
+		Well,
+		Position,
+		Border,
+		BorderLeft,
+		BorderRight,
+		BorderBottom,
+		BorderTop,
+		PanelLink,
+		Popover,
+		PopoverArrow,
+		PopoverHeader,
+		PopoverBody,
+		PopoverTop,
+		PopoverRight,
+		PopoverBottom,
+		PopoverLeft,
+		Tooltip,
+		TooltipArrow,
+		TooltipContent,
+		TooltipTop,
+		TooltipRight,
+		TooltipBottom,
+		TooltipLeft
+	}
+	/// <summary>
+	/// States drawn on top of an element's render class; several can apply at once, such as
+	/// HasError together with HasFeedback.
+	/// </summary>
+	public enum BootstrapRenderState {
+		Active,
+		Disabled,
+		Readonly,
+		HasError,
+		HasFeedback,
+		Hidden,
+		Success,
+		Info,
+		Warning,
+		Danger
+	}
+	/// <summary>
+	/// Lets a badge owner rewrite badge text before it is rendered.
+	/// </summary>
+	public interface IBSBadgeOwner {
+		string ProcessBadgeText(string text);
+	}
+}

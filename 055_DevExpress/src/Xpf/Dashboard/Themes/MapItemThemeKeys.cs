@@ -1,0 +1,51 @@
+namespace DevExpress.Xpf.Dashboard.Themes {
+    /// <summary>
+    /// The cluster colors are graded by scale: tens, hundreds, thousands and millions.
+    /// </summary>
+    public enum MapItemThemeKeys {
+        Template,
+        ViewStyle,
+
+        LayerTemplateSelector,
+        LegendTemplateSelector,
+            
+        GradientColorStart,
+        GradientColorEnd,
+
+        DeltaColorGood,
+        DeltaColorBad,
+        DeltaColorWarning,
+
+        ClusterColorTens,
+        ClusterColorHundreds,
+        ClusterColorThousands,
+        ClusterColorMillions,
+
+        GeoPointBackgroundBrush,
+        GeoPointHighLightedBackgroundBrush,
+        GeoPointBorderBrush,
+        GeoPointDisplayTextFontSize,
+        GeoPointDisplayTextFontWeight,
+
+        /// <summary>
+        /// Legend template keys follow MapLegendType names with a LegendTemplate suffix.
+        /// </summary>
+        DashboardColorListLegendTemplate,
+        DashboardColorScaleLegendTemplate,
+        BubbleColorListLegendTemplate,
+        BubbleColorScaleLegendTemplate,
+        BubbleSizeLegendTemplate,
+        PieColorListLegendTemplate,
+        PieColorScaleLegendTemplate,
+        PieSizeLegendTemplate,
+
+        /// <summary>
+        /// Layer template keys follow MapLayerType names with a LayerTemplate suffix.
+        /// </summary>
+        DashboardsLayerTemplate,
+        GeoPointLayerTemplate,
+        ClusteredGeoPointLayerTemplate,
+        BubbleLayerTemplate,
+        PieLayerTemplate,
+    }
+}
