@@ -743,7 +743,7 @@ Public Class BaixaEstoque
             DtColuns = RealizaConecaoMysqlDataTable("SHOW COLUMNS FROM " & NomeRealTabela)
             Dim TotalColumns As Integer
             If DtColuns.Rows.Count > 0 Then
-                TotalColumns = DtColuns.Columns.Count
+                TotalColumns = DtColuns.Rows.Count
                 For i = 0 To DtColuns.Rows.Count - 1
                     If StrNomeCampos = "" Then
                         StrNomeCampos = DtColuns.Rows(i)!Field & "|"
@@ -764,10 +764,8 @@ Public Class BaixaEstoque
                 Dim IndiceArray As Integer
                 If DtColuns.Rows.Count > 0 Then
                     For i = 0 To TotalColumns - 1
-                        StrDadosAnterior &= StrQuebraNomeCampos(i) & " = " & Replace(StrQuebraNomeCampos(i), "'", "") & vbCrLf
+                        StrDadosAnterior &= StrQuebraNomeCampos(i) & " = " & Replace(DtColuns.Rows(0)(i).ToString, "'", "") & vbCrLf
                     Next
-                    MsgBox("Prepara!")
-                    MsgBox(StrDadosAnterior)
                     If OperacaoCadastro = "ALTERACAO" Then
 
                         DtHistoricoProduto = RealizaConecaoMysqlDataTable("select id,codigo from gw_historico where codigo='" & EscapaSql(IdCadastro) & "' order by id desc limit 0,1")

@@ -7,4 +7,8 @@ Public Enum EmissorFiscalEnum
     NFCE
     NFE
     NFSE
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    DFE
+    GWWEB
+    NFS
 End Enum

@@ -8,4 +8,30 @@ Public Enum ModuloVendaEnum
     DELIVERY
     BILHETEIRO
     ORCAMENTO
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    BALCÃO
+    Bilheteria
+    CARTAO_MESA
+    CARTÃO
+    COMANDA
+    COMANDA_ELETRONICA
+    COMERCIAL
+    ECOMMERCE
+    fechamento_posterior_pdv
+    FINALIZACAO
+    LancamentoProdutos
+    LANCHONETE
+    MODULO_CAIXA
+    MONITOR_DE_PEDIDOS
+    Nenhum
+    PDV
+    Pedido
+    pos
+    RECREACAO
+    RESTAURANTE
+    Resturante
+    SELF_SERVICE
+    venda
+    VENDA_RAPIDA
+    VENDAS_CAIXA
 End Enum

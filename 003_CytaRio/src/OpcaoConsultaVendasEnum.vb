@@ -8,4 +8,18 @@ Public Enum OpcaoConsultaVendasEnum
     CAIXA_DETALHA_BAIXA
     SOMENTO_NUMERO_PEDIDOS_POR_VIRGULA
     FISCAL_MESA_NUMERO_PEDIDO
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    AGRUPADO
+    AguardandoSerPaga
+    CAIXA_DETALHA_MESA_NUMERO_PEDIDO
+    CODIGO_CLIENTE_ATRIBUIDO
+    FechamentoCaixa
+    IdLoja
+    NaoDefinido
+    NenhumaSituacao
+    PECORRER_VENDAS_ABERTA
+    PRODUTOS_PAGOS
+    SIMPLIFICADO
+    TODAS
+    TOTAL_POR_MESA_CARTAO_PEDIDO
 End Enum

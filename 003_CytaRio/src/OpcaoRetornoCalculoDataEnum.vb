@@ -5,4 +5,7 @@ Public Enum OpcaoRetornoCalculoDataEnum
     RODAPE_PRE_CONTA
     MAPA_SALAO
     SOMENTE_DIAS
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    Hora
+    HORAS_MINUTOS
 End Enum

@@ -4,4 +4,8 @@
 Public Enum PosicaoConteudo
     DIREITA
     ESQUERDA
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    A_esquerda
+    DEPOIS
+    Inicio
 End Enum

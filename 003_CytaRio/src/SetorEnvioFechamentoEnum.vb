@@ -9,4 +9,9 @@ Public Enum SetorEnvioFechamentoEnum
     DELIVERY
     LICENCA
     AGENDAMENTO_EXPORTACAO
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    CADASTRO
+    CARDÁPIO_WEB
+    GwFechamentoConfiguracao
+    TODOS
 End Enum

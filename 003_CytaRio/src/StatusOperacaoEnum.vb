@@ -20,4 +20,10 @@ Public Enum StatusOperacaoEnum
 
     INUTILIZADO
 
+    ' Names the callers use, appended so that the ones above keep their numbers.
+    Aprovado
+    Autorizado
+    ErroProcessamento
+    PendenteSefaz
+    Rejeitada
 End Enum

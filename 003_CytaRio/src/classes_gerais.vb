@@ -28,7 +28,7 @@ Public Class cls_configuracao_grid_linha 'Configuração de linha, conteúdo das
     Public Property estiloFonte As FontStyle = FontStyle.Regular
     Public Property alinhamento As HorzAlignment = HorzAlignment.Near
 End Class
-Public Class Criptografia
+Partial Public Class Criptografia
     Private _key As String = String.Empty
     Private _cryptProvider As CryptProvider
     Private _algorithm As SymmetricAlgorithm

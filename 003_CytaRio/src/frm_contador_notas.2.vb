@@ -401,6 +401,7 @@ Partial Public Class frm_contador_notas
     End Sub
 
     Private Sub frm_contador_notas_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        NovoFormLoad()
     End Sub
 
     'EVENTOS DA TELA

@@ -168,7 +168,7 @@ Public Class Licenca
             Dim rest As New RestRequest(Method.POST)
             rest.AddParameter("application/json", json, ParameterType.RequestBody)
             Dim response As IRestResponse
-            response = utilitariosDll.WebService(UrlProvedorBase & "api/sistema/GetLicenca", rest, 0, False)
+            response = utilitariosDll.WebService(UrlProvedorBase & "/api/sistema/GetLicenca", rest, 0, False)
             If response.StatusCode = Net.HttpStatusCode.OK Then
                 Dim jss As New JsonSerializerSettings()
                 jss.PreserveReferencesHandling = PreserveReferencesHandling.All

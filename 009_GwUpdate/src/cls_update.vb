@@ -165,17 +165,17 @@ Public Class cls_update
 
             If arquivoManual = "" Then
                 RealizaDownloadArquivo()
-                File.Copy(Application.StartupPath & "\GwServer\Update\GwUpdate.zip", Application.StartupPath & "\GwServer\Publish\Content\GwUpdate\GwUpdate.zip", True)
+                File.Copy(CaminhoSistema("GwServer\Update\GwUpdate.zip"), CaminhoSistema("GwServer\Publish\Content\GwUpdate\GwUpdate.zip"), True)
             Else
-                File.Copy(arquivoManual, Application.StartupPath & "\GwServer\Update\GwUpdate.zip", True)
-                File.Copy(arquivoManual, Application.StartupPath & "\GwServer\Publish\Content\GwUpdate\GwUpdate.zip", True)
+                File.Copy(arquivoManual, CaminhoSistema("GwServer\Update\GwUpdate.zip"), True)
+                File.Copy(arquivoManual, CaminhoSistema("GwServer\Publish\Content\GwUpdate\GwUpdate.zip"), True)
             End If
 
             ''Parte 4 - Descompacta o Arquivo Padrão
             _barraContadorAtual += 1
             _statusTexto = "Descompactando arquivos aguarde..."
             Application.DoEvents()
-            DescompactaArquivoZip(Application.StartupPath & "\GwServer\Update\GwUpdate.zip", Application.StartupPath & "\GwServer\Temp")
+            DescompactaArquivoZip(CaminhoSistema("GwServer\Update\GwUpdate.zip"), CaminhoSistema("GwServer\Temp"))
             Application.DoEvents()
             DeserializeListagemArquivos()
 
@@ -275,31 +275,31 @@ Public Class cls_update
     Public Sub CriaPastaPadraoSistema()
         Try
 
-            If Directory.Exists(Application.StartupPath & "\GwServer") = False Then
-                Directory.CreateDirectory(Application.StartupPath & "\GwServer")
+            If Directory.Exists(CaminhoSistema("GwServer")) = False Then
+                Directory.CreateDirectory(CaminhoSistema("GwServer"))
             End If
 
-            If Directory.Exists(Application.StartupPath & "\GwServer\Publish") = False Then
-                Directory.CreateDirectory(Application.StartupPath & "\GwServer\Publish")
+            If Directory.Exists(CaminhoSistema("GwServer\Publish")) = False Then
+                Directory.CreateDirectory(CaminhoSistema("GwServer\Publish"))
             End If
 
-            If Directory.Exists(Application.StartupPath & "\GwServer\Publish\Content") = False Then
-                Directory.CreateDirectory(Application.StartupPath & "\GwServer\Publish\Content")
+            If Directory.Exists(CaminhoSistema("GwServer\Publish\Content")) = False Then
+                Directory.CreateDirectory(CaminhoSistema("GwServer\Publish\Content"))
             End If
 
-            If Directory.Exists(Application.StartupPath & "\GwServer\Publish\Content\GwUpdate") = False Then
-                Directory.CreateDirectory(Application.StartupPath & "\GwServer\Publish\Content\GwUpdate")
+            If Directory.Exists(CaminhoSistema("GwServer\Publish\Content\GwUpdate")) = False Then
+                Directory.CreateDirectory(CaminhoSistema("GwServer\Publish\Content\GwUpdate"))
             End If
 
-            If Directory.Exists(Application.StartupPath & "\GwServer\Update") = False Then
-                Directory.CreateDirectory(Application.StartupPath & "\GwServer\Update")
+            If Directory.Exists(CaminhoSistema("GwServer\Update")) = False Then
+                Directory.CreateDirectory(CaminhoSistema("GwServer\Update"))
             End If
 
-            If Directory.Exists(Application.StartupPath & "\GwServer\Temp") = True Then
-                System.IO.Directory.Delete(Application.StartupPath & "\GwServer\Temp", True)
+            If Directory.Exists(CaminhoSistema("GwServer\Temp")) = True Then
+                System.IO.Directory.Delete(CaminhoSistema("GwServer\Temp"), True)
             End If
 
-            Directory.CreateDirectory(Application.StartupPath & "\GwServer\Temp")
+            Directory.CreateDirectory(CaminhoSistema("GwServer\Temp"))
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -322,12 +322,12 @@ Public Class cls_update
 
                     Try
                         ''Se o arquivo existir, apaga
-                        If File.Exists(Application.StartupPath & "\" & listaArquivo(loopArquivo).arquivo) = True Then
-                            File.Delete(Application.StartupPath & "\" & listaArquivo(loopArquivo).arquivo)
+                        If File.Exists(CaminhoSistema(listaArquivo(loopArquivo).arquivo)) = True Then
+                            File.Delete(CaminhoSistema(listaArquivo(loopArquivo).arquivo))
                         End If
 
                         System.Threading.Thread.Sleep(100)
-                        File.Copy(Application.StartupPath & "\GwServer\Temp\" & listaArquivo(loopArquivo).arquivo, Application.StartupPath & "\" & listaArquivo(loopArquivo).arquivo, True)
+                        File.Copy(CaminhoSistema("GwServer\Temp\" & listaArquivo(loopArquivo).arquivo), CaminhoSistema(listaArquivo(loopArquivo).arquivo), True)
                     Catch ex As Exception
                         ''Não eniado o erro para continuar as atualizações   
                     End Try
@@ -381,11 +381,11 @@ Public Class cls_update
 
             Dim strJson As String = ""
 
-            If File.Exists(Application.StartupPath & "\GwServer\Temp\arquivos.json") = False Then
+            If File.Exists(CaminhoSistema("GwServer\Temp\arquivos.json")) = False Then
                 Throw New Exception("Arquivo com a listagem não encontrada!")
             End If
 
-            Dim arquivoLeitura As New StreamReader(Application.StartupPath & "\GwServer\Temp\arquivos.json")
+            Dim arquivoLeitura As New StreamReader(CaminhoSistema("GwServer\Temp\arquivos.json"))
             strJson = arquivoLeitura.ReadToEnd()
             ''Obtem as configuração para verificar o local onde deve ser gravado o update
             ObterConfigServidor()
@@ -413,7 +413,7 @@ Public Class cls_update
 
             ''Fecha os arquivos exes
             For looparq As Integer = 0 To listaArquivo.Count - 1
-                componente = My.Computer.FileSystem.GetFileInfo(Application.StartupPath & "\GwServer\Temp\" & listaArquivo(looparq).arquivo)
+                componente = My.Computer.FileSystem.GetFileInfo(CaminhoSistema("GwServer\Temp\" & listaArquivo(looparq).arquivo))
 
                 ''Tenta fechar todos os arquivos que tem a extensao *.exe
                 If componente.Extension = ".exe" Then
@@ -454,7 +454,7 @@ Public Class cls_update
     Private Sub RealizaDownloadArquivo()
         Try
 
-            DownLoadArquivo(_caminhoUpdate & "/GwUpdate.zip", Application.StartupPath & "\GwServer\Update\GwUpdate.zip")
+            DownLoadArquivo(_caminhoUpdate & "/GwUpdate.zip", CaminhoSistema("GwServer\Update\GwUpdate.zip"))
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -488,7 +488,7 @@ Public Class cls_update
 
             ''1 - Verifica o que será tratado
             If IsServer() = True Then
-                _caminhoUpdate = "http://updates.example/download"
+                _caminhoUpdate = UrlProvedorUpdate()
             Else
                 ''Localiza o arquivo de update no servidor local do parceiro
                 _caminhoUpdate = CaminhoCompletoServidorWamp + "/GwApiPdv/api/util/download/?arquivo=GwUpdate"
@@ -496,7 +496,7 @@ Public Class cls_update
 
             ''Verifica se for informado o servidor configurações como provedor
             If LeArquivoINI("", "SERVIDOR", "PROVEDOR", "") = "PROVEDOR" Then
-                _caminhoUpdate = "http://updates.example/download"
+                _caminhoUpdate = UrlProvedorUpdate()
             End If
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -588,12 +588,27 @@ Public Class cls_update
     End Function
 
 
+    ''' <summary>
+    ''' A file or folder in the program's folder, from a path whose folders are separated by "\" (on Windows the
+    ''' same path as StartupPath & "\" & path; under Mono the folders are real folders, not one file name).
+    ''' </summary>
+    Public Function CaminhoSistema(caminhoRelativo As String) As String
+        Return Path.Combine(Application.StartupPath, caminhoRelativo.Replace("\"c, Path.DirectorySeparatorChar))
+    End Function
+
+    ''' <summary>
+    ''' The provider's update address: [URLS] UPDATE of Gwconfig.ini, else the provider's own address.
+    ''' </summary>
+    Private Function UrlProvedorUpdate() As String
+        Return LeArquivoINI("", "URLS", "UPDATE", "http://updates.example/download")
+    End Function
+
     Function GravaArquivoINI(file_name As String, chavePai As String, campoFilho As String, valor As String) As Boolean
         Try
             If file_name = "" Then
-                file_name = Application.StartupPath & "\Gwconfig.ini"
+                file_name = CaminhoSistema("Gwconfig.ini")
             Else
-                file_name = Application.StartupPath & "\" & file_name
+                file_name = CaminhoSistema(file_name)
             End If
             Dim returnedString As New System.Text.StringBuilder(500)
             WritePrivateProfileString(chavePai, campoFilho, valor, file_name)
@@ -607,9 +622,9 @@ Public Class cls_update
     Public Function LeArquivoINI(file_name As String, section_name As String, key_name As String, default_value As String) As String
         Try
             If file_name = "" Then
-                file_name = Application.StartupPath & "\Gwconfig.ini"
+                file_name = CaminhoSistema("Gwconfig.ini")
             Else
-                file_name = Application.StartupPath & "\" & file_name
+                file_name = CaminhoSistema(file_name)
             End If
             Dim returnedString As New System.Text.StringBuilder(500)
             GetPrivateProfileString(section_name, key_name, default_value, returnedString, 500, file_name)

@@ -25,7 +25,7 @@ Public Class frm_update
                 utilitarios.GravaArquivoINI("GwUpdate.ini", "COMANDO", "AUTOMATICO", "")
                 atualizacaoAutomatica = True
             Else
-                If System.IO.File.Exists(Application.StartupPath & "\Gwlicenca.gws") Then
+                If System.IO.File.Exists(updateSistemaClasse.CaminhoSistema("Gwlicenca.gws")) Then
                     senhaOk = Trim(InputBox("Informe a senha master!", "Gw"))
                     ' A blank entry, including a cancelled InputBox, ends the application.
                     If senhaOk = "" Then
@@ -93,8 +93,8 @@ Public Class frm_update
             ' This stays empty unless AbreArquivoManual set it, which is how the automatic and
             ' countdown paths call it.
             updateSistemaClasse.RealizaUpdate(caminhoManualArquivo)
-            If System.IO.File.Exists(Application.StartupPath & "\GwGeradorBd.exe") Then
-                System.Diagnostics.Process.Start(Application.StartupPath & "\GwGeradorBd.exe")
+            If System.IO.File.Exists(updateSistemaClasse.CaminhoSistema("GwGeradorBd.exe")) Then
+                System.Diagnostics.Process.Start(updateSistemaClasse.CaminhoSistema("GwGeradorBd.exe"))
             Else
                 MessageBox.Show("Gerador de Bd não foi encontrado no diretório, não foi possível gerar as tabelas do banco de dados do sistema!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If

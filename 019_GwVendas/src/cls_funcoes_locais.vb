@@ -711,7 +711,7 @@ Public Class cls_funcoes_locais
             configuracao.ObterConfiguracao(0)
             ' When the gate registration screen is enabled in the Vendas module, it opens instead
             ' of the selected module. It is shown as a normal window with full window controls.
-            If configuracao.Geral.HabilitarCadastroPortaria = True And configuracao.Geral.PortariaAbrirTelaCadastro = True And vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.Vendas Then
+            If configuracao.Geral.HabilitarCadastroPortaria = True And configuracao.Geral.PortariaAbrirTelaCadastro = True And vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.Vendas Then
                 If configuracao.Geral.PortariaGerarCartaoJaValidado Then
                     If IsNothing(form_portaria_geracao) Then form_portaria_geracao = New frm_portaria_geracao
                     form_portaria_geracao.FormBorderStyle = FormBorderStyle.Sizable
@@ -1448,7 +1448,7 @@ Public Class cls_funcoes_locais
                         ' The lookup also loads the product into cadastro.Produtos.DadosGerais;
                         ' PrecoVenda and AceitaQuantidadeFracionadaUnidadeVenda below come from
                         ' it.
-                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", False) = False Then
+                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False) = False Then
                             Return False
                         End If
                         Select Case configuracao.Geral.BalancaModeloEtiqueta

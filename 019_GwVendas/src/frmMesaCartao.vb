@@ -102,7 +102,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         If (e.Column.FieldName = "principal_id") Then
             ' CustomDrawCell fires on every repaint, so this product lookup runs again each time a
             ' principal_id cell is drawn.
-            e.CellValue = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.BD_LOCAL, True, True, False, False, "", False)
+            e.CellValue = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.BD_LOCAL, True, True, False, False, "", False)
         End If
 
         ' Print status codes map to labels: "1" Impresso, "0" Não Impresso, "2" Falhou. Any other
@@ -350,13 +350,13 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
     Private Sub txtQtd_KeyDown(sender As Object, e As KeyEventArgs) Handles txtQtd.KeyDown
         If e.KeyCode = System.Windows.Forms.Keys.Enter Then
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case Is = TorvaBex.ModuloSistema.BALCAO
+                Case Is = CytaRio.ModuloSistema.BALCAO
                     If configuracao.Caixa.FocarBalcao Then
                         cmbObservacoes.Focus()
                         Exit Sub
                     End If
 
-                Case TorvaBex.ModuloSistema.MESA, TorvaBex.ModuloSistema.CARTAO
+                Case CytaRio.ModuloSistema.MESA, CytaRio.ModuloSistema.CARTAO
                     If configuracao.Caixa.FocarMesaCartao Then
                         cmbObservacoes.Focus()
                         Exit Sub

@@ -126,7 +126,7 @@ Public Class frm_bloqueio_produto
                     'Pesquisa até pelos bloqueados para poder desbloquear.
                     cadastro.Produtos.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
 
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.RemotoProgresso, True, True, False, False, "", False) = True Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.RemotoProgresso, True, True, False, False, "", False) = True Then
                         lblDescricao.Text = cadastro.Produtos.DadosGerais.DescricaoProduto
                         ' Gravar compares against these exact strings, so both places must change
                         ' together.

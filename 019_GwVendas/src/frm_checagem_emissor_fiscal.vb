@@ -30,7 +30,7 @@ Public Class frm_checagem_emissor_fiscal
             Else
 
                 'Se cadastro portaria esta habilitado, abrir tela de cadastro e for o módulo babilonia
-                If (configuracao.Geral.HabilitarCadastroPortaria And configuracao.Geral.PortariaAbrirTelaCadastro And vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Babilonia) = True Then
+                If (configuracao.Geral.HabilitarCadastroPortaria And configuracao.Geral.PortariaAbrirTelaCadastro And vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Babilonia) = True Then
                     avanca = True
                 Else
 

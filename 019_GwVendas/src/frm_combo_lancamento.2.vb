@@ -50,7 +50,7 @@ Partial Public Class frm_combo_lancamento
                 cadastro.Produtos.DadosGerais.CodigoProduto = codigoProdutoPrincipal
                 ' This search is keyed on the DadosGerais.CodigoProduto set just above. The group
                 ' fields are read from DadosGerais only after it returns.
-                cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.VendasLocal, True, True, False, False, "", False)
+                cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.VendasLocal, True, True, False, False, "", False)
                 grupoMontagem = cadastro.Produtos.DadosGerais.GrupoMontagem
                 grupoObrigatorio = cadastro.Produtos.DadosGerais.GrupoObrigatorio
                 grupoAdicional = cadastro.Produtos.DadosGerais.GrupoAdicional

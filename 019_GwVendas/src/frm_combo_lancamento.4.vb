@@ -244,7 +244,7 @@ Partial Public Class frm_combo_lancamento
                 vendasFuncoes.LancamentoDados.CodigoProduto = form_procura_produtos.codigoSelecionado
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.CodigoProduto = form_procura_produtos.codigoSelecionado
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.login, True, True, False, False, "", False) = True Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.login, True, True, False, False, "", False) = True Then
                     ' A product that is found but is not marked as a combo ends the operation
                     ' here.
                     If Not cadastro.Produtos.DadosGerais.Combo Then

@@ -163,7 +163,7 @@ Partial Public Class frm_combo_lancamento
                 ' This overwrites the shared product record, so anything that reads
                 ' cadastro.Produtos afterwards sees this product.
                 cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
                     If Not cadastro.Produtos.DadosGerais.grupoObservacao = "" Then
                         cadastro.Produtos.Observacao.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                         cadastro.Produtos.Observacao.Titulo = cadastro.Produtos.DadosGerais.grupoObservacao
@@ -232,7 +232,7 @@ Partial Public Class frm_combo_lancamento
             End If
             If Not ValidaProdutoLancamentoTeclado() Then Exit Sub
             cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
-            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
+            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
                 MessageBox.Show("Produto inválido!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtCodigo.Focus()
                 Exit Sub

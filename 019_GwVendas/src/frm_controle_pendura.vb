@@ -215,23 +215,23 @@ Public Class frm_controle_pendura
 
             ' This check uses the module held on entry, before the row's own module column is
             ' applied below. If no table is found either way, the module falls to Delivery.
-            If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa Or vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Cartao Then
+            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao Then
                 vendasFuncoes.LancamentoDados.MesaCartao = vendasFuncoes.MesaObterNumeroMesaPeloNumeroPedido(rwListagemPendura.Item("numero_pedido").ToString, False)
                 If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
                     vendasFuncoes.LancamentoDados.MesaCartao = vendasFuncoes.MesaObterNumeroMesaPeloNumeroPedido(rwListagemPendura.Item("numero_pedido").ToString, True)
                 End If
                 If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
                 End If
             End If
 
             ' The row's module replaces whatever was set above. Values other than the four listed
             ' leave the module as it stood.
             Select Case rwListagemPendura.Item("modulo").ToString
-                Case "BALCAO" : vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
-                Case "MESA" : vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa
-                Case "CARTAO" : vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Cartao
-                Case "DELIVERY" : vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+                Case "BALCAO" : vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
+                Case "MESA" : vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa
+                Case "CARTAO" : vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao
+                Case "DELIVERY" : vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
             End Select
 
             ' A failure here is ignored and tbProdutos stays the empty table created above. The
@@ -239,7 +239,7 @@ Public Class frm_controle_pendura
             Try
                 ' Whatever module was chosen, an entry with no table is listed as Balcao.
                 If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                 End If
                 tbProdutos = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.Lancamento, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.Todos, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Movimento, "AND numero_pedido='" & vendasFuncoes.Movimento.NumeroPedido & "'", False, False, 0, True, True)
             Catch ex As Exception
@@ -262,7 +262,7 @@ Public Class frm_controle_pendura
     ''' realiza lancamento de credito no cliente
     ''' </summary>
     Public Sub IncluiCreditoCliente()
-        Dim modulo As TorvaBex.ModuloSistema
+        Dim modulo As CytaRio.ModuloSistema
         Try
             modulo = vendasFuncoes.LancamentoDados.Modulo
             If cadastro.Cliente.CodigoCliente <= 0 Then
@@ -279,7 +279,7 @@ Public Class frm_controle_pendura
 
             ' The credit is recorded under a newly generated order number in the Balcao module.
             ' The caller's module is restored at the end.
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
             vendasFuncoes.GeraNumeroPedido()
 
             ' form_recebimento is created once and reused, so these credit flags are set only for

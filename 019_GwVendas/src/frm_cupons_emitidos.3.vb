@@ -189,13 +189,13 @@ Partial Public Class frm_cupons_emitidos
             ' call, so the query then runs with that module.
             Select Case dr("modulo").ToString
                 Case "MESA"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.vendas
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.vendas
                 Case "CARTAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.cartao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.cartao
                 Case "BALCAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.balcao
                 Case "DELIVERY"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.delivery
 
 
             End Select
@@ -234,13 +234,13 @@ Partial Public Class frm_cupons_emitidos
             vendasPos.LancamentoDados.NumeroPedido = dr("numero_pedido").ToString
             Select Case dr("modulo").ToString
                 Case "MESA"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.vendas
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.vendas
                 Case "CARTAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.cartao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.cartao
                 Case "BALCAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.balcao
                 Case "DELIVERY"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.delivery
                     ' CodigoCliente is set only for DELIVERY. For other modules it keeps whatever
                     ' it held before, and the next step copies that value to vendasPos.
                     vendasFuncoes.LancamentoDados.CodigoCliente = dr("codigo_cliente").ToString
@@ -282,13 +282,13 @@ Partial Public Class frm_cupons_emitidos
             vendasFuncoes.LancamentoDados.MesaCartao = dr("mesa").ToString
             Select Case dr("modulo").ToString
                 Case "MESA"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.vendas
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.vendas
                 Case "CARTAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.cartao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.cartao
                 Case "BALCAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.balcao
                 Case "DELIVERY"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.delivery
             End Select
 
             If isPosPdv Then
@@ -313,7 +313,7 @@ Partial Public Class frm_cupons_emitidos
     Public Sub CarregaProdutosListagem()
         ' vendasFuncoes is not owned by this form. The module it held on entry is saved here so it
         ' can be put back on both the normal and the error path, after the query has borrowed it.
-        Dim moduloAtual As TorvaBex.ModuloSistema = vendasFuncoes.LancamentoDados.Modulo
+        Dim moduloAtual As CytaRio.ModuloSistema = vendasFuncoes.LancamentoDados.Modulo
         Try
             grdControlProdutos.DataSource = Nothing
             If Not grdViewCupons.RowCount > 0 Then Exit Sub
@@ -327,13 +327,13 @@ Partial Public Class frm_cupons_emitidos
 
             Select Case dr("modulo").ToString
                 Case "MESA"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.vendas
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.vendas
                 Case "CARTAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.cartao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.cartao
                 Case "BALCAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.balcao
                 Case "DELIVERY"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.delivery
                     vendasFuncoes.LancamentoDados.CodigoCliente = dr("codigo_cliente").ToString
             End Select
             vendasFuncoes.LancamentoDados.NumeroPedido = dr("numero_pedido").ToString

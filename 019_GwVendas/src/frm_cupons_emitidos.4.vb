@@ -53,13 +53,13 @@ Partial Public Class frm_cupons_emitidos
             ' operation.
             Select Case drLinha("modulo").ToString
                 Case "BALCAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                 Case "MESA"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa
                 Case "CARTAO"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Cartao
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao
                 Case "DELIVERY"
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
             End Select
 
             ' In management mode no fiscal device is contacted; only the local records are
@@ -105,15 +105,15 @@ Partial Public Class frm_cupons_emitidos
                                 .LocalImpressao = "CAIXA"
 
                                 Select Case vendasFuncoes.Abertura.Modulo
-                                    Case TorvaBex.ModuloSistema.Mesa
+                                    Case CytaRio.ModuloSistema.Mesa
                                         .ModuloVenda = ModuloVendaEnum.MESA
-                                    Case TorvaBex.ModuloSistema.Cartao
+                                    Case CytaRio.ModuloSistema.Cartao
                                         .ModuloVenda = ModuloVendaEnum.CARTAO
-                                    Case TorvaBex.ModuloSistema.Delivery
+                                    Case CytaRio.ModuloSistema.Delivery
                                         .ModuloVenda = ModuloVendaEnum.DELIVERY
-                                    Case TorvaBex.ModuloSistema.Totem
+                                    Case CytaRio.ModuloSistema.Totem
                                         .ModuloVenda = ModuloVendaEnum.BALCAO
-                                    Case TorvaBex.ModuloSistema.Balcao
+                                    Case CytaRio.ModuloSistema.Balcao
                                         .ModuloVenda = ModuloVendaEnum.BALCAO
                                 End Select
 
@@ -313,15 +313,15 @@ Partial Public Class frm_cupons_emitidos
                 .LocalImpressao = "CAIXA"
 
                 Select Case vendasFuncoes.Abertura.Modulo
-                    Case TorvaBex.ModuloSistema.Mesa
+                    Case CytaRio.ModuloSistema.Mesa
                         .ModuloVenda = ModuloVendaEnum.MESA
-                    Case TorvaBex.ModuloSistema.Cartao
+                    Case CytaRio.ModuloSistema.Cartao
                         .ModuloVenda = ModuloVendaEnum.CARTAO
-                    Case TorvaBex.ModuloSistema.Delivery
+                    Case CytaRio.ModuloSistema.Delivery
                         .ModuloVenda = ModuloVendaEnum.DELIVERY
-                    Case TorvaBex.ModuloSistema.Totem
+                    Case CytaRio.ModuloSistema.Totem
                         .ModuloVenda = ModuloVendaEnum.BALCAO
-                    Case TorvaBex.ModuloSistema.Balcao
+                    Case CytaRio.ModuloSistema.Balcao
                         .ModuloVenda = ModuloVendaEnum.BALCAO
                 End Select
 

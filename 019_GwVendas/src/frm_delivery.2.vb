@@ -110,7 +110,7 @@ Partial Class frm_delivery
         ' This test reads Modulo when the method runs. NovaVenda always sets Modulo to Delivery,
         ' so if this runs after NovaVenda, the Mesa / Cartão and Posição columns are not added. Or
         ' evaluates both comparisons, which is harmless here.
-        If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesas Or vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.TerminaisDeLancamento Then
+        If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesas Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.TerminaisDeLancamento Then
             Call utilitarios.CriaColunaGridAtivo(New cls_configuracao_grid With {.grdControl = grdControlProdutos, .grdView = grdViewProdutos, .nomeCampoTabela = "mesa", .captionDaColuna = "Mesa / Cartão", .permitirOrdenacaoDaColuna = False, _
              .configuracaoFonteCabecalhoColuna = New cls_configuracao_grid_cabecalho With {.alinhamentoHorizontal = DevExpress.Utils.HorzAlignment.Center}, _
              .configuracaoFonteLinha = New cls_configuracao_grid_linha With {.alinhamentoHorizontal = DevExpress.Utils.HorzAlignment.Center, .tamanhoFonte = fontLinhaLancamentoProduto, .alturaLinhas = alturaLinhaProduto}})
@@ -215,7 +215,7 @@ Partial Class frm_delivery
             ' runs.
             If vendasFuncoes.LancamentoDados.NumeroPedido > 0 Then
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case TorvaBex.ModuloSistema.Balcao
+                    Case CytaRio.ModuloSistema.Balcao
                         Try
                             If vendasFuncoes.MesaVerificaMesaComLancamentoPendente() Then
                                 ' The message labels No as "Cancelar", but the No branch deletes
@@ -233,7 +233,7 @@ Partial Class frm_delivery
                         Catch ex As Exception
                             funcoesLocais.GravaErroGeral(ex, True)
                         End Try
-                    Case TorvaBex.ModuloSistema.Delivery
+                    Case CytaRio.ModuloSistema.Delivery
                         Try
                             If vendasFuncoes.MesaVerificaMesaComLancamentoPendente() Then
                                 Select Case MessageBox.Show("Este pedido não foi finalizado, você deseja finalizar agora ou cancelar?" & vbCrLf & "SIM = Finaliza" & vbCrLf & "NÃO = Cancelar", "Cydarel", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
@@ -255,7 +255,7 @@ Partial Class frm_delivery
             ' Modulo is set on the current LancamentoDados so that the clearing steps below see
             ' Delivery. That object is replaced further down, which is why Modulo is set again on
             ' the new instance.
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
 
             ' The data sources are cleared so that no rows from the previous order remain visible
             ' while the new one starts.
@@ -287,7 +287,7 @@ Partial Class frm_delivery
             ' A fresh LancamentoDados drops the previous order number. The next NovaVenda call
             ' therefore skips the pending-order check until a new number is assigned.
             vendasFuncoes.LancamentoDados = New cls_dados_lancamento
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
             ' CInt throws if NumeroCaixa is not numeric. The outer Catch then logs the error, and
             ' everything after this point is skipped: phone, name, fee, product fields and focus
             ' are not reset.

@@ -13,7 +13,7 @@ Partial Public Class frm_delivery
                 Exit Sub
             End If
 
-            grdControlHistoricoPedido.DataSource = vendasFuncoes.DeliveryCarregaHsitoricoDataAgrupada(TorvaBex.ModuloSistema.DELIVERY, 10)
+            grdControlHistoricoPedido.DataSource = vendasFuncoes.DeliveryCarregaHsitoricoDataAgrupada(CytaRio.ModuloSistema.DELIVERY, 10)
             grdViewHistoricoPedido.BestFitColumns()
 
             ' The product grid follows the focused order row, which after loading is the first

@@ -241,7 +241,7 @@ Partial Public Class frm_delivery
 
             Select Case mdl_formularios.vendasFuncoes.LancamentoDados.Modulo
 
-                Case TorvaBex.ModuloSistema.DeliveryPizza
+                Case CytaRio.ModuloSistema.DeliveryPizza
 
                     If grdViewHistoricoProdutos.RowCount > 0 Then
 
@@ -279,7 +279,7 @@ Partial Public Class frm_delivery
 
                     End If
 
-                Case TorvaBex.ModuloSistema.DeliveryLanches
+                Case CytaRio.ModuloSistema.DeliveryLanches
 
                     ' For DeliveryLanches the editor opens even when the code is not numeric.
                     cboObservacao.Text = mdl_formularios.funcoesLocais.ObservacaoAbreTelaEdicao(txtCodigo.Text, 0, cboObservacao.Text)

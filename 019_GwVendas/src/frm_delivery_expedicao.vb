@@ -429,7 +429,7 @@ Public Class frm_delivery_expedicao
             Dim drLinha As DataRow = tvPedido.GetFocusedDataRow
             If IsNothing(drLinha) Then Exit Sub
 
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
             ' Receiving is opened by delivery control number, with the module set to Delivery
             ' first.
             form_recebimento.numeroControleOuPedido = CInt(drLinha("numero_controle_delivery").ToString)

@@ -193,9 +193,9 @@ Partial Public Class frm_delivery_pedido_realizados
 
             ' All three instances are switched to the Delivery module before any of the loads
             ' below runs.
-            vendasConsulta.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
-            vendasPedidos.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Delivery
+            vendasConsulta.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
+            vendasPedidos.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Delivery
 
             CarregaPedidos()
             CarregaDadosPadroes()

@@ -44,8 +44,8 @@ Public Class frm_desbloquear_lancamento
             Me.Enabled = False
 
             ' The module stays Padrao afterwards, because nothing here restores it.
-            If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.AutoAtendimento Then
-                vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Padrao
+            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.AutoAtendimento Then
+                vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Padrao
             End If
 
             ' The unlock call takes no number, so MesaCartao must be set before it.

@@ -181,9 +181,9 @@ Public Class frm_divisao_cupom_fiscal
 
             Dim modulo As ModuloVenda
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.VENDAS_DELIVERY
+                Case CytaRio.ModuloSistema.VENDAS_DELIVERY
                     modulo = ModuloVenda.VENDAS_DELIVERY
-                Case TorvaBex.ModuloSistema.VENDAS_RESTAURANTE
+                Case CytaRio.ModuloSistema.VENDAS_RESTAURANTE
                     modulo = ModuloVenda.VENDAS_RESTAURANTE
             End Select
 

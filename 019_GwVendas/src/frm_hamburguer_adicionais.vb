@@ -104,7 +104,7 @@ Public Class frm_hamburguer_adicionais
 
             ' CARREGA SOMENTE AS OBSERVAÇÕES DO PRODUTO
             If form_hamburguer_lancamento.codigoProdutoPrincipal > 0 Then
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False) Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False) Then
                     cadastro.Produtos.Observacao.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                     cadastro.Produtos.Observacao.CarregaObservacaoPeloSubGrupo(cadastro.Produtos.DadosGerais.SubGrupo)
                 End If

@@ -85,7 +85,7 @@ Public Class frm_hamburguer_lancamento
             ' DadosGerais is overwritten by every product lookup, including those done while
             ' posting the lines above. The principal is looked up again here so the two group
             ' codes belong to it.
-            Call cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, True)
+            Call cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, True)
             grupoAdicional = cadastro.Produtos.DadosGerais.GrupoAdicional
             grupoObrigatorio = cadastro.Produtos.DadosGerais.GrupoObrigatorio
 
@@ -352,7 +352,7 @@ Public Class frm_hamburguer_lancamento
             cadastro.Produtos.DadosGerais.CodigoProduto = vendasFuncoes.LancamentoDados.CodigoProduto
             ' A failed lookup stops before anything is added. DadosGerais must describe this code
             ' for the fields below.
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, False) <> True Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, False) <> True Then
                 MsgBox("Não foi possível obter os dados do proudto!", MsgBoxStyle.Critical, "Cydarel")
                 Exit Sub
             End If
@@ -756,7 +756,7 @@ Public Class frm_hamburguer_lancamento
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.CodigoProduto = form_procura_produtos.codigoSelecionado
 
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
                     ' The combo check applies only when the lookup found the product.
                     If cadastro.Produtos.DadosGerais.Combo = False Then
                         MsgBox("Este item não esta configurado como combo,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
@@ -970,7 +970,7 @@ Public Class frm_hamburguer_lancamento
             ' The same value is set as both product code and reference code for the lookup.
             cadastro.Produtos.DadosGerais.CodigoDeReferencia = codigoProdutoInformado
 
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
                 lblDescricao.Text = StrConv(cadastro.Produtos.DadosGerais.DescricaoProduto, vbProperCase)
                 lblPrecoVenda.Text = utilitarios.FormataMoedaBrasil(cadastro.Produtos.DadosGerais.PrecoVenda, True, 2)
                 lblUnidade.Text = cadastro.Produtos.DadosGerais.UnidadeVenda
@@ -1031,7 +1031,7 @@ Public Class frm_hamburguer_lancamento
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
                 'Verifica se há alguma observacao no produto
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) Then
                     If cadastro.Produtos.DadosGerais.grupoObservacao <> "" Then
                         cadastro.Produtos.Observacao.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                         cadastro.Produtos.Observacao.Titulo = cadastro.Produtos.DadosGerais.grupoObservacao
@@ -1104,7 +1104,7 @@ Public Class frm_hamburguer_lancamento
             If ValidaProdutoLancamentoTeclado() = False Then Exit Sub
 
             cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) = False Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.NAO_DEFINIDO, True, True) = False Then
                 MessageBox.Show("Produto inválido!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtCodigo.Focus()
                 Exit Sub

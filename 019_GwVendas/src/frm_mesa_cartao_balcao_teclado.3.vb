@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Data.Common
 Imports System.Data
-Imports TorvaBex.ModuloSistema
+Imports CytaRio.ModuloSistema
 Imports TorvaBex.ModuloCaixaSelecionado
 Imports TorvaBex.FidelidadeForcar
 Imports System.Drawing.Drawing2D
@@ -367,7 +367,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         ' The table and position columns depend on LancamentoDados.Modulo. This is not the same
         ' value as Abertura.ModuloSelecaoListagem, which drives focus elsewhere in this form. Only
         ' the Mesa and MesaLancamento modules get these two columns.
-        If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.MesaLancamento Or vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa Then
+        If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.MesaLancamento Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa Then
 
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {
                 .grdControl = grdControlProdutos,

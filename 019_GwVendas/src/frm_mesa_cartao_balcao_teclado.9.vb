@@ -50,7 +50,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 Return False
             End If
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.MESA_CARTAO
+                Case CytaRio.ModuloSistema.MESA_CARTAO
                     ' The map form is created on first use so its Visible flag can be read even if
                     ' it was never opened.
                     If (IsNothing(form_mesa_cartao_botao_mapa)) Then
@@ -64,9 +64,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                     End If
                 ' Counter delivery and delivery run no checks. Attendant, table and seat stay as
                 ' they already are in LancamentoDados.
-                Case TorvaBex.ModuloSistema.BALCAO_ENTREGA
-                Case TorvaBex.ModuloSistema.DELIVERY
-                Case TorvaBex.ModuloSistema.TESTE_KDS, TorvaBex.ModuloSistema.SALAO
+                Case CytaRio.ModuloSistema.BALCAO_ENTREGA
+                Case CytaRio.ModuloSistema.DELIVERY
+                Case CytaRio.ModuloSistema.TESTE_KDS, CytaRio.ModuloSistema.SALAO
                     ' The table or card is not read from txtMesa here; it must already be in
                     ' LancamentoDados.
                     If (vendasFuncoes.LancamentoDados.MesaCartao <= 0) Then

@@ -56,7 +56,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
         Try
             vendasFuncoes.CarregaVendaRealizadaListagem(False, False, TorvaBex.OrdenacaoProdutosVendidos.SEQUENCIA, False, False, True, False, False, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.NENHUM, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.NENHUM, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.VENDA, "", True, False, 0, True, True)
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     ' A launch-only terminal never shows the payment form. It just starts a new
                     ' sale.
                     If configuracao.Caixa.TerminalLancamento Then
@@ -69,7 +69,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     ' then switched to that module; otherwise nothing happens.
                     If vendasFuncoes.LancamentoDados.Total <= 0 Then
                         If licenca.Cliente.Item(0).Modulos.Mesa Or licenca.Cliente.Item(0).Modulos.Cartao Then
-                            If vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.MESA Or vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.CARTAO Then
+                            If vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.MESA Or vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.CARTAO Then
                                 vendasFuncoes.LancamentoDados.Modulo = vendasFuncoes.Abertura.Modulo
                             Else
                                 Exit Sub
@@ -80,7 +80,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     End If
                     Exit Select
 
-                Case TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.MESA
                     ' VB Select Case does not fall through. With no open table order this case
                     ' ends and the payment form is shown. With an open order the payment form is
                     ' never shown here, whether the user answers Yes or No.
@@ -91,7 +91,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                         Exit Sub
                     End If
 
-                Case TorvaBex.ModuloSistema.CARTAO
+                Case CytaRio.ModuloSistema.CARTAO
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         ' Card sales finalize any pending order and then always continue to
                         ' payment.
@@ -389,10 +389,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' The keyboard form is created up front because the final step may call its NovaVenda.
             If IsNothing(form_mesa_cartao_balcao_teclado) Then form_mesa_cartao_balcao_teclado = New frm_mesa_cartao_balcao_teclado
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-                Case TorvaBex.ModuloSistema.CARTAO, TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.CARTAO, CytaRio.ModuloSistema.MESA
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         vendasFuncoes.MesaFinalizaPedido(True)
                     End If
@@ -413,10 +413,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' Same pattern as AbreFechamentoConta, for merging tables or cards.
             If IsNothing(form_mesa_cartao_balcao_teclado) Then form_mesa_cartao_balcao_teclado = New frm_mesa_cartao_balcao_teclado
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-                Case TorvaBex.ModuloSistema.CARTAO, TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.CARTAO, CytaRio.ModuloSistema.MESA
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         vendasFuncoes.MesaFinalizaPedido(True)
                     End If
@@ -437,10 +437,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' Same pattern as AbreFechamentoConta, for splitting merged tables or cards.
             If IsNothing(form_mesa_cartao_balcao_teclado) Then form_mesa_cartao_balcao_teclado = New frm_mesa_cartao_balcao_teclado
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-                Case TorvaBex.ModuloSistema.CARTAO, TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.CARTAO, CytaRio.ModuloSistema.MESA
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         vendasFuncoes.MesaFinalizaPedido(True)
                     End If
@@ -461,10 +461,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' Same pattern as AbreFechamentoConta, for the repique dialog.
             If IsNothing(form_mesa_cartao_balcao_teclado) Then form_mesa_cartao_balcao_teclado = New frm_mesa_cartao_balcao_teclado
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-                Case TorvaBex.ModuloSistema.CARTAO, TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.CARTAO, CytaRio.ModuloSistema.MESA
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         vendasFuncoes.MesaFinalizaPedido(True)
                     End If
@@ -485,10 +485,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' Same pattern as AbreFechamentoConta, for unlocking a launch.
             If IsNothing(form_mesa_cartao_balcao_teclado) Then form_mesa_cartao_balcao_teclado = New frm_mesa_cartao_balcao_teclado
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.BALCAO
+                Case CytaRio.ModuloSistema.BALCAO
                     If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-                Case TorvaBex.ModuloSistema.CARTAO, TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.CARTAO, CytaRio.ModuloSistema.MESA
                     If funcoesLocais.VerificaVendaAberta(False) Then
                         vendasFuncoes.MesaFinalizaPedido(True)
                     End If

@@ -22,7 +22,7 @@ Imports GwUtil.ContextoLoader
 Imports GwVendas.SResource1
 Imports TorvaBex
 Imports TorvaBex.ClassPagtoFaturado
-Imports TorvaBex.ModuloSistema
+Imports CytaRio.ModuloSistema
 Imports TorvaBex.gwFaturadoEnvioPedido
 Imports System.ComponentModel
 Imports System.Data

@@ -39,7 +39,7 @@ Public Class frm_pizza_lancamento_touch
 
 				cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 				cadastro.Produtos.DadosGerais.CodigoProduto = vendasFuncoes.LancamentoDados.CodigoProduto
-				cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False)
+				cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False)
 
 				qtdMaximaPizza = cadastro.Produtos.DadosGerais.PizzaQtdMaxima
 			End If
@@ -528,7 +528,7 @@ Public Class frm_pizza_lancamento_touch
 				vendasFuncoes.LancamentoDados.CodigoProduto = form_procura_produtos.codigoSelecionado
 				cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 				cadastro.Produtos.DadosGerais.CodigoProduto = form_procura_produtos.codigoSelecionado
-				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
+				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
 					If Not cadastro.Produtos.DadosGerais.Pizza Then
 						MsgBox("Este item não esta configurado como pizza,operação cancelada!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Cydarel")
 						Exit Sub
@@ -706,7 +706,7 @@ Public Class frm_pizza_lancamento_touch
 			If IsNumeric(txtCodigo.txt.Text) Then
 				cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 				cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
-				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
+				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
 					If cadastro.Produtos.DadosGerais.grupoObservacao <> "" Then
 						cadastro.Produtos.Observacao.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 						cadastro.Produtos.Observacao.Titulo = cadastro.Produtos.DadosGerais.grupoObservacao
@@ -750,7 +750,7 @@ Public Class frm_pizza_lancamento_touch
 				vendasFuncoes.LancamentoDados.ListagemLancamento = New System.Collections.Generic.List(Of TorvaBex.cls_lancamento_itens)
 			End If
 			cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.txt.Text
-			If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
+			If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
 				MessageBox.Show("Produto inválido!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				txtCodigo.Focus()
 				Exit Sub
@@ -958,7 +958,7 @@ Public Class frm_pizza_lancamento_touch
 			' This lookup replaces cadastro.Produtos.DadosGerais with the product being added. The
 			' price, description, unit and group used below come from it, not from the main
 			' flavor.
-			If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, False, False, False, "", False) Then
+			If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, False, False, False, "", False) Then
 				MsgBox("Não foi possível obter os dados do proudto!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Cydarel")
 				Return False
 			End If
@@ -1159,7 +1159,7 @@ Public Class frm_pizza_lancamento_touch
 				cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 				cadastro.Produtos.DadosGerais.CodigoProduto = codigoProdutoInformado
 				cadastro.Produtos.DadosGerais.CodigoDeReferencia = codigoProdutoInformado
-				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
+				If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SQLSERVER, True, True, False, False, "", False) Then
 					lblDescricao.Text = StrConv(cadastro.Produtos.DadosGerais.DescricaoProduto, VbStrConv.ProperCase)
 					lblPrecoVenda.Text = utilitarios.FormataMoedaBrasil(cadastro.Produtos.DadosGerais.PrecoVenda, True, 2)
 					lblUnidade.Text = cadastro.Produtos.DadosGerais.UnidadeVenda

@@ -275,7 +275,7 @@ Public Class frm_portaria_geracao
                     ' This lookup reloads the shared cadastro.Produtos.DadosGerais. The fraction
                     ' check and the price in the new row read from it.
                     cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(gwTxtCodigo.txt.Text)
-                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", True) Then
+                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", True) Then
                         MessageBox.Show("Produto inválido!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.LimpaCamposProduto()
                     Else
@@ -333,7 +333,7 @@ Public Class frm_portaria_geracao
                 Me.LimpaCamposProduto()
             ElseIf CDec(gwTxtCodigo.txt.Text) > 0 Then
                 cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(gwTxtCodigo.txt.Text)
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", True) Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", True) Then
                     lblDescricao.Text = cadastro.Produtos.DadosGerais.DescricaoProduto
                     lblValorUnitario.Text = utilitarios.FormataMoedaBrasil(CDec(cadastro.Produtos.DadosGerais.PrecoVenda), True, 2)
                     lblUnidade.Text = cadastro.Produtos.DadosGerais.UnidadeVenda

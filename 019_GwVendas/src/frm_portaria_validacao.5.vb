@@ -200,7 +200,7 @@ Partial Public Class frm_portaria_validacao
                     vendasFuncoes.LancamentoDados.MesaCartao = CInt(gwTxtCartao.txt.Text)
                     vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
                     vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeOperadorAbertura
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Portaria
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Portaria
                     vendasFuncoes.LancamentoDados.CodigoProduto = gwTxtCodigo.txt.Text
                     vendasFuncoes.LancamentoDados.Quantidade = gwTxtQuantidade.txt.Text
                     ' This call passes False in the same position where the final call below
@@ -217,7 +217,7 @@ Partial Public Class frm_portaria_validacao
                     ' The module goes back to Vendas right after the dialog, whether or not
                     ' payment succeeded, so later sales are not tagged as coming from the entrance
                     ' desk.
-                    vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Vendas
+                    vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Vendas
                     If form_recebimento.baixaRealizadaComSucesso = False Then
                         ' If the receipt dialog did not finish the payment, the order written by
                         ' GravaProdutoVenda is deleted by its sequence number. The form is then

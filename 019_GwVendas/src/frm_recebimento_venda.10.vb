@@ -2,7 +2,7 @@ Imports GwCadastro
 Imports GwEnum
 Imports GwFiscal
 Imports GwUtil
-Imports TorvaBex.ModuloSistema
+Imports CytaRio.ModuloSistema
 
 Partial Public Class frm_recebimento_venda
     Inherits DevExpress.XtraEditors.XtraForm
@@ -35,13 +35,13 @@ Partial Public Class frm_recebimento_venda
                 ' Maps the sales module to the GwFiscal enum. A module with no Case leaves
                 ' Sat.Modulo holding whatever value it already had.
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case TorvaBex.ModuloSistema.Padrao
+                    Case CytaRio.ModuloSistema.Padrao
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Padrao
-                    Case TorvaBex.ModuloSistema.Balcao
+                    Case CytaRio.ModuloSistema.Balcao
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Balcao
-                    Case TorvaBex.ModuloSistema.Tele
+                    Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Tele
-                    Case TorvaBex.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.Restaurante
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Restaurante
                 End Select
 
@@ -101,13 +101,13 @@ Partial Public Class frm_recebimento_venda
                 vendasFuncoes.fiscal.GerenciadorSat.MesaCartao = vendasFuncoes.LancamentoDados.MesaCartao
 
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case TorvaBex.ModuloSistema.Padrao
+                    Case CytaRio.ModuloSistema.Padrao
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Padrao
-                    Case TorvaBex.ModuloSistema.Balcao
+                    Case CytaRio.ModuloSistema.Balcao
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Balcao
-                    Case TorvaBex.ModuloSistema.Tele
+                    Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Tele
-                    Case TorvaBex.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.Restaurante
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Restaurante
                 End Select
 
@@ -303,7 +303,7 @@ Partial Public Class frm_recebimento_venda
                 ' header text; the other modules add nothing.
                 Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                    Case TorvaBex.ModuloSistema.Balcao
+                    Case CytaRio.ModuloSistema.Balcao
                         cupomPedido = "BALCÃO" & vbNewLine
                         cupomPedido += "Nº Pedido: " & rst_produtos.Rows(0).Item("numero_pedido") & " Nº Pc: " & rst_produtos.Rows(0).Item("numero_caixa") & vbNewLine
                         cupomPedido += "Operador: " & rst_produtos.Rows(0).Item("nome_operador") & vbNewLine
@@ -314,11 +314,11 @@ Partial Public Class frm_recebimento_venda
                             cupomPedido += "<ce>Senha Retirada: <e>" & rst_produtos.Rows(0).Item("senha_pedido") & "</e></ce>" & vbNewLine
                         End If
 
-                    Case TorvaBex.ModuloSistema.Tele
+                    Case CytaRio.ModuloSistema.Tele
 
-                    Case TorvaBex.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.Restaurante
 
-                    Case TorvaBex.ModuloSistema.Padrao
+                    Case CytaRio.ModuloSistema.Padrao
 
 
                 End Select

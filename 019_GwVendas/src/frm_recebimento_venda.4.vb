@@ -22,7 +22,7 @@ Partial Public Class frm_recebimento_venda
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                Case TorvaBex.ModuloSistema.Balcao
+                Case CytaRio.ModuloSistema.Balcao
                     vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
                     ' Labels change only when Total is above zero. A zero or empty sale leaves the
                     ' previous amounts on screen.
@@ -34,7 +34,7 @@ Partial Public Class frm_recebimento_venda
                         lblTotal.Text = utilitarios.FormataMoedaBrasil(vendasFuncoes.LancamentoDados.TotalComServico, True, 2)
                     End If
 
-                Case TorvaBex.ModuloSistema.Comanda, TorvaBex.ModuloSistema.Mesa
+                Case CytaRio.ModuloSistema.Comanda, CytaRio.ModuloSistema.Mesa
 
                     ' A non-numeric table field means the sale comes from tables listed in the
                     ' tile view. With no rows there, nothing is loaded and the labels keep their
@@ -44,7 +44,7 @@ Partial Public Class frm_recebimento_venda
                             ' For Comanda, a numeric position narrows the loaded items to that
                             ' position through the extra filter argument. Otherwise the whole
                             ' grouped set is loaded.
-                            If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Comanda And IsNumeric(txtPosicaoMesa.Text) Then
+                            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Comanda And IsNumeric(txtPosicaoMesa.Text) Then
                                 vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, " and posicao='" & txtPosicaoMesa.Text & "'", True, False, 0, True, True)
                             Else
                                 vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
@@ -82,7 +82,7 @@ Partial Public Class frm_recebimento_venda
                         End If
                     End If
 
-                Case TorvaBex.ModuloSistema.Delivery
+                Case CytaRio.ModuloSistema.Delivery
                     ' Delivery totals load only for a positive numeric order number in txtMesa.
                     ' Anything else leaves the labels unchanged.
                     If IsNumeric(txtMesa.Text) Then
@@ -199,16 +199,16 @@ Partial Public Class frm_recebimento_venda
             ' Runs again after the sale variables and the loaded payments have been reset.
             HabilitaCampoPenduraCortesia()
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.Balcao
+                Case CytaRio.ModuloSistema.Balcao
                     txtCpf.Focus()
                     ' Counter sales default to one person when the setting asks for a head count.
                     If configuracao.Geral.BalcaoPedirNumeroPessoas Then txtNumeroPessoas.Text = "1"
-                Case TorvaBex.ModuloSistema.Mesa, TorvaBex.ModuloSistema.Comanda
+                Case CytaRio.ModuloSistema.Mesa, CytaRio.ModuloSistema.Comanda
                     ' The order number is reset so the next table or card loaded starts without
                     ' the previous one.
                     vendasFuncoes.LancamentoDados.NumeroPedido = 0
                     txtMesa.Focus()
-                Case TorvaBex.ModuloSistema.Delivery
+                Case CytaRio.ModuloSistema.Delivery
                     txtMesa.Focus()
             End Select
         Catch ex As Exception
@@ -220,7 +220,7 @@ Partial Public Class frm_recebimento_venda
         'ao fechar, desfaz toda preparacao.
         Try
             Dim id As Integer
-            If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Comanda Or vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa Then
+            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Comanda Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa Then
                 ' A single row means nothing is grouped, so ungrouping runs only for two or more
                 ' tables or cards.
                 If tlvMesasCartoes.RowCount > 1 Then

@@ -26,7 +26,7 @@ Partial Public Class frm_recebimento_venda
             cadastro.Operadores.GravaLogSistema("Abrindo formulário de desconto!", OperacoesFormularioEnum.OpcaoEscolhida, 21, 0, 0)
             ' At the counter or with no module set, the discount is tied to the first table or
             ' card row's "mesa"; with no row, no discount screen opens.
-            If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao Or vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Indefinido Then
+            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Indefinido Then
                 If Me.tlvMesasCartoes.RowCount > 0 Then
                     vendasFuncoes.AbreDesconto(token, vendasFuncoes.LancamentoDados.Modulo, Me.tlvMesasCartoes.GetRowCellValue(0, "mesa"))
                 Else

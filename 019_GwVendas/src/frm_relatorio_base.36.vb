@@ -143,11 +143,11 @@ Partial Public Class frm_relatorio_base
                 ' it.
                 Select Case linhaRelatorio("modulo")
                     Case "BALCAO"
-                        vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
+                        vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                     Case "MESA"
-                        vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Mesa
+                        vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa
                     Case "CARTAO"
-                        vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Cartao
+                        vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao
                     Case Else
                         Throw New Exception("Modulo não identificado!")
                 End Select

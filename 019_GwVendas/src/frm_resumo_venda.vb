@@ -32,13 +32,13 @@ Public Class frm_resumo_venda
             ' receiving. There is no Case Else, so any other module keeps the current enabled
             ' states.
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case TorvaBex.ModuloSistema.MESA
+                Case CytaRio.ModuloSistema.MESA
                     btnFecharConta.Enabled = True
                     lciBtnReceber.Enabled = True
-                Case TorvaBex.ModuloSistema.CARTAO
+                Case CytaRio.ModuloSistema.CARTAO
                     btnFecharConta.Enabled = True
                     lciBtnReceber.Enabled = False
-                Case TorvaBex.ModuloSistema.APP
+                Case CytaRio.ModuloSistema.APP
                     btnFecharConta.Enabled = False
                     lciBtnReceber.Enabled = True
             End Select
@@ -263,7 +263,7 @@ Public Class frm_resumo_venda
 
             textoCabecalho = "<e>" & titulo & "</e>" & vbNewLine
 
-            textoCabecalho += IIf(vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.CARTAO, "Mesa: ", "Cartao: ") & "<e>" & vendasFuncoes.LancamentoDados.MesaCartao & "</e>" & vbNewLine
+            textoCabecalho += IIf(vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.CARTAO, "Mesa: ", "Cartao: ") & "<e>" & vendasFuncoes.LancamentoDados.MesaCartao & "</e>" & vbNewLine
 
             textoCabecalho += "Data Impressão: " & utilitarios.DataHoraServidor & vbNewLine
 
@@ -311,7 +311,7 @@ Public Class frm_resumo_venda
                     If ocultar Then Return True Else Return True
 
                 Case "posicao", "impressao", "mesa"
-                    If vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.APP Then
+                    If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.APP Then
                         Return False
                     Else
                         If ocultar Then Return False Else Return True

@@ -92,29 +92,29 @@ Public Class frm_selecao_modulos
             vendasFuncoes.Abertura.ModuloSelecaoListagem = moduloSelecionaGrid
             Select Case moduloSelecionaGrid
                 Case ModuloCaixaSelecionado.MESA_TOUCH
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.MESA
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.MESA
                     vendasFuncoes.Abertura.ETelaTouch = True
                 Case ModuloCaixaSelecionado.MESA_TECLADO
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.MESA
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.MESA
                     vendasFuncoes.Abertura.ETelaTouch = False
                 Case ModuloCaixaSelecionado.CARTAO_TOUCH
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.CARTAO
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.CARTAO
                     vendasFuncoes.Abertura.ETelaTouch = True
                 Case ModuloCaixaSelecionado.CARTAO_TECLADO
                     vendasFuncoes.Abertura.ETelaTouch = False
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.CARTAO
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.CARTAO
                 Case ModuloCaixaSelecionado.BALCAO_TOUCH
                     vendasFuncoes.Abertura.ETelaTouch = True
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.BALCAO
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.BALCAO
                 Case ModuloCaixaSelecionado.BALCAO_TECLADO
                     vendasFuncoes.Abertura.ETelaTouch = False
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.BALCAO
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.BALCAO
                 Case ModuloCaixaSelecionado.DELIVERY
                     vendasFuncoes.Abertura.ETelaTouch = False
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.DELIVERY
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.DELIVERY
                 Case ModuloCaixaSelecionado.BILHETEIRO
                     vendasFuncoes.Abertura.ETelaTouch = False
-                    vendasFuncoes.Abertura.Modulo = TorvaBex.ModuloSistema.BILHETEIRO
+                    vendasFuncoes.Abertura.Modulo = CytaRio.ModuloSistema.BILHETEIRO
                 ' Returns before LancamentoDados is set and before the fiscal check form opens.
                 Case Else
                     MsgBox("Módulo não homologado!", MsgBoxStyle.Critical, "Cydarel")

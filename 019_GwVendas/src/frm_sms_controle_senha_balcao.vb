@@ -209,7 +209,7 @@ Public Class frm_sms_controle_senha_balcao
     ''' </summary>
     Sub CarregaListagemPedidosPendentes()
         Try
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.SMS
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.SMS
             grdControlPedidoPendente.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SENHA, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.DIA_VENDA_INVERTIDO, True, False, False, OpcaoSmsProdutoVendidos.A_ENVIAR, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
             grdViewPedidoPendente.BestFitColumns()
             vendasFuncoes.LancamentoDados.NumeroMesa = 0
@@ -352,7 +352,7 @@ Public Class frm_sms_controle_senha_balcao
             End With
             Call funcoesLocais.BarraStatus(Me, 1, 2, "Aguarde enviando sms...")
             Call utilitarios.EnviaSms(sms)
-            vendasFuncoes.LancamentoDados.Modulo = TorvaBex.ModuloSistema.SMS
+            vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.SMS
             ' The text was already checked as numeric and greater than 0 by ConsultaSenha.
             vendasFuncoes.LancamentoDados.SenhaPedido = CInt(txtSenhaNew.txt.Text)
             ' The order is marked as sent only after EnviaSms returns. If sending throws, this

@@ -54,7 +54,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
                     ' overwrites the previous row's data.
                     cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                     cadastro.Produtos.DadosGerais.CodigoProduto = dt.Rows(x).Item("codigo_produto")
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) = True Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) = True Then
 
                         caminhoCompletoImagem = ""
                         If cadastro.Produtos.DadosGerais.ImagemCaminho <> "" Then
@@ -167,7 +167,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             End If
 
             cadastro.Produtos.DadosGerais.SubGrupo = subGrupoSelecionado
-            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(GwCadastro.TipoConexaoBancoDados.Mysql, GwCadastro.OrdenacaoProduto.DESCRICAO, True, False, False) = True Then
+            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(CytaRio.TipoConexaoBancoDados.Mysql, GwCadastro.OrdenacaoProduto.DESCRICAO, True, False, False) = True Then
                 tcProdutos.ItemSize = 60
                 tcProdutos.Orientation = System.Windows.Forms.Orientation.Vertical
                 tcProdutos.AllowDrop = False
@@ -224,7 +224,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProdutoSelecionado
             ' The lookup refills cadastro.Produtos.DadosGerais for the selected product. Notes
             ' come from its note group title, and a product without one shows no notes.
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) = True Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) = True Then
                 If cadastro.Produtos.DadosGerais.grupoObservacao <> "" Then
                     cadastro.Produtos.Observacao.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                     cadastro.Produtos.Observacao.Titulo = cadastro.Produtos.DadosGerais.grupoObservacao

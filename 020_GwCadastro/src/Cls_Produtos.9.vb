@@ -250,10 +250,6 @@ Partial Public Class cls_produtos
             Throw New Exception(ex.Message)
         End Try
     End Function
-    Private Function EscapaTextoSql(valor As Object) As String
-        If valor Is Nothing OrElse IsDBNull(valor) Then Return ""
-        Return Replace(Replace(valor.ToString(), "\", "\\"), "'", "''")
-    End Function
     Private Function AppVerificaChevron(tipo As String, grupoObrigatorio As String, grupoAdicional As String) As Boolean
         Try
             Select Case tipo

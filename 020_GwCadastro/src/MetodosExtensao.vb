@@ -3,6 +3,7 @@ Public Module MetodosExtensao
     ''' <summary>
     ''' Every call with True needs a later call with False, or the form stays disabled.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub Wait(aForm As System.Windows.Forms.Form, wait As Boolean)
         'Parameter: wait - True = Apresentar a ampulheta - False Mostrar o cursor.
         If wait Then

@@ -365,7 +365,7 @@ Public Class Operacoes
             'Obter as lojas do perfil
             Operadores.IdLoja = idlojaConsulta
             Operadores.Perfil = perfilConsulta
-            Dim listaEmpresas As List(Of GwOffice.Models.gw_perfil_empresas) = Operadores.ObterLojasPerfilEmpresa
+            Dim listaEmpresas As List(Of gw_perfil_empresas) = Operadores.ObterLojasPerfilEmpresa
             If listaEmpresas.Count > 0 Then
                 If MessageBox.Show("Deseja realizar a operação em outras empresas?", "Gw", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                     'Inicializa os dados do formulário

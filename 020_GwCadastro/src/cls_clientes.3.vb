@@ -367,6 +367,19 @@ Partial Public Class cls_clientes
         End Try
     End Function
 
+    ''' <summary>
+    ''' The addresses (gw_clientes_endereco) of CodigoCliente in IdLoja, the active one first; with
+    ''' somenteAtivos only the active one.
+    ''' </summary>
+    Public Function CarregaDadosEnderecoAsync(Optional somenteAtivos As Boolean = False) As Task(Of DataTable)
+        Dim sql As String = "SELECT * FROM gw_clientes_endereco WHERE codigo_cliente=@cliente AND idloja=@loja AND excluido=0" &
+                            If(somenteAtivos, " AND ativo=1", "") & " ORDER BY ativo DESC, id ASC"
+        Dim parametros As New List(Of MySql.Data.MySqlClient.MySqlParameter) From {
+            New MySql.Data.MySqlClient.MySqlParameter("@cliente", _codigoCliente),
+            New MySql.Data.MySqlClient.MySqlParameter("@loja", _idLoja)}
+        Return Task.Run(Function() utilitarios.ExecutaConsulta(sql, parametros, "", "evrafen"))
+    End Function
+
     Public Function CarregaDadosEndereco(Optional somenteAtivos As Boolean = False) As DataTable
         Try
             Return Me.CarregaDadosEnderecoAsync(somenteAtivos).GetAwaiter.GetResult

@@ -14,7 +14,7 @@ Partial Public Class cls_clientes
     ''' IdLoja, CodigoOperador and NomeOperador, so set those before calling them.
     ''' </summary>
     Private utilitarios As New Funcoes
-    Private licenca As New Gw.Licenca
+    Private licenca As New GwLicenca.Gw.Licenca
     Private log As New cls_gw_log
     Private _idLoja As Int32
     Private _sexo As SexoCliente
@@ -855,7 +855,7 @@ Partial Public Class cls_clientes
         Try
             ' The update branch reads the licensed company's names, so the license data is
             ' loaded before any query runs.
-            If IsNothing(licenca) Then licenca = New Gw.Licenca
+            If IsNothing(licenca) Then licenca = New GwLicenca.Gw.Licenca
             licenca.ObterDadosLicenca()
 
             ' The store id is checked before any query, so nothing is written for a missing

@@ -112,7 +112,7 @@ Public Class cls_ficha_tecnica
                 ' The filter guarantees this is codigoInsumoFicha, so the lookup is for the
                 ' ingredient.
                 funcoesCadastros.Produtos.DadosGerais.CodigoProduto = CDbl(dtConsulta.Rows(ii).Item("codigo_insumo"))
-                If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
+                If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
                     ' A plain product is priced straight from its purchase price. An ingredient
                     ' that has its own recipe causes every line of the recipe containing it to be
                     ' repriced.
@@ -196,7 +196,7 @@ Public Class cls_ficha_tecnica
                 liquido = 0
                 ' If the product is not found, the sale price stays 0 and the net becomes minus
                 ' the total cost.
-                If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
+                If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
                     precoVenda = funcoesCadastros.Produtos.DadosGerais.PrecoVenda
                 End If
                 ' Net margin, e.g. sale price 30.00 minus cost 18.50 gives 11.50.
@@ -256,7 +256,7 @@ Public Class cls_ficha_tecnica
                     For ii As Long = 0 To dtConsulta.Rows.Count - 1
                         continuaBuscando = True
                         funcoesCadastros.Produtos.DadosGerais.CodigoProduto = CDbl(dtConsulta.Rows(ii).Item("codigo_produtomaster"))
-                        If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
+                        If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
                             If funcoesCadastros.Produtos.DadosGerais.ContemFichaTecnica Then
                                 ' qtdAlterada scales the previous level's quantity by this line's,
                                 ' e.g. 2 * 0.5 = 1. Only two adjacent levels are multiplied,
@@ -295,7 +295,7 @@ Public Class cls_ficha_tecnica
             Dim valorCusto As Double = 0
             Dim fator As Double = 1
             funcoesCadastros.Produtos.DadosGerais.PrecoCompra = 0
-            If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
+            If funcoesCadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, False, False, "", False) Then
                 precoCompra = funcoesCadastros.Produtos.DadosGerais.PrecoCompra
                 precoVenda = funcoesCadastros.Produtos.DadosGerais.PrecoVenda
                 valorCusto = 0

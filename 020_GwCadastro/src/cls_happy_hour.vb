@@ -361,14 +361,14 @@ Public Class cls_happy_hour
             End If
             ' A non-deleted product in the store that still points at the rule blocks the
             ' deletion.
-            Dim dtG As DataTable = _utilitarios.RealizaConecaoMysqlDataTable("select codigo from gw_produto where excluido=0 and idloja='" & _idLoja & "' and happy_hour='" & EscapaSql(_titulo) & "' limit 1", TipoConexaoBancoDados.MYSQL, "", "evrafen")
+            Dim dtG As DataTable = _utilitarios.RealizaConecaoMysqlDataTable("select codigo from gw_produto where excluido=0 and idloja='" & _idLoja & "' and happy_hour='" & EscapaSql(tituloExclusao) & "' limit 1", TipoConexaoBancoDados.MYSQL, "", "evrafen")
             If (dtG.Rows.Count > 0) Then
                 Throw New Exception("Título em uso, não é possível excluir!")
             End If
 
             ' Deletion is soft: the row stays with excluido=1, and the operator and time of the
             ' change are recorded.
-            _utilitarios.RealizaConecaoMysqlDataTable("update gw_produto_happy set excluido=1,codigo_operador='" & EscapaSql(_codigo_operador) & "',nome_operador='" & EscapaSql(_nome_operador) & "',datahora='" & _utilitarios.ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _licenca.Cliente(0).DadosFiscais.IdLoja & "' and titulo='" & EscapaSql(_titulo) & "'", TipoConexaoBancoDados.MYSQL, "", "evrafen")
+            _utilitarios.RealizaConecaoMysqlDataTable("update gw_produto_happy set excluido=1,codigo_operador='" & EscapaSql(_codigo_operador) & "',nome_operador='" & EscapaSql(_nome_operador) & "',datahora='" & _utilitarios.ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _licenca.Cliente(0).DadosFiscais.IdLoja & "' and titulo='" & EscapaSql(tituloExclusao) & "'", TipoConexaoBancoDados.MYSQL, "", "evrafen")
         Catch ex As Exception
             Throw
         End Try

@@ -250,13 +250,13 @@ Partial Public Class cls_produtos
 
                 Me.DadosGerais.DiasVencimentoProduto = Me.DtProdutosPesquisa.Rows(0).Item("dias_vencimento")
                 If Me.DadosGerais.Pizza = True Then
-                    Me.DadosGerais.TipoProduto = GwEnum.OpcaoProdutosEspeciais.PIZZA
+                    Me.DadosGerais.TipoProduto = OpcaoProdutosEspeciais.PIZZA
                 ElseIf Me.DadosGerais.Combo = True Then
-                    Me.DadosGerais.TipoProduto = GwEnum.OpcaoProdutosEspeciais.COMBO
+                    Me.DadosGerais.TipoProduto = OpcaoProdutosEspeciais.COMBO
                 ElseIf Me.DadosGerais.Hamburguer = True Then
-                    Me.DadosGerais.TipoProduto = GwEnum.OpcaoProdutosEspeciais.HAMBURGUER
+                    Me.DadosGerais.TipoProduto = OpcaoProdutosEspeciais.HAMBURGUER
                 Else
-                    Me.DadosGerais.TipoProduto = GwEnum.OpcaoProdutosEspeciais.INTEIRO
+                    Me.DadosGerais.TipoProduto = OpcaoProdutosEspeciais.INTEIRO
                 End If
                 Me.DadosGerais.EcommerceDescritivo = Me._dtProdutosPesquisa.Rows(0)("obs_produto")
                 If Me._dtProdutosPesquisa.Rows(0)("descricao_ecommerce") = "" Then

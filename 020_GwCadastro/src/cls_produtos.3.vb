@@ -8,15 +8,6 @@ Partial Public Class cls_produtos
 
 #Region "Procedures e Functions"
 
-    ''' <summary>
-    ''' MySQL treats a backslash inside a quoted literal as an escape, so backslashes are doubled as
-    ''' well as single quotes. Example: O'Neil\A becomes O''Neil\\A. Null input comes back as an
-    ''' empty string.
-    ''' </summary>
-    Private Shared Function EscapaTextoSql(valor As Object) As String
-        Dim texto As String = Convert.ToString(valor)
-        Return texto.Replace("\", "\\").Replace("'", "''")
-    End Function
 
 #Region "Cadastro Produto"
     Public Sub GravaComboMontagem()

@@ -3,17 +3,6 @@ Imports CytaRio
 Imports GwEnum
 Partial Public Class cls_produtos
 
-    ''' <summary>
-    ''' Nothing and DBNull become an empty string, so the query then compares against ''.
-    ''' Backslashes are doubled because MySQL treats them as escapes in string literals by default,
-    ''' and quotes are doubled. For example, a'b\c becomes a''b\\c.
-    ''' </summary>
-    Private Function EscapaTextoSql(valor As Object) As String
-        If valor Is Nothing OrElse IsDBNull(valor) Then
-            Return ""
-        End If
-        Return CStr(valor).Replace("\", "\\").Replace("'", "''")
-    End Function
 
     ''' <summary>
     ''' Returns one row per menu sector. With somenteAtivo, inactive rows are filtered before

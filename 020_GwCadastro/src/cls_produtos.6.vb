@@ -153,7 +153,7 @@ Partial Public Class cls_produtos
                     _dtProdutos.Columns.Add("caminho_img")
                     _dtProdutos.Columns.Add("is_subitem_multpreco", GetType(System.Boolean))
                     _dtProdutos.Columns.Add("is_principal_multpreco", GetType(System.Boolean))
-                    _dtProdutos.Columns.Add("bloqueado", GetType(System.Integer))
+                    _dtProdutos.Columns.Add("bloqueado", GetType(System.Int32))
 
                     ' The device's menu is looked up by Ocorrencia, using the licence's store id
                     ' rather than _idLoja. If no row matches, cardapio keeps the default.

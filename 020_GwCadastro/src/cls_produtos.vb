@@ -284,7 +284,7 @@ Partial Public Class cls_produtos
                         _idLoja = idLoja
                         DadosGerais.CodigoDeReferencia = "0"
                         DadosGerais.CodigoProduto = codigoProduto
-                        If PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, True, False, "", False) = False Then
+                        If PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, True, False, "", False) = False Then
                             Throw New Exception("Produto não foi encontrado!")
                         End If
                     End If

@@ -165,7 +165,7 @@ Public Class cls_tabela_preco_pdv_orcamento
 
     End Function
 
-    Public Sub GravaSelecaoTabela(ByVal idLoja As Long, ByVal titulo As String, ByVal modulo As Enuns.ModuloVendaEnum)
+    Public Sub GravaSelecaoTabela(ByVal idLoja As Long, ByVal titulo As String, ByVal modulo As CytaRio.ModuloVendaEnum)
 
         Try
 
@@ -174,15 +174,15 @@ Public Class cls_tabela_preco_pdv_orcamento
             ' Only the pdv module writes anything here. orcamento, delivery and any other value
             ' leave the database unchanged.
             Select Case modulo
-                Case Enuns.ModuloVendaEnum.orcamento
+                Case CytaRio.ModuloVendaEnum.orcamento
 
 
-                Case Enuns.ModuloVendaEnum.pdv
+                Case CytaRio.ModuloVendaEnum.pdv
 
                     utilitarios.RealizaConecaoMysqlDataTable("update mirevel set delivery_tabela_preco_nome='" & EscaparSql(titulo) & "' where idloja='" & idLoja & "'", TipoConexaoBancoDados.CONTROLESIS, "", "evrafen")
 
 
-                Case Enuns.ModuloVendaEnum.delivery
+                Case CytaRio.ModuloVendaEnum.delivery
 
                 Case Else
 

@@ -567,7 +567,7 @@ Partial Public Class frm_cadastro_grupo_fiscal
             ' Any exception is logged under the Configuracao module and not rethrown. Visibility
             ' changes made before the failure stay in place, so the panel can be left partly
             ' updated.
-            GravaErroGeral(ex, ModuloSistema.Configuracao, True)
+            utilitarios.GravaErroGeral(ex, ModuloSistema.Configuracao, True)
         End Try
     End Sub
 #End Region

@@ -26,7 +26,7 @@ Public Class frm_cadastro_grupo_fiscal_Icms_40_41_50
             cmbCfopFora.Properties.Items.AddRange(cadastro.Produtos.GrupoFiscal.ListaCfopSaida)
 
         Catch ex As Exception
-            utilitarios.GravaErroGeral(ex, FORM_PRODUTO_CADASTRO, True)
+            utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Cadastro, True)
         End Try
 
     End Sub

@@ -118,7 +118,7 @@ Public Class frm_cadastro_grupo_subgrupo
             acaoFormulario = opcao
             Select Case opcao
 
-                Case Enuns.OperacoesFormularioEnum.INSERIR
+                Case OperacoesFormularioEnum.INSERIR
                     Me.btnNovo.Caption = "Novo" & Chr(13) & Chr(10) & "(F3)"
                     Me.btnExcluir.Enabled = False
                     Me.btnGravar.Enabled = True
@@ -136,7 +136,7 @@ Public Class frm_cadastro_grupo_subgrupo
                     Me.txtSubgrupo.Enabled = True
 
                 ' E-commerce and ordering buttons keep whatever state they had before.
-                Case Enuns.OperacoesFormularioEnum.CANCELAR
+                Case OperacoesFormularioEnum.CANCELAR
                     Me.btnNovo.Caption = "Novo" & Chr(13) & Chr(10) & "(F3)"
                     Me.btnExcluir.Enabled = False
                     Me.btnGravar.Enabled = False
@@ -147,7 +147,7 @@ Public Class frm_cadastro_grupo_subgrupo
                     Me.cmbGrupo.Enabled = True
                     Me.txtSubgrupo.Enabled = True
 
-                Case Enuns.OperacoesFormularioEnum.ALTERAR
+                Case OperacoesFormularioEnum.ALTERAR
                     Me.btnExcluir.Enabled = True
                     Me.btnGravar.Enabled = True
                     Me.btnGravar.Caption = "Alterar" & Chr(13) & Chr(10) & "(F5)"
@@ -261,7 +261,7 @@ Public Class frm_cadastro_grupo_subgrupo
             ' lookup below.
             cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO)
 
-            If acaoFormulario = Enuns.OperacoesFormularioEnum.INSERIR Then
+            If acaoFormulario = OperacoesFormularioEnum.INSERIR Then
 
                 If VerificaCampos() = False Then
                     Exit Sub
@@ -306,7 +306,7 @@ Public Class frm_cadastro_grupo_subgrupo
                 Me.CarregaGridgrupoSubgrupo()
                 Me.cmbGrupo.Properties.Items.Clear()
                 Me.CarregaComboGrupo()
-            ElseIf acaoFormulario = Enuns.OperacoesFormularioEnum.ALTERAR Then
+            ElseIf acaoFormulario = OperacoesFormularioEnum.ALTERAR Then
 
                 ' The edit screen is shared through mdl_formularios, created on first use and
                 ' reused afterwards.
@@ -338,7 +338,7 @@ Public Class frm_cadastro_grupo_subgrupo
     Public Sub Excluir()
         Try
             ' Deletion only acts in ALTERAR, that is, after a row was picked in the grid.
-            If acaoFormulario = Enuns.OperacoesFormularioEnum.ALTERAR Then
+            If acaoFormulario = OperacoesFormularioEnum.ALTERAR Then
                 If Me.txtSubgrupo.Text = "" Then
                     MsgBox("Selecione um subgrupo para ser excluído!", vbExclamation, "Gw")
                     Exit Sub

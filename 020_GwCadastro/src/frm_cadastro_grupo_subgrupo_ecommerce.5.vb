@@ -104,7 +104,7 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
 
                             Me.Enabled = False
 
-                            For Each dr As MireVel.gw_perfil_empresas In lojas
+                            For Each dr As gw_perfil_empresas In lojas
 
                                 cadastro.Produtos.GrupoSubgrupo.IdLoja = dr.idloja
                                 cadastro.Produtos.GrupoSubgrupo.GravarCategoriaApp()
@@ -140,7 +140,7 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
 
                         Me.Enabled = False
 
-                        For Each empresa As MireVel.gw_perfil_empresas In lojas
+                        For Each empresa As gw_perfil_empresas In lojas
 
                             cadastro.Produtos.GrupoSubgrupo.IdLoja = empresa.idloja
                             cadastro.Produtos.GrupoSubgrupo.GravarCategoriaApp()

@@ -33,7 +33,7 @@ Partial Public Class frm_cadastro_produto
 #Region " DECLARAÇÃO VARIÁVEIS "
 
     Dim idEncontrado As Integer
-    Dim versaoAntiga As Boolean = False
+    Friend versaoAntiga As Boolean = False
     Dim cenario As Integer
 
     Public Property CodigoOperadorLogado As Integer = 0
@@ -85,7 +85,7 @@ Partial Public Class frm_cadastro_produto
                 Return
             End If
 
-            GravarLog("O operador " & NomeOperadorLogado & " acessou o cadastro de de produtos", GwEnum.Enuns.OperacoesFormularioEnum.ACESSO, 0, 0)
+            GravarLog("O operador " & NomeOperadorLogado & " acessou o cadastro de de produtos", OperacoesFormularioEnum.ACESSO, 0, 0)
 
             CarregaCombos(True, True)
 
@@ -99,7 +99,7 @@ Partial Public Class frm_cadastro_produto
 
             ' The button state is reset after the grid is bound, so the form opens with no product
             ' in edit.
-            AcoesBotoesDoFormulario(GwEnum.Enuns.OperacoesFormularioEnum.CANCELAR)
+            AcoesBotoesDoFormulario(OperacoesFormularioEnum.CANCELAR)
 
             txtCodigoProduto.Select()
 
@@ -126,7 +126,7 @@ Partial Public Class frm_cadastro_produto
                 ' DefaultButton2 makes "No" the default, so pressing Enter does not close the
                 ' form. The exit is logged only when the operator answers Yes.
                 If MsgBox("Deseja sair?", MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Gw") = MsgBoxResult.Yes Then
-                    GravarLog("O operador " & NomeOperadorLogado & " fechou o cadastro de produtos.", GwEnum.Enuns.OperacoesFormularioEnum.SAIDA, 0, 0)
+                    GravarLog("O operador " & NomeOperadorLogado & " fechou o cadastro de produtos.", OperacoesFormularioEnum.SAIDA, 0, 0)
                     Me.Hide()
                 End If
 
@@ -272,7 +272,7 @@ Partial Public Class frm_cadastro_produto
                 Exit Sub
             End If
 
-            AcoesBotoesDoFormulario(GwEnum.Enuns.OperacoesFormularioEnum.ALTERAR)
+            AcoesBotoesDoFormulario(OperacoesFormularioEnum.ALTERAR)
 
             ' CStr throws InvalidCastException on a DBNull code. The catch below only logs it, so
             ' no product is opened.

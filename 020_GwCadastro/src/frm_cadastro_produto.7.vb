@@ -22,7 +22,7 @@ Partial Public Class frm_cadastro_produto
             Produtos.DadosGerais.CodigoProduto = codigoProduto
             ' Loads the stored product by code. When nothing is found, the screen must pass
             ' VerificarCampos before anything is copied.
-            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.SERVIDOR, True, False, False, True, "", False) Then
+            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, False, True, "", False) Then
                 If Not VerificarCampos() Then
                     Return False
                 End If

@@ -43,33 +43,18 @@ Partial Public Class frm_cadastro_produto
     Friend WithEvents btnDuplicar As DevExpress.XtraBars.BarButtonItem
 
     ''' <summary>
-    ''' This defaults to 0 until a caller assigns it, so code that reads it before assignment gets
-    ''' store 0 rather than an error.
-    ''' </summary>
-    Public idLojaCadastro As Integer
-    ''' <summary>
-    ''' This also defaults to 0 until assigned.
-    ''' </summary>
-    Public CodigoOperadorLogado As Integer
-    ''' <summary>
-    ''' This stays Nothing until a caller assigns it.
-    ''' </summary>
-    Public NomeOperadorLogado As String
-    ''' <summary>
-    ''' All five flags share one declaration and default to False. A caller that never sets them
-    ''' leaves every permission flag off.
-    ''' </summary>
-    Public PerfilVisualizar As Boolean
-    Public PerfilGravar As Boolean
-    Public PerfilEditar As Boolean
-    Public PerfilExcluir As Boolean
-    ''' <summary>
     ''' Until assigned, this holds the enum's zero value, whichever member that is.
     ''' </summary>
     Private acaoFormulario As OperacoesFormularioEnum
     ''' <summary>
-    ''' The list is declared but not created, so it is Nothing until assigned. Calling a member on
-    ''' it before then throws a NullReferenceException.
+    ''' The form's product object: the one in cadastro, so Produtos and cadastro.Produtos are the same.
     ''' </summary>
-    Private produtos As List(Of cls_produtos)
+    Private Property produtos As cls_produtos
+        Get
+            Return cadastro.Produtos
+        End Get
+        Set(value As cls_produtos)
+            cadastro.Produtos = value
+        End Set
+    End Property
 End Class

@@ -268,7 +268,7 @@ Public Class frm_cadastro_produto_adicional
                 grdControlProdutoSelecao.DataSource = Nothing
 
                 ' If the load fails, the grid stays unbound.
-                If cadastro.Produtos.CarregaProdutosPeloSubGrupo(TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) = True Then
+                If cadastro.Produtos.CarregaProdutosPeloSubGrupo(CytaRio.TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) = True Then
                     grdControlProdutoSelecao.DataSource = cadastro.Produtos.DtProdutosPesquisa
                 End If
 

@@ -157,7 +157,7 @@ Public Class frm_cadastro_produto_cardapio_setor
             grdViewProdutoSelecao.Columns("codigo").View.OptionsSelection.MultiSelect = True
 
             grdControlProdutoSelecao.DataSource = Nothing
-            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) Then
+            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(CytaRio.TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) Then
                 grdControlProdutoSelecao.DataSource = cadastro.Produtos.DtProdutosPesquisa
             End If
             grdViewProdutoSelecao.BestFitColumns()

@@ -342,7 +342,7 @@ Public Class frm_cadastro_produto_desconto
         End Try
     End Sub
 
-    Public Sub AcoesBotoesFormulario(ByVal opcao As Enumeradores.OperacoesFormularioEnum)
+    Public Sub AcoesBotoesFormulario(ByVal opcao As OperacoesFormularioEnum)
         Try
 
             ' Stored before the Select so VerificaPermissoes sees the new state.

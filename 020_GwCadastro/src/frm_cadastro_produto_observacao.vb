@@ -8,7 +8,7 @@ Imports GwLicenca
 Public Class frm_cadastro_produto_observacao
     Dim utilitarios As New Funcoes
     Dim cadastro As New Operacoes
-    Dim licenca As New Cydarel.Licenca
+    Dim licenca As New GwLicenca.Gw.Licenca
     ''' <summary>
     ''' The caller sets these before showing the form. The False defaults deny insert, edit and
     ''' delete.

@@ -125,7 +125,7 @@ Public Class frm_cadastro_produto_ordenacao
         End Try
     End Sub
 
-    Sub CarregaGridProdutosOrdenacao(Optional ByVal ordem As GwEnum.Enuns.OrdenacaoCadastrosGerais = OrdenacaoCadastrosGerais.GRUPO_SUBGRUPO)
+    Sub CarregaGridProdutosOrdenacao(Optional ByVal ordem As GwEnum.Enuns.OrdenacaoCadastrosGerais = GwEnum.Enuns.OrdenacaoCadastrosGerais.GRUPO_SUBGRUPO)
         Try
 
             ' Both a group and a subgroup must be chosen before products are loaded.
@@ -179,8 +179,8 @@ Public Class frm_cadastro_produto_ordenacao
                     ' In the e-commerce view the default ordering is swapped for ORDEM_APP, so the
                     ' grid opens in the app order that Gravar saves. The explicit ASC and DESC
                     ' orderings are kept.
-                    If ordem = OrdenacaoCadastrosGerais.GRUPO_SUBGRUPO Then
-                        ordem = OrdenacaoCadastrosGerais.ORDEM_APP
+                    If ordem = GwEnum.Enuns.OrdenacaoCadastrosGerais.GRUPO_SUBGRUPO Then
+                        ordem = GwEnum.Enuns.OrdenacaoCadastrosGerais.ORDEM_APP
                     End If
 
                     If Not cadastro.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.ECOMMERCE, , True, True, , , ordem) Then
@@ -411,7 +411,7 @@ Public Class frm_cadastro_produto_ordenacao
 
                 tlViewProdutoOrdenacao.SelectAll()
                 Dim produtosSelecionados As Integer = tlViewProdutoOrdenacao.SelectedRowsCount
-                Dim listaLoja As List(Of Gw.DBAcesso.Objetos.gw_perfil_empresas) = cadastro.MultilojaSelecao(PerfilLogado, idLojaCadastro, False, CodigoOperadorLogado)
+                Dim listaLoja As List(Of gw_perfil_empresas) = cadastro.MultilojaSelecao(PerfilLogado, idLojaCadastro, False, CodigoOperadorLogado)
                 For cont As Integer = 0 To tlViewProdutoOrdenacao.RowCount - 1
 
                     myRow = tlViewProdutoOrdenacao.GetDataRow(cont)
@@ -688,11 +688,11 @@ Public Class frm_cadastro_produto_ordenacao
     End Sub
 
     Private Sub btnOrdemAsc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrdemAsc.ItemClick
-        CarregaGridProdutosOrdenacao(OrdenacaoCadastrosGerais.DESCRICAO)
+        CarregaGridProdutosOrdenacao(GwEnum.Enuns.OrdenacaoCadastrosGerais.DESCRICAO)
     End Sub
 
     Private Sub btnOrdemDesc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrdemDesc.ItemClick
-        CarregaGridProdutosOrdenacao(OrdenacaoCadastrosGerais.DESCRICAO_DESC)
+        CarregaGridProdutosOrdenacao(GwEnum.Enuns.OrdenacaoCadastrosGerais.DESCRICAO_DESC)
     End Sub
 
     Private Sub frm_cadastro_produto_ordenacao_Load(sender As Object, e As EventArgs) Handles MyBase.Load

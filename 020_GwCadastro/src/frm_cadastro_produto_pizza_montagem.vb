@@ -161,7 +161,7 @@ Public Class frm_cadastro_produto_pizza_montagem
 
             grdControlProdutoSelecao.DataSource = Nothing
             ' When the load returns False the grid stays empty.
-            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) Then
+            If cadastro.Produtos.CarregaProdutosPeloSubGrupo(CytaRio.TipoConexaoBancoDados.SERVIDOR, OrdenacaoProduto.CODIGO, True, True, False) Then
                 grdControlProdutoSelecao.DataSource = cadastro.Produtos.DtProdutosPesquisa
             End If
             grdViewProdutoSelecao.BestFitColumns()

@@ -16,7 +16,7 @@ Public Class frm_cadastro_unidades
     ''' Objeto para operações de cadastro
     ''' </summary>
     ''' <remarks></remarks>
-    Dim cadastro As New Classes.Operacoes
+    Dim cadastro As New Operacoes
 
     ''' <summary>
     ''' Objeto para verificar a licença do sistema

@@ -294,6 +294,30 @@ Public Class frm_cardapio_digital
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Loads the menu tiles of setorCardapio, selects the tile at linha (the last one when linha is
+    ''' past the end) and shows its submenus.
+    ''' </summary>
+    Public Sub CarregarGridCadastrados(ByVal linha As Integer)
+        Try
+            If IsNothing(cadastro) Then
+                cadastro = New cls_cardapio_digital
+            End If
+            dtMenu = cadastro.CarregarGridCadastrado(setorCardapio)
+            tvControlMenu.DataSource = dtMenu
+            tvControlSubMenu.DataSource = Nothing
+            If dtMenu.Rows.Count > 0 Then
+                Dim handle As Integer = Math.Max(0, Math.Min(linha, dtMenu.Rows.Count - 1))
+                tvViewMenu.ClearSelection()
+                tvViewMenu.FocusedRowHandle = handle
+                tvViewMenu.SelectRow(handle)
+                Call CarregarSubMenuGrupoSelecionado()
+            End If
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
     Public Sub Fechar()
         Try
             Call Limpar()

@@ -59,13 +59,13 @@ Public Class frm_cardapio_digital_destaque
         Try
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {.grdControl = Me.grdControlCardapio, .grdView = Me.grdViewCardapio,
                                                                                          .limparGrid = True, .captionDaColuna = "Código Produto", .nomeCampoTabela = "codigo_produto",
-                                                                                        .tipoColuna = FormatType.Numeric, .habilitarFiltroNaGrid = True, .exibirCampoAgrupamento = False,
+                                                                                        .tipoColuna = DevExpress.Utils.FormatType.Numeric, .habilitarFiltroNaGrid = True, .exibirCampoAgrupamento = False,
                                                                                         .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
                                                                                         .configuracaoFonteLinha = New CytaRio.cls_configuracao_grid_linha With {.tamanhoFonte = 10}})
 
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {.grdControl = Me.grdControlCardapio, .grdView = Me.grdViewCardapio,
                                                                                          .limparGrid = False, .captionDaColuna = "Descrição", .nomeCampoTabela = "descricao_produto",
-                                                                                         .tipoColuna = FormatType.Numeric, .exibirCampoAgrupamento = False, .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
+                                                                                         .tipoColuna = DevExpress.Utils.FormatType.Numeric, .exibirCampoAgrupamento = False, .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
                                                                                          .configuracaoFonteLinha = New CytaRio.cls_configuracao_grid_linha With {.tamanhoFonte = 10}})
 
             ' Multi-select is on, but HabilitarSelecao only loads the first selected row.
@@ -75,18 +75,18 @@ Public Class frm_cardapio_digital_destaque
 
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {.grdControl = Me.grdControlSalvo, .grdView = Me.grdViewSalvo,
                                                                                          .limparGrid = True, .captionDaColuna = "Código Produto", .nomeCampoTabela = "codigo_produto",
-                                                                                        .habilitarFiltroNaGrid = True, .tipoColuna = FormatType.Numeric, .exibirCampoAgrupamento = False,
+                                                                                        .habilitarFiltroNaGrid = True, .tipoColuna = DevExpress.Utils.FormatType.Numeric, .exibirCampoAgrupamento = False,
                                                                                         .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
                                                                                         .configuracaoFonteLinha = New CytaRio.cls_configuracao_grid_linha With {.tamanhoFonte = 10}})
 
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {.grdControl = Me.grdControlSalvo, .grdView = Me.grdViewSalvo,
                                                                                          .limparGrid = False, .captionDaColuna = "Descrição", .nomeCampoTabela = "descricao_produto",
-                                                                                         .tipoColuna = FormatType.Numeric, .exibirCampoAgrupamento = False, .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
+                                                                                         .tipoColuna = DevExpress.Utils.FormatType.Numeric, .exibirCampoAgrupamento = False, .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
                                                                                          .configuracaoFonteLinha = New CytaRio.cls_configuracao_grid_linha With {.tamanhoFonte = 10}})
 
             utilitarios.CriaColunaGridAtivo(New CytaRio.cls_configuracao_grid With {.grdControl = Me.grdControlSalvo, .grdView = Me.grdViewSalvo,
                                                                                          .limparGrid = False, .captionDaColuna = "Ativo", .nomeCampoTabela = "ativo",
-                                                                                         .tipoColuna = FormatType.Numeric, .exibirCampoAgrupamento = False,
+                                                                                         .tipoColuna = DevExpress.Utils.FormatType.Numeric, .exibirCampoAgrupamento = False,
                                                                                          .tipoCalculo = DevExpress.Data.SummaryItemType.Custom,
                                                                                          .configuracaoFonteLinha = New CytaRio.cls_configuracao_grid_linha With {.tamanhoFonte = 10}})
         Catch ex As Exception
@@ -764,7 +764,7 @@ Public Class frm_cardapio_digital_destaque
     ''' The video button is only visible for the VIDEO type. Images are picked by double-clicking
     ''' the picture box.
     ''' </summary>
-    Private Sub cboTipo_Properties_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboTipo.Properties.SelectedValueChanged
+    Private Sub cboTipo_Properties_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboTipo.SelectedValueChanged
         Me.btnVideos.Visible = False
         If cboTipo.Text = "VIDEO" Then
             Me.btnVideos.Visible = True

@@ -10,12 +10,12 @@ Partial Public Class frm_clientes_cadastro_novo
     Dim licenca As New GwLicenca.Gw.Licenca
     Public IdLojaCadastro As Integer = 0
     Public CodigoOperadorLogado As Integer = 0
-    Dim CodigoCliente As Integer = 0
-    Dim NomeOperadorLogado As String = ""
+    Friend CodigoCliente As Integer = 0
+    Friend NomeOperadorLogado As String = ""
     Public PerfilGravar As Boolean = False
     Public PerfilEditar As Boolean = False
     Public PerfilExcluir As Boolean = False
-    Dim formTouch As Boolean = True
+    Friend formTouch As Boolean = True
     ''' <summary>
     ''' The controls must exist before CriaColunasGrids adds columns to them. Building the columns
     ''' here means they are created once per instance, not on every load.

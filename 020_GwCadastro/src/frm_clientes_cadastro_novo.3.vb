@@ -289,7 +289,7 @@ Partial Public Class frm_clientes_cadastro_novo
             ' customers.
             cadastro.Cliente.IdLoja = licenca.Cliente.Item(0).DadosFiscais.IdLoja
 
-            cadastro.Cliente.AbreFormularioProcuraCliente()
+            cadastro.Cliente.AbreFormularioProcuraCliente(formTouch)
 
             ' A code of zero or less means nothing was picked. The form then stays in the cleared
             ' state left by Novo.
@@ -322,7 +322,7 @@ Partial Public Class frm_clientes_cadastro_novo
             ' Without a grid the whole customer is loaded. With a grid only the focused row's
             ' details are loaded.
             If IsNothing(grid) Then
-                cadastro.Cliente.CarregaVariavelCliente()
+                cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO)
 
                 txtLimitePessoal.Text = utilitarios.FormataMoedaBrasil(cadastro.Cliente.LimitePendura)
                 ' Zero means the customer has no linked company, so the field is left blank

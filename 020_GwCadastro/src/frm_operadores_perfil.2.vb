@@ -7,13 +7,13 @@ Imports DevExpress.Accessibility
 Partial Public Class frm_operadores_perfil
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Dim cadastro As New GwCadastro.Operacoes
+    Friend cadastro As New GwCadastro.Operacoes
     Dim utilitarios As New CytaRio.Funcoes
     Dim licenca As New GwLicenca.Gw.Licenca
-    Dim idLojaCadastro As Integer = 0
-    Dim PerfilGravar As Boolean = False
-    Dim PerfilExcluir As Boolean = False
-    Dim PerfilEditar As Boolean = False
+    Friend idLojaCadastro As Integer = 0
+    Friend PerfilGravar As Boolean = False
+    Friend PerfilExcluir As Boolean = False
+    Friend PerfilEditar As Boolean = False
     Dim CodigoOperadorLogado As Integer = 0
     Dim NomeOperadorLogado As String = ""
     Dim PerfilLogado As String = ""

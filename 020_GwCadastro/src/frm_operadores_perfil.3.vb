@@ -141,7 +141,7 @@ Partial Public Class frm_operadores_perfil
     ''' <remarks></remarks>
     Public Sub CarregarComboLojas()
         Try
-            Dim lojas_perfil As New List(Of cls_dados_fiscais)
+            Dim lojas_perfil As New List(Of cls_dados_gerais.cls_dados_fiscais)
             Dim IdsLojasSelecionadas As String = ""
 
             chkCboLojas.Properties.ValueMember = "IdLoja"
@@ -167,7 +167,7 @@ Partial Public Class frm_operadores_perfil
                 If cliente.DadosFiscais.IdLoja = idLojaCadastro Then Continue For
                 ' The display text is "(IdLoja) Fantasia". For example, store 3 named Centro
                 ' becomes "(3) Centro".
-                lojas_perfil.Add(New cls_dados_fiscais() With {
+                lojas_perfil.Add(New cls_dados_gerais.cls_dados_fiscais() With {
                     .Fantasia = "(" & cliente.DadosFiscais.IdLoja & ") " & cliente.DadosFiscais.Fantasia, .IdLoja = cliente.DadosFiscais.IdLoja
                     })
             Next
@@ -516,7 +516,7 @@ Partial Public Class frm_operadores_perfil
     Public Function ObterLojasCombo() As Integer()
         Try
             Dim txt_value As String() = chkCboLojas.Text.Split(","c)
-            Dim list_empresas As List(Of cls_dados_fiscais) = chkCboLojas.Properties.DataSource
+            Dim list_empresas As List(Of cls_dados_gerais.cls_dados_fiscais) = chkCboLojas.Properties.DataSource
             Dim cont_empresas As Integer = txt_value.Length
             ' Splitting an empty Text still yields one empty element, so the count is forced to 0
             ' and the result is just the own store.
@@ -534,7 +534,7 @@ Partial Public Class frm_operadores_perfil
                 For i As Integer = 0 To cont_empresas - 1
                     ' Matches on the composed "(id) Fantasia" display text built in
                     ' CarregarComboLojas, not on the raw trade name.
-                    Dim item As cls_dados_fiscais = list_empresas.FirstOrDefault(Function(x) x.Fantasia = txt_value(i))
+                    Dim item As cls_dados_gerais.cls_dados_fiscais = list_empresas.FirstOrDefault(Function(x) x.Fantasia = txt_value(i))
                     ' A text with no match leaves its slot at 0, so the array can carry zero
                     ' entries.
                     If Not IsNothing(item) Then 'verifica se a loja foi encontrada

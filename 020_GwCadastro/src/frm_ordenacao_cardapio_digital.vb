@@ -175,7 +175,7 @@ Public Class frm_ordenacao_cardapio_digital
                             utilitarios.ObterConfigServidor()
                             ' The server path and the row value are joined with no separator added
                             ' between them.
-                            Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo)))
+                            Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo).ToString))
                                 e.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Default
                                 e.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.ZoomInside
                             End Using
@@ -184,7 +184,7 @@ Public Class frm_ordenacao_cardapio_digital
                     Case "DESTAQUES"
                         Using wc As WebClient = New WebClient()
                             utilitarios.ObterConfigServidor()
-                            Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo)))
+                            Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo).ToString))
                                 e.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Default
                                 e.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.ZoomInside
                                 e.Image = Image.FromStream(ms)

@@ -83,7 +83,7 @@ Public Class frm_selecao_empresa_novo
 
                     ' This row is not in the operator's profile. It gets the fixed id 9999, starts
                     ' unticked, and Gravar passes that id back like any other.
-                    lista.Add(New GwOffice.Models.gw_perfil_empresas With
+                    lista.Add(New gw_perfil_empresas With
                     {.id = 9999,
                     .excluido = 0,
                     .fantasia = Licensa.Cliente(0).DadosFiscais.Fantasia,
@@ -117,7 +117,7 @@ Public Class frm_selecao_empresa_novo
     Sub Gravar()
         Try
 
-            Retorno = New List(Of GwOffice.Models.gw_perfil_empresas)
+            Retorno = New List(Of gw_perfil_empresas)
 
             For i As Integer = 0 To grdViewEmpresas.RowCount - 1
 

@@ -13,6 +13,6 @@ Public Class gw_perfil_empresas
     Public razao As String
     Public visualizar As Integer
     Public perfil As String
-    Public isloja_config As Integer
+    Public idloja_config As Integer
     Public selecionada As Boolean
 End Class

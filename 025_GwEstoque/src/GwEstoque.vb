@@ -235,7 +235,7 @@ Public Class GwEstoque
                 For i As Long = 0 To dt.Rows.Count - 1
                     cadastro.Produtos.IdLoja = idLoja
                     cadastro.Produtos.DadosGerais.CodigoProduto = dt.Rows(i).Item("codigo_produto")
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MariaDB, True, True, False, False, "", False) Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MariaDB, True, True, False, False, "", False) Then
                         total = dt.Rows(i).Item("total")
                         custo = cadastro.Produtos.DadosGerais.PrecoCompraUnitario * CDec(dt.Rows(i).Item("quantidade"))
 
@@ -251,7 +251,7 @@ Public Class GwEstoque
                 For i As Long = 0 To dt.Rows.Count - 1
                     cadastro.Produtos.IdLoja = idLoja
                     cadastro.Produtos.DadosGerais.CodigoProduto = dt.Rows(i).Item("codigo_produto")
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MariaDB, True, True, False, False, "", False) Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MariaDB, True, True, False, False, "", False) Then
                         custo = cadastro.Produtos.DadosGerais.PrecoCompraUnitario
                         lucroPrejuizo = custo * CDec(dt.Rows(i).Item("qtd"))
                         utilitarios.RealizaConecaoMysqlDataTable("update gw_produto_mov_insumos set valor_compra='" & utilitarios.FormataMoedaMysql(custo) & "',total='" & utilitarios.FormataMoedaMysql(lucroPrejuizo) & "' where id='" & dt.Rows(i).Item("id") & "'", CytaRio.TipoConexaoBancoDados.MariaDB, , "evrafen")

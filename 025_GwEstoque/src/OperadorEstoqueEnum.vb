@@ -5,4 +5,9 @@ Public Enum OperadorEstoqueEnum
     ACERTO
     ENTRADA
     SAIDA
+    ' The names that 034 passes: Pos and IdOperador follow on; SUBTRACAO and MENOS are SAIDA.
+    Pos
+    IdOperador
+    SUBTRACAO = SAIDA
+    MENOS = SAIDA
 End Enum

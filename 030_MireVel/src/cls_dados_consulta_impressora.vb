@@ -22,7 +22,7 @@ Public Class cls_dados_consulta_impressora
 
     Public Property NumeroControle As String
 
-    Public Property ModuloVenda As ModuloVendaEnum
+    Public Property ModuloVenda As CytaRio.ModuloVendaEnum
 
     Public Property IdTabelaImpressor As Integer
 

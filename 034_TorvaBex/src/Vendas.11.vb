@@ -142,7 +142,7 @@ Partial Public Class Vendas
                 ' New progress text is put before the earlier text, so it grows each pass until
                 ' cleared at the end.
                 _ocorrencia = "Modulando Caixa Detalha...." & i + 1 & " de " & Dt.Rows.Count & vbNewLine & _ocorrencia
-                Application.DoEvents()
+                System.Windows.Forms.Application.DoEvents()
 
                 ' Deleting the order's accumulated rows before copying lets the routine run again
                 ' without duplicating them.

@@ -165,7 +165,7 @@ Partial Public Class Vendas
             Dim comandMysql As New DataTable
             Dim mesaAgrupamentoPedido As String = ""
             Dim telefoneCliente As New GwCadastro.cls_cliente_telefone
-            Dim tipoConsultaFormaRecebimento As GwCadastro.OpcaoConsultaFormaRecebimentoEnum = GwCadastro.OpcaoConsultaFormaRecebimentoEnum.CODIGO
+            Dim tipoConsultaFormaRecebimento As GwCadastro.OpcaoConsultaFormaRecebimentoEnum = GwCadastro.OpcaoConsultaFormaRecebimentoEnum.ID
 
             If licenca.Cliente.Count <= 0 Then
                 If licenca.ObterDadosLicenca = False Then
@@ -228,7 +228,7 @@ Partial Public Class Vendas
             If Recebimento.IdCadastro <= 0 And Recebimento.Descricao <> "" And Recebimento.Tipo <> "" Then
                 cadastro.FormasRecebimento.Tipo = Recebimento.Tipo
                 cadastro.FormasRecebimento.Descricao = Recebimento.Descricao
-                tipoConsultaFormaRecebimento = GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO_TIPO
+                tipoConsultaFormaRecebimento = GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO
             End If
 
             If Not cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(tipoConsultaFormaRecebimento) Then
@@ -309,11 +309,12 @@ Partial Public Class Vendas
 
             _calculadora.codigoOperador = Abertura.CodigoOperadorAbertura
             _calculadora.nomeOperador = Abertura.NomeOperadorAbertura
+            _calculadora.vendasFuncoes = Me
             _calculadora.ShowDialog()
 
 
-            Me._calculadoraConfirmaValor = _calculadora.confirmacaoCarregamentoValores
-            Me._calculadoraValorCalculado = _calculadora.valorTotalCarregamento
+            Me._calculadoraConfirmaValor = _calculadora.ConfirmacaoResultado
+            Me._calculadoraValorCalculado = _calculadora.valorConfirmacao
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -355,6 +356,7 @@ Partial Public Class Vendas
             mdlFormularios.form_desconto.idProduto = idProduto
             mdlFormularios.form_desconto.moduloVendas = modulo
             mdlFormularios.form_desconto.numeroIdentificacao = numeroIdentificacao
+            mdlFormularios.form_desconto.vendasFuncoes = Me
 
             If modulo = ModuloSistema.DELIVERY Then
                 mdlFormularios.form_desconto.codigoCliente = LancamentoDados.CodigoCliente

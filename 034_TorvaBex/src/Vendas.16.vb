@@ -325,7 +325,7 @@ Partial Public Class Vendas
                             cadastro.Operadores.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                             cadastro.Operadores.GravaLogSistema("Desconto Aplicado no Produto Código:   " & dtVendas.Rows(i)("codigo_produto") & " Descrição: " & dtVendas.Rows(i)("descricao_produto") & vbNewLine &
                                                                 " Valor R$ " & utilitarios.FormataMoedaBrasil(totalProduto, True, 2) & " Valor Desconto R$ " & utilitarios.FormataMoedaBrasil(totalProdutoDesconto, True, 2) & vbNewLine &
-                                                                "Porcentagem " & porcentagemDesconto & " %", OperacoesFormularioEnum.INCLUSAO, SetorOperacaoLogEnum.DESCONTO, 0, 0)
+                                                                "Porcentagem " & porcentagemDesconto & " %", OperacoesFormularioEnum.INSERIR, SetorOperacaoLogEnum.DESCONTO, 0, 0)
                         End If
                     End If
                 Next

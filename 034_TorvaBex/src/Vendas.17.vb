@@ -14,10 +14,12 @@ Partial Public Class Vendas
     ''' Doubles backslashes and single quotes for use inside a single-quoted MySQL literal. Null or
     ''' empty text is returned unchanged.
     ''' </summary>
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
     Private Shared Function EscapaTextoSql(ByVal texto As String) As String
         If String.IsNullOrEmpty(texto) Then Return texto
         Return texto.Replace("\", "\\").Replace("'", "''")
     End Function
+#End If
 
     Private Sub GravaHistoricoDesconto(valorTotalProduto As Double, porcentagem As Double, valorDesconto As Double, idGrupoDesconto As String, numeroPedido As Integer, Optional modulo As ModuloSistema = ModuloSistema.MESA)
         Dim dt As DataTable
@@ -102,7 +104,7 @@ Partial Public Class Vendas
                     guidPerda = utilitarios.GetGuid()
                     With cadastro.Produtos
                         .DadosGerais.CodigoProduto = item.codigo_produto
-                        If Not .PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.deskphoneiSystem, True, True) Then Throw New Exception("Produto não encontrado no cadastro!" & vbNewLine & item.codigo_produto & " " & item.descricao_produto)
+                        If Not .PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.deskphoneiSystem, True, True) Then Throw New Exception("Produto não encontrado no cadastro!" & vbNewLine & item.codigo_produto & " " & item.descricao_produto)
                     End With
                     '
                     'EDIANO O SETOR DE ESTOQUE NO PEDIDO DE VENDA

@@ -451,13 +451,13 @@ Partial Public Class Vendas
                         ' filter object starts with.
                         Select Case dt.Rows(i)("modulo")
                             Case "MESA"
-                                .ModuloVenda = MireVel.ModuloVendaEnum.Mesa
+                                .ModuloVenda = CytaRio.ModuloVendaEnum.Mesa
                             Case "CARTAO"
-                                .ModuloVenda = MireVel.ModuloVendaEnum.Cartao
+                                .ModuloVenda = CytaRio.ModuloVendaEnum.Cartao
                             Case "BALCAO"
-                                .ModuloVenda = MireVel.ModuloVendaEnum.Balcao
+                                .ModuloVenda = CytaRio.ModuloVendaEnum.Balcao
                             Case "DELIVERY"
-                                .ModuloVenda = MireVel.ModuloVendaEnum.Delivery
+                                .ModuloVenda = CytaRio.ModuloVendaEnum.Delivery
                         End Select
                         .NumeroTerminal = dt.Rows(i)("numero_terminal_lancamento")
                         .OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.VendaProduto

@@ -19,13 +19,13 @@ Partial Public Class Vendas
 
     ''' <summary>
     ''' Returns the newest unread message for this comanda, then marks the comanda's messages as
-    ''' read. When nothing is pending, it returns a Notificacao whose fields are all unset.
+    ''' read. When nothing is pending, it returns a msgNotificacao whose fields are all unset.
     ''' </summary>
-    Public Function NotificacaoAppGetMesangem(ByVal numeroComanda As Long) As Retorno.Notificacao
+    Public Function NotificacaoAppGetMesangem(ByVal numeroComanda As Long) As GwEnum.Model.msgNotificacao
         Try
             Call Me.Inicializar()
 
-            Dim Retorno As New Retorno.Notificacao
+            Dim Retorno As New GwEnum.Model.msgNotificacao
             Dim msg As String = ""
             Dim dataTable As New DataTable
             If numeroComanda <= 0 Then Throw New Exception("Nº da comanda inválida!")

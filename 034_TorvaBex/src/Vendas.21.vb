@@ -39,7 +39,7 @@ Partial Public Class Vendas
             Inicializar()
             ' Every update below reads the store id from Cliente(0). The license data is loaded
             ' when the client list is empty so that index exists.
-            If Not licenca.Cliente().Count > 0 Then
+            If Not licenca.Cliente.Count > 0 Then
                 licenca.ObterDadosLicenca()
             End If
 

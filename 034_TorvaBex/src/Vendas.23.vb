@@ -321,7 +321,7 @@ Partial Public Class Vendas
             If telefone <> "" Then
                 cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.TELEFONE)
             ElseIf cpf <> "" Then
-                cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CPFCNPJ)
+                cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CPF_CNPJ)
             End If
             '
             If codigoDependente > 0 Then cadastro.Cliente.CodigoCliente = codigoDependente
@@ -391,7 +391,7 @@ Partial Public Class Vendas
             cadastro.Cliente.TipoCliente = "FISICA"
             cadastro.Cliente.GravaCliente()
             'carrega os dados do registro
-            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO_CLIENTE) = False Then Throw New Exception("Não foi possível carregar os dados do cliente código: " & cadastro.Cliente.CodigoCliente)
+            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) = False Then Throw New Exception("Não foi possível carregar os dados do cliente código: " & cadastro.Cliente.CodigoCliente)
             ' A disabled client is refused only after the save, so the registration data is still
             ' written.
             If cadastro.Cliente.Desabilitado Then Throw New Exception("Cliente bloqueado!" & vbNewLine & "Data bloqueio: " & cadastro.Cliente.DataAlteracao & vbNewLine & "Operador: " & cadastro.Cliente.NomeOperador & vbNewLine & "Motivo: " & cadastro.Cliente.MotivoDesativado)

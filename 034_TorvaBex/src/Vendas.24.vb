@@ -39,7 +39,7 @@ Partial Public Class Vendas
             cadastro.Produtos.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
             If codigoProduto > 0 Then
                 cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
-                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False) Then
+                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False) Then
                     Throw New Exception("Produto não cadastrado, código: " & codigoProduto)
                 End If
             End If

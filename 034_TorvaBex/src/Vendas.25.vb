@@ -187,7 +187,7 @@ Partial Public Class Vendas
             Inicializar()
 
             If validar Then
-                If Not MesaMapaVerificaMesaCadastrada(numeroMesa, GwEnum.Enuns.ModuloSistema.MESA) Then Throw New Exception("Mesa fora da arêa de atendimento!")
+                If Not MesaMapaVerificaMesaCadastrada(numeroMesa, CytaRio.ModuloSistema.MESA) Then Throw New Exception("Mesa fora da arêa de atendimento!")
                 If MesaVerificaMesaComItemLancado(CInt(numeroMesa)) > 0 Then Throw New Exception("Mesa com movimento!")
                 LancamentoDados.MesaCartao = numeroMesa
                 If MesaVerificaMesaCartaoFechada() Then Throw New Exception("Mesa fechada!")

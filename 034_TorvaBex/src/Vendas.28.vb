@@ -77,10 +77,10 @@ Partial Public Class Vendas
             ' date or time makes CDate throw, and nothing is written for any operation.
             dataHoraComprovanteTef = utilitarios.FormataDataHoraMysql(CDate(formTef.Tef.Linhas._022DataTransacaoComprovante & " " & formTef.Tef.Linhas._023HoraTransacao))
 
-            ' Only Pagamento writes to the database. Any other value returns True without touching
+            ' Only VENDA (the payment) writes to the database. Any other value returns True without touching
             ' gw_caixa_detalha.
             Select Case operacaoTef
-                Case OperacaoTefEnum.Pagamento
+                Case OperacaoTefEnum.VENDA
                     ' A non-numeric authorization code is stored as 0 and a non-numeric linked
                     ' document as "0". The three date columns all get the same receipt timestamp.
                     ' Free-text fields go through EscapaValorSql.
@@ -253,7 +253,7 @@ Partial Public Class Vendas
                     End If
                 ' The establishment receipt is reached only when ComprovanteCliente is not
                 ' Nothing.
-                Case ModeloTef.SITEF
+                Case ModeloTef.SOFTWARE_EXPRESS
                     If Not IsNothing(formTef.Tef.Linhas.ComprovanteCliente) Then
                         If formTef.Tef.Linhas.ComprovanteCliente.Count > 0 Then
                             Dim texto As String = ""
@@ -515,7 +515,7 @@ Partial Public Class Vendas
             ' 2", but "101, 102" prints the second card as " 102".
             cartoes = Split(numerosCartoes, ",")
 
-            Dim versao As cls_versao_sistema
+            Dim versao As String
             versao = utilitarios.ObterVersaoSistema()
             If cartoes.Length <= 0 Then
                 Throw New Exception("Não foi possível separar cartões!")

@@ -79,16 +79,16 @@ Partial Public Class Vendas
             ' CREDITO / description PAGAMENTO ONLINE. If neither is found, the method is created
             ' and reloaded. The call throws only if it is still not found.
             If String.IsNullOrEmpty(dadosPagamento.integracao_codigo_pagamento) Then
-                If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then
+                If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then
                     cadastro.FormasRecebimento.GravarFormasRecebimento(0)
-                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
+                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
                 End If
             Else
                 cadastro.FormasRecebimento.IntegracaoCodigo = dadosPagamento.integracao_codigo_pagamento
-                If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorIntegracao) = False Then
-                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then
+                If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO) = False Then
+                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then
                         cadastro.FormasRecebimento.GravarFormasRecebimento(0)
-                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
+                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
                     End If
                 End If
             End If
@@ -190,16 +190,16 @@ Partial Public Class Vendas
                 cadastro.FormasRecebimento.Descricao = "PAGAMENTO ONLINE"
 
                 If String.IsNullOrEmpty(item.integracao_codigo_pagamento) Then
-                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then
+                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then
                         cadastro.FormasRecebimento.GravarFormasRecebimento(0)
-                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
+                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
                     End If
                 Else
                     cadastro.FormasRecebimento.IntegracaoCodigo = item.integracao_codigo_pagamento
-                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorIntegracao) = False Then
-                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then
+                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO) = False Then
+                        If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then
                             cadastro.FormasRecebimento.GravarFormasRecebimento(0)
-                            If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.PorTipo) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
+                            If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = False Then Throw New Exception("erro ao consultar a forma de recebimento")
                         End If
                     End If
                 End If
@@ -334,7 +334,7 @@ Partial Public Class Vendas
             cadastro.Produtos.IdLoja = idLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
 
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", False) = False Then Throw New Exception("Código " & codigoProduto & " não foi encontrado!")
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False) = False Then Throw New Exception("Código " & codigoProduto & " não foi encontrado!")
             If cadastro.Produtos.DadosGerais.Bloqueado Then Throw New Exception("Produto " & cadastro.Produtos.DadosGerais.DescricaoProduto & " bloqueado!" & vbCrLf & "Motivo: " & cadastro.Produtos.DadosGerais.BloqueadoMotivo & vbCrLf & "Operador: " & cadastro.Produtos.DadosGerais.BloqueadoNomeOperador & vbCrLf & "Data: " & cadastro.Produtos.DadosGerais.BloqueadoData)
         Catch ex As Exception
             Throw ex

@@ -93,7 +93,7 @@ Partial Public Class Vendas
 
                 cadastro.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Cliente.CodigoCliente = tblPendura.Rows(i)("cod_cliente")
-                If Not cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) Then
+                If Not cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) Then
                     Throw New Exception("Não foi possível obter os dados do cliente no cadastro segue o código: " & cadastro.Cliente.CodigoCliente)
                 End If
 

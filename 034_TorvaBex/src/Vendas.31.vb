@@ -16,10 +16,12 @@ Partial Public Class Vendas
     ''' Doubles single quotes and escapes backslashes so text stays inside the quoted SQL literal,
     ''' for example D'agua becomes D''agua. Nothing becomes an empty string.
     ''' </summary>
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
     Private Function EscapaTextoSql(texto As String) As String
         If texto Is Nothing Then Return ""
         Return texto.Replace("\", "\\").Replace("'", "''")
     End Function
+#End If
 
     ''' <summary>
     ''' Inserts one checkout row per printed unit, fills in its details and returns the barcode made
@@ -34,7 +36,7 @@ Partial Public Class Vendas
             Dim idTicket As Integer = 0
             Dim codigoBarrasTicket As String = ""
 
-            Dim Resposta = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.WEB, True, True, False, False, "", False)
+            Dim Resposta = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.WEB, True, True, False, False, "", False)
             If Resposta = False Then
                 Throw New Exception("Não foi possível selecionar o produto no cadastro segue o código" & cadastro.Produtos.DadosGerais.CodigoProduto)
             End If
@@ -147,7 +149,7 @@ Partial Public Class Vendas
                     'separar os ticket por quantidade
                     cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                     cadastro.Produtos.DadosGerais.CodigoProduto = dtConsumo.Rows(i)("codigo_produto")
-                    resposta = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.WEB, True, True, False, False, "", False)
+                    resposta = cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.WEB, True, True, False, False, "", False)
                     If resposta = False Then
                         Throw New Exception("Não foi possível selecionar o produto no cadastro segue o código" & cadastro.Produtos.DadosGerais.CodigoProduto)
                     End If

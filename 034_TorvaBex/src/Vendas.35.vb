@@ -43,7 +43,7 @@ Partial Public Class Vendas
             cadastro.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Cliente.CodigoCliente = LancamentoDados.CodigoCliente
 
-            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CodigoCliente) = False Then
+            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) = False Then
                 Throw New Exception("Não foi possível carregar os dados do cliente!")
             End If
 
@@ -181,7 +181,7 @@ Partial Public Class Vendas
             cadastro.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Cliente.CodigoCliente = recebimento.codigo_cliente
 
-            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CodigoCliente) = False Then
+            If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) = False Then
                 Throw New Exception("Não foi possível selecionar os dados do cliente!")
             End If
 

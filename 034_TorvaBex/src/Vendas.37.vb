@@ -7,6 +7,7 @@ Partial Public Class Vendas
 
 #Region "Operacao Delivery"
 
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
     Private Function EscapaTextoSql(ByVal texto As String) As String
         If String.IsNullOrEmpty(texto) Then Return texto
         ' Backslashes are doubled before quotes. Otherwise a backslash in the text would escape
@@ -14,6 +15,7 @@ Partial Public Class Vendas
         ' is returned unchanged.
         Return texto.Replace("\", "\\").Replace("'", "''")
     End Function
+#End If
 
     ''' <summary>
     ''' Lists finalized, non-deleted DELIVERY orders of the licensed store, sorted by control

@@ -5,12 +5,14 @@ Partial Public Class Vendas
     ''' backslash inside a quoted literal as an escape. Single quotes are doubled so they stay
     ''' inside the literal.
     ''' </summary>
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(Object) in Vendas.13.vb
     Private Function EscapaTextoSql(valor As Object) As String
         If IsDBNull(valor) Then
             Return ""
         End If
         Return Replace(Replace(CStr(valor), "\", "\\"), "'", "''")
     End Function
+#End If
 
     Public Function MesaPagamentoParcialGrava(dtPagamento As DataTable, dtProdutos As DataTable, nomeCliente As String) As Boolean
         Try
@@ -477,11 +479,11 @@ Partial Public Class Vendas
             cls.OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.fechamento
             cls.SetorOperacaoImpressao = MireVel.SetorOperacaoImpressaoEnum.impressao_nao_fiscal
             cls.SetorSolicitacao = MireVel.SetorSolicitacaoImpressaoEnum.nao_fiscal
-            cls.ModuloVenda = MireVel.ModuloVendaEnum.fechamento_posterior_pdv
+            cls.ModuloVenda = CytaRio.ModuloVendaEnum.fechamento_posterior_pdv
 
             ' The closing report is sent as a non-fiscal print, keyed by the closing number, with
             ' terminal 0 and the service charge included.
-            MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.impressao_nao_fiscal, MireVel.ModuloVendaEnum.fechamento_posterior_pdv, MireVel.OperacaoSolicitadaImpressaoEnum.fechamento, False, numeroFechamento, MireVel.SetorSolicitacaoImpressaoEnum.nao_fiscal, 0)
+            MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.impressao_nao_fiscal, CytaRio.ModuloVendaEnum.fechamento_posterior_pdv, MireVel.OperacaoSolicitadaImpressaoEnum.fechamento, False, numeroFechamento, MireVel.SetorSolicitacaoImpressaoEnum.nao_fiscal, 0)
 
             Return True
 
@@ -490,7 +492,7 @@ Partial Public Class Vendas
         End Try
     End Function
 
-    Public Function MesaAcionaImpressor(setorOperacaoImpressao As MireVel.SetorOperacaoImpressaoEnum, moduloVenda As MireVel.ModuloVendaEnum, operacaoSolicitacao As MireVel.OperacaoSolicitadaImpressaoEnum, contaSemServico As Boolean, numeroControle As Integer, setorSolicitacao As MireVel.SetorSolicitacaoImpressaoEnum, numeroTerminal As Integer, Optional setorComanda As String = "", Optional posicaoMesa As Decimal = 0) As Boolean
+    Public Function MesaAcionaImpressor(setorOperacaoImpressao As MireVel.SetorOperacaoImpressaoEnum, moduloVenda As CytaRio.ModuloVendaEnum, operacaoSolicitacao As MireVel.OperacaoSolicitadaImpressaoEnum, contaSemServico As Boolean, numeroControle As Integer, setorSolicitacao As MireVel.SetorSolicitacaoImpressaoEnum, numeroTerminal As Integer, Optional setorComanda As String = "", Optional posicaoMesa As Decimal = 0) As Boolean
         Try
 
             Inicializar()

@@ -250,7 +250,7 @@ Partial Public Class Vendas
                     GerenteVirtualGravar(New cls_gerente_virtual With {
                                 .CodigoOperador = Abertura.CodigoOperadorAbertura,
                                 .DataBase = Abertura.DataBaseMovimento,
-                                .Mesa = MesaObterNumeroMesaPeloNumeroPedidoSemRestricao(Numeros(j)),
+                                .Mesa = MesaObterNumeroMesaPeloNumeroPedido(Numeros(j)),
                                 .Modulo = moduloRecebimento,
                                 .NomeOperador = Abertura.NomeCompletoOperadorAbertura,
                                 .NumeroControle = LancamentoDados.NumeroControleDelivery,
@@ -333,7 +333,7 @@ Partial Public Class Vendas
             Dim numeroCaixa() As Long = (From dt In dtt.Select Select CLng(dt("numero_caixa"))).ToArray
 
             'adicionando o numero do caixa
-            igualado = numeroCaixa.IndexOf(Function(c) c = licenca.Cliente(0).DadosFiscais.NumeroCaixa)
+            igualado = Array.FindIndex(numeroCaixa, Function(c) c = licenca.Cliente(0).DadosFiscais.NumeroCaixa)
 
             If igualado < 0 Then
                 ' The array grows by one so the current till is always offered even before it has
@@ -463,10 +463,12 @@ Partial Public Class Vendas
 
 #End Region
 
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
     Private Shared Function EscapaTextoSql(texto As String) As String
         ' Backslashes are doubled and single quotes doubled, so it's\ok becomes it''s\\ok inside a
         ' quoted SQL literal.
         Return Replace(Replace(texto, "\", "\\"), "'", "''")
     End Function
+#End If
 
 End Class

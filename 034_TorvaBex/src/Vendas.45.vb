@@ -323,11 +323,11 @@ Partial Public Class Vendas
     ''' Returns an empty receipt object when no issued receipt is found or the module is not
     ''' listed. Only the first returned row is read.
     ''' </summary>
-    Private Function ObtemDadosCupomSat() As cls_dados_cupom_fiscal
+    Private Function ObtemDadosCupomSat() As GwFiscal.cls_dados_cupom_fiscal
         Try
             Inicializar()
             Dim dtCupom As New DataTable
-            Dim cupom As New cls_dados_cupom_fiscal
+            Dim cupom As New GwFiscal.cls_dados_cupom_fiscal
 
 
             Select Case LancamentoDados.Modulo

@@ -108,7 +108,7 @@ Partial Public Class Vendas
                         valores = Me.utilitarios.RealizaConecaoMysqlDataTable(sSql & sCondicao, CytaRio.TipoConexaoBancoDados.MARIADB, "", "evrafen")
 
                     Else
-                        sCondicao = Me.MesaMontaSqlMesaCartao(GwCadastro.opcaoMontagemSqlEnum.VENDAS_TODOS_PRODUTOS, False, True, False, "", 0)
+                        sCondicao = Me.MesaMontaSqlMesaCartao(opcaoMontagemSqlEnum.VENDAS_TODOS_PRODUTOS, False, True, False, "", 0)
                         valores = Me.utilitarios.RealizaConecaoMysqlDataTable(sSql & sCondicao, CytaRio.TipoConexaoBancoDados.MARIADB, "", "evrafen")
                     End If
 
@@ -200,14 +200,14 @@ Partial Public Class Vendas
 
             ' The note is cleared before this point, so it stays cleared even when the product or
             ' operator lookup fails and no log is written.
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MARIADB, True, True, False, False, "", False) = True Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MARIADB, True, True, False, False, "", False) = True Then
 
 
                 Me.cadastro.Operadores.IdLoja = Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja
                 Me.cadastro.Operadores.CodigoOperador = Me.LancamentoDados.CodigoAtendente
 
-                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.POR_CODIGO_INTERNO) = True Then
-                    Me.cadastro.Operadores.GravaLogSistema("EXCLUSÃO DA OBSERVAÇÃO DO PRODUTO" & " Código: " & Me.cadastro.Produtos.DadosGerais.CodigoProduto & " Descrição: " & Me.cadastro.Produtos.DadosGerais.DescricaoProduto & " Observação Anterior: " & dadosLanc.Rows(0).Item("observacao_pedido") & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido"), GwCadastro.OperacoesFormularioEnum.ALTERACAO, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
+                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) = True Then
+                    Me.cadastro.Operadores.GravaLogSistema("EXCLUSÃO DA OBSERVAÇÃO DO PRODUTO" & " Código: " & Me.cadastro.Produtos.DadosGerais.CodigoProduto & " Descrição: " & Me.cadastro.Produtos.DadosGerais.DescricaoProduto & " Observação Anterior: " & dadosLanc.Rows(0).Item("observacao_pedido") & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido"), GwCadastro.OperacoesFormularioEnum.ALTERAR, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
                 End If
 
             End If
@@ -244,11 +244,11 @@ Partial Public Class Vendas
                 Me.cadastro.Operadores.CodigoOperador = Me.LancamentoDados.CodigoAtendente
                 Me.cadastro.Operadores.IdLoja = Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja
 
-                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.POR_CODIGO_INTERNO) = True Then
+                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) = True Then
                     ' The log is written before the update and shows the stored note followed by
                     ' the new one. The update then replaces the stored note with the new text
                     ' only.
-                    Me.cadastro.Operadores.GravaLogSistema("INCLUINDO OBSERVAÇÃO NO PRODUTO" & " Código: " & dadosLanc.Rows(0).Item("codigo_produto") & " Descrição: " & dadosLanc.Rows(0).Item("descricao_produto") & " Quantidade: " & dadosLanc.Rows(0).Item("quantidade") & " Observação: " & dadosLanc.Rows(0).Item("observacao_pedido") & " " & Me.LancamentoDados.ObservacaoPedido & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido"), GwCadastro.OperacoesFormularioEnum.ALTERACAO, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
+                    Me.cadastro.Operadores.GravaLogSistema("INCLUINDO OBSERVAÇÃO NO PRODUTO" & " Código: " & dadosLanc.Rows(0).Item("codigo_produto") & " Descrição: " & dadosLanc.Rows(0).Item("descricao_produto") & " Quantidade: " & dadosLanc.Rows(0).Item("quantidade") & " Observação: " & dadosLanc.Rows(0).Item("observacao_pedido") & " " & Me.LancamentoDados.ObservacaoPedido & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido"), GwCadastro.OperacoesFormularioEnum.ALTERAR, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
                 End If
 
                 ' Backslashes are doubled and quotes doubled because MariaDB treats both as
@@ -297,18 +297,18 @@ Partial Public Class Vendas
             Me.cadastro.Produtos.IdLoja = Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja
             Me.cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(dadosLanc.Rows(0).Item("codigo_produto"))
 
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MARIADB, True, True, False, False, "", False) = True Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MARIADB, True, True, False, False, "", False) = True Then
                 Me.cadastro.Operadores.IdLoja = Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja
                 Me.cadastro.Operadores.CodigoOperador = Me.LancamentoDados.CodigoAtendente
 
-                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.POR_CODIGO_INTERNO) = True Then
+                If Me.cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) = True Then
                     If aumentar = True Then
                         logOperador = "AUMENTANDO A QUANTIDADE DO PRODUTO" & " Código: " & Me.cadastro.Produtos.DadosGerais.CodigoProduto & " Descrição: " & Me.cadastro.Produtos.DadosGerais.DescricaoProduto & " Quantidade Anterior: " & dadosLanc.Rows(0).Item("quantidade") & " Quantidade Alterada: " & Me.LancamentoDados.Quantidade & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido")
                     Else
                         logOperador = "DIMINUINDO A QUANTIDADE DO PRODUTO" & " Código: " & Me.cadastro.Produtos.DadosGerais.CodigoProduto & " Descrição: " & Me.cadastro.Produtos.DadosGerais.DescricaoProduto & " Quantidade Anterior: " & dadosLanc.Rows(0).Item("quantidade") & " Quantidade Alterada: " & Me.LancamentoDados.Quantidade & " Nº Pedido: " & dadosLanc.Rows(0).Item("numero_pedido")
                     End If
 
-                    Me.cadastro.Operadores.GravaLogSistema(logOperador, GwCadastro.OperacoesFormularioEnum.ALTERACAO, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
+                    Me.cadastro.Operadores.GravaLogSistema(logOperador, GwCadastro.OperacoesFormularioEnum.ALTERAR, GwCadastro.SetorOperacaoLogEnum.DELIVERY, 0, 0)
                 End If
 
             End If
@@ -325,7 +325,7 @@ Partial Public Class Vendas
             Me.LancamentoDados.TipoProduto = CType([Enum].Parse(GetType(TipoProdutoVenda), dadosLanc.Rows(0).Item("tipo_produto")), TipoProdutoVenda)
             ' Code, note and type are reloaded from the stored row so the save keeps them
             ' unchanged apart from the quantity.
-            Return Me.GravaProdutoVenda(GwCadastro.SetorLancamento.CAIXA, False, False)
+            Return Me.GravaProdutoVenda(SetorLancamento.CAIXA, False, False)
 
 
         Catch ex As Exception
@@ -340,20 +340,20 @@ Partial Public Class Vendas
         Try
             Me.Inicializar()
             If Me.configuracao.Geral.ImprimirCancelamentoProducao = True Then
-                Dim mod_aux As MireVel.ModuloVendaEnum
+                Dim mod_aux As CytaRio.ModuloVendaEnum
 
                 Select Case Me.LancamentoDados.Modulo
                     Case ModuloSistema.BALCAO
-                        mod_aux = MireVel.ModuloVendaEnum.BALCÃO
+                        mod_aux = CytaRio.ModuloVendaEnum.BALCÃO
 
                     Case ModuloSistema.CARTAO
-                        mod_aux = MireVel.ModuloVendaEnum.CARTÃO
+                        mod_aux = CytaRio.ModuloVendaEnum.CARTÃO
 
                     Case ModuloSistema.DELIVERY
-                        mod_aux = MireVel.ModuloVendaEnum.DELIVERY
+                        mod_aux = CytaRio.ModuloVendaEnum.DELIVERY
 
                     Case ModuloSistema.MESA
-                        mod_aux = MireVel.ModuloVendaEnum.MESA
+                        mod_aux = CytaRio.ModuloVendaEnum.MESA
 
                 End Select
                 Me.MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.CAIXA, mod_aux, MireVel.OperacaoSolicitadaImpressaoEnum.CANCELAMENTO_PRODUCAO, True, numeroPedidoProducao, MireVel.SetorSolicitacaoImpressaoEnum.AUTO_ATENDIMENTO, 0, "", 0D)
@@ -390,7 +390,7 @@ Partial Public Class Vendas
 
                 ' A 200 response still fails unless the body reports SUCCESS, in which case the
                 ' provider's msg becomes the error.
-                If ret.status = Enuns.TipoRetornoApi.[SUCCESS] Then
+                If ret.status = Enuns.TipoRetornoApi.Sucesso Then
                     Return True
                 Else
                     Throw New Exception(ret.msg)

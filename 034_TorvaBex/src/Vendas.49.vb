@@ -248,7 +248,7 @@ Partial Public Class Vendas
 
             ' A product that is not found is treated as INTEIRO. The flags are tested in the order
             ' pizza, combo, hamburger, so a product with several flags gets the first.
-            If produtos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
+            If produtos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
                 If produtos.Produtos.DadosGerais.Pizza Then
                     Return TipoProdutoVenda.PIZZA
                 End If
@@ -356,27 +356,27 @@ Partial Public Class Vendas
             'validação de produtos
             For i As Long = 0 To listaLancamento.Count - 1
                 cadastro.Produtos.DadosGerais.CodigoProduto = listaLancamento.Item(i).CodigoProduto
-                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
+                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
                     _ocorrencia = _ocorrencia & "Código " & listaLancamento.Item(i).CodigoProduto & " não encontrado!" & vbCrLf
                 End If
 
                 For m As Long = 0 To listaLancamento.Item(i).MontagemProduto.Count - 1
                     cadastro.Produtos.DadosGerais.CodigoProduto = listaLancamento.Item(i).MontagemProduto.Item(m).CodigoProduto
-                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
+                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
                         _ocorrencia = _ocorrencia & "Código " & listaLancamento.Item(i).MontagemProduto.Item(m).CodigoProduto & " não encontrado!" & vbCrLf
                     End If
                 Next
 
                 For o As Long = 0 To listaLancamento.Item(i).ObrigatorioProduto.Count - 1
                     cadastro.Produtos.DadosGerais.CodigoProduto = listaLancamento.Item(i).ObrigatorioProduto.Item(o).CodigoProduto
-                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
+                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
                         _ocorrencia = _ocorrencia & "Código " & listaLancamento.Item(i).ObrigatorioProduto.Item(o).CodigoProduto & " não encontrado!" & vbCrLf
                     End If
                 Next
 
                 For a As Long = 0 To listaLancamento.Item(i).AdicionaisProduto.Count - 1
                     cadastro.Produtos.DadosGerais.CodigoProduto = listaLancamento.Item(i).AdicionaisProduto.Item(a).CodigoProduto
-                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
+                    If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.EVRAFEN, True, True, False, False, "", False) Then
                         _ocorrencia = _ocorrencia & "Código " & listaLancamento.Item(i).AdicionaisProduto.Item(a).CodigoProduto & " não encontrado!" & vbCrLf
                     End If
                 Next

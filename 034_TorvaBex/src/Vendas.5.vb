@@ -219,7 +219,7 @@ Partial Public Class Vendas
             Dim authEverest As String = Convert.ToBase64String(Encoding.ASCII.GetBytes(configuracao.Geral.ErpUsuario & ":" & configuracao.Geral.ErpSenha))
             Dim arquivoCodificado As String = ""
 
-            rsFiscal = fiscal.PesquisaFiscal(FiltroFiscalEnum.DataEmissao, idLoja, "", dataBase, dataBase, False, False)
+            rsFiscal = fiscal.PesquisaFiscal(FiltroFiscalEnum.dataFiscal, idLoja, "", dataBase, dataBase, False, False)
             For i = 0 To rsFiscal.Rows.Count - 1
                 Try
                     Thread.Sleep(2000)

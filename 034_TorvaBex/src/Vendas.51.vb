@@ -58,7 +58,7 @@ Partial Public Class Vendas
             ' every later lookup overwrites it, so its PrecoVenda must be read before the next
             ' search.
             cadastro.Produtos.DadosGerais.CodigoProduto = produto.CodigoProduto
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then
                 Throw New Exception("Produto código: " & produto.CodigoProduto & " não encontrado!")
             End If
 
@@ -95,7 +95,7 @@ Partial Public Class Vendas
                 End If
 
                 cadastro.Produtos.DadosGerais.CodigoProduto = produto.MontagemProduto(indice).CodigoProduto
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then
                     Throw New Exception("Produto código: " & produto.MontagemProduto(indice).CodigoProduto & " não encontrado!")
 
                 End If
@@ -154,7 +154,7 @@ Partial Public Class Vendas
                 If obrigatorio(indice).CodigoProduto <= 0 Then Throw New Exception("Código do produto inválido!")
 
                 cadastro.Produtos.DadosGerais.CodigoProduto = obrigatorio(indice).CodigoProduto
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then Throw New Exception("Código: " & obrigatorio(indice).CodigoProduto & " não encontrado!")
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then Throw New Exception("Código: " & obrigatorio(indice).CodigoProduto & " não encontrado!")
 
                 obrigatorio(indice).SubTotal = utilitarios.FormataMoedaBrasil(cadastro.Produtos.DadosGerais.PrecoVenda * obrigatorio(indice).Quantidade, True, 2)
                 obrigatorio(indice).Acrescimo = 0
@@ -180,7 +180,7 @@ Partial Public Class Vendas
 
             cadastro.Produtos.DadosGerais.CodigoProduto = produto.CodigoProduto
 
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL, True, True, False, False, tabelaPrecoAtual, False) = False Then Throw New Exception("Código: " & produto.CodigoProduto & " não encontrado!")
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL, True, True, False, False, tabelaPrecoAtual, False) = False Then Throw New Exception("Código: " & produto.CodigoProduto & " não encontrado!")
 
             ' HappyObterValorDesconto leaves its result in LancamentoDados.Desconto, already
             ' multiplied by the quantity, so it is copied straight after the call.
@@ -221,7 +221,7 @@ Partial Public Class Vendas
 
                 cadastro.Produtos.DadosGerais.CodigoProduto = adicionais(indice).CodigoProduto
 
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then Throw New Exception("Código: " & adicionais(indice).CodigoProduto & " não encontrado!")
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL, True, True, False, False, "", False) = False Then Throw New Exception("Código: " & adicionais(indice).CodigoProduto & " não encontrado!")
 
                 adicionais(indice).SubTotal = utilitarios.FormataMoedaBrasil(cadastro.Produtos.DadosGerais.PrecoVenda * adicionais(indice).Quantidade, True, 2)
                 adicionais(indice).Acrescimo = 0

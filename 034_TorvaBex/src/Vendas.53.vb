@@ -69,7 +69,7 @@ Partial Public Class Vendas
 
             cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
-            If (Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Inicial, True, True, False, False, "", False)) Then Throw New Exception("Código " & codigoProduto & " não encontrado!")
+            If (Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Inicial, True, True, False, False, "", False)) Then Throw New Exception("Código " & codigoProduto & " não encontrado!")
 
             ' Products sold in fractional units always take the branch that moves the single row
             ' by id.

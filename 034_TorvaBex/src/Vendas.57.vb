@@ -40,7 +40,7 @@ Partial Public Class Vendas
 
                 ' Each client's statement is appended to the shared Impressao.Conteudo buffer
                 ' because True is passed, so one document is printed after the loop.
-                dtExtrato = Pendura.ConsulaExtratoClienteAsync(CLng(dtDados.Rows(i).Item("cod_cliente")), OpcaoPesquisaCliente.CodigoCliente, dataInicial, dataFinal).GetAwaiter().GetResult()
+                dtExtrato = Pendura.ConsulaExtratoClienteAsync(CLng(dtDados.Rows(i).Item("cod_cliente")), OpcaoPesquisaCliente.CODIGO, dataInicial, dataFinal).GetAwaiter().GetResult()
 
                 If eAnalitico Then
                     PenduraExtratoAnalico(dtExtrato, True).GetAwaiter().GetResult()

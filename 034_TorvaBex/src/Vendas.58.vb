@@ -35,9 +35,9 @@ Partial Public Class Vendas
     ''' Queues a print job in gw_impressor for the printer process and then triggers it. Errors are
     ''' rethrown carrying only their message.
     ''' </summary>
-    Public Async Function MesaAcionaImpressorAsyncrona(setorOperacaoImpressao As SetorOperacaoImpressaoEnum, moduloVenda As ModuloVendaEnum,
-                                                       operacaoSolicitacao As OperacaoSolicitadaImpressaoEnum, contaSemServico As Boolean,
-                        numeroControle As Integer, setorSolicitacao As SetorSolicitacaoImpressaoEnum, numeroTerminal As Integer,
+    Public Async Function MesaAcionaImpressorAsyncrona(setorOperacaoImpressao As MireVel.SetorOperacaoImpressaoEnum, moduloVenda As CytaRio.ModuloVendaEnum,
+                                                       operacaoSolicitacao As MireVel.OperacaoSolicitadaImpressaoEnum, contaSemServico As Boolean,
+                        numeroControle As Integer, setorSolicitacao As MireVel.SetorSolicitacaoImpressaoEnum, numeroTerminal As Integer,
                                                        Optional setorComanda As String = "", Optional posicaoMesa As Decimal = 0) As Threading.Tasks.Task(Of Boolean)
         Try
             Call Inicializar()
@@ -75,7 +75,7 @@ Partial Public Class Vendas
                 Throw New Exception("Numero terminal de lançamento inválido!")
             End If
             ' Modules not matched below leave this at the enum's zero value.
-            Dim moduloLocal As New MireVel.ModuloVendaEnum
+            Dim moduloLocal As New CytaRio.ModuloVendaEnum
             ' The pending sale is marked finished before its locks are released, so the order is
             ' already closed when other terminals can take the table.
             Await utilitarios.RealizaConecaoMysqlDataTableAsync("update gw_vendas set pedido_finalizado=1 where " & MesaMontaSqlMesaCartao(opcaoMontagemSqlEnum.VENDAS_PENDENTE, False, True, False, "", 0L), TipoConexaoBancoDados.DadosCadastro, "")
@@ -91,11 +91,11 @@ Partial Public Class Vendas
                 ' Grouped cards send the order sequence number as the control number instead of
                 ' the card number.
                 If LancamentoDados.Modulo = ModuloSistema.CARTAO And configuracao.Geral.AgrupaPedidoPelaMesa Then
-                    Call MesaAcionaImpressor(SetorOperacaoImpressaoEnum.COZINHA, moduloLocal, OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
-                          False, LancamentoDados.NumeroSequenciaPedido, SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D)
+                    Call MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.COZINHA, moduloLocal, MireVel.OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
+                          False, LancamentoDados.NumeroSequenciaPedido, MireVel.SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D)
                 Else
-                    Call MesaAcionaImpressor(SetorOperacaoImpressaoEnum.COZINHA, moduloLocal, OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
-                         False, LancamentoDados.MesaCartao, SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D)
+                    Call MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.COZINHA, moduloLocal, MireVel.OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
+                         False, LancamentoDados.MesaCartao, MireVel.SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D)
                 End If
             End If
             ' A KDS failure is only logged. By this point the sale is finished and the locks are

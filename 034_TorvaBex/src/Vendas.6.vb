@@ -40,7 +40,7 @@ Partial Public Class Vendas
             Relatorios.Recebimentos.DataInicial = dataBase
             Relatorios.Recebimentos.DataFinal = dataBase
 
-            listaFormasRecebimento = Relatorios.Recebimentos.CarregaRecebimentos(GwEnum.Enuns.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, GwEnum.Enuns.OpcaoAgrupamentoReccebimentosEnum.DESCRICAO_AGRUPADO, False, True)
+            listaFormasRecebimento = Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, OpcaoAgrupamentoReccebimentosEnum.DESCRICAO_AGRUPADO, False, True)
 
             ' With no receipts for the day nothing is written or sent, and the status row is left
             ' as it was.
@@ -57,7 +57,7 @@ Partial Public Class Vendas
                     cadastro.FormasRecebimento.Descricao = listaFormasRecebimento.Rows(ii).Item("descricao")
                     cadastro.FormasRecebimento.Tipo = listaFormasRecebimento.Rows(ii).Item("tipo")
                     cadastro.FormasRecebimento.IdLoja = licenca.Cliente.Item(0).DadosFiscais.IdLoja
-                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO_TIPO) = True Then
+                    If cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO) = True Then
                         If Not String.IsNullOrEmpty(cadastro.FormasRecebimento.CodigoIntegracaoErp) Then
                             conteudoLinhaRecebimetoItem += utilitarios.RemoveAcentuacao(cadastro.FormasRecebimento.CodigoIntegracaoErp, False, True, 10, True, True, False, False, False) + vbCrLf
                         Else
@@ -430,7 +430,7 @@ Partial Public Class Vendas
                     cadastro.FormasRecebimento.Tipo = listaFormasRecebimento.Rows(k).Item("tipo")
                     cadastro.FormasRecebimento.Descricao = listaFormasRecebimento.Rows(k).Item("descricao")
 
-                    cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO_TIPO)
+                    cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.DESCRICAO)
 
                     'atualiza as linhas dos recebimentos
                     conteudoLinhaVendaRecebimento += "R05" + vbTab
@@ -485,7 +485,7 @@ Partial Public Class Vendas
 ' values, and the check after the loop returns once the second pass is done.
 PassaNovamente:
 
-            listaVendasProduto = Relatorios.VendasProdutos.ProdutosVendidos(GwEnum.Enuns.OpcaoConsultaRelatorioVendas.NUMERO_PEDIDO_SELECAO, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO_SELECAO, jaPassouPedidoItens, False, True, False, "", 0, "")
+            listaVendasProduto = Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_PEDIDO_SELECAO, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO_SELECAO, jaPassouPedidoItens, False, True, False, "", 0, "")
 
             For j As Long = 0 To listaVendasProduto.Rows.Count - 1
 

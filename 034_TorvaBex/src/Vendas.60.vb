@@ -250,7 +250,7 @@ Partial Public Class Vendas
             End If
 
             'CARREGA OS DADOS DO PRODUTO
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProdutoAsyncronica(GwCadastro.TipoConexaoBancoDados.MYSQL, True, False, False, False, tabelaPreco, False).GetAwaiter.GetResult = False Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProdutoAsyncronica(CytaRio.TipoConexaoBancoDados.MYSQL, True, False, False, False, tabelaPreco, False).GetAwaiter.GetResult = False Then
                 Throw New Exception("Não foi possível selecionar os dados Do produto!")
             End If
 
@@ -426,7 +426,7 @@ Partial Public Class Vendas
                     LancamentoDados.TipoProduto = TipoProdutoVenda.HAMBURGUER
                 Case GwCadastro.OpcaoProdutosEspeciais.PIZZA
                     LancamentoDados.TipoProduto = TipoProdutoVenda.PIZZA
-                Case GwCadastro.OpcaoProdutosEspeciais.PRODUTO_INTEIRO
+                Case GwCadastro.OpcaoProdutosEspeciais.INTEIRO
                     LancamentoDados.TipoProduto = TipoProdutoVenda.INTEIRO
                 Case Else
             End Select

@@ -219,7 +219,7 @@ Partial Public Class Vendas
                 End If
             End If
 
-            If LancamentoDados.Modulo = Enuns.enums.ModuloSistema.DELIVERY Then
+            If LancamentoDados.Modulo = CytaRio.ModuloSistema.DELIVERY Then
                 Select Case configuracao.Geral.DeliveryOpcaoTaxaConfig
                     Case DeliveryOpcaoTaxaConfig.FIXO_TOTAL_PEDIDO
                         DeliveryAlteraTaxaEntregaFixaAsync(cadastro.Cliente.ValorTaxaEntrega, LancamentoDados.TipoApp, True).GetAwaiter.GetResult()

@@ -152,7 +152,7 @@ Partial Public Class Vendas
             Next
 
             client = New RestRequest(Method.POST)
-            client.AddParameter("application/json", JsonConvert.SerializeObject(fechamentoObjt, Formatting.Indented), ParameterType.RequestBody)
+            client.AddParameter("application/json", JsonConvert.SerializeObject(fechamentoObjt, Newtonsoft.Json.Formatting.Indented), ParameterType.RequestBody)
             Dim response As RestResponse = utilitarios.WebService(Urls.UrlProvedorBase & "/api/SetHabilitaFechamento", client, 0, False)
             If Not response.StatusCode = Net.HttpStatusCode.OK Then Throw New Exception(response.Content)
 

@@ -1,21 +1,3 @@
-''' <Summary>
-''' Module Sistema
-''' </Summary>
-Public Enum ModuloSistema
-    ''' <summary>
-    ''' Members take implicit values from 0 in the order listed, so CARTAO is 0 and ORCAMENTO is 6.
-    ''' Inserting or reordering a member renumbers every member after it. A variable of this type
-    ''' that was never assigned reads as CARTAO.
-    ''' </summary>
-    CARTAO
-    MESA
-    DELIVERY
-    BALCAO
-    BILHETERIA
-    COMANDA
-    ORCAMENTO
-End Enum
-
 ''' <summary>
 ''' A variable left unassigned defaults to VENDA, because VENDA has the value 0.
 ''' </summary>
@@ -111,6 +93,7 @@ End Enum
 Public Enum OpcaoCamposTabelaEnum
     CAMPOS_SOMADOS
     SOMENTE_CAMPO
+    COMPLETO
 End Enum
 
 ''' <Summary>
@@ -196,6 +179,11 @@ End Enum
 ''' </Summary>  
 Public Enum SetorFormularioTeclado
     FORMULARIO_DESCONTO
+    FORM_CONTROLE_ESPERA
+    FORM_TROCO_EXTRA
+    FORM_OBSERVACAO_VENDAS
+    FORM_PROCURA_PRODUTOS
+    VNDAbreDesconto
 End Enum
 
 ''' <Summary>
@@ -203,6 +191,7 @@ End Enum
 '''</Summary>
 Public Enum SetorImpressor
     IMPRESSAO_GERAL_SISTEMA
+    SEM_SETOR_DEFINIDO
 End Enum
 
 ''' <Summary>
@@ -224,6 +213,14 @@ Public Enum SetorLancamento
     ANOTA_AI
     OPEN_DELIVERY
     RAPPI
+    ' Names the callers use beyond the list above, appended so that those keep their numbers.
+    BALCAO
+    APP_PRO
+    Entrega
+    RetirarLocal
+    Telentrega
+    TeleRetirar
+    Valet
 End Enum
 
 ''' <Summary>
@@ -559,4 +556,15 @@ Public Enum StatusDeliveryEnum
     PENDENTE
     BAIXADO
     TODOS
+End Enum
+
+''' <Summary>
+''' Operação da calculadora (frm_calculadora)
+''' </Summary>
+Public Enum OperadorCalculadoraEnum
+    ADICAO
+    SUBTRACAO
+    MULTIPLICACAO
+    DIVISAO
+    PORCENTAGEM
 End Enum

@@ -720,7 +720,7 @@ Public Class cls_abertura_caixa
             End If
 
             fiscal.Ecf.Configuracao.BitDados = configuracao.Caixa.EcfBitPorDados
-            fiscal.Ecf.Configuracao.BitParada = GwFiscal.BitParadaImpressora.Bit1
+            fiscal.Ecf.Configuracao.BitParada = GwFiscal.BitParadaImpressora.One
             fiscal.Ecf.Configuracao.ControlFluxo = fiscal.Ecf.Configuracao.ObtemControleFluxoPeloNome(configuracao.Caixa.EcfControleFluxo)
             fiscal.Ecf.Configuracao.Modelo = fiscal.Ecf.Configuracao.ObtemModeloPeloNome(configuracao.Caixa.EcfModelo)
             fiscal.Ecf.Configuracao.Paridade = fiscal.Ecf.Configuracao.ObtemParidadePeloNome(configuracao.Caixa.EcfParidade)

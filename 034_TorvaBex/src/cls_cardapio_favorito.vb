@@ -202,7 +202,7 @@ Public Class cls_cardapio_favorito
             cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = _codigoProduto
             ' Also loads the product description that goes into nome_produto below.
-            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MYSQL_DIRETO, True, True, False, False, "", False) Then
+            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MYSQL_DIRETO, True, True, False, False, "", False) Then
                 Throw New Exception("Produto não encontrado no cadastro!")
             End If
 

@@ -88,7 +88,7 @@ Public Class cls_impressao_doc_nao_fiscal
     ''' ANTIGA writes fixed sector and module text and puts cupomReferencia in both cupom and
     ''' numero_pedido; NOVO writes cupom '0' and takes numero_pedido from NumeroControle.
     ''' </summary>
-    Public Function GravaImpressor(ByVal setorImpressao As MireVel.SetorImpressor, ByVal cupomReferencia As String, Optional solicitacao As String = "", Optional ByVal opcao As OpcaoArquivoIni = OpcaoArquivoIni.IMPRESSAO, Optional ByVal versao As VesaoSistemaEnum = VesaoSistemaEnum.NOVO, Optional ByVal local_impressao As String = "") As Boolean
+    Public Function GravaImpressor(ByVal setorImpressao As SetorImpressor, ByVal cupomReferencia As String, Optional solicitacao As String = "", Optional ByVal opcao As OpcaoArquivoIni = OpcaoArquivoIni.IMPRESSAO, Optional ByVal versao As VesaoSistemaEnum = VesaoSistemaEnum.NOVO, Optional ByVal local_impressao As String = "") As Boolean
         Try
             Dim idLoja As String = "0"
             Dim dadosImpressora As MireVel.cls_dados_consulta_impressora = New MireVel.cls_dados_consulta_impressora

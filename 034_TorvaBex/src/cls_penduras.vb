@@ -397,7 +397,7 @@ Public Class cls_penduras
                 Throw New Exception("Cliente não encontrado no cadastro!")
             End If
 
-            If Me.cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICO Then
+            If Me.cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICA Then
                 ' The listing includes cancelled rows, oldest first.
                 dadosRetorno = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_penduras where idloja='" & Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja & "' and cod_cliente='" & Me._codigoCliente & "' order by id asc", TipoConexaoBancoDados.gw_penduras, "", "evrafen")
             Else
@@ -497,7 +497,7 @@ Public Class cls_penduras
 
             ' Only JURIDICO customers are spread. Any other customer, or a company with no linked
             ' rows, gets a single GravaPendura for the full amount.
-            If Me.cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICO Then
+            If Me.cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICA Then
                 dadosEmpresa = Await CarregaClienteVinculadosAgrupadosAsync(Me._codigoCliente, False)
             End If
 
@@ -778,7 +778,7 @@ Public Class cls_penduras
                     If Me.cadastro.Cliente.CarregaVariavelClienteAsyncrona(GwCadastro.OpcaoPesquisaCliente.CODIGO).GetAwaiter.GetResult <> True Then
                         Throw New Exception("Cliente não econtrado no cadastro!")
                     End If
-                    If cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICO Then
+                    If cadastro.Cliente.TipoPessoaEnum = GwCadastro.TipoPessoaEnum.JURIDICA Then
                         dadosRetorno = utilitarios.RealizaConecaoMysqlDataTableAsync("select * from gw_penduras where idloja='" & Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja & "' and cod_cliente='" & codigoClienteConsulta & "' and datahora>='" & utilitarios.FormataDataHoraMysql(dataInicial) & "' and datahora<='" & utilitarios.FormataDataHoraMysql(dataFinal) & "' order by id asc", TipoConexaoBancoDados.gw_penduras, "").GetAwaiter.GetResult
                     Else
                         dadosRetorno = utilitarios.RealizaConecaoMysqlDataTableAsync("select * from gw_penduras where idloja='" & Me.licenca.Cliente.Item(0).DadosFiscais.IdLoja & "' and cod_cliente='" & codigoClienteConsulta & "' and datahora>='" & utilitarios.FormataDataHoraMysql(dataInicial) & "' and datahora<='" & utilitarios.FormataDataHoraMysql(dataFinal) & "' order by id asc", TipoConexaoBancoDados.gw_penduras, "").GetAwaiter.GetResult

@@ -9,7 +9,7 @@ Public Class frm_teclado_numerico
 #Region " Variaveis "
 
 
-    Public setorFormulario As GwEnum.SetorFormularioTeclado
+    Public setorFormulario As SetorFormularioTeclado
     Public Property txt() As TextEdit
 
 #End Region
@@ -119,7 +119,7 @@ Public Class frm_teclado_numerico
 
         Try
             Select Case Me.setorFormulario
-                Case GwEnum.SetorFormularioTeclado.VNDAbreDesconto
+                Case SetorFormularioTeclado.VNDAbreDesconto
                     Return form_desconto.txtValorDesconto
                 Case Else
 

@@ -115,7 +115,7 @@ Partial Public Class Vendas
 
     End Function
 
-    Public Sub AjustesAutoAtendimento(numeroPedido As Long, modulo As GwEnum.Enuns.ModuloVendaEnum, numeroFechamento As Long)
+    Public Sub AjustesAutoAtendimento(numeroPedido As Long, modulo As CytaRio.ModuloVendaEnum, numeroFechamento As Long)
 
         Try
 
@@ -180,7 +180,7 @@ Partial Public Class Vendas
 
             If dt.Rows.Count > 0 Then
                 ControleNumeroPedidoMesaDestino = MesaGravaTrasferenciaPosicaoMesa(dt, mesaTransferencia, posicaoTransferencia, destino, setor)
-                MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.CAIXA, MireVel.ModuloVendaEnum.VENDAS_CAIXA, MireVel.OperacaoSolicitadaImpressaoEnum.TRANSFERENCIA_POSICAO, False, ControleNumeroPedidoMesaDestino)
+                MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.CAIXA, CytaRio.ModuloVendaEnum.VENDAS_CAIXA, MireVel.OperacaoSolicitadaImpressaoEnum.TRANSFERENCIA_POSICAO, False, ControleNumeroPedidoMesaDestino, MireVel.SetorSolicitacaoImpressaoEnum.CAIXA, 0)
             End If
 
 

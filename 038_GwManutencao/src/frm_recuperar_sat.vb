@@ -415,7 +415,7 @@ Public Class frm_recuperar_sat
             ope.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             ope.Produtos.DadosGerais.CodigoDeReferencia = cod
             ope.Produtos.DadosGerais.CodigoProduto = cod
-            If Not ope.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.VendasLocal, True, True, False, False, "", False) Then
+            If Not ope.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.VendasLocal, True, True, False, False, "", False) Then
                 Exit Sub
             End If
             vendas.LancamentoDados.CodigoProduto = cod

@@ -292,7 +292,7 @@ SaiDaRotina:
                         ' codes stay INTEIRO.
                         cadastros.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                         cadastros.Produtos.DadosGerais.CodigoProduto = itemPizza.subItems(contaPedacos).externalCode
-                        If cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False) Then
+                        If cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False) Then
                             If cadastros.Produtos.DadosGerais.Pizza Then
                                 tipoProdutoItem = TipoProdutoEnum.PIZZA
                             End If

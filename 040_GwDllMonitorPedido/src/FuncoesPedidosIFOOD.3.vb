@@ -216,7 +216,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 cadastros.Produtos.DadosGerais.CodigoProduto = CDbl(listaPedidos.items(x).externalCode)
                 ' The lookup must come before the type checks below, because the Pizza, Combo and
                 ' Hamburguer flags are read from the product it loads.
-                If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Mysql_Local, True, True, False, False, "", False) Then
+                If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Mysql_Local, True, True, False, False, "", False) Then
                     Throw New Exception("Produto: " & listaPedidos.items(x).name & " Código: " & listaPedidos.items(x).externalCode & " Não cadastrado!")
                 End If
 
@@ -310,7 +310,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
             cadastros.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastros.Produtos.DadosGerais.CodigoProduto = lancamento.CodigoProduto
-            If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Mysql_Local, True, True, False, False, "", False) Then
+            If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Mysql_Local, True, True, False, False, "", False) Then
                 Throw New Exception("Código: " & lancamento.CodigoProduto & " Não cadastrado!")
             End If
 

@@ -94,7 +94,7 @@ Partial Public Class FuncoesPedidosIFOOD
                     ' CDbl throws on a non-numeric code. Like any other exception here, this makes
                     ' GravaProduto remove the lines already recorded for this order.
                     cadastros.Produtos.DadosGerais.CodigoProduto = CDbl(listaPedidos.items(idx).externalCode)
-                    If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
+                    If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
                         Throw New Exception("Produto:   " & listaPedidos.items(idx).name & " Código: " & listaPedidos.items(idx).externalCode & " Não cadastrado!")
                     End If
 
@@ -196,14 +196,14 @@ sao_pizza:
 
 
                                 cadastros.Produtos.DadosGerais.CodigoProduto = CDbl(listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).externalCode)
-                                If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
+                                If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
                                     Throw New Exception("Produto:   " & listaPedidos.items(idx).name & " Código: " & listaPedidos.items(idx).externalCode & " Não cadastrado!")
                                 End If
 
                                 dadosProduto.Desconto = listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).discount
                                 dadosProduto.PrecoVenda = listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).price
                                 dadosProduto.CodigoProduto = CDbl(listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).externalCode)
-                                dadosProduto.Modulo = TorvaBex.ModuloSistema.PEDIDO_DELIVERY
+                                dadosProduto.Modulo = CytaRio.ModuloSistema.PEDIDO_DELIVERY
                                 ' ExcluiPedidoLancado deletes lines by codigo_operador 9999, which
                                 ' is this same code.
                                 dadosProduto.CodigoAtendente = 9999
@@ -253,7 +253,7 @@ sao_pizza:
                     End If
                     dadosProduto.CodigoProduto = CDbl(listaPedidos.items(idx).externalCode)
                     dadosProduto.Quantidade = listaPedidos.items(idx).quantity
-                    dadosProduto.Modulo = TorvaBex.ModuloSistema.PEDIDO_DELIVERY
+                    dadosProduto.Modulo = CytaRio.ModuloSistema.PEDIDO_DELIVERY
                     dadosProduto.CodigoAtendente = 9999
                     dadosProduto.NomeAtendente = "MONITOR DE PEDIDOS GW"
                     dadosProduto.NumeroTerminalLancamento = licenca.Cliente(0).DadosFiscais.NumeroCaixa
@@ -298,7 +298,7 @@ sao_pizza:
 
                     cadastros.Produtos.DadosGerais.CodigoProduto = CDbl(listaPedidos.items(idx).subItems(idk).externalCode)
 
-                    If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
+                    If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
                         Throw New Exception("Produto:   " & listaPedidos.items(idx).name & " Código: " & listaPedidos.items(idx).subItems(idk).externalCode & " Não cadastrado!")
                     End If
 
@@ -321,7 +321,7 @@ sao_pizza:
                     ' Add-on quantity is per unit of the parent item, so it is multiplied by the
                     ' parent quantity. For example, 2 add-ons × 3 items gives 6.
                     dadosProduto.Quantidade = listaPedidos.items(idx).subItems(idk).quantity * quantidadePedido
-                    dadosProduto.Modulo = TorvaBex.ModuloSistema.PEDIDO_DELIVERY
+                    dadosProduto.Modulo = CytaRio.ModuloSistema.PEDIDO_DELIVERY
                     dadosProduto.CodigoAtendente = 9999
                     dadosProduto.NomeAtendente = "MONITOR DE PEDIDOS GW"
                     dadosProduto.NumeroTerminalLancamento = licenca.Cliente(0).DadosFiscais.NumeroCaixa

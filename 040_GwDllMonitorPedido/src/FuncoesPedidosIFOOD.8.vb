@@ -42,7 +42,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 ' throws if codigoPDV is not numeric.
                 produtosOperacoes.Produtos.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
                 produtosOperacoes.Produtos.DadosGerais.CodigoProduto = CDbl(codigoPDV)
-                produtosOperacoes.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", False)
+                produtosOperacoes.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False)
 
                 ' The server path is needed to build the image download URL.
                 If utilitarios.CaminhoCompletoServidorWamp = "" Then utilitarios.ObterConfigServidor()

@@ -38,7 +38,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                         cadastro.Produtos.DadosGerais.CodigoProduto = optionItemIfood.externalCode
                         ' The lookup loads the catalogue row into cadastro.Produtos.DadosGerais,
                         ' and the Pizza flag is read from it below.
-                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LocalBancoDados, True, True, False, False, "", False) Then
+                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LocalBancoDados, True, True, False, False, "", False) Then
                         Else
                             'Para caso de o produto ter sido deletado do PDV
                             cadastro.Produtos.DadosGerais.Pizza = False
@@ -359,7 +359,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
             ' ProdutoEspecial returns Nothing when the product is not found, and also when it is
             ' found but is neither a pizza nor a combo. Pizza is checked first and wins.
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LocalBancoDados, True, True, False, False, "", False) Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LocalBancoDados, True, True, False, False, "", False) Then
                 If cadastro.Produtos.DadosGerais.Pizza Then
                     Return "PIZZA"
                 ElseIf cadastro.Produtos.DadosGerais.Combo Then

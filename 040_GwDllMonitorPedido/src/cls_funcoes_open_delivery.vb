@@ -627,7 +627,7 @@ Public Class cls_funcoes_open_delivery
                 For Each produto In itemPrincipal.options
                     If IsNumeric(produto.externalCode) Then
                         cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(produto.externalCode)
-                        If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) Then
+                        If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) Then
                             ' cadastro is reused between lookups. Without this reset, a code that
                             ' is not found would keep the Pizza flag from the previous product.
                             cadastro.Produtos.DadosGerais.Pizza = False
@@ -854,7 +854,7 @@ Public Class cls_funcoes_open_delivery
             dadosLicenca.ObterDadosLicenca()
             cadastro.Produtos.IdLoja = dadosLicenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) Then
                 If cadastro.Produtos.DadosGerais.Pizza Then
                     Return "PIZZA"
                 ElseIf cadastro.Produtos.DadosGerais.Combo Then

@@ -462,7 +462,7 @@ Public Class cls_funcoes_rappi
             End If
             cadastro.Produtos.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProduto
-            If (cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False)) Then
+            If (cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False)) Then
                 If cadastro.Produtos.DadosGerais.Pizza Then
                     Return "PIZZA"
                 ElseIf cadastro.Produtos.DadosGerais.Combo Then
@@ -591,7 +591,7 @@ Public Class cls_funcoes_rappi
                 For Each subitem In itemPrincipal.subitems
                     If (IsNumeric(subitem.sku)) Then
                         cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(subitem.sku)
-                        If (Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False)) Then
+                        If (Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False)) Then
                             ' A failed lookup clears Pizza explicitly, so the flag left by the
                             ' previous subitem's lookup cannot classify this one.
                             cadastro.Produtos.DadosGerais.Pizza = False

@@ -401,7 +401,7 @@ Public Class cls_gw_mobile_funcoes
                     cadastroDll.Produtos.DadosGerais.CodigoProduto = Convert.ToDouble(produto(index).codigo_produto)
                     ' When the product exists in this store's catalog, the catalog type wins over
                     ' the text above. Any catalog type not listed falls back to INTEIRO.
-                    If cadastroDll.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Firebird, True, True, False, False, "", False) Then
+                    If cadastroDll.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Firebird, True, True, False, False, "", False) Then
 
                         Select Case cadastroDll.Produtos.DadosGerais.TipoProduto
 

@@ -197,7 +197,7 @@ Public Class cls_pedido_evrafen
                     ' The code must be set on the shared cadastro object before the search.
                     ' TipoProduto, read below, comes from this local database lookup.
                     cadastro.Produtos.DadosGerais.CodigoProduto = produtos(i).codigo_produto
-                    cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", False)
+                    cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False)
 
                     With produto
                         .agendado = produtos(i).agendado

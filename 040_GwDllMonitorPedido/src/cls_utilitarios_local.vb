@@ -618,7 +618,7 @@ Public Class cls_utilitarios_local
             For i = 0 To pedidoApp.Count - 1
                 If IsNumeric(pedidoApp.Item(i).externalCode) Then
                     cadastroProdutos.Produtos.DadosGerais.CodigoProduto = pedidoApp.Item(i).externalCode
-                    If cadastroProdutos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.GWSQL, True, True, False, False, "", False) Then
+                    If cadastroProdutos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.GWSQL, True, True, False, False, "", False) Then
                         If cadastroProdutos.Produtos.DadosGerais.Pizza Then
                             qtdPizza += 1
                         End If
@@ -644,7 +644,7 @@ Public Class cls_utilitarios_local
             For i = 0 To pedidoApp.Count - 1
                 If IsNumeric(pedidoApp.Item(i).externalCode) Then
                     cadastroProdutos.Produtos.DadosGerais.CodigoProduto = pedidoApp.Item(i).externalCode
-                    If cadastroProdutos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.GWSQL, True, True, False, False, "", False) Then
+                    If cadastroProdutos.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.GWSQL, True, True, False, False, "", False) Then
                         If cadastroProdutos.Produtos.DadosGerais.Pizza Then
                             temPizza = True
                             Exit For

@@ -273,8 +273,7 @@ Partial Public Class cls_database
 
         _statusTexto = "Tabela Gw GwPlanoDespesa..."
 
-        ' Unlike every other routine, no TABELA entry comes first. The batch holds only this
-        ' single column.
+        superQuery &= utilitarios.CriaQueryProcedure("gw_planodespesa", "", TipoCampoTabela.TABELA)
         superQuery &= utilitarios.CriaQueryProcedure("gw_planodespesa", "financeiro_dre_previsto", TipoCampoTabela.DOUBLE)
 
         utilitarios.RealizaConecaoMysqlDataTable(superQuery, CytaRio.TipoConexaoBancoDados.KEEP, , "evrafen")

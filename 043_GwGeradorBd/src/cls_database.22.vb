@@ -130,6 +130,7 @@ Partial Public Class cls_database
 
         ' Uses &=, so it depends on superQuery being empty on entry. That holds when the method
         ' before it in this class ran to its clearing line.
+        superQuery &= utilitarios.CriaQueryProcedure(tabela, "", TipoCampoTabela.TABELA)
         superQuery &= utilitarios.CriaQueryProcedure(tabela, "agrupado_recebimento",
                                                      TipoCampoTabela.campoInteiro, 1, 0, False)
 
@@ -151,6 +152,7 @@ Partial Public Class cls_database
 
         ' Appends to superQuery, so leftover text from an earlier method would be sent along with
         ' these entries.
+        superQuery &= utilitarios.CriaQueryProcedure(tabela, "", TipoCampoTabela.TABELA)
         superQuery &= utilitarios.CriaQueryProcedure(tabela, "agrupado_recebimento",
                                                      TipoCampoTabela.campoInteiro, 1, 0, False)
 

@@ -348,8 +348,8 @@ Partial Public Class cls_database
             Application.DoEvents()
             IISIniciar()
         Catch ex As Exception
+            ' Kept for the message at the end of the run; the licence and later steps still run.
             mdl_geral.logGerador += vbCrLf & ex.Message
-            Throw ex
         End Try
     End Sub
 

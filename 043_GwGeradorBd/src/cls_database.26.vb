@@ -69,7 +69,7 @@ Partial Public Class cls_database
 
             For index As Integer = 0 To sites.Count - 1 Step 1
 
-                For x = 0 To sites.Item(index).Applications.Count - 1 Step 1
+                For x As Integer = 0 To sites.Item(index).Applications.Count - 1 Step 1
 
                     'primeiro busca todos os sites 
                     If sites.Item(index).Applications(x).Path = "/GwApiPdv" Then
@@ -201,7 +201,7 @@ Partial Public Class cls_database
 
             For index As Integer = 0 To sites.Count - 1 Step 1
 
-                For x = 0 To sites.Item(index).Applications.Count - 1 Step 1
+                For x As Integer = 0 To sites.Item(index).Applications.Count - 1 Step 1
 
                     'primeiro busca todos os sites 
                     If sites.Item(index).Applications(x).Path = "/GwApiPdv" Then

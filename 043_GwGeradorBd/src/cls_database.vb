@@ -116,6 +116,7 @@ Partial Public Class cls_database
             RaiseEvent AtualizaStatus(100, 100, "Criando procedures aguarde...")
 
             NovasTabelasCampos()
+            CamposUsados()
 
             Me._contadorAtual += 1
             _statusTexto = "Operação pós update..."

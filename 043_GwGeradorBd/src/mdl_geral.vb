@@ -4,4 +4,11 @@ Module mdl_geral
     ''' </summary>
     Public logGerador As String = ""
 
+    ''' <summary>
+    ''' Names of the databases that the table routines pass as the database to connect to.
+    ''' </summary>
+    Public Class GwTabelas
+        Public Const Evrafen As String = "evrafen"
+    End Class
+
 End Module

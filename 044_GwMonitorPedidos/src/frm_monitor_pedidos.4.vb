@@ -340,7 +340,7 @@ Partial Public Class frm_monitor_pedidos
                     cadastro.Produtos.DadosGerais.CodigoProduto = codigos(i)
 
                     ' A product not found remotely is skipped and adds nothing to erro.
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) = True Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Remota, True, True, False, False, "", False) = True Then
                         ' A failed price push does not stop the loop. Each Ocorrencia goes on its
                         ' own line, and all of them are shown together at the end.
                         If funcoes.Prices(codigos(i), cadastro.Produtos.DadosGerais.PrecoVenda, Date.Now) = False Then

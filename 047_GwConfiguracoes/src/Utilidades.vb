@@ -66,6 +66,3 @@ Public Enum ModeloBina
     IDENTECH_ICBOX = 0
 End Enum
 
-Public Enum FintechsEnum
-    PICPAY = 0
-End Enum

@@ -1,5 +1,5 @@
 Public Class cls_configuracao_fintech
-    Private _fintech As GwConfiguracoes.FintechsEnum
+    Private _fintech As MireVel.FintechsEnum
     Private _token As String
 
     Public Property Token As String

@@ -113,7 +113,7 @@ Partial Public Class frm_balanca
                     If IsNothing(Cadastro) Then Cadastro = New GwCadastro.Operacoes
                     Cadastro.Produtos.IdLoja = CInt(LicencaGw.Cliente.Item(0).DadosFiscais.IdLoja)
                     Cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(codigoProduto)
-                    If Not Cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
+                    If Not Cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Padrao, True, True, False, False, "", False) Then
                         If isKilo Then
                             lblDescricaoProdutoBalanca.Text = ""
                         Else

@@ -287,35 +287,35 @@ Public Class XmlSatProdutoImposto
         ' The wrapper tag is picked per case, not from the CST. ICMS00 carries CST 00, 20 and 90
         ' with pICMS. ICMS40 carries 40, 41 and 60 without a rate.
         Select Case _grupoIcms
-            Case GrupoIcmsEnum.icmPermutar '[INTEGRAL] PERMUTAR INTEGRAL = 10
+            Case GrupoIcmsEnum._00_Tributada_integralmente '[INTEGRAL] PERMUTAR INTEGRAL = 10
                 retorno.AppendLine("<ICMS00>")
                 ' Only the first character of the origem is sent, e.g. "2 abc" gives "2".
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>00</CST>")
                 retorno.AppendLine(String.Format("<pICMS>{0}</pICMS>", UtilitariosGlobal.FormataMoedaMysql(_pICMS, 2, True)))
                 retorno.AppendLine("</ICMS00>")
-            Case GrupoIcmsEnum.icmPermutarST '[REDUZIDO] PERMUTAR ST = 12
+            Case GrupoIcmsEnum._20_Com_redução_de_base_de_cálculo '[REDUZIDO] PERMUTAR ST = 12
                 retorno.AppendLine("<ICMS00>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>20</CST>")
                 retorno.AppendLine(String.Format("<pICMS>{0}</pICMS>", UtilitariosGlobal.FormataMoedaMysql(_pICMS, 2, True)))
                 retorno.AppendLine("</ICMS00>")
-            Case GrupoIcmsEnum.icmNT '[NT] IMUNIDADE = 14
+            Case GrupoIcmsEnum._40_Isenta '[NT] IMUNIDADE = 14
                 retorno.AppendLine("<ICMS40>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>40</CST>")
                 retorno.AppendLine("</ICMS40>")
-            Case GrupoIcmsEnum.icmNT2 '[IE] ISENTO = 15
+            Case GrupoIcmsEnum._41_Não_tributada '[IE] ISENTO = 15
                 retorno.AppendLine("<ICMS40>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>41</CST>")
                 retorno.AppendLine("</ICMS40>")
-            Case GrupoIcmsEnum.icmST '[FF] PERMUTAR ST RETIDO ANTERIOMENTE = 18
+            Case GrupoIcmsEnum._60_ICMS_cobrado_anteriormente_por_substituição_tributária '[FF] PERMUTAR ST RETIDO ANTERIOMENTE = 18
                 retorno.AppendLine("<ICMS40>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>60</CST>")
                 retorno.AppendLine("</ICMS40>")
-            Case GrupoIcmsEnum.icmOutro '[Outras] OUTROS = 20
+            Case GrupoIcmsEnum._90_Outros '[Outras] OUTROS = 20
                 retorno.AppendLine("<ICMS00>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1)))
                 retorno.AppendLine("<CST>90</CST>")
@@ -323,27 +323,27 @@ Public Class XmlSatProdutoImposto
                 retorno.AppendLine("</ICMS00>")
             ' The Simples Nacional codes 102, 300, 400 and 500 all share the ICMSSN102 wrapper and
             ' send no rate. Only the SN900 case adds pICMS.
-            Case GrupoIcmsEnum.icmSN102
+            Case GrupoIcmsEnum._102_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito
                 retorno.AppendLine("<ICMSSN102>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
                 retorno.AppendLine("<CSOSN>102</CSOSN>")
                 retorno.AppendLine("</ICMSSN102>")
-            Case GrupoIcmsEnum.icmSN300
+            Case GrupoIcmsEnum._300_Imune
                 retorno.AppendLine("<ICMSSN102>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
                 retorno.AppendLine("<CSOSN>300</CSOSN>")
                 retorno.AppendLine("</ICMSSN102>")
-            Case GrupoIcmsEnum.icmSN400
+            Case GrupoIcmsEnum._400_Não_tributada_pelo_Simples_Nacional
                 retorno.AppendLine("<ICMSSN102>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
                 retorno.AppendLine("<CSOSN>400</CSOSN>")
                 retorno.AppendLine("</ICMSSN102>")
-            Case GrupoIcmsEnum.icmSN500
+            Case GrupoIcmsEnum._500_ICMS_cobrado_anteriormente_por_substituição_tributária_substituído_ou_por_antecipação
                 retorno.AppendLine("<ICMSSN102>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
                 retorno.AppendLine("<CSOSN>500</CSOSN>")
                 retorno.AppendLine("</ICMSSN102>")
-            Case GrupoIcmsEnum.icmSN900
+            Case GrupoIcmsEnum._900_Outros
                 retorno.AppendLine("<ICMSSN900>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
                 retorno.AppendLine("<CSOSN>00</CSOSN>")
@@ -367,7 +367,7 @@ Public Class XmlSatProdutoImposto
         Select Case _grupoPis
             ' Aliquota, isencao and st all use PISAliq. A CST text of "05" forces vBC to 0.00
             ' instead of the sale total.
-            Case GrupoPisCofinsEnum.aliquota, GrupoPisCofinsEnum.isencao, GrupoPisCofinsEnum.st
+            Case GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada, GrupoPisCofinsEnum._05_Operação_Tributável_Substituição_Tributária
                 retorno.AppendLine("<PISAliq>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoPisTexto))
                 If String.Equals(_grupoPisTexto, "05") Then 'https://www.nfe.fazenda.gov.br/portal/listaConteudo.aspx?tipoConteudo=MKKV2Bw4FsE=
@@ -378,22 +378,22 @@ Public Class XmlSatProdutoImposto
                 retorno.AppendLine(String.Format("<pPIS>{0}</pPIS>", UtilitariosGlobal.FormataValorImpostoSomenteNumero(_pPIS)))
                 retorno.AppendLine("</PISAliq>")
             ' qBCProd is the product quantity and vAliqProd reuses PPIS, both with four decimals.
-            Case GrupoPisCofinsEnum.qtd
+            Case GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                 retorno.AppendLine("<PISQtde>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoPisTexto))
                 retorno.AppendLine(String.Format("<qBCProd>{0}</qBCProd>", UtilitariosGlobal.FormataMoedaMysql(_qtdProduto, 4, True)))
                 retorno.AppendLine(String.Format("<vAliqProd>{0}</vAliqProd>", UtilitariosGlobal.FormataMoedaMysql(_pPIS, 4, True)))
                 retorno.AppendLine("</PISQtde>")
             ' These groups send only the CST, with no base or rate.
-            Case GrupoPisCofinsEnum.semIncidencia, GrupoPisCofinsEnum.fs, GrupoPisCofinsEnum.icmSemIncidenciaeAliquotaZero, GrupoPisCofinsEnum.icmSemIncidenciaeIcms, GrupoPisCofinsEnum.semIncidenciaeIcms
+            Case GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição, GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição, GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero, GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição
                 retorno.AppendLine("<PISNT>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoPisTexto))
                 retorno.AppendLine("</PISNT>")
-            Case GrupoPisCofinsEnum.pisn9
+            Case GrupoPisCofinsEnum._49_Outras_Operações_de_Saída
                 retorno.AppendLine("<PISSN>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoPisTexto))
                 retorno.AppendLine("</PISSN>")
-            Case GrupoPisCofinsEnum.outras
+            Case GrupoPisCofinsEnum._99_Outras_Operações
                 retorno.AppendLine("<PISOutr>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoPisTexto))
                 retorno.AppendLine(String.Format("<vBC>{0}</vBC>", UtilitariosGlobal.FormataMoedaMysql(_totalVenda, 2, True)))
@@ -413,7 +413,7 @@ Public Class XmlSatProdutoImposto
     Private Sub Cofins(ByRef retorno As System.Text.StringBuilder)
         retorno.AppendLine("<COFINS>")
         Select Case _grupoCofins
-            Case GrupoPisCofinsEnum.aliquota, GrupoPisCofinsEnum.isencao, GrupoPisCofinsEnum.st
+            Case GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada, GrupoPisCofinsEnum._05_Operação_Tributável_Substituição_Tributária
                 retorno.AppendLine("<COFINSAliq>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoCofinsTexto))
 
@@ -425,21 +425,21 @@ Public Class XmlSatProdutoImposto
                 End If
                 retorno.AppendLine(String.Format("<pCOFINS>{0}</pCOFINS>", UtilitariosGlobal.FormataValorImpostoSomenteNumero(_pCOFINS)))
                 retorno.AppendLine("</COFINSAliq>")
-            Case GrupoPisCofinsEnum.qtd
+            Case GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                 retorno.AppendLine("<COFINSQtde>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoCofinsTexto))
                 retorno.AppendLine(String.Format("<qBCProd>{0}</qBCProd>", UtilitariosGlobal.FormataMoedaMysql(_qtdProduto, 4, True)))
                 retorno.AppendLine(String.Format("<vAliqProd>{0}</vAliqProd>", UtilitariosGlobal.FormataMoedaMysql(_pCOFINS, 4, True)))
                 retorno.AppendLine("</COFINSQtde>")
-            Case GrupoPisCofinsEnum.semIncidencia, GrupoPisCofinsEnum.fs, GrupoPisCofinsEnum.icmSemIncidenciaeAliquotaZero, GrupoPisCofinsEnum.icmSemIncidenciaeIcms, GrupoPisCofinsEnum.semIncidenciaeIcms
+            Case GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição, GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição, GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero, GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição
                 retorno.AppendLine("<COFINSNT>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoCofinsTexto))
                 retorno.AppendLine("</COFINSNT>")
-            Case GrupoPisCofinsEnum.pisn9
+            Case GrupoPisCofinsEnum._49_Outras_Operações_de_Saída
                 retorno.AppendLine("<COFINSSN>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoCofinsTexto))
                 retorno.AppendLine("</COFINSSN>")
-            Case GrupoPisCofinsEnum.outras
+            Case GrupoPisCofinsEnum._99_Outras_Operações
                 retorno.AppendLine("<COFINSOutr>")
                 retorno.AppendLine(String.Format("<CST>{0}</CST>", _grupoCofinsTexto))
                 retorno.AppendLine(String.Format("<vBC>{0}</vBC>", UtilitariosGlobal.FormataMoedaMysql(_totalVenda, 2, True)))

@@ -1014,7 +1014,7 @@ Public Class cls_fiscal_sat
                 End If
                 dtFormaPagamento.Rows(tender)("valor") = AplicarValorFormaPagamentoIfood(dtFormaPagamento.Rows(tender)("valor"), aplicarDesconto)
                 Select Case cadastro.FormasRecebimento.ObtemTipoPagamentoRetornoVariavel(dtFormaPagamento.Rows(tender)("tipo"))
-                    Case GwCadastro.TipoPagamentos.DINHEIRO
+                    Case GwCadastro.TipoPagamentos.ESPECIE
                         texto &= "<MP>" & vbCrLf
                         texto &= "<cMP>" & "01" & "</cMP>" & vbCrLf
                         texto &= "<vMP>" & utilitarios.FormataMoedaMysql(dtFormaPagamento.Rows(tender)("valor"), 2) & "</vMP>" & vbCrLf
@@ -1039,7 +1039,7 @@ Public Class cls_fiscal_sat
                         texto &= "<cMP>" & "10" & "</cMP>" & vbCrLf
                         texto &= "<vMP>" & utilitarios.FormataMoedaMysql(dtFormaPagamento.Rows(tender)("valor"), 2) & "</vMP>" & vbCrLf
                         texto &= "</MP>" & vbCrLf
-                    Case GwCadastro.TipoPagamentos.CONTA_DIGITAL_APLICATIVO, GwCadastro.TipoPagamentos.OUTROS
+                    Case GwCadastro.TipoPagamentos.PIX, GwCadastro.TipoPagamentos.PICPAY
                         texto &= "<MP>" & vbCrLf
                         texto &= "<cMP>" & "99" & "</cMP>" & vbCrLf
                         texto &= "<vMP>" & utilitarios.FormataMoedaMysql(dtFormaPagamento.Rows(tender)("valor"), 2) & "</vMP>" & vbCrLf
@@ -1307,12 +1307,12 @@ FIM_FOR:
         Dim vlProd As XmlSatProdutos
         _valorIcms = 0
         Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-            Case GwCadastro.GrupoIcmsEnum.P00, GwCadastro.GrupoIcmsEnum.P20
+            Case GwCadastro.GrupoIcmsEnum._00_Tributada_integralmente, GwCadastro.GrupoIcmsEnum._20_Com_redução_de_base_de_cálculo
                 valorPICMS = cadastro.Produtos.GrupoFiscal.Icms00PICMS
                 _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms00PICMS), True)
-            Case GwCadastro.GrupoIcmsEnum.S900
+            Case GwCadastro.GrupoIcmsEnum._900_Outros
                 valorPICMS = cadastro.Produtos.GrupoFiscal.CSOSN900_pICMS
-            Case GwCadastro.GrupoIcmsEnum.P60
+            Case GwCadastro.GrupoIcmsEnum._90_Outros
                 valorPICMS = cadastro.Produtos.GrupoFiscal.Icms90_pICMS
                 _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms90_pICMS), True)
         End Select
@@ -1334,7 +1334,7 @@ FIM_FOR:
                 total = utilitarios.FormataMoedaBrasil(total - _valorIcms, True)
             End If
             Select Case cadastro.Produtos.GrupoFiscal.Grupo_cofins
-                Case GwCadastro.GrupoPisCofinsEnum.TRIBUTACAO_NORMAL, GwCadastro.GrupoPisCofinsEnum.ALIQUOTA_ZERO, GwCadastro.GrupoPisCofinsEnum.REDUCAO_BC_PIS_COFINS
+                Case GwCadastro.GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GwCadastro.GrupoPisCofinsEnum._05_Operação_Tributável_Substituição_Tributária, GwCadastro.GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada
                     xml &= "<COFINS>" & vbCrLf
                     xml &= "<COFINSAliq>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoCofinsTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1346,7 +1346,7 @@ FIM_FOR:
                     xml &= "<pCOFINS>" & utilitarios.FormataValorImpostoSomenteNumero(cadastro.Produtos.GrupoFiscal.Cofins_pCOFINS) & "</pCOFINS>" & vbCrLf
                     xml &= "</COFINSAliq>" & vbCrLf
                     xml &= "</COFINS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.ALIQUOTA_POR_QUANTIDADE
+                Case GwCadastro.GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                     xml &= "<COFINS>" & vbCrLf
                     xml &= "<COFINSQtde>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoCofinsTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1354,19 +1354,19 @@ FIM_FOR:
                     xml &= "<vAliqProd>" & utilitarios.FormataMoedaMysql(cadastro.Produtos.GrupoFiscal.Cofins_pCOFINS, 4) & "</vAliqProd>" & vbCrLf
                     xml &= "</COFINSQtde>" & vbCrLf
                     xml &= "</COFINS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.ISENTO, GwCadastro.GrupoPisCofinsEnum.NAO_TRIBUTADO, GwCadastro.GrupoPisCofinsEnum.SUSPENSAO, GwCadastro.GrupoPisCofinsEnum.OUTRAS_OPERACOES_SAIDA, GwCadastro.GrupoPisCofinsEnum.SEM_CREDITO
+                Case GwCadastro.GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GwCadastro.GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero
                     xml &= "<COFINS>" & vbCrLf
                     xml &= "<COFINSNT>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoCofinsTexto, 1, 2) & "</CST>" & vbCrLf
                     xml &= "</COFINSNT>" & vbCrLf
                     xml &= "</COFINS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.SIMPLES_NACIONAL
+                Case GwCadastro.GrupoPisCofinsEnum._49_Outras_Operações_de_Saída
                     xml &= "<COFINS>" & vbCrLf
                     xml &= "<COFINSSN>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoCofinsTexto, 1, 2) & "</CST>" & vbCrLf
                     xml &= "</COFINSSN>" & vbCrLf
                     xml &= "</COFINS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.OUTRAS_OPERACOES
+                Case GwCadastro.GrupoPisCofinsEnum._99_Outras_Operações
                     xml &= "<COFINS>" & vbCrLf
                     xml &= "<COFINSOutr>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoCofinsTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1390,7 +1390,7 @@ FIM_FOR:
                 total = utilitarios.FormataMoedaBrasil(total - _valorIcms, True)
             End If
             Select Case cadastro.Produtos.GrupoFiscal.GrupoPis
-                Case GwCadastro.GrupoPisCofinsEnum.TRIBUTACAO_NORMAL, GwCadastro.GrupoPisCofinsEnum.ALIQUOTA_ZERO, GwCadastro.GrupoPisCofinsEnum.REDUCAO_BC_PIS_COFINS
+                Case GwCadastro.GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GwCadastro.GrupoPisCofinsEnum._05_Operação_Tributável_Substituição_Tributária, GwCadastro.GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada
                     xml &= "<PIS>" & vbCrLf
                     xml &= "<PISAliq>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoPisTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1402,7 +1402,7 @@ FIM_FOR:
                     xml &= "<pPIS>" & utilitarios.FormataValorImpostoSomenteNumero(cadastro.Produtos.GrupoFiscal.Pis_pPIS) & "</pPIS>" & vbCrLf
                     xml &= "</PISAliq>" & vbCrLf
                     xml &= "</PIS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.ALIQUOTA_POR_QUANTIDADE
+                Case GwCadastro.GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                     xml &= "<PIS>" & vbCrLf
                     xml &= "<PISQtde>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoPisTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1410,19 +1410,19 @@ FIM_FOR:
                     xml &= "<vAliqProd>" & utilitarios.FormataMoedaMysql(cadastro.Produtos.GrupoFiscal.Pis_pPIS, 4) & "</vAliqProd>" & vbCrLf
                     xml &= "</PISQtde>" & vbCrLf
                     xml &= "</PIS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.ISENTO, GwCadastro.GrupoPisCofinsEnum.NAO_TRIBUTADO, GwCadastro.GrupoPisCofinsEnum.SUSPENSAO, GwCadastro.GrupoPisCofinsEnum.OUTRAS_OPERACOES_SAIDA, GwCadastro.GrupoPisCofinsEnum.SEM_CREDITO
+                Case GwCadastro.GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GwCadastro.GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero
                     xml &= "<PIS>" & vbCrLf
                     xml &= "<PISNT>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoPisTexto, 1, 2) & "</CST>" & vbCrLf
                     xml &= "</PISNT>" & vbCrLf
                     xml &= "</PIS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.SIMPLES_NACIONAL
+                Case GwCadastro.GrupoPisCofinsEnum._49_Outras_Operações_de_Saída
                     xml &= "<PIS>" & vbCrLf
                     xml &= "<PISSN>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoPisTexto, 1, 2) & "</CST>" & vbCrLf
                     xml &= "</PISSN>" & vbCrLf
                     xml &= "</PIS>" & vbCrLf
-                Case GwCadastro.GrupoPisCofinsEnum.OUTRAS_OPERACOES
+                Case GwCadastro.GrupoPisCofinsEnum._99_Outras_Operações
                     xml &= "<PIS>" & vbCrLf
                     xml &= "<PISOutr>" & vbCrLf
                     xml &= "<CST>" & Mid(cadastro.Produtos.GrupoFiscal.GrupoPisTexto, 1, 2) & "</CST>" & vbCrLf
@@ -1443,7 +1443,7 @@ FIM_FOR:
             Me.Inicializar()
             Dim xml As String = ""
             Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                Case GwCadastro.GrupoIcmsEnum.P00
+                Case GwCadastro.GrupoIcmsEnum._00_Tributada_integralmente
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS00>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>"
@@ -1454,7 +1454,7 @@ FIM_FOR:
                     If cadastro.Produtos.GrupoFiscal.Icms00PICMS > 0 Then
                         _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(totalConta, cadastro.Produtos.GrupoFiscal.Icms00PICMS), True)
                     End If
-                Case GwCadastro.GrupoIcmsEnum.P20
+                Case GwCadastro.GrupoIcmsEnum._20_Com_redução_de_base_de_cálculo
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS00>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
@@ -1465,28 +1465,28 @@ FIM_FOR:
                     If cadastro.Produtos.GrupoFiscal.Icms20_pICMS > 0 Then
                         _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(totalConta, cadastro.Produtos.GrupoFiscal.Icms20_pICMS), True)
                     End If
-                Case GwCadastro.GrupoIcmsEnum.I40
+                Case GwCadastro.GrupoIcmsEnum._40_Isenta
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS40>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CST>" & "40" & "</CST>" & vbCrLf
                     xml &= "</ICMS40>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.I41
+                Case GwCadastro.GrupoIcmsEnum._41_Não_tributada
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS40>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CST>" & "41" & "</CST>" & vbCrLf
                     xml &= "</ICMS40>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.I60
+                Case GwCadastro.GrupoIcmsEnum._60_ICMS_cobrado_anteriormente_por_substituição_tributária
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS40>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CST>" & "60" & "</CST>" & vbCrLf
                     xml &= "</ICMS40>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.P60
+                Case GwCadastro.GrupoIcmsEnum._90_Outros
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMS00>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
@@ -1497,35 +1497,35 @@ FIM_FOR:
                     If cadastro.Produtos.GrupoFiscal.Icms90_pICMS > 0 Then
                         _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(totalConta, cadastro.Produtos.GrupoFiscal.Icms90_pICMS), True)
                     End If
-                Case GwCadastro.GrupoIcmsEnum.N102
+                Case GwCadastro.GrupoIcmsEnum._102_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMSSN102>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CSOSN>" & "102" & "</CSOSN>" & vbCrLf
                     xml &= "</ICMSSN102>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.N300
+                Case GwCadastro.GrupoIcmsEnum._300_Imune
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMSSN102>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CSOSN>" & "300" & "</CSOSN>" & vbCrLf
                     xml &= "</ICMSSN102>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.N400
+                Case GwCadastro.GrupoIcmsEnum._400_Não_tributada_pelo_Simples_Nacional
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMSSN102>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CSOSN>" & "400" & "</CSOSN>" & vbCrLf
                     xml &= "</ICMSSN102>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.N500
+                Case GwCadastro.GrupoIcmsEnum._500_ICMS_cobrado_anteriormente_por_substituição_tributária_substituído_ou_por_antecipação
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMSSN102>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf
                     xml &= "<CSOSN>" & "500" & "</CSOSN>" & vbCrLf
                     xml &= "</ICMSSN102>" & vbCrLf
                     xml &= "</ICMS>" & vbCrLf
-                Case GwCadastro.GrupoIcmsEnum.S900
+                Case GwCadastro.GrupoIcmsEnum._900_Outros
                     xml &= "<ICMS>" & vbCrLf
                     xml &= "<ICMSSN900>" & vbCrLf
                     xml &= "<Orig>" & Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1) & "</Orig>" & vbCrLf

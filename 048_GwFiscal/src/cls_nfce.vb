@@ -770,9 +770,9 @@ Public Class cls_nfce
     ''' Fills the identification group. nNF and serie come from the database counters, so each call
     ''' reserves a new number.
     ''' </summary>
-    Private Function IdentificacaoDocumentoFiscal() As Identificacao.ide
+    Private Function IdentificacaoDocumentoFiscal() As NFe.Classes.Informacoes.Identificacao.ide
         Try
-            Dim ide As New Identificacao.ide
+            Dim ide As New NFe.Classes.Informacoes.Identificacao.ide
             Dim dtHoraSaidaEntrada As DateTimeOffset
 
             ' The string round trip keeps the local offset and drops fractions of a second.
@@ -960,7 +960,7 @@ Public Class cls_nfce
             For I As Integer = 0 To dtVendas.Rows.Count - 1
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.CodigoProduto = dtVendas.Rows(I)("codigo_produto")
-                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
+                If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
                     Throw New Exception("Não foi possível carregar os dados do produto: " & dtVendas.Rows(I)("codigo_produto"))
                 End If
                 If cadastro.Produtos.DadosFiscal.CodigoNcm <> "" Then
@@ -1090,12 +1090,12 @@ Public Class cls_nfce
                 detpag.card = card
                 detpag.vPag = dt.Rows(I)("valor")
                 Select Case cadastro.FormasRecebimento.ObtemTipoPagamentoRetornoVariavel(dt.Rows(I)("tipo"))
-                    Case TipoPagamentos.DINHEIRO : detpag.tPag = FormaPagamento.fpDinheiro
-                    Case TipoPagamentos.CHEQUE : detpag.tPag = FormaPagamento.fpCheque
-                    Case TipoPagamentos.CARTAO_CREDITO : detpag.tPag = FormaPagamento.fpCartaoCredito
-                    Case TipoPagamentos.CARTAO_DEBITO : detpag.tPag = FormaPagamento.fpCartaoDebito
-                    Case TipoPagamentos.SEMPAGAR : detpag.tPag = FormaPagamento.fpValeRefeicao
-                    Case TipoPagamentos.CONVENIO, TipoPagamentos.TICKET_COMPRAS, TipoPagamentos.TICKET_REFEICAO : detpag.tPag = FormaPagamento.fpOutro
+                    Case TipoPagamentos.ESPECIE : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpDinheiro
+                    Case TipoPagamentos.CHEQUE : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpCheque
+                    Case TipoPagamentos.CREDITO : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpCartaoCredito
+                    Case TipoPagamentos.DEBITO : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpCartaoDebito
+                    Case TipoPagamentos.PENDURA : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpValeRefeicao
+                    Case TipoPagamentos.TICKET : detpag.tPag = Pagamento.Tipos.FormaPagamento.fpOutro
                     Case Else : Throw New Exception("Forma de pagamento não homologada!")
                 End Select
                 lstDetpag.Add(detpag)
@@ -1175,7 +1175,7 @@ Public Class cls_nfce
                     cadastro.Produtos.DadosGerais.CodigoProduto = dt.Rows(I)("codigo_produto")
                     ' CarregaProdutoNFCe reads the product loaded here through the shared cadastro
                     ' object, so this lookup must stay right before each call.
-                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
+                    If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
                         Throw New Exception("Produto não encontrado no cadastro!" & vbNewLine & "Código: " & dt.Rows(I)("codigo_produto") & " Descrição: " & dt.Rows(I)("descricao_produto"))
                     Else
                         If rodouConsultaSemServico = False Then
@@ -1211,7 +1211,7 @@ Public Class cls_nfce
                         Else
                             cadastro.Produtos.DadosGerais.CodigoProduto = 9999
                         End If
-                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
+                        If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySql, True, True, False, False, "", False) = False Then
                             Throw New Exception("Serviço não cadastrado! código: 9999")
                         End If
                         ' The extra item has quantity 1. Its unit price, subtotal and total all
@@ -1340,16 +1340,16 @@ Public Class cls_nfce
         Try
             Dim cof As New COFINS
             Select Case cadastro.Produtos.GrupoFiscal.Grupo_cofins
-                Case GrupoPisCofinsEnum.Cofins01, GrupoPisCofinsEnum.Cofins02 : cof.TipoCOFINS = Cofins01_02Calculo(total)
-                Case GrupoPisCofinsEnum.Cofins03 : cof.TipoCOFINS = Cofins03Calculo(quantidade)
-                Case GrupoPisCofinsEnum.Cofins04, GrupoPisCofinsEnum.Cofins06, GrupoPisCofinsEnum.Cofins07, GrupoPisCofinsEnum.Cofins08,
-                    GrupoPisCofinsEnum.Cofins09 : cof.TipoCOFINS = Cofins04_05_06_07_08_09Calculo()
-                Case GrupoPisCofinsEnum.Cofins49, GrupoPisCofinsEnum.Cofins50, GrupoPisCofinsEnum.Cofins51, GrupoPisCofinsEnum.Cofins52,
-                    GrupoPisCofinsEnum.Cofins53, GrupoPisCofinsEnum.Cofins54, GrupoPisCofinsEnum.Cofins55, GrupoPisCofinsEnum.Cofins56,
-                    GrupoPisCofinsEnum.Cofins60, GrupoPisCofinsEnum.Cofins61, GrupoPisCofinsEnum.Cofins62, GrupoPisCofinsEnum.Cofins63,
-                    GrupoPisCofinsEnum.Cofins64, GrupoPisCofinsEnum.Cofins65, GrupoPisCofinsEnum.Cofins66, GrupoPisCofinsEnum.Cofins67,
-                    GrupoPisCofinsEnum.Cofins70, GrupoPisCofinsEnum.Cofins71, GrupoPisCofinsEnum.Cofins72, GrupoPisCofinsEnum.Cofins73,
-                    GrupoPisCofinsEnum.Cofins74, GrupoPisCofinsEnum.Cofins75, GrupoPisCofinsEnum.Cofins98, GrupoPisCofinsEnum.Cofins99 : cof.TipoCOFINS = Cofins49_a_99Calculo(total)
+                Case GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada : cof.TipoCOFINS = Cofins01_02Calculo(total)
+                Case GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto : cof.TipoCOFINS = Cofins03Calculo(quantidade)
+                Case GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero, GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição, GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição,
+                    GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição : cof.TipoCOFINS = Cofins04_05_06_07_08_09Calculo()
+                Case GrupoPisCofinsEnum._49_Outras_Operações_de_Saída, GrupoPisCofinsEnum._50_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._51_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._52_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_de_Exportação,
+                    GrupoPisCofinsEnum._53_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno, GrupoPisCofinsEnum._54_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._55_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._56_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                    GrupoPisCofinsEnum._60_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._61_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._62_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_de_Exportação, GrupoPisCofinsEnum._63_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno,
+                    GrupoPisCofinsEnum._64_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._65_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._66_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._67_Crédito_Presumido_Outras_Operações,
+                    GrupoPisCofinsEnum._70_Operação_de_Aquisição_sem_Direito_a_Crédito, GrupoPisCofinsEnum._71_Operação_de_Aquisição_com_Isenção, GrupoPisCofinsEnum._72_Operação_de_Aquisição_com_Suspensão, GrupoPisCofinsEnum._73_Operação_de_Aquisição_a_Alíquota_Zero,
+                    GrupoPisCofinsEnum._74_Operação_de_Aquisição_sem_Incidência_da_Contribuição, GrupoPisCofinsEnum._75_Operação_de_Aquisição_por_Substituição_Tributária, GrupoPisCofinsEnum._98_Outras_Operações_de_Entrada, GrupoPisCofinsEnum._99_Outras_Operações : cof.TipoCOFINS = Cofins49_a_99Calculo(total)
                 Case Else : Throw New Exception("Grupo pis não homologado: " & cadastro.Produtos.GrupoFiscal.GrupoPisTexto)
             End Select
             Return cof
@@ -1442,16 +1442,16 @@ Public Class cls_nfce
         Try
             Dim pis As New PIS
             Select Case cadastro.Produtos.GrupoFiscal.GrupoPis
-                Case GrupoPisCofinsEnum.Pis01, GrupoPisCofinsEnum.Pis02 : pis.TipoPIS = Pis01_02Calculo(total)
-                Case GrupoPisCofinsEnum.Pis03 : pis.TipoPIS = Pis03Calculo(quantidade)
-                Case GrupoPisCofinsEnum.Pis04, GrupoPisCofinsEnum.Pis06, GrupoPisCofinsEnum.Pis07, GrupoPisCofinsEnum.Pis08,
-                    GrupoPisCofinsEnum.Pis09 : pis.TipoPIS = Pis04_05_06_07_08_09Calculo()
-                Case GrupoPisCofinsEnum.Pis49, GrupoPisCofinsEnum.Pis50, GrupoPisCofinsEnum.Pis51, GrupoPisCofinsEnum.Pis52,
-                    GrupoPisCofinsEnum.Pis53, GrupoPisCofinsEnum.Pis54, GrupoPisCofinsEnum.Pis55, GrupoPisCofinsEnum.Pis56,
-                    GrupoPisCofinsEnum.Pis60, GrupoPisCofinsEnum.Pis61, GrupoPisCofinsEnum.Pis62, GrupoPisCofinsEnum.Pis63,
-                    GrupoPisCofinsEnum.Pis64, GrupoPisCofinsEnum.Pis65, GrupoPisCofinsEnum.Pis66, GrupoPisCofinsEnum.Pis67,
-                    GrupoPisCofinsEnum.Pis70, GrupoPisCofinsEnum.Pis71, GrupoPisCofinsEnum.Pis72, GrupoPisCofinsEnum.Pis73,
-                    GrupoPisCofinsEnum.Pis74, GrupoPisCofinsEnum.Pis75, GrupoPisCofinsEnum.Pis98, GrupoPisCofinsEnum.Pis99 : pis.TipoPIS = Pis49_a_99Calculo(total)
+                Case GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada : pis.TipoPIS = Pis01_02Calculo(total)
+                Case GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto : pis.TipoPIS = Pis03Calculo(quantidade)
+                Case GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero, GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição, GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição,
+                    GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição : pis.TipoPIS = Pis04_05_06_07_08_09Calculo()
+                Case GrupoPisCofinsEnum._49_Outras_Operações_de_Saída, GrupoPisCofinsEnum._50_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._51_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._52_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_de_Exportação,
+                    GrupoPisCofinsEnum._53_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno, GrupoPisCofinsEnum._54_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._55_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._56_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                    GrupoPisCofinsEnum._60_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._61_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GrupoPisCofinsEnum._62_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_de_Exportação, GrupoPisCofinsEnum._63_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno,
+                    GrupoPisCofinsEnum._64_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._65_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._66_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GrupoPisCofinsEnum._67_Crédito_Presumido_Outras_Operações,
+                    GrupoPisCofinsEnum._70_Operação_de_Aquisição_sem_Direito_a_Crédito, GrupoPisCofinsEnum._71_Operação_de_Aquisição_com_Isenção, GrupoPisCofinsEnum._72_Operação_de_Aquisição_com_Suspensão, GrupoPisCofinsEnum._73_Operação_de_Aquisição_a_Alíquota_Zero,
+                    GrupoPisCofinsEnum._74_Operação_de_Aquisição_sem_Incidência_da_Contribuição, GrupoPisCofinsEnum._75_Operação_de_Aquisição_por_Substituição_Tributária, GrupoPisCofinsEnum._98_Outras_Operações_de_Entrada, GrupoPisCofinsEnum._99_Outras_Operações : pis.TipoPIS = Pis49_a_99Calculo(total)
                 Case Else : Throw New Exception("Grupo pis não homologado: " & cadastro.Produtos.GrupoFiscal.GrupoPisTexto)
             End Select
             Return pis
@@ -1546,25 +1546,25 @@ Public Class cls_nfce
             Inicializar()
             Dim imp As New ICMS
             Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                Case GrupoIcmsEnum.Icms101
-                Case GrupoIcmsEnum.Icms102, GrupoIcmsEnum.Icms103, GrupoIcmsEnum.Icms300, GrupoIcmsEnum.Icms400 : imp.TipoICMS = Icms102_103_300_400Calculo()
-                Case GrupoIcmsEnum.Icms201
-                Case GrupoIcmsEnum.Icms202, GrupoIcmsEnum.Icms203
-                Case GrupoIcmsEnum.Icms500 : imp.TipoICMS = Icms500Calculo()
-                Case GrupoIcmsEnum.Icms900 : imp.TipoICMS = Icms900Calculo()
-                Case GrupoIcmsEnum.Icms00 : imp.TipoICMS = Icms00Calculo(total)
+                Case GrupoIcmsEnum._101_Tributada_pelo_Simples_Nacional_com_permissão_de_credito
+                Case GrupoIcmsEnum._102_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito, GrupoIcmsEnum._103_Isenção_do_ICMS_no_Simples_Nacional_para_faixa_de_receita_bruta, GrupoIcmsEnum._300_Imune, GrupoIcmsEnum._400_Não_tributada_pelo_Simples_Nacional : imp.TipoICMS = Icms102_103_300_400Calculo()
+                Case GrupoIcmsEnum._201_Tributada_pelo_Simples_Nacional_com_permissão_de_crédito_e_com_cobrança_do_ICMS_por_Substituição
+                Case GrupoIcmsEnum._202_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito_e_com_cobrança_do_ICMS_por_Substituição_Tributária, GrupoIcmsEnum._203_Isenção_Do_ICMS_nos_Simples_Nacional_para_faixa_de_receita_bruta_e_com_cobrança_Do_ICMS_por_Substituição_Tributária
+                Case GrupoIcmsEnum._500_ICMS_cobrado_anteriormente_por_substituição_tributária_substituído_ou_por_antecipação : imp.TipoICMS = Icms500Calculo()
+                Case GrupoIcmsEnum._900_Outros : imp.TipoICMS = Icms900Calculo()
+                Case GrupoIcmsEnum._00_Tributada_integralmente : imp.TipoICMS = Icms00Calculo(total)
 
-                Case GrupoIcmsEnum.Icms10
-                Case GrupoIcmsEnum.Icms20 : imp.TipoICMS = Icms20Calculo(total)
-                Case GrupoIcmsEnum.Icms30
-                Case GrupoIcmsEnum.Icms40 : imp.TipoICMS = Icms40Calculo()
-                Case GrupoIcmsEnum.Icms41 : imp.TipoICMS = Icms41Calculo()
-                Case GrupoIcmsEnum.Icms50 : imp.TipoICMS = Icms50Calculo()
-                Case GrupoIcmsEnum.Icms51
-                Case GrupoIcmsEnum.Icms60 : imp.TipoICMS = Icms60Calculo()
+                Case GrupoIcmsEnum._10_Tributada_e_com_cobrança_do_ICMS_por_substituição_tributária
+                Case GrupoIcmsEnum._20_Com_redução_de_base_de_cálculo : imp.TipoICMS = Icms20Calculo(total)
+                Case GrupoIcmsEnum._30_Isenta_ou_não_tributada_e_com_cobrança_do_ICMS_por_substituição_tributária
+                Case GrupoIcmsEnum._40_Isenta : imp.TipoICMS = Icms40Calculo()
+                Case GrupoIcmsEnum._41_Não_tributada : imp.TipoICMS = Icms41Calculo()
+                Case GrupoIcmsEnum._50_Suspensão : imp.TipoICMS = Icms50Calculo()
+                Case GrupoIcmsEnum._51_Diferimento
+                Case GrupoIcmsEnum._60_ICMS_cobrado_anteriormente_por_substituição_tributária : imp.TipoICMS = Icms60Calculo()
 
-                Case GrupoIcmsEnum.Icms70
-                Case GrupoIcmsEnum.Icms90 : imp.TipoICMS = Icms90Calculo(total)
+                Case GrupoIcmsEnum._70_Com_redução_de_base_de_cálculo_e_cobrança_do_ICMS_por_substituição_tributária
+                Case GrupoIcmsEnum._90_Outros : imp.TipoICMS = Icms90Calculo(total)
 
             End Select
             Return imp

@@ -566,7 +566,7 @@ Public Class cls_nfse
 
             cadastro.Produtos.IdLoja = idLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoServico
-            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) Then
+            If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Mysql, True, True, False, False, "", False) Then
                 Throw New Exception("Produto/Serviço não cadastrado!")
             End If
 

@@ -6,26 +6,26 @@ Partial Public Class frm_nfse_emissor
     Public Sub CriaColunasGeradas()
         Try
 
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, True, "id", "id", DevExpress.Utils.FormatType.Numeric, , , , True, False, , , , , , False, True, , True, False, , , , , , , , , , , DevExpress.Data.SummaryItemType.Count)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_nfse", "Nº NFSe", DevExpress.Utils.FormatType.Numeric, , , , True, , , , , , , , , , , , , , , , , , , , , , DevExpress.Data.SummaryItemType.Count)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "serie_rps", "Nº Série Rps", DevExpress.Utils.FormatType.Numeric)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_rps", "Nº Rps", DevExpress.Utils.FormatType.Numeric)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_controle", "Nº Ctrl", DevExpress.Utils.FormatType.Numeric, , , , , False)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "data_hora", "Data", DevExpress.Utils.FormatType.Custom)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "nome_operador", "Operador", DevExpress.Utils.FormatType.None)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "tomador_codigo_cliente", "Código", DevExpress.Utils.FormatType.Numeric)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "tomador_fantasia", "Fantasia", DevExpress.Utils.FormatType.None)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_valor_recebido", "Valor", DevExpress.Utils.FormatType.Numeric, , , "{0:c2}", True)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_codigo_servico", "Cód.Interno", DevExpress.Utils.FormatType.None)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_item_servico", "Cód.Serviço", DevExpress.Utils.FormatType.None)
-            CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_descricao", "Descrição Serviço", DevExpress.Utils.FormatType.None, , , , , , , True)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, True, "id", "id", DevExpress.Utils.FormatType.Numeric, , , , True, False, , , , , , False, True, , True, False, , , , , , , , , , , DevExpress.Data.SummaryItemType.Count)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_nfse", "Nº NFSe", DevExpress.Utils.FormatType.Numeric, , , , True, , , , , , , , , , , , , , , , , , , , , , DevExpress.Data.SummaryItemType.Count)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "serie_rps", "Nº Série Rps", DevExpress.Utils.FormatType.Numeric)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_rps", "Nº Rps", DevExpress.Utils.FormatType.Numeric)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "numero_controle", "Nº Ctrl", DevExpress.Utils.FormatType.Numeric, , , , , False)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "data_hora", "Data", DevExpress.Utils.FormatType.Custom)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "nome_operador", "Operador", DevExpress.Utils.FormatType.None)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "tomador_codigo_cliente", "Código", DevExpress.Utils.FormatType.Numeric)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "tomador_fantasia", "Fantasia", DevExpress.Utils.FormatType.None)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_valor_recebido", "Valor", DevExpress.Utils.FormatType.Numeric, , , "{0:c2}", True)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_codigo_servico", "Cód.Interno", DevExpress.Utils.FormatType.None)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_item_servico", "Cód.Serviço", DevExpress.Utils.FormatType.None)
+            utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "servico_descricao", "Descrição Serviço", DevExpress.Utils.FormatType.None, , , , , , , True)
 
             ' Cancellation columns are created only when chkExcluidos is checked when this runs.
             If chkExcluidos.Checked = True Then
-                CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "excluidotexto", "Cancelada", DevExpress.Utils.FormatType.None)
-                CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_nome_operador", "Operador", DevExpress.Utils.FormatType.None)
-                CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_data_hora_texto", "Data Cancelamento", DevExpress.Utils.FormatType.Custom)
-                CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_motivo", "Motivo", DevExpress.Utils.FormatType.None)
+                utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "excluidotexto", "Cancelada", DevExpress.Utils.FormatType.None)
+                utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_nome_operador", "Operador", DevExpress.Utils.FormatType.None)
+                utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_data_hora_texto", "Data Cancelamento", DevExpress.Utils.FormatType.Custom)
+                utilitarios.CriaColunaGridGeral(grdViewGeradas, grdControlGeradas, False, "cancelamento_motivo", "Motivo", DevExpress.Utils.FormatType.None)
             End If
 
             grdViewGeradas.OptionsSelection.MultiSelect = True
@@ -53,7 +53,7 @@ Partial Public Class frm_nfse_emissor
             dtEmissao.Select()
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
 
@@ -69,18 +69,18 @@ Partial Public Class frm_nfse_emissor
             cboOpcaoFiltro.Text = "DATA EMISSÃO"
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub CarregaNotasPendentes()
         Try
 
-            grdControlPendente.DataSource = fiscal.GetNFSeNotas(_idLoja, False)
+            grdControlPendente.DataSource = fiscal.GetNFSeNotas(CInt(_idLoja), False)
             grdViewPendente.BestFitColumns()
             ' OcultaBtns compares against this exact caption, including the row count.
             tabPendente.Text = "Pendente(" & grdViewPendente.RowCount & ")"
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class frm_nfse_emissor
             txtCodigoCliente.Focus()
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub LimpaCamposProduto()
@@ -122,7 +122,7 @@ Partial Public Class frm_nfse_emissor
             txtDescricao.Text = ""
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub LimpaCamposCliente()
@@ -142,7 +142,7 @@ Partial Public Class frm_nfse_emissor
             lblEstado.Text = ""
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub PesquisaCliente()
@@ -150,26 +150,26 @@ Partial Public Class frm_nfse_emissor
             ' Fields are cleared before the search. If no customer is chosen (code 0 or less), the
             ' code box keeps its previous text.
             LimpaCamposCliente()
-            Cliente.AbreFormularioProcuraCliente(False)
-            If Cliente.CodigoCliente > 0 Then
-                txtCodigoCliente.Text = Cliente.CodigoCliente
+            cadastro.Cliente.AbreFormularioProcuraCliente(False)
+            If cadastro.Cliente.CodigoCliente > 0 Then
+                txtCodigoCliente.Text = cadastro.Cliente.CodigoCliente
             End If
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
 
     End Sub
     Public Sub PesquisaProduto()
         Try
-            Dim codigoProduto = Produtos.Procura(Licenca.Cliente(0).DadosFiscais.IdLoja, True)
+            Dim codigoProduto = cadastro.Produtos.Procura(Licenca.Cliente(0).DadosFiscais.IdLoja, True)
             ' A code of 0 or less means no product was picked, and the box is left unchanged.
             If codigoProduto > 0 Then
                 txtCodigoProduto.Text = codigoProduto
             End If
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub CarregaCamposProduto()
@@ -184,20 +184,20 @@ Partial Public Class frm_nfse_emissor
                 Exit Sub
             End If
 
-            Produtos.DadosGerais.CodigoProduto = txtCodigoProduto.Text
-            If Produtos.PesquisaProdutoVendaPeloCodigoProduto() = False Then
+            cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigoProduto.Text
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto() = False Then
                 LimpaCamposProduto()
                 Exit Sub
             End If
 
-            If Produtos.DadosGerais.ProdutoDeServico = False Then
+            If cadastro.Produtos.DadosGerais.ProdutoDeServico = False Then
                 LimpaCamposProduto()
                 Exit Sub
             End If
 
             ' The total starts from the product's sale price. CalculaValorNFSe overwrites it when
             ' a manual value is typed.
-            valorTotal = FormataMoedaBrasil(CDec(Produtos.DadosGerais.PrecoVenda))
+            valorTotal = utilitarios.FormataMoedaBrasil(CDec(cadastro.Produtos.DadosGerais.PrecoVenda))
 
             If IsNumeric(lblNumeroControle.Text) Then
                 If CInt(lblNumeroControle.Text) > 0 Then
@@ -207,15 +207,15 @@ Partial Public Class frm_nfse_emissor
                 End If
             End If
 
-            txtDescricao.Text = Produtos.DadosGerais.EcommerceDescritivo
+            txtDescricao.Text = cadastro.Produtos.DadosGerais.EcommerceDescritivo
 
-            lblCodigoServico.Text = Produtos.DadosFiscal.NfseCodigoServico
-            lblNomeServico.Text = Produtos.DadosGerais.DescricaoProduto
-            lblAliquota.Text = FormataMoedaBrasil(CDec(Produtos.DadosFiscal.NfseAliquota))
-            lblTotal.Text = FormataMoedaBrasil(valorTotal)
+            lblCodigoServico.Text = cadastro.Produtos.DadosFiscal.NfseCodigoServico
+            lblNomeServico.Text = cadastro.Produtos.DadosGerais.DescricaoProduto
+            lblAliquota.Text = utilitarios.FormataMoedaBrasil(CDec(cadastro.Produtos.DadosFiscal.NfseAliquota))
+            lblTotal.Text = utilitarios.FormataMoedaBrasil(valorTotal)
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub CarregaCamposCliente()
@@ -226,34 +226,34 @@ Partial Public Class frm_nfse_emissor
                 Exit Sub
             End If
 
-            Cliente.CodigoCliente = txtCodigoCliente.Text
-            If Cliente.CarregaVariavelCliente() = False Then
+            cadastro.Cliente.CodigoCliente = txtCodigoCliente.Text
+            If cadastro.Cliente.CarregaVariavelCliente() = False Then
                 LimpaCamposCliente()
                 Exit Sub
             End If
 
-            lblEmail.Text = Cliente.EmailEmpresa
-            lblCnpj.Text = Cliente.CpfCnpj
-            lblFantasia.Text = Cliente.Nome
-            lblRazaoSocial.Text = Cliente.Sobrenome
-            lblCep.Text = Cliente.EnderecoAtivoCep
-            lblEndereco.Text = Cliente.EnderecoAtivoEndereco
-            lblNumeroEndereco.Text = Cliente.EnderecoAtivoNumero
-            lblComplemento.Text = Cliente.EnderecoAtivoComplemento
-            lblBairro.Text = Cliente.EnderecoAtivoBairro
-            lblCidade.Text = Cliente.EnderecoAtivoCidade
-            lblEstado.Text = Cliente.EnderecoAtivoEstado
+            lblEmail.Text = cadastro.Cliente.EmailEmpresa
+            lblCnpj.Text = cadastro.Cliente.CpfCnpj
+            lblFantasia.Text = cadastro.Cliente.Nome
+            lblRazaoSocial.Text = cadastro.Cliente.Sobrenome
+            lblCep.Text = cadastro.Cliente.EnderecoAtivoCep
+            lblEndereco.Text = cadastro.Cliente.EnderecoAtivoEndereco
+            lblNumeroEndereco.Text = cadastro.Cliente.EnderecoAtivoNumero
+            lblComplemento.Text = cadastro.Cliente.EnderecoAtivoComplemento
+            lblBairro.Text = cadastro.Cliente.EnderecoAtivoBairro
+            lblCidade.Text = cadastro.Cliente.EnderecoAtivoCidade
+            lblEstado.Text = cadastro.Cliente.EnderecoAtivoEstado
 
             ' The IBGE city code comes from a CEP lookup. It is filled only when the CEP is
             ' present and the lookup returns a result.
             If String.IsNullOrEmpty(lblCep.Text) = False Then
-                Dim r = ConsultaCep(lblCep.Text)
+                Dim r = utilitarios.ConsultaCep(lblCep.Text)
                 If Not IsNothing(r) Then lblCodigoIbge.Text = r.ibge
             End If
 
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
 
@@ -295,7 +295,7 @@ Partial Public Class frm_nfse_emissor
 
         Catch ex As Exception
             Enabled = True
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
 
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class frm_nfse_emissor
             ' Called while GerarNFSe has the form disabled, so a failure here re-enables it before
             ' the error is logged.
             Enabled = True
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     ''' <summary>
@@ -328,7 +328,7 @@ Partial Public Class frm_nfse_emissor
             txtCodigoCliente.Focus()
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub ExcluirNFSePendente()
@@ -352,7 +352,7 @@ Partial Public Class frm_nfse_emissor
             NovaNota()
             MessageBox.Show("Operação concluída com sucesso!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub CarregaNotaPendenteSelecionada()
@@ -375,11 +375,11 @@ Partial Public Class frm_nfse_emissor
             CarregaCamposCliente()
             txtCodigoProduto.Text = r.Item("servico_codigo_servico")
             ' The pending value is restored as the manual amount, not the product's sale price.
-            txtValorManual.Text = FormataMoedaBrasil(CDec(r.Item("servico_valor_recebido")))
+            txtValorManual.Text = utilitarios.FormataMoedaBrasil(CDec(r.Item("servico_valor_recebido")))
             tabGeral.SelectedTabPage = tabEmissao
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub CalculaValorNFSe()
@@ -393,7 +393,7 @@ Partial Public Class frm_nfse_emissor
             End If
 
         Catch ex As Exception
-            GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex)
         End Try
     End Sub
     Public Sub Fechar()

@@ -19,16 +19,12 @@ namespace DevExpress.XtraEditors.Controls
     public enum SearchMode { Default, OnlyInPopup, AutoComplete, AutoFilter, AutoSuggest }
     public enum ShowDropDown { Never, SingleClick, DoubleClick }
     public enum TextEditStyles { Standard, DisableTextEditor, HideTextEditor }
-    public enum PopupFilterMode { Default, StartsWith, Contains }
-    public enum ShowButtonModeEnum { Default, ShowAlways, ShowForFocusedRow, ShowForFocusedCell, ShowOnlyInEditor }
-    public enum HorzScrollBarVisibility { Auto, AlwaysVisible, Hidden }
-    public enum ResizeMode { Default, FrameResize, LiveResize }
-    public enum PopupBorderStyles { Default, Simple, Flat, Style3D, NoBorder }
-    public enum ScrollBarMode { Auto, Hidden, Visible }
 
     public partial class EditorButtonImageOptions : ImageOptionsBase
     {
         public ImageLocation Location { get; set; }
+        public ImageAlignToText ImageToTextAlignment { get; set; }
+        public int ImageToTextIndent { get; set; } = -1;
     }
 
     /// <summary>A button of a ButtonEdit; the editor raises ButtonClick with it.</summary>
@@ -63,7 +59,6 @@ namespace DevExpress.XtraEditors.Controls
         public bool Enabled { get; set; } = true;
         public bool Visible { get; set; } = true;
         public bool IsLeft { get; set; }
-        public bool IsDefaultButton { get; set; }
         public KeyShortcut Shortcut { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
@@ -114,7 +109,6 @@ namespace DevExpress.XtraEditors.Controls
         public int IndexOf(EditorButton button) { return List.IndexOf(button); }
         public bool Contains(EditorButton button) { return List.Contains(button); }
         public void Remove(EditorButton button) { List.Remove(button); }
-        public int VisibleCount { get { int n = 0; foreach (EditorButton b in List) if (b.Visible) n++; return n; } }
         protected override void OnClearComplete() { CollectionChanged?.Invoke(this, EventArgs.Empty); }
         protected override void OnInsertComplete(int index, object value) { CollectionChanged?.Invoke(this, EventArgs.Empty); }
         protected override void OnRemoveComplete(int index, object value) { CollectionChanged?.Invoke(this, EventArgs.Empty); }
@@ -127,47 +121,10 @@ namespace DevExpress.XtraEditors.Controls
     }
     public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
 
-    public partial class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; private set; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
 
-    public partial class ConvertEditValueEventArgs : EventArgs
-    {
-        public ConvertEditValueEventArgs(object value) { Value = value; }
-        public object Value { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ConvertEditValueEventHandler(object sender, ConvertEditValueEventArgs e);
 
-    public partial class CustomDisplayTextEventArgs : EventArgs
-    {
-        public CustomDisplayTextEventArgs(object value, string displayText) { Value = value; DisplayText = displayText; }
-        public object Value { get; private set; }
-        public string DisplayText { get; set; }
-    }
-    public delegate void CustomDisplayTextEventHandler(object sender, CustomDisplayTextEventArgs e);
 
-    public partial class CloseUpEventArgs : EventArgs
-    {
-        public CloseUpEventArgs(bool accept) { AcceptValue = accept; }
-        public object Value { get; set; }
-        public bool AcceptValue { get; set; }
-    }
-    public delegate void CloseUpEventHandler(object sender, CloseUpEventArgs e);
 
-    public partial class ProcessNewValueEventArgs : EventArgs
-    {
-        public ProcessNewValueEventArgs(object value) { DisplayValue = value; }
-        public object DisplayValue { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ProcessNewValueEventHandler(object sender, ProcessNewValueEventArgs e);
-
-    public partial class ListBoxDrawItemEventArgs : EventArgs { public int Index { get; set; } public object Item { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }
 
     // ---- list items ----
 
@@ -222,15 +179,6 @@ namespace DevExpress.XtraEditors.Controls
         public bool Enabled { get; set; } = true;
     }
 
-    public partial class ImageComboBoxItem : ListBoxItem
-    {
-        public ImageComboBoxItem() { }
-        public ImageComboBoxItem(object value) : base(value) { }
-        public ImageComboBoxItem(string description, object value) : base(value, description) { }
-        public ImageComboBoxItem(string description, object value, int imageIndex) : base(value, description) { ImageIndex = imageIndex; }
-        public int ImageIndex { get; set; } = -1;
-    }
-
     public partial class RadioGroupItem
     {
         public RadioGroupItem() { }
@@ -280,14 +228,8 @@ namespace DevExpress.XtraEditors.Controls
         public int Add(object value, string description) { return Add(new CheckedListBoxItem(value, description)); }
         public int Add(object value, string description, CheckState state, bool enabled) { return Add(new CheckedListBoxItem(value, description, state, enabled)); }
         public CheckedListBoxItem this[object value] { get { foreach (CheckedListBoxItem i in List) if (Equals(i.Value, value)) return i; return null; } }
-    }
-
-    /// <summary>Combo items that carry a value, a description and an image index.</summary>
-    public partial class ImageComboBoxItemCollection : ComboBoxItemCollection
-    {
-        public new ImageComboBoxItem this[int index] => (ImageComboBoxItem)List[index];
-        public void Add(string description, object value, int imageIndex) { Add(new ImageComboBoxItem(description, value, imageIndex)); }
-        public ImageComboBoxItem GetItem(object value) { foreach (ImageComboBoxItem i in List) if (Equals(i.Value, value)) return i; return null; }
+        /// <summary>The values of the checked items, in list order.</summary>
+        public List<object> GetCheckedValues() { var l = new List<object>(); foreach (CheckedListBoxItem i in List) if (i.CheckState == CheckState.Checked) l.Add(i.Value); return l; }
     }
 
     /// <summary>A column of a lookup's drop-down list.</summary>
@@ -320,7 +262,6 @@ namespace DevExpress.XtraEditors.Controls
         public LookUpColumnInfo this[string fieldName] { get { foreach (LookUpColumnInfo c in List) if (c.FieldName == fieldName) return c; return null; } }
         public void Add(string fieldName) { Add(new LookUpColumnInfo(fieldName)); }
         public void Add(string fieldName, string caption) { Add(new LookUpColumnInfo(fieldName, caption)); }
-        public int VisibleCount { get { int n = 0; foreach (LookUpColumnInfo c in List) if (c.Visible) n++; return n; } }
     }
 }
 
@@ -345,6 +286,8 @@ namespace DevExpress.XtraEditors.TableLayout
     {
         public TableColumnDefinition() { }
         public TableDefinitionLength Length { get; } = new TableDefinitionLength();
+        public int PaddingLeft { get; set; }
+        public int PaddingRight { get; set; }
     }
 
     public partial class TableRowDefinition

@@ -22,7 +22,6 @@ namespace DevExpress.XtraEditors
     public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
     public enum PopupWidthMode { Default, ContentWidth, UseEditorWidth }
     public enum RadioGroupItemsLayout { Default, Column, Flow }
-    public enum LabelLineOrientation { Default, Horizontal, Vertical }
 
     /// <summary>What an editor takes its shared look from: a StyleController or a layout control.</summary>
     public partial interface IStyleController
@@ -131,9 +130,6 @@ namespace DevExpress.XtraEditors
         public bool UseMnemonic { get; set; } = true;
         public bool AllowHtmlString { get; set; }
         public Color LineColor { get; set; }
-        public bool LineVisible { get; set; }
-        public LabelLineOrientation LineOrientation { get; set; }
-        public DashStyleProxy LineStyle { get; set; }
         public bool ShowLineShadow { get; set; }
         public int IndentBetweenImageAndText { get; set; } = 3;
         public ImageAlignToText ImageAlignToText { get => ImageOptions.ImageToTextAlignment; set => ImageOptions.ImageToTextAlignment = value; }
@@ -177,13 +173,9 @@ namespace DevExpress.XtraEditors
             if (AutoEllipsis) flags |= TextFormatFlags.EndEllipsis;
             if (!UseMnemonic) flags |= TextFormatFlags.NoPrefix;
             TextRenderer.DrawText(e.Graphics, Text, Font, r, Enabled ? ForeColor : SystemColors.GrayText, flags);
-            if (LineVisible)
-                using (var p = new Pen(LineColor.IsEmpty ? SystemColors.ControlDark : LineColor)) e.Graphics.DrawLine(p, 0, Height - 1, Width, Height - 1);
             if (BorderStyle != BorderStyles.NoBorder && BorderStyle != BorderStyles.Default) DrawBorder(e.Graphics, Appearance.BorderColor);
         }
     }
-
-    public enum DashStyleProxy { Solid, Dash, Dot, DashDot, DashDotDot }
 
     // ---------------- buttons ----------------
 
@@ -217,8 +209,6 @@ namespace DevExpress.XtraEditors
         public DefaultBoolean ShowFocusRectangle { get; set; }
         public DefaultBoolean ShowToolTips { get; set; }
         public bool AutoWidthInLayoutControl { get; set; }
-        public bool AllowHtmlDraw { get; set; }
-        public object DropDownControl { get; set; }
         public string Caption { get => Text; set => Text = value; }
         public int Id { get; set; }
         public new Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
@@ -300,7 +290,6 @@ namespace DevExpress.XtraEditors
         public CheckButton() { }
         public CheckButton(bool check) { isChecked = check; }
         public int GroupIndex { get; set; } = -1;
-        public bool AllowAllUnchecked { get; set; } = true;
         public event EventHandler CheckedChanged;
         public bool Checked
         {
@@ -325,7 +314,7 @@ namespace DevExpress.XtraEditors
         protected override void OnClick(EventArgs e)
         {
             if (!isChecked) Checked = true;
-            else if (GroupIndex < 0 || AllowAllUnchecked) Checked = false;
+            else if (GroupIndex < 0) Checked = false;
             base.OnClick(e);
         }
     }
@@ -350,23 +339,44 @@ namespace DevExpress.XtraEditors
 
         protected virtual RepositoryItem CreateRepositoryItem() { return new RepositoryItem(); }
         public RepositoryItem Properties => properties;
-        public virtual string EditorTypeName => GetType().Name;
 
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
-        public event EventHandler Modified;
-        public event ConvertEditValueEventHandler ParseEditValue;
-        public event ConvertEditValueEventHandler FormatEditValue;
-        public event CustomDisplayTextEventHandler CustomDisplayText;
 
         public bool EnterMoveNextControl { get; set; }
         public bool IsModified { get; set; }
-        public bool InplaceType { get; set; }
-        public string ErrorText { get; set; } = "";
-        public ErrorIconAlignment ErrorIconAlignment { get; set; }
+
+        private bool forwardingFocus;
+        /// <summary>The WinForms control inside the editor that takes focus and typing.</summary>
+        protected Control InnerControl { get; private set; }
+
+        /// <summary>Raises the editor's key, mouse and focus events for those of its inner control.</summary>
+        protected void HookInner(Control c)
+        {
+            InnerControl = c;
+            c.KeyDown += (s, e) => OnKeyDown(e);
+            c.KeyPress += (s, e) => OnKeyPress(e);
+            c.KeyUp += (s, e) => OnKeyUp(e);
+            c.PreviewKeyDown += (s, e) => OnPreviewKeyDown(e);
+            c.Click += (s, e) => OnClick(e);
+            c.DoubleClick += (s, e) => OnDoubleClick(e);
+            c.MouseDown += (s, e) => OnMouseDown(e);
+            c.MouseUp += (s, e) => OnMouseUp(e);
+            c.MouseClick += (s, e) => OnMouseClick(e);
+            c.MouseMove += (s, e) => OnMouseMove(e);
+            c.GotFocus += (s, e) => { forwardingFocus = true; try { OnGotFocus(e); } finally { forwardingFocus = false; } };
+            c.LostFocus += (s, e) => { forwardingFocus = true; try { OnLostFocus(e); } finally { forwardingFocus = false; } };
+        }
+
+        /// <summary>Focus given to the editor itself passes to its inner control; only the inner control's focus changes are raised.</summary>
+        protected override void OnGotFocus(EventArgs e)
+        {
+            if (InnerControl == null || forwardingFocus) base.OnGotFocus(e);
+            else if (!InnerControl.Focused) InnerControl.Focus();
+        }
+        protected override void OnLostFocus(EventArgs e) { if (InnerControl == null || forwardingFocus) base.OnLostFocus(e); }
+        public new bool Focus() { return InnerControl != null ? InnerControl.Focus() : base.Focus(); }
+        public new bool Focused => base.Focused || InnerControl != null && InnerControl.Focused;
         public bool ReadOnly { get => properties.ReadOnly; set => properties.ReadOnly = value; }
-        public virtual bool IsEditorActive => ContainsFocus;
-        public object OldEditValue { get; private set; }
 
         /// <summary>The edited value; setting it raises EditValueChanging (which may cancel) and EditValueChanged.</summary>
         public virtual object EditValue
@@ -379,33 +389,20 @@ namespace DevExpress.XtraEditors
         {
             if (value is DBNull) value = null;
             if (Equals(editValue, value)) { if (updateDisplay) UpdateDisplay(); return true; }
-            var ch = new ChangingEventArgs(editValue, value);
-            OnEditValueChanging(ch);
-            if (ch.Cancel) { if (!updateDisplay) UpdateDisplay(); return false; }
-            OldEditValue = editValue;
-            editValue = ch.NewValue is DBNull ? null : ch.NewValue;
+            editValue = value;
             if (updateDisplay) UpdateDisplay();
             IsModified = true;
             OnEditValueChanged();
             return true;
         }
 
-        protected virtual void OnEditValueChanging(ChangingEventArgs e) { EditValueChanging?.Invoke(this, e); properties.RaiseEditValueChanging(this, e); }
-        protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); properties.RaiseEditValueChanged(this, EventArgs.Empty); Modified?.Invoke(this, EventArgs.Empty); }
+        protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); properties.RaiseEditValueChanged(this, EventArgs.Empty); }
         /// <summary>Shows the current EditValue.</summary>
         protected virtual void UpdateDisplay() { Invalidate(); }
         protected virtual void OnPropertiesChanged() { ApplyAppearance(); UpdateDisplay(); }
 
         /// <summary>The text shown for the current value.</summary>
-        public virtual string DisplayText
-        {
-            get
-            {
-                string s = properties.GetDisplayText(editValue);
-                if (CustomDisplayText != null) { var e = new CustomDisplayTextEventArgs(editValue, s); CustomDisplayText(this, e); s = e.DisplayText; }
-                return s;
-            }
-        }
+        public virtual string DisplayText => properties.GetDisplayText(editValue);
 
         protected virtual void ApplyAppearance()
         {
@@ -415,12 +412,9 @@ namespace DevExpress.XtraEditors
             if (a.Options.UseFont && a.Font != null) Font = a.Font;
         }
 
-        public virtual void Reset() { EditValue = null; }
-        public virtual bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
         public virtual void SelectAll() { }
-        public void SendKey(object message, EventArgs e) { if (e is KeyPressEventArgs k) OnKeyPress(k); else if (e is KeyEventArgs kd) OnKeyDown(kd); }
-        public void SendKey(KeyPressEventArgs e) { OnKeyPress(e); }
-        public void SendMouse(MouseEventArgs e) { OnMouseDown(e); }
+        /// <summary>Processes a key as if it were pressed in the editor.</summary>
+        public void SendKey(KeyEventArgs e) { OnKeyDown(e); }
 
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); properties.RaiseEnter(this, e); ApplyFocusAppearance(true); }
         protected override void OnLeave(EventArgs e) { base.OnLeave(e); properties.RaiseLeave(this, e); ApplyFocusAppearance(false); }
@@ -448,13 +442,6 @@ namespace DevExpress.XtraEditors
         }
         protected virtual void SetEditorBackColor(Color c) { BackColor = c; }
 
-        internal object ParseValue(object v)
-        {
-            if (ParseEditValue != null) { var e = new ConvertEditValueEventArgs(v); ParseEditValue(this, e); v = e.Value; }
-            return properties.RaiseParseEditValue(this, v);
-        }
-
-        public bool IsNull => editValue == null;
     }
 
     /// <summary>A one-line text editor hosting a WinForms TextBox.</summary>
@@ -471,20 +458,7 @@ namespace DevExpress.XtraEditors
             Controls.Add(box);
             SetStyle(ControlStyles.Selectable | ControlStyles.ContainerControl, true);
             box.TextChanged += (s, e) => OnBoxTextChanged();
-            box.KeyDown += (s, e) => OnKeyDown(e);
-            box.KeyPress += (s, e) => OnKeyPress(e);
-            box.KeyUp += (s, e) => OnKeyUp(e);
-            box.PreviewKeyDown += (s, e) => OnPreviewKeyDown(e);
-            box.Click += (s, e) => OnClick(e);
-            box.DoubleClick += (s, e) => OnDoubleClick(e);
-            box.MouseDown += (s, e) => OnMouseDown(e);
-            box.MouseUp += (s, e) => OnMouseUp(e);
-            box.MouseClick += (s, e) => OnMouseClick(e);
-            box.MouseMove += (s, e) => OnMouseMove(e);
-            box.GotFocus += (s, e) => OnGotFocus(e);
-            box.LostFocus += (s, e) => OnLostFocus(e);
-            box.Validating += (s, e) => OnValidating(e);
-            box.Validated += (s, e) => OnValidated(e);
+            HookInner(box);
             Size = new Size(100, 20);
             ApplyProperties();
         }
@@ -492,8 +466,6 @@ namespace DevExpress.XtraEditors
         protected virtual TextBox CreateTextBox() { return new TextBox(); }
         protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemTextEdit(); }
         public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)base.Properties;
-        /// <summary>The TextBox that takes the typing.</summary>
-        public TextBox MaskBox => box;
 
         public override string Text { get => box.Text; set { box.Text = value ?? ""; } }
         public int SelectionStart { get => box.SelectionStart; set => box.SelectionStart = value; }
@@ -501,21 +473,11 @@ namespace DevExpress.XtraEditors
         public string SelectedText { get => box.SelectedText; set => box.SelectedText = value; }
         public void Select(int start, int length) { box.Select(start, length); }
         public new void Select() { box.Select(); }
-        public new bool Focus() { return box.Focus(); }
-        public new bool Focused => box.Focused || base.Focused;
         public override void SelectAll() { box.SelectAll(); }
-        public void DeselectAll() { box.DeselectAll(); }
-        public void Copy() { box.Copy(); }
-        public void Paste() { box.Paste(); }
-        public void Cut() { box.Cut(); }
-        public void Undo() { box.Undo(); }
-        public void ScrollToCaret() { box.ScrollToCaret(); }
-        public override bool IsEditorActive => box.Focused;
         public override Color BackColor { get => base.BackColor; set { base.BackColor = value; if (box != null) box.BackColor = value; } }
         public override Color ForeColor { get => base.ForeColor; set { base.ForeColor = value; if (box != null) box.ForeColor = value; } }
         public override Font Font { get => base.Font; set { base.Font = value; if (box != null) box.Font = value; } }
         protected override void SetEditorBackColor(Color c) { box.BackColor = c; }
-        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); if (!box.Focused) box.Focus(); }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); box.Enabled = Enabled; }
 
         public override BorderStyles BorderStyle
@@ -545,7 +507,6 @@ namespace DevExpress.XtraEditors
         {
             if (syncingText) return;
             object v = ParseText(box.Text);
-            v = ParseValue(v);
             settingValue = true;
             try { SetEditValue(v, false); } finally { settingValue = false; }
             OnTextChanged(EventArgs.Empty);
@@ -638,7 +599,6 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemButtonEdit(); }
         public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)base.Properties;
         public event ButtonPressedEventHandler ButtonClick;
-        public event ButtonPressedEventHandler ButtonPressed;
 
         protected override void OnPropertiesChanged() { base.OnPropertiesChanged(); RebuildButtons(); }
 
@@ -663,7 +623,6 @@ namespace DevExpress.XtraEditors
                 var b = new Button { Text = eb.DisplayCaption, Image = eb.Image, Enabled = eb.Enabled, Tag = eb, Margin = Padding.Empty, FlatStyle = FlatStyle.Flat, TabStop = false, Height = Math.Max(16, Height) };
                 b.Width = eb.Width > 0 ? eb.Width : (eb.Image != null ? eb.Image.Width + 8 : Math.Max(20, TextRenderer.MeasureText(b.Text, b.Font).Width + 8));
                 b.FlatAppearance.BorderSize = 0;
-                b.MouseDown += (s, e) => { if (e.Button == MouseButtons.Left) PerformButtonPressed(eb); };
                 b.Click += (s, e) => PerformClick(eb);
                 buttonPanel.Controls.Add(b);
             }
@@ -679,11 +638,6 @@ namespace DevExpress.XtraEditors
             OnClickButton(e);
         }
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
-        private void PerformButtonPressed(EditorButton button)
-        {
-            var e = new ButtonPressedEventArgs(button);
-            ButtonPressed?.Invoke(this, e); Properties.RaiseButtonPressed(this, e);
-        }
 
         /// <summary>A button's shortcut key clicks it.</summary>
         protected override void OnKeyDown(KeyEventArgs e)
@@ -702,9 +656,7 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemPopupBase(); }
         public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)base.Properties;
         public bool IsPopupOpen => popup != null && popup.Visible;
-        public event CloseUpEventHandler CloseUp;
         public event EventHandler Popup;
-        public event CancelEventHandler QueryPopUp;
 
         protected override void OnClickButton(ButtonPressedEventArgs e)
         {
@@ -730,8 +682,6 @@ namespace DevExpress.XtraEditors
         public virtual void ShowPopup()
         {
             if (Properties.ReadOnly || !Enabled) return;
-            var qe = new CancelEventArgs(); QueryPopUp?.Invoke(this, qe);
-            if (qe.Cancel || !Properties.RaiseQueryPopUp(this)) return;
             var content = CreatePopupControl();
             if (content == null) return;
             popup?.Dispose();
@@ -747,13 +697,8 @@ namespace DevExpress.XtraEditors
         protected void ClosePopup(bool accept, object value)
         {
             popup?.Close();
-            var e = new CloseUpEventArgs(accept) { Value = value };
-            CloseUp?.Invoke(this, e);
-            Properties.RaiseCloseUp(this, e);
-            if (e.AcceptValue) EditValue = e.Value;
+            if (accept) EditValue = value;
         }
-        public void CancelPopup() { popup?.Close(); }
-        public void HidePopup() { popup?.Close(); }
     }
 
     /// <summary>A text editor with a drop-down list of Properties.Items.</summary>
@@ -832,26 +777,6 @@ namespace DevExpress.XtraEditors
         }
     }
 
-    /// <summary>A combo whose items carry a value and a description; EditValue is the item's value.</summary>
-    public partial class ImageComboBoxEdit : ComboBoxEdit
-    {
-        protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemImageComboBox(); }
-        public new RepositoryItemImageComboBox Properties => (RepositoryItemImageComboBox)base.Properties;
-        public new int SelectedIndex
-        {
-            get { for (int i = 0; i < Properties.Items.Count; i++) if (Equals(Properties.Items[i].Value, EditValue)) return i; return -1; }
-            set => EditValue = value < 0 ? null : Properties.Items[value].Value;
-        }
-        public new object SelectedItem { get { int i = SelectedIndex; return i < 0 ? null : Properties.Items[i]; } set => EditValue = (value as ImageComboBoxItem)?.Value; }
-        public override string DisplayText => Properties.GetDisplayText(EditValue);
-        protected override object ParseText(string text)
-        {
-            for (int i = 0; i < Properties.Items.Count; i++) if (Properties.Items[i].ToString() == text) return Properties.Items[i].Value;
-            return text;
-        }
-        protected override void UpdateDisplay() { SetDisplayText(DisplayText); }
-    }
-
     /// <summary>An editor choosing a row of Properties.DataSource: EditValue is the ValueMember, the text the DisplayMember.</summary>
     public partial class LookUpEditBase : PopupBaseEdit
     {
@@ -915,7 +840,6 @@ namespace DevExpress.XtraEditors
             get => EditValue is DateTime d ? d : DateTime.MinValue;
             set => EditValue = value;
         }
-        public DateTime DateOnly { get => DateTime.Date; set => DateTime = value.Date; }
         public override string DisplayText => Properties.GetDisplayText(EditValue);
         protected override object ParseText(string text)
         {
@@ -1039,19 +963,6 @@ namespace DevExpress.XtraEditors
         }
     }
 
-    /// <summary>A number editor whose drop-down is a calculator keypad.</summary>
-    public partial class CalcEdit : PopupBaseEdit
-    {
-        protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemCalcEdit(); }
-        public new RepositoryItemCalcEdit Properties => (RepositoryItemCalcEdit)base.Properties;
-        public decimal Value { get => EditValue == null ? 0m : Convert.ToDecimal(EditValue, CultureInfo.CurrentCulture); set => EditValue = value; }
-        protected override object ParseText(string text)
-        {
-            if (string.IsNullOrWhiteSpace(text)) return null;
-            return decimal.TryParse(text, NumberStyles.Any, CultureInfo.CurrentCulture, out var d) ? (object)d : EditValue;
-        }
-    }
-
     /// <summary>A check box; EditValue is ValueChecked or ValueUnchecked.</summary>
     public partial class CheckEdit : BaseEdit
     {
@@ -1062,13 +973,7 @@ namespace DevExpress.XtraEditors
             check = new CheckBox { Dock = DockStyle.Fill, AutoSize = false, BackColor = Color.Transparent };
             Controls.Add(check);
             check.CheckStateChanged += (s, e) => { if (!syncing) EditValue = Properties.ValueFromCheckState(check.CheckState); };
-            check.Click += (s, e) => OnClick(e);
-            check.MouseUp += (s, e) => OnMouseUp(e);
-            check.MouseDown += (s, e) => OnMouseDown(e);
-            check.KeyDown += (s, e) => OnKeyDown(e);
-            check.KeyPress += (s, e) => OnKeyPress(e);
-            check.GotFocus += (s, e) => OnGotFocus(e);
-            check.LostFocus += (s, e) => OnLostFocus(e);
+            HookInner(check);
             Size = new Size(75, 20);
             base.EditValue = false;
             UpdateDisplay();
@@ -1080,7 +985,6 @@ namespace DevExpress.XtraEditors
         public override string Text { get => Properties.Caption; set => Properties.Caption = value; }
         public bool Checked { get => CheckState == CheckState.Checked; set => CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
         public CheckState CheckState { get => Properties.CheckStateFromValue(EditValue); set => EditValue = Properties.ValueFromCheckState(value); }
-        public new bool Focus() { return check.Focus(); }
         public override Color ForeColor { get => base.ForeColor; set { base.ForeColor = value; if (check != null) check.ForeColor = value; } }
         public override Font Font { get => base.Font; set { base.Font = value; if (check != null) check.Font = value; } }
         public override Color BackColor { get => base.BackColor; set { base.BackColor = value; } }
@@ -1092,9 +996,6 @@ namespace DevExpress.XtraEditors
             var s = CheckState;
             if (s == lastState) return;
             lastState = s;
-            if (s == CheckState.Checked && Properties.CheckStyle == CheckStyles.Radio && Properties.RadioGroupIndex >= 0 && Parent != null)
-                foreach (Control c in Parent.Controls)
-                    if (c is CheckEdit o && o != this && o.Properties.RadioGroupIndex == Properties.RadioGroupIndex) o.Checked = false;
             CheckedChanged?.Invoke(this, EventArgs.Empty);
             CheckStateChanged?.Invoke(this, EventArgs.Empty);
             Properties.RaiseCheckedChanged(this, EventArgs.Empty);
@@ -1113,7 +1014,6 @@ namespace DevExpress.XtraEditors
             }
             finally { syncing = false; }
         }
-        public void Toggle() { Checked = !Checked; }
     }
 
     /// <summary>An on/off switch; IsOn mirrors Checked.</summary>
@@ -1202,13 +1102,11 @@ namespace DevExpress.XtraEditors
             picture.DoubleClick += (s, e) => OnDoubleClick(e);
             picture.MouseDown += (s, e) => OnMouseDown(e);
             picture.MouseUp += (s, e) => OnMouseUp(e);
-            picture.LoadCompleted += (s, e) => { LoadInProgress = false; if (e.Error == null && picture.Image != null) SetEditValue(picture.Image, false); LoadCompleted?.Invoke(this, EventArgs.Empty); };
+            picture.LoadCompleted += (s, e) => { LoadInProgress = false; if (e.Error == null && picture.Image != null) SetEditValue(picture.Image, false); };
             Size = new Size(100, 96);
         }
         protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemPictureEdit(); }
         public new RepositoryItemPictureEdit Properties => (RepositoryItemPictureEdit)base.Properties;
-        public event EventHandler LoadCompleted;
-        public event EventHandler ImageChanged;
         public bool LoadInProgress { get; private set; }
         public Image Image { get => EditValue as Image ?? (EditValue is byte[] ? picture.Image : null); set => EditValue = value; }
         public override object EditValue
@@ -1216,7 +1114,6 @@ namespace DevExpress.XtraEditors
             get => base.EditValue;
             set { base.EditValue = value; }
         }
-        protected override void OnEditValueChanged() { base.OnEditValueChanged(); ImageChanged?.Invoke(this, EventArgs.Empty); }
         protected override void UpdateDisplay()
         {
             if (picture == null) return;
@@ -1251,7 +1148,6 @@ namespace DevExpress.XtraEditors
             using (var d = new OpenFileDialog { Filter = "Images|*.bmp;*.jpg;*.jpeg;*.png;*.gif|All|*.*" })
                 if (d.ShowDialog(this) == DialogResult.OK) EditValue = Image.FromFile(d.FileName);
         }
-        public void CancelLoadAsync() { picture.CancelAsync(); LoadInProgress = false; }
     }
 
     /// <summary>A progress bar; EditValue and Position are the current value.</summary>
@@ -1269,21 +1165,12 @@ namespace DevExpress.XtraEditors
         public int Position { get => EditValue == null ? 0 : Convert.ToInt32(EditValue); set => EditValue = Math.Max(Properties.Minimum, Math.Min(Properties.Maximum, value)); }
         public void Increment(int value) { Position += value; }
         public void PerformStep() { Position += Properties.Step; }
-        public void ResetPosition() { Position = Properties.Minimum; }
         protected override void UpdateDisplay()
         {
             if (bar == null) return;
             bar.Minimum = Math.Min(Properties.Minimum, Properties.Maximum); bar.Maximum = Math.Max(Properties.Minimum, Properties.Maximum);
             bar.Value = Math.Max(bar.Minimum, Math.Min(bar.Maximum, Position));
         }
-    }
-
-    public partial class MarqueeProgressBarControl : BaseProgressBarControl
-    {
-        public MarqueeProgressBarControl() { bar.Style = ProgressBarStyle.Marquee; }
-        protected override RepositoryItem CreateRepositoryItem() { return new RepositoryItemMarqueeProgressBar(); }
-        public new RepositoryItemMarqueeProgressBar Properties => (RepositoryItemMarqueeProgressBar)base.Properties;
-        public override string Text { get => base.Text; set => base.Text = value; }
     }
 
     /// <summary>A colour editor; EditValue is a Color.</summary>
@@ -1306,7 +1193,6 @@ namespace DevExpress.XtraEditors
         public new RepositoryItemCheckedComboBoxEdit Properties => (RepositoryItemCheckedComboBoxEdit)base.Properties;
         public void SetEditValue(object value) { EditValue = value; }
         public void RefreshEditValue() { EditValue = Properties.GetCheckedValuesText(); }
-        public void CheckAll() { foreach (CheckedListBoxItem i in Properties.Items) i.CheckState = CheckState.Checked; RefreshEditValue(); }
         public override object EditValue
         {
             get => base.EditValue;
@@ -1349,28 +1235,10 @@ namespace DevExpress.XtraEditors
         public int SelectedIndex { get => list.SelectedIndex; set => list.SelectedIndex = value; }
         public object SelectedItem { get => list.SelectedItem; set => list.SelectedItem = value; }
         public object SelectedValue { get => list.SelectedValue ?? (list.SelectedItem is ListBoxItem i ? i.Value : list.SelectedItem); set => list.SelectedValue = value; }
-        public ListBox.SelectedObjectCollection SelectedItems => list.SelectedItems;
-        public ListBox.SelectedIndexCollection SelectedIndices => list.SelectedIndices;
-        public SelectionMode SelectionMode { get => list.SelectionMode; set => list.SelectionMode = value; }
         public object DataSource { get => list.DataSource; set => list.DataSource = value; }
         public string DisplayMember { get => list.DisplayMember; set => list.DisplayMember = value; }
         public string ValueMember { get => list.ValueMember; set => list.ValueMember = value; }
         public bool HorizontalScrollbar { get => list.HorizontalScrollbar; set => list.HorizontalScrollbar = value; }
-        public bool MultiColumn { get => list.MultiColumn; set => list.MultiColumn = value; }
-        public int ItemHeight { get => list.ItemHeight; set => list.ItemHeight = value; }
-        public int ItemCount => list.Items.Count;
-        public int TopIndex { get => list.TopIndex; set => list.TopIndex = value; }
-        public HighlightStyle HighlightedItemStyle { get; set; }
-        public bool HotTrackItems { get; set; }
-        public int IndexFromPoint(Point p) { return list.IndexFromPoint(p); }
-        public string GetItemText(int index) { return index >= 0 && index < list.Items.Count ? list.GetItemText(list.Items[index]) : ""; }
-        public object GetItem(int index) { return index >= 0 && index < list.Items.Count ? list.Items[index] : null; }
-        public object GetItemValue(int index) { var i = GetItem(index); return i is ListBoxItem l ? l.Value : i; }
-        public void SetSelected(int index, bool value) { list.SetSelected(index, value); }
-        public void ClearSelected() { list.ClearSelected(); }
-        public void BeginUpdate() { list.BeginUpdate(); }
-        public void EndUpdate() { list.EndUpdate(); }
-        public new void Refresh() { list.Refresh(); base.Refresh(); }
         public override Font Font { get => base.Font; set { base.Font = value; if (list != null) list.Font = value; } }
         public override Color BackColor { get => base.BackColor; set { base.BackColor = value; if (list != null) list.BackColor = value; } }
         public override Color ForeColor { get => base.ForeColor; set { base.ForeColor = value; if (list != null) list.ForeColor = value; } }
@@ -1380,8 +1248,6 @@ namespace DevExpress.XtraEditors
     {
         public ListBox.ObjectCollection Items => list.Items;
     }
-
-    public partial class ImageListBoxControl : ListBoxControl { public object ImageList { get; set; } }
 
     /// <summary>A list of check boxes; Items are CheckedListBoxItems.</summary>
     public partial class CheckedListBoxControl : BaseListBoxControl
@@ -1402,15 +1268,6 @@ namespace DevExpress.XtraEditors
         public CheckedListBoxItemCollection Items { get; } = new CheckedListBoxItemCollection();
         public event DevExpress.XtraEditors.Controls.ItemCheckEventHandler ItemCheck;
         public bool CheckOnClick { get => Checked.CheckOnClick; set => Checked.CheckOnClick = value; }
-        public CheckState GetItemCheckState(int index) { return Items[index].CheckState; }
-        public bool GetItemChecked(int index) { return Items[index].CheckState == CheckState.Checked; }
-        public void SetItemChecked(int index, bool value) { SetItemCheckState(index, value ? CheckState.Checked : CheckState.Unchecked); }
-        public void SetItemCheckState(int index, CheckState state) { Items[index].CheckState = state; syncing = true; try { Checked.SetItemCheckState(index, state); } finally { syncing = false; } }
-        public void CheckAll() { for (int i = 0; i < Items.Count; i++) SetItemChecked(i, true); }
-        public void UnCheckAll() { for (int i = 0; i < Items.Count; i++) SetItemChecked(i, false); }
-        public new object GetItemValue(int index) { return Items[index].Value; }
-        public List<object> CheckedItems { get { var l = new List<object>(); foreach (CheckedListBoxItem i in Items) if (i.CheckState == CheckState.Checked) l.Add(i); return l; } }
-        public List<int> CheckedIndices { get { var l = new List<int>(); for (int i = 0; i < Items.Count; i++) if (Items[i].CheckState == CheckState.Checked) l.Add(i); return l; } }
         private void Rebuild()
         {
             syncing = true;
@@ -1465,25 +1322,10 @@ namespace DevExpress.XtraEditors
         }
     }
 
-    public partial class GroupHeaderButtonImageOptions : ImageOptionsBase { }
-
-    /// <summary>A button in a group's caption bar.</summary>
-    public partial class CustomHeaderButton
+    /// <summary>The buttons in a group's or tab group's caption bar.</summary>
+    public partial class BaseButtonCollection : List<DevExpress.XtraEditors.ButtonPanel.IBaseButton>
     {
-        public CustomHeaderButton() { }
-        public CustomHeaderButton(string caption) { Caption = caption; }
-        public string Caption { get; set; }
-        public bool Visible { get; set; } = true;
-        public bool Enabled { get; set; } = true;
-        public object Tag { get; set; }
-        public string ToolTip { get; set; }
-        public ButtonPredefines Kind { get; set; }
-        public GroupHeaderButtonImageOptions ImageOptions { get; } = new GroupHeaderButtonImageOptions();
-        public bool Checked { get; set; }
-    }
-    public partial class BaseButtonCollection : List<object>
-    {
-        public void AddRange(object[] items) { base.AddRange(items); }
+        public void AddRange(DevExpress.XtraEditors.ButtonPanel.IBaseButton[] items) { base.AddRange(items); }
     }
 
     /// <summary>A panel with a caption bar.</summary>
@@ -1496,10 +1338,8 @@ namespace DevExpress.XtraEditors
         public BaseButtonCollection CustomHeaderButtons { get; } = new BaseButtonCollection();
         public GroupElementLocation CustomHeaderButtonsLocation { get; set; }
         public GroupStyle GroupStyle { get; set; }
-        public Locations CaptionLocation { get; set; }
         public bool ShowCaption { get => showCaption; set { showCaption = value; base.Padding = value ? new Padding(2, 22, 2, 2) : new Padding(2); Invalidate(); } }
         public string Caption { get => Text; set => Text = value; }
-        public event EventHandler<EventArgs> CustomButtonClick;
         [Browsable(true)] public override string Text { get => base.Text; set { base.Text = value; Invalidate(); } }
         protected override void OnPaint(PaintEventArgs e)
         {
@@ -1521,62 +1361,6 @@ namespace DevExpress.XtraEditors
         public XtraScrollableControl() { AutoScroll = true; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public bool AlwaysScrollActiveControlIntoView { get; set; } = true;
-        public bool FireScrollEventOnMouseWheel { get; set; }
-        public new ScrollProperties VerticalScroll => base.VerticalScroll;
-        public new ScrollProperties HorizontalScroll => base.HorizontalScroll;
-    }
-
-    /// <summary>The two panels of a SplitContainerControl.</summary>
-    public partial class SplitGroupPanel : Panel
-    {
-        [Browsable(true)] public override string Text { get; set; }
-        public bool ShowCaption { get; set; }
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-    }
-
-    public enum SplitFixedPanel { None, Panel1, Panel2 }
-    public enum SplitPanelVisibility { Both, Panel1, Panel2 }
-
-    /// <summary>Two panels side by side (or one above the other) with a splitter between.</summary>
-    public partial class SplitContainerControl : BaseControl
-    {
-        private readonly Splitter splitter;
-        private bool horizontal = true;
-        private int position = 100;
-        private SplitPanelVisibility panelVisibility;
-        public SplitContainerControl()
-        {
-            SetStyle(ControlStyles.UserPaint, false);
-            Panel1 = new SplitGroupPanel(); Panel2 = new SplitGroupPanel();
-            splitter = new Splitter();
-            Controls.Add(Panel2); Controls.Add(splitter); Controls.Add(Panel1);
-            Panel2.Dock = DockStyle.Fill;
-            splitter.SplitterMoved += (s, e) => { position = horizontal ? Panel1.Width : Panel1.Height; SplitterPositionChanged?.Invoke(this, EventArgs.Empty); };
-            Arrange();
-        }
-        public SplitGroupPanel Panel1 { get; }
-        public SplitGroupPanel Panel2 { get; }
-        public event EventHandler SplitterPositionChanged;
-        public event EventHandler SplitterMoved;
-        public bool Horizontal { get => horizontal; set { horizontal = value; Arrange(); } }
-        public int SplitterPosition { get => position; set { position = value; Arrange(); SplitterPositionChanged?.Invoke(this, EventArgs.Empty); } }
-        public SplitFixedPanel FixedPanel { get; set; } = SplitFixedPanel.Panel1;
-        public SplitPanelVisibility PanelVisibility { get => panelVisibility; set { panelVisibility = value; Arrange(); } }
-        public bool IsSplitterFixed { get => !splitter.Enabled; set => splitter.Enabled = !value; }
-        public DefaultBoolean ShowSplitGlyph { get; set; }
-        public bool Collapsed { get; set; }
-        private void Arrange()
-        {
-            if (Panel1 == null) return;
-            Panel1.Dock = horizontal ? DockStyle.Left : DockStyle.Top;
-            splitter.Dock = Panel1.Dock;
-            if (horizontal) Panel1.Width = position; else Panel1.Height = position;
-            Panel1.Visible = panelVisibility != SplitPanelVisibility.Panel2;
-            Panel2.Visible = panelVisibility != SplitPanelVisibility.Panel1;
-            splitter.Visible = panelVisibility == SplitPanelVisibility.Both;
-            if (panelVisibility == SplitPanelVisibility.Panel1) Panel1.Dock = DockStyle.Fill;
-        }
     }
 
     /// <summary>A horizontal line that separates controls.</summary>
@@ -1586,15 +1370,11 @@ namespace DevExpress.XtraEditors
         public Color LineColor { get; set; }
         public int LineThickness { get; set; } = 1;
         public System.Drawing.Drawing2D.DashStyle LineStyle { get; set; }
-        public Orientation LineOrientation { get; set; } = Orientation.Horizontal;
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
             using (var p = new Pen(LineColor.IsEmpty ? SystemColors.ControlDark : LineColor, Math.Max(1, LineThickness)) { DashStyle = LineStyle })
-            {
-                if (LineOrientation == Orientation.Horizontal) e.Graphics.DrawLine(p, Padding.Left, Height / 2, Width - Padding.Right, Height / 2);
-                else e.Graphics.DrawLine(p, Width / 2, Padding.Top, Width / 2, Height - Padding.Bottom);
-            }
+                e.Graphics.DrawLine(p, Padding.Left, Height / 2, Width - Padding.Right, Height / 2);
         }
     }
 
@@ -1602,19 +1382,9 @@ namespace DevExpress.XtraEditors
     public partial class VScrollBar : System.Windows.Forms.VScrollBar
     {
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-    }
-    public partial class HScrollBar : System.Windows.Forms.HScrollBar
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool ScrollBarAutoSize { get; set; }
     }
 
-    /// <summary>A control that shows a text with simple markup as plain text.</summary>
-    public partial class HyperlinkLabelControl : LabelControl
-    {
-        public event EventHandler<HyperlinkClickEventArgs> HyperlinkClick;
-        protected override void OnClick(EventArgs e) { base.OnClick(e); HyperlinkClick?.Invoke(this, new HyperlinkClickEventArgs { Text = Text }); }
-    }
-    public partial class HyperlinkClickEventArgs : EventArgs { public string Text { get; set; } public string Link { get; set; } }
 }
 
 namespace DevExpress.XtraEditors.Controls
@@ -1630,15 +1400,31 @@ namespace DevExpress.XtraEditors.Controls
 
 namespace DevExpress.XtraEditors.ViewInfo
 {
-    /// <summary>Layout facts of a text editor.</summary>
-    public partial class TextEditViewInfo
+    /// <summary>Layout facts of an editor drawn in a cell: its bounds, value and text.</summary>
+    public partial class BaseEditViewInfo
     {
-        public TextEditViewInfo(DevExpress.XtraEditors.Repository.RepositoryItem item) { Item = item; }
+        public BaseEditViewInfo(DevExpress.XtraEditors.Repository.RepositoryItem item) { Item = item; }
         public DevExpress.XtraEditors.Repository.RepositoryItem Item { get; private set; }
         public Rectangle Bounds { get; set; }
-        public Rectangle MaskBoxRect { get; set; }
         public string DisplayText { get; set; }
         public object EditValue { get; set; }
-        public AppearanceObject PaintAppearance { get; } = new AppearanceObject();
+        public virtual void CalcViewInfo() { }
+    }
+
+    /// <summary>A text editor's layout: an optional context image at the left, the text after it.</summary>
+    public partial class TextEditViewInfo : BaseEditViewInfo
+    {
+        public TextEditViewInfo(DevExpress.XtraEditors.Repository.RepositoryItem item) : base(item) { }
+        public Image ContextImage { get; set; }
+        public Rectangle ContextImageBounds { get; private set; }
+        public Rectangle MaskBoxRect { get; set; }
+        public override void CalcViewInfo()
+        {
+            var b = Bounds;
+            if (ContextImage == null) { ContextImageBounds = Rectangle.Empty; MaskBoxRect = b; return; }
+            int w = Math.Min(ContextImage.Width, b.Height), h = Math.Min(ContextImage.Height, b.Height);
+            ContextImageBounds = new Rectangle(b.X + 2, b.Y + (b.Height - h) / 2, w, h);
+            MaskBoxRect = new Rectangle(b.X + w + 6, b.Y, Math.Max(0, b.Width - w - 6), b.Height);
+        }
     }
 }

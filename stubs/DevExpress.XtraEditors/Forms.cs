@@ -9,13 +9,6 @@ using DevExpress.Utils;
 
 namespace DevExpress.XtraEditors
 {
-    public partial class FormIconOptions
-    {
-        public Icon Icon { get; set; }
-        public Image Image { get; set; }
-        public DevExpress.Utils.Svg.SvgImage SvgImage { get; set; }
-        public bool ShowIcon { get; set; } = true;
-    }
 
     /// <summary>A form with DevExpress look settings.</summary>
     public partial class XtraForm : Form
@@ -24,12 +17,9 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public FormBorderEffect FormBorderEffect { get; set; }
-        public FormIconOptions IconOptions { get; } = new FormIconOptions();
         public DefaultBoolean AllowFormGlass { get; set; }
         public Color ActiveGlowColor { get; set; }
         public Color InactiveGlowColor { get; set; }
-        public bool ShowMdiChildCaptionInParentTitle { get; set; }
-        public string HtmlText { get => Text; set => Text = value; }
         private void ApplyAppearance()
         {
             if (Appearance.Options.UseBackColor && !Appearance.BackColor.IsEmpty) BackColor = Appearance.BackColor;
@@ -78,8 +68,6 @@ namespace DevExpress.XtraEditors
     /// <summary>Shows a message box and returns the button the user pressed.</summary>
     public static partial class XtraMessageBox
     {
-        public static bool AllowCustomLookAndFeel { get; set; }
-        public static DefaultBoolean SmartTextWrap { get; set; }
 
         public static DialogResult Show(string text) { return MessageBox.Show(text); }
         public static DialogResult Show(string text, string caption) { return MessageBox.Show(text, caption); }
@@ -133,18 +121,14 @@ namespace DevExpress.XtraEditors
         public string Filter { get; set; } = "";
         public int FilterIndex { get; set; } = 1;
         public string InitialDirectory { get; set; } = "";
-        public string DefaultExt { get; set; } = "";
-        public bool AddExtension { get; set; } = true;
         public bool CheckFileExists { get; set; } = true;
         public bool CheckPathExists { get; set; } = true;
         public bool RestoreDirectory { get; set; }
-        public bool DereferenceLinks { get; set; } = true;
-        public bool ValidateNames { get; set; } = true;
 
         protected DialogResult Run(FileDialog d, IWin32Window owner)
         {
             d.FileName = FileName; d.Filter = Filter; d.FilterIndex = FilterIndex; d.InitialDirectory = InitialDirectory; d.Title = Title;
-            d.DefaultExt = DefaultExt; d.AddExtension = AddExtension; d.CheckFileExists = CheckFileExists; d.CheckPathExists = CheckPathExists; d.RestoreDirectory = RestoreDirectory;
+            d.CheckFileExists = CheckFileExists; d.CheckPathExists = CheckPathExists; d.RestoreDirectory = RestoreDirectory;
             var r = owner == null ? d.ShowDialog() : d.ShowDialog(owner);
             if (r == DialogResult.OK) { FileName = d.FileName; FileNames = d.FileNames; FilterIndex = d.FilterIndex; }
             return r;
@@ -156,28 +140,18 @@ namespace DevExpress.XtraEditors
         public XtraOpenFileDialog() { }
         public XtraOpenFileDialog(IContainer container) : base(container) { }
         public bool Multiselect { get; set; }
-        public bool ReadOnlyChecked { get; set; }
-        public bool ShowReadOnly { get; set; }
+        public event CancelEventHandler FileOk;
+        /// <summary>The chosen files' names without their folders.</summary>
+        public string[] SafeFileNames => Array.ConvertAll(FileNames, System.IO.Path.GetFileName);
         public override DialogResult ShowDialog(IWin32Window owner)
         {
-            using (var d = new OpenFileDialog { Multiselect = Multiselect }) return Run(d, owner);
-        }
-        public System.IO.Stream OpenFile() { return System.IO.File.OpenRead(FileName); }
-    }
-
-    public partial class XtraSaveFileDialog : FileDialogBase
-    {
-        public XtraSaveFileDialog() { }
-        public XtraSaveFileDialog(IContainer container) : base(container) { }
-        public bool OverwritePrompt { get; set; } = true;
-        public bool CreatePrompt { get; set; }
-        public override DialogResult ShowDialog(IWin32Window owner)
-        {
-            using (var d = new SaveFileDialog { OverwritePrompt = OverwritePrompt, CreatePrompt = CreatePrompt }) return Run(d, owner);
+            using (var d = new OpenFileDialog { Multiselect = Multiselect })
+            {
+                d.FileOk += (s, e) => FileOk?.Invoke(this, e);
+                return Run(d, owner);
+            }
         }
     }
-
-    public enum FolderBrowserDialogStyle { Default, Compact, Wide }
 
     public partial class XtraFolderBrowserDialog : DevExpress.XtraEditors.Base.XtraCommonDialog
     {
@@ -187,7 +161,6 @@ namespace DevExpress.XtraEditors
         public string Description { get; set; } = "";
         public bool ShowNewFolderButton { get; set; } = true;
         public Environment.SpecialFolder RootFolder { get; set; } = Environment.SpecialFolder.Desktop;
-        public FolderBrowserDialogStyle DialogStyle { get; set; }
         public override DialogResult ShowDialog(IWin32Window owner)
         {
             using (var d = new FolderBrowserDialog { SelectedPath = SelectedPath, Description = Description, ShowNewFolderButton = ShowNewFolderButton, RootFolder = RootFolder })
@@ -209,10 +182,11 @@ namespace DevExpress.XtraEditors.Base
         protected XtraCommonDialog(IContainer container) { container?.Add(this); }
         public string Title { get; set; } = "";
         public object Tag { get; set; }
+        public bool AllowDragDrop { get; set; } = true;
+        public bool UseParentFormIcon { get; set; } = true;
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public DialogResult ShowDialog() { return ShowDialog(null); }
         public abstract DialogResult ShowDialog(IWin32Window owner);
-        public virtual void Reset() { }
     }
 }
 
@@ -224,7 +198,6 @@ namespace DevExpress.XtraEditors.Camera
         public TakePictureDialog() { }
         public Image Image { get; private set; }
         public string Caption { get; set; }
-        public bool ShowSettingsButton { get; set; }
         public DialogResult ShowDialog() { return ShowDialog(null); }
         public DialogResult ShowDialog(IWin32Window owner)
         {
@@ -247,7 +220,7 @@ namespace DevExpress.XtraWaitForm
             SetStyle(ControlStyles.Selectable, false);
             Controls.Add(bar);
             Size = new Size(246, 66);
-            Layout += (s, e) => bar.SetBounds(8, Height - 18, Width - 16, 10);
+            Layout += (s, e) => bar.SetBounds(8, Height - 8 - bar.Height, Width - 16, bar.Height);
         }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
@@ -257,6 +230,7 @@ namespace DevExpress.XtraWaitForm
         public bool ShowCaption { get; set; } = true;
         public bool ShowDescription { get; set; } = true;
         public int AnimationSpeed { get => bar.MarqueeAnimationSpeed; set => bar.MarqueeAnimationSpeed = value; }
+        public int BarAnimationElementThickness { get => bar.Height; set => bar.Height = Math.Max(1, value); }
         public ContentAlignment ContentAlignment { get; set; }
         protected override void OnPaint(PaintEventArgs e)
         {

@@ -14,7 +14,6 @@ using Padding = DevExpress.XtraLayout.Utils.Padding;
 namespace DevExpress.XtraLayout.Utils
 {
     public enum LayoutVisibility { Always, Never, OnlyInCustomization, OnlyInRuntime }
-    public enum LayoutType { Horizontal, Vertical }
 
     /// <summary>Spacing around an item: left, right, top, bottom.</summary>
     public partial struct Padding
@@ -38,14 +37,11 @@ namespace DevExpress.XtraLayout
     public enum CustomizationModes { Default, Quick }
     public enum SizeConstraintsType { Default, SupportHorzAlignment, Custom }
     public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AutoSizeInLayoutControl }
-    public enum TextAlignModeGroup { AlignLocal, AlignWithChildren, AutoSize, CustomSize, UseParentOptions }
     public enum TextAlignMode { AlignInLayoutControl, AlignInGroups, AlignInGroupsRecursive, AutoSize, CustomSize }
-    public enum MoveFocusDirection { AcrossThenDown, DownThenAcross }
 
     public partial class OptionsItemText
     {
         public int TextToControlDistance { get; set; } = 5;
-        public TextAlignModeGroup TextAlignMode { get; set; }
         public TextAlignMode AlignMode { get; set; }
     }
     public partial class OptionsTableLayoutItem
@@ -72,7 +68,6 @@ namespace DevExpress.XtraLayout
         public bool IconImmediateToolTip { get; set; }
         public DefaultBoolean IconAllowHtmlString { get; set; }
         public DefaultBoolean AllowHtmlString { get; set; }
-        public bool ImmediateToolTip { get; set; }
     }
     public partial class LayoutItemImageOptions : ImageOptionsBase
     {
@@ -105,7 +100,9 @@ namespace DevExpress.XtraLayout
         public bool TextVisible { get => textVisible; set { textVisible = value; Changed(); } }
         public LayoutVisibility Visibility { get => visibility; set { visibility = value; Changed(); } }
         public bool Enabled { get => enabled; set { enabled = value; Changed(); } }
-        public Point Location { get => location; set { location = value; Changed(); } }
+        public Point Location { get => location; set { location = value; LocationSet = true; Changed(); } }
+        /// <summary>False while no position was given: such items stack top to bottom in their group.</summary>
+        internal bool LocationSet { get; private set; }
         public Size Size { get => size; set { size = value; Changed(); } }
         public int Width { get => size.Width; set => Size = new Size(value, size.Height); }
         public int Height { get => size.Height; set => Size = new Size(size.Width, value); }
@@ -126,7 +123,6 @@ namespace DevExpress.XtraLayout
         public bool ShowInCustomizationForm { get; set; } = true;
         public double BestFitWeight { get; set; } = 100;
         public AppearanceObject AppearanceItemCaption { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceItemCaptionDisabled { get; } = new AppearanceObject();
         public LayoutItemImageOptions ImageOptions { get; } = new LayoutItemImageOptions();
         public OptionsTableLayoutItem OptionsTableLayoutItem { get; } = new OptionsTableLayoutItem();
         public OptionsPrintItem OptionsPrint { get; } = new OptionsPrintItem();
@@ -137,23 +133,21 @@ namespace DevExpress.XtraLayout
         {
             get
             {
-                if (owner != null) return owner;
-                for (var p = Parent; p != null; p = p.Parent) if (p.owner != null) return p.owner;
+                for (var p = this; p != null; p = p.Container) if (p.owner != null) return p.owner;
                 return null;
             }
             set => owner = value;
         }
         internal LayoutControl owner;
+        /// <summary>The tabbed group that holds this item as one of its pages.</summary>
+        internal TabbedGroup TabOwner { get; set; }
+        internal BaseLayoutItem Container => (BaseLayoutItem)Parent ?? TabOwner;
         /// <summary>Shown at run time: Visibility Always or OnlyInRuntime.</summary>
         public bool IsHidden => visibility == LayoutVisibility.Never || visibility == LayoutVisibility.OnlyInCustomization;
-        public bool Visible => !IsHidden && (Parent == null || Parent.Visible);
-        public virtual bool IsGroup => false;
+        public bool Visible => !IsHidden && (Container == null || Container.Visible);
 
         public void BeginInit() { }
         public void EndInit() { Changed(); }
-        public void HideToCustomization() { Visibility = LayoutVisibility.Never; }
-        public void RestoreFromCustomization() { Visibility = LayoutVisibility.Always; }
-        public void Move(BaseLayoutItem baseItem, InsertType type) { }
         protected void Changed() { Owner?.LayoutChanged(); }
     }
 
@@ -171,6 +165,9 @@ namespace DevExpress.XtraLayout
         public Size ControlMinSize { get; set; }
         public bool FillControlToClientArea { get; set; } = true;
         public bool TrimClientAreaToControl { get; set; } = true;
+        private bool contentVisible = true;
+        /// <summary>False hides the item's control while the item keeps its place and caption.</summary>
+        public bool ContentVisible { get => contentVisible; set { contentVisible = value; Changed(); } }
         public string ControlName => control?.Name;
     }
 
@@ -186,8 +183,6 @@ namespace DevExpress.XtraLayout
     {
         public SimpleSeparator() { TextVisible = false; }
     }
-
-    public partial class SplitterItem : BaseLayoutItem { public bool IsVertical { get; set; } }
 
     /// <summary>The items of a group.</summary>
     public partial class LayoutGroupItemCollection : CollectionBase
@@ -214,7 +209,6 @@ namespace DevExpress.XtraLayout
         public LayoutAppearanceTabPage AppearanceTabPage { get; } = new LayoutAppearanceTabPage();
         public BaseButtonCollection CustomHeaderButtons { get; } = new BaseButtonCollection();
         public GroupStyle GroupStyle { get; set; }
-        public override bool IsGroup => true;
         internal void NotifyChanged() { Changed(); }
     }
 
@@ -222,7 +216,7 @@ namespace DevExpress.XtraLayout
     public partial class LayoutGroup : LayoutItemContainer
     {
         private bool groupBordersVisible = true;
-        public LayoutGroup() { Items = new LayoutGroupItemCollection(this); Padding = new Padding(10); }
+        public LayoutGroup() { Items = new LayoutGroupItemCollection(this); Padding = new Padding(10); Size = Size.Empty; }
         public LayoutGroupItemCollection Items { get; }
         public bool GroupBordersVisible { get => groupBordersVisible; set { groupBordersVisible = value; Changed(); } }
         public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
@@ -230,8 +224,6 @@ namespace DevExpress.XtraLayout
         public bool Expanded { get; set; } = true;
         public bool AllowDrawBackground { get; set; } = true;
         public bool MoveFocusRightToLeft { get; set; }
-        public MoveFocusDirection MoveFocusDirection { get; set; }
-        public LayoutType DefaultLayoutType { get; set; }
         public OptionsItemText OptionsItemText { get; } = new OptionsItemText();
         public GroupCaptionImageOptions CaptionImageOptions { get; } = new GroupCaptionImageOptions();
         public LayoutItemImageOptions BackgroundImageOptions { get; } = new LayoutItemImageOptions();
@@ -280,17 +272,15 @@ namespace DevExpress.XtraLayout
         public void Remove(LayoutGroup page) { List.Remove(page); }
         public void Insert(int index, LayoutGroup page) { List.Insert(index, page); }
         protected override void OnValidate(object value) { if (!(value is LayoutGroup)) throw new ArgumentException("A tab page is a LayoutControlGroup."); }
-        protected override void OnInsertComplete(int index, object value) { ((BaseLayoutItem)value).Parent = owner.AsParent; if (owner.SelectedTabPage == null) owner.SelectedTabPage = (LayoutGroup)value; owner.NotifyChanged(); }
-        protected override void OnRemoveComplete(int index, object value) { ((BaseLayoutItem)value).Parent = null; owner.NotifyChanged(); }
+        protected override void OnInsertComplete(int index, object value) { ((BaseLayoutItem)value).TabOwner = owner; if (owner.SelectedTabPage == null) owner.SelectedTabPage = (LayoutGroup)value; owner.NotifyChanged(); }
+        protected override void OnRemoveComplete(int index, object value) { ((BaseLayoutItem)value).TabOwner = null; owner.NotifyChanged(); }
     }
 
     /// <summary>Pages of items, one shown at a time under a row of tab headers.</summary>
     public partial class TabbedGroup : LayoutItemContainer
     {
         private LayoutGroup selected;
-        private readonly LayoutGroup holder = new LayoutGroup();
         public TabbedGroup() { TabPages = new TabbedGroupPageCollection(this); Padding = new Padding(10); }
-        internal LayoutGroup AsParent { get { holder.Name = Name; holder.Parent = Parent; holder.owner = owner; holder.GroupBordersVisible = false; return holder; } }
         public TabbedGroupPageCollection TabPages { get; }
         public DefaultBoolean ShowTabHeader { get; set; }
         public bool MultiLine { get; set; }
@@ -333,6 +323,7 @@ namespace DevExpress.XtraLayout
         public DefaultBoolean IsReadOnly { get; set; }
         public bool AllowHotTrack { get; set; }
         public bool UseParentAutoScaleFactor { get; set; }
+        public bool RightToLeftMirroringApplied { get; set; }
     }
     public partial class OptionsFocus
     {
@@ -340,7 +331,6 @@ namespace DevExpress.XtraLayout
         public bool AllowFocusTabbedGroups { get; set; } = true;
         public bool AllowFocusGroups { get; set; } = true;
         public bool AllowFocusControlOnLabelClick { get; set; }
-        public MoveFocusDirection MoveFocusDirection { get; set; }
         public bool ActivateSelectedControlOnGotFocus { get; set; } = true;
     }
     public partial class OptionsCustomizationForm
@@ -434,9 +424,16 @@ namespace DevExpress.XtraLayout
         }
 
         /// <summary>Places every control: hidden ones (Visibility Never, unselected tab) are hidden, the rest fill their item.</summary>
+        private bool placing;
         public void PerformItemsLayout()
         {
-            if (root == null || updateCount > 0) return;
+            if (root == null || updateCount > 0 || placing) return;
+            placing = true;
+            try { PlaceAll(); } finally { placing = false; }
+        }
+
+        private void PlaceAll()
+        {
             dirty = false;
             tabHeaders.Clear(); painters.Clear();
             var shown = new HashSet<Control>();
@@ -458,11 +455,11 @@ namespace DevExpress.XtraLayout
             return r;
         }
 
-        private void PlaceGroup(LayoutGroup g, Rectangle bounds, Size designBounds, HashSet<Control> shown)
+        private void PlaceGroup(LayoutGroup g, Rectangle bounds, Size designBounds, HashSet<Control> shown, bool isTabPage = false)
         {
             var content = bounds;
             var designContent = designBounds;
-            if (g.GroupBordersVisible)
+            if (g.GroupBordersVisible && !isTabPage)
             {
                 int cap = g.TextVisible ? CaptionHeight : 2;
                 var frame = bounds; string caption = g.Text; var app = g.AppearanceGroup;
@@ -470,22 +467,56 @@ namespace DevExpress.XtraLayout
                 content = new Rectangle(bounds.X + 2, bounds.Y + cap, bounds.Width - 4, bounds.Height - cap - 2);
                 designContent = new Size(designBounds.Width - 4, designBounds.Height - cap - 2);
             }
-            if (g.GroupBordersVisible || g.EnableIndentsWithoutBorders != DefaultBoolean.False || g.Parent == null)
+            if (!isTabPage && (g.GroupBordersVisible || g.EnableIndentsWithoutBorders != DefaultBoolean.False || g.Parent == null))
             {
                 content = g.Padding.Deflate(content);
                 designContent = new Size(designContent.Width - g.Padding.Width, designContent.Height - g.Padding.Height);
             }
-            foreach (BaseLayoutItem item in g.Items)
+            var items = new List<BaseLayoutItem>();
+            foreach (BaseLayoutItem item in g.Items) if (!item.IsHidden) items.Add(item);
+            if (items.Count > 0 && items.TrueForAll(i => !i.LocationSet)) { PlaceStacked(items, content, shown); return; }
+            foreach (var item in items)
             {
-                if (item.IsHidden) continue;
                 var r = Stretch(item.Bounds, designContent, content);
                 PlaceItem(item, r, shown);
             }
         }
 
-        private void PlaceItem(BaseLayoutItem item, Rectangle r, HashSet<Control> shown)
+        /// <summary>Items given no position: one below the other across the group's width, their captions in one column;
+        /// an item's height is its control's, groups, tabs and empty space share what is left.</summary>
+        private void PlaceStacked(List<BaseLayoutItem> items, Rectangle content, HashSet<Control> shown)
         {
-            if (item is LayoutGroup lg) { PlaceGroup(lg, r, lg.Size, shown); return; }
+            var heights = new int[items.Count];
+            int used = 0, fillers = 0, textWidth = 0;
+            for (int k = 0; k < items.Count; k++)
+            {
+                var item = items[k];
+                if (item is LayoutGroup || item is TabbedGroup || item is EmptySpaceItem) { heights[k] = -1; fillers++; continue; }
+                int h = item.Height;
+                if (item is LayoutControlItem li)
+                {
+                    if (li.Control != null) h = li.Control.Height + li.Padding.Height;
+                    if (li.TextVisible && (li.TextLocation == Locations.Default || li.TextLocation == Locations.Left))
+                        textWidth = Math.Max(textWidth, TextRenderer.MeasureText(li.Text ?? "", li.AppearanceItemCaption.Font ?? Font).Width);
+                    if (li.TextVisible && (li.TextLocation == Locations.Top || li.TextLocation == Locations.Bottom))
+                        h += TextRenderer.MeasureText(li.Text ?? "", li.AppearanceItemCaption.Font ?? Font).Height + li.TextToControlDistance;
+                }
+                heights[k] = h;
+                used += h;
+            }
+            int rest = Math.Max(0, content.Height - used);
+            int y = content.Y;
+            for (int k = 0; k < items.Count; k++)
+            {
+                int h = heights[k] >= 0 ? heights[k] : rest / fillers;
+                PlaceItem(items[k], new Rectangle(content.X, y, content.Width, h), shown, textWidth);
+                y += h;
+            }
+        }
+
+        private void PlaceItem(BaseLayoutItem item, Rectangle r, HashSet<Control> shown, int textColumn = 0)
+        {
+            if (item is LayoutGroup lg) { PlaceGroup(lg, r, lg.Size.IsEmpty ? r.Size : lg.Size, shown); return; }
             if (item is TabbedGroup tg) { PlaceTabs(tg, r, shown); return; }
             if (item is SimpleSeparator) { var rr = r; painters.Add(gr => { using (var p = new Pen(SystemColors.ControlDark)) if (rr.Width >= rr.Height) gr.DrawLine(p, rr.Left, rr.Top + rr.Height / 2, rr.Right, rr.Top + rr.Height / 2); else gr.DrawLine(p, rr.Left + rr.Width / 2, rr.Top, rr.Left + rr.Width / 2, rr.Bottom); }); return; }
             if (!(item is LayoutControlItem li)) return;
@@ -495,6 +526,7 @@ namespace DevExpress.XtraLayout
                 var font = li.AppearanceItemCaption.Font ?? Font;
                 var ts = li.TextSize.Width > 0 && li.TextAlignMode == TextAlignModeItem.CustomSize ? li.TextSize : TextRenderer.MeasureText(li.Text ?? "", font);
                 if (li.TextSize.Width > ts.Width) ts = new Size(li.TextSize.Width, Math.Max(ts.Height, li.TextSize.Height));
+                if (textColumn > ts.Width) ts.Width = textColumn;
                 Rectangle textRect;
                 int gap = li.TextToControlDistance;
                 switch (li.TextLocation)
@@ -522,6 +554,7 @@ namespace DevExpress.XtraLayout
                 target = new Rectangle(inner.X, inner.Y, inner.Width, Math.Min(inner.Height, Math.Max(c.Height, 20)));
             c.Bounds = target;
             c.Enabled = li.Enabled && c.Enabled;
+            if (!li.ContentVisible) return;
             c.Visible = true;
             shown.Add(c);
         }
@@ -558,9 +591,7 @@ namespace DevExpress.XtraLayout
             var page0 = tg.SelectedTabPage;
             if (page0 == null || page0.IsHidden) return;
             var content = tg.Padding.Deflate(new Rectangle(r.X, bodyTop, r.Width, r.Bottom - bodyTop));
-            bool borders = page0.GroupBordersVisible; page0.GroupBordersVisible = false;
-            try { PlaceGroup(page0, content, page0.Size.IsEmpty ? content.Size : page0.Size, shown); }
-            finally { page0.GroupBordersVisible = borders; }
+            PlaceGroup(page0, content, page0.Size.IsEmpty ? content.Size : page0.Size, shown, true);
         }
 
         private void DrawGroupFrame(Graphics g, Rectangle frame, string caption, int cap, AppearanceObject app, bool showCaption)
@@ -600,11 +631,6 @@ namespace DevExpress.XtraLayout
     public partial class LayoutAppearance
     {
         public AppearanceObject Control { get; } = new AppearanceObject();
-        public AppearanceObject ControlFocused { get; } = new AppearanceObject();
-        public AppearanceObject ControlDisabled { get; } = new AppearanceObject();
-        public AppearanceObject ControlReadOnly { get; } = new AppearanceObject();
-        public AppearanceObject DisabledLayoutItem { get; } = new AppearanceObject();
-        public AppearanceObject DisabledLayoutGroupCaption { get; } = new AppearanceObject();
     }
 }
 
@@ -615,7 +641,5 @@ namespace DevExpress.XtraDataLayout
     {
         public object DataSource { get; set; }
         public string DataMember { get; set; }
-        public bool AutoRetrieveFields { get; set; }
-        public void RetrieveFields() { }
     }
 }

@@ -23,8 +23,6 @@ namespace DevExpress.XtraEditors.Mask
         public bool SaveLiteral { get; set; } = true;
         public bool ShowPlaceHolders { get; set; } = true;
         public char PlaceHolder { get; set; } = '_';
-        public bool IgnoreMaskBlank { get; set; } = true;
-        public bool BeepOnError { get; set; }
         public AutoCompleteType AutoComplete { get; set; }
         public System.Globalization.CultureInfo Culture { get; set; }
         public void Assign(MaskProperties m) { editMask = m.editMask; maskType = m.maskType; UseMaskAsDisplayFormat = m.UseMaskAsDisplayFormat; SaveLiteral = m.SaveLiteral; ShowPlaceHolders = m.ShowPlaceHolders; PlaceHolder = m.PlaceHolder; AutoComplete = m.AutoComplete; }
@@ -37,7 +35,7 @@ namespace DevExpress.XtraEditors.Repository
     public enum TimeEditStyle { SpinButtons, TouchUI }
 
     /// <summary>The settings of an editor; shared by an editor and by grid columns that edit with it.</summary>
-    public partial class RepositoryItem : Component
+    public partial class RepositoryItem : Component, ISupportInitialize
     {
         private bool readOnly;
         private BorderStyles borderStyle;
@@ -48,28 +46,18 @@ namespace DevExpress.XtraEditors.Repository
         protected internal void OnPropertiesChanged() { PropertiesChanged?.Invoke(this, EventArgs.Empty); }
 
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
-        public event CustomDisplayTextEventHandler CustomDisplayText;
         public event EventHandler Click;
         public event KeyEventHandler KeyDown;
         public event KeyPressEventHandler KeyPress;
         public event EventHandler Enter;
         public event EventHandler Leave;
-        public event ConvertEditValueEventHandler ParseEditValue;
-        public event ConvertEditValueEventHandler FormatEditValue;
 
         internal void RaiseEditValueChanged(object sender, EventArgs e) { EditValueChanged?.Invoke(sender, e); }
-        internal void RaiseEditValueChanging(object sender, ChangingEventArgs e) { EditValueChanging?.Invoke(sender, e); }
         internal void RaiseClick(object sender, EventArgs e) { Click?.Invoke(sender, e); }
         internal void RaiseKeyDown(object sender, KeyEventArgs e) { KeyDown?.Invoke(sender, e); }
         internal void RaiseKeyPress(object sender, KeyPressEventArgs e) { KeyPress?.Invoke(sender, e); }
         internal void RaiseEnter(object sender, EventArgs e) { Enter?.Invoke(sender, e); }
         internal void RaiseLeave(object sender, EventArgs e) { Leave?.Invoke(sender, e); }
-        internal object RaiseParseEditValue(object sender, object value)
-        {
-            if (ParseEditValue == null) return value;
-            var e = new ConvertEditValueEventArgs(value); ParseEditValue(sender, e); return e.Value;
-        }
 
         public string Name { get; set; }
         public object Tag { get; set; }
@@ -103,7 +91,6 @@ namespace DevExpress.XtraEditors.Repository
         {
             if (editValue == null || editValue is DBNull) return NullText ?? "";
             string s = DisplayFormat.GetDisplayText(editValue);
-            if (CustomDisplayText != null) { var e = new CustomDisplayTextEventArgs(editValue, s); CustomDisplayText(this, e); s = e.DisplayText; }
             return s;
         }
         public string GetDisplayText(FormatInfo format, object editValue) { return format == null ? GetDisplayText(editValue) : format.GetDisplayText(editValue); }
@@ -125,10 +112,9 @@ namespace DevExpress.XtraEditors.Repository
             Appearance.Assign(item.Appearance); AppearanceFocused.Assign(item.AppearanceFocused);
             AppearanceDisabled.Assign(item.AppearanceDisabled); AppearanceReadOnly.Assign(item.AppearanceReadOnly);
             DisplayFormat.Assign(item.DisplayFormat); EditFormat.Assign(item.EditFormat);
-            EditValueChanged = item.EditValueChanged; EditValueChanging = item.EditValueChanging; CustomDisplayText = item.CustomDisplayText;
+            EditValueChanged = item.EditValueChanged;
             OnPropertiesChanged();
         }
-        public RepositoryItem Clone() { var r = (RepositoryItem)Activator.CreateInstance(GetType()); r.Assign(this); return r; }
     }
 
     public partial class RepositoryItemTextEdit : RepositoryItem
@@ -184,16 +170,14 @@ namespace DevExpress.XtraEditors.Repository
         public TextEditStyles TextEditStyle { get => textEditStyle; set { textEditStyle = value; OnPropertiesChanged(); } }
         public BorderStyles ButtonsStyle { get; set; }
         public event ButtonPressedEventHandler ButtonClick;
-        public event ButtonPressedEventHandler ButtonPressed;
         internal void RaiseButtonClick(object sender, ButtonPressedEventArgs e) { ButtonClick?.Invoke(sender, e); }
-        internal void RaiseButtonPressed(object sender, ButtonPressedEventArgs e) { ButtonPressed?.Invoke(sender, e); }
         public override void Assign(RepositoryItem item)
         {
             base.Assign(item);
             if (item is RepositoryItemButtonEdit b)
             {
                 Buttons.Clear(); foreach (EditorButton x in b.Buttons) Buttons.Add(x);
-                textEditStyle = b.textEditStyle; ButtonClick = b.ButtonClick; ButtonPressed = b.ButtonPressed;
+                textEditStyle = b.textEditStyle; ButtonClick = b.ButtonClick;
             }
         }
     }
@@ -205,17 +189,9 @@ namespace DevExpress.XtraEditors.Repository
         public Size PopupFormSize { get; set; }
         public Size PopupFormMinSize { get; set; }
         public ShowDropDown ShowDropDown { get; set; } = ShowDropDown.SingleClick;
-        public bool ShowPopupShadow { get; set; } = true;
         public bool ImmediatePopup { get; set; }
         public PopupWidthMode PopupWidthMode { get; set; }
-        public PopupBorderStyles PopupBorderStyle { get; set; }
         public AppearanceObject AppearanceDropDown { get; } = new AppearanceObject();
-        public event CloseUpEventHandler CloseUp;
-        public event EventHandler Popup;
-        public event EventHandler Closed;
-        public event CancelEventHandler QueryPopUp;
-        internal bool RaiseQueryPopUp(object sender) { var e = new CancelEventArgs(); QueryPopUp?.Invoke(sender, e); if (!e.Cancel) Popup?.Invoke(sender, EventArgs.Empty); return !e.Cancel; }
-        internal void RaiseCloseUp(object sender, CloseUpEventArgs e) { CloseUp?.Invoke(sender, e); Closed?.Invoke(sender, EventArgs.Empty); }
     }
 
     public partial class RepositoryItemComboBox : RepositoryItemPopupBase
@@ -227,9 +203,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool CaseSensitiveSearch { get; set; }
         public HighlightStyle HighlightedItemStyle { get; set; }
         public int DropDownRows { get; set; } = 7;
-        public int DropDownItemHeight { get; set; }
         public bool Sorted { get; set; }
-        public bool UseCtrlScroll { get; set; }
         public event EventHandler SelectedIndexChanged;
         public event EventHandler SelectedValueChanged;
         internal void RaiseSelectedIndexChanged(object sender, EventArgs e) { SelectedIndexChanged?.Invoke(sender, e); SelectedValueChanged?.Invoke(sender, e); }
@@ -237,19 +211,6 @@ namespace DevExpress.XtraEditors.Repository
         {
             base.Assign(item);
             if (item is RepositoryItemComboBox c) { Items.Clear(); foreach (var i in c.Items) Items.Add(i); }
-        }
-    }
-
-    public partial class RepositoryItemImageComboBox : RepositoryItemComboBox
-    {
-        public new ImageComboBoxItemCollection Items { get; } = new ImageComboBoxItemCollection();
-        public object SmallImages { get; set; }
-        public object LargeImages { get; set; }
-        public HorzAlignment GlyphAlignment { get; set; }
-        public override string GetDisplayText(object editValue)
-        {
-            var i = Items.GetItem(editValue);
-            return i != null ? i.ToString() : base.GetDisplayText(editValue);
         }
     }
 
@@ -262,7 +223,6 @@ namespace DevExpress.XtraEditors.Repository
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; OnPropertiesChanged(); } }
         public string KeyMember { get; set; }
         public bool CaseSensitiveSearch { get; set; }
-        public TextEditStyles TextEditStyleLookup { get; set; }
 
         /// <summary>The rows of the data source.</summary>
         public IList GetRows()
@@ -329,13 +289,11 @@ namespace DevExpress.XtraEditors.Repository
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
         public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
-        public bool ShowLines { get; set; } = true;
         public BestFitMode BestFitMode { get; set; }
         public SearchMode SearchMode { get; set; }
         public int AutoSearchColumnIndex { get; set; }
         public HeaderClickMode HeaderClickMode { get; set; }
         public int DropDownRows { get; set; } = 7;
-        public bool HighlightedItemStyle { get; set; }
         /// <summary>Adds a column for each field of the data source when none is set.</summary>
         public void PopulateColumns()
         {
@@ -352,11 +310,6 @@ namespace DevExpress.XtraEditors.Repository
         public DateTime MinValue { get; set; } = DateTime.MinValue;
         public DateTime MaxValue { get; set; } = DateTime.MinValue;
         public DateTime NullDate { get; set; } = DateTime.MinValue;
-        public DefaultBoolean CalendarTimeEditing { get; set; }
-        public DefaultBoolean VistaDisplayMode { get; set; }
-        public bool VistaEditTime { get; set; }
-        public bool ShowClear { get; set; } = true;
-        public bool ShowToday { get; set; } = true;
         public RepositoryItemTimeEdit CalendarTimeProperties { get; } = new RepositoryItemTimeEdit();
         /// <summary>The date format in force: the display format's, else the mask's, else the short date pattern.</summary>
         public string EffectiveFormat
@@ -379,7 +332,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         public RepositoryItemTimeEdit() { Buttons.Clear(); Buttons.Add(new EditorButton(ButtonPredefines.SpinUp)); Mask.EditMask = "T"; }
         public TimeEditStyle TimeEditStyle { get; set; }
-        public bool ShowMeridian { get; set; }
         public string EffectiveFormat => !string.IsNullOrEmpty(DisplayFormat.FormatString) ? DisplayFormat.FormatString.Replace("{0:", "").Replace("}", "") : (string.IsNullOrEmpty(Mask.EditMask) ? "T" : Mask.EditMask);
         public override string GetDisplayText(object editValue)
         {
@@ -392,8 +344,6 @@ namespace DevExpress.XtraEditors.Repository
     public partial class RepositoryItemTimeSpanEdit : RepositoryItemButtonEdit
     {
         public bool AllowEditDays { get; set; } = true;
-        public bool AllowEditHours { get; set; } = true;
-        public bool AllowEditMinutes { get; set; } = true;
         public bool AllowEditSeconds { get; set; } = true;
         public long MaxSeconds { get; set; }
         public TimeSpan MaxValue { get; set; }
@@ -415,28 +365,17 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
 
-    public partial class RepositoryItemCalcEdit : RepositoryItemPopupBase
-    {
-        public int Precision { get; set; } = 6;
-        public bool ShowCloseButton { get; set; }
-    }
-
     public partial class RepositoryItemMemoEdit : RepositoryItemTextEdit
     {
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
         public bool WordWrap { get; set; } = true;
         public bool AcceptsTab { get; set; }
         public bool AcceptsReturn { get; set; } = true;
-        public int LinesCount { get; set; }
     }
 
     public partial class CheckEditImageOptions : ImageOptionsBase
     {
         public Image ImageChecked { get; set; }
-        public Image ImageUnchecked { get; set; }
-        public Image ImageGrayed { get; set; }
-        public DevExpress.Utils.Svg.SvgImage SvgImageChecked { get; set; }
-        public DevExpress.Utils.Svg.SvgImage SvgImageUnchecked { get; set; }
     }
 
     public partial class RepositoryItemCheckEdit : RepositoryItem
@@ -450,15 +389,13 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueGrayed { get; set; }
         public bool AllowGrayed { get; set; }
         public HorzAlignment GlyphAlignment { get; set; }
-        public HorzAlignment GlyphVAlignment { get; set; }
-        public int RadioGroupIndex { get; set; } = -1;
         public string DisplayValueChecked { get; set; }
         public string DisplayValueUnchecked { get; set; }
-        public string DisplayValueGrayed { get; set; }
         public bool FullFocusRect { get; set; }
         public CheckEditImageOptions ImageOptions { get; } = new CheckEditImageOptions();
         public event EventHandler CheckedChanged;
-        internal void RaiseCheckedChanged(object sender, EventArgs e) { CheckedChanged?.Invoke(sender, e); }
+        public event EventHandler CheckStateChanged;
+        internal void RaiseCheckedChanged(object sender, EventArgs e) { CheckedChanged?.Invoke(sender, e); CheckStateChanged?.Invoke(sender, e); }
 
         /// <summary>The check state that an edit value stands for.</summary>
         public CheckState CheckStateFromValue(object value)
@@ -507,7 +444,6 @@ namespace DevExpress.XtraEditors.Repository
         public RadioGroupItemsLayout ItemsLayout { get; set; }
         public int Columns { get; set; }
         public HorzAlignment GlyphAlignment { get; set; }
-        public bool EnableFocusRect { get; set; }
         public event EventHandler SelectedIndexChanged;
         internal void RaiseSelectedIndexChanged(object sender, EventArgs e) { SelectedIndexChanged?.Invoke(sender, e); }
         public override string GetDisplayText(object editValue)
@@ -532,21 +468,12 @@ namespace DevExpress.XtraEditors.Repository
         public bool AllowZoomOnMouseWheel { get; set; }
         public DefaultBoolean AllowScrollOnMouseWheel { get; set; }
         public ContentAlignment PictureAlignment { get; set; } = ContentAlignment.MiddleCenter;
-        public int ZoomPercent { get; set; } = 100;
-        public PictureStoreMode PictureStoreMode { get; set; }
-        public bool ShowScrollBars { get; set; }
-        public bool ReadOnlyPicture { get; set; }
-        public int PictureInterpolationMode { get; set; }
     }
-    public enum PictureStoreMode { Default, Image, ByteArray }
 
     public partial class RepositoryItemBaseProgressBar : RepositoryItem
     {
         public bool ShowTitle { get; set; }
-        public Color StartColor { get; set; }
-        public Color EndColor { get; set; }
         public System.Windows.Forms.Orientation Orientation { get; set; }
-        public bool FlowAnimationEnabled { get; set; }
     }
 
     public partial class RepositoryItemProgressBar : RepositoryItemBaseProgressBar
@@ -566,18 +493,12 @@ namespace DevExpress.XtraEditors.Repository
 
     public partial class RepositoryItemMarqueeProgressBar : RepositoryItemBaseProgressBar
     {
-        public int MarqueeAnimationSpeed { get; set; } = 100;
-        public bool Stopped { get; set; }
     }
 
     public partial class RepositoryItemHypertextLabel : RepositoryItem { }
 
     public partial class RepositoryItemColorEdit : RepositoryItemPopupBase
     {
-        public bool ShowWebColors { get; set; } = true;
-        public bool ShowSystemColors { get; set; } = true;
-        public bool ShowCustomColors { get; set; } = true;
-        public bool StoreColorAsInteger { get; set; }
         public override string GetDisplayText(object editValue)
         {
             if (editValue is Color c) return c.IsNamedColor ? c.Name : $"{c.R}, {c.G}, {c.B}";
@@ -593,10 +514,29 @@ namespace DevExpress.XtraEditors.Repository
         public bool SelectAllItemVisible { get; set; } = true;
         public string SelectAllItemCaption { get; set; } = "(Select All)";
         public bool AllowMultiSelect { get; set; }
-        public object DataSource { get; set; }
-        public string DisplayMember { get; set; }
-        public string ValueMember { get; set; }
         public int DropDownRows { get; set; } = 7;
+        private object dataSource;
+        private string displayMember = "", valueMember = "";
+        public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; FillFromDataSource(); } }
+        public string ValueMember { get => valueMember; set { valueMember = value ?? ""; FillFromDataSource(); } }
+        /// <summary>Setting a data source makes one unchecked item per row: ValueMember is its value, DisplayMember its text.</summary>
+        public object DataSource { get => dataSource; set { dataSource = value; FillFromDataSource(); } }
+
+        private void FillFromDataSource()
+        {
+            if (dataSource == null) return;
+            var rows = ListBindingHelper.GetList(dataSource, null) as IList;
+            Items.BeginUpdate();
+            Items.Clear();
+            if (rows != null)
+                foreach (var r in rows)
+                {
+                    var v = RepositoryItemLookUpEditBase.GetFieldValue(r, valueMember);
+                    var t = RepositoryItemLookUpEditBase.GetFieldValue(r, string.IsNullOrEmpty(displayMember) ? valueMember : displayMember);
+                    Items.Add(new CheckedListBoxItem(v, Convert.ToString(t)));
+                }
+            Items.EndUpdate();
+        }
 
         /// <summary>The checked items' values joined by the separator.</summary>
         public string GetCheckedValuesText()
@@ -628,10 +568,4 @@ namespace DevExpress.XtraEditors.Repository
         public void Remove(RepositoryItem item) { List.Remove(item); }
     }
 
-    public partial class PersistentRepository : Component
-    {
-        public PersistentRepository() { }
-        public PersistentRepository(IContainer container) { container?.Add(this); }
-        public RepositoryItemCollection Items { get; } = new RepositoryItemCollection();
-    }
 }

@@ -20,7 +20,6 @@ namespace DevExpress.XtraEditors
     public enum TileItemImageScaleMode { Default, NoScale, Stretch, StretchHorizontal, StretchVertical, ZoomInside, ZoomOutside, Squeeze, Clip, FitSize }
     public enum TileItemSize { Default, Small, Medium, Wide, Large }
     public enum TileControlPaintStyles { Default, Light }
-    public enum TileItemContentShowMode { Default, Always, Hover }
 
     /// <summary>Appearances of a tile (or element) in each of its states.</summary>
     public partial class TileItemAppearances
@@ -87,13 +86,6 @@ namespace DevExpress.XtraEditors
     }
     public delegate void TileItemClickEventHandler(object sender, TileItemEventArgs e);
 
-    public partial class TileItemDragEventArgs : EventArgs
-    {
-        public TileItem Item { get; set; }
-        public TileGroup TargetGroup { get; set; }
-        public bool Cancel { get; set; }
-    }
-    public delegate void TileItemDragEventHandler(object sender, TileItemDragEventArgs e);
 
     /// <summary>A tile: elements of text and image; clicking it raises ItemClick on it and on its control.</summary>
     public partial class TileItem : Component
@@ -112,18 +104,15 @@ namespace DevExpress.XtraEditors
         public TileItemImageOptions ImageOptions { get; } = new TileItemImageOptions();
         public Image BackgroundImage { get; set; }
         public TileItemImageScaleMode BackgroundImageScaleMode { get; set; }
-        public bool AllowAnimation { get; set; }
         public DefaultBoolean AllowHtmlText { get; set; }
         public Padding Padding { get; set; }
         public int RowCount { get; set; } = 1;
         public int ColumnCount { get; set; } = 1;
-        public TileItemContentShowMode ContentShowMode { get; set; }
         public bool ShowItemShadow { get; set; }
         public TileGroup Group { get; internal set; }
         public TileControl Control => Group?.Control;
         public event TileItemClickEventHandler ItemClick;
         public event TileItemClickEventHandler ItemPress;
-        public event TileItemClickEventHandler RightItemClick;
         public event EventHandler CheckedChanged;
 
         /// <summary>The first element's text.</summary>
@@ -133,6 +122,8 @@ namespace DevExpress.XtraEditors
             set { if (Elements.Count == 0) Elements.Add(new TileItemElement()); Elements[0].Text = value; Control?.Invalidate(); }
         }
         public Image Image { get => ImageOptions.Image; set { ImageOptions.Image = value; Control?.Invalidate(); } }
+        public TileItemContentAlignment ImageAlignment { get => ImageOptions.ImageAlignment; set { ImageOptions.ImageAlignment = value; Control?.Invalidate(); } }
+        public TileItemImageScaleMode ImageScaleMode { get => ImageOptions.ImageScaleMode; set { ImageOptions.ImageScaleMode = value; Control?.Invalidate(); } }
         public bool Checked
         {
             get => isChecked;
@@ -140,19 +131,13 @@ namespace DevExpress.XtraEditors
         }
         public bool Visible { get => visible; set { visible = value; Control?.LayoutChanged(); } }
         public bool Enabled { get => enabled; set { enabled = value; Control?.Invalidate(); } }
-        public bool IsLarge => ItemSize == TileItemSize.Large;
 
-        /// <summary>Raises ItemClick (this item's, then its control's) as a click does.</summary>
-        public void PerformItemClick() { OnItemClick(new TileItemEventArgs(this)); }
         protected internal virtual void OnItemClick(TileItemEventArgs e)
         {
             ItemClick?.Invoke(this, e);
             Control?.RaiseItemClick(e);
         }
         protected internal virtual void OnItemPress(TileItemEventArgs e) { ItemPress?.Invoke(this, e); Control?.RaiseItemPress(e); }
-        protected internal virtual void OnRightItemClick(TileItemEventArgs e) { RightItemClick?.Invoke(this, e); Control?.RaiseRightItemClick(e); }
-        public void StartAnimation() { }
-        public void StopAnimation() { }
     }
 
     public partial class TileItemCollection : CollectionBase
@@ -207,7 +192,6 @@ namespace DevExpress.XtraEditors
     public partial class TileControlAdaptiveLayoutOptions
     {
         public Size ItemMinSize { get; set; } = new Size(100, 100);
-        public bool ScrollVertical { get; set; }
     }
 
     /// <summary>The placed bounds of one tile.</summary>
@@ -237,7 +221,6 @@ namespace DevExpress.XtraEditors
         public int Offset => owner.Position;
         /// <summary>The largest scroll offset: the content's extent beyond the visible area.</summary>
         internal int MaxOffset { get; set; }
-        public bool IsHorizontal => owner.Orientation == Orientation.Horizontal;
         public void SetPosition(int position) { owner.Position = position; }
         public TileItemViewInfo FindItem(TileItem item)
         {
@@ -266,7 +249,7 @@ namespace DevExpress.XtraEditors
     /// <summary>Tiles in groups, laid out in a flow along the orientation and scrolled by Position.</summary>
     public partial class TileControl : Control, ITileControl, ISupportInitialize
     {
-        private readonly TileControlViewInfo viewInfo;
+        private TileControlViewInfo viewInfo;
         private int position;
         private TileItem hot, pressed;
         private bool layoutDirty = true;
@@ -276,12 +259,15 @@ namespace DevExpress.XtraEditors
         {
             SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer | ControlStyles.AllPaintingInWmPaint | ControlStyles.UserPaint | ControlStyles.Selectable, true);
             Groups = new TileGroupCollection(this);
-            viewInfo = new TileControlViewInfo(this);
             BackColor = Color.White;
         }
 
+        /// <summary>Makes the object that holds the placed groups and tiles; a tile bar makes its own kind.</summary>
+        protected virtual TileControlViewInfo CreateViewInfo() { return new TileControlViewInfo(this); }
+
         public TileGroupCollection Groups { get; }
-        public TileControlViewInfo ViewInfo { get { EnsureLayout(); return viewInfo; } }
+        public TileControlViewInfo ViewInfo { get { EnsureLayout(); return Info; } }
+        private TileControlViewInfo Info => viewInfo ?? (viewInfo = CreateViewInfo());
         TileControlViewInfo ITileControl.ViewInfo => ViewInfo;
         public TileItemAppearances AppearanceItem { get; } = new TileItemAppearances();
         public AppearanceObject AppearanceText { get; } = new AppearanceObject();
@@ -289,16 +275,12 @@ namespace DevExpress.XtraEditors
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public TileControlAdaptiveLayoutOptions OptionsAdaptiveLayout { get; } = new TileControlAdaptiveLayoutOptions();
         public bool AllowDrag { get; set; }
-        public bool AllowDragTilesBetweenGroups { get; set; }
         public bool AllowItemHover { get; set; } = true;
         public bool AllowSelectedItem { get; set; }
-        public bool AllowDisabledStateIndication { get; set; } = true;
         public TileItemCheckMode ItemCheckMode { get; set; }
         public TileItemContentAlignment ItemImageAlignment { get; set; }
-        public TileItemImageScaleMode ItemImageScaleMode { get; set; }
         public TileControlLayoutMode LayoutMode { get; set; }
         public TileControlScrollMode ScrollMode { get; set; }
-        public TileControlPaintStyles PaintStyle { get; set; }
         public Orientation Orientation { get => orientation; set { orientation = value; LayoutChanged(); } }
         private Orientation orientation = Orientation.Horizontal;
         public int ItemSize { get => itemSize; set { itemSize = value; LayoutChanged(); } }
@@ -316,33 +298,25 @@ namespace DevExpress.XtraEditors
         public TileItem SelectedItem { get; set; }
         public HorzAlignment HorizontalContentAlignment { get; set; }
         public VertAlignment VerticalContentAlignment { get; set; }
-        public TileItemContentShowMode ItemContentAnimation { get; set; }
         public Size DragSize { get; set; }
         [Browsable(true)] public override string Text { get => base.Text; set => base.Text = value; }
 
         public event TileItemClickEventHandler ItemClick;
         public event TileItemClickEventHandler ItemPress;
-        public event TileItemClickEventHandler RightItemClick;
-        public event TileItemClickEventHandler ItemCheckedChanged;
-        public event TileItemDragEventHandler StartItemDragging;
-        public event TileItemDragEventHandler EndItemDragging;
-        public event EventHandler SelectedItemChanged;
 
         internal void RaiseItemClick(TileItemEventArgs e) { ItemClick?.Invoke(this, e); }
         internal void RaiseItemPress(TileItemEventArgs e) { ItemPress?.Invoke(this, e); }
-        internal void RaiseRightItemClick(TileItemEventArgs e) { RightItemClick?.Invoke(this, e); }
         internal void OnItemCheckedChanged(TileItem item)
         {
             if (item.Checked && ItemCheckMode == TileItemCheckMode.Single)
                 foreach (TileGroup g in Groups) foreach (TileItem i in g.Items) if (i != item && i.Checked) i.Checked = false;
-            ItemCheckedChanged?.Invoke(this, new TileItemEventArgs(item));
         }
 
         /// <summary>The scroll offset along the orientation, kept within 0..MaxOffset.</summary>
         public int Position
         {
             get => position;
-            set { EnsureLayout(); int p = Math.Max(0, Math.Min(viewInfo.MaxOffset, value)); if (p == position) return; position = p; Invalidate(); }
+            set { EnsureLayout(); int p = Math.Max(0, Math.Min(Info.MaxOffset, value)); if (p == position) return; position = p; Invalidate(); }
         }
 
         public void BeginInit() { initCount++; }
@@ -371,7 +345,7 @@ namespace DevExpress.XtraEditors
         {
             if (!layoutDirty) return;
             layoutDirty = false;
-            viewInfo.Groups.Clear();
+            Info.Groups.Clear();
             var pad = Padding;
             bool vertical = orientation == Orientation.Vertical || LayoutMode == TileControlLayoutMode.List;
             int x = pad.Left, y = pad.Top, extent = 0;
@@ -411,10 +385,10 @@ namespace DevExpress.XtraEditors
                     gi.Bounds = new Rectangle(x, y, right - x, Height - pad.Vertical);
                     x = right + indentGroups; extent = right + pad.Right;
                 }
-                viewInfo.Groups.Add(gi);
+                Info.Groups.Add(gi);
             }
-            viewInfo.MaxOffset = Math.Max(0, extent - (vertical ? Height : Width));
-            if (position > viewInfo.MaxOffset) position = viewInfo.MaxOffset;
+            Info.MaxOffset = Math.Max(0, extent - (vertical ? Height : Width));
+            if (position > Info.MaxOffset) position = Info.MaxOffset;
         }
 
         private Rectangle Shifted(Rectangle r)
@@ -428,7 +402,7 @@ namespace DevExpress.XtraEditors
         {
             EnsureLayout();
             var hi = new TileControlHitInfo { HitPoint = pt, HitTest = TileControlHitTest.Control };
-            foreach (var g in viewInfo.Groups)
+            foreach (var g in Info.Groups)
             {
                 foreach (var i in g.Items)
                     if (Shifted(i.Bounds).Contains(pt)) { hi.HitTest = TileControlHitTest.Item; hi.ItemInfo = i; hi.GroupInfo = g; return hi; }
@@ -456,11 +430,10 @@ namespace DevExpress.XtraEditors
             var item = hi.InItem ? hi.Item : null;
             var was = pressed; pressed = null; Invalidate();
             if (item == null || item != was || !item.Enabled) return;
-            if (e.Button == MouseButtons.Right) { item.OnRightItemClick(new TileItemEventArgs(item)); return; }
             if (e.Button != MouseButtons.Left) return;
             if (ItemCheckMode == TileItemCheckMode.Single) item.Checked = true;
             else if (ItemCheckMode == TileItemCheckMode.Multiple) item.Checked = !item.Checked;
-            if (AllowSelectedItem && SelectedItem != item) { SelectedItem = item; SelectedItemChanged?.Invoke(this, EventArgs.Empty); }
+            if (AllowSelectedItem && SelectedItem != item) SelectedItem = item;
             item.OnItemClick(new TileItemEventArgs(item));
         }
 
@@ -491,7 +464,7 @@ namespace DevExpress.XtraEditors
             base.OnPaint(e);
             EnsureLayout();
             var g = e.Graphics;
-            foreach (var gi in viewInfo.Groups)
+            foreach (var gi in Info.Groups)
             {
                 if (ShowGroupText && !string.IsNullOrEmpty(gi.Group.Text))
                 {

@@ -47,7 +47,6 @@ namespace DevExpress.Utils
         public VertAlignment VAlignment { get; set; }
         public WordWrap WordWrap { get; set; }
         public Trimming Trimming { get; set; }
-        public HKeyPrefix HotkeyPrefix { get; set; }
 
         /// <summary>The text format flags these options stand for.</summary>
         public TextFormatFlags ToFormatFlags()
@@ -72,8 +71,6 @@ namespace DevExpress.Utils
         }
     }
 
-    public enum HKeyPrefix { None, Show, Hide }
-
     /// <summary>Colours, font and text options of a control or of a part of it.</summary>
     public partial class AppearanceObject
     {
@@ -92,8 +89,6 @@ namespace DevExpress.Utils
         public Color BorderColor { get => borderColor; set { borderColor = value; Options.UseBorderColor = true; OnChanged(); } }
         public Font Font { get => font; set { font = value; Options.UseFont = value != null; OnChanged(); } }
         public Image Image { get => image; set { image = value; Options.UseImage = value != null; OnChanged(); } }
-        public LinearGradientMode GradientMode { get; set; }
-        public int FontSizeDelta { get; set; }
         public FontStyle FontStyleDelta { get; set; }
         public AppearanceOptions Options { get; private set; }
         public TextOptions TextOptions { get; private set; }
@@ -102,7 +97,7 @@ namespace DevExpress.Utils
         {
             if (source == null) return;
             backColor = source.backColor; backColor2 = source.backColor2; foreColor = source.foreColor;
-            borderColor = source.borderColor; font = source.font; image = source.image; GradientMode = source.GradientMode;
+            borderColor = source.borderColor; font = source.font; image = source.image;
             Options.UseBackColor = source.Options.UseBackColor; Options.UseForeColor = source.Options.UseForeColor;
             Options.UseFont = source.Options.UseFont; Options.UseBorderColor = source.Options.UseBorderColor;
             Options.UseImage = source.Options.UseImage; Options.UseTextOptions = source.Options.UseTextOptions;
@@ -156,8 +151,6 @@ namespace DevExpress.Utils
         public void FillRectangle(Color color, Rectangle r) { using (var b = new SolidBrush(color)) Graphics.FillRectangle(b, r); }
         public void DrawRectangle(Pen pen, Rectangle r) { Graphics.DrawRectangle(pen, r); }
         public void DrawString(string s, Font font, Brush brush, Rectangle r, StringFormat sf) { Graphics.DrawString(s, font, brush, r, sf); }
-        public Brush GetSolidBrush(Color color) { return new SolidBrush(color); }
-        public Pen GetPen(Color color) { return new Pen(color); }
         public void Dispose() { }
     }
 
@@ -191,7 +184,6 @@ namespace DevExpress.Utils
         public KeyShortcut(Keys key) { Key = key; }
         public Keys Key { get; set; }
         public static readonly KeyShortcut Empty = new KeyShortcut(Keys.None);
-        public bool IsExist => Key != Keys.None;
         public override string ToString() { return Key == Keys.None ? "" : new KeysConverter().ConvertToString(Key); }
     }
 
@@ -220,8 +212,6 @@ namespace DevExpress.Utils
     public partial class ToolTipItemCollection : List<ToolTipItem>
     {
         public ToolTipItem Add(string text) { var i = new ToolTipItem { Text = text }; Add(i); return i; }
-        public ToolTipTitleItem AddTitle(string text) { var i = new ToolTipTitleItem { Text = text }; Add(i); return i; }
-        public void AddSeparator() { Add(new ToolTipSeparatorItem()); }
     }
 
     /// <summary>A tooltip of several items (title, text, separator).</summary>
@@ -230,7 +220,6 @@ namespace DevExpress.Utils
         public ToolTipItemCollection Items { get; } = new ToolTipItemCollection();
         public DefaultBoolean AllowHtmlText { get; set; }
         public int MaxWidth { get; set; }
-        public bool FixedTooltipWidth { get; set; }
         public void Setup(SuperToolTipSetupArgs info)
         {
             Items.Clear();
@@ -268,7 +257,6 @@ namespace DevExpress.Utils
         public string Title { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public ToolTipType ToolTipType { get; set; }
-        public ToolTipIconType IconType { get; set; }
     }
 
     public partial class ToolTipControllerGetActiveObjectInfoEventArgs : EventArgs
@@ -288,25 +276,13 @@ namespace DevExpress.Utils
         private readonly ToolTip tip = new ToolTip();
         public ToolTipController() { }
         public ToolTipController(IContainer container) { container?.Add(this); }
-        public static ToolTipController DefaultController { get; } = new ToolTipController();
         public event ToolTipControllerGetActiveObjectInfoEventHandler GetActiveObjectInfo;
         public bool AllowHtmlText { get; set; }
         public ToolTipType ToolTipType { get; set; }
-        public int InitialDelay { get => tip.InitialDelay; set => tip.InitialDelay = value; }
-        public int AutoPopDelay { get => tip.AutoPopDelay; set => tip.AutoPopDelay = value; }
-        public int ReshowDelay { get => tip.ReshowDelay; set => tip.ReshowDelay = value; }
         public bool Rounded { get; set; }
-        public bool ShowBeak { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceTitle { get; } = new AppearanceObject();
 
         public void SetToolTip(Control control, string text) { tip.SetToolTip(control, text); }
-        public void SetTitle(Control control, string title) { tip.ToolTipTitle = title; }
-        public void SetSuperTip(Control control, SuperToolTip superTip) { tip.SetToolTip(control, superTip?.ToString()); }
-        public void ShowHint(string text, Point location) { HideHint(); tip.Show(text, Form.ActiveForm ?? new Form(), Form.ActiveForm == null ? location : Form.ActiveForm.PointToClient(location)); }
-        public void ShowHint(string text) { ShowHint(text, Cursor.Position); }
-        public void ShowHint(ToolTipControlInfo info) { if (info != null) ShowHint(info.SuperTip?.ToString() ?? info.Text); }
-        public void HideHint() { if (Form.ActiveForm != null) tip.Hide(Form.ActiveForm); }
 
         /// <summary>Asks the handlers which object sits under the mouse in the control and shows its tooltip.</summary>
         public void RaiseGetActiveObjectInfo(Control control, Point mouse)
@@ -328,9 +304,7 @@ namespace DevExpress.Utils
         public object Images { get; set; }
         public int ImageIndex { get; set; } = -1;
         public Svg.SvgImage SvgImage { get; set; }
-        public Size SvgImageSize { get; set; }
         public Image LargeImage { get; set; }
-        public int LargeImageIndex { get; set; } = -1;
         public DxImageUri ImageUri { get; } = new DxImageUri();
         public bool AllowGlyphSkinning { get; set; }
     }
@@ -340,39 +314,6 @@ namespace DevExpress.Utils
         public string Uri { get; set; } = "";
         public override string ToString() { return Uri; }
     }
-
-    /// <summary>A list of images picked by index.</summary>
-    public partial class ImageCollection : Component, ISupportInitialize
-    {
-        public ImageCollection() { }
-        public ImageCollection(IContainer container) { container?.Add(this); }
-        public Images Images { get; } = new Images();
-        public Size ImageSize { get; set; } = new Size(16, 16);
-        public object ImageStream { get; set; }
-        public void AddImage(Image image) { Images.Add(image); }
-        public void AddImage(Image image, string name) { Images.Add(image, name); }
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-
-    public partial class Images : List<Image>
-    {
-        private readonly List<string> names = new List<string>();
-        public new void Add(Image image) { base.Add(image); names.Add(""); }
-        public void Add(Image image, string name) { base.Add(image); names.Add(name ?? ""); }
-        public void SetKeyName(int index, string name) { while (names.Count <= index) names.Add(""); names[index] = name; }
-        public Image this[string name] { get { int i = names.IndexOf(name); return i >= 0 && i < Count ? this[i] : null; } }
-    }
-
-    public partial class ResourceImageHelper
-    {
-        public static Image CreateImageFromResources(string name, System.Reflection.Assembly asm)
-        {
-            using (var s = asm.GetManifestResourceStream(name)) return s == null ? null : Image.FromStream(s);
-        }
-    }
-
-    public static partial class DXMouseEventArgsHelper { }
 
     /// <summary>Mouse arguments that a handler may mark as handled.</summary>
     public partial class DXMouseEventArgs : MouseEventArgs
@@ -402,9 +343,8 @@ namespace DevExpress.Utils
         public string ToolTip { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public AnchorAlignment AnchorAlignment { get; set; }
-        public ContextItem AnchorElement { get; set; }
         public Point AnchorOffset { get; set; }
-        public string AnchorElementId { get; set; }
+        public Guid AnchorElementId { get; set; }
         public Guid Id { get; set; } = Guid.NewGuid();
         public AnchorAlignment Alignment { get; set; }
         public ContextItemPanel Panel { get; set; }
@@ -416,19 +356,22 @@ namespace DevExpress.Utils
         public ContextItemPosition Position { get; set; }
     }
 
-    public partial class ContextButtonImageOptions : ImageOptionsBase { }
+    public partial class ContextButtonImageOptions : ImageOptionsBase
+    {
+        public Image HoverImage { get; set; }
+    }
 
     public partial class ContextButton : ContextItem
     {
         public string Caption { get; set; }
         public int Width { get; set; }
         public int Height { get; set; }
+        public int MaxWidth { get; set; }
+        public int MaxHeight { get; set; }
         public Padding Padding { get; set; }
         public ContextButtonAlignmentOptions AlignmentOptions { get; } = new ContextButtonAlignmentOptions();
         public ContextButtonImageOptions ImageOptions { get; } = new ContextButtonImageOptions();
         public StateAppearances Appearance { get; } = new StateAppearances();
-        public AppearanceObject AppearanceNormal => Appearance.Normal;
-        public AppearanceObject AppearanceHover => Appearance.Hovered;
     }
 
     public partial class ContextItemCollection : List<ContextItem>
@@ -439,15 +382,6 @@ namespace DevExpress.Utils
     public partial class ContextItemCollectionOptions
     {
         public ContextAnimationType AnimationType { get; set; }
-        public int AnimationTime { get; set; }
-        public bool DisabledStateOpacity { get; set; }
-        public Color TopPanelColor { get; set; }
-        public Color BottomPanelColor { get; set; }
-        public Padding TopPanelPadding { get; set; }
-        public Padding BottomPanelPadding { get; set; }
-        public Color FarPanelColor { get; set; }
-        public Color NearPanelColor { get; set; }
-        public Color CenterPanelColor { get; set; }
     }
 
     public partial class ContextItemClickEventArgs : EventArgs
@@ -461,18 +395,6 @@ namespace DevExpress.Utils
 
     // ---- misc component helpers ----
 
-    /// <summary>Popup menu base of DevExpress.Utils.Menu users.</summary>
-    public static partial class WindowsFormsSettings
-    {
-        public static bool AllowFormSkins { get; set; }
-        public static DefaultBoolean AllowDefaultSvgImages { get; set; }
-        public static Font DefaultFont { get; set; } = Control.DefaultFont;
-        public static Font DefaultMenuFont { get; set; } = Control.DefaultFont;
-        public static void EnableFormSkins() { AllowFormSkins = true; }
-        public static void ForceDirectXPaint() { }
-        public static void SetDPIAware() { }
-        public static void SetPerMonitorDpiAware() { }
-    }
 }
 
 namespace DevExpress.Utils.Svg
@@ -493,7 +415,6 @@ namespace DevExpress.Utils.Svg
 namespace DevExpress.Utils.Drawing
 {
     public enum ImageLayoutMode { Default, TopLeft, TopCenter, TopRight, MiddleLeft, MiddleCenter, MiddleRight, BottomLeft, BottomCenter, BottomRight, Stretch, ZoomInside, ZoomOutside, StretchHorizontal, StretchVertical, Squeeze }
-    public enum ObjectState { Normal = 0, Hot = 1, Pressed = 2, Disabled = 4, Selected = 8 }
 }
 
 namespace DevExpress.Utils.Taskbar
@@ -504,11 +425,6 @@ namespace DevExpress.Utils.Taskbar
         public TaskbarAssistant() { }
         public TaskbarAssistant(IContainer container) { container?.Add(this); }
         public Control ParentControl { get; set; }
-        public int ProgressCurrentValue { get; set; }
-        public int ProgressMaximumValue { get; set; }
-        public object ProgressMode { get; set; }
-        public Icon OverlayIcon { get; set; }
-        public string IconsAssembly { get; set; }
     }
 }
 
@@ -535,7 +451,12 @@ namespace DevExpress.Utils.Behaviors
             map[target] = new List<Behavior>(behaviors ?? new Behavior[0]);
             foreach (var b in map[target]) b.Attach(target);
         }
-        public Behavior[] GetBehaviors(object target) { return map.TryGetValue(target, out var l) ? l.ToArray() : new Behavior[0]; }
+        /// <summary>The behaviour of type T attached to the target, or null.</summary>
+        public T GetBehavior<T>(object target) where T : Behavior
+        {
+            if (target != null && map.TryGetValue(target, out var l)) foreach (var b in l) if (b is T t) return t;
+            return null;
+        }
         public void Attach<T>(object target, Action<T> setup = null) where T : Behavior, new()
         {
             var b = new T(); setup?.Invoke(b);
@@ -566,21 +487,17 @@ namespace DevExpress.Utils.DragDrop
     }
     public partial class DragOverEventArgs : DragDropEventArgs
     {
-        public DragDropActions DragActions { get; set; }
+        public Rectangle? InsertIndicatorLocation { get; set; }
         public Cursor Cursor { get; set; }
-        public bool Default() { Action = DragDropActions.Move; return true; }
     }
-    public partial class DragLeaveEventArgs : DragDropEventArgs { }
+
     public partial class StartDragEventArgs : DragDropEventArgs { public bool Cancel { get; set; } }
     public partial class EndDragEventArgs : DragDropEventArgs { }
-    public partial class DragEnterEventArgs : DragDropEventArgs { }
 
     public delegate void DragDropEventHandler(object sender, DragDropEventArgs e);
     public delegate void DragOverEventHandler(object sender, DragOverEventArgs e);
-    public delegate void DragLeaveEventHandler(object sender, DragLeaveEventArgs e);
     public delegate void StartDragEventHandler(object sender, StartDragEventArgs e);
     public delegate void EndDragEventHandler(object sender, EndDragEventArgs e);
-    public delegate void DragEnterEventHandler(object sender, DragEnterEventArgs e);
 
     /// <summary>The drag-and-drop events of the controls that a behaviour serves.</summary>
     public partial class DragDropEvents : Component
@@ -589,16 +506,12 @@ namespace DevExpress.Utils.DragDrop
         public DragDropEvents(IContainer container) { container?.Add(this); }
         public event DragDropEventHandler DragDrop;
         public event DragOverEventHandler DragOver;
-        public event DragLeaveEventHandler DragLeave;
-        public event StartDragEventHandler BeforeDragStart;
-        public event EndDragEventHandler EndDragDrop;
-        public event DragEnterEventHandler DragEnter;
         public void RaiseDragDrop(object sender, DragDropEventArgs e) { DragDrop?.Invoke(sender, e); }
         public void RaiseDragOver(object sender, DragOverEventArgs e) { DragOver?.Invoke(sender, e); }
-        public void RaiseDragLeave(object sender, DragLeaveEventArgs e) { DragLeave?.Invoke(sender, e); }
+        public event StartDragEventHandler BeforeDragStart;
+        public event EndDragEventHandler EndDragDrop;
         public void RaiseBeforeDragStart(object sender, StartDragEventArgs e) { BeforeDragStart?.Invoke(sender, e); }
         public void RaiseEndDragDrop(object sender, EndDragEventArgs e) { EndDragDrop?.Invoke(sender, e); }
-        public void RaiseDragEnter(object sender, DragEnterEventArgs e) { DragEnter?.Invoke(sender, e); }
     }
 
     /// <summary>Lets rows be dragged out of and dropped into a control; the source type names the data that moves.</summary>
@@ -610,6 +523,17 @@ namespace DevExpress.Utils.DragDrop
         public bool PreviewVisible { get; set; }
         public bool InsertIndicatorVisible { get; set; }
         public DragDropEvents Events { get; private set; }
+        public event DragDropEventHandler DragDrop;
+        public event DragOverEventHandler DragOver;
+
+        /// <summary>Raises the behaviour's event and its events component's, as a drop on the target does.</summary>
+        public void RaiseDragDrop(DragDropEventArgs e) { DragDrop?.Invoke(this, e); Events?.RaiseDragDrop(this, e); }
+        public void RaiseDragOver(DragOverEventArgs e) { DragOver?.Invoke(this, e); Events?.RaiseDragOver(this, e); }
+        public event StartDragEventHandler BeforeDragStart;
+        public event EndDragEventHandler EndDragDrop;
+        /// <summary>Asks the handlers before a drag starts; one may set Cancel.</summary>
+        public void RaiseBeforeDragStart(StartDragEventArgs e) { BeforeDragStart?.Invoke(this, e); Events?.RaiseBeforeDragStart(this, e); }
+        public void RaiseEndDragDrop(EndDragEventArgs e) { EndDragDrop?.Invoke(this, e); Events?.RaiseEndDragDrop(this, e); }
 
         public static DragDropBehavior Create(Type sourceType, bool previewVisible, bool insertIndicatorVisible, bool allowDrop, bool allowDrag, DragDropEvents events)
         {
@@ -624,74 +548,6 @@ namespace DevExpress.Utils.DragDrop
 
 namespace DevExpress.Utils.Menu
 {
-    /// <summary>A popup menu item.</summary>
-    public partial class DXMenuItem
-    {
-        public DXMenuItem() { }
-        public DXMenuItem(string caption) { Caption = caption; }
-        public DXMenuItem(string caption, EventHandler click) { Caption = caption; if (click != null) Click += click; }
-        public DXMenuItem(string caption, EventHandler click, Image image) : this(caption, click) { Image = image; }
-        public string Caption { get; set; }
-        public Image Image { get; set; }
-        public object Tag { get; set; }
-        public bool Enabled { get; set; } = true;
-        public bool Visible { get; set; } = true;
-        public bool BeginGroup { get; set; }
-        public KeyShortcut Shortcut { get; set; }
-        public event EventHandler Click;
-        public void PerformClick() { if (Enabled) Click?.Invoke(this, EventArgs.Empty); }
-
-        /// <summary>A WinForms menu item that raises this item's Click.</summary>
-        public virtual ToolStripItem ToToolStripItem()
-        {
-            var t = new ToolStripMenuItem(Caption, Image) { Enabled = Enabled, Visible = Visible, Tag = this };
-            t.Click += (s, e) => PerformClick();
-            return t;
-        }
-    }
-
-    public partial class DXMenuCheckItem : DXMenuItem
-    {
-        public DXMenuCheckItem() { }
-        public DXMenuCheckItem(string caption) : base(caption) { }
-        public DXMenuCheckItem(string caption, bool check) : base(caption) { Checked = check; }
-        public bool Checked { get; set; }
-        public event EventHandler CheckedChanged;
-        public override ToolStripItem ToToolStripItem()
-        {
-            var t = (ToolStripMenuItem)base.ToToolStripItem();
-            t.Checked = Checked; t.CheckOnClick = true;
-            t.CheckedChanged += (s, e) => { Checked = t.Checked; CheckedChanged?.Invoke(this, EventArgs.Empty); };
-            return t;
-        }
-    }
-
-    public partial class DXMenuItemCollection : List<DXMenuItem> { }
-
-    public partial class DXSubMenuItem : DXMenuItem
-    {
-        public DXSubMenuItem() { }
-        public DXSubMenuItem(string caption) : base(caption) { }
-        public DXMenuItemCollection Items { get; } = new DXMenuItemCollection();
-        public override ToolStripItem ToToolStripItem()
-        {
-            var t = (ToolStripMenuItem)base.ToToolStripItem();
-            foreach (var i in Items) t.DropDownItems.Add(i.ToToolStripItem());
-            return t;
-        }
-    }
-
-    /// <summary>A popup menu shown through a ContextMenuStrip.</summary>
-    public partial class DXPopupMenu : DXSubMenuItem
-    {
-        public DXPopupMenu() { }
-        public void ShowPopup(Control control, Point location)
-        {
-            var m = new ContextMenuStrip();
-            foreach (var i in Items) { if (i.BeginGroup && m.Items.Count > 0) m.Items.Add(new ToolStripSeparator()); m.Items.Add(i.ToToolStripItem()); }
-            m.Show(control, location);
-        }
-    }
 
     public partial interface IDXMenuManager { }
 }
@@ -728,54 +584,60 @@ namespace DevExpress.Data
     public enum CustomSummaryProcess { Start, Calculate, Finalize }
     public delegate void CustomSummaryEventHandler(object sender, CustomSummaryEventArgs e);
 
-    /// <summary>Rows fetched page by page from a source that the form's handlers feed.</summary>
-    public partial class VirtualServerModeSource : Component, IListSource
+    /// <summary>Rows fetched page by page through the form's handlers: AcquireInnerList gives the list, MoreRows each page.</summary>
+    public partial class VirtualServerModeSource : Component, IListSource, ISupportInitialize
     {
-        private readonly ArrayList rows = new ArrayList();
+        private IList inner;
+        private Action<IList> release;
         public VirtualServerModeSource() { }
         public VirtualServerModeSource(IContainer container) { container?.Add(this); }
-        public Type RowType { get; set; }
         public bool ContainsListCollection => false;
-        public event EventHandler<VirtualServerModeConfigurationChangedEventArgs> ConfigurationChanged;
         public event EventHandler<VirtualServerModeRowsEventArgs> MoreRows;
         public event EventHandler<VirtualServerModeAcquireInnerListEventArgs> AcquireInnerList;
-        public IList GetList() { if (rows.Count == 0) Refresh(); return rows; }
+        public event EventHandler ListChanged;
+        public void BeginInit() { }
+        public void EndInit() { }
+        public IList GetList() { if (inner == null) Refresh(); return inner; }
+
+        /// <summary>Drops the rows and fetches them again: the inner list first, then pages until no more rows are available.</summary>
         public void Refresh()
         {
-            rows.Clear();
-            ConfigurationChanged?.Invoke(this, new VirtualServerModeConfigurationChangedEventArgs());
+            if (inner != null) release?.Invoke(inner);
             var a = new VirtualServerModeAcquireInnerListEventArgs();
             AcquireInnerList?.Invoke(this, a);
-            if (a.InnerList != null) foreach (var r in a.InnerList) rows.Add(r);
-            for (int guard = 0; guard < 10000; guard++)
+            inner = a.InnerList as IList;
+            if (inner == null) { inner = new ArrayList(); if (a.InnerList != null) foreach (var r in a.InnerList) inner.Add(r); }
+            release = a.ReleaseAction;
+            var addMore = a.AddMoreRowsFunc ?? ((list, rows) => { foreach (var r in rows) list.Add(r); return list; });
+            object userData = null;
+            for (int guard = 0; guard < 100000 && MoreRows != null; guard++)
             {
-                var e = new VirtualServerModeRowsEventArgs(rows.Count, null);
-                MoreRows?.Invoke(this, e);
-                if (e.RowsTask != null)
-                {
-                    var res = e.RowsTask.Result;
-                    if (res?.Rows != null) foreach (var r in res.Rows) rows.Add(r);
-                    if (res == null || !res.MoreRowsAvailable) break;
-                }
-                else break;
+                var e = new VirtualServerModeRowsEventArgs(inner.Count, userData);
+                MoreRows(this, e);
+                if (e.RowsTask == null) break;
+                var res = e.RowsTask.Result;
+                if (res == null) break;
+                int before = inner.Count;
+                if (res.Rows != null) inner = addMore(inner, res.Rows) ?? inner;
+                userData = res.UserData;
+                if (!res.MoreRowsAvailable || inner.Count == before) break;
             }
+            ListChanged?.Invoke(this, EventArgs.Empty);
         }
     }
 
-    public partial class VirtualServerModeConfigurationChangedEventArgs : EventArgs
-    {
-        public object UserData { get; set; }
-    }
     public partial class VirtualServerModeAcquireInnerListEventArgs : EventArgs
     {
         public IEnumerable InnerList { get; set; }
-        public Action ReleaseAction { get; set; }
+        public Func<IList, IEnumerable, IList> AddMoreRowsFunc { get; set; }
+        public Func<IList, IEnumerable, IList> ClearAndAddRowsFunc { get; set; }
+        public Action<IList> ReleaseAction { get; set; }
     }
     public partial class VirtualServerModeRowsTaskResult
     {
-        public VirtualServerModeRowsTaskResult(ICollection rows, bool moreRowsAvailable, object userData = null)
+        public VirtualServerModeRowsTaskResult(IEnumerable rows, bool moreRowsAvailable, object userData = null)
         { Rows = rows; MoreRowsAvailable = moreRowsAvailable; UserData = userData; }
-        public ICollection Rows { get; private set; }
+        public IEnumerable Rows { get; private set; }
         public bool MoreRowsAvailable { get; private set; }
         public object UserData { get; private set; }
     }
@@ -799,18 +661,8 @@ namespace DevExpress.LookAndFeel
         public static UserLookAndFeel Default { get; } = new UserLookAndFeel();
         public LookAndFeelStyle Style { get; set; } = LookAndFeelStyle.Skin;
         public bool UseDefaultLookAndFeel { get; set; } = true;
-        public bool UseWindowsXPTheme { get; set; }
         public string SkinName { get; set; } = "";
-        public Color SkinMaskColor { get; set; }
-        public Color SkinMaskColor2 { get; set; }
-        public string ActiveSkinName => UseDefaultLookAndFeel && this != Default ? Default.ActiveSkinName : SkinName;
-        public event EventHandler StyleChanged;
-        public void SetSkinStyle(string skinName) { SkinName = skinName; Style = LookAndFeelStyle.Skin; UseDefaultLookAndFeel = false; StyleChanged?.Invoke(this, EventArgs.Empty); }
-        public void SetSkinStyle(string skinName, string paletteName) { SetSkinStyle(skinName); }
-        public void SetFlatStyle() { Style = LookAndFeelStyle.Flat; UseDefaultLookAndFeel = false; }
-        public void SetUltraFlatStyle() { Style = LookAndFeelStyle.UltraFlat; UseDefaultLookAndFeel = false; }
-        public void SetDefaultStyle() { UseDefaultLookAndFeel = true; }
-        public void Assign(UserLookAndFeel source) { if (source == null) return; Style = source.Style; SkinName = source.SkinName; UseDefaultLookAndFeel = source.UseDefaultLookAndFeel; UseWindowsXPTheme = source.UseWindowsXPTheme; }
+        public void Assign(UserLookAndFeel source) { if (source == null) return; Style = source.Style; SkinName = source.SkinName; UseDefaultLookAndFeel = source.UseDefaultLookAndFeel; }
     }
 
     /// <summary>The application-wide look settings component.</summary>
@@ -824,18 +676,8 @@ namespace DevExpress.LookAndFeel
 
 namespace DevExpress.Skins
 {
-    /// <summary>Skin registration; the stand-in draws plain WinForms, so this records the requests only.</summary>
-    public partial class SkinManager
-    {
-        public static SkinManager Default { get; } = new SkinManager();
-        public static bool AllowFormSkins { get; private set; }
-        public static void EnableFormSkins() { AllowFormSkins = true; }
-        public static void EnableMdiFormSkins() { }
-        public void RegisterAssembly(System.Reflection.Assembly asm) { }
-    }
 }
 
 namespace DevExpress.UserSkins
 {
-    public partial class BonusSkins { public static void Register() { } }
 }

@@ -4,7 +4,6 @@ Imports GwCadastro
 Imports System.IO
 Imports CytaRio
 
-Namespace Global.MiviLio
 ''' <summary>
 ''' Holds the mivilio_municipio table, one row per municipality with its state abbreviation, code
 ''' and name, reloaded whole from a downloaded CSV.
@@ -175,4 +174,3 @@ Public Class cls_codigos_municipios
         End Try
     End Function
 End Class
-End Namespace

@@ -4,7 +4,6 @@ Imports GwCadastro
 Imports CytaRio
 Imports System.IO
 
-Namespace Global.MiviLio
 ''' <summary>
 ''' Business object for the gw_cfop table. Rows are never removed: deletion sets excluido=1, and
 ''' every write stamps operator code, name and datahora as the audit trail of who changed the code.
@@ -376,4 +375,3 @@ Public Class cls_imposto_codigo_cfop
 
 #End Region
 End Class
-End Namespace

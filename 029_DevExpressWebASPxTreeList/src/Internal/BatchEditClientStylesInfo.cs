@@ -37,7 +37,7 @@ namespace DevExpress.Web.ASPxTreeList.Internal {
 		/// </summary>
 		protected override Dictionary<int, AppearanceStyleBase> GetColumnBatchEditModifiedCellStyles() {
 			var columns = RenderHelper.EditColumns.Where(c => !c.BatchEditModifiedCellStyle.IsEmpty);
-			var dictStyles = columns.ToDictionary(c => TreeList.GetColumnGlobalIndex(c), c => c.BatchEditModifiedCellStyle);
+			var dictStyles = columns.ToDictionary(c => TreeList.GetColumnGlobalIndex(c), c => (AppearanceStyleBase)c.BatchEditModifiedCellStyle);
 			return dictStyles;
 		}
 		protected override AppearanceStyleBase MergeStyles(AppearanceStyleBase style1, AppearanceStyleBase style2) {

@@ -12,50 +12,50 @@ Partial Public Class Funcoes
     Public Function ObterConfiguracaoImpressorPorSetor(dadosPesquisa As cls_dados_consulta_impressora, Optional ByVal peloNumeroCaixaPassado As Boolean = False) As cls_dados_impressora
         Try
 
-            If Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
+            If licenca.Cliente.Count <= 0 AndAlso Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
             If Not ObterConfiguracao Then Throw New Exception("Não foi possível obter os dados da configuração!")
 
             Dim dtDados As New DataTable
             Dim Retorno As New cls_dados_impressora
             Select Case dadosPesquisa.SetorSolicitacao
-                Case GwEnum.SetorSolicitacaoImpressaoEnum.CAIXA
+                Case MireVel.SetorSolicitacaoImpressaoEnum.CAIXA
 
                     Select Case dadosPesquisa.SetorOperacaoImpressao
 
-                        Case GwEnum.SetorOperacaoImpressaoEnum.CAIXA
+                        Case MireVel.SetorOperacaoImpressaoEnum.CAIXA
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select ip_caixa as ip_master,modelo_cx as modelo_master,bip_caixa as bip_master,espaco_caixa as espaco_master,bip_copia,espaco_copia,bip_contingencia,espaco_contingencia,bip_boqueta,espaco_boqueta,comunicacao_caixa as comunicacao_master,impressora_colunas from gw_config_cx where numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
-                        Case GwEnum.SetorOperacaoImpressaoEnum.BOQUETA
+                        Case MireVel.SetorOperacaoImpressaoEnum.BOQUETA
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select desativado,ip_master as ip_master,modelo_master as modelo_master,bip_master as bip_master,espaco_master as espaco_master,tipo_comunicacao_master as comunicacao_master,vias_master,contingencia as contingencia,tipo_comunicacao_contingencia as comunicacao_contingencia,modelo_contingencia as modelo_contingencia,vias_contingencia as vias_contingencia,ip_contingencia as ip_contingencia,bip_contingencia as bip_contingencia,espaco_contingencia as espaco_contingencia,copia as copia,tipo_comunicacao_copia as comunicacao_copia,modelo_copia as modelo_copia,vias_copia as vias_copia,ip_copia as ip_copia,bip_copia as bip_copia,espaco_copia as espaco_copia,impressora_colunas from mirevel_boqueta where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and excluido=0 and modulo='" & EscaparSql(dadosPesquisa.BoquetaModulo) & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
-                        Case GwEnum.SetorOperacaoImpressaoEnum.EXPEDICAO
+                        Case MireVel.SetorOperacaoImpressaoEnum.EXPEDICAO
 
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor where numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "' and  setor='CENTRAL DELIVERY' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
-                        Case GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO, GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO_COPIA, GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO_CONTINGENCIA
+                        Case MireVel.SetorOperacaoImpressaoEnum.PRODUCAO, MireVel.SetorOperacaoImpressaoEnum.PRODUCAO_COPIA, MireVel.SetorOperacaoImpressaoEnum.PRODUCAO_CONTINGENCIA
                             If Not peloNumeroCaixaPassado Then
                                 dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor where numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "' and  setor='" & EscaparSql(dadosPesquisa.LocalImpressao) & "' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
                             Else
                                 dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor where numero_caixa='" & EscaparSql(dadosPesquisa.NumeroTerminal) & "' and  setor='" & EscaparSql(dadosPesquisa.LocalImpressao) & "' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
                             End If
 
-                        Case GwEnum.SetorOperacaoImpressaoEnum.EXPEDICAO_COPIA
+                        Case MireVel.SetorOperacaoImpressaoEnum.EXPEDICAO_COPIA
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor where numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "' and  setor='CENTRAL DELIVERY' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
                     End Select
 
-                Case GwEnum.SetorSolicitacaoImpressaoEnum.TABLET
+                Case MireVel.SetorSolicitacaoImpressaoEnum.TABLET
                     Select Case dadosPesquisa.SetorOperacaoImpressao
-                        Case GwEnum.SetorOperacaoImpressaoEnum.CAIXA
+                        Case MireVel.SetorOperacaoImpressaoEnum.CAIXA
 
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select ip_caixa as ip_master,modelo_caixa as modelo_master,bip_caixa as bip_master,espaco_caixa as espaco_master,comunicacao_caixa as comunicacao_master,desativado,impressora_colunas from gw_config_impressor_comanda where local_trabalho='" & EscaparSql(dadosPesquisa.LocalTrabalho) & "' and setor='CAIXA TABLET' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
-                        Case GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO
+                        Case MireVel.SetorOperacaoImpressaoEnum.PRODUCAO
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor_comanda where excluido=0 and setor='" & EscaparSql(dadosPesquisa.LocalImpressao) & "' and local_trabalho='" & EscaparSql(dadosPesquisa.LocalTrabalho) & "' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
                     End Select
-                Case GwEnum.SetorSolicitacaoImpressaoEnum.MT
+                Case MireVel.SetorSolicitacaoImpressaoEnum.MT
                     Select Case dadosPesquisa.SetorOperacaoImpressao
-                        Case GwEnum.SetorOperacaoImpressaoEnum.CAIXA
+                        Case MireVel.SetorOperacaoImpressaoEnum.CAIXA
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select ip_caixa as ip_master,modelo_caixa as modelo_master,bip_caixa as bip_master,espaco_caixa as espaco_master,comunicacao_caixa as comunicacao_master,impressora_colunas from gw_config_impressor_terminal where numero_terminal='" & EscaparSql(dadosPesquisa.NumeroTerminal) & "' and setor='CAIXA MT' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
-                        Case GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO
+                        Case MireVel.SetorOperacaoImpressaoEnum.PRODUCAO
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_impressor_terminal where excluido=0 and setor='" & EscaparSql(dadosPesquisa.LocalImpressao) & "' and numero_terminal='" & EscaparSql(dadosPesquisa.NumeroTerminal) & "' and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
                     End Select
             End Select
@@ -89,7 +89,7 @@ Partial Public Class Funcoes
                 Retorno.EspacoEntreCupom = dtDados.Rows(0).Item("espaco_master")
                 Retorno.SetorDesabilitado = False
 
-                If dadosPesquisa.SetorOperacaoImpressao = GwEnum.SetorOperacaoImpressaoEnum.PRODUCAO Then
+                If dadosPesquisa.SetorOperacaoImpressao = MireVel.SetorOperacaoImpressaoEnum.PRODUCAO Then
                     Try
                         Retorno.SetorDesabilitado = dtDados.Rows(0).Item("desativado")
                     Catch ex As Exception
@@ -193,7 +193,7 @@ Partial Public Class Funcoes
             dt.Columns.Add("Descricao", GetType(String))
             dt.Columns.Add("Habilitado", GetType(Boolean))
 
-            licenca.ObterDadosLicenca()
+            If licenca.Cliente.Count <= 0 Then licenca.ObterDadosLicenca()
             ObterConfiguracao()
 
 
@@ -324,7 +324,7 @@ Partial Public Class Funcoes
     Private Function DeliveryObterAreaAtendimento() As DataTable
         Try
 
-            If Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
+            If licenca.Cliente.Count <= 0 AndAlso Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
 
             Dim dt As New DataTable
 
@@ -341,7 +341,7 @@ Partial Public Class Funcoes
 
     Public Function AppTerceirosListagem() As DataTable
         Try
-            If Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
+            If licenca.Cliente.Count <= 0 AndAlso Not licenca.ObterDadosLicenca() Then Throw New Exception("Não foi possível selecionar os dados da licença!")
 
             Dim dt As DataTable
             dt = utilitarios.RealizaConecaoMysqlDataTable("select * from mirevel_app where excluido=0 and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")

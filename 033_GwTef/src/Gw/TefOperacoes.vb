@@ -78,8 +78,8 @@ Namespace Gw
         ''' </summary>
         Private Sub ExcluirArquivoTempReq()
             Try
-                If System.IO.File.Exists(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp) = True Then
-                    System.IO.File.Delete(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp)
+                If System.IO.File.Exists(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp)) = True Then
+                    System.IO.File.Delete(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp))
                 End If
             Catch ex As Exception
                 Dim msg As String
@@ -121,16 +121,14 @@ Namespace Gw
                 'cnpj do cliente
                 _conteudo &= "565-008 = " & licenca.Cliente(0).DadosFiscais.Cnpj & ";" & "00000000000000" & vbCrLf
                 _conteudo &= "999-999 = 0"
-                System.IO.File.WriteAllText(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, _conteudo)
+                System.IO.File.WriteAllText(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), _conteudo)
                 ' File.Copy does not overwrite, so it throws if intpos.001 is still present.
                 ' LimpaDiretorioReq must run first. The content is fully written under the temp
                 ' name and only then copied to the name the client reads.
-                System.IO.File.Copy(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                System.IO.File.Copy(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 Me.ExcluirArquivoTempReq()
 
-                ' The client writes IntPos.STS and IntPos.Sts to the same file, since Windows file
-                ' names ignore case.
-                AguardaResposta(True, "\IntPos.STS")
+                AguardaResposta(True, "\IntPos.Sts")
                 'realiza tratamento da confirmacao
 
                 Me.ExcluiArquivoResp()
@@ -155,11 +153,11 @@ Namespace Gw
                 'cnpj do cliente
                 _conteudo &= "565-008 = " & licenca.Cliente(0).DadosFiscais.Cnpj & ";" & "00000000000000" & vbCrLf
                 _conteudo &= "999-999 = 0"
-                System.IO.File.WriteAllText(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, _conteudo)
-                System.IO.File.Copy(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                System.IO.File.WriteAllText(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), _conteudo)
+                System.IO.File.Copy(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 Me.ExcluirArquivoTempReq()
                 'aguarda resposta
-                AguardaResposta(True, "\IntPos.STS")
+                AguardaResposta(True, "\IntPos.Sts")
                 'realiza tratamento da confirmacao
 
                 Me.ExcluiArquivoResp()
@@ -171,10 +169,16 @@ Namespace Gw
             End Try
         End Function
         ''' <summary>
-        ''' Polls DiretorioResp every 250 ms. nomeArquivo must start with "\" because it is appended
-        ''' straight to the directory. This never returns False: it returns True when the file
-        ''' exists, throws on timeout, or waits forever when comTimeOut is False. DoEvents keeps the
-        ''' form responsive while waiting.
+        ''' The file nome in the folder pasta, with the separator of the system it runs on (a leading
+        ''' "\" of nome is dropped), so that the exchange works where "\" is no separator.
+        ''' </summary>
+        Private Function Arquivo(pasta As String, nome As String) As String
+            Return IO.Path.Combine(pasta, nome.TrimStart("\"c))
+        End Function
+        ''' <summary>
+        ''' Polls DiretorioResp every 250 ms for the file nomeArquivo. This never returns False: it
+        ''' returns True when the file exists, throws on timeout, or waits forever when comTimeOut
+        ''' is False. DoEvents keeps the form responsive while waiting.
         ''' </summary>
         Private Function AguardaResposta(comTimeOut As Boolean, nomeArquivo As String, Optional timeOut As Integer = 0) As Boolean
             Try
@@ -186,7 +190,7 @@ Namespace Gw
                 If timeOut = 0 Then timeOut = Configuracao.TimeOut
                 'aguarda o intpos.sts para seguir
                 While contador < 1
-                    If IO.File.Exists(Me.Configuracao.DiretorioResp & nomeArquivo) Then
+                    If IO.File.Exists(Arquivo(Me.Configuracao.DiretorioResp, nomeArquivo)) Then
                         Return True
                     End If
                     If comTimeOut = True Then
@@ -232,8 +236,8 @@ Namespace Gw
                 _conteudo &= "565-008 = " & Me.licenca.Cliente(0).DadosFiscais.Cnpj & ";" & "00000000000000" & vbCrLf
                 _conteudo &= "999-999 = 0"
 
-                System.IO.File.WriteAllText(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, _conteudo)
-                System.IO.File.Copy(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                System.IO.File.WriteAllText(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), _conteudo)
+                System.IO.File.Copy(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 Me.ExcluirArquivoTempReq()
 
                 ' After the status file, the response directory is cleared. Then the full reply is
@@ -272,7 +276,7 @@ Namespace Gw
                 Me.Linhas.ComprovanteReduzido = New List(Of cls_tef_comprovante)
                 Me.Linhas.ComprovanteCliente = New List(Of cls_tef_comprovante)
                 Me.Linhas.ComprovanteEstabelecimento = New List(Of cls_tef_comprovante)
-                Using s As IO.StreamReader = IO.File.OpenText(Me.Configuracao.DiretorioResp & nomeArquivo)
+                Using s As IO.StreamReader = IO.File.OpenText(Arquivo(Me.Configuracao.DiretorioResp, nomeArquivo))
                     While s.Peek >= 0
                         linha = s.ReadLine
                         ' Each line is read as "NNN-NNN = value". The key is the first 7
@@ -420,8 +424,8 @@ Namespace Gw
         ''' </summary>
         Private Function LimpaDiretorioReq() As Boolean
             Try
-                If System.IO.File.Exists(Me.Configuracao.DiretorioReq & "\" & "intpos.001") Then
-                    System.IO.File.Delete(Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                If System.IO.File.Exists(Arquivo(Me.Configuracao.DiretorioReq, "intpos.001")) Then
+                    System.IO.File.Delete(Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 End If
                 Return True
             Catch ex As Exception
@@ -652,8 +656,8 @@ Namespace Gw
 
                 _conteudo &= "999-999 = " & "0"
 
-                System.IO.File.WriteAllText(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, _conteudo)
-                System.IO.File.Copy(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                System.IO.File.WriteAllText(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), _conteudo)
+                System.IO.File.Copy(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 Me.ExcluirArquivoTempReq()
 
                 'aguarda resposta
@@ -768,8 +772,8 @@ Namespace Gw
 
                 End Select
                 _conteudo &= "999-999 = 0"
-                System.IO.File.WriteAllText(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, _conteudo)
-                System.IO.File.Copy(Me.Configuracao.DiretorioReq & "\" & nomeArquivoTemp, Me.Configuracao.DiretorioReq & "\" & "intpos.001")
+                System.IO.File.WriteAllText(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), _conteudo)
+                System.IO.File.Copy(Arquivo(Me.Configuracao.DiretorioReq, nomeArquivoTemp), Arquivo(Me.Configuracao.DiretorioReq, "intpos.001"))
                 Me.ExcluirArquivoTempReq()
 
                 AguardaResposta(True, "\IntPos.Sts")

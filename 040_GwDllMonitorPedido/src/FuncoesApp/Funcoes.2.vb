@@ -272,7 +272,7 @@ Partial Public Class Funcoes
                     vendas.Abertura.GravaAberturaCaixa(9997)
                 End If
                 vendas.AjustesAutoAtendimento(vendas.LancamentoDados.NumeroPedido, ModuloVendaEnum.venda, vendas.Abertura.NumeroFechamento)
-                vendas.LancamentoDados.Modulo = TorvaBex.ModuloSistema.Balcao
+                vendas.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                 Try
                     vendas.fiscal.EmitirCupom(licenca.Cliente(0).DadosFiscais.IdLoja, GwFiscal.ModuloVenda.Venda, vendas.LancamentoDados.NumeroPedido, 0, 9997, "GW AUTO ATENDIMENTO", 0, 0)
                 Catch ex As Exception

@@ -186,7 +186,7 @@ Namespace FuncoesApp
                     If totalMontagemProdutos > 0 And pedido.subtotal > 0 Then
                         percentualVendaTotal = utilitarios.AchaPorcentagem(pedido.subtotal, totalMontagemProdutos, 2)
                         If percentualVendaTotal > 0 Then
-                            vendas.FinalizaDesconto("", TorvaBex.ModuloSistema.DELIVERY, vendas.LancamentoDados.NumeroPedido, "", percentualVendaTotal, "", "DESCONTO RESTAURANTE", totalMontagemProdutos)
+                            vendas.FinalizaDesconto("", CytaRio.ModuloSistema.DELIVERY, vendas.LancamentoDados.NumeroPedido, "", percentualVendaTotal, "", "DESCONTO RESTAURANTE", totalMontagemProdutos)
                         End If
                     End If
 
@@ -278,7 +278,7 @@ Namespace FuncoesApp
                 ' This overwrites whatever the Select set, so every case ends with the same
                 ' sector. A playerApp not listed leaves setorInterno at the enum's zero value.
                 itemLista.SetorLancamentoPedido = setorInterno
-                itemLista.Modulo = TorvaBex.ModuloSistema.DELIVERY
+                itemLista.Modulo = CytaRio.ModuloSistema.DELIVERY
                 itemLista.CodigoAtendente = 9999
                 itemLista.CodigoCliente = cadastros.Cliente.CodigoCliente
                 itemLista.NomeAtendente = "GW MONITOR DE PEDIDOS"

@@ -481,7 +481,7 @@ Partial Public Class Funcoes
             If codigoProduto > 0 Then
                 cadastros.Produtos.DadosGerais.CodigoProduto = codigoProduto
 
-                If cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.evrafen, True, False, False, False, "", False) = False Then
+                If cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.evrafen, True, False, False, False, "", False) = False Then
 
                     If _ocorrencia = "" Then
                         _ocorrencia = "Produto não encontrado no cadastro código: " & codigoProduto

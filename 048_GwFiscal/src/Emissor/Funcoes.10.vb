@@ -19,7 +19,7 @@ Partial Public Class Funcoes
             Dim dhEmissao As DateTimeOffset = CDate(Date.Now.ToString("yyyy-MM-ddTHH:mm:sszzz"))
             Dim dhsaida As DateTimeOffset = CDate(Date.Now.ToString("yyyy-MM-ddTHH:mm:sszzz"))
             Select Case parametros.Modulo
-                Case ModuloVenda.VENDAS, ModuloVenda.DELIVERY
+                Case ModuloVenda.MESA, ModuloVenda.CARTAO, ModuloVenda.DELIVERY
                     dtDoc = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(CytaRio.OpcaoConsultaVendasEnum.NaoDefinido,
                     licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao) & " order by id asc")
                     If dtDoc.Rows.Count <= 0 Then Throw New Exception("Mesa/Cartão não foi encontrado!")
@@ -38,21 +38,21 @@ Partial Public Class Funcoes
                         .dhEmi = Date.Now
                         .tpEmis = TipoEmissao.teNormal
                         .cNF = GetNumeroDfeAleatorio(parametros)
-                        .modelo = ModeloNFe.moNFCe
+                        .modelo = ACBrLib.Core.NFe.ModeloNFe.moNFCe
                         .nNF = 0
                         .Serie = 0
-                        .tpImp = TipoDANFE.tiDANFe_NFCe
+                        .tpImp = ACBrLib.Core.NFe.TipoDANFE.tiDANFe_NFCe
                         .tpAmb = If(configuracaoDll.Geral.NfceHomologacao, TipoAmbiente.taHomologacao, TipoAmbiente.taProducao)
                         .idDest = DestinoOperacao.doInterna
                         .indPres = PresencaComprador.pcPresencial
                         .natOp = "VENDA"
-                        .tpNF = TipoNFe.tnSaida
+                        .tpNF = ACBrLib.Core.NFe.TipoNFe.tnSaida
                         .finNFe = FinalidadeNFe.fnNormal
                         .indFinal = ConsumidorFinal.cfConsumidorFinal
                         .dhSaiEnt = Nothing
                     Case TipoEmissorSistema.NFE
                         .cNF = GetNumeroDfeAleatorio(parametros)
-                        .modelo = ModeloNFe.moNFe
+                        .modelo = ACBrLib.Core.NFe.ModeloNFe.moNFe
 
                         If CInt(dtDoc.Rows(0)("numero_nota")) > 0 Then
                             parametros.NfeNumero = dtDoc.Rows(0)("numero_nota")
@@ -62,7 +62,7 @@ Partial Public Class Funcoes
                         End If
                         .nNF = parametros.NfeNumero
                         .Serie = parametros.NfeSerie
-                        .tpImp = TipoDANFE.tiDANFe_Retrato
+                        .tpImp = ACBrLib.Core.NFe.TipoDANFE.tiDANFe_Retrato
                         .dhEmi = CDate(dtDoc.Rows(0)("data_emissao"))
                         .dhSaiEnt = CDate(dtDoc.Rows(0)("data_saida"))
                         .tpAmb = If(configuracaoDll.Geral.NfeHomologacao, TipoAmbiente.taHomologacao, TipoAmbiente.taProducao)

@@ -152,7 +152,7 @@ Namespace Emissor
                 operador.Operadores.NomeCompleto = nomeOperador
                 ' Server time is refreshed so the log line carries the current DataHoraServidor.
                 utilitarios.ObterDataHoraServidor(False)
-                operador.Operadores.GravaLogSistema("Série Anterior: " & serie & " Numero Anterior: " & numero & " Série Alterada: " & serieCupom & " Numero Alterado: " & numeroCupom & " Data: " & utilitarios.DataHoraServidor, OperacoesFormularioEnum.TELA_CFG_FISCAL, SetorOperacaoLogEnum.NFCE_CONFIGURACAO, 0, 0)
+                operador.Operadores.GravaLogSistema("Série Anterior: " & serie & " Numero Anterior: " & numero & " Série Alterada: " & serieCupom & " Numero Alterado: " & numeroCupom & " Data: " & utilitarios.DataHoraServidor, OperacoesFormularioEnum.ALTERAR, SetorOperacaoLogEnum.OUTROS, 0, 0)
 
                 Return True
 

@@ -18,11 +18,6 @@ Namespace Emissor
 
 Partial Public Class Funcoes
 
-    Private Function EscapaSql(ByVal valor As String) As String
-        If String.IsNullOrEmpty(valor) Then Return valor
-        Return valor.Replace("\", "\\").Replace("'", "''")
-    End Function
-
     Public Sub EnviaEmail(ByVal IdLojaSelecao As Integer, ByVal numeroCtrl As Integer, ByVal codigoOperador As Integer, ByVal nomeOperador As String, Optional ByVal enviarDireto As Boolean = False)
         Try
             Me.Inicializar()

@@ -177,7 +177,7 @@ Partial Public Class Funcoes
                 'Carrega Informações de impostos para nota fiscal conforme implantado na lei 12.741 
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.CodigoProduto = dtDados.Rows(i).Item("codigo_produto")
-                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(GwCadastro.TipoConexaoBancoDados.Local, True, True, False, False, "", False) Then : Throw New Exception("Não foi possível carregar os dados do produto: " & dtDados.Rows(i).Item("codigo_produto")) : End If
+                If Not cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False) Then : Throw New Exception("Não foi possível carregar os dados do produto: " & dtDados.Rows(i).Item("codigo_produto")) : End If
 
                 If cadastro.Produtos.DadosFiscal.CodigoNcm <> "" Then
                     ' O PRIMEIRO ITEM SEMPRE DEVE SER ZERO

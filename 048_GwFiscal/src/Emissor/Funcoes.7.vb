@@ -160,7 +160,7 @@ Partial Public Class Funcoes
                             End If
                             cadastro.Produtos.GrupoFiscal.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                             cadastro.Produtos.GrupoFiscal.Categoria = cadastro.Produtos.DadosFiscal.GrupoFiscalSatNfce
-                            cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFSAT_NFCE
+                            cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.Sat_Nfce
                         Case ACBrLib.Core.NFe.ModeloNFe.moNFe
                             ' For NF-e, an empty product group falls back to the grupoFiscal
                             ' argument. It throws only when both are empty.
@@ -173,7 +173,7 @@ Partial Public Class Funcoes
                             End If
                             cadastro.Produtos.GrupoFiscal.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                             cadastro.Produtos.GrupoFiscal.Categoria = grupoFiscal
-                            cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFE_NFCE
+                            cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFE
                     End Select
                     ' Origin and destination states must be set before CarregaVariaveis, together
                     ' with store, category and document type, since the group is loaded from all
@@ -302,35 +302,35 @@ Partial Public Class Funcoes
     Private Sub ObterIcms(item As ProdutoNFe)
         Try
             Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                Case GrupoIcmsEnum.icms101
+                Case GrupoIcmsEnum._101_Tributada_pelo_Simples_Nacional_com_permissão_de_credito
                     Call Icms101Calculo(item)
-                Case GrupoIcmsEnum.icms102, GrupoIcmsEnum.icms103, GrupoIcmsEnum.icms300, GrupoIcmsEnum.icms400
+                Case GrupoIcmsEnum._102_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito, GrupoIcmsEnum._103_Isenção_do_ICMS_no_Simples_Nacional_para_faixa_de_receita_bruta, GrupoIcmsEnum._300_Imune, GrupoIcmsEnum._400_Não_tributada_pelo_Simples_Nacional
                     Call Icms102a400Calculo(item)
-                Case GrupoIcmsEnum.icms201
+                Case GrupoIcmsEnum._201_Tributada_pelo_Simples_Nacional_com_permissão_de_crédito_e_com_cobrança_do_ICMS_por_Substituição
                     Call Icms201Calculo(item)
-                Case GrupoIcmsEnum.icms202, GrupoIcmsEnum.icms203
+                Case GrupoIcmsEnum._202_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito_e_com_cobrança_do_ICMS_por_Substituição_Tributária, GrupoIcmsEnum._203_Isenção_Do_ICMS_nos_Simples_Nacional_para_faixa_de_receita_bruta_e_com_cobrança_Do_ICMS_por_Substituição_Tributária
                     Call Icms202e203Calculo(item)
-                Case GrupoIcmsEnum.icms500
+                Case GrupoIcmsEnum._500_ICMS_cobrado_anteriormente_por_substituição_tributária_substituído_ou_por_antecipação
                     Call Icms500Calculo(item)
-                Case GrupoIcmsEnum.icms900
+                Case GrupoIcmsEnum._900_Outros
                     Call Icms900Calculo(item)
-                Case GrupoIcmsEnum.icms00
+                Case GrupoIcmsEnum._00_Tributada_integralmente
                     Call Icms00Calculo(item)
-                Case GrupoIcmsEnum.icms10
+                Case GrupoIcmsEnum._10_Tributada_e_com_cobrança_do_ICMS_por_substituição_tributária
                     Call Icms10Calculo(item)
-                Case GrupoIcmsEnum.icms20
+                Case GrupoIcmsEnum._20_Com_redução_de_base_de_cálculo
                     Call Icms20Calculo(item)
-                Case GrupoIcmsEnum.icms30
+                Case GrupoIcmsEnum._30_Isenta_ou_não_tributada_e_com_cobrança_do_ICMS_por_substituição_tributária
                     Call Icms30Calculo(item)
-                Case GrupoIcmsEnum.icms40, GrupoIcmsEnum.icms41, GrupoIcmsEnum.icms50
+                Case GrupoIcmsEnum._40_Isenta, GrupoIcmsEnum._41_Não_tributada, GrupoIcmsEnum._50_Suspensão
                     Call Icms40a50Calculo(item)
-                Case GrupoIcmsEnum.icms51
+                Case GrupoIcmsEnum._51_Diferimento
                     Call Icms51Calculo(item)
-                Case GrupoIcmsEnum.icms60
+                Case GrupoIcmsEnum._60_ICMS_cobrado_anteriormente_por_substituição_tributária
                     Call Icms60Calculo(item)
-                Case GrupoIcmsEnum.icms70
+                Case GrupoIcmsEnum._70_Com_redução_de_base_de_cálculo_e_cobrança_do_ICMS_por_substituição_tributária
                     Call Icms70Calculo(item)
-                Case GrupoIcmsEnum.icms90
+                Case GrupoIcmsEnum._90_Outros
                     Call Icms90Calculo(item)
             End Select
         Catch ex As Exception
@@ -391,12 +391,12 @@ Partial Public Class Funcoes
                 ' Only 202 and 203 reach this method. Both use the same formula with their own
                 ' parameters.
                 Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                    Case GrupoIcmsEnum.icms202
+                    Case GrupoIcmsEnum._202_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito_e_com_cobrança_do_ICMS_por_Substituição_Tributária
                         .CSOSN = CSOSNIcms.csosn202
                         pMVAST = cadastro.Produtos.GrupoFiscal.CSOSN202_pMVAST
                         pRedBCST = cadastro.Produtos.GrupoFiscal.CSOSN202_pRedBCST
                         pICMSST = cadastro.Produtos.GrupoFiscal.CSOSN202_pICMSST
-                    Case GrupoIcmsEnum.icms203
+                    Case GrupoIcmsEnum._203_Isenção_Do_ICMS_nos_Simples_Nacional_para_faixa_de_receita_bruta_e_com_cobrança_Do_ICMS_por_Substituição_Tributária
                         .CSOSN = CSOSNIcms.csosn203
                         pMVAST = cadastro.Produtos.GrupoFiscal.CSOSN203_pMVAST
                         pRedBCST = cadastro.Produtos.GrupoFiscal.CSOSN203_pRedBCST

@@ -20,13 +20,13 @@ Namespace Emissor
             Try
                 With item.ICMS
                     Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                        Case GwCadastro.GrupoIcmsEnum.icms102
+                        Case GwCadastro.GrupoIcmsEnum._102_Tributada_pelo_Simples_Nacional_sem_permissão_de_crédito
                             .CSOSN = CSOSNIcms.csosn102
-                        Case GwCadastro.GrupoIcmsEnum.icms103
+                        Case GwCadastro.GrupoIcmsEnum._103_Isenção_do_ICMS_no_Simples_Nacional_para_faixa_de_receita_bruta
                             .CSOSN = CSOSNIcms.csosn103
-                        Case GwCadastro.GrupoIcmsEnum.icms300
+                        Case GwCadastro.GrupoIcmsEnum._300_Imune
                             .CSOSN = CSOSNIcms.csosn300
-                        Case GwCadastro.GrupoIcmsEnum.icms400
+                        Case GwCadastro.GrupoIcmsEnum._400_Não_tributada_pelo_Simples_Nacional
                             .CSOSN = CSOSNIcms.csosn400
                     End Select
                     ' Only the first character of the origin text is sent as the origin code.
@@ -198,11 +198,11 @@ Namespace Emissor
             Try
                 With item.ICMS
                     Select Case cadastro.Produtos.GrupoFiscal.GrupoIcms
-                        Case GwCadastro.GrupoIcmsEnum.icms40_41_50_c1
+                        Case GwCadastro.GrupoIcmsEnum._40_Isenta
                             .CST = CSTIcms.cst40
-                        Case GwCadastro.GrupoIcmsEnum.icms40_41_50_c2
+                        Case GwCadastro.GrupoIcmsEnum._41_Não_tributada
                             .CST = CSTIcms.cst41
-                        Case GwCadastro.GrupoIcmsEnum.icms40_41_50_c3
+                        Case GwCadastro.GrupoIcmsEnum._50_Suspensão
                             .CST = CSTIcms.cst50
                     End Select
                     .orig = Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1)
@@ -330,18 +330,18 @@ Namespace Emissor
             Try
                 Select Case cadastro.Produtos.GrupoFiscal.GrupoPis
                     ' Both groups share one calculation and differ only in CST.
-                    Case GwCadastro.GrupoPisCofinsEnum.Pis01, GwCadastro.GrupoPisCofinsEnum.Pis02
-                        If cadastro.Produtos.GrupoFiscal.GrupoPis = GwCadastro.GrupoPisCofinsEnum.Pis01 Then
+                    Case GwCadastro.GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GwCadastro.GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada
+                        If cadastro.Produtos.GrupoFiscal.GrupoPis = GwCadastro.GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo Then
                             item.PIS.CST = CSTPIS.pis01
                         Else
                             item.PIS.CST = CSTPIS.pis02
                         End If
                         Pis01_02Calculo(item)
-                    Case GwCadastro.GrupoPisCofinsEnum.Pis03
+                    Case GwCadastro.GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                     ' These groups are accepted but fill nothing, so item.PIS keeps whatever CST
                     ' and values it already held.
-                    Case GwCadastro.GrupoPisCofinsEnum.Pis04, GwCadastro.GrupoPisCofinsEnum.Pis06, GwCadastro.GrupoPisCofinsEnum.Pis07, GwCadastro.GrupoPisCofinsEnum.Pis08, GwCadastro.GrupoPisCofinsEnum.Pis09
-                    Case GwCadastro.GrupoPisCofinsEnum.Pis49, GwCadastro.GrupoPisCofinsEnum.Pis50, GwCadastro.GrupoPisCofinsEnum.Pis51, GwCadastro.GrupoPisCofinsEnum.Pis52, GwCadastro.GrupoPisCofinsEnum.Pis53, GwCadastro.GrupoPisCofinsEnum.Pis54, GwCadastro.GrupoPisCofinsEnum.Pis55, GwCadastro.GrupoPisCofinsEnum.Pis56, GwCadastro.GrupoPisCofinsEnum.Pis60, GwCadastro.GrupoPisCofinsEnum.Pis61, GwCadastro.GrupoPisCofinsEnum.Pis62, GwCadastro.GrupoPisCofinsEnum.Pis63, GwCadastro.GrupoPisCofinsEnum.Pis64, GwCadastro.GrupoPisCofinsEnum.Pis65, GwCadastro.GrupoPisCofinsEnum.Pis66, GwCadastro.GrupoPisCofinsEnum.Pis67, GwCadastro.GrupoPisCofinsEnum.Pis70, GwCadastro.GrupoPisCofinsEnum.Pis71, GwCadastro.GrupoPisCofinsEnum.Pis72, GwCadastro.GrupoPisCofinsEnum.Pis73, GwCadastro.GrupoPisCofinsEnum.Pis74, GwCadastro.GrupoPisCofinsEnum.Pis75, GwCadastro.GrupoPisCofinsEnum.Pis98, GwCadastro.GrupoPisCofinsEnum.Pis99
+                    Case GwCadastro.GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero, GwCadastro.GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero, GwCadastro.GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição
+                    Case GwCadastro.GrupoPisCofinsEnum._49_Outras_Operações_de_Saída, GwCadastro.GrupoPisCofinsEnum._50_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._51_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._52_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_de_Exportação, GwCadastro.GrupoPisCofinsEnum._53_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._54_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._55_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._56_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._60_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._61_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._62_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_de_Exportação, GwCadastro.GrupoPisCofinsEnum._63_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno, GwCadastro.GrupoPisCofinsEnum._64_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._65_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._66_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação, GwCadastro.GrupoPisCofinsEnum._67_Crédito_Presumido_Outras_Operações, GwCadastro.GrupoPisCofinsEnum._70_Operação_de_Aquisição_sem_Direito_a_Crédito, GwCadastro.GrupoPisCofinsEnum._71_Operação_de_Aquisição_com_Isenção, GwCadastro.GrupoPisCofinsEnum._72_Operação_de_Aquisição_com_Suspensão, GwCadastro.GrupoPisCofinsEnum._73_Operação_de_Aquisição_a_Alíquota_Zero, GwCadastro.GrupoPisCofinsEnum._74_Operação_de_Aquisição_sem_Incidência_da_Contribuição, GwCadastro.GrupoPisCofinsEnum._75_Operação_de_Aquisição_por_Substituição_Tributária, GwCadastro.GrupoPisCofinsEnum._98_Outras_Operações_de_Entrada, GwCadastro.GrupoPisCofinsEnum._99_Outras_Operações
                     ' Any group not listed above stops the item with its display text in the
                     ' message.
                     Case Else

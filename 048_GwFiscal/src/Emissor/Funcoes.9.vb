@@ -10,49 +10,49 @@ Partial Public Class Funcoes
     Private Sub ObterCofins(item As ProdutoNFe)
         Try
             Select Case cadastro.Produtos.GrupoFiscal.Grupo_cofins
-                Case Is = GrupoPisCofinsEnum.COFINS_01_ALQUOTA_BASICA, GrupoPisCofinsEnum.COFINS_02_ALIQUOTA_DIFERENCIADA
+                Case Is = GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo, GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada
                     Select Case cadastro.Produtos.GrupoFiscal.Grupo_cofins
-                        Case Is = GrupoPisCofinsEnum.COFINS_01_ALQUOTA_BASICA
+                        Case Is = GrupoPisCofinsEnum._01_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_normal_cumulativo_não_cumulativo
                             item.COFINS.CST = ACBrLib.Core.DFe.CSTCofins.cof01
-                        Case Is = GrupoPisCofinsEnum.COFINS_02_ALIQUOTA_DIFERENCIADA
+                        Case Is = GrupoPisCofinsEnum._02_Operação_Tributável_base_de_cálculo_valor_da_operação_alíquota_diferenciada
                             item.COFINS.CST = ACBrLib.Core.DFe.CSTCofins.cof02
                         Case Else
                     End Select
                     'Cofins tributado pela aliquota
                     Cofins01_02Calculo(item)
-                Case Is = GrupoPisCofinsEnum.COFINS_ALIQUOTA_POR_UNIDADE_DE_PRODUTO
+                Case Is = GrupoPisCofinsEnum._03_Operação_Tributável_base_de_cálculo_quantidade_vendida_x_alíquota_por_unidade_de_produto
                     'Cofins tributado por produto
 
-                Case Is = GrupoPisCofinsEnum.COFINS_04_OPERACAO_TRIBUTAVEL_MONOFASICA_REVENDA_A_ALIQUOTA_ZERO,
-                        GrupoPisCofinsEnum.COFINS_06_OPERACAO_TRIBUTAVEL_A_ALIQUOTA_ZERO,
-                        GrupoPisCofinsEnum.COFINS_07_OPERACAO_ISENTA_DA_CONTRIBUICAO,
-                        GrupoPisCofinsEnum.COFINS_08_OPERACAO_SEM_INCIDENCIA_DA_CONTRIBUICAO,
-                        GrupoPisCofinsEnum.COFINS_09_OPERACAO_COM_SUSPENSAO_DA_CONTRIBUICAO
+                Case Is = GrupoPisCofinsEnum._04_Operação_Tributável_tributação_monofásica_alíquota_zero,
+                        GrupoPisCofinsEnum._06_Operação_Tributável_alíquota_zero,
+                        GrupoPisCofinsEnum._07_Operação_Isenta_da_Contribuição,
+                        GrupoPisCofinsEnum._08_Operação_Sem_Incidência_da_Contribuição,
+                        GrupoPisCofinsEnum._09_Operação_com_Suspensão_da_Contribuição
 
-                Case Is = GrupoPisCofinsEnum.COFINS_49_OUTRAS_OPERACOES,
-                        GrupoPisCofinsEnum.COFINS_50_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADOS_EXCLUSIVAMENTE_A_RECEITA_TRIBUTADA_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_51_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADOS_EXCLUSIVAMENTE_A_RECEITA_NAO_TRIBUTADA_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_52_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADOS_EXCLUSIVAMENTE_A_RECEITA_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_53_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADAS_A_RECEITAS_TRIBUTADAS_E_NAO_TRIBUTADAS_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_54_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADAS_A_RECEITAS_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_55_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADAS_A_RECEITAS_NAO_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_56_OPERACOES_COM_DIREITO_A_CREDITO_VINCULADAS_AS_RECEITAS_TRIBUTADASA_E_NAO_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_60_CREDITO_PRESUMIDO_OPERACOES_DE_AQUISICAO_VINCULADAS_EXCLUSIVAMENTE_A_RECEITA_TRIBUTADA_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_61_CREDITO_PRESUMIDO_OPERACOES_DE_AQUISICAO_VINCULADAS_EXCLUSIVAMENTEA_RECEITA_NAO_TRIBUTADA_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_62_CREDITO_PRESUMIDO_OPERACOES_DE_AQUISICAO_VINCULADAS_EXCLUSIVAMENTEA_RECECITA_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_63_CREDITO_PRESUMIDO_OPERACOES_DE_AQUISICAO_VINCULADAS_AS_RECEITAS_TRIBUTADAS_E_NAO_TRIBUTADAS_NO_MERCADO_INTERNO,
-                        GrupoPisCofinsEnum.COFINS_64_CREDITO_PRESUMIDO_OPERACAO_DE_AQUISICAO_VINCULADAS_AS_RECEITAS_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_65_CREDITO_PRESUMIDO_OPERACAO_DE_AQUISICAO_VINCULADAS_AS_RECEITAS_NAO_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_66_CREDITO_PRESUMIDO_OPERACAO_DE_AQUISICAO_VINCULADAS_AS_RECEITAS_NAO_TRIBUTADAS_NO_MERCADO_INTERNO_E_DE_EXPORTACAO,
-                        GrupoPisCofinsEnum.COFINS_67_CREDITO_PRESUMIDO_OUTRAS_OPERACOES,
-                        GrupoPisCofinsEnum.COFINS_70_OPERACAO_DE_AQUISICAO_SEM_DIREITO_A_CREDITO,
-                        GrupoPisCofinsEnum.COFINS_71_OPERACAO_DE_AQUISICAO_COM_ISENCAO,
-                        GrupoPisCofinsEnum.COFINS_72_OPERACAO_DE_AQUISICAO_COM_SUSPENCAO,
-                        GrupoPisCofinsEnum.COFINS_73_OPERACAO_DE_AQUISICAO_A_ALIQUOTA_ZERO,
-                        GrupoPisCofinsEnum.COFINS_74_OPERACAO_DE_AQUISICAO_SEM_INCIDENCIA_DA_CONTRIBUICAO,
-                        GrupoPisCofinsEnum.COFINS_75_OPERACAO_DE_AQUISICAO_POR_SUBSTITUIVA,
-                        GrupoPisCofinsEnum.COFINS_98_OUTRAS_OPERACOES_DE_ENTRADA,
-                        GrupoPisCofinsEnum.COFINS_99_OUTRAS_OPERACOES
+                Case Is = GrupoPisCofinsEnum._49_Outras_Operações_de_Saída,
+                        GrupoPisCofinsEnum._50_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._51_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._52_Operação_com_Direito_a_Crédito_Vinculada_Exclusivamente_a_Receita_de_Exportação,
+                        GrupoPisCofinsEnum._53_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._54_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._55_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._56_Operação_com_Direito_a_Crédito_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._60_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Tributada_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._61_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_Não_Tributada_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._62_Crédito_Presumido_Operação_de_Aquisição_Vinculada_Exclusivamente_a_Receita_de_Exportação,
+                        GrupoPisCofinsEnum._63_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno,
+                        GrupoPisCofinsEnum._64_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._65_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._66_Crédito_Presumido_Operação_de_Aquisição_Vinculada_a_Receitas_Tributadas_e_Não_Tributadas_no_Mercado_Interno_e_de_Exportação,
+                        GrupoPisCofinsEnum._67_Crédito_Presumido_Outras_Operações,
+                        GrupoPisCofinsEnum._70_Operação_de_Aquisição_sem_Direito_a_Crédito,
+                        GrupoPisCofinsEnum._71_Operação_de_Aquisição_com_Isenção,
+                        GrupoPisCofinsEnum._72_Operação_de_Aquisição_com_Suspensão,
+                        GrupoPisCofinsEnum._73_Operação_de_Aquisição_a_Alíquota_Zero,
+                        GrupoPisCofinsEnum._74_Operação_de_Aquisição_sem_Incidência_da_Contribuição,
+                        GrupoPisCofinsEnum._75_Operação_de_Aquisição_por_Substituição_Tributária,
+                        GrupoPisCofinsEnum._98_Outras_Operações_de_Entrada,
+                        GrupoPisCofinsEnum._99_Outras_Operações
                 'Cofins não mapeados no Garçom Web
 
                 Case Else

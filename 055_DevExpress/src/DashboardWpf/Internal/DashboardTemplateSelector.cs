@@ -44,5 +44,24 @@ namespace DevExpress.DashboardWpf.Internal {
 		/// element.
 		/// </summary>
 		string ThemeName { get { return ThemeHelper.GetEditorThemeName(FrameworkElement); } }
+		/// <summary>
+		/// The value held in the selector's property when it has one; otherwise the themed resource
+		/// found from the element for the key, which is then stored through the setter.
+		/// </summary>
+		public TResource GetResource<TResource>(T key, Func<TResource> getter, Action<TResource> setter) where TResource : class {
+			TResource value = getter();
+			if(value != null)
+				return value;
+			FrameworkElement element = FrameworkElement;
+			if(element == null)
+				return null;
+			TKey resourceKey = Activator.CreateInstance<TKey>();
+			resourceKey.ResourceKey = key;
+			resourceKey.ThemeName = ThemeName;
+			value = element.TryFindResource(resourceKey) as TResource;
+			if(value != null)
+				setter(value);
+			return value;
+		}
 	}
 }

@@ -26,37 +26,37 @@ namespace DevExpress.Xpf.Dashboard.Themes {
 				// property, so a resolved template is stored in the property that was read. Adding
 				// a view type needs a case, a key and a property.
 				case GaugeViewType.CircularFull:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.CircularFullTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeCircularFullTemplate,
 						() => CircularFullTemplate,
 						x => CircularFullTemplate = x
 					);
 				case GaugeViewType.CircularHalf:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.CircularHalfTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeCircularHalfTemplate,
 						() => CircularHalfTemplate,
 						x => CircularHalfTemplate = x
 					);
 				case GaugeViewType.CircularQuarterLeft:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.CircularQuarterLeftTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeCircularQuarterLeftTemplate,
 						() => CircularQuarterLeftTemplate,
 						x => CircularQuarterLeftTemplate = x
 					);
 				case GaugeViewType.CircularQuarterRight:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.CircularQuarterRightTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeCircularQuarterRightTemplate,
 						() => CircularQuarterRightTemplate,
 						x => CircularQuarterRightTemplate = x
 					);
 				case GaugeViewType.CircularThreeFourth:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.CircularThreeFourthTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeCircularThreeFourthTemplate,
 						() => CircularThreeFourthTemplate,
 						x => CircularThreeFourthTemplate = x
 					);
 				case GaugeViewType.LinearHorizontal:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.LinearHorizontalTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeLinearHorizontalTemplate,
 						() => LinearHorizontalTemplate,
 						x => LinearHorizontalTemplate = x
 					);
 				case GaugeViewType.LinearVertical:
-					return resourceProvider.GetResource(GaugeItemThemeKeys.LinearVerticalTemplate,
+					return resourceProvider.GetResource(GaugeItemThemeKeys.ViewTypeLinearVerticalTemplate,
 						() => LinearVerticalTemplate,
 						x => LinearVerticalTemplate = x
 					);

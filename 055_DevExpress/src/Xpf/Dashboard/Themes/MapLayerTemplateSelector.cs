@@ -82,42 +82,42 @@ namespace DevExpress.Xpf.Dashboard.Themes {
 			var resourceProvider = GetResourceProvider(mapControl);
 			switch(mapLegendTypeProvider.LegendType) {
 				case MapLegendType.DashboardColorList:
-					return resourceProvider.GetResource(MapItemThemeKeys.DashboardColorListTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.DashboardColorListLegendTemplate,
 						() => DashboardColorListTemplate,
 						x => DashboardColorListTemplate = x
 					);
 				case MapLegendType.DashboardColorScale:
-					return resourceProvider.GetResource(MapItemThemeKeys.DashboardColorScaleTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.DashboardColorScaleLegendTemplate,
 						() => DashboardColorScaleTemplate,
 						x => DashboardColorScaleTemplate = x
 					);
 				case MapLegendType.BubbleColorList:
-					return resourceProvider.GetResource(MapItemThemeKeys.BubbleColorListTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.BubbleColorListLegendTemplate,
 						() => BubbleColorListTemplate,
 						x => BubbleColorListTemplate = x
 					);
 				case MapLegendType.BubbleColorScale:
-					return resourceProvider.GetResource(MapItemThemeKeys.BubbleColorScaleTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.BubbleColorScaleLegendTemplate,
 						() => BubbleColorScaleTemplate,
 						x => BubbleColorScaleTemplate = x
 					);
 				case MapLegendType.BubbleSize:
-					return resourceProvider.GetResource(MapItemThemeKeys.BubbleSizeTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.BubbleSizeLegendTemplate,
 						() => BubbleSizeTemplate,
 						x => BubbleSizeTemplate = x
 					);
 				case MapLegendType.PieColorList:
-					return resourceProvider.GetResource(MapItemThemeKeys.PieColorListTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.PieColorListLegendTemplate,
 						() => PieColorListTemplate,
 						x => PieColorListTemplate = x
 					);
 				case MapLegendType.PieColorScale:
-					return resourceProvider.GetResource(MapItemThemeKeys.PieColorScaleTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.PieColorScaleLegendTemplate,
 						() => PieColorScaleTemplate,
 						x => PieColorScaleTemplate = x
 					);
 				case MapLegendType.PieSize:
-					return resourceProvider.GetResource(MapItemThemeKeys.PieSizeTemplate,
+					return resourceProvider.GetResource(MapItemThemeKeys.PieSizeLegendTemplate,
 						() => PieSizeTemplate,
 						x => PieSizeTemplate = x
 					);

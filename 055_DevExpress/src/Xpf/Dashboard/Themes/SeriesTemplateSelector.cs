@@ -42,56 +42,56 @@ namespace DevExpress.Xpf.Dashboard.Themes {
 				case ChartSeriesType.Bar:
 					// GetResource is given a getter and a setter for the matching property, so a
 					// template found for the theme key can be stored back on this selector.
-					return provider.GetResource(ChartItemThemeKeys.SeriesBar, () => BarSeriesTemplate, x => BarSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.BarSeriesTemplate, () => BarSeriesTemplate, x => BarSeriesTemplate = x);
 				case ChartSeriesType.StackedBar:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStackedBar, () => StackedBarSeriesTemplate, x => StackedBarSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StackedBarSeriesTemplate, () => StackedBarSeriesTemplate, x => StackedBarSeriesTemplate = x);
 				case ChartSeriesType.FullStackedBar:
-					return provider.GetResource(ChartItemThemeKeys.SeriesFullStackedBar, () => FullStackedBarSeriesTemplate, x => FullStackedBarSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.FullStackedBarSeriesTemplate, () => FullStackedBarSeriesTemplate, x => FullStackedBarSeriesTemplate = x);
 				case ChartSeriesType.Point:
-					return provider.GetResource(ChartItemThemeKeys.SeriesPoint, () => PointSeriesTemplate, x => PointSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.PointSeriesTemplate, () => PointSeriesTemplate, x => PointSeriesTemplate = x);
 				case ChartSeriesType.Line:
-					return provider.GetResource(ChartItemThemeKeys.SeriesLine, () => LineSeriesTemplate, x => LineSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.LineSeriesTemplate, () => LineSeriesTemplate, x => LineSeriesTemplate = x);
 				case ChartSeriesType.StackedLine:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStackedLine, () => StackedLineSeriesTemplate, x => StackedLineSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StackedLineSeriesTemplate, () => StackedLineSeriesTemplate, x => StackedLineSeriesTemplate = x);
 				case ChartSeriesType.FullStackedLine:
-					return provider.GetResource(ChartItemThemeKeys.SeriesFullStackedLine, () => FullStackedLineSeriesTemplate, x => FullStackedLineSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.FullStackedLineSeriesTemplate, () => FullStackedLineSeriesTemplate, x => FullStackedLineSeriesTemplate = x);
 				case ChartSeriesType.StepLine:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStepLine, () => StepLineSeriesTemplate, x => StepLineSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StepLineSeriesTemplate, () => StepLineSeriesTemplate, x => StepLineSeriesTemplate = x);
 				case ChartSeriesType.Spline:
-					return provider.GetResource(ChartItemThemeKeys.SeriesSpline, () => SplineSeriesTemplate, x => SplineSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.SplineSeriesTemplate, () => SplineSeriesTemplate, x => SplineSeriesTemplate = x);
 				case ChartSeriesType.Area:
-					return provider.GetResource(ChartItemThemeKeys.SeriesArea, () => AreaSeriesTemplate, x => AreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.AreaSeriesTemplate, () => AreaSeriesTemplate, x => AreaSeriesTemplate = x);
 				case ChartSeriesType.StackedArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStackedArea, () => StackedAreaSeriesTemplate, x => StackedAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StackedAreaSeriesTemplate, () => StackedAreaSeriesTemplate, x => StackedAreaSeriesTemplate = x);
 				case ChartSeriesType.FullStackedArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesFullStackedArea, () => FullStackedAreaSeriesTemplate, x => FullStackedAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.FullStackedAreaSeriesTemplate, () => FullStackedAreaSeriesTemplate, x => FullStackedAreaSeriesTemplate = x);
 				case ChartSeriesType.StepArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStepArea, () => StepAreaSeriesTemplate, x => StepAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StepAreaSeriesTemplate, () => StepAreaSeriesTemplate, x => StepAreaSeriesTemplate = x);
 				case ChartSeriesType.SplineArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesSplineArea, () => SplineAreaSeriesTemplate, x => SplineAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.SplineAreaSeriesTemplate, () => SplineAreaSeriesTemplate, x => SplineAreaSeriesTemplate = x);
 				case ChartSeriesType.StackedSplineArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStackedSplineArea, () => StackedSplineAreaSeriesTemplate, x => StackedSplineAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StackedSplineAreaSeriesTemplate, () => StackedSplineAreaSeriesTemplate, x => StackedSplineAreaSeriesTemplate = x);
 				case ChartSeriesType.FullStackedSplineArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesFullStackedSplineArea, () => FullStackedSplineAreaSeriesTemplate, x => FullStackedSplineAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.FullStackedSplineAreaSeriesTemplate, () => FullStackedSplineAreaSeriesTemplate, x => FullStackedSplineAreaSeriesTemplate = x);
 				case ChartSeriesType.RangeArea:
-					return provider.GetResource(ChartItemThemeKeys.SeriesRangeArea, () => RangeAreaSeriesTemplate, x => RangeAreaSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.RangeAreaSeriesTemplate, () => RangeAreaSeriesTemplate, x => RangeAreaSeriesTemplate = x);
 				// SideBySideRangeBar has no separate template and uses RangeBarSeriesTemplate
 				// under the SeriesRangeBar key.
 				case ChartSeriesType.SideBySideRangeBar:
-					return provider.GetResource(ChartItemThemeKeys.SeriesRangeBar, () => RangeBarSeriesTemplate, x => RangeBarSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.RangeBarSeriesTemplate, () => RangeBarSeriesTemplate, x => RangeBarSeriesTemplate = x);
 				// Weighted series are drawn with the bubble template.
 				case ChartSeriesType.Weighted:
-					return provider.GetResource(ChartItemThemeKeys.SeriesBubble, () => BubbleSeriesTemplate, x => BubbleSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.BubbleSeriesTemplate, () => BubbleSeriesTemplate, x => BubbleSeriesTemplate = x);
 				// HighLowClose falls through to Stock, so both share StockSeriesTemplate.
 				case ChartSeriesType.HighLowClose:
 				case ChartSeriesType.Stock:
-					return provider.GetResource(ChartItemThemeKeys.SeriesStock, () => StockSeriesTemplate, x => StockSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.StockSeriesTemplate, () => StockSeriesTemplate, x => StockSeriesTemplate = x);
 				case ChartSeriesType.CandleStick:
-					return provider.GetResource(ChartItemThemeKeys.SeriesCandleStick, () => CandleStickTemplate, x => CandleStickTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.CandleStickTemplate, () => CandleStickTemplate, x => CandleStickTemplate = x);
 				// Any series type not listed here is drawn with the bar template, so a new
 				// ChartSeriesType shows as bars until it gets its own case.
 				default:
-					return provider.GetResource(ChartItemThemeKeys.SeriesBar, () => BarSeriesTemplate, x => BarSeriesTemplate = x);
+					return provider.GetResource(ChartItemThemeKeys.BarSeriesTemplate, () => BarSeriesTemplate, x => BarSeriesTemplate = x);
 			}
 		}
 	}

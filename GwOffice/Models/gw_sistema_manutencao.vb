@@ -1,0 +1,9 @@
+' GwOffice model: a row of the table of the same name (property names are the database columns and JSON keys).
+Namespace Models
+
+    Public Class gw_sistema_manutencao
+        Public Property id As Long
+        Public Property codigo_cliente As Long
+    End Class
+
+End Namespace

@@ -1,0 +1,8 @@
+' GwUtil model: the payload that the provider's API and the callers exchange (property names are the JSON keys and database columns).
+Namespace Model
+
+    Public Class FranquiaModel
+        Inherits Tabelas.gw_cadastro_franquias
+    End Class
+
+End Namespace

@@ -1,0 +1,87 @@
+' GwUtil model: the payload that the provider's API and the callers exchange (property names are the JSON keys and database columns).
+Namespace Model
+
+    Public Class gw_clientes_licenca
+        Public Property codigo As Long
+        Public Property cod_user As String
+        Public Property senha_user As String
+        Public Property pc As String
+        Public Property vencimento As String
+        Public Property dia_vencimento As String
+        Public Property identificacao1 As String
+        Public Property identificacao2 As String
+        Public Property nome_maquina As String
+        Public Property versao As String
+        Public Property nome_fantasia As String
+        Public Property sobrenome_razao As String
+        Public Property cnpj As String
+        Public Property ie As String
+        Public Property im As String
+        Public Property cnae As String
+        Public Property regime_empresa As String
+        Public Property cep As String
+        Public Property endereco As String
+        Public Property numero As String
+        Public Property complemento As String
+        Public Property referencia As String
+        Public Property bairro As String
+        Public Property cidade As String
+        Public Property estado As String
+        Public Property uf As String
+        Public Property latlong As String
+        Public Property distancia As String
+        Public Property ddd1 As String
+        Public Property telefone1 As String
+        Public Property ddd2 As String
+        Public Property telefone2 As String
+        Public Property email As String
+        Public Property email_financeiro As String
+        Public Property site As String
+        Public Property contato1 As String
+        Public Property cargo1 As String
+        Public Property ramo As String
+        Public Property revenda As String
+        Public Property razao_revenda As String
+        Public Property fantasia_revenda As String
+        Public Property revenda_site As String
+        Public Property revenda_email As String
+        Public Property revenda_telefone As String
+        Public Property revenda_master As String
+        Public Property codigo_portal As Long
+        Public Property codigo_operador As Long
+        Public Property nome_operador As String
+        Public Property datahora As Date
+        Public Property qtd_licenca As Long
+        Public Property app_terceiro As String
+        Public Property modo_gerencial As String
+        Public Property nfe As String
+        Public Property sat_contingencia As String
+        Public Property gw_totem As Long
+        Public Property gw_tablet_mesa As Long
+        Public Property gw_qtd_gwfast As String
+        Public Property mod_mesa As String
+        Public Property mod_cartao As String
+        Public Property mod_balcao As String
+        Public Property mod_delivery As String
+        Public Property mod_mesa_lancamento As String
+        Public Property mod_cartao_lancamento As String
+        Public Property mod_delivery_lancamento As String
+        Public Property mod_backlight As String
+        Public Property mod_backoffice As String
+        Public Property mod_bilheteiro As String
+        Public Property mod_centradelivery As String
+        Public Property mod_compras As String
+        Public Property mod_consulta_preco As String
+        Public Property mod_eventos As String
+        Public Property mod_financeiro As String
+        Public Property mod_gerimpressao As String
+        Public Property mod_multempresa As String
+        Public Property mod_orcamento As String
+        Public Property mod_poswifi As String
+        Public Property mod_reserva As String
+        Public Property mod_tablet As String
+        Public Property mod_terminal As String
+        Public Property mod_web As String
+    End Class
+
+End Namespace

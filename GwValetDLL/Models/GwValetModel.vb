@@ -1,0 +1,40 @@
+Namespace Models
+
+    ''' <summary>
+    ''' The data of the ticket being handled and of who handles it; Json holds the last error text.
+    ''' </summary>
+    Public Class GwValetModel
+
+        ''' <summary>Where the ticket is charged (gw_estacionamento.modulo keeps the name).</summary>
+        Public Enum ModuloSistema
+            GwPdv = 0
+            GwComanda = 1
+            GwBalcao = 2
+            GwDelivery = 3
+            Forma_Pagamento = 4
+            Cartao = 5
+            Balcao = 6
+        End Enum
+
+        Public Property Id As Long
+        Public Property IdLoja As Long
+        Public Property Caixa As Long
+        Public Property CodigoOperador As Long
+        Public Property NomeOperador As String = ""
+        Public Property CodigoGerente As Long
+        Public Property NomeGerente As String = ""
+        Public Property NumeroPedido As Long
+        Public Property MesaCartao As Long
+        Public Property Modulo As ModuloSistema = ModuloSistema.GwPdv
+        Public Property FormaPagamento As String = ""
+        Public Property TicketPlaca As String = ""
+        Public Property CodigoCliente As Long
+        Public Property NomeCompletoCliente As String = ""
+        Public Property CpfCnpj As String = ""
+        Public Property EmailCliente As String = ""
+        Public Property NomeConvenio As String = ""
+        Public Property Json As String = ""
+
+    End Class
+
+End Namespace

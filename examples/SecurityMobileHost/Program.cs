@@ -1,0 +1,128 @@
+// Example host: sets up a security strategy with users and roles as an application would, asks the fragments' permission processors for allowed and denied operations, and prints what the fragments' code computed.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using DevExpress.ExpressApp;
+using DevExpress.ExpressApp.DC;
+using DevExpress.ExpressApp.Security;
+using DevExpress.ExpressApp.Security.Adapters;
+using DevExpress.ExpressApp.Security.Strategy;
+using DevExpress.ExpressApp.Security.Xpo.Adapters;
+using DevExpress.ExpressApp.Xpo;
+using DevExpress.Xpo;
+
+namespace SecurityMobileHost {
+    public class Order : XPObject {
+        public Order(Session session) : base(session) { }
+        public string Number { get; set; }
+        public decimal Amount { get; set; }
+    }
+    /// <summary>A role of the permission-policy kind: a policy and the type permissions it grants.</summary>
+    public class PolicyRole : XPObject, IPermissionPolicyRole {
+        public PolicyRole(Session session) : base(session) { Permissions = new List<IOperationPermission>(); }
+        public string Name { get; set; }
+        public bool IsAdministrative { get; set; }
+        public SecurityPermissionPolicy PermissionPolicy { get; set; }
+        public List<IOperationPermission> Permissions { get; private set; }
+        public IEnumerable<IOperationPermission> GetPermissions() { return Permissions; }
+    }
+    public class PolicyUser : XPObject, IPermissionPolicyUser, ISecurityUser, IAuthenticationStandardUser {
+        public PolicyUser(Session session) : base(session) { RoleList = new List<PolicyRole>(); IsActive = true; }
+        public string UserName { get; set; }
+        public bool IsActive { get; set; }
+        public string StoredPassword { get; set; }
+        public List<PolicyRole> RoleList { get; private set; }
+        public IEnumerable<IPermissionPolicyRole> Roles { get { return RoleList; } }
+        public bool ComparePassword(string password) { return SecurityUserBase.ComparePassword(StoredPassword, password); }
+    }
+
+    static class Program {
+        static void Title(string text) { Console.WriteLine(); Console.WriteLine("== " + text); }
+        static IObjectSpace NewObjectSpace(IObjectLayer layer) {
+            return new XPObjectSpace(XafTypesInfo.Instance, XpoTypesInfoHelper.GetXpoTypeInfoSource(), () => new UnitOfWork(layer));
+        }
+        static void Ask(SecurityStrategy security, IObjectSpace objectSpace, Type type, string operation, object target = null, string member = null) {
+            bool granted = security.IsGranted(new PermissionRequest(objectSpace, type, operation, target, member));
+            Console.WriteLine(string.Format("  {0,-8} {1}{2}{3}: {4}", operation, type.Name, target == null ? "" : " (" + objectSpace.GetKeyValue(target) + ")",
+                member == null ? "" : "." + member, granted ? "allowed" : "denied"));
+        }
+        static void LogOn(SecurityStrategy security, IObjectLayer layer, string userName, string password) {
+            var parameters = (AuthenticationStandardLogonParameters)security.LogonParameters;
+            parameters.UserName = userName;
+            parameters.Password = password;
+            security.Logon(NewObjectSpace(layer));
+            SecuritySystem.SetInstance(security);
+            Console.WriteLine("Logged on as " + SecuritySystem.CurrentUserName + " (" + security.User.GetType().Name + ")");
+        }
+        static int Main() {
+            foreach(Type type in new[] { typeof(Order), typeof(PolicyRole), typeof(PolicyUser), typeof(SecuritySystemUser), typeof(SecuritySystemRole),
+                typeof(SecuritySystemTypePermissionObject), typeof(SecuritySystemMemberPermissionsObject), typeof(SecuritySystemObjectPermissionsObject) }) {
+                XafTypesInfo.Instance.RegisterEntity(type);
+            }
+            IObjectLayer layer = new SimpleObjectLayer();
+            SecurityAdapterHelper.Enable();
+            Console.WriteLine("017 adapter providers: " + string.Join(", ", IsGrantedAdapter.GetAllAdapterProviders().Select(p => p.GetType().Name))
+                + " (" + IsGrantedAdapter.ReloadPermissionStrategy + ")");
+
+            using(IObjectSpace objectSpace = NewObjectSpace(layer)) {
+                Order first = objectSpace.CreateObject<Order>();
+                first.Number = "A-1"; first.Amount = 100;
+                Order second = objectSpace.CreateObject<Order>();
+                second.Number = "A-2"; second.Amount = 2500;
+                // 028's persistent user with a role whose type permission object allows Read and Write on orders.
+                var clerkRole = objectSpace.CreateObject<SecuritySystemRole>();
+                clerkRole.Name = "Clerks";
+                SecuritySystemTypePermissionObject orders = clerkRole.SetTypePermissions(typeof(Order), SecurityOperations.Read + ";" + SecurityOperations.Write);
+                var clerk = objectSpace.CreateObject<SecuritySystemUser>();
+                clerk.UserName = "clerk";
+                clerk.SetPassword("clerk-pass");
+                clerk.Roles.Add(clerkRole);
+                Console.WriteLine("Role " + clerkRole.Name + ": type permission on " + orders.Object + " Read=" + orders.AllowRead + " Write=" + orders.AllowWrite
+                    + " Delete=" + orders.AllowDelete + "; user " + clerk.UserName + " in roles: " + string.Join(", ", clerk.Roles.Select(r => r.Name)));
+                // A permission-policy user: orders readable and creatable, small orders writable, everything else denied by the policy.
+                var managerRole = objectSpace.CreateObject<PolicyRole>();
+                managerRole.Name = "Managers";
+                managerRole.PermissionPolicy = SecurityPermissionPolicy.DenyAllByDefault;
+                managerRole.Permissions.Add(new TypeOperationStatePermission(typeof(Order), SecurityOperations.Read, true));
+                managerRole.Permissions.Add(new TypeOperationStatePermission(typeof(Order), SecurityOperations.Create, true));
+                managerRole.Permissions.Add(new ObjectOperationStatePermission(typeof(Order), "[Amount] < 1000", SecurityOperations.Write, true));
+                var manager = objectSpace.CreateObject<PolicyUser>();
+                manager.UserName = "manager";
+                manager.StoredPassword = SecurityUserBase.GeneratePassword("manager-pass");
+                manager.RoleList.Add(managerRole);
+                objectSpace.CommitChanges();
+            }
+
+            Title("SecuritySystemUser and role (dictionary processor, through 028's PermissionRequestProcessorWrapper)");
+            var security = new SecurityStrategyComplex(typeof(SecuritySystemUser), typeof(SecuritySystemRole));
+            try { LogOn(security, layer, "clerk", "wrong"); }
+            catch(Exception e) { Console.WriteLine("Logon with a wrong password: " + e.Message); }
+            LogOn(security, layer, "clerk", "clerk-pass");
+            using(IObjectSpace objectSpace = NewObjectSpace(layer)) {
+                Order order = objectSpace.GetObjects<Order>().First();
+                Ask(security, objectSpace, typeof(Order), SecurityOperations.Read);
+                Ask(security, objectSpace, typeof(Order), SecurityOperations.Write, order, "Amount");
+                Ask(security, objectSpace, typeof(Order), SecurityOperations.Delete, order);
+                Ask(security, objectSpace, typeof(Order), SecurityOperations.Create);
+                Console.WriteLine("  administrator: " + security.IsGranted(new AdministrativePermissionRequest()));
+            }
+
+            Title("Permission-policy user and role (028's PermissionRequestProcessor)");
+            var policySecurity = new SecurityStrategyComplex(typeof(PolicyUser), typeof(PolicyRole));
+            LogOn(policySecurity, layer, "manager", "manager-pass");
+            using(IObjectSpace objectSpace = NewObjectSpace(layer)) {
+                foreach(Order order in objectSpace.GetObjects<Order>()) {
+                    Ask(policySecurity, objectSpace, typeof(Order), SecurityOperations.Read, order);
+                    Ask(policySecurity, objectSpace, typeof(Order), SecurityOperations.Write, order, "Amount");
+                    Ask(policySecurity, objectSpace, typeof(Order), SecurityOperations.Delete, order);
+                }
+                Ask(policySecurity, objectSpace, typeof(Order), SecurityOperations.Create);
+                ISelectDataSecurity selectDataSecurity = policySecurity.CreateSelectDataSecurity(objectSpace);
+                Console.WriteLine("  criteria for reading orders: '" + string.Join("' or '", selectDataSecurity.GetObjectCriteria(typeof(Order))) + "'");
+                Title("028 DiagnosticTool for Delete on an order");
+                Console.WriteLine(DiagnosticTool.GetDiagnosticInfo(objectSpace, typeof(Order), SecurityOperations.Delete, null, objectSpace.GetObjects<Order>().First()));
+            }
+            return 0;
+        }
+    }
+}

@@ -1,0 +1,130 @@
+// Example host: does a web page's part for the web fragments (041, 008, 042, 029): creates their controls, sets the properties
+// that their code reads, runs the page's life cycle, renders them to HTML and prints the markup and results.
+using System;
+using System.Collections;
+using System.IO;
+using System.Web;
+using System.Web.UI;
+using DevExpress.DashboardWeb;
+using DevExpress.Web.ASPxTreeList;
+using DevExpress.Web.ASPxRichEdit;
+using DevExpress.Web.ASPxRichEdit.Internal;
+using DevExpress.XtraRichEdit.Model;
+
+namespace WebControlsHost {
+    /// <summary>A page holding the dashboard control, as an .aspx page would.</summary>
+    class DashboardPage : Page {
+        public ASPxDashboard Dashboard;
+        public string StorageFolder;
+        protected override void OnInit(EventArgs e) {
+            base.OnInit(e);
+            Dashboard = new ASPxDashboard { ID = "dashboard1", ClientInstanceName = "dashboard", WorkingMode = WorkingMode.Viewer,
+                DashboardStorageFolder = StorageFolder, AllowExportDashboardItems = true, InitialDashboardId = "sales" };
+            Dashboard.ClientSideEvents.DashboardChanged = "function(s, e) { console.log(e.DashboardId); }";
+            Dashboard.RequestDashboardIDs += (s, args) => args.DashboardIDs.Add(new DashboardInfo { ID = "added", Name = "Added by the page" });
+            Controls.Add(Dashboard);
+        }
+    }
+
+    /// <summary>A department of the tree list's data.</summary>
+    class Department {
+        public Department(int id, int? parentId, string name, decimal budget) { ID = id; ParentID = parentId; Name = name; Budget = budget; }
+        public int ID { get; private set; }
+        public int? ParentID { get; private set; }
+        public string Name { get; private set; }
+        public decimal Budget { get; private set; }
+    }
+
+    /// <summary>A page holding a tree list bound to a list of departments, as an .aspx page would.</summary>
+    class TreeListPage : Page {
+        public ASPxTreeList TreeList;
+        public string Filter;
+        protected override void OnInit(EventArgs e) {
+            base.OnInit(e);
+            Department[] departments = {
+                new Department(1, null, "Head office", 900m), new Department(2, 1, "Sales", 300m), new Department(3, 1, "Finance", 250m),
+                new Department(4, 2, "Retail <stores>", 120m), new Department(5, null, "Warehouse", 80m) };
+            TreeList = new ASPxTreeList { ID = "tree1", ClientInstanceName = "tree", KeyFieldName = "ID", ParentFieldName = "ParentID", AutoGenerateColumns = false };
+            TreeList.SettingsBehavior.AutoExpandAllNodes = true;
+            TreeList.Columns.Add(new TreeListTextColumn { FieldName = "Name", Caption = "Department" });
+            TreeListSpinEditColumn budget = new TreeListSpinEditColumn { FieldName = "Budget" };
+            budget.PropertiesSpinEdit.DisplayFormatString = "N2";
+            TreeList.Columns.Add(budget);
+            TreeList.DataSource = departments;
+            TreeList.DataBind();
+            ((TreeListTextColumn)TreeList.Columns["Department"]).SortOrder = DevExpress.Data.ColumnSortOrder.Ascending;
+            if(Filter != null) ((TreeListDataColumn)TreeList.Columns["Budget"]).AutoFilterBy(Filter);
+            Controls.Add(TreeList);
+        }
+    }
+
+    static class Program {
+        static string RenderPage(Page page) {
+            StringWriter html = new StringWriter();
+            HttpContext context = new HttpContext(new HttpRequest("default.aspx", "http://localhost/default.aspx", ""), new HttpResponse(html));
+            ((IHttpHandler)page).ProcessRequest(context);
+            return html.ToString();
+        }
+
+        static int Main() {
+            // 041: the themes provider
+            DemoTheme.ThemesProviderEx.Register();
+            Console.WriteLine("== 041 DemoTheme: ThemesProviderEx.Themes = " + string.Join(", ", DemoTheme.ThemesProviderEx.Themes));
+
+            // 008: the dashboard control on a page, rendered through the page's life cycle
+            string folder = Path.Combine(Path.GetTempPath(), "WebControlsHost-dashboards");
+            Directory.CreateDirectory(folder);
+            File.WriteAllText(Path.Combine(folder, "sales.xml"), "<Dashboard><Title Text=\"Sales\" /></Dashboard>");
+            StringWriter html = new StringWriter();
+            HttpContext context = new HttpContext(new HttpRequest("default.aspx", "http://localhost/default.aspx", ""), new HttpResponse(html));
+            DashboardPage page = new DashboardPage { StorageFolder = folder };
+            ((IHttpHandler)page).ProcessRequest(context);
+            Console.WriteLine("== 008 ASPxDashboard: markup");
+            Console.WriteLine(html.ToString());
+            ICallbackEventHandler callback = page.Dashboard;
+            callback.RaiseCallbackEvent("{\"url\":\"DXDD.axd?action=DashboardsAction\",\"method\":\"GET\",\"data\":\"\"}");
+            Console.WriteLine("== 008 callback 'DashboardsAction' answered: " + callback.GetCallbackResult());
+
+            // 042: ribbon groups of the rich editor, rendered as the ribbon renders them
+            Console.WriteLine("== 042 ASPxRichEdit ribbon groups: markup");
+            StringWriter groups = new StringWriter();
+            using(HtmlTextWriter writer = new HtmlTextWriter(groups)) {
+                new RERTextGroup().Render(writer);
+                new RERPageSetupGroup { ShowDialogBoxLauncher = true }.Render(writer);
+                new RERTableGroup().Render(writer);
+            }
+            Console.WriteLine(groups.ToString());
+
+            // 042: the client's numbering commands run against a three-paragraph document
+            DocumentModel document = new DocumentModel();
+            for(int i = 0; i < 3; i++) document.MainPieceTable.AddParagraph(10);
+            CommandManager manager = new CommandManager(new RichEditWorkSession(document), new RichEditClient());
+            Hashtable level = new Hashtable { { "3", new Hashtable { { "format", "%0." } } }, { "4", new Hashtable() }, { "5", new Hashtable { { "fontName", "Arial" } } } };
+            bool added = new AddAbstractNumberingListCommand(manager, new Hashtable { { "0", 1 }, { "1", false }, { "2", new ArrayList { level } } }).Execute();
+            bool listed = new AddNumberingListCommand(manager, new Hashtable { { "0", 2 }, { "6", 0 }, { "2", new ArrayList { new Hashtable { { "7", true }, { "8", 5 } } } } }).Execute();
+            bool applied = new ApplyNumberingListCommand(manager, new Hashtable { { "state", new Hashtable { { "position", 12 }, { "length", 15 }, { "value", new ArrayList { 0, 0 } } } } }).Execute();
+            Console.WriteLine("== 042 commands: abstract list added={0}, list added={1}, list applied={2}", added, listed, applied);
+            for(int i = 0; i < document.MainPieceTable.Paragraphs.Count; i++) {
+                Paragraph p = document.MainPieceTable.Paragraphs[i];
+                Console.WriteLine("   paragraph {0} at {1}: in list={2} (list {3}, level {4})", i, p.LogPosition, p.IsInList(), p.NumberingListIndex, p.ListLevelIndex);
+            }
+            manager.Client.DocumentCapabilitiesOptions.Numbering.Simple = DevExpress.XtraRichEdit.DocumentCapability.Disabled;
+            manager.Client.DocumentCapabilitiesOptions.Numbering.Bulleted = DevExpress.XtraRichEdit.DocumentCapability.Hidden;
+            manager.Client.DocumentCapabilitiesOptions.Numbering.MultiLevel = DevExpress.XtraRichEdit.DocumentCapability.Disabled;
+            bool refused = new ApplyNumberingListCommand(manager, new Hashtable { { "state", new Hashtable { { "position", 0 }, { "length", 5 }, { "value", new ArrayList { 0, 0 } } } } }).Execute();
+            Console.WriteLine("   with numbering disabled the command runs: {0}", refused);
+            try {
+                new ASPxRichEditSpellCheckerSettings().SuggestionCount = 0;
+            } catch(ArgumentOutOfRangeException e) {
+                Console.WriteLine("== 042 spell-checker settings refuse SuggestionCount=0: " + e.Message.Split('\n')[0]);
+            }
+
+            // 029: the tree list on a page, bound to a list by key and parent key, sorted by a column, rendered to HTML
+            Console.WriteLine("== 029 ASPxTreeList: markup");
+            Console.WriteLine(RenderPage(new TreeListPage()));
+            Console.WriteLine("== 029 ASPxTreeList filtered by Budget = 300: markup");
+            Console.WriteLine(RenderPage(new TreeListPage { Filter = "300" }));
+            return 0;
+        }
+    }
+}

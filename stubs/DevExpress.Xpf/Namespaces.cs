@@ -1,0 +1,27 @@
+// Stand-in for namespaces of the outside libraries that the WPF fragments import but take no name from (yet).
+namespace DevExpress.Dashboard.Designer.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Dashboard.Localization { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardCommon { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardCommon.Designer { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardCommon.ViewModel { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardCommon.Viewer { internal static class NamespaceDoc { } }
+namespace DevExpress.Data { internal static class NamespaceDoc { } }
+namespace DevExpress.Data.Browsing { internal static class NamespaceDoc { } }
+namespace DevExpress.Data.Extensions { internal static class NamespaceDoc { } }
+namespace DevExpress.Data.Internal { internal static class NamespaceDoc { } }
+namespace DevExpress.Internal { internal static class NamespaceDoc { } }
+namespace DevExpress.Map { internal static class NamespaceDoc { } }
+namespace DevExpress.Map.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Mvvm.POCO { internal static class NamespaceDoc { } }
+namespace DevExpress.Utils.Design { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Bars.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Charts.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Core.Serialization { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.DashboardCommon { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.DashboardCommon.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Docking.Platform { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Editors.Filtering { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Editors.Validation { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.LayoutControl { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.Designer { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.PropertyGrid { internal static class NamespaceDoc { } }
