@@ -33,7 +33,7 @@ Namespace Requisicoes
         Public Property longitude As String
         Public Property distanciaTexto As String
         Public Property distanciaTempoTexto As String
-        Public Property retorno As Boolean
+        Public Property retorno As Enuns.TipoRetornoApi
         Public Property msg As String
     End Class
 

@@ -336,12 +336,13 @@ Partial Public Class Funcoes
 
 #Region "Reparação e cópia"
 
-    ''' <summary>The tables of the database that CHECK TABLE reports as crashed or in error (column "tabela").</summary>
+    ''' <summary>The tables of the database that CHECK TABLE reports as crashed or in error: table_name, and msg_table
+    ''' with the server's message (GwReparador lists and repairs them).</summary>
     Public ReadOnly Property MysqlSelecionaTodasTabelasEmCrash As DataTable
         Get
             Dim resultado As New DataTable
-            resultado.Columns.Add("tabela", GetType(String))
-            resultado.Columns.Add("mensagem", GetType(String))
+            resultado.Columns.Add("table_name", GetType(String))
+            resultado.Columns.Add("msg_table", GetType(String))
             Dim tabelas As DataTable = ExecutaConsulta("SELECT TABLE_NAME FROM information_schema.TABLES WHERE TABLE_SCHEMA=DATABASE() AND TABLE_TYPE='BASE TABLE'", Nothing)
             For Each r As DataRow In tabelas.Rows
                 Dim nome As String = r(0).ToString()
@@ -350,8 +351,9 @@ Partial Public Class Funcoes
                     For Each c As DataRow In check.Rows
                         Dim tipo As String = c("Msg_type").ToString().ToLowerInvariant()
                         Dim texto As String = c("Msg_text").ToString()
-                        If (tipo = "error" OrElse (tipo = "status" AndAlso texto <> "OK" AndAlso texto <> "Table is already up to date")) AndAlso
-                           resultado.Select("tabela='" & nome.Replace("'", "''") & "'").Length = 0 Then
+                        Dim falha As Boolean = tipo = "error" OrElse (tipo = "warning" AndAlso texto.IndexOf("crashed", StringComparison.OrdinalIgnoreCase) >= 0) OrElse
+                                               (tipo = "status" AndAlso texto <> "OK" AndAlso texto <> "Table is already up to date")
+                        If falha AndAlso resultado.Select("table_name='" & nome.Replace("'", "''") & "'").Length = 0 Then
                             resultado.Rows.Add(nome, texto)
                         End If
                     Next
@@ -363,13 +365,11 @@ Partial Public Class Funcoes
         End Get
     End Property
 
-    ''' <summary>REPAIR TABLE; throws when the server reports an error for the table.</summary>
+    ''' <summary>REPAIR TABLE; Ocorrencia takes the server's last message for the table ("OK" when repaired).</summary>
     Public Function MysqlReparacaoBancoDados(tabela As String) As Boolean
         Dim dt As DataTable = RealizaConecaoMysqlDataTable("REPAIR TABLE `" & tabela.Replace("`", "``") & "`")
-        For Each r As DataRow In dt.Rows
-            If r("Msg_type").ToString().ToLowerInvariant() = "error" Then Throw New Exception(tabela & ": " & r("Msg_text").ToString())
-        Next
-        Return True
+        _ocorrencia = If(dt.Rows.Count > 0, dt.Rows(dt.Rows.Count - 1)("Msg_text").ToString(), "")
+        Return _ocorrencia = "OK"
     End Function
 
     ''' <summary>Copies a table into tabela_bkp_yyyyMMddHHmmss (structure and rows) before a bulk change; returns its name.</summary>

@@ -41,8 +41,8 @@ Public Class frm_gerenciador
     End Sub
     Public Sub CarregaPedidos()
         Try
-            dtDadosPedidoPreparando = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.CONSULTA_PEDIDOS_PREPARO, configuracao.Caixa.painelModulo, versaoSistema, False, configuracao.Caixa.PainelControle)
-            dtDadosPedidosProntos = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.CONSULTA_PEDIDOS_PRONTOS, configuracao.Caixa.painelModulo, versaoSistema, False, configuracao.Caixa.PainelControle)
+            dtDadosPedidoPreparando = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.FAZER, configuracao.Caixa.painelModulo, versaoSistema, False, configuracao.Caixa.PainelControle)
+            dtDadosPedidosProntos = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.ENTREGUE, configuracao.Caixa.painelModulo, versaoSistema, False, configuracao.Caixa.PainelControle)
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.PainelDeSenha, True)
         End Try

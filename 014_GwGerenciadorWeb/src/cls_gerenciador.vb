@@ -94,7 +94,7 @@ Public Class cls_gerenciador
             reqv.idloja = licenca.Cliente(0).DadosFiscais.IdLoja
             If idloja > 0 Then reqv.idloja = idloja
 
-            request.AddParameter("application/json", JsonConvert.SerializeObject(reqv, Formatting.Indented), ParameterType.RequestBody)
+            request.AddParameter("application/json", JsonConvert.SerializeObject(reqv, Newtonsoft.Json.Formatting.Indented), ParameterType.RequestBody)
 
             request.Timeout = 0
 
@@ -199,7 +199,7 @@ Public Class cls_gerenciador
                         _ocorrencia = "Validando importação no provedor..."
 
                         request = New RestRequest(Method.POST)
-                        request.AddParameter("application/json", JsonConvert.SerializeObject(reqv, Formatting.Indented), ParameterType.RequestBody)
+                        request.AddParameter("application/json", JsonConvert.SerializeObject(reqv, Newtonsoft.Json.Formatting.Indented), ParameterType.RequestBody)
                         request.Timeout = 0
 
                         response = utilitarios.WebService(Urls.UrlProvedorBase & "/api/SetCadastroAgendamento", request)

@@ -4,12 +4,12 @@
 ''' </summary>
 Public Class cls_dados_caixa
 
-    Private _moduloSelecionadoListagem As GwEnum.ModuloCaixaSelecionado
-    Public Property ModuloSelecionadoListagem As GwEnum.ModuloCaixaSelecionado
+    Private _moduloSelecionadoListagem As TorvaBex.ModuloCaixaSelecionado
+    Public Property ModuloSelecionadoListagem As TorvaBex.ModuloCaixaSelecionado
         Get
             Return _moduloSelecionadoListagem
         End Get
-        Set(value As GwEnum.ModuloCaixaSelecionado)
+        Set(value As TorvaBex.ModuloCaixaSelecionado)
             _moduloSelecionadoListagem = value
         End Set
     End Property

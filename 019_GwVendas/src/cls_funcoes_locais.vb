@@ -810,7 +810,7 @@ Public Class cls_funcoes_locais
         Try
             Dim cls_impressao As New MireVel.cls_dados_consulta_impressora
             Dim emitirEstorno As Boolean
-            cls_impressao.ModuloVenda = MireVel.ModuloVendaEnum.LancamentoProdutos
+            cls_impressao.ModuloVenda = CytaRio.ModuloVendaEnum.LancamentoProdutos
             ' Control number 0, because opening the drawer is not tied to an order.
             cls_impressao.NumeroControle = 0
             cls_impressao.OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.AbreGaveta

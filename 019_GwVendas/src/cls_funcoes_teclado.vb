@@ -8,13 +8,13 @@ Public Class cls_funcoes_teclado
 
 
     Private _setorTeclado As SetorTecladoDigitado
-    Private _setorFormulario As SetorFormularioTeclado
+    Private _setorFormulario As TorvaBex.SetorFormularioTeclado
 
-    Public Property SetorFormulario() As SetorFormularioTeclado
+    Public Property SetorFormulario() As TorvaBex.SetorFormularioTeclado
         Get
             Return _setorFormulario
         End Get
-        Set(ByVal Value As SetorFormularioTeclado)
+        Set(ByVal Value As TorvaBex.SetorFormularioTeclado)
             _setorFormulario = Value
         End Set
     End Property

@@ -380,7 +380,7 @@ Public Class frm_abertura_caixa
             ' The calculator form is reused. Its result replaces the float only when confirmed, so
             ' cancelling keeps the current value.
             If IsNothing(form_calculadora) Then
-                form_calculadora = New frm_calculadora
+                form_calculadora = New TorvaBex.frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             End If
 
             form_calculadora.ShowDialog()

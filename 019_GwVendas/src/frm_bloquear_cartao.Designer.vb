@@ -69,8 +69,8 @@ Partial Class frm_bloquear_cartao
         Me.espacoEsquerdo = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.lblTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.lblTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcBaseGrpCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciLblTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -740,9 +740,9 @@ Partial Class frm_bloquear_cartao
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lcBaseCabecalho As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcBaseGrpCabecalho As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents lblTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents lblTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciLblTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents gwTxtCartao As GwVendas.GwTextComLinha
     Friend WithEvents lciTxtCartao As DevExpress.XtraLayout.LayoutControlItem

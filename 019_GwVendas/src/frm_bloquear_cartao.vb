@@ -181,7 +181,7 @@ Public Class frm_bloquear_cartao
                 vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, TorvaBex.VesaoSistemaEnum.Nenhum, "", 0)
 
             Else
-                vendasFuncoes.MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.Mesa, MireVel.ModuloVendaEnum.Nenhum, MireVel.OperacaoSolicitadaImpressaoEnum.Fechamento,
+                vendasFuncoes.MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.Mesa, CytaRio.ModuloVendaEnum.Nenhum, MireVel.OperacaoSolicitadaImpressaoEnum.Fechamento,
                                                             False, CInt(dtr.Item("numero_cartao").ToString), MireVel.SetorSolicitacaoImpressaoEnum.Nenhum, 0, "", 0D)
             End If
             '

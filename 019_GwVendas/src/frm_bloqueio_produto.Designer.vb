@@ -24,8 +24,8 @@ Partial Class frm_bloqueio_produto
     Private Sub InitializeComponent()
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.txtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.txtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -561,9 +561,9 @@ Partial Class frm_bloqueio_produto
     Friend WithEvents lcGrupoRodape As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcGrupoBase As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents txtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents btnNovo As GwContoles.GwBotoesRodape
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem

@@ -53,8 +53,8 @@ Partial Class frm_clientes_bloqueio
         Me.lciBtnDesbloqueiaCliente = New DevExpress.XtraLayout.LayoutControlItem()
         Me.EmptySpaceItem3 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.lblTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.lblTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcBaseGrpCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTxtTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -668,9 +668,9 @@ Partial Class frm_clientes_bloqueio
     Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lcBaseCabecalho As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcBaseGrpCabecalho As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents lblTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents lblTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTxtTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents gwTxtCodigo As GwTextComLinha
     Friend WithEvents lciTxtCodigo As DevExpress.XtraLayout.LayoutControlItem

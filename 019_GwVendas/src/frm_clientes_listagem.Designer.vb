@@ -39,8 +39,8 @@ Partial Class frm_clientes_listagem
         Me.endereco_completo = New DevExpress.XtraGrid.Columns.TileViewColumn()
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcBaseTitulo = New DevExpress.XtraLayout.LayoutControl()
-        Me.GwBotaoMenuFechar1 = New GwVendas.GwBotaoMenuFechar()
-        Me.tituloForm = New GwVendas.GwTituloSuperiorBranco()
+        Me.GwBotaoMenuFechar1 = New GwFormControles.GwBotaoMenuFechar()
+        Me.tituloForm = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -458,9 +458,9 @@ Partial Class frm_clientes_listagem
     Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
     Friend WithEvents lcBaseTitulo As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents tituloForm As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents tituloForm As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents GwBotaoMenuFechar1 As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents GwBotaoMenuFechar1 As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lcBaseRodape As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup

@@ -235,7 +235,7 @@ Partial Public Class frm_contador_moeda
         Try
             ' The calculator form is created once and reused. ShowDialog blocks until it closes,
             ' so its result is read only afterwards.
-            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora
+            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             form_calculadora.ShowDialog()
 
             If form_calculadora.ConfirmacaoResultado Then

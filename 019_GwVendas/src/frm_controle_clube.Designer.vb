@@ -56,8 +56,8 @@ Partial Class frm_controle_clube
         Me.espacoEsquerdo = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.lblTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.lblTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcGrpBaseCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciLblTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -561,9 +561,9 @@ Partial Class frm_controle_clube
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lcBaseCabecalho As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcGrpBaseCabecalho As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents lblTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents lblTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciLblTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents gwTxtIdentificacao As GwTextComLinha
     Friend WithEvents lciGwtxtIdentificacao As DevExpress.XtraLayout.LayoutControlItem

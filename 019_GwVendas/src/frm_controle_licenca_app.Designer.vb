@@ -25,7 +25,7 @@ Partial Class frm_controle_licenca_app
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcTitulo = New DevExpress.XtraLayout.LayoutControl()
         Me.txtTitulo = New GwTituloSuperiorBranco()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -442,7 +442,7 @@ Partial Class frm_controle_licenca_app
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgBase As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents txtTitulo As GwTituloSuperiorBranco
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem

@@ -540,14 +540,14 @@ Public Class frm_controle_pendura
                     e.Item.Elements(9).Text = ""
 
                 ElseIf tvPendura.GetRowCellValue(e.RowHandle, "tipo_operacao").ToString = "ACERTO" Then
-                    e.Item.AppearanceItem.Normal.BackColor = Drawing.Color.DarkOrange
-                    e.Item.AppearanceItem.Normal.ForeColor = Drawing.Color.Black
+                    e.Item.AppearanceItem.Normal.BackColor = System.Drawing.Color.DarkOrange
+                    e.Item.AppearanceItem.Normal.ForeColor = System.Drawing.Color.Black
                     e.Item.Elements(8).Text = ""
                     e.Item.Elements(9).Text = ""
 
                 ElseIf tvPendura.GetRowCellValue(e.RowHandle, "tipo_operacao").ToString = "DEBITO" Then
-                    e.Item.AppearanceItem.Normal.BackColor = Drawing.Color.DarkSalmon
-                    e.Item.AppearanceItem.Normal.ForeColor = Drawing.Color.Black
+                    e.Item.AppearanceItem.Normal.BackColor = System.Drawing.Color.DarkSalmon
+                    e.Item.AppearanceItem.Normal.ForeColor = System.Drawing.Color.Black
                     e.Item.Elements(8).Text = ""
                     e.Item.Elements(9).Text = ""
 

@@ -48,8 +48,8 @@ Partial Class frm_dados_empresa
         Me.LayoutControlGroup2 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciLogo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.EmptySpaceItem6 = New DevExpress.XtraLayout.EmptySpaceItem()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.txtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.txtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
         Me.btnGravar = New GwContoles.GwBotoesRodape()
@@ -476,8 +476,8 @@ Partial Class frm_dados_empresa
     Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
     Friend WithEvents lcBaseTitulo As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
-    Friend WithEvents txtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
+    Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lcBaseRodape As DevExpress.XtraLayout.LayoutControl

@@ -438,7 +438,7 @@ Partial Public Class frm_delivery
         Try
             If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora
+            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             form_calculadora.ShowDialog()
             utilitarios.FocaFormulario(Me)
             txtTelefone.Focus()

@@ -189,15 +189,15 @@ Public Class frm_delivery_expedicao
                     ' not listed leaves ModuloVenda at its default.
                     Select Case vendasFuncoes.LancamentoDados.Modulo
                         Case ModuloSistema.FrenteSelfService
-                            .ModuloVenda = MireVel.ModuloVendaEnum.SELF_SERVICE
+                            .ModuloVenda = CytaRio.ModuloVendaEnum.SELF_SERVICE
                         Case ModuloSistema.PedidoEletronico
-                            .ModuloVenda = MireVel.ModuloVendaEnum.SELF_SERVICE
+                            .ModuloVenda = CytaRio.ModuloVendaEnum.SELF_SERVICE
                         Case ModuloSistema.ComandaEletronica
-                            .ModuloVenda = MireVel.ModuloVendaEnum.COMANDA_ELETRONICA
+                            .ModuloVenda = CytaRio.ModuloVendaEnum.COMANDA_ELETRONICA
                         Case ModuloSistema.Delivery
-                            .ModuloVenda = MireVel.ModuloVendaEnum.DELIVERY
+                            .ModuloVenda = CytaRio.ModuloVendaEnum.DELIVERY
                         Case ModuloSistema.Lanchonete
-                            .ModuloVenda = MireVel.ModuloVendaEnum.LANCHONETE
+                            .ModuloVenda = CytaRio.ModuloVendaEnum.LANCHONETE
                     End Select
 
                     ' The print request carries the order number, not the delivery control number.

@@ -292,7 +292,7 @@ Partial Public Class frm_delivery_pedido_realizados
             Next
             ' The appointment font is rebuilt at size 12 on every load, keeping its current font
             ' name.
-            dtCalendario.Appearance.Appointment.Font = New Drawing.Font(dtCalendario.Appearance.Appointment.Font.Name, 12)
+            dtCalendario.Appearance.Appointment.Font = New System.Drawing.Font(dtCalendario.Appearance.Appointment.Font.Name, 12)
 
             ' MMMM gives the month name in the current culture.
             lciMes.Text = dataInicialCalendario.ToString("MMMM") & " de " & dataInicialCalendario.Year & " Total Pedidos (" & contador & ")"

@@ -42,8 +42,8 @@ Partial Class frm_desagrupar_mesa_cartao
         Me.espacoEsquerdo = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.EmptySpaceItem2 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.lblTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.lblTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcBaseGrpCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciLblTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -419,8 +419,8 @@ Partial Class frm_desagrupar_mesa_cartao
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents lcBaseCabecalho As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcBaseGrpCabecalho As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
-    Friend WithEvents lblTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
+    Friend WithEvents lblTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciLblTitulo As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents gwTxtMesaCartao As GwTextComLinha

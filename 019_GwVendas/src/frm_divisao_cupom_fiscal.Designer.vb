@@ -25,8 +25,8 @@ Partial Class frm_divisao_cupom_fiscal
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_divisao_cupom_fiscal))
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcTitulo = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.txtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.txtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -591,8 +591,8 @@ Partial Class frm_divisao_cupom_fiscal
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgBase As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
-    Friend WithEvents txtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
+    Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents btnEmitir As GwContoles.GwBotoesRodape

@@ -461,7 +461,7 @@ Public Class frm_fechamento_caixa
             ' The calculator form is created once and reused. Its value is applied only when the
             ' operator confirms it.
             If IsNothing(form_calculadora) Then
-                form_calculadora = New frm_calculadora
+                form_calculadora = New frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             End If
             form_calculadora.ShowDialog()
             If form_calculadora.ConfirmacaoResultado Then

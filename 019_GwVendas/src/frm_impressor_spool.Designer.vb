@@ -24,8 +24,8 @@ Partial Class frm_impressor_spool
     Private Sub InitializeComponent()
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcTitulo = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.txtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.txtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -265,9 +265,9 @@ Partial Class frm_impressor_spool
     Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
     Friend WithEvents lcTitulo As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents txtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lcRodape As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup

@@ -113,7 +113,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         Try
             If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 
-            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora
+            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             form_calculadora.ShowDialog()
             ' The calculator is a separate dialog, so focus is brought back to this form before
             ' the code field is focused.

@@ -181,7 +181,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
     Sub AbreCalculadora()
         Try
             If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
-            If IsNothing(form_calculadora) Then form_calculadora = New frm_calculadora
+            If IsNothing(form_calculadora) Then form_calculadora = New TorvaBex.frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             form_calculadora.ShowDialog()
             utilitarios.FocaFormulario(Me)
         Catch ex As Exception

@@ -25,8 +25,8 @@ Partial Class frm_notificacao_app
         Me.components = New System.ComponentModel.Container()
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.GwBotaoMenuFechar1 = New GwVendas.GwBotaoMenuFechar()
-        Me.txtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.GwBotaoMenuFechar1 = New GwFormControles.GwBotaoMenuFechar()
+        Me.txtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -455,9 +455,9 @@ Partial Class frm_notificacao_app
     Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents txtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents GwBotaoMenuFechar1 As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents GwBotaoMenuFechar1 As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents btnNovo As GwContoles.GwBotoesRodape
     Friend WithEvents lciBtnNovo As DevExpress.XtraLayout.LayoutControlItem

@@ -78,8 +78,8 @@ Partial Class frm_pagamento_retirada
         Me.lciBtnImprimir = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnNovo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lcBaseTitulo = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.tituloForm = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.tituloForm = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -857,8 +857,8 @@ Partial Class frm_pagamento_retirada
     Friend WithEvents btnImprimirNew As GwContoles.GwBotoesRodape
     Friend WithEvents lciBtnImprimir As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lcBaseTitulo As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
-    Friend WithEvents tituloForm As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
+    Friend WithEvents tituloForm As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lciFechar As DevExpress.XtraLayout.LayoutControlItem

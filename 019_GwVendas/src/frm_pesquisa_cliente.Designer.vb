@@ -40,8 +40,8 @@ Partial Class frm_pesquisa_cliente
         Me.cpf = New DevExpress.XtraGrid.Columns.TileViewColumn()
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcBaseTitulo = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.tituloForm = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.tituloForm = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgTitulo = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -605,9 +605,9 @@ Partial Class frm_pesquisa_cliente
     Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
     Friend WithEvents lcBaseTitulo As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgTitulo As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents tituloForm As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents tituloForm As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lcBaseRodape As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup

@@ -59,8 +59,8 @@ Partial Class frm_pizza_lancamento_touch
         Me.txtQtd = New GwVendas.GwTextComLinha()
         Me.txtCodigo = New GwVendas.GwTextComLinha()
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.tituloForm = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.tituloForm = New GwFormControles.GwTituloSuperiorBranco()
         Me.chcMapa = New DevExpress.XtraCharts.ChartControl()
         Me.lblTotal = New DevExpress.XtraEditors.LabelControl()
         Me.navFrame = New DevExpress.XtraBars.Navigation.NavigationFrame()
@@ -794,7 +794,7 @@ Partial Class frm_pizza_lancamento_touch
 	Friend WithEvents lciMapa As DevExpress.XtraLayout.LayoutControlItem
 	Friend WithEvents tituloForm As GwTituloSuperiorBranco
 	Friend WithEvents lciTitulo As DevExpress.XtraLayout.LayoutControlItem
-	Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+	Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
 	Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
 	Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
 	Friend WithEvents lciTextoTotal As DevExpress.XtraLayout.LayoutControlItem

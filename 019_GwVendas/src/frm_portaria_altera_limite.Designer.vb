@@ -34,7 +34,7 @@ Partial Class frm_portaria_altera_limite
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.EmptySpaceItem2 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.lcBase = New DevExpress.XtraLayout.LayoutControl()
-        Me.txtValor = New GwVendas.GwTextComLinha30()
+        Me.txtValor = New GwFormControles.GwTextComLinha30()
         Me.lcgBase = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciValor = New DevExpress.XtraLayout.LayoutControlItem()
         Me.btnGravar = New GwContoles.GwBotoesRodape()
@@ -299,7 +299,7 @@ Partial Class frm_portaria_altera_limite
     Friend WithEvents txtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents txtValor As GwVendas.GwTextComLinha30
+    Friend WithEvents txtValor As GwFormControles.GwTextComLinha30
     Friend WithEvents lciValor As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem

@@ -24,8 +24,8 @@ Partial Class frm_portaria_vincular_dependente
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_portaria_vincular_dependente))
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.GwBotaoMenuFechar1 = New GwVendas.GwBotaoMenuFechar()
-        Me.gwTxtTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.GwBotaoMenuFechar1 = New GwFormControles.GwBotaoMenuFechar()
+        Me.gwTxtTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgBaseCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -449,9 +449,9 @@ Partial Class frm_portaria_vincular_dependente
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcgBase As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents gwTxtTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents gwTxtTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents GwBotaoMenuFechar1 As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents GwBotaoMenuFechar1 As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
     Friend WithEvents gwTxtCartao As GwVendas.GwTextComLinha

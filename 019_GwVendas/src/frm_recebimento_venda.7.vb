@@ -244,7 +244,7 @@ Partial Public Class frm_recebimento_venda
         Try
             ' One calculator form is created on first use and reused after.
             If IsNothing(form_calculadora) Then
-                form_calculadora = New frm_calculadora
+                form_calculadora = New frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             End If
             form_calculadora.ShowDialog()
             ' Only a confirmed result overwrites the amount, formatted as currency with two

@@ -25,8 +25,8 @@ Partial Class frm_restringir_mesa_servico
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_restringir_mesa_servico))
         Me.FormAssistant1 = New DevExpress.XtraBars.FormAssistant()
         Me.lcCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.lblTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.lblTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcgCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -548,8 +548,8 @@ Partial Class frm_restringir_mesa_servico
     Friend WithEvents lcgRodape As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBase As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
-    Friend WithEvents lblTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
+    Friend WithEvents lblTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents btnGravar As GwContoles.GwBotoesRodape

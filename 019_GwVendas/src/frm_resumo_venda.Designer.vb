@@ -42,8 +42,8 @@ Partial Class frm_resumo_venda
         Me.lciBtnReceber = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnCalculadora = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lcBaseCabecalho = New DevExpress.XtraLayout.LayoutControl()
-        Me.btnFechar = New GwVendas.GwBotaoMenuFechar()
-        Me.gwTitulo = New GwVendas.GwTituloSuperiorBranco()
+        Me.btnFechar = New GwFormControles.GwBotaoMenuFechar()
+        Me.gwTitulo = New GwFormControles.GwTituloSuperiorBranco()
         Me.lcGrpCabecalho = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciGwTitulo = New DevExpress.XtraLayout.LayoutControlItem()
         Me.lciBtnFechar = New DevExpress.XtraLayout.LayoutControlItem()
@@ -463,9 +463,9 @@ Partial Class frm_resumo_venda
     Friend WithEvents lcGrpRodape As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lcBaseCabecalho As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents lcGrpCabecalho As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents gwTitulo As GwVendas.GwTituloSuperiorBranco
+    Friend WithEvents gwTitulo As GwFormControles.GwTituloSuperiorBranco
     Friend WithEvents lciGwTitulo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents btnFechar As GwVendas.GwBotaoMenuFechar
+    Friend WithEvents btnFechar As GwFormControles.GwBotaoMenuFechar
     Friend WithEvents lciBtnFechar As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents grdControlDetalhes As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdViewDetalhes As DevExpress.XtraGrid.Views.Grid.GridView

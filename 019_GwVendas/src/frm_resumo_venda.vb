@@ -177,7 +177,7 @@ Public Class frm_resumo_venda
     Sub Calculadora()
         Try
             If IsNothing(form_calculadora) Then
-                form_calculadora = New frm_calculadora
+                form_calculadora = New TorvaBex.frm_calculadora With {.vendasFuncoes = vendasFuncoes}
             End If
 
             ' The calculator instance is created once, then reused and shown modally each time.

@@ -85,7 +85,7 @@ Public Class frm_selecao_modulos
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.VENDAS, True)
         End Try
     End Sub
-    Sub AbreModulo(ByVal moduloSelecionaGrid As ModuloCaixaSelecionado)
+    Sub AbreModulo(ByVal moduloSelecionaGrid As TorvaBex.ModuloCaixaSelecionado)
         Try
             ' This is stored before the value is checked, so an unrecognised value is still
             ' recorded even though Modulo is left unchanged.

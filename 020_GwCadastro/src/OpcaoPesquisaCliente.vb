@@ -14,4 +14,5 @@ Public Enum OpcaoPesquisaCliente
     CODIGO_CLIENTE_GW
     ENDERECO
     RG
+    PENDURA
 End Enum

@@ -18,4 +18,5 @@ Public Enum OpcaoPesquisaProduto
     GRUPO_SUBGRUPO
     IMAGENS
     TABLET_MESA
+    pesquisaAvancada
 End Enum

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Nine distinct values from 0 to 8 in declaration order: NOVO is 0 and SAIDA is 8.
+''' Distinct values from 0 in declaration order: NOVO is 0, SAIDA is 8, CONCATENAR 9 and VENDAS 10.
 ''' </summary>
 Public Enum OperacoesFormularioEnum
     NOVO
@@ -11,4 +11,6 @@ Public Enum OperacoesFormularioEnum
     ALTERAR
     ACESSO
     SAIDA
+    CONCATENAR
+    VENDAS
 End Enum

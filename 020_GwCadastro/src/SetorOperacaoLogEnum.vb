@@ -25,5 +25,10 @@ Public Enum SetorOperacaoLogEnum
     ''' </summary>
     RELATORIOS
     OUTROS
+    DESCONTO
+    CONCATENAR
+    DELIVERY
+    KDS
+    VENDAS
 
 End Enum

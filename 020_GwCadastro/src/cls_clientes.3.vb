@@ -118,7 +118,7 @@ Partial Public Class cls_clientes
         End Try
     End Sub
 
-    Public Function CarregaVariavelCliente(opcaoConsulta As OpcaoPesquisaCliente) As Boolean
+    Public Function CarregaVariavelCliente(Optional opcaoConsulta As OpcaoPesquisaCliente = OpcaoPesquisaCliente.CODIGO) As Boolean
         Try
             Return Me.CarregaVariavelClienteAsyncrona(opcaoConsulta).GetAwaiter.GetResult
         Catch ex As Exception

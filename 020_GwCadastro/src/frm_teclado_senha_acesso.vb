@@ -187,11 +187,7 @@ Public Class frm_teclado_senha_acesso
     Public Sub ObtemVersaoSistema()
         Try
             utilitarios = New Funcoes
-            If utilitarios.ObterVersaoSistema Then
-                ' Versao do Producao
-            Else
-                ' Versao de Homologacao
-            End If
+            utilitarios.ObterVersaoSistema()
             utilitarios = Nothing
         Catch ex As Exception
             utilitarios = Nothing

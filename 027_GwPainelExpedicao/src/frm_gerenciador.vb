@@ -118,7 +118,7 @@ Public Class frm_gerenciador
 
         Try
             'carrega os dados
-            grdControlPronto.DataSource = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.Expedicao, configuracao.Caixa.painelModulo, versaoSistema, True, configuracao.Caixa.PainelControle)
+            grdControlPronto.DataSource = vendas.PainelPedidos(GwEnum.Enuns.PainelStatusPedido.ENTREGUE, configuracao.Caixa.painelModulo, versaoSistema, True, configuracao.Caixa.PainelControle)
 
             ' Column widths are fitted again after each reload, so they follow the new content.
             grdViewPronto.BestFitColumns()
@@ -156,7 +156,7 @@ Public Class frm_gerenciador
                 Exit Sub
             End If
 
-            vendas.PainelMudaStatusPedido(Me.codigoOperador, Me.nomeOperador, txtNumeroControle.Text, GwEnum.Enuns.PainelStatusPedido.Expedicao, configuracao.Caixa.painelModulo, versaoSistema, configuracao.Caixa.PainelControle)
+            vendas.PainelMudaStatusPedido(Me.codigoOperador, Me.nomeOperador, txtNumeroControle.Text, GwEnum.Enuns.PainelStatusPedido.ENTREGUE, configuracao.Caixa.painelModulo, versaoSistema, configuracao.Caixa.PainelControle)
 
             'carrega os dados
             Me.CarregaListagemExpedidos()

@@ -5,6 +5,8 @@ Public Enum ModeloTef As Integer
     SOFTWARE_EXPRESS = 0
     PAYGO = 1
     DESTAXA = 2
+    REDE = 3
+    GERTEC = 4
 End Enum
 
 ''' <summary>
@@ -16,6 +18,7 @@ Public Enum OperacaoTefEnum As Integer
     ATIVACAO = 2
     ADM = 3
     ABERTURA_SISTEMA = 4
+    Cancelamento = 5
 End Enum
 
 Public Enum TipoConexao As Integer

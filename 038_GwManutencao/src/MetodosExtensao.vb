@@ -5,6 +5,7 @@ Public Module MetodosExtensao
     ''' <summary>
     ''' Passing False always sets the default cursor, dropping any cursor the form had before.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub Wait(ByVal aForm As Form, ByVal wait As Boolean)
         ' Wait method specifically for Forms
         ' encapsulates screen state changes

@@ -10,10 +10,12 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class frm_manutencao
     Inherits DevExpress.XtraEditors.XtraForm
 
+#If DUPLICADO Then ' one copy is built: WithEvents vendas in frm_manutencao.2.vb
     ''' <summary>
     ''' Created on first use and shared by every sales migration on this form.
     ''' </summary>
     Private Property vendas As Vendas
+#End If
 
 #Region " Modulacao NFe Emitidas no  PDV"
     Sub ModulacaoNfeEmitidas()

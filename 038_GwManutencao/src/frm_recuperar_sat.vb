@@ -359,7 +359,7 @@ Public Class frm_recuperar_sat
     ''' and 9999 at "5.00" give A Servico 5 and B Servico 0. If several 9999 items exist, the last
     ''' one's price is used.
     ''' </summary>
-    Public Sub GravarProdutoXmlSat(numeroFechamento As Long, numeroPedido As Integer, numeroCaixa As Integer, codigoOperador As Integer, produtos As List(Of detalhes))
+    Public Sub GravarProdutoXmlSat(numeroFechamento As Long, numeroPedido As Integer, numeroCaixa As Integer, codigoOperador As Integer, produtos As List(Of GwFiscal.detalhes))
         Dim servico As Double
         Try
             servico = 0

@@ -600,7 +600,7 @@ SaiDaRotina:
                         .ContaSemServico = False
                         .IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                         .LocalImpressao = "CAIXA"
-                        .ModuloVenda = MireVel.ModuloVendaEnum.MONITOR_DE_PEDIDOS
+                        .ModuloVenda = CytaRio.ModuloVendaEnum.MONITOR_DE_PEDIDOS
                         .NumeroControle = vendas.LancamentoDados.NumeroPedido
                         .OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.TIQUETE_IMPRESSAO_GERAL
                     End With

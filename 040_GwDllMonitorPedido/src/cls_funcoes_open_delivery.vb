@@ -150,10 +150,10 @@ Public Class cls_funcoes_open_delivery
     ''' <summary>
     ''' Returns Nothing on any status other than 200, and the caller then skips the order.
     ''' </summary>
-    Private Function GetOrderDetails(ByVal orderId As String) As Order.Order
+    Private Function GetOrderDetails(ByVal orderId As String) As OpenDelivery.Order.Order
         Try
             Dim url As String = _urlApi & _versaoApi & "/orders/" & orderId
-            Dim retorno As Order.Order = Nothing
+            Dim retorno As OpenDelivery.Order.Order = Nothing
 
             Dim request As New RestRequest()
             request.Method = Method.Get
@@ -163,7 +163,7 @@ Public Class cls_funcoes_open_delivery
             Dim response As RestResponse = utilitarios.WebService(url, request, 0, False)
 
             If response.StatusCode = HttpStatusCode.OK Then
-                retorno = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Order.Order)(response.Content)
+                retorno = Newtonsoft.Json.JsonConvert.DeserializeObject(Of OpenDelivery.Order.Order)(response.Content)
             End If
 
             Return retorno
@@ -176,7 +176,7 @@ Public Class cls_funcoes_open_delivery
     ''' Uses the current _token and does not refresh it. Returns True on 200 or 202; other statuses
     ''' are logged with the response body and return False. Transport errors propagate.
     ''' </summary>
-    Public Function AlterarStatus(ByVal pedidoOriginal As Order.Order, ByVal status As StatusPollingEnum) As Boolean
+    Public Function AlterarStatus(ByVal pedidoOriginal As OpenDelivery.Order.Order, ByVal status As StatusPollingEnum) As Boolean
         Try
             Dim _acao As String = ""
             Dim params As New Dictionary(Of String, Object)
@@ -201,7 +201,7 @@ Public Class cls_funcoes_open_delivery
 
             Dim url As String = _urlApi & _versaoApi & "/orders/" & pedidoOriginal.id & _acao
 
-            Dim retorno As Order.Order = Nothing
+            Dim retorno As OpenDelivery.Order.Order = Nothing
             Dim request As New RestRequest()
 
             request.Method = Method.Post
@@ -265,7 +265,7 @@ Public Class cls_funcoes_open_delivery
     ''' Returns an empty cls_dados_endereco when there is no delivery or address. Street, district
     ''' and complement lose accents and are cut to 255 characters.
     ''' </summary>
-    Private Function TratarEnderecoCliente(ByVal orderDetail As Order.Order) As cls_dados_endereco
+    Private Function TratarEnderecoCliente(ByVal orderDetail As OpenDelivery.Order.Order) As cls_dados_endereco
         Dim clsEndereco As New cls_dados_endereco
         Try
             'dados do endereço do cliente
@@ -294,7 +294,7 @@ Public Class cls_funcoes_open_delivery
     ''' <summary>
     ''' Returns an empty cls_dados_cliente when the order has no customer.
     ''' </summary>
-    Private Function TratarDadosCliente(ByVal orderDetail As Order.Order) As cls_dados_cliente
+    Private Function TratarDadosCliente(ByVal orderDetail As OpenDelivery.Order.Order) As cls_dados_cliente
         Dim clsCliente As New cls_dados_cliente
         Try
             If Not IsNothing(orderDetail.customer) Then
@@ -339,7 +339,7 @@ Public Class cls_funcoes_open_delivery
     ''' discount, and the share goes to IFOOD for MARKETPLACE or to MERCHANT. Any other sponsor name
     ''' gives 0 in both.
     ''' </summary>
-    Private Function TratarDadosBeneficio(ByVal orderDetail As Order.Order) As List(Of cls_beneficios)
+    Private Function TratarDadosBeneficio(ByVal orderDetail As OpenDelivery.Order.Order) As List(Of cls_beneficios)
         Dim lista As New List(Of cls_beneficios)
         Try
             If Not IsNothing(orderDetail.discounts) Then
@@ -375,7 +375,7 @@ Public Class cls_funcoes_open_delivery
         Return lista
     End Function
 
-    Private Function TratarFormasPagamento(ByVal orderDetail As Order.Order) As List(Of cls_forma_pagamento)
+    Private Function TratarFormasPagamento(ByVal orderDetail As OpenDelivery.Order.Order) As List(Of cls_forma_pagamento)
         Dim listaMetodosPagto As List(Of cls_forma_pagamento) = Nothing
         Dim _MensagemErro As String = ""
         Try
@@ -476,7 +476,7 @@ Public Class cls_funcoes_open_delivery
     ''' <summary>
     ''' Order types and modes not listed leave the enum's default value.
     ''' </summary>
-    Private Function GetIdDeliveryMode(ByVal orderDetail As Order.Order) As deliveryMethodIdEnum
+    Private Function GetIdDeliveryMode(ByVal orderDetail As OpenDelivery.Order.Order) As deliveryMethodIdEnum
         Dim retorno As deliveryMethodIdEnum
 
         Select Case orderDetail.type
@@ -509,7 +509,7 @@ Public Class cls_funcoes_open_delivery
     ''' <summary>
     ''' An unknown order type returns an empty cls_metodoEntrega, so dataEntrega keeps its default.
     ''' </summary>
-    Private Function TratarModoEntrega(orderDetail As Order.Order) As cls_metodoEntrega
+    Private Function TratarModoEntrega(orderDetail As OpenDelivery.Order.Order) As cls_metodoEntrega
         Dim clsMetodoEntrega As New cls_metodoEntrega
         Try
 
@@ -561,7 +561,7 @@ Public Class cls_funcoes_open_delivery
     ''' Options with code 10000 are free-text notes. They are joined one per line and removed from
     ''' the item. The item's special instructions come first.
     ''' </summary>
-    Private Function TratarObservacao(ByVal itemPrincipal As Order.OrderItem) As String
+    Private Function TratarObservacao(ByVal itemPrincipal As OpenDelivery.Order.OrderItem) As String
         Try
 
             Dim observacao As String = String.Empty
@@ -603,7 +603,7 @@ Public Class cls_funcoes_open_delivery
     ''' Non-numeric codes become additions with code 0. With no options, the item is mapped as a
     ''' whole product; with no flavours, as a pizza with the item's own data.
     ''' </summary>
-    Private Function TratarProdutosPizza(ByVal itemPrincipal As Order.OrderItem) As cls_produtos
+    Private Function TratarProdutosPizza(ByVal itemPrincipal As OpenDelivery.Order.OrderItem) As cls_produtos
         Dim produtoGw As New cls_produtos
         Try
             Dim quantiadePizza As Integer = 0
@@ -876,7 +876,7 @@ Public Class cls_funcoes_open_delivery
 
     End Function
 
-    Private Function TratarProdutos(ByVal orderDetail As Order.Order) As List(Of cls_produtos)
+    Private Function TratarProdutos(ByVal orderDetail As OpenDelivery.Order.Order) As List(Of cls_produtos)
         Dim listaProdutos As List(Of cls_produtos) = Nothing
         Dim observacao As String = String.Empty
 
@@ -1096,7 +1096,7 @@ Public Class cls_funcoes_open_delivery
             For Each itemPedido In listaEventos
                 Try
 
-                    Dim orderDetail As Order.Order = GetOrderDetails(itemPedido.orderId)
+                    Dim orderDetail As OpenDelivery.Order.Order = GetOrderDetails(itemPedido.orderId)
                     If Not IsNothing(orderDetail) Then
                         Dim pedidoGw = New cls_pedido_geral()
 

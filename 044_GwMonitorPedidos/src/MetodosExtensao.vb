@@ -3,6 +3,7 @@ Module MetodosExtensao
     ''' Pass True before long work and False afterwards; disabling the form blocks input while the
     ''' wait cursor shows.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Sub Wait(ByVal aForm As System.Windows.Forms.Form, ByVal wait As Boolean)
         If wait Then
             aForm.Enabled = False

@@ -287,13 +287,13 @@ Public Class frm_negociacao_ifood
             ' The status code picks the message. The API body is always appended so the user sees
             ' the platform's own text.
             Select Case webex.StatusCode
-                Case GwEnum.HttpStatusCode.Unauthorized
+                Case System.Net.HttpStatusCode.Unauthorized
                     MessageBox.Show("Cliente não está dvidamente autenticado / autorizado. Verifique a chave da API. Segue Retorno da API: " & Environment.NewLine & webex.Content, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Case GwEnum.HttpStatusCode.NotFound
+                Case System.Net.HttpStatusCode.NotFound
                     MessageBox.Show("O ID da Dispute fornecido não corresponde a nenhuma Dispute existente no sistema. Segue Retorno da API: " & Environment.NewLine & webex.Content, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Case GwEnum.HttpStatusCode.BadRequest
+                Case System.Net.HttpStatusCode.BadRequest
                     MessageBox.Show("Necessário informar o motivo do cancelamento. Segue Retorno da API: " & Environment.NewLine & webex.Content, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Case GwEnum.HttpStatusCode.Unprocessable
+                Case CType(422, System.Net.HttpStatusCode)
                     MessageBox.Show("O Handshake da Disputa informada já foi finalizado e não é possível repetir o processo. Segue Retorno da API: " & Environment.NewLine & webex.Content, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Case Else
                     MessageBox.Show("Erro desconhecido. Segue Retorno da API: " & Environment.NewLine & webex.Content, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -6,7 +6,7 @@ Imports GwLicenca
 
 Public Class frm_produtos_bloqueia_desbloqueia
     Private cadastro As Operacoes
-    Private licenca As New Cydarel.Licenca
+    Private licenca As New GwLicenca.Gw.Licenca
     Private utilitarios As New CytaRio.Funcoes
     Private funcoesGerais As FuncoesApp.Funcoes
 

@@ -7,8 +7,10 @@ Imports TorvaBex
 Partial Public Class cls_fechamento_de_caixa
 
 
+#If DUPLICADO Then ' one copy is built: IdLoja and NumeroFechamento in cls_fechamento_de_caixa.vb
     Public Property IdLoja As Integer
     Public Property NumeroFechamento As Integer
+#End If
 
 
     Private Function ResumoAlteracaoSaldoPendura() As Boolean

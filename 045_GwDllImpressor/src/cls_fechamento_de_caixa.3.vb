@@ -9,12 +9,10 @@ Imports NFe.Classes
 
 Partial Public Class cls_fechamento_de_caixa
 
-    ''' <summary>
-    ''' The methods below read _idLoja and _numeroFechamento, not these two properties, so setting
-    ''' IdLoja or NumeroFechamento does not change which closing is reported.
-    ''' </summary>
+#If DUPLICADO Then ' one copy is built: IdLoja and NumeroFechamento in cls_fechamento_de_caixa.vb
     Public Property IdLoja As Integer
     Public Property NumeroFechamento As Integer
+#End If
 
     ''' <summary>
     ''' Lists quantity sold per fractional product, with the description on the left and the

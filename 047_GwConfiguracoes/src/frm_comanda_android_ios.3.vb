@@ -99,7 +99,7 @@ Partial Public Class frm_comanda_android_ios
     ''' </summary>
     Public Sub ObtemImpressorasWindows(nomeCombo)
         Try
-            For Each impressor As String In Drawing.Printing.PrinterSettings.InstalledPrinters
+            For Each impressor As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
 
                 nomeCombo.Properties.Items.Add(impressor)
 

@@ -129,7 +129,7 @@ Partial Public Class frm_fiscal_nfce_nfe
             lupEmpresas.Properties.NullText = "Selecione uma Empresa"
 
             lupEmpresas.Properties.DataSource = EmpresaFiscal
-            lupEmpresas.Properties.TextEditStyle = Controls.TextEditStyles.DisableTextEditor
+            lupEmpresas.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
             ' The lookup's value is the trade name, not IdLoja. Two stores with the same Fantasia
             ' share one edit value.
             lupEmpresas.Properties.ValueMember = "Fantasia"

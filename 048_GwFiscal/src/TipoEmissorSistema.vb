@@ -1,5 +1,5 @@
 ''' <summary>
-''' Implicit values run 0 to 6 in this order; reordering renumbers them.
+''' Implicit values run 0 to 9 in this order; reordering renumbers them.
 ''' </summary>
 Public Enum TipoEmissorSistema
     ECF
@@ -9,4 +9,7 @@ Public Enum TipoEmissorSistema
     CONTINGENCIA
     NFS
     TODOS
+    SAT_EXTERNO
+    CFE_BRAZTECH
+    BEMATECH
 End Enum

@@ -1271,7 +1271,7 @@ FIM_FOR:
             xmlProduto &= "</prod>" & vbCrLf
             ''Informaçãoes referente aos impostos
             xmlProduto &= "<imposto>" & vbCrLf
-            If cadastro.Produtos.Ncm.CalculaImpostoIBPT(cadastro.Produtos.DadosFiscal.CodigoNcm, total) Then
+            If cadastro.Produtos.Ncm.CalculaImpostoIBPT(cadastro.Produtos.DadosFiscal.CodigoNcm, total, False) Then
                 xmlProduto &= "<vItem12741>" & utilitarios.FormataMoedaMysql(cadastro.Produtos.Ncm.ValorUnitarioFederal + cadastro.Produtos.Ncm.ValorUnitarioEstadual + cadastro.Produtos.Ncm.ValorUnitarioMunicipal, 2) & "</vItem12741>" & vbCrLf
             Else
                 xmlProduto &= "<vItem12741>" & "0.00" & "</vItem12741>" & vbCrLf
@@ -1316,7 +1316,7 @@ FIM_FOR:
                 valorPICMS = cadastro.Produtos.GrupoFiscal.Icms90_pICMS
                 _valorIcms = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms90_pICMS), True)
         End Select
-        If cadastro.Produtos.Ncm.CalculaImpostoIBPT(cadastro.Produtos.DadosFiscal.CodigoNcm, total) Then
+        If cadastro.Produtos.Ncm.CalculaImpostoIBPT(cadastro.Produtos.DadosFiscal.CodigoNcm, total, False) Then
             valorImposto = cadastro.Produtos.Ncm.ValorUnitarioFederal + cadastro.Produtos.Ncm.ValorUnitarioEstadual + cadastro.Produtos.Ncm.ValorUnitarioMunicipal
         End If
         If cadastro.Produtos.GrupoFiscal.CarregaVariaveis() = False Then

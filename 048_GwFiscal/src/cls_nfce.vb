@@ -372,9 +372,9 @@ Public Class cls_nfce
             nomeArquivoLocal = Application.StartupPath & "\Sat\NFeNFCe\" & utilitarios.NomeArquivoFiscal
             sat.ConteudoXmlCupomFiscal = nomeArquivoLocal
             sat.nomeArquivoFiscal = utilitarios.NomeArquivoFiscal
-            sat.CriaDiretorioSATLocal(retorno.ProcEventosNFe(0).evento.infEvento.dhEvento, licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, StatusOperacao.Cancelado)
+            sat.CriaDiretorioSATLocal(retorno.ProcEventosNFe(0).evento.infEvento.dhEvento.DateTime, licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, StatusOperacao.Cancelado)
             If utilitarios.CaminhoCompletoServidorWamp = "" Then : utilitarios.ObterConfigServidor() : End If
-            sat.CriaDiretorioServidorSAT(utilitarios.CaminhoCompletoServidorWamp, licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, retorno.ProcEventosNFe(0).evento.infEvento.dhEvento, StatusOperacao.Cancelado)
+            sat.CriaDiretorioServidorSAT(utilitarios.CaminhoCompletoServidorWamp, licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, retorno.ProcEventosNFe(0).evento.infEvento.dhEvento.DateTime, StatusOperacao.Cancelado)
             sat.SalvaArquivosNosDiretorios(StatusOperacao.Cancelado, TipoEmissorSistema.NFCE)
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -983,7 +983,7 @@ Public Class cls_nfce
     ''' In homologação the recipient is the fixed test identity with indIEDest 9. Otherwise the
     ''' invoice is sent with no recipient.
     ''' </summary>
-    Private Function ObtemInformacoesDestinatario() As dest
+    Private Function ObtemInformacoesDestinatario() As NFe.Classes.Informacoes.Destinatario.dest
         Try
             Dim det As New Destinatario.dest(ConfigServicoNFCe.VersaoNFeAutorizacao)
             Dim dedest As New Destinatario.enderDest

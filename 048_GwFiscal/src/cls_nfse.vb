@@ -559,7 +559,7 @@ Public Class cls_nfse
 
             cadastro.Cliente.IdLoja = idLoja
             cadastro.Cliente.CodigoCliente = codigoCliente
-            If Not cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CodigoCliente) Then
+            If Not cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) Then
                 Throw New Exception("Cliente não encontrado no cadastro!")
             End If
             ValidaCliente()

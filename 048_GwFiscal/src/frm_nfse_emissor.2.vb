@@ -19,7 +19,7 @@ Partial Public Class frm_nfse_emissor
 
         ' ObterDadosLicenca must run before AlteraDadosEmpresa and before licenca.Cliente is read
         ' below. The CInt narrowing throws OverflowException if idLoja is outside the Int32 range.
-        licenca = New Cydarel.Licenca()
+        licenca = New GwLicenca.Gw.Licenca()
         licenca.ObterDadosLicenca()
         licenca.AlteraDadosEmpresa(CInt(_idLoja))
 

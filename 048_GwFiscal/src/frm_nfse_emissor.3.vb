@@ -227,7 +227,7 @@ Partial Public Class frm_nfse_emissor
             End If
 
             cadastro.Cliente.CodigoCliente = txtCodigoCliente.Text
-            If cadastro.Cliente.CarregaVariavelCliente() = False Then
+            If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) = False Then
                 LimpaCamposCliente()
                 Exit Sub
             End If

@@ -229,7 +229,7 @@ Public Class frm_teste
             pesquisa.MasterCopiaOuContingencia = MireVel.MasterCopiaContingenciaEnum.Master
             pesquisa.NumeroControle = 21355
             pesquisa.LocalImpressao = "COZINHA"
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Pedido
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Pedido
             pesquisa.IdTabelaImpressor = 1
             ' Both the search data and the Impressor itself are given the id 1 before
             ' DadosPesquisa is assigned and the operation runs.
@@ -300,7 +300,7 @@ Public Class frm_teste
             Dim pesquisa As New MireVel.cls_dados_consulta_impressora
             Dim imp As New GwDllImpressor.Impressor
 
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Pedido
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Pedido
             ' Uses the same order number (21355), operation and sectors as PedidoBalcao, so both
             ' buttons refer to the same sample order.
             pesquisa.NumeroControle = 21355
@@ -354,7 +354,7 @@ Public Class frm_teste
             impressora.Fechamento.GerarDocumentoFechamento(48, 24)
 
             pesquisa.IdTabelaImpressor = 123
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Pedido
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Pedido
             ' NumeroControle and IdLoja repeat the Fechamento values (405 and 2); change them
             ' together with the lines above.
             pesquisa.NumeroControle = 405
@@ -390,7 +390,7 @@ Public Class frm_teste
             impressora.Fechamento.NumeroFechamento = 0
 
             pesquisa.IdTabelaImpressor = 123
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Pedido
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Pedido
             pesquisa.NumeroControle = 0
             pesquisa.OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.ABERTURA_GAVETA
             pesquisa.SetorOperacaoImpressao = MireVel.SetorOperacaoImpressaoEnum.CAIXA
@@ -443,7 +443,7 @@ Public Class frm_teste
             impressora.Fechamento.NumeroFechamento = 0
 
             pesquisa.IdTabelaImpressor = 0
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Mesa
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Mesa
             ' Table sale (Mesa) number 1. The pre-bill is requested with ContaSemServico set to
             ' False.
             pesquisa.NumeroControle = 1
@@ -476,7 +476,7 @@ Public Class frm_teste
             impressora.Fechamento.NumeroFechamento = 0
 
             pesquisa.IdTabelaImpressor = 0
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Delivery
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Delivery
             ' Both delivery buttons use the same sample order 86751. They differ only in operation
             ' (IMPRESSAO_EXPEDICAO on CAIXA here, IMPRIME_PEDIDO on PRODUCAO in DeliveryPedido).
             pesquisa.NumeroControle = 86751
@@ -512,7 +512,7 @@ Public Class frm_teste
             impressora.Fechamento.NumeroFechamento = 0
 
             pesquisa.IdTabelaImpressor = 0
-            pesquisa.ModuloVenda = MireVel.ModuloVendaEnum.Delivery
+            pesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.Delivery
             pesquisa.NumeroControle = 86751
             pesquisa.OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.IMPRIME_PEDIDO
             pesquisa.SetorOperacaoImpressao = MireVel.SetorOperacaoImpressaoEnum.PRODUCAO

@@ -10,6 +10,7 @@ using DevExpress.Mvvm.POCO;
 using System.Linq.Expressions;
 using DevExpress.DashboardCommon;
 using DevExpress.DashboardCommon.ViewerData;
+using DevExpress.DashboardCommon.Native.DashboardRestfulService;
 
 namespace DevExpress.DashboardWpf.Internal {
 	public class CardItemViewModelXpf : KpiItemViewModelXpf {

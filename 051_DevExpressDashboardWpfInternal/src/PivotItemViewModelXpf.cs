@@ -156,7 +156,7 @@ namespace DevExpress.DashboardWpf.Internal {
 			}
 			return null;
 		}
-		public override void Update(Native.DashboardRestfulService.XpfItemModel itemModel) {
+		public override void Update(XpfItemModel itemModel) {
 			base.Update(itemModel);
 			// The compact layout always shows row totals in the tree, whatever the view model
 			// says.

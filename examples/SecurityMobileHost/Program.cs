@@ -122,7 +122,20 @@ namespace SecurityMobileHost {
                 Title("028 DiagnosticTool for Delete on an order");
                 Console.WriteLine(DiagnosticTool.GetDiagnosticInfo(objectSpace, typeof(Order), SecurityOperations.Delete, null, objectSpace.GetObjects<Order>().First()));
             }
+            MobileClientModel();
             return 0;
+        }
+        /// <summary>The mobile half so far: 054's view model manager declares a view's properties and data source and serializes its components.</summary>
+        static void MobileClientModel() {
+            Title("Mobile client model (054's ViewModelManager, components and JsonSerializationHelper)");
+            var viewModel = new DevExpress.ExpressApp.Mobile.ViewModelManager();
+            var store = new DevExpress.ExpressApp.Mobile.MobileModel.ODataStore { Id = "Order", Url = "/odata/Order", Key = "Oid", KeyType = "Guid" };
+            viewModel.RegisterDataSource("listViewDataSource", store.Id);
+            viewModel.RegisterParameter("CurrentObject", store);
+            var form = new DevExpress.ExpressApp.Mobile.MobileModel.Form { Id = "Order_DetailView", Items = new List<DevExpress.ExpressApp.Mobile.MobileModel.Component>() };
+            form.Components.Add(new DevExpress.ExpressApp.Mobile.MobileModel.Input { Id = "Number", Value = viewModel.BindToModel("CurrentObject.Number") });
+            form.Components.Add(new DevExpress.ExpressApp.Mobile.MobileModel.NumberBox { Id = "Amount", Value = viewModel.BindToModelCheckForNull("CurrentObject.Amount") });
+            Console.WriteLine(DevExpress.ExpressApp.Mobile.Services.JsonSerializationHelper.Serialize(new object[] { viewModel.DataSources.Values, viewModel.Properties.Values, form }));
         }
     }
 }

@@ -34,7 +34,7 @@ namespace DevExpress.ExpressApp.Actions {
     }
     public delegate void SingleChoiceActionExecuteEventHandler(object sender, SingleChoiceActionExecuteEventArgs e);
     /// <summary>An action of a controller: active and enabled while every reason in its lists is true.</summary>
-    public abstract class ActionBase : Component {
+    public abstract partial class ActionBase : Component {
         IModelAction model;
         protected ActionBase(Controller owner, string id, string category) {
             Id = id;
@@ -89,7 +89,7 @@ namespace DevExpress.ExpressApp.Actions {
             ExecuteCore(args, a => { if(Execute != null) Execute(this, (SimpleActionExecuteEventArgs)a); });
         }
     }
-    public class ChoiceActionItem {
+    public partial class ChoiceActionItem {
         public ChoiceActionItem(string id, string caption, object data) {
             Id = id;
             Caption = caption;

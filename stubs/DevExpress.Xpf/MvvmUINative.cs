@@ -104,7 +104,7 @@ namespace DevExpress.Mvvm.UI.Native {
     }
 }
 
-namespace DevExpress.Mvvm.UI.Native {
+namespace DevExpress.Xpf.Core {
     /// <summary>A re-entrance guard: an action runs locked, and code that must not re-enter checks the lock.</summary>
     public class Locker {
         int lockCount;

@@ -25,3 +25,15 @@ namespace DevExpress.Xpf.Editors.Validation { internal static class NamespaceDoc
 namespace DevExpress.Xpf.LayoutControl { internal static class NamespaceDoc { } }
 namespace DevExpress.DashboardWpf.Designer { internal static class NamespaceDoc { } }
 namespace DevExpress.DashboardWpf.PropertyGrid { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Core.ConditionalFormatting { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.Controls { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.Controls.ItemInteractivityControllers { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.ControlPanel { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.Model { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.Extensions.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.DashboardWpf.XtraReportsParameterServices { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Printing { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Dashboard.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Editors.Flyout.Native { internal static class NamespaceDoc { } }
+namespace DevExpress.Xpf.Core.Native.Grid { internal static class NamespaceDoc { } }
+namespace DevExpress.Mvvm.UI.Native.WeakReferencing { internal static class NamespaceDoc { } }

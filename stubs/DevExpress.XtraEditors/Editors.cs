@@ -407,7 +407,7 @@ namespace DevExpress.XtraEditors
         protected virtual void ApplyAppearance()
         {
             var a = properties.Appearance;
-            if (a.Options.UseBackColor && !a.BackColor.IsEmpty) BackColor = a.BackColor;
+            if (a.Options.UseBackColor && !a.BackColor.IsEmpty && (a.BackColor.A == 255 || GetStyle(ControlStyles.SupportsTransparentBackColor))) BackColor = a.BackColor;
             if (a.Options.UseForeColor && !a.ForeColor.IsEmpty) ForeColor = a.ForeColor;
             if (a.Options.UseFont && a.Font != null) Font = a.Font;
         }

@@ -20,6 +20,9 @@ namespace DevExpress.XtraEditors
         public DefaultBoolean AllowFormGlass { get; set; }
         public Color ActiveGlowColor { get; set; }
         public Color InactiveGlowColor { get; set; }
+        /// <summary>The form's background image and its layout, as the designer stores them.</summary>
+        public Image BackgroundImageStore { get => BackgroundImage; set => BackgroundImage = value; }
+        public ImageLayout BackgroundImageLayoutStore { get => BackgroundImageLayout; set => BackgroundImageLayout = value; }
         private void ApplyAppearance()
         {
             if (Appearance.Options.UseBackColor && !Appearance.BackColor.IsEmpty) BackColor = Appearance.BackColor;

@@ -145,7 +145,7 @@ namespace NFe.Classes.Informacoes.Destinatario
         public long? fone { get; set; }
     }
 
-    public class dest
+    public partial class dest
     {
         public string CNPJ { get; set; }
         public string CPF { get; set; }

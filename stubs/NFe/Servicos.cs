@@ -279,7 +279,7 @@ namespace NFe.Servicos.Retorno
     public class retInutNFe { public infInutRet infInut { get; set; } }
     public class RetornoNfeInutilizacao { public retInutNFe Retorno { get; set; } }
 
-    public class infEventoRet
+    public partial class infEventoRet
     {
         public string Id { get; set; }
         public TipoAmbiente tpAmb { get; set; }

@@ -36,7 +36,7 @@ Public NotInheritable Class RespondeMensagens
     End Sub
 End Class
 
-''' <summary>Why the form tests (e-mail, counter) are skipped for now.</summary>
+''' <summary>Why the e-mail form's tests are skipped for now.</summary>
 Public Module JanelasPendentes
-    Public Const Motivo As String = "Forms with LayoutControl/Ribbon of the DevExpress stand-ins hang or fail under Mono (tabbed-group layout recursion, RepositoryItem without ISupportInitialize, a GDI+ paint hang): enable when those stand-ins are mended."
+    Public Const Motivo As String = "frm_email, shown under xvfb-run with Mono, hangs (the test host stops answering before EnviaEmail runs): enable when the form shows under the test host."
 End Module

@@ -71,7 +71,7 @@ Namespace FuncoesApp
                                     .ContaSemServico = False
                                     .IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                                     .LocalImpressao = "CAIXA"
-                                    .ModuloVenda = MireVel.ModuloVendaEnum.DELIVERY
+                                    .ModuloVenda = CytaRio.ModuloVendaEnum.DELIVERY
                                     .NumeroControle = vendas.LancamentoDados.NumeroPedido
                                     .OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.IMPRESSAO_CUPOM_FINALIZACAO
                                 End With
@@ -90,7 +90,7 @@ Namespace FuncoesApp
                                     .ContaSemServico = False
                                     .IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                                     .LocalImpressao = "CAIXA"
-                                    .ModuloVenda = MireVel.ModuloVendaEnum.DELIVERY
+                                    .ModuloVenda = CytaRio.ModuloVendaEnum.DELIVERY
                                     .NumeroControle = vendas.LancamentoDados.NumeroPedido
                                     .OperacaoSolicitada = MireVel.OperacaoSolicitadaImpressaoEnum.IMPRESSAO_CUPOM_EXPEDICAO
                                 End With

@@ -21,12 +21,14 @@ Imports GwEnum.EmissaoDocumentoFiscal
 Namespace FuncoesApp
     Partial Public Class Funcoes
 
+#If DUPLICADO Then ' one copy is built: EscaparTextoSql in FuncoesApp.vb
         Private Function EscaparTextoSql(ByVal valor As String) As String
             If valor Is Nothing Then
                 Return ""
             End If
             Return valor.Replace("\", "\\").Replace("'", "''")
         End Function
+#End If
 
         Private Function GravaProdutoStatus(ByVal statusOperacao As statusOperacaoLojaEnum, ByVal codigoProduto As Decimal, ByVal descricaoProduto As String) As Boolean
             Try

@@ -35,7 +35,7 @@ Partial Public Class Funcoes
     Public CadastroApp As New cls_cadastro_geral
     Private fiscal As GwFiscal.Emissor.Funcoes
     Private kds As GwKdsDll.cls_venda
-    Private _versaoSistema As GwEnum.VersaoSistemaEnum
+    Private _versaoSistema As GwEnum.Enuns.VersaoSistemaEnum
     Private _ocorrencia As String
     Private _naoControlarTaxaEntrega As Boolean
     Dim iFoodToken As String = ""

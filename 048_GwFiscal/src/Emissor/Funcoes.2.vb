@@ -18,6 +18,13 @@ Namespace Emissor
 
 Partial Public Class Funcoes
 
+#If DUPLICADO Then
+    Private Function EscapaSql(ByVal valor As String) As String
+        If String.IsNullOrEmpty(valor) Then Return valor
+        Return valor.Replace("\", "\\").Replace("'", "''")
+    End Function
+#End If
+
     Public Sub EnviaEmail(ByVal IdLojaSelecao As Integer, ByVal numeroCtrl As Integer, ByVal codigoOperador As Integer, ByVal nomeOperador As String, Optional ByVal enviarDireto As Boolean = False)
         Try
             Me.Inicializar()

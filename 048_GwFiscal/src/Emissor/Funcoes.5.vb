@@ -146,18 +146,18 @@ Partial Public Class Funcoes
             Select Case nota.Identificacao.modelo
                 Case ModeloNFe.moNFCe
                     Select Case parametros.Modulo
-                        Case ModuloVenda.MESA, ModuloVenda.BALCAO
+                        Case ModuloVenda.MESA, ModuloVenda.CARTAO
                             If parametros.Modulo = ModuloVenda.MESA Then
                                 moduloVendaFisco = CytaRio.ModuloVendaEnum.MESA
                             Else
-                                moduloVendaFisco = CytaRio.ModuloVendaEnum.BALCAO
+                                moduloVendaFisco = CytaRio.ModuloVendaEnum.CARTAO
                             End If
 
                             dtDados = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(CytaRio.OpcaoConsultaVendasEnum.IdLoja, licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao, False, True, False, ""), CytaRio.TipoConexaoBancoDados.Local, "", "evrafen")
 
                         Case Else
                             If parametros.Modulo = ModuloVenda.BALCAO Then
-                                moduloVendaFisco = CytaRio.ModuloVendaEnum.CARTAO
+                                moduloVendaFisco = CytaRio.ModuloVendaEnum.BALCAO
                             Else
                                 moduloVendaFisco = CytaRio.ModuloVendaEnum.DELIVERY
                             End If

@@ -14,6 +14,13 @@ Partial Public Class Funcoes
     ''' O''Brien\\. Nothing yields an empty literal. Integer arguments are concatenated unescaped
     ''' because they cannot hold quotes.
     ''' </summary>
+#If DUPLICADO Then
+    Private Function EscapaValorSql(ByVal valor As String) As String
+        If valor Is Nothing Then Return ""
+        Return valor.Replace("\", "\\").Replace("'", "''")
+    End Function
+#End If
+
     ''' <summary>
     ''' Loads the first matching fiscal row into DadosCupomFiscal and returns True, or returns False
     ''' when no row matches. DELIVERY and any module not listed run no query, so dtFiscal stays

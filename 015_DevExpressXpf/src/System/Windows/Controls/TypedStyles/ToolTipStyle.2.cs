@@ -9,6 +9,7 @@ using System.Windows.Controls.Primitives;
 using System.Windows.Media.Animation;
 
 namespace System.Windows.Controls.TypedStyles {
+#if false // A shorter copy of ToolTipStyle: ToolTipStyle.cs holds the fuller class, which is the one built.
     /// <summary>
     /// Hidden from the designer and IntelliSense, so it is used as a base for derived tooltip
     /// styles rather than written directly in markup.
@@ -21,6 +22,7 @@ namespace System.Windows.Controls.TypedStyles {
         /// </summary>
         protected override Type GetTargetType() { return typeof(ToolTip); }
     }
+#endif
 
     /// <summary>
     /// Trigger-side mirror of the style: it exposes the same tooltip properties as plain typed

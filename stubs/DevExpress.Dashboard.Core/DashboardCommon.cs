@@ -1,0 +1,249 @@
+// Stand-in for the dashboard engine's public model (dashboard items, dimensions, states, export and event types).
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace DevExpress.DashboardCommon {
+    public class DimensionFilterValues { }
+    public class CustomParametersEventArgs : EventArgs { }
+    public class DashboardConfigureDataConnectionEventArgs : EventArgs { }
+    public class DashboardCustomAssemblyLoadingEventArgs : EventArgs { }
+    public class DashboardCustomFilterExpressionEventArgs : EventArgs { }
+    public class DataLoadingEventArgs : EventArgs { }
+    public class AxesChartViewerDataController { }
+    public class BeforeExportDocumentEventArgs : EventArgs { }
+    public delegate void BeforeExportDocumentEventHandler(object sender, BeforeExportDocumentEventArgs e);
+    public class BeforeLoadCustomAssemblyEventArgs : EventArgs { }
+    public class BubbleColorListLegend { }
+    public class BubbleColorScaleLegend { }
+    public class BubbleLayerViewModelXpf { }
+    public class BubbleMapMultiDimensionalDataSource { }
+    public class BubbleSizeLegend { }
+    public class CardContentArranger { }
+    public enum CardRowElementType { AbsoluteVariation, PercentVariation, Sparkline, Subtitle, Title, Value, Variation }
+    public enum CardVerticalAlignment { Center, Top }
+    public enum ChartArgumentType { Arguments, DateTime, Decimal, Discrete, Double, Float, Integer, Qualitative }
+    public class ChartPointLabelStrings { }
+    public class ChoroplethMapViewerDataController { }
+    public class ClusteredGeoPointLayerViewModelXpf { }
+    public class CollapsedStateLevelList { }
+    public class ConditionModel { }
+    public class ConditionalFormattingModel { }
+    public enum ContentArrangementMode {  }
+    public class CustomExportEventArgs : EventArgs { }
+    public delegate void CustomExportEventHandler(object sender, CustomExportEventArgs e);
+    public class CustomFilterExpressionEventArgs : EventArgs { }
+    public class CustomPaletteEventArgs : EventArgs { }
+    public delegate void CustomPaletteEventHandler(object sender, CustomPaletteEventArgs e);
+    public delegate void CustomParametersEventHandler(object sender, CustomParametersEventArgs e);
+    public class CustomizeDashboardItemEventArgs : EventArgs { }
+    public class CustomizeDataSourceEventArgs : EventArgs { }
+    public class CustomizeExportDocumentEventArgs : EventArgs { }
+    public delegate void CustomizeExportDocumentEventHandler(object sender, CustomizeExportDocumentEventArgs e);
+    public class CustomizeFieldListEventArgs : EventArgs { }
+    public class CustomizeMapItemEventArgs : EventArgs { }
+    public class DashboardColorListLegend { }
+    public class DashboardColorScaleLegend { }
+    public delegate void DashboardConfigureDataConnectionEventHandler(object sender, DashboardConfigureDataConnectionEventArgs e);
+    public delegate void DashboardCustomAssemblyLoadingEventHandler(object sender, DashboardCustomAssemblyLoadingEventArgs e);
+    public delegate void DashboardCustomFilterExpressionEventHandler(object sender, DashboardCustomFilterExpressionEventArgs e);
+    public class DashboardDataRow { }
+    public class DashboardDataSet { }
+    public class DashboardDateTimePeriod { }
+    public enum DashboardExportFormat { Excel, Image, PDF, Pdf, Xls }
+    public enum DashboardExportImageFormat {  }
+    public enum DashboardExportMode { EntireDashboard, SingleItem }
+    public class DashboardItem { }
+    public enum DashboardItemMasterFilterMode { Multiple, None, Off, Single }
+    public class DashboardItemState { }
+    public enum DashboardLayoutGroupOrientation { Horizontal, Vertical }
+    public class DashboardMapBubble { }
+    public class DashboardMapPieSegment { }
+    public class DashboardPane { }
+    public class DashboardParameter { }
+    public class DashboardTreemapNode { }
+    public abstract class DashboardTreemapNodeGenerator {
+        protected abstract DashboardTreemapNode CreateNode(DevExpress.DashboardCommon.ViewerData.MeasureDescriptor measure, string label, DevExpress.DashboardCommon.ViewerData.MeasureValue measureValue, object colorARGB, string toolTip);
+        protected abstract DashboardTreemapNode CreateNode(DevExpress.DashboardCommon.ViewerData.AxisPoint point, object value, IList<DashboardTreemapNode> children, string label, string toolTip);
+    }
+    public class DashboardUnderlyingDataSet { }
+    public class DashboardsLayerViewModelXpf { }
+    public class DataBarFormat { }
+    public class DataDashboardItem { }
+    public enum DataFieldArea { ColumnArea, RowArea }
+    public class DataFilter { }
+    public class DataLoadingErrorEventArgs : EventArgs { }
+    public delegate void DataLoadingErrorEventHandler(object sender, DataLoadingErrorEventArgs e);
+    public delegate void DataLoadingEventHandler(object sender, DataLoadingEventArgs e);
+    public enum DeltaColorType { Bad, Good, None, Warning }
+    public enum DeltaValueType { AbsoluteVariation, ActualValue, PercentOfTarget, PercentVariation }
+    public class Dimension { }
+    public enum DocumentLoadingBehavior { Prompt }
+    public class DrillActionEventArgs : EventArgs { }
+    public delegate void DrillActionEventHandler(object sender, DrillActionEventArgs e);
+    public class DynamicListLookUpSettings { }
+    public enum ExcelFormat { Csv, Xls, Xlsx }
+    public class ExpandingModel { }
+    public enum FieldColumnTotalsLocation { Far, Near }
+    public enum FieldRowTotalsLocation { Far, Near, Tree }
+    public enum FieldValueType { GrandTotal, Total }
+    public class FilterElementDashboardItem { }
+    public enum GaugeViewType { Circular, FullCircular, HorizontalBullet, SemiCircular, Semicircle45deg, ThreeFourthsCircular, VerticalBullet }
+    public class GeoPointLayerViewModelXpf { }
+    public class GridMultiDimensionalDataSource { }
+    public interface IBarInfoProvider { }
+    public interface ICustomPaletteProvider {
+        void RequestCustomPalette(string dashboardId, CustomPaletteEventArgs eventArgs);
+    }
+    public interface ICustomizeItemDataCalculationService {
+        bool GetCalculateAllTotals(string dashboardId, string itemId);
+    }
+    public interface IDashboardCustomizationProvider {
+        void SetDashboardCustomizationService(IDashboardCustomizationService customizationService);
+    }
+    public interface IDashboardCustomizationService {
+        void CustomizeDataSourceOnDataRequest(CustomizeDataSourceEventArgs args);
+        void CustomizeFieldList(CustomizeFieldListEventArgs fieldListEventArgs);
+        void CustomizeDashboardItemOnDataRequest(CustomizeDashboardItemEventArgs args);
+    }
+    public interface IDashboardExportOptions { }
+    public interface IDataEventsProvider {
+        IDataSourceLifeCycleConfigurator LifeCycleConfigurator { get; }
+    }
+    public interface IDataServiceConfigurator {
+        ICustomPaletteProvider CustomPaletteProvider { get; }
+        ICustomizeItemDataCalculationService CustomizeItemDataCalculationService { get; }
+        IExportDocumentCustomizationService ExportDocumentCustomizationService { get; }
+        IDashboardCustomizationService DashboardCustomizationService { get; }
+    }
+    public interface IDataSourceKeyEventsProvider {
+        IServiceCustomParametersProvider CustomParametersProvider { get; }
+        DevExpress.DashboardCommon.Native.DashboardRestfulService.IDataSessionConsumer DataSessionConsumer { get; }
+    }
+    public interface IDataSourceLifeCycleConfigurator {
+        TimeSpan GetRefreshTimeout(string dashboardId, string dataSourceId, string queryName, TimeSpan defaultRefreshTimeout);
+    }
+    public interface IDrillDownController { }
+    public interface IElementContainer { }
+    public interface IExportDocumentCustomizationService {
+        void OnCustomExport(string dashboardId, CustomExportEventArgs args);
+        void OnCustomizeExportDocument(string dashboardId, CustomizeExportDocumentEventArgs args);
+        void OnBeforeExportDocument(string dashboardId, BeforeExportDocumentEventArgs args);
+    }
+    public interface IFillDataSourceEventsProvider {
+        IServiceDataConnectionParametersProvider DataConnectionParametersProvider { get; }
+        IObjectDataSourceCustomFillService CustomObjectDataSourceFillService { get; }
+        DevExpress.DataAccess.Sql.IDBSchemaProviderEx DbSchemaProviderEx { get; }
+    }
+    public interface IRangeFilterFormatter { }
+    public interface IServiceCustomParametersProvider {
+        List<DevExpress.Data.IParameter> CustomizeParameters(string dashboardId, List<DevExpress.Data.IParameter> parameters);
+    }
+    public interface IServiceDataConnectionParametersProvider {
+        void RaiseValidateCustomSql(string dashboardId, ValidateDashboardCustomSqlQueryEventArgs args);
+        bool RaiseCustomAssemblyLoading(string dashboardId, string dataSourceName, string dataSourceComponentName, BeforeLoadCustomAssemblyEventArgs eventArgs);
+        object RaiseDataLoading(string dashboardId, string dataSourceComponentName, string dataSourceName, IEnumerable<DevExpress.Data.IParameter> parameters);
+        DevExpress.DataAccess.ConnectionParameters.DataConnectionParametersBase RaiseConfigureDataConnection(string dashboardId, string connectionName, string dataSourceName, DevExpress.DataAccess.ConnectionParameters.DataConnectionParametersBase parameters);
+        DevExpress.DataAccess.ConnectionParameters.DataConnectionParametersBase RaiseHandleConnectionError(string dashboardId, string dataSourceName, DevExpress.DataAccess.Sql.ConnectionErrorEventArgs args);
+        DevExpress.Data.Filtering.CriteriaOperator RaiseCustomFilterExpression(string dashboardId, CustomFilterExpressionEventArgs eventArgs);
+        void RaiseDataLoadingError(string dashboardId, DataLoadingErrorEventArgs eventArgs);
+        void RaiseExcelDataSourceBeforeFill(string dashboardId, string dataSourceComponentName, string dataSourceName, DevExpress.DataAccess.Excel.BeforeFillEventArgs e);
+    }
+    public enum ImageHorizontalAlignment { Center, Left, Right }
+    public enum ImageSizeMode { Clip, Squeeze, Stretch, Zoom }
+    public enum ImageVerticalAlignment { Bottom, Center, Top }
+    public enum IndicatorType { DownArrow, None, UpArrow, Warning }
+    public enum LegendAlignment { BottomCenter, BottomLeft, BottomRight, TopCenter, TopLeft, TopRight }
+    public class ListBoxDashboardItemViewModel { }
+    public class MapClusterizationRequestInfo { }
+    public class MapLayerViewModelXpf { }
+    public enum MapLegendPosition { BottomCenter, BottomLeft, BottomRight, TopCenter, TopRight }
+    public class MapLegendViewModelXpf { }
+    public class MapShapeDot { }
+    public class MapShapeItem { }
+    [AttributeUsage(AttributeTargets.All, AllowMultiple = true)]
+    public class MapShapeItemAttribute : Attribute { }
+    public class MapShapePath { }
+    public class MasterFilterClearedEventArgs : EventArgs { }
+    public delegate void MasterFilterClearedEventHandler(object sender, MasterFilterClearedEventArgs e);
+    public class MasterFilterSetEventArgs : EventArgs { }
+    public delegate void MasterFilterSetEventHandler(object sender, MasterFilterSetEventArgs e);
+    public class NumericAxisPercentFormatter { }
+    public class ParameterLookUpSettings { }
+    public class PieColorListLegend { }
+    public class PieColorScale { }
+    public class PieItem { }
+    public class PieLabelControllerBase { }
+    public class PieLayerViewModelXpf { }
+    public class PiePointItem { }
+    public class PieSeriesItem { }
+    public class PieSizeLegend { }
+    public enum PieValueType { All, ArgumentsAndPercent, ArgumentsAndValues, NoValue, PercentOfTotal, PointArguments, Value, ValueAndPercent }
+    public class PieViewerDataControllerBase { }
+    public class PivotAreaExpandCollapseState { }
+    public enum PivotDashboardItemArea { ColumnItems, DataItems, RowItems }
+    public class PivotFieldViewModelXpf { }
+    public class PivotFormatConditionInfo { }
+    public class PivotFormatRuleModel { }
+    public class PivotGridThinClientDataSource { }
+    public class PivotTableData { }
+    public enum PointLabelOrientation { RotateLeft, RotateRight }
+    public enum PointLabelOverlappingMode { Hide, None }
+    public class RangeFilterDashboardItem { }
+    public class RangeFilterSelection { }
+    public class RangeFilterState { }
+    public class RangeFilterViewerDataController { }
+    public class ReadOnlyTypedList { }
+    public class RequestDrillDownControllerEventArgs : EventArgs { }
+    public class RequestDrillDownParametersEventArgs : EventArgs { }
+    public class SparklineStyleSettings { }
+    public class SparklineTooltipValues { }
+    public class ValidateDashboardCustomSqlQueryEventArgs : EventArgs { }
+    public delegate void ValidateDashboardCustomSqlQueryEventHandler(object sender, ValidateDashboardCustomSqlQueryEventArgs e);
+}
+
+namespace DevExpress.DashboardCommon.Localization {
+    public enum DashboardStringId { ActionExportToPdf, DataDashboardPanelTitle, DimensionFormatDialogFormat, EmptyValue, ExportAttachOptionsReportHeaderLabelText, ExportCsvValueSeparatorLabelText, ExportExportFiltersLabelText, ExportExportParameters, ExportImageOptionsResolutionText, ExportScaleModeAutoFitToPagesWidthText, ExportScaleModeNoneText, ExportScaleModeUseScaleFactorText, ExportSizeModeNone, ExportSizeModeStretch, ExportSizeModeZoom, ExportToExcelGlyphCaption, ExportToImageGlyphCaption, FilterAllValue, FilterCtrlTreeView_AllItemsCaption, MapMultipleDataItemsInCluster, PageLayoutAutoText, PageLayoutLandscapeText, PageLayoutPortraitText, PaperKindA3Text, PaperKindA4Text, PaperKindA5Text, PaperKindExecutiveText, PaperKindLegalText, PaperKindLetterText, ParameterEditorTypeDropDown, PivotGridGrandTotal, PivotGridTotal, PropertyGridEditorDashboardAutoArrangeContent, PropertyGridEditorDashboardAutoFitPageCount, PropertyGridEditorDashboardDashboardStatePosition, PropertyGridEditorDashboardDocumentScaleMode, PropertyGridEditorDashboardExportFilters, PropertyGridEditorDashboardExportParameters, PropertyGridEditorDashboardExportSizeMode, PropertyGridEditorDashboardFitToPageWidth, PropertyGridEditorDashboardPageLayout, PropertyGridEditorDashboardPaperKind, PropertyGridEditorDashboardPrintHeadersOnEveryPage, PropertyGridEditorDashboardScaleFactor, PropertyGridEditorDashboardShowTitle, StateExportPositionBelowText, StateExportPositionSeparatePageText, StateExportPositionSeparateSheetText, TitleOtherColumn, WarningMessageKpi }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
+    public interface ISeries { }
+    public class CardLayoutData { }
+    public class ChartMultiDimensionalDataSourceBase { }
+    public class GaugeModel { }
+    public class GaugeRangeModel { }
+    public class GeoPointData { }
+    public class GeoPointMapMultiDimensionalDataSource { }
+    public abstract class ReadOnlyPropertyDescriptor : PropertyDescriptor {
+        protected ReadOnlyPropertyDescriptor(string name) : base(name, null) { }
+        public override Type ComponentType { get { return typeof(object); } }
+        public override bool IsReadOnly { get { return true; } }
+        public override bool CanResetValue(object component) { return false; }
+        public override void ResetValue(object component) { }
+        public override void SetValue(object component, object value) { throw new NotSupportedException(Name + " is read-only."); }
+        public override bool ShouldSerializeValue(object component) { return false; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Data {
+    public class NormalizedRangeInfo { }
+    public interface IRangeClientScale { }
+    public class RangeControlClientData { }
+}
+
+namespace DevExpress.DashboardCommon.ViewModel {
+    public class CardDashboardItemViewModel { }
+    public class ComboBoxDashboardItemViewModel { }
+    public class FilterElementDashboardItemViewModel { }
+}
+namespace DevExpress.DataAccess.Excel {
+    public enum ExcelDocumentFormat { Xlsx, Xls, Xlsm, Csv }
+    public class ExcelSourceOptionsBase { }
+}
+namespace DevExpress.XtraRichEdit.API.Native { internal static class NamespaceDoc { } }
+
+// The dashboard model is declared in the viewer's namespace: the viewer's files live in DevExpress.DashboardWpf(.Internal), where
+// a bare "Dashboard" would otherwise resolve to the namespace DevExpress.Dashboard.
+namespace DevExpress.DashboardWpf {
+    public class Dashboard { }
+}

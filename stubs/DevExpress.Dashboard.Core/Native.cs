@@ -1,0 +1,9 @@
+// Stand-in for the dashboard engine's internal helpers (data controllers, formatters, map and chart data sources).
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace DevExpress.DashboardCommon.Native {
+    public class FormatterBase { }
+    public interface IDashboardLayoutNode { }
+}

@@ -1,0 +1,13 @@
+// Stand-in for the dashboard engine's data service contracts (item data info, item state, service configurators).
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
+    public class ClusterDto { }
+    public class DashboardItemDataInfo { }
+    public interface IXPFService { }
+    public enum XpfItemDataUpdateType { All, CenterOnly, Partial }
+    public class XpfItemModel { }
+    public class XpfItemState { }
+}

@@ -1,0 +1,149 @@
+Imports System.IO
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+' The tests share the database and the working folder: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The tests' working folder (under Mono the code's C:\EvraFen\Gwconfig.ini is a file of that name in it), pointing the
+''' database at 127.0.0.1. The schema is made once by 043's own code (cls_database.CriaBancoDados). Each test class uses its
+''' own store id, whose rows it deletes before it starts.
+''' </summary>
+Public NotInheritable Class AmbienteVendas
+    Implements IDisposable
+
+    Private Shared _esquemaCriado As Boolean
+    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "TorvaBex.Tests." & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
+
+    ''' <summary>The tables of a sale that the tests clear per store.</summary>
+    Public Shared ReadOnly TabelasVenda As String() = {"gw_vendas", "gw_caixa_detalha", "gw_abertura_caixa", "gw_abertura_sequencia", "gw_troco",
+                                                        "gw_troco_extra", "gw_produto", "gw_usuarios", "mirevel", "gw_config_cx", "gw_cartaoagrupado",
+                                                        "gw_vendas_gerente"}
+
+    Public Sub New()
+        Directory.CreateDirectory(Pasta)
+        Environment.CurrentDirectory = Pasta
+        Dim utilitarios As New CytaRio.Funcoes
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", "3306")
+        utilitarios.ObterConfigServidor()
+        If Not _esquemaCriado Then
+            Dim banco As New GwGeradorBd.cls_database()
+            banco.CriaBancoDados()
+            _esquemaCriado = True
+        End If
+    End Sub
+
+    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
+    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
+        Dim parametros As New List(Of MySqlParameter)
+        For i As Integer = 0 To valores.Length - 1
+            parametros.Add(New MySqlParameter("@p" & i, valores(i)))
+        Next
+        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
+    End Function
+
+    Public Sub LimpaLoja(loja As Integer)
+        For Each tabela In TabelasVenda
+            Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", loja)
+        Next
+    End Sub
+
+    ''' <summary>The store's general and till settings rows, as the configuration program creates them.</summary>
+    Public Sub CadastraConfiguracao(loja As Integer, numeroCaixa As Integer)
+        Dim configuracao As New MireVel.Configuracao.Funcoes
+        PreencheLicencas(configuracao, loja, numeroCaixa)
+        configuracao.VerificaConfiguracaoCxCadastrada(loja, numeroCaixa)
+        configuracao.VerificaConfiguracaoCadastrada(loja)
+    End Sub
+
+    Public Sub InsereOperador(loja As Integer, codigo As Integer, nome As String, sobrenome As String)
+        Consulta("INSERT INTO gw_usuarios(codigo,idloja,senha,perfil,nome,sobrenome,excluido,desabilitado) VALUES(@p0,@p1,'1','CAIXA',@p2,@p3,0,0)",
+                 codigo, loja, nome, sobrenome)
+    End Sub
+
+    Public Sub InsereProduto(loja As Integer, codigo As Integer, descricao As String, preco As Decimal)
+        Consulta("INSERT INTO gw_produto(codigo,idloja,descricao,valor_venda,excluido,desativado) VALUES(@p0,@p1,@p2,@p3,0,0)",
+                 codigo, loja, descricao, preco)
+    End Sub
+
+    ''' <summary>A till opening row as GravaAberturaCaixa leaves it (the opening itself reads the licence file first).</summary>
+    Public Function InsereAbertura(loja As Integer, numeroCaixa As Integer, codigoOperador As Integer, nomeOperador As String, troco As Decimal) As Long
+        Dim id = Consulta("INSERT INTO gw_abertura_caixa(numero_caixa,idloja,codigo_operador,nome_operador,datahoraabertura,data_base,troco,periodo,sequencia_cx,codigo_gerente,nome_gerente,fechado) " &
+                          "VALUES(@p0,@p1,@p2,@p3,NOW(),CURDATE(),@p4,'MANHA',1,@p2,@p3,0); SELECT LAST_INSERT_ID() AS id", numeroCaixa, loja, codigoOperador, nomeOperador, troco).Rows(0)(0)
+        Consulta("UPDATE gw_abertura_caixa SET numero_fechamento=id WHERE id=@p0", id)
+        Return CLng(id)
+    End Function
+
+    ''' <summary>
+    ''' A sale engine as the sales program holds it after its licence check: every licence object it carries (and the
+    ''' configuration object that Inicializar would make) holds this PC's store and till.
+    ''' </summary>
+    Public Function NovaVendas(loja As Integer, numeroCaixa As Integer) As TorvaBex.Vendas
+        Dim vendas As New TorvaBex.Vendas
+        PreencheLicencas(vendas, loja, numeroCaixa)
+        Return vendas
+    End Function
+
+    ''' <summary>Fills the Cliente list of every licence object reachable from raiz (creating the ones still unset).</summary>
+    Public Shared Sub PreencheLicencas(raiz As Object, loja As Integer, numeroCaixa As Integer)
+        Percorre(raiz, loja, numeroCaixa, New HashSet(Of Object)(ReferenceEqualityComparer.Instancia))
+    End Sub
+
+    Private Shared Sub Percorre(obj As Object, loja As Integer, numeroCaixa As Integer, vistos As HashSet(Of Object))
+        If obj Is Nothing OrElse Not vistos.Add(obj) Then Return
+        If TypeOf obj Is GwLicenca.Gw.Licenca Then
+            Dim licenca = CType(obj, GwLicenca.Gw.Licenca)
+            If licenca.Cliente.Count = 0 Then
+                Dim dados As New GwLicenca.cls_dados_gerais
+                dados.DadosFiscais.IdLoja = loja
+                dados.DadosFiscais.NumeroCaixa = numeroCaixa
+                dados.DadosFiscais.Fantasia = "LOJA " & loja
+                dados.DadosFiscais.RazaoSocial = "RAZAO " & loja
+                dados.Endereco.Uf = "RJ"
+                licenca.Cliente.Add(dados)
+            End If
+        End If
+        Dim tipo = obj.GetType()
+        While tipo IsNot Nothing AndAlso tipo IsNot GetType(Object)
+            If Not DoProjeto(tipo) Then Exit While
+            For Each campo In tipo.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+                If Not DoProjeto(campo.FieldType) Then Continue For
+                Dim valor = campo.GetValue(obj)
+                If valor Is Nothing AndAlso (campo.FieldType Is GetType(GwLicenca.Gw.Licenca) OrElse campo.FieldType Is GetType(MireVel.Configuracao.Funcoes)) Then
+                    valor = Activator.CreateInstance(campo.FieldType)
+                    campo.SetValue(obj, valor)
+                End If
+                Percorre(valor, loja, numeroCaixa, vistos)
+            Next
+            tipo = tipo.BaseType
+        End While
+    End Sub
+
+    Private Shared Function DoProjeto(tipo As Type) As Boolean
+        Dim nome = tipo.Assembly.GetName().Name
+        Return {"TorvaBex", "GwLicencaGw", "GwCadastro", "MireVel", "GwFiscal", "GwEstoque", "GwTef", "CytaRio"}.Contains(nome)
+    End Function
+
+    Private NotInheritable Class ReferenceEqualityComparer
+        Implements IEqualityComparer(Of Object)
+        Public Shared ReadOnly Instancia As New ReferenceEqualityComparer
+        Public Shadows Function Equals(x As Object, y As Object) As Boolean Implements IEqualityComparer(Of Object).Equals
+            Return Object.ReferenceEquals(x, y)
+        End Function
+        Public Shadows Function GetHashCode(obj As Object) As Integer Implements IEqualityComparer(Of Object).GetHashCode
+            Return Runtime.CompilerServices.RuntimeHelpers.GetHashCode(obj)
+        End Function
+    End Class
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = _pastaAnterior
+        Try
+            Directory.Delete(Pasta, True)
+        Catch
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,133 @@
+Imports CytaRio
+Imports TorvaBex
+Imports Xunit
+
+''' <summary>
+''' The sales engine's first jobs (TorvaBex.Vendas) against the MariaDB of .ci/run, with the schema made by 043's code: the
+''' till, items on a table, a card and the counter read back, and an item cancelled with a reason. Store 9401, till 2.
+''' </summary>
+Public Class VendasTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9401
+    Private Const NumeroCaixa As Integer = 2
+    Private Const Operador As Integer = 7
+    Private Const Produto As Integer = 501
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        ambiente.LimpaLoja(Loja)
+        ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
+        ambiente.InsereOperador(Loja, Operador, "ANA", "SOUZA")
+        ambiente.InsereProduto(Loja, Produto, "SUCO DE LARANJA", 8.5D)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ambiente.LimpaLoja(Loja)
+        ambiente.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The engine reads the store's data from the licence (Gwlicenca.gws, never written by a test) as it is made: its
+    ''' GwCadastro.Operacoes makes a cls_produtos, whose constructor reads the file. Without it the sales program stops there.
+    ''' </summary>
+    <Fact>
+    Public Sub MotorDeVendas_SemLicencaNaoInicia()
+        Dim ex = Assert.ThrowsAny(Of Exception)(Function() New TorvaBex.Vendas())
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", ex.Message)
+    End Sub
+
+    ''' <summary>The opening re-reads the licence file first: with none on this PC it stops there and writes nothing.</summary>
+    <Fact(Skip:=LicencaPendente.Motivo)>
+    Public Sub AberturaDeCaixa_SemLicencaNaoGravaNada()
+        Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
+        vendas.Abertura.CodigoOperadorAbertura = Operador
+        vendas.Abertura.NomeCompletoOperadorAbertura = "ANA SOUZA"
+        vendas.Abertura.Troco = 50
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() vendas.Abertura.GravaAberturaCaixa())
+        Assert.Contains("licença", erro.Message)
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_abertura_caixa WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    ''' <summary>An open till (the row the opening leaves) is found and its opening loaded: number, operator, change, period.</summary>
+    <Fact(Skip:=LicencaPendente.Motivo)>
+    Public Sub CaixaAberto_CarregaOsDadosDaAbertura()
+        Dim id = ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 50D)
+        Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
+        Assert.True(vendas.Abertura.VerificaCaixaAberto(0))
+        Assert.Equal(CInt(id), vendas.Abertura.NumeroFechamento)
+        Assert.Equal(Operador, vendas.Abertura.CodigoOperadorAbertura)
+        Assert.Equal("ANA SOUZA", vendas.Abertura.NomeCompletoOperadorAbertura)
+        Assert.Equal(50.0, vendas.Abertura.Troco)
+        Assert.Equal(PeriodoAberturaCaixa.MANHA, vendas.Abertura.Periodo)
+    End Sub
+
+    <Fact(Skip:=LicencaPendente.Motivo)>
+    Public Sub CaixaFechado_NaoEstaAberto()
+        Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
+        Assert.False(vendas.Abertura.VerificaCaixaAberto(0))
+    End Sub
+
+    ''' <summary>Posts an item as the table/card/counter screen does and returns the sale engine that holds it.</summary>
+    Private Function LancaItem(modulo As ModuloSistema, mesaCartao As Integer, quantidade As Double) As Vendas
+        ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 0D)
+        Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
+        Assert.True(vendas.Abertura.VerificaCaixaAberto(0))
+        With vendas.LancamentoDados
+            .Modulo = modulo
+            .MesaCartao = mesaCartao
+            .CodigoAtendente = vendas.Abertura.CodigoOperadorAbertura
+            .NomeAtendente = vendas.Abertura.NomeCompletoOperadorAbertura
+            .IdProdutoLancamento = 0
+            .CodigoProduto = Produto
+            .NumeroTerminalLancamento = NumeroCaixa
+            .ObservacaoPedido = ""
+            .Quantidade = quantidade
+            .SetorLancamentoPedido = SetorLancamento.CAIXA
+            .TipoProduto = TipoProdutoVenda.INTEIRO
+        End With
+        Assert.True(vendas.GravaProdutoVenda(SetorLancamento.CAIXA, False, False))
+        Return vendas
+    End Function
+
+    <Theory(Skip:=LicencaPendente.Motivo)>
+    <InlineData(ModuloSistema.MESA, 12)>
+    <InlineData(ModuloSistema.CARTAO, 340)>
+    <InlineData(ModuloSistema.BALCAO, 0)>
+    Public Sub LancaItem_EAVendaLidaDeVolta(modulo As ModuloSistema, mesaCartao As Integer)
+        Dim vendas = LancaItem(modulo, mesaCartao, 2)
+        Dim linhas = ambiente.Consulta("SELECT * FROM gw_vendas WHERE idloja=@p0 AND excluido=0", Loja)
+        Assert.Equal(1, linhas.Rows.Count)
+        Dim linha = linhas.Rows(0)
+        Assert.Equal(Produto, CInt(linha("codigo_produto")))
+        Assert.Equal(2.0, CDbl(linha("quantidade")))
+        Assert.Equal(17.0, CDbl(linha("total")), 2)
+        Assert.Equal(modulo.ToString(), CStr(linha("modulo")))
+        Assert.True(vendas.LancamentoDados.NumeroPedido > 0)
+        Assert.Equal(vendas.LancamentoDados.NumeroPedido, CDbl(linha("numero_pedido")))
+
+        Dim lida = vendas.CarregaVendaRealizadaListagem()
+        Assert.Equal(1, lida.Rows.Count)
+        Assert.Equal("SUCO DE LARANJA", CStr(lida.Rows(0)("descricao_produto")))
+    End Sub
+
+    <Fact(Skip:=LicencaPendente.Motivo)>
+    Public Sub ExcluiItem_ComMotivo()
+        Dim vendas = LancaItem(ModuloSistema.MESA, 15, 1)
+        Dim id = ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0", Loja).Rows(0)(0)
+        vendas.LancamentoDados.IdProdutoLancamento = CDbl(id)
+        vendas.LancamentoDados.MotivoExclusao = "cliente desistiu"
+        Assert.True(vendas.ExcluiProdutoLancamento())
+        Dim linha = ambiente.Consulta("SELECT * FROM gw_vendas WHERE id=@p0", id).Rows(0)
+        Assert.Equal(1, CInt(linha("excluido")))
+        Assert.Equal("CLIENTE DESISTIU", CStr(linha("motivo_exclusao")))
+        Assert.Equal(Operador, CInt(linha("codigo_operador_exclusao")))
+        Assert.Equal("CAIXA(" & NumeroCaixa & ")", CStr(linha("numero_terminal_exclusao")))
+        Assert.Equal(0, vendas.CarregaVendaRealizadaListagem().Rows.Count)
+    End Sub
+End Class
+
+Friend Module LicencaPendente
+    ''' <summary>Why the job tests wait (see MotorDeVendas_SemLicencaNaoInicia).</summary>
+    Public Const Motivo As String = "TorvaBex.Vendas cannot be made without the licence file: GwCadastro.cls_produtos reads it in its constructor"
+End Module
