@@ -13,6 +13,7 @@ Public Enum PlayerAppEnum
     IFOOD_2
     OPEN_DELIVERY
     RAPPI
+    AIQFOME
 End Enum
 
 Public Enum DisponibilidadeEnum

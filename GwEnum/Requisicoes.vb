@@ -49,9 +49,31 @@ Namespace Requisicoes
     Public Class BaixaPedidoEpp
         Public Property idloja As Integer
         Public Property numero_pedido As String
+        Public Property origem As String
+        Public Property senha As Long
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(numero_pedido As String, idloja As Integer, origem As String, senha As Long)
+            Me.numero_pedido = numero_pedido
+            Me.idloja = idloja
+            Me.origem = origem
+            Me.senha = senha
+        End Sub
     End Class
 
     Public Class RequisicaoAppEvraFen
+        Public Property idloja As Integer
+        Public Property origem As String
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(idloja As Integer, origem As String)
+            Me.idloja = idloja
+            Me.origem = origem
+        End Sub
     End Class
 
     Public Class Arquivos

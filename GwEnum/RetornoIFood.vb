@@ -63,6 +63,7 @@ Namespace RetornoIFood
             Public Property observations As String
             Public Property imageUrl As String
             Public Property options As List(Of RespostaItemsOptions)
+            Public Property tipoProduto As String
         End Class
 
         Public Class RespostaItemsOptions

@@ -102,3 +102,46 @@ Public Module UrlsProvedor
     End Property
 
 End Module
+
+''' <summary>
+''' The delivery marketplaces' addresses (040), read from [URLS] of Gwconfig.ini like the others; where a key is absent,
+''' the marketplace's own address that the code names is used.
+''' </summary>
+Public Module UrlsMarketplaces
+
+    ''' <summary>The iFood merchant API (…/order/v1.0, …/merchant/v1.0, …/authentication/v1.0), key IFOOD_MERCHANT.</summary>
+    Public ReadOnly Property UrlIfoodMerchant As String
+        Get
+            Return Urls.Le("IFOOD_MERCHANT", "https://merchant-api.ifood.com.br")
+        End Get
+    End Property
+
+    ''' <summary>The older iFood POS API (…/v1.0/events:polling, …/oauth/token), key IFOOD_POS.</summary>
+    Public ReadOnly Property UrlIfoodPos As String
+        Get
+            Return Urls.Le("IFOOD_POS", "https://pos-api.ifood.com.br")
+        End Get
+    End Property
+
+    ''' <summary>The Anota AI partner API (…/partnerauth/), key ANOTA_AI.</summary>
+    Public ReadOnly Property UrlAnotaAi As String
+        Get
+            Return Urls.Le("ANOTA_AI", "https://api-parceiros.anota.ai")
+        End Get
+    End Property
+
+    ''' <summary>The Rappi restaurants API and its token host (…/restaurants/auth/oauth/token), key RAPPI.</summary>
+    Public ReadOnly Property UrlRappi As String
+        Get
+            Return Urls.Le("RAPPI", "https://api.rappi.com.br")
+        End Get
+    End Property
+
+    ''' <summary>The Neemo integration API (…/api/integration/v1/order), key NEEMO.</summary>
+    Public ReadOnly Property UrlNeemo As String
+        Get
+            Return Urls.Le("NEEMO", "https://deliveryapp.neemo.com.br")
+        End Get
+    End Property
+
+End Module

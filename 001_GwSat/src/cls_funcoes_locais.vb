@@ -48,7 +48,7 @@ Public Class cls_funcoes_locais
         Try
             ' For this request the message is the vinculation code, so its accents and line breaks
             ' are kept. Every other message is flattened to one line without accents.
-            If Not Requisicao.Soliciatcao = GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_OBTEM_CODIGO_VINCULACAO Then
+            If Not Requisicao.Soliciatcao = GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_OBTER_CODIGO_VINCULACAO Then
                 mensagem = Replace(utilitarios.RemoveAcentuacao(mensagem), vbCrLf, "")
             End If
             ' The main message is always quoted, even when empty, in which case the value is just
@@ -132,29 +132,29 @@ Public Class cls_funcoes_locais
             ' A value not listed below falls through, and the function returns False with an empty
             ' Ocorrencia.
             Select Case Requisicao.Soliciatcao
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SERVIÇO_ATIVO
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_SERVICO_ATIVO
                     Return NFeServicoAtivo()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.CUPOM_FISCAL
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_EMISSAO_CUPOM
                     Return NFCeSatCupomFiscal()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.CANCELAMENTO_CUPOM
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_CANCELAMENTO_CUPOM
                     Return NFCeCancelamentoCupomFiscal()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.INUTILIZACAO_NUMERACAO
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_INUTILIZACAO
                     Return NFCeInutilizacaoCupomFiscal()
                 Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_ATIVO
                     Return SatAtivo()
                 Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_CANCELAMENTO_CUPOM
                     Return SatCancelamentoCupomFiscal()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_CUPOM
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_CUPOM_FISCAL
                     Return SatCupomFiscal()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_STATUS
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_STATUS_OPERACIONAL
                     Return SatSatatus()
                 Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_VINCULACAO
                     Return SatVinculacao()
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.ATIVO
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.GERENCIADOR_ATIVO
                     ' Answered here without contacting the fiscal service or the device.
                     _ocorrencia = "ATIVO"
                     Return True
-                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_OBTEM_CODIGO_VINCULACAO
+                Case GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_OBTER_CODIGO_VINCULACAO
                     Return SatObtemCodigoVinculacao()
             End Select
         Catch ex As Exception
@@ -264,7 +264,7 @@ Public Class cls_funcoes_locais
                 Case SetorVendaEnum.CARTAO
                     fiscal.NFCe.ModuloVendaCupom = GwFiscal.ModuloVenda.CARTAO
                 Case SetorVendaEnum.DELIVERY
-                    fiscal.NFCe.ModuloVendaCupom = GwFiscal.ModuloVenda.DEVELIVERY
+                    fiscal.NFCe.ModuloVendaCupom = GwFiscal.ModuloVenda.DELIVERY
                 Case SetorVendaEnum.MESA
                     fiscal.NFCe.ModuloVendaCupom = GwFiscal.ModuloVenda.MESA
             End Select
@@ -370,7 +370,7 @@ Public Class cls_funcoes_locais
                 Case SetorVendaEnum.CARTAO
                     fiscal.Sat.Modulo = GwFiscal.ModuloVenda.CARTAO
                 Case SetorVendaEnum.DELIVERY
-                    fiscal.Sat.Modulo = GwFiscal.ModuloVenda.DEVELIVERY
+                    fiscal.Sat.Modulo = GwFiscal.ModuloVenda.DELIVERY
                 Case SetorVendaEnum.MESA
                     fiscal.Sat.Modulo = GwFiscal.ModuloVenda.MESA
             End Select
@@ -388,7 +388,7 @@ Public Class cls_funcoes_locais
                 ' reports an error to the terminal even though the device emitted the coupon. The
                 ' record uses the licensed NumeroCaixa, not the request's, and the download link
                 ' is the server link followed directly by the file name.
-                fiscal.GravaDadosFiscal(licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, fiscal.Sat.NumeroPedido, 0, Requisicao.CodigoOperador, Requisicao.NomeOperador, fiscal.Sat.XmlSat.informacao.identificacao.dataHoraEmissao, DateTime.Now.Date, GwFiscal.TipoEmissorSistema.SAT, "", fiscal.Sat.XmlSat.informacao.identificacao.nCFe, fiscal.Sat.XmlSat.informacao.identificacao.nserieSAT, fiscal.Sat.XmlSat.informacao.total.valorCupom, GwFiscal.StatusOperacao.AUTORIZADO, fiscal.Sat.XmlSat.informacao.Id, fiscal.Sat.LinkDownloadServidor + fiscal.Sat.nomeArquivoFiscal, fiscal.Sat.Modulo, fiscal.Sat.MesaCartao)
+                fiscal.GravaDadosFiscal(licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa, fiscal.Sat.NumeroPedido, 0, Requisicao.CodigoOperador, Requisicao.NomeOperador, fiscal.Sat.XmlSat.informacao.identificacao.dataHoraEmissao, DateTime.Now.Date, GwFiscal.TipoEmissorSistema.SAT, "", fiscal.Sat.XmlSat.informacao.identificacao.nCFe, fiscal.Sat.XmlSat.informacao.identificacao.nserieSAT, fiscal.Sat.XmlSat.informacao.total.valorCupom, GwFiscal.StatusOperacao.EMITIDO, fiscal.Sat.XmlSat.informacao.Id, fiscal.Sat.LinkDownloadServidor + fiscal.Sat.nomeArquivoFiscal, fiscal.Sat.Modulo, fiscal.Sat.MesaCartao)
                 _ocorrencia = "EMITIDO COM SUCESSO"
                 Return True
             Else

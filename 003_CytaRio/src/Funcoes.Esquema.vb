@@ -6,8 +6,8 @@ Partial Public Class Funcoes
 
     ''' <summary>
     ''' The statement that brings one piece of a table's schema about, to be joined into a batch:
-    ''' an empty campo (or a table kind) creates the table with its id key; an index kind adds an index on
-    ''' campo; any other kind adds column campo of that type (tamanho: its length or decimals, valorPadrao:
+    ''' an empty campo (or a table kind) creates the table with its id key; an index kind (and tcBinario) adds an
+    ''' index on campo; any other kind adds column campo of that type (tamanho: its length or decimals, valorPadrao:
     ''' its default). alterarExistente changes the column's type when it already exists. The kind is read
     ''' by its name (GwEnum.Enuns.TipoCampoTabela).
     ''' </summary>
@@ -28,7 +28,7 @@ Partial Public Class Funcoes
         If String.IsNullOrEmpty(campo) Then Return CriaTabela(tabela)
 
         Select Case nomeTipo
-            Case "indice", "index", "isindex", "criaindexauto", "campoindex", "gwchaveindice", "chaves", "chave", "chaveprimaria", "primary", "pk"
+            Case "indice", "index", "isindex", "criaindexauto", "campoindex", "gwchaveindice", "chaves", "chave", "chaveprimaria", "primary", "pk", "tcbinario"
                 Return "CALL " & proc & "ADD_INDEX(DATABASE()," & t & "," & c & ",0);"
             Case "unique"
                 Return "CALL " & proc & "ADD_INDEX(DATABASE()," & t & "," & c & ",1);"
@@ -47,7 +47,9 @@ Partial Public Class Funcoes
                  "numero_medio", "inteiro1", "autoincremento", "caixaautoincremento"
                 definicao = "INT(11)" & PadraoNumero(padrao)
             Case "checkbox", "booleano", "tcboolean", "tctbit", "bit", "boolean", "boleano", "logico", "nbool", "habilita", "consistencia"
-                definicao = "TINYINT(1)" & PadraoNumero(padrao)
+                ' INT(1), as the given sale layout makes its flags: the programs compare them with 1 (MySql.Data would read
+                ' TINYINT(1) as a Boolean); a flag kind of a larger size holds a small number (columns, copies, months).
+                definicao = "INT(" & If(n > 1 AndAlso n <= 255, n, 1) & ")" & PadraoNumero(padrao)
             Case "tcshort", "campointeirosmall"
                 definicao = "SMALLINT(6)" & PadraoNumero(padrao)
             Case "tpbigint", "int64", "long_", "long", "inteirolong", "tlongint", "inteiro_grande", "numero_longo", "campobigint", "tctint8"
@@ -63,7 +65,7 @@ Partial Public Class Funcoes
             Case "datahora", "datetime", "tcdatetime", "tpdatetime", "tctdatetime", "gwdatahora", "tdatahora", "data_horario", "data_hora",
                  "datahoralog", "campodatahora", "time"
                 definicao = "DATETIME NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
-            Case "tcbinario", "tcblob"
+            Case "tcblob"
                 definicao = "LONGBLOB NULL"
             Case Else
                 ' texto and the other text kinds (and a kind without a type, such as ALTERCAMPO)

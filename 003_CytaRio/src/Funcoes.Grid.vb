@@ -13,7 +13,7 @@ Partial Public Class Funcoes
     ''' menus) are set from this call. UseTotal adds a tipoCalculo total in the footer, UseAgrupaFormula the
     ''' same in each group's footer; formatacaoRodape formats them (formatacao by default).
     ''' </summary>
-    Public Sub CriaColunaGridGeral(grdView As GridView, grdControl As GridControl, limparGrid As Boolean, codigo As String, desc As String,
+    Public Sub CriaColunaGridGeral(grdView As GridView, grdControl As GridControl, Optional limparGrid As Boolean = False, Optional codigo As String = "", Optional desc As String = "",
                                    Optional FormatoColuna As FormatType = FormatType.None,
                                    Optional habilitarEdicao As Boolean = False,
                                    Optional habilitarProcura As Boolean = True,

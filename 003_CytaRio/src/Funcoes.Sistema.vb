@@ -20,11 +20,15 @@ Partial Public Class Funcoes
         Return cliente.Execute(requisicao)
     End Function
 
-    ''' <summary>Sends conteudo to url with the given method through HttpClient; Authorization gets token when given.</summary>
-    Public Async Function WebServiceAsync(url As String, conteudo As System.Net.Http.HttpContent, metodo As System.Net.Http.HttpMethod, Optional token As String = "") As Task(Of System.Net.Http.HttpResponseMessage)
+    ''' <summary>
+    ''' Sends conteudo to url with the given method through HttpClient, typed as tipoConteudo when given; Authorization gets
+    ''' token when given.
+    ''' </summary>
+    Public Async Function WebServiceAsync(url As String, conteudo As System.Net.Http.HttpContent, metodo As System.Net.Http.HttpMethod, Optional tipoConteudo As String = "", Optional token As String = "") As Task(Of System.Net.Http.HttpResponseMessage)
         Using cliente As New System.Net.Http.HttpClient()
             Dim req As New System.Net.Http.HttpRequestMessage(metodo, url)
             If conteudo IsNot Nothing AndAlso metodo IsNot System.Net.Http.HttpMethod.Get Then req.Content = conteudo
+            If req.Content IsNot Nothing AndAlso Not String.IsNullOrEmpty(tipoConteudo) Then req.Content.Headers.ContentType = New System.Net.Http.Headers.MediaTypeHeaderValue(tipoConteudo)
             If Not String.IsNullOrEmpty(token) Then req.Headers.TryAddWithoutValidation("Authorization", token)
             Return Await cliente.SendAsync(req).ConfigureAwait(False)
         End Using

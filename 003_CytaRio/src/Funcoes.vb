@@ -248,20 +248,30 @@ Partial Public Class Funcoes
         Return String.Join(separador, ObterColunas(tabela, "", BancoPadrao).Where(Function(c) Not ignorar.Contains(c.ToLowerInvariant())))
     End Function
 
-    ''' <summary>The server's clock (SELECT NOW()); the local clock when the server does not answer.</summary>
-    Public Function ObterDataHoraServidor(Optional somenteData As Boolean = False) As Date
+    Private _dataHoraServidor As Date
+
+    ''' <summary>
+    ''' Reads the server's clock (SELECT NOW()) into DataHoraServidor (only its date when somenteData) and tells whether the
+    ''' server answered; when it does not, DataHoraServidor holds the local clock.
+    ''' </summary>
+    Public Function ObterDataHoraServidor(Optional somenteData As Boolean = False) As Boolean
         Dim agora As Date
+        Dim respondeu As Boolean = True
         Try
             agora = CDate(RealizaConecaoMysqlDataTable("SELECT NOW() AS agora").Rows(0)(0))
         Catch ex As Exception
             agora = Date.Now
+            respondeu = False
         End Try
-        Return If(somenteData, agora.Date, agora)
+        _dataHoraServidor = If(somenteData, agora.Date, agora)
+        Return respondeu
     End Function
 
+    ''' <summary>The server's clock as ObterDataHoraServidor last read it (read now when it never was).</summary>
     Public ReadOnly Property DataHoraServidor As Date
         Get
-            Return ObterDataHoraServidor(False)
+            If _dataHoraServidor = Date.MinValue Then ObterDataHoraServidor(False)
+            Return _dataHoraServidor
         End Get
     End Property
 

@@ -139,4 +139,6 @@ Public Enum ModuloSistema
     VENDAS_RESTAURANTE
     VendasPos
     Voucher
+    ' Name that 019 (GwVendas) writes for BALCAO, appended at the end
+    Balcão = BALCAO
 End Enum

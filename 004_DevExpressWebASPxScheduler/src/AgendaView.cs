@@ -168,6 +168,7 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
     using DevExpress.XtraScheduler.Native;
     using DevExpress.XtraScheduler.UI;
     using System.Collections;
+    using SchedulerViewBase = DevExpress.Web.ASPxScheduler.SchedulerViewBase;
 
     public class LegacyAgendaViewLayoutContext : AspLayoutContextBase {
         public LegacyAgendaViewLayoutContext(AgendaView view)

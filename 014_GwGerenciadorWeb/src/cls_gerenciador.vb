@@ -323,8 +323,26 @@ Public Class cls_gerenciador
 
     Public Sub VerificaComandoProvedor()
         Try
+            Dim reqv As New cls_requisicao
+            Dim request As New RestRequest(Method.POST)
+            Dim response As IRestResponse
+            Dim retorno As cls_retorno_provedor
 
+            If licenca.Cliente.Count <= 0 Then licenca.ObterDadosLicenca()
+            reqv.idloja = licenca.Cliente(0).DadosFiscais.IdLoja
 
+            request.AddParameter("application/json", JsonConvert.SerializeObject(reqv, Newtonsoft.Json.Formatting.Indented), ParameterType.RequestBody)
+            request.Timeout = 0
+
+            response = utilitarios.WebService(Urls.UrlProvedorBase & "/api/GetComandoGerenciador", request)
+            If Not response.StatusCode = HttpStatusCode.OK Then Throw New Exception(response.ErrorMessage)
+
+            retorno = JsonConvert.DeserializeObject(Of cls_retorno_provedor)(response.Content)
+            If IsNothing(retorno) OrElse IsNothing(retorno.retorno) Then Return
+            If retorno.retorno.status = EnumGw.TiposRetornos.PROVEDOR_ERRO Then Throw New Exception(retorno.retorno.msg)
+
+            'comando externo enviado pelo provedor
+            If Not String.IsNullOrEmpty(retorno.retorno.msg) Then ComandosExternos(retorno.retorno.msg)
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -341,13 +359,19 @@ Public Class cls_gerenciador
                 Case ComandoGerenciadorEnum.ABRIR_GERADORBD
 
                     _statusOperacao = "Abrindo GeradorBd..."
-                    If File.Exists(Application.StartupPath & "\GwGeradorBd.exe") Then
-                        Process.Start(Application.StartupPath & "\GwGeradorBd.exe")
+                    If File.Exists(Path.Combine(Application.StartupPath, "GwGeradorBd.exe")) Then
+                        Process.Start(Path.Combine(Application.StartupPath, "GwGeradorBd.exe"))
                     Else
                         Throw New Exception("GeradorBd não encontrado no diretório!")
                     End If
                 Case ComandoGerenciadorEnum.ABRIR_UPDATE
 
+                    _statusOperacao = "Abrindo Update..."
+                    If File.Exists(Path.Combine(Application.StartupPath, "GwUpdate.exe")) Then
+                        Process.Start(Path.Combine(Application.StartupPath, "GwUpdate.exe"))
+                    Else
+                        Throw New Exception("Update não encontrado no diretório!")
+                    End If
             End Select
 
             _statusOperacao = ""
@@ -1404,6 +1428,9 @@ Public Class cls_gerenciador
                 Case "ABRIR_UPDATE"
                     Return ComandoGerenciadorEnum.ABRIR_UPDATE
 
+                Case Else
+                    'um comando desconhecido não abre nada (o valor 0 do enum abriria o GeradorBd)
+                    Throw New Exception("Comando externo desconhecido: " & comando)
             End Select
         Catch ex As Exception
             Throw New Exception(ex.Message)

@@ -1322,7 +1322,7 @@ Public Class cls_funcoes_locais
                     vendasFuncoes.Impressao.Conteudo.Clear()
                     ' The partial-cut tag is removed before printing.
                     vendasFuncoes.Impressao.Conteudo.Add(New TorvaBex.cls_impressao(Replace(spoolTable.Rows(I)("documento").ToString, "</corte_parcial>", "")))
-                    If vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal Then
+                    If vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(Nothing, Nothing, "", 0) Then
                         impressor.SpoolBaixaImpressaoPendente(spoolTable.Rows(I)("id").ToString, vendasFuncoes.Abertura.CodigoOperadorAbertura, vendasFuncoes.Abertura.NomeCompletoOperadorAbertura)
                     Else
                         msgErro = msgErro & "Erro na impressão do documento: " & spoolTable.Rows(I)("documento").ToString

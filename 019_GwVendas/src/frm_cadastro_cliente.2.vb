@@ -266,8 +266,9 @@ Partial Public Class frm_cadastro_cliente
                     End If
                 Next
 
-                ' This is queued to run on the UI thread after the current message finishes. It is
-                ' only queued when at least one area row exists.
+                ' The finished layer is handed over and put on the map by CarregaImagensLayersMapa, queued to
+                ' run on the UI thread after the current message finishes (only when an area row exists).
+                layerAreasAtendimento = layerPoligonos
                 BeginInvoke(New MethodInvoker(AddressOf CarregaImagensLayersMapa))
             End If
 

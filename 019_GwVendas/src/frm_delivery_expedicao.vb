@@ -294,11 +294,11 @@ Public Class frm_delivery_expedicao
 
                     funcoesLocais.BarraStatus(Me, 1, 2, "Expedindo no app IFOOD aguarde...")
 
-                    If Not monitorPedido.ExpedirPedido(GwDllMonitorPedido.PlayerAppEnum.IFOOD_SERVICO, drLinha("integracao_guid").ToString) Then
+                    If Not monitorPedido.ExpedirPedido(GwEnum.PlayerAppEnum.DELIVERY_DIRETO, drLinha("integracao_guid").ToString) Then
                         MessageBox.Show("Não foi possível expedir o pedido!" & Chr(13) + Chr(10) & monitorPedido.Ocorrencia, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
 
-                ' iFood orders get two calls, IFOOD then EXPEDICAO. Each has its own Try, so a
+                ' iFood orders get two calls, IFOOD (the first dispatch call) then IFOOD_2 (the merchant API). Each has its own Try, so a
                 ' failure in the first still lets the second run. Neither result is shown to the
                 ' user.
                 Case "IFOOD"
@@ -306,7 +306,7 @@ Public Class frm_delivery_expedicao
                     Try
                         funcoesLocais.BarraStatus(Me, 1, 2, "Expedindo no app IFOOD aguarde...")
 
-                        If Not monitorPedido.ExpedirPedido(GwDllMonitorPedido.PlayerAppEnum.IFOOD, drLinha("integracao_guid").ToString) Then
+                        If Not monitorPedido.ExpedirPedido(GwEnum.PlayerAppEnum.IFOOD, drLinha("integracao_guid").ToString) Then
                         End If
                     Catch ex As Exception
 
@@ -316,7 +316,7 @@ Public Class frm_delivery_expedicao
                     Try
                         funcoesLocais.BarraStatus(Me, 1, 2, "Expedindo no app IFOOD aguarde...")
 
-                        If Not monitorPedido.ExpedirPedido(GwDllMonitorPedido.PlayerAppEnum.EXPEDICAO, drLinha("integracao_guid").ToString) Then
+                        If Not monitorPedido.ExpedirPedido(GwEnum.PlayerAppEnum.IFOOD_2, drLinha("integracao_guid").ToString) Then
                         End If
                     Catch ex As Exception
 

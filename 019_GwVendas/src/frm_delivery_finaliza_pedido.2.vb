@@ -13,7 +13,7 @@ Partial Public Class frm_delivery_finaliza_pedido
 
     End Sub
 
-    Dim pedidoFinalizado As Boolean = False
+    Public pedidoFinalizado As Boolean = False
 
 
     Dim carregandoForm As Boolean = True

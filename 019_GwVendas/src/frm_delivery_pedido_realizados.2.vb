@@ -12,11 +12,11 @@ Partial Public Class frm_delivery_pedido_realizados
     Dim dtPedidos As New DataTable
     Dim vendasPedidos As New Vendas
     Dim vendasConsulta As New Vendas
-    Dim numeroControle As Integer = 0
-    Dim codigoCliente As Integer = 0
-    Dim numeroPedido As Integer = 0
-    Dim ddd As Integer = 0
-    Dim telefone As String = ""
+    Public numeroControle As Integer = 0
+    Public codigoCliente As Integer = 0
+    Public numeroPedido As Integer = 0
+    Public ddd As Integer = 0
+    Public telefone As String = ""
     ''' <summary>
     ''' The string is parsed with the current culture, so this gives the first day of the current
     ''' month only where dates are read day first. The value is fixed when the form is created and

@@ -400,7 +400,7 @@ Public Class frm_fechamento_conta
             If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.SISTEMA_MODULO_SUPERMERCADO Then
                 vendasFuncoes.LancamentoDados.NumeroPessoas = CarregaQtPessoasCartaoAgrupado()
             End If
-            vendasFuncoes.MesaEditaValoresPreConta()
+            vendasFuncoes.MesaEditaQtdPessoasEServico()
 
             ' Both branches print the same accumulated bill. For the Bematech management model,
             ' the search data first carries the table number as control number.

@@ -251,7 +251,7 @@ Public Class frm_load_sistema
         Try
             ' The loop runs only for an NFCe emitter with offline mode on. Otherwise the thread
             ' ends immediately.
-            If configuracao.Caixa.EmissorAtivo = ModeloEmissor.NFCe And configuracao.Caixa.NfceOffLine Then
+            If configuracao.Caixa.EmissorAtivo = MireVel.ModeloEmissor.NFCe And configuracao.Caixa.NfceOffLine Then
                 While True
                     Try
                         Dim emissor As New GwFiscal.Emissor.Funcoes

@@ -20,7 +20,7 @@ Partial Public Class frm_mapa_salao
 
     Dim aumentandoMapaTelaTeclado As Boolean = False
     Dim telaTecladoVindaMenuSuspenso As Boolean = False
-    Dim numeroMesaSelecionada As Integer = 0
+    Public numeroMesaSelecionada As Integer = 0
     ''' <summary>
     ''' This starts True, so listings bind data but skip sorting and counters until it is set False.
     ''' </summary>

@@ -243,7 +243,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                 ' The table numbers come back as one comma-separated string. Each value becomes a
                 ' grid row tagged with the current module name.
-                strResult = vendasFuncoes.MesaMontaSqlMesaCartao(vendasFuncoes.opcaoMontagemSql.flag_mesas_lancadas, False, True, False, "", 0)
+                strResult = vendasFuncoes.MesaMontaSqlMesaCartao(opcaoMontagemSqlEnum.SOMENTE_AGRUPADOS_POR_VIRGULA, False, True, False, "", 0)
 
                 arrResult = Split(strResult, ",")
 

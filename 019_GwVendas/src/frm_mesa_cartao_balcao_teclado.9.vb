@@ -175,8 +175,8 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 ElseIf (cadastro.Produtos.DadosGerais.Hamburguer = True) Then
                     cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER)
                 Else
-                    cadastro.Produtos.CarregaProdutosObrigatorios()
-                    cadastro.Produtos.CarregaProdutoAdicionais()
+                    cadastro.Produtos.CarregaProdutosObrigatorios(GwCadastro.OpcaoProdutosEspeciais.NaoFAZNADA)
+                    cadastro.Produtos.CarregaProdutoAdicionais(GwCadastro.OpcaoProdutosEspeciais.NaoFAZNADA)
                     cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.PIZZA)
                     cadastro.Produtos.DadosGerais.PossuiItemVinculado = cadastro.Produtos.VerificaItemVinculadoProdutoEspecial()
                 End If

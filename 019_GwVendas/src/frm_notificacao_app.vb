@@ -316,12 +316,12 @@ Public Class frm_notificacao_app
 
             Me.Enabled = False
 
-            Dim ws As String = "http://" & NomeServidor & "/GwApiPdv/api/mensagempdv/enviarmensagem"
+            Dim ws As String = "http://" & utilitarios.NomeServidor & "/GwApiPdv/api/mensagempdv/enviarmensagem"
             Dim Content As String = ""
 
             ' A message counts as empty when nothing remains after RemoveAcentuacao, so text made
             ' only of removed characters is rejected.
-            If RemoveAcentuacao(txtMensagem.Text, False, True, 0L, False, True, False, False, False) = "" Then
+            If utilitarios.RemoveAcentuacao(txtMensagem.Text, False, True, 0L, False, True, False, False, False) = "" Then
                 Me.Enabled = True
                 MessageBox.Show("Mensagem inválida!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtMensagem.Focus()
@@ -338,7 +338,7 @@ Public Class frm_notificacao_app
 
                 .comanda = CInt(licenca.Cliente(0).DadosFiscais.NumeroCaixa)
 
-                .data = FormataDataHoraMysql(Date.Now)
+                .data = utilitarios.FormataDataHoraMysql(Date.Now)
                 ' The server receives the cleaned text, not what the operator typed.
                 .msg = utilitarios.RemoveAcentuacao(txtMensagem.Text, False, True, 99L, True, True, False, False, False)
                 .room = "notificacoes"
@@ -349,7 +349,7 @@ Public Class frm_notificacao_app
 
             Content = JsonConvert.SerializeObject(msg)
 
-            Dim resposta = Await WebServiceAsync(ws, New StringContent(Content), HttpMethod.Post, "application/json", Nothing)
+            Dim resposta = Await utilitarios.WebServiceAsync(ws, New StringContent(Content), HttpMethod.Post, "application/json", Nothing)
 
             ' Only 200 counts as success. Any other status, including other 2xx codes, takes the
             ' error path.

@@ -274,7 +274,7 @@ Partial Public Class frm_pagamento_parcial
 
             If Not IsNumeric(Me.gwTxtMesa.txt.Text) Then Exit Sub
             vendasFuncoes.LancamentoDados.MesaCartao = Me.gwTxtMesa.txt.Text
-            dtTabelaProdutos = vendasFuncoes.MesaPagamentoParcialCarregaListagemProdutos
+            dtTabelaProdutos = vendasFuncoes.MesaPagamentoParcialCarregaListagemProdutos(OpcaoAgrupamentoPagamentoParceladoEnum.ID_PRODUTO)
             If dtTabelaProdutos.Rows.Count > 0 Then
                 For i As Integer = 0 To dtTabelaProdutos.Rows.Count - 1
                     For y As Integer = 0 To grdViewProdutos.RowCount - 1

@@ -21,7 +21,7 @@ Partial Public Class frm_pagamento_parcial
         Try
 
         Catch ex As Exception
-            GravaErroGeral(ex, True)
+            funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
 
@@ -31,7 +31,7 @@ Partial Public Class frm_pagamento_parcial
             ' GravaErroGeral.
             CalculaQtdInformada(CType(sender, ComboBoxEdit).EditValue)
         Catch ex As Exception
-            GravaErroGeral(ex, True)
+            funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
 
@@ -83,19 +83,19 @@ Partial Public Class frm_pagamento_parcial
     ''' Each focus handler records the active field in Teclado.SetorTeclado.
     ''' </summary>
     Private Sub txtMesa_GotFocus(sender As Object, e As EventArgs)
-        Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_MESA
+        funcoesLocais.Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_MESA
     End Sub
 
     Private Sub txtNome_GotFocus(sender As Object, e As EventArgs)
-        Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_NOME
+        funcoesLocais.Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_NOME
     End Sub
 
     Private Sub txtValor_GotFocus(sender As Object, e As EventArgs)
-        Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_VALOR
+        funcoesLocais.Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_VALOR
     End Sub
 
     Private Sub grdViewProdutos_GotFocus(sender As Object, e As EventArgs) Handles grdViewProdutos.GotFocus
-        Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_PRODUTOS
+        funcoesLocais.Teclado.SetorTeclado = SetorTecladoDigitado.PAGAMENTO_PARCIAL_PRODUTOS
     End Sub
 
     Private Sub btnExluir_Click(sender As Object, e As EventArgs) Handles btnExluir.Click
@@ -125,12 +125,12 @@ Partial Public Class frm_pagamento_parcial
     Private Sub gwTxtValor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles gwTxtValor.KeyPress
         ' Whatever character ValidaValorMonetarioDigitacao returns for the current text is what
         ' the field receives, so that call decides which keystrokes survive.
-        e.KeyChar = ValidaValorMonetarioDigitacao(e, gwTxtValor.txt.Text)
+        e.KeyChar = utilitarios.ValidaValorMonetarioDigitacao(e, gwTxtValor.txt.Text)
     End Sub
 
     Private Sub gwTxtMesa_Click(sender As Object, e As EventArgs) Handles gwTxtMesa.Click
-        If ETelaTouch Then
-            Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtMesa.txt, gwTxtMesa.Location, True)
+        If vendasFuncoes.Abertura.ETelaTouch Then
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtMesa.txt, gwTxtMesa.Location, True)
         End If
     End Sub
 
@@ -143,19 +143,19 @@ Partial Public Class frm_pagamento_parcial
     Private Sub gwTxtMesa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles gwTxtMesa.KeyPress
         ' The typed character is replaced by the result of SomenteNumeros, so that call decides
         ' what reaches the table or card field.
-        e.KeyChar = SomenteNumeros(e)
+        e.KeyChar = utilitarios.SomenteNumeros(e)
     End Sub
 
     Private Sub gwTxtNome_Click(sender As Object, e As EventArgs) Handles gwTxtNome.Click
-        If ETelaTouch Then
-            Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.Location, False)
+        If vendasFuncoes.Abertura.ETelaTouch Then
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.Location, False)
         End If
     End Sub
 
     Private Sub gwTxtValor_Click(sender As Object, e As EventArgs) Handles gwTxtValor.Click
-        If ETelaTouch Then
+        If vendasFuncoes.Abertura.ETelaTouch Then
             ' The keyboard is placed at the payment combo's location, not at this field's.
-            Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtValor.txt, cboPagamento.Location, True)
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtValor.txt, cboPagamento.Location, True)
         End If
     End Sub
 
@@ -166,8 +166,8 @@ Partial Public Class frm_pagamento_parcial
     End Sub
 
     Private Sub gwTxtQtdPessoas_Click(sender As Object, e As EventArgs) Handles gwTxtQtdPessoas.Click
-        If ETelaTouch Then
-            Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtQtdPessoas.txt, cboPagamento.Location, True)
+        If vendasFuncoes.Abertura.ETelaTouch Then
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtQtdPessoas.txt, cboPagamento.Location, True)
         End If
     End Sub
 

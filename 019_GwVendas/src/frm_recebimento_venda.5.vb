@@ -837,7 +837,7 @@ ConcluiBaixa:
 
                     Try
                         vendasFuncoes.DeliveryFinalizaPedido(0, False, Now, "")
-                        vendasFuncoes.ImprimePedido()
+                        vendasFuncoes.ImprimePedido(True)
                         Threading.Thread.Sleep(1000)
 
                     Catch ex As Exception
@@ -912,12 +912,12 @@ ConcluiBaixa:
 
                             vendasFuncoes.EditaSetorEstoqueVenda(0, informacoes)
 
-                            vendasFuncoes.FechamentoCaixa.BaixaEstoqueAsync(informacoes)
+                            vendasFuncoes.FechamentoCaixa.BaixaEstoqueAsync(informacoes, GwEstoque.OperadorEstoqueEnum.SAIDA, GwEstoque.OperacaoEstoqueEnum.VENDA)
                         Next
 
                     Case Else
 
-                        vendasFuncoes.FechamentoCaixa.BaixaEstoqueAsync(vendasFuncoes.LancamentoDados.NumeroPedido)
+                        vendasFuncoes.FechamentoCaixa.BaixaEstoqueAsync(vendasFuncoes.LancamentoDados.NumeroPedido, GwEstoque.OperadorEstoqueEnum.SAIDA, GwEstoque.OperacaoEstoqueEnum.VENDA)
 
                 End Select
 
@@ -977,7 +977,7 @@ ConcluiBaixa:
                 If MsgBox("Você confirma o valor de R$ " & utilitarios.FormataMoedaBrasil(vendasFuncoes.Recebimento.Repique) & " para Repique/Caixinha ?", MsgBoxStyle.YesNo, "Cydarel") = MsgBoxResult.Yes Then
                     Try
                         vendasFuncoes.GravaRepiqueDivididoPorAtendente(vendasFuncoes.Recebimento.Repique, vendasFuncoes.LancamentoDados.NumeroPedido)
-                        vendasFuncoes.EditaRepiqueCaixaDetalha()
+                        vendasFuncoes.EditaRepiqueCaixaDetalha(True)
 
                     Catch ex As Exception
                         MsgBox("Ocorreu um erro na gravação Do repique segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
@@ -1182,17 +1182,17 @@ ConcluiBaixa2:
                 Select Case vendasFuncoes.LancamentoDados.Modulo
                     Case ModuloSistema.PortariaRecreacao
                         If configuracao.Geral.BalcaoimprimirProducao = True Then
-                            vendasFuncoes.ImprimePedido()
+                            vendasFuncoes.ImprimePedido(True)
                         End If
 
                     Case ModuloSistema.VendaRapida
 
                     Case ModuloSistema.Restaurante
-                        vendasFuncoes.ImprimePedido()
+                        vendasFuncoes.ImprimePedido(True)
 
                     Case ModuloSistema.Delivery
                     Case ModuloSistema.ControleComanda
-                        vendasFuncoes.ImprimePedido()
+                        vendasFuncoes.ImprimePedido(True)
 
                 End Select
 

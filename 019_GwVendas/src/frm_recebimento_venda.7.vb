@@ -129,7 +129,7 @@ Partial Public Class frm_recebimento_venda
     Public Function ObtemNumeroCartaoNfc() As Long
         Try
             ' The card helper is created on first use and then reused.
-            If IsNothing(GwNfcFuncoes) Then GwNfcFuncoes = New Funcoes
+            If IsNothing(GwNfcFuncoes) Then GwNfcFuncoes = New GwDllNFC.Funcoes
             Dim serialCard As String = GwNfcFuncoes.GetNumberCard
             If String.IsNullOrEmpty(serialCard) Then Return 0
 

@@ -355,7 +355,7 @@ Partial Public Class frm_recebimento_venda
     Sub CadastroCliente()
         Try
 
-            If Not funcoesLocais.VerificaNivelAcessoUsuario(EnumGw.DescricaoPerfilEnum.Recebimento_vendas_abre_cadastro_cliente) Then
+            If Not funcoesLocais.VerificaNivelAcessoUsuario(GwOffice.EnumGw.DescricaoPerfilEnum.Recebimento_vendas_abre_cadastro_cliente) Then
                 Exit Sub
             End If
 
@@ -532,7 +532,7 @@ Partial Public Class frm_recebimento_venda
     Sub RecalcularServico()
         Try
 
-            If Not funcoesLocais.VerificaNivelAcessoUsuario(EnumGw.DescricaoPerfilEnum.Adicionar_servico_balcao) Then
+            If Not funcoesLocais.VerificaNivelAcessoUsuario(GwOffice.EnumGw.DescricaoPerfilEnum.Adicionar_servico_balcao) Then
                 Exit Sub
             End If
 

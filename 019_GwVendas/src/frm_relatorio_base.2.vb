@@ -46,7 +46,7 @@ Partial Public Class frm_relatorio_base
     ''' <summary>
     ''' Stays CAIXA_ABERTO unless the parameterized constructor overwrites it.
     ''' </summary>
-    Dim opcaoAcessoFormulario As OpcaoAberturaMenuEnum = OpcaoAberturaMenuEnum.CAIXA_ABERTO
+    Public opcaoAcessoFormulario As OpcaoAberturaMenuEnum = OpcaoAberturaMenuEnum.CAIXA_ABERTO
     Dim editarNaMontagem As Boolean = True
 
 #End Region

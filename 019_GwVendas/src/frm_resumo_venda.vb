@@ -259,7 +259,8 @@ Public Class frm_resumo_venda
         Try
             Dim textoCabecalho As String = ""
 
-            Dim dataHoraFechamento As Date = utilitarios.ObterDataHoraServidor(False)
+            utilitarios.ObterDataHoraServidor(False)
+            Dim dataHoraFechamento As Date = utilitarios.DataHoraServidor
 
             textoCabecalho = "<e>" & titulo & "</e>" & vbNewLine
 

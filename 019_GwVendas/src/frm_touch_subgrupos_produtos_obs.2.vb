@@ -14,8 +14,8 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "VARIAVEIS"
-    Dim subGrupoSelecionado As String = ""
-    Dim codigoProdutoSelecionado As Double = 0
+    Public subGrupoSelecionado As String = ""
+    Public codigoProdutoSelecionado As Double = 0
     Dim observacaoSelecionada As String = ""
     Dim linhaSelecionada As Integer = 0
     Dim tecladoAtivo As Boolean = True

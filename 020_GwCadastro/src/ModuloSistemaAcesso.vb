@@ -4,4 +4,8 @@
 Public Enum ModuloSistemaAcesso
     OFFICE
     VENDAS
+    ' Members that 019 (GwVendas) names, appended at the end
+    PDV
+    ' Members that 047 (GwConfiguracoes) names, appended at the end
+    Principal_Desktop
 End Enum

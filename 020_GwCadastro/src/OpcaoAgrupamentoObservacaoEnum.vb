@@ -7,4 +7,6 @@ Public Enum OpcaoAgrupamentoObservacaoEnum
     SUBGRUPO_OBS
     TITULO 'TITULO DA OBSERVACAO (AGRUPAMENTO DE OBSERVACOES DA LISTAGEM)
     APP
+    ' Members that 019 (GwVendas) names, appended at the end
+    NomeObservacao
 End Enum

@@ -6,4 +6,7 @@ Public Enum OpcaoConsultaFormaRecebimentoEnum
     ID
     IFOOD
     CODIGO_APP_EXTERNO
+    ' Members that 019 (GwVendas) names, appended at the end
+    PorId
+    UmRegistro
 End Enum

@@ -4,4 +4,7 @@
 Public Enum OpcaoConsultaOPeradorEnum
     CODIGO
     BIOMETRIA
+    ' Members that 019 (GwVendas) names, appended at the end
+    CODIGO_OPERADOR
+    CodigoOperador
 End Enum

@@ -15,4 +15,15 @@ Public Enum OpcaoPesquisaCliente
     ENDERECO
     RG
     PENDURA
+    ' Members that 019 (GwVendas) names, appended at the end
+    APELIDO
+    CPF
+    CodigoCliente
+    CpfCnpj
+    DDD_CELULAR
+    Documento
+    ID
+    RAZAO_SOCIAL
+    opCodigo
+    opCpfCnpj
 End Enum

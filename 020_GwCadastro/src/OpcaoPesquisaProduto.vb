@@ -19,4 +19,8 @@ Public Enum OpcaoPesquisaProduto
     IMAGENS
     TABLET_MESA
     pesquisaAvancada
+    ' Members that 019 (GwVendas) names, appended at the end
+    COMBO
+    PESQUISA_PARCIAL
+    TodosMenosInativos
 End Enum

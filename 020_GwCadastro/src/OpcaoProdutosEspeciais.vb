@@ -9,4 +9,15 @@ Public Enum OpcaoProdutosEspeciais
     MONTAGEM
     INTEIRO
     SERVICO
+    ' Members that 019 (GwVendas) names, appended at the end
+    CombosDivisoes
+    HAMBURGER
+    MONTAR_COMBO
+    NOTEBOOK
+    NaoFAZNADA
+    PRODUTO_COMBO
+    PRODUTO_HAMBURGUER
+    ROTISSERIE
+    SEMELHANTES
+    TODOS
 End Enum

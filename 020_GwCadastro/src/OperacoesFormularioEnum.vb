@@ -13,4 +13,13 @@ Public Enum OperacoesFormularioEnum
     SAIDA
     CONCATENAR
     VENDAS
+    ' Members that 019 (GwVendas) names, appended at the end
+    Alteracao
+    DESCONTO
+    FECHAR_MESA_CARTAO
+    OP_MENU_FISCAL
+    Observacao
+    OpcaoEscolhida
+    Tef_Operacao
+    vendas_abrir_tela_desconto
 End Enum

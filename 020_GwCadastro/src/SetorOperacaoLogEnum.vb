@@ -31,4 +31,11 @@ Public Enum SetorOperacaoLogEnum
     KDS
     VENDAS
 
+    ' Members that 019 (GwVendas) names, appended at the end
+    ABERTURA_CAIXA
+    Cadastros
+    MENU_FISCAL
+    MONITOR
+    SETOR_FECHAMENTO_DE_CONTA
+    log_setor_vendas
 End Enum

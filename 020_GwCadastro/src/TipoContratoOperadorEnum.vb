@@ -3,4 +3,7 @@ Public Enum TipoContratoOperadorEnum
     TERCEIRIZADO
     TODOS
     COMISSIONADO
+    ' Members that 019 (GwVendas) names, appended at the end
+    Entregador
+    Operador
 End Enum

@@ -15,4 +15,12 @@ Public Enum TipoPagamentos
     PREPAGO
     PIX
     VOUCHER
+    ' Members that 019 (GwVendas) names, appended at the end
+    BoletoBancario
+    CartaoCredito
+    CartaoDebito
+    Credito_Devolucao
+    Dinheiro
+    Pre_pago
+    Vale
 End Enum

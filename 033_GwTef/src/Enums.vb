@@ -19,6 +19,8 @@ Public Enum OperacaoTefEnum As Integer
     ADM = 3
     ABERTURA_SISTEMA = 4
     Cancelamento = 5
+    ' Members that 019 (GwVendas) names, appended at the end
+    Autorizacao
 End Enum
 
 Public Enum TipoConexao As Integer

@@ -151,7 +151,7 @@ Partial Public Class Vendas
 
             'Carrega Produtos
             cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-            cadastro.Produtos.CarregaCadastroProdutosVendas(GwCadastro.OpcaoPesquisaProduto.pesquisaAvancada,
+            cadastro.Produtos.CarregaCadastroProdutosVendas(GwCadastro.OpcaoPesquisaProduto.GERENCIADOR_PENDENTE,
                                                             "", False, False, False, True,
                                                             GwEnum.Enuns.OrdenacaoCadastrosGerais.Descricao, False, False)
             ' The name must be exactly "gw_produto": the image path loop looks the table up by

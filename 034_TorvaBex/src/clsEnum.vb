@@ -6,6 +6,9 @@ Public Enum TipoOperacaoPendura
     CREDITO
     DEBITO
     ACERTO
+    ' Members that 019 (GwVendas) names, appended at the end
+    AcertoSaldoPendura
+    InclusaoDebito
 End Enum
 
 
@@ -19,6 +22,8 @@ Public Enum OpcaoModulosMovimentoCaixa
     BALCAO
     BILHETERIA
     TODOS
+    ' Members that 019 (GwVendas) names, appended at the end
+    FINALIZACAO
 End Enum
 
 ''' <Summary>
@@ -33,6 +38,23 @@ Public Enum ModuloCaixaSelecionado
     BALCAO_TECLADO
     DELIVERY
     BILHETEIRO
+    ' Members that 019 (GwVendas) names, appended at the end
+    BILHETERIA
+    Balaca
+    Balcao
+    Cartao
+    Cartao_Comanda
+    Gestao_de_Balaca
+    MODULO_CAIXA_DELIVERY
+    MODULO_CAIXA_MIX
+    MODULO_CAIXA_RESTAURANTE
+    MODULO_CAIXA_SUPERMERCADO
+    Mesa
+    MesaLanc
+    MesaLancamento
+    Mesas
+    Produto
+    Telemarketing
 End Enum
 
 ''' <Summary>
@@ -77,6 +99,30 @@ Public Enum OpcaoConsultaRelatorioVendas
     RESUMO_GERAL_CAIXA_PENDENTE
     RESUMO_GERAL_CAIXA_TODAS
     NUMERO_FECHAMENTO_STR
+    ' Members that 019 (GwVendas) names, appended at the end
+    APARTIRDEHORARIO
+    Baixada
+    BaixadasPorHorario
+    DataEspecifica
+    DataHoje
+    DiaDia
+    HoraDia
+    PorMovimentoAtual
+    PorPeriodo
+    PreVendas
+    TODOSOSDIAS
+    Todas
+    TodasAsVendasComHora
+    TodasAsVendasSemHora
+    TodasBaixadasMes
+    Todos
+    VendaBaixada
+    VendaPendente
+    apcroDia
+    apcroPorData
+    itensPedido
+    opcaoListarPedidosVenda
+    terminal_caixaeberto
 End Enum
 
 ''' <Summary>
@@ -85,6 +131,22 @@ End Enum
 Public Enum OpcaoTabelaProdutosVendidosEnum
     GW_VENDAS  'Tabela Original do Sistema
     GW_VENDAS_ACUMULADO  'Tabela Acumulada
+    ' Members that 019 (GwVendas) names, appended at the end
+    Atual
+    Automatico
+    Historico
+    Movimento
+    Ordem
+    PADRAO
+    PESQUISA_HISTORICO
+    ProdutosVendidos
+    TABELA_PADRAO
+    TabelaVendasRealizadasItensPedidos
+    VENDA
+    Vendas
+    finalizados
+    prechecagem
+    tabela_original
 End Enum
 
 ''' <Summary>
@@ -104,11 +166,15 @@ Public Enum OpcaoRepique
     CHEQUE
     CREDITO
     DEBITO
+    ' Members that 019 (GwVendas) names, appended at the end
+    Manual
 End Enum
 
 Public Enum ModoRepique
     MANUAL
     AUTOMATICO
+    ' Members that 019 (GwVendas) names, appended at the end
+    Normal
 End Enum
 
 ''' <Summary>
@@ -163,6 +229,34 @@ Public Enum OpcaoAgrupamentoReccebimentosEnum
     NUMERO_FECHAMENTO_STR
     DESCRICAO_AGRUPADO_NUMERO_PEDIDO
     TIPO_FORMA_AGRUPADO_NUMERO_PEDIDO
+    ' Members that 019 (GwVendas) names, appended at the end
+    Desagrupado
+    OrdemAlfabetica
+    RecebimentosGeral
+    RecebimentosPorAno
+    RecebimentosPorAnoAgrupado
+    RecebimentosPorCaixa
+    RecebimentosPorCaixaAgrupado
+    RecebimentosPorCliente
+    RecebimentosPorCupom
+    RecebimentosPorDia
+    RecebimentosPorDiaAgrupado
+    RecebimentosPorFechamento
+    RecebimentosPorFechamentoAgrupado
+    RecebimentosPorMes
+    RecebimentosPorMesAgrupado
+    RecebimentosPorModulo
+    RecebimentosPorModuloAgrupado
+    RecebimentosPorPeriodo
+    RecebimentosPorPeriodoAgrupado
+    apoDebitoManual
+    apoacerto
+    apocortesia
+    apocredito
+    aporesumo
+    apossdcredito
+    apostpendentes
+    ratroco
 End Enum
 
 Public Enum OpcaoFavoritoEnum
@@ -172,6 +266,11 @@ Public Enum OpcaoFavoritoEnum
     TITULO_SELECIONADO
     AGRUPADO_PELO_TITULO_ATIVO_NUMERO_CAIXA
 
+    ' Members that 019 (GwVendas) names, appended at the end
+    AGRUPADO
+    FAVORITO_NOME
+    PRODUTOS
+    menu_touch
 End Enum
 
 ''' <Summary>
@@ -221,6 +320,12 @@ Public Enum SetorLancamento
     Telentrega
     TeleRetirar
     Valet
+    DELIVERY
+    ' Members that 019 (GwVendas) names, appended at the end
+    NAO_IDENTIFICADO
+    NORMAL
+    SemSetor
+    Venda_Direta
 End Enum
 
 ''' <Summary>
@@ -233,6 +338,10 @@ Public Enum TipoProdutoVenda
     HAMBURGUER
     RODIZIO
     SERVICO
+    ' Members that 019 (GwVendas) names, appended at the end
+    NORMAL
+    OPCAO_PRODUTO_ESPECIAL
+    ProdutoEspeciais
 End Enum
 
 '''<Summary>
@@ -244,6 +353,9 @@ Public Enum OpcaoPesquisaBloqueioCartao
     DATA_DESBLOQUEADO
     DATA_BLOQUEADO
 
+    ' Members that 019 (GwVendas) names, appended at the end
+    TodosBloqueados
+    TodosDesbloqueados
 End Enum
 
 '''<Summary>
@@ -253,6 +365,8 @@ Public Enum OpcaoBloqueioCartaoEnum
     BLOQUEADO
     DESBLOQUEADO
     TODOS
+    ' Members that 019 (GwVendas) names, appended at the end
+    Bloqueados
 End Enum
 
 '''<Summary>
@@ -267,6 +381,13 @@ Public Enum OpcaoPesquisaCartoesAgrupados
     DATA_DESAGRUPADO_E_NUMERO_CARTAO
     NUMERO_FECHAMENTO
     TODOS
+    ' Members that 019 (GwVendas) names, appended at the end
+    PorDataAgrupado
+    PorDataAgrupadoCartao
+    PorDataDesagrupado
+    PorDataDesagrupadoCartao
+    PorFechamento
+    PorNumeroCartao
 End Enum
 
 ''' <Summary>
@@ -291,6 +412,26 @@ Public Enum OrdenacaoProdutosVendidos
     ID_DESC
     DESCRICAO_PRODUTO_ASC
     DESCRICAO_PRODUTO_DESC
+    ' Members that 019 (GwVendas) names, appended at the end
+    CODIGO_LANCAMENTO
+    COD_PRODUTO
+    DadosVendaRec
+    Descricao
+    IdItem
+    Inclusao
+    Item
+    Lancamento
+    Nenhum
+    Nome
+    NumeroItem
+    OrdenarCodigo
+    SENHA
+    SEQUENCIA
+    SmsCadastroCliente
+    TABELA_PRODUTO_VENDA_VDP_ID
+    dataEntrada
+    data_mais_recente_primeiro
+    requisicao
 End Enum
 
 Public Enum opcaoMontagemSqlEnum
@@ -307,6 +448,13 @@ Public Enum opcaoMontagemSqlEnum
     VENDAS_DELIVERY_EXPEDICAO
     VENDAS_DELIVERY_EXPEDICAO_SEM_CAIXA
     CAIXA_DETALHA_BAIXA_NUMERO_PEDIDO_LISTAGEM
+    ' Members that 019 (GwVendas) names, appended at the end
+    AgrupadosSomente
+    Marcar
+    MesaListarCartao
+    OMS_LISTAR_CARTOES_AGRUPADOS
+    Todos_Sem_Agrupamento
+    statusMesaManual
 End Enum
 
 ''' <Summary>
@@ -415,6 +563,70 @@ Public Enum opcaoAgrupamentoProdutosVendidos
     VENDAS_POR_LOCAL_PEDIDO 'Relatório de Vendas Por Local Pedido
     DELIVERY_TAXAS_CODIGO_ENTREGADOR_TODOS
     DATA_MODULO_PERIODO 'Relatório de valores descontados.
+    ' Members that 019 (GwVendas) names, appended at the end
+    APV_AGRUPAR_NAO
+    ApenasVendas
+    Codigo
+    CodigoProduto
+    ComissoesPorAtendente
+    DIA_VENDA_INVERTIDO
+    DescontoGrupoSubGrupo
+    DescontoGrupoSubGrupoPorProduto
+    DescontosDadosGerais
+    DesistenciaGrupoSubGrupo
+    DesistenciaGrupoSubGrupoPorGrupo
+    DesistenciaGrupoSubGrupoPorProduto
+    ExcluidosPeriodoPorModulo
+    ExcluidosPeriodoPorPeriodo
+    ItemAgrupadoSomente
+    Listagem
+    NENHUM
+    NaoAgrupar
+    OrdemAlfabetica
+    PorAtendenteServico
+    PorAtendeteClienteConta
+    PorClienteConta
+    PorPedidoComissaoDelivery
+    ProdutosExcluidosGrupoSubGrupoComoAgrupador
+    ProdutosExcluidosGrupoSubgrupoSemAgrupador
+    ProdutosExcluidosModulo
+    ProdutosExcluidosSemAgrupador
+    ProdutosVendidosCmv
+    ProdutosVendidosFracionado
+    SemAgrupamento
+    TaxasPorAgrupamento
+    TaxasPorTodosAgrupamento
+    agrupaPorPedidos
+    agrupaPorProduto
+    apvModulo
+    apvano
+    apvano0
+    apvdata
+    apvdata0
+    apvdatao
+    apvdia
+    apvgrupodesconto
+    apvhora
+    apvmes
+    apvmeso
+    apvperiodo
+    apvprodutodesconto
+    clientePedido
+    clientePedidoListagem
+    grupos
+    gruposEsubgrupos
+    hora
+    horaListagem
+    modulo
+    moduloListagem
+    nenhuma
+    periodo
+    periodoListagem
+    produtosVendidos
+    subgrupos
+    todoPedido_numero_pedido
+    vendedorPedido
+    vendedorPedidoListagem
 End Enum
 
 ''' <Summary>
@@ -425,6 +637,13 @@ Public Enum SetorProdutoEspecial
     ADICIONAL
     OBRIGATORIO
     PRINCIPAL
+    ' Members that 019 (GwVendas) names, appended at the end
+    ADICIONAIS
+    BASE
+    Combos
+    DIVERSOS
+    OBRIGATORIOS
+    PIZZAS
 End Enum
 
 ''' <Summary>
@@ -433,12 +652,20 @@ End Enum
 Public Enum SetorTransferenciaPosicaoEnum
     PARA_OUTRA_MESA
     PARA_MESMA_MESA
+    ' Members that 019 (GwVendas) names, appended at the end
+    EXPEDICAO
+    MESA
+    SALAO
+    alteracao_posicao
+    transferencia
 End Enum
 ''' <Summary>
 ''' Opção Pesquisa Calculo Parcial
 '''</Summary>
 Public Enum OpcaoPesquisaCalculoParcial
     LISTAGEM_CALCULO_PARCIAL
+    ' Members that 019 (GwVendas) names, appended at the end
+    Geral
 End Enum
 ''' <Summary>
 ''' Calculo Financeiro 
@@ -455,6 +682,8 @@ End Enum
 Public Enum OpcaoPesquisaTransferencias
     LISTAGEM_TRANSFERENCIA
     GERENTE_VIRTUAL_FECHAMENTO
+    ' Members that 019 (GwVendas) names, appended at the end
+    RealizadasPorOperador
 End Enum
 
 ''' <summary>
@@ -463,12 +692,24 @@ End Enum
 Public Enum VesaoSistemaEnum
     NOVO
     ANTIGA
+    ' Members that 019 (GwVendas) names, appended at the end
+    Completo
+    Nenhum
+    PADRAO
+    VENDAS
+    VendasCompleto
+    BALCAO
+    DELIVERY
 End Enum
 
 Public Enum OpcaoAgrupamentoRepique
     CODIGO_ATENDENTE
     GERENCIADOR_WEB_FECHAMENTO
     CODIGO_ATENDENTE_INDIVIDUAL
+    ' Members that 019 (GwVendas) names, appended at the end
+    SEM_AGRUPAMENTO
+    Separadamente
+    porAtendente
 End Enum
 
 Public Enum OpcaoAgrupamentoCartoesAgrupados
@@ -476,6 +717,8 @@ Public Enum OpcaoAgrupamentoCartoesAgrupados
     NUMERO_AGRUPAMENTO
     NAO_AGRUPAR
     SETOR_LANCAMENTO
+    ' Members that 019 (GwVendas) names, appended at the end
+    SEM_AGRUPAMENTO
 End Enum
 
 Public Enum OpcaoAgrupamentoPagamentoParceladoEnum
@@ -490,12 +733,17 @@ End Enum
 Public Enum OpcaoAgrupamentoPagamentoRetiradaEnum
     PAGAMENTO_LISTAGEM
     RETIRADA_LISTAGEM
+    ' Members that 019 (GwVendas) names, appended at the end
+    sangria
+    suprimento
 End Enum
 
 Public Enum PagamentoRetiradaOpcao
     PAGAMENTO
     RETIRADA
     TODOS
+    ' Members that 019 (GwVendas) names, appended at the end
+    Recebimento
 End Enum
 
 ''' <summary>
@@ -522,12 +770,26 @@ Public Enum StatusGerenteVirtualEnum
     FINALIZA_PEDIDO
     EXPEDICAO
     EXPEDICAO_CANCELADA
+    ' Members that 019 (GwVendas) names, appended at the end
+    Finalizada
+    GERENTE_STATUS_MESA_BLOQUEADA_FECHAMENTO_COM_SERVICO
+    GERENTE_STATUS_MESA_BLOQUEADA_FECHAMENTO_SEM_SERVICO
 End Enum
 
 Public Enum OpcaoSmsProdutoVendidos
     ENVIADO
     PENDENTE
     TODOS
+    ' Members that 019 (GwVendas) names, appended at the end
+    A_ENVIAR
+    Ativo
+    COM_SALDO
+    ComboItem
+    LISTAGEM
+    NENHUM
+    Nao
+    NaoSelecionado
+    naoPerguntar
 End Enum
 
 
@@ -542,6 +804,10 @@ Public Enum OpcaoInsumosVendidosAgrupadoEnum
     CODIGO_PRODUTO_INSUMO_SELECAO
     CODIGO_PRODUTO_VENDA_SELECAO
     FORNECEDOR_SELECAO
+    ' Members that 019 (GwVendas) names, appended at the end
+    AgrupadoPorFornecedor
+    AgrupadoPorGrupoESubgrupo
+    AgrupadoPorProduto
 End Enum
 
 ''' <Summary>
@@ -550,6 +816,9 @@ End Enum
 Public Enum OpcaoPesquisaMapaSalaoConfig
     MAPA_LISTAGEM
     MAPA_EXCLUIDOS_LISTAGEM
+    ' Members that 019 (GwVendas) names, appended at the end
+    Ativos
+    Inativo
 End Enum
 
 Public Enum StatusDeliveryEnum

@@ -972,6 +972,8 @@ Public Class cls_dados_lancamento
 #End Region
 
 
+    ''' <summary>The delivery app that delivers the order (its PlayerAppEnum name), set by 040 from the order.</summary>
+    Public Property EntregarApp As String
 End Class
 
 ''' <summary>

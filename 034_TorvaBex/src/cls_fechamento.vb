@@ -736,7 +736,8 @@ Public Class cls_fechamento
         Try
             Dim dBaixa As New DataTable
             Dim estoqueConfig As New GwEstoque.cls_estoque_config
-            Dim data As Date = utilitarios.ObterDataHoraServidor
+            utilitarios.ObterDataHoraServidor()
+            Dim data As Date = utilitarios.DataHoraServidor
 
             If _idLoja <= 0 Then
                 If licenca.Cliente.Count <= 0 Then licenca.ObterDadosLicenca()

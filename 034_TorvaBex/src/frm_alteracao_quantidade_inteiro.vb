@@ -90,7 +90,8 @@ Public Class frm_alteracao_quantidade_inteiro
             ' With an empty list nothing is saved, the form stays open and Result keeps its value.
             If _produtos.Count > 0 Then
                 Dim dataAgora As Date
-                dataAgora = utilitarios.ObterDataHoraServidor(False)
+                utilitarios.ObterDataHoraServidor(False)
+                dataAgora = utilitarios.DataHoraServidor
 
                 ' Disabled while saving so Enter, F5 or the button cannot start a second pass. The
                 ' catch block restores it too.

@@ -130,7 +130,7 @@ Public Class frm_NFESolucoes
 
     Public Sub Xml()
         Try
-            clsNfe.DeserializaXml(caminho, TipoEmissorSistema.Ponto_de_Venda, StatusOperacao.Inclusao, TipoArquivoCupomFiscalEnum.Xml, False)
+            clsNfe.DeserializaXml(caminho, TipoEmissorSistema.NFE, StatusOperacao.EMITIDO, TipoArquivoCupomFiscalEnum.ARQUIVO, False)
             ' Compared with numeroNfe on save to reject an XML from another note.
             nFE = CInt(clsNfe.XmlNfCeNFe.NFe.infNFe.ide.nNF)
             dhEmit = clsNfe.XmlNfCeNFe.NFe.infNFe.ide.dhEmi.ToString

@@ -103,7 +103,7 @@ Public Class frm_importacao_plano_contas
                     Case "DESPESAS", "DESPESA"
                         SetorFinanceiro = Enuns.SetorFinanceiro.DESPESAS
                     Case "RECEITAS", "RECEITA"
-                        SetorFinanceiro = Enuns.SetorFinanceiro.RECEITAS
+                        SetorFinanceiro = Enuns.SetorFinanceiro.Receita
                     Case Else
                 End Select
 

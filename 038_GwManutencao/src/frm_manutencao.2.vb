@@ -159,7 +159,7 @@ Partial Public Class frm_manutencao
                 ' id and counted, and the loop goes on with the next row.
                 Try
                     cadastro.Cliente.CodigoCliente = dt.Rows(i).Item("id")
-                    cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.Porcodigo)
+                    cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO)
                     ' Empty DDD fields take the store's fixed DDD from the license before the
                     ' phone contact is saved.
                     If cadastro.Cliente.DddAtivo = "" Then cadastro.Cliente.DddAtivo = licenca.Cliente(0).DadosFiscais.DddFixo

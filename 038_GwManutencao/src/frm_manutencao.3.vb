@@ -411,7 +411,7 @@ Partial Public Class frm_manutencao
                             ' The lookup filters by the client code set on the line above, and
                             ' FirstOrDefault returns Nothing when no record matches, so that
                             ' client is skipped.
-                            Dim cliente = cadastro.Cliente.ObterClientesModel(OpcaoPesquisaCliente.SeguroPessoal).FirstOrDefault()
+                            Dim cliente = cadastro.Cliente.ObterClientesModel(OpcaoPesquisaCliente.CODIGO).FirstOrDefault()
 
                             If Not IsNothing(cliente) Then
 

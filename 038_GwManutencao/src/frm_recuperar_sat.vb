@@ -310,7 +310,7 @@ Public Class frm_recuperar_sat
                     If Not IO.File.Exists(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml") Then
                         utilitarios.DownLoadArquivo(utilitarios.CaminhoCompletoServidorWamp & file.caminho_servidor, Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml")
                     End If
-                    sat.DeserializaXml(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml", TipoEmissorSistema.Sat, StatusOperacao.Normal, TipoArquivoCupomFiscalEnum.Xml, False)
+                    sat.DeserializaXml(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml", TipoEmissorSistema.SAT, StatusOperacao.EMITIDO, TipoArquivoCupomFiscalEnum.ARQUIVO, False)
                     ' The order's existing sale and cashier rows are marked excluded before the
                     ' rows from the XML are written.
                     utilitarios.RealizaConecaoMysqlDataTable("update gw_vendas set excluido=1 where numero_pedido=" & file.numero_pedido & " and idloja=" & selecionado("idloja"), TipoConexaoBancoDados.VendasLocal, "", "evrafen")
@@ -385,9 +385,9 @@ Public Class frm_recuperar_sat
                 vendas.LancamentoDados.Modulo = 3
                 vendas.LancamentoDados.NumeroPedido = numeroPedido
                 vendas.LancamentoDados.NumeroTerminalLancamento = numeroCaixa
-                vendas.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.LancamentoCaixa
+                vendas.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.CAIXA
                 vendas.LancamentoDados.CodigoAtendente = codigoOperador
-                vendas.GravaProdutoVenda(TorvaBex.SetorLancamento.Vendas, True, False)
+                vendas.GravaProdutoVenda(TorvaBex.SetorLancamento.CAIXA, True, False)
                 servico = 0
             Next
         Catch ex As Exception
@@ -420,7 +420,7 @@ Public Class frm_recuperar_sat
             End If
             vendas.LancamentoDados.CodigoProduto = cod
             vendas.LancamentoDados.Quantidade = 0
-            vendas.GravaProdutoVenda(TorvaBex.SetorLancamento.Vendas, True, False)
+            vendas.GravaProdutoVenda(TorvaBex.SetorLancamento.CAIXA, True, False)
             descricao = ope.Produtos.DadosGerais.DescricaoProduto
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, ModuloSistema.Desenvolvimento, True)
@@ -526,7 +526,7 @@ Public Class frm_recuperar_sat
                     IO.File.Delete(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml")
                 End If
                 utilitarios.DownLoadArquivo(utilitarios.CaminhoCompletoServidorWamp & file.caminho_servidor, Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml")
-                sat.DeserializaXml(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml", TipoEmissorSistema.Sat, StatusOperacao.Normal, TipoArquivoCupomFiscalEnum.Xml, False)
+                sat.DeserializaXml(Application.StartupPath & "\Temp\" & file.chave_nfe_nfce & ".xml", TipoEmissorSistema.SAT, StatusOperacao.EMITIDO, TipoArquivoCupomFiscalEnum.ARQUIVO, False)
                 ' The terminal is the text after "Pc:" on the second segment of infCpl, split on
                 ' the literal characters \n. Example: "Pedido 10\nPc: 3" gives "3". If the segment
                 ' or "Pc:" is missing, the index throws and the grid is left unchanged.

@@ -7,9 +7,9 @@ Module mdlFormularios
     Public licenca As New GwLicenca.Gw.Licenca
     Public utilitarios As New CytaRio.Funcoes
 
-    Public cadastro As New GwCadastro.Operacoes
+    Public cadastro As GwCadastro.Operacoes
     Public funcoesLocais As New cls_funcoes_locais
-    Public vendas As New TorvaBex.Vendas
+    Public vendas As TorvaBex.Vendas
     Public form_fechamentos As frm_fechamento_reenvio
     Public form_alteracao_id As frm_alteracao_id_loja
     Public form_importacao_produto As frm_importacao_produtos
@@ -18,8 +18,15 @@ Module mdlFormularios
     Public ocorrenciaMdlGlobal As String
 
     Public Sub Main()
-        ' Blocks until this window closes, which then ends the program.
-        Application.Run(form_manutencao)
+        Try
+            ' GwCadastro's registrations and the sale engine read the licence file when they are made, and refuse without it.
+            cadastro = New GwCadastro.Operacoes
+            vendas = New TorvaBex.Vendas
+            ' Blocks until this window closes, which then ends the program.
+            Application.Run(form_manutencao)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Cydarel")
+        End Try
     End Sub
 
 End Module

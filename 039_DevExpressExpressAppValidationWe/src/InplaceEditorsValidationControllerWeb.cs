@@ -178,9 +178,9 @@ namespace DevExpress.ExpressApp.Validation.Web {
 						bool useFindEdit;
 						editor = GetLookupControl(lookupPropertyEditor, out useFindEdit);
 						inplaceValidationScript = ApplyInitialValidationSettings(editor);
-						// A find edit shows typed text, so the required check is made on text; a
-						// drop-down is checked on its value.
-						requiredFieldValidationType = (useFindEdit) ? RequiredFieldValidationType.Text : RequiredFieldValidationType.Value;
+						// A find edit shows typed text, so the required check is made on its defined
+						// (cpIsEmpty) state; a drop-down is checked on its value.
+						requiredFieldValidationType = (useFindEdit) ? RequiredFieldValidationType.DefinedState : RequiredFieldValidationType.Value;
 					}
 					if(editor != null) {
 						aspxPropertyEditor.PrepareErrorCell += aspxPropertyEditor_PrepareErrorCell;

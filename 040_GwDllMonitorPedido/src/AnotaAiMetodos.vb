@@ -11,12 +11,12 @@ Public Class AnotaAiMetodos
     Dim cadastros As Operacoes
     Private _token As String
     Dim ifood As FuncoesPedidosIFOOD
-    Private _endPointListOrders As String = "https://api-parceiros.anota.ai/partnerauth/ping/list?inAnalysis=true"
-    Private _endPointOrder As String = "https://api-parceiros.anota.ai/partnerauth/ping/get/"
+    Private _endPointListOrders As String = GwEnum.UrlAnotaAi & "/partnerauth/ping/list?inAnalysis=true"
+    Private _endPointOrder As String = GwEnum.UrlAnotaAi & "/partnerauth/ping/get/"
 
-    Private _endPointAccept As String = "https://api-parceiros.anota.ai/partnerauth/order/accept/"
-    Private _endPointReady As String = "https://api-parceiros.anota.ai/partnerauth/order/ready/"
-    Private _endPointFinalize As String = "https://api-parceiros.anota.ai/partnerauth/order/finalize/"
+    Private _endPointAccept As String = GwEnum.UrlAnotaAi & "/partnerauth/order/accept/"
+    Private _endPointReady As String = GwEnum.UrlAnotaAi & "/partnerauth/order/ready/"
+    Private _endPointFinalize As String = GwEnum.UrlAnotaAi & "/partnerauth/order/finalize/"
 
     ''' <summary>
     ''' Rejects a null or empty token before any license or server configuration is read. It then
@@ -300,15 +300,15 @@ Public Class AnotaAiMetodos
                         ' default value.
                         If cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.Local, True, True, False, False, "", False) Then
                             Select Case cadastros.Produtos.DadosGerais.TipoProduto
-                                Case GwCadastro.OpcaoProdutosEspeciais.ProdutoCombo
+                                Case GwCadastro.OpcaoProdutosEspeciais.COMBO
                                     .tipo_produto = TipoProdutoEnum.COMBO
-                                Case GwCadastro.OpcaoProdutosEspeciais.ProdutoHamburguer
+                                Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                                     .tipo_produto = TipoProdutoEnum.HAMBURGUER
 
-                                Case GwCadastro.OpcaoProdutosEspeciais.ProdutoInteiro
+                                Case GwCadastro.OpcaoProdutosEspeciais.INTEIRO
                                     .tipo_produto = TipoProdutoEnum.INTEIRO
 
-                                Case GwCadastro.OpcaoProdutosEspeciais.ProdutoPizzaMeioAMeio
+                                Case GwCadastro.OpcaoProdutosEspeciais.PIZZA
                                     .tipo_produto = TipoProdutoEnum.PIZZA
 
                             End Select

@@ -355,7 +355,7 @@ SaiDaRotina:
             ' If an order with this correlationId is already stored, only Integration and
             ' Confirmation are sent again. Nothing is saved twice, so reprocessing the same order
             ' is harmless.
-            If Me.vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.CORRELATION_ID, correlationId, TorvaBex.VesaoSistemaEnum.NOVA, "", "", 0, "") Then
+            If Me.vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.NUMERO_PEDIDO_IFOOD, correlationId, TorvaBex.VesaoSistemaEnum.NOVO, "", "", 0, "") Then
                 Integration(correlationId)
                 Confirmation(correlationId, False)
                 Return True
@@ -365,7 +365,7 @@ SaiDaRotina:
             ' "987654321".
             listaPedidos.customer.phone = Replace(listaPedidos.customer.phone, "-", "")
             cadastros.Cliente.IfoodId = listaPedidos.customer.id
-            cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.ifoodId)
+            cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.IFOOD_ID)
 
             ' These are set after the lookup so they hold this order's values whatever the lookup
             ' loaded.
@@ -480,7 +480,7 @@ SaiDaRotina:
             ' that reload fails.
             cadastros.Cliente.CodigoCliente = cadastros.Cliente.GravaCliente()
 
-            If Not cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.ifoodId) Then
+            If Not cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.IFOOD_ID) Then
                 Throw New Exception("Não foi possível obter os dados do cliente!")
             End If
 

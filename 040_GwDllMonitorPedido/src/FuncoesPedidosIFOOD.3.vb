@@ -237,9 +237,9 @@ Partial Public Class FuncoesPedidosIFOOD
                 ElseIf cadastros.Produtos.DadosGerais.Combo Then
                     vendas.LancamentoDados.TipoProduto = TipoProdutoVenda.Combo
                 ElseIf cadastros.Produtos.DadosGerais.Hamburguer Then
-                    vendas.LancamentoDados.TipoProduto = TipoProdutoVenda.Lanche
+                    vendas.LancamentoDados.TipoProduto = TipoProdutoVenda.HAMBURGUER
                 Else
-                    vendas.LancamentoDados.TipoProduto = TipoProdutoVenda.Normal
+                    vendas.LancamentoDados.TipoProduto = TipoProdutoVenda.INTEIRO
                 End If
 
                 ' vendas.LancamentoDados is reused for every item, so each field is set on every

@@ -447,7 +447,7 @@ sao_pizza:
             'https://developer.ifood.com.br/pt-BR/docs/guides/orders/#2-confirmar-pedido
             '2. Para enviar o evento de confirmação do pedido , a aplicação do parceiro deve utilizar o id de cada evento do tipo PLACED através da rota: POST /events/acknowledgment conforme mostra o seguinte exemplo:
 
-            Dim client As New RestSharp.RestClient("https://pos-api.ifood.com.br/v1.0/events/acknowledgment")
+            Dim client As New RestSharp.RestClient(GwEnum.UrlIfoodPos & "/v1.0/events/acknowledgment")
             Dim request As New RestSharp.RestRequest(RestSharp.Method.[POST])
             Dim response As RestSharp.IRestResponse
             Dim lista As String = ""
@@ -503,7 +503,7 @@ sao_pizza:
                 Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             End If
 
-            Dim client As New RestSharp.RestClient("https://pos-api.ifood.com.br/v1.0/events:polling")
+            Dim client As New RestSharp.RestClient(GwEnum.UrlIfoodPos & "/v1.0/events:polling")
             Dim request As New RestSharp.RestRequest(RestSharp.Method.[GET])
 
             Dim response As RestSharp.IRestResponse

@@ -352,7 +352,7 @@ Partial Public Class FuncoesPedidosIFOOD
         Dim response As IRestResponse
         Dim Tempo As Date
         Try
-            Cliente = New RestClient("https://pos-api.ifood.com.br/oauth/token")
+            Cliente = New RestClient(GwEnum.UrlIfoodPos & "/oauth/token")
             request = New RestRequest(Method.POST)
             Tempo = DateTime.Now
             Cliente.Proxy = Nothing

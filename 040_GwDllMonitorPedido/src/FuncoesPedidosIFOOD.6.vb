@@ -32,7 +32,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Me.cadastros.Produtos.IdLoja = CInt(Me.licenca.Cliente(0).DadosFiscais.IdLoja)
             Me.cadastros.Produtos.GrupoSubgrupo.IdLoja = CInt(Me.licenca.Cliente(0).DadosFiscais.IdLoja)
 
-            Me.cadastros.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.PesquisaPorCodigoPLU, "", False, False, False, True, Enuns.OrdenacaoCadastrosGerais.PorCodigoPlu, False, False)
+            Me.cadastros.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.TODOS, "", False, False, False, True, Enuns.OrdenacaoCadastrosGerais.PorCodigoPlu, False, False)
 
             If Me.cadastros.Produtos.DtProdutos.Rows.Count > 0 Then
 
@@ -64,7 +64,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
                     ' Fills DadosGerais for this code. Codes that are not found are skipped
                     ' without being sent.
-                    If Me.cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.ConexaoSqlServer, True, False, False, False, "", False) = True Then
+                    If Me.cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.ConexaoSqlServer, True, False, False, False, "", False) = True Then
                         Application.DoEvents()
                         If Me.cadastros.Produtos.DadosGerais.CodigoProduto = 31 Then
                             Debug.Print("")
@@ -137,7 +137,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 'Grava os itens
                 For p = 0 To dtGrupoOption.Rows.Count - 1
                     cadItemAd.Produtos.DadosGerais.CodigoProduto = dtGrupoOption.Rows(p).Item("codigo_produto_adicional")
-                    If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
+                    If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
                         'Grava o item
                         Me.GravaItemVinculaGrupoOptions(cadItemAd).GetAwaiter().GetResult()
 
@@ -195,7 +195,7 @@ Partial Public Class FuncoesPedidosIFOOD
                     'Grava os itens 
                     For i = 0 To Me.cadastros.Produtos.DtProdutosObrigatorios.Rows.Count - 1
                         cadItemAd.Produtos.DadosGerais.CodigoProduto = Me.cadastros.Produtos.DtProdutosObrigatorios.Rows(i).Item("codigo_sub")
-                        If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
+                        If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
                             'Grava o item
                             Me.GravaItemVinculaGrupoOptions(cadItemAd).GetAwaiter().GetResult()
 
@@ -253,7 +253,7 @@ Partial Public Class FuncoesPedidosIFOOD
                         ' Keeps the form responsive while each combo item is looked up and sent.
                         Application.DoEvents()
                         cadItemAd.Produtos.DadosGerais.CodigoProduto = cadItem.Produtos.DtProdutosMontagem.Rows(i).Item("codigo_master")
-                        If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
+                        If cadItemAd.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.ConexaoSqlServer, True, True, False, False, "", False) = True Then
                             'Grava o item
                             Me.GravaItemVinculaGrupoOptions(cadItemAd).GetAwaiter().GetResult()
 

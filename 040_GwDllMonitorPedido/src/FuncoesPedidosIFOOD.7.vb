@@ -14,7 +14,7 @@ Partial Public Class FuncoesPedidosIFOOD
         Try
             ' Produces "link" or "unlink", appended after a colon in the URL, e.g.
             ' ".../skus/123/option-groups:link".
-            Dim metodo = IIf(linkar, "link", "unlink")
+            Dim metodo As String = If(linkar, "link", "unlink")
 
             ' A token failure raises an exception carrying _ocorrencia instead of returning False,
             ' so False means only that the marketplace response was not accepted.
@@ -23,7 +23,7 @@ Partial Public Class FuncoesPedidosIFOOD
             End If
 
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/skus/" & codigoPDVItem & "/option-groups:" & metodo)
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/skus/" & codigoPDVItem & "/option-groups:" & metodo)
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku
@@ -75,7 +75,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             End If
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/option-groups/" & codigoPDV)
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/option-groups/" & codigoPDV)
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku
@@ -122,14 +122,14 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Async Function LinkaItemAoGrupoOptionAsync(codigoPDVGrupoOption As String, codigoPDVItem As String, ordem As Integer, linkar As Boolean) As Task(Of Boolean)
 
         Try
-            Dim metodo = IIf(linkar, "link", "unlink")
+            Dim metodo As String = If(linkar, "link", "unlink")
 
             If Not GerarToken() Then
                 Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             End If
 
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/option-groups/" & codigoPDVGrupoOption & "/skus:" & metodo)
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/option-groups/" & codigoPDVGrupoOption & "/skus:" & metodo)
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku
@@ -170,7 +170,7 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Async Function LinkaCategoriaAoItemAsync(codigoPDVCategoria As String, codigoPDVItem As String, ordem As Integer, linkar As Boolean) As Task(Of Boolean)
 
         Try
-            Dim metodo = IIf(linkar, "link", "unlink")
+            Dim metodo As String = If(linkar, "link", "unlink")
 
             If Not GerarToken() Then
                 Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
@@ -180,7 +180,7 @@ Partial Public Class FuncoesPedidosIFOOD
             ' The category code gets a "CAT" prefix here, matching the externalCode built in
             ' GravaAlteraExcluirCategoria, so callers pass the bare code: "15" becomes
             ' ".../categories/CAT15/skus:link".
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/categories/CAT" & codigoPDVCategoria & "/skus:" & metodo)
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/categories/CAT" & codigoPDVCategoria & "/skus:" & metodo)
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku
@@ -231,7 +231,7 @@ Partial Public Class FuncoesPedidosIFOOD
             End If
 
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/categories")
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/categories")
 
             Dim jsonBody As String = ""
 
@@ -306,7 +306,7 @@ Partial Public Class FuncoesPedidosIFOOD
             End If
 
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/option-groups")
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/option-groups")
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku
@@ -364,7 +364,7 @@ Partial Public Class FuncoesPedidosIFOOD
             End If
 
 
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/skus")
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/skus")
 
             Dim jsonBody As String = ""
             Dim dadospost As New cls_cadastro_item_sku

@@ -29,7 +29,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
             Else
 
-                Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/skus/" & codigoPDV)
+                Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/skus/" & codigoPDV)
                 Dim json As String = ""
                 Dim produto_sku As cls_cadastro_item_sku = New cls_cadastro_item_sku
 
@@ -150,7 +150,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
             Else
 
-                Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/merchants/" & _merchandId & "/menus/categories/" & idCategoria)
+                Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/merchants/" & _merchandId & "/menus/categories/" & idCategoria)
 
 
                 Dim request As RestSharp.RestRequest = New RestSharp.RestRequest(Method.GET)
@@ -195,7 +195,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
             Else
 
-                Dim client = New RestClient("https://pos-api.ifood.com.br/v1.0/merchants/" & _merchandId & "/menus/categories")
+                Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v1.0/merchants/" & _merchandId & "/menus/categories")
 
                 Dim request As RestSharp.RestRequest = New RestSharp.RestRequest(Method.GET)
 
@@ -235,7 +235,7 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Async Function PedidoPronto(correlationId As String) As Task(Of Boolean)
 
         Try
-            Dim client = New RestClient("https://pos-api.ifood.com.br/v2.0/orders/" & correlationId & "/statuses/readyToDeliver")
+            Dim client = New RestClient(GwEnum.UrlIfoodPos & "/v2.0/orders/" & correlationId & "/statuses/readyToDeliver")
             'ORDERUID     Identificador global do pedido, utilizado para confirmação e detalhe do pedido
 
             Dim request As RestSharp.RestRequest

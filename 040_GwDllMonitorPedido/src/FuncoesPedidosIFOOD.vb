@@ -201,7 +201,7 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Function Prices(codigoProduto As String, valorProduto As Decimal, dataAlteracao As DateTime) As Boolean
         Try
 
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/skus/{codigoProduto}/prices")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/skus/{codigoProduto}/prices")
             Dim request As New RestRequest(Method.PATCH)
             Dim response As IRestResponse
 
@@ -213,7 +213,7 @@ Partial Public Class FuncoesPedidosIFOOD
             dataAlteracao = dataAlteracao.AddMinutes(2)
 
             Me.GerarToken()
-            client = New RestClient($"https://pos-api.ifood.com.br/v1.0/skus/{codigoProduto}/prices")
+            client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/skus/{codigoProduto}/prices")
 
             ' The merchant id is inserted between the brackets without quotes, so the configured
             ' value must be text that is valid as a bare JSON array element. The price goes out as
@@ -257,7 +257,7 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Function AlteraStatusProduto(statusOperacao As statusOperacaoLojaEnum, codigoProduto As String, descricaoProduto As String) As Boolean
         Try
 
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/merchants/{Me._merchandId}/skus/{codigoProduto}")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/skus/{codigoProduto}")
             Dim request As New RestRequest(Method.PATCH)
             Dim response As IRestResponse
 
@@ -268,7 +268,7 @@ Partial Public Class FuncoesPedidosIFOOD
             client.Proxy = Nothing
 
             Me.GerarToken()
-            client = New RestClient($"https://pos-api.ifood.com.br/v1.0/merchants/{Me._merchandId}/skus/{codigoProduto}")
+            client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/skus/{codigoProduto}")
 
             json = JsonConvert.SerializeObject(fechamento, Formatting.Indented)
             request.Parameters.Clear()
@@ -384,7 +384,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
     Public Function Statuses(statusOperacao As statusOperacaoLojaEnum, motivoRejeicao As String) As Boolean
         Try
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/merchants/{Me._merchandId}/statuses")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/statuses")
             Dim request As New RestRequest(Method.PUT)
             Dim response As IRestResponse
 
@@ -392,7 +392,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim fechamento As New RequisicaoIFood.FechamentoLoja(statusOperacao.ToString, motivoRejeicao)
 
             Me.GerarToken()
-            client = New RestClient($"https://pos-api.ifood.com.br/v1.0/merchants/{Me._merchandId}/statuses")
+            client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/statuses")
 
             ' Indented formatting only adds whitespace, so the payload content is the same as
             ' compact output.
@@ -468,7 +468,7 @@ Partial Public Class FuncoesPedidosIFOOD
     Public Function Rejection(correlationId As String, motivoRejeicao As String) As Boolean
         Try
 
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/orders/{correlationId}/statuses/rejection")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/orders/{correlationId}/statuses/rejection")
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
@@ -501,7 +501,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
     Public Function Delivery(correlationId As String) As Boolean
         Try
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/orders/{correlationId}/statuses/delivery")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/orders/{correlationId}/statuses/delivery")
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
@@ -537,7 +537,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
     Public Function Dispatch(correlationId As String) As Boolean
         Try
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/orders/{correlationId}/statuses/dispatch")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/orders/{correlationId}/statuses/dispatch")
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
@@ -579,7 +579,7 @@ Partial Public Class FuncoesPedidosIFOOD
     ''' </summary>
     Public Function Confirmation(correlationId As String, Optional pedidoAgendado As Boolean = False) As Boolean
         Try
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/orders/{correlationId}/statuses/confirmation")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/orders/{correlationId}/statuses/confirmation")
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
@@ -634,7 +634,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
     Public Function Integration(correlationId As String) As Boolean
         Try
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v1.0/orders/{correlationId}/statuses/integration")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/orders/{correlationId}/statuses/integration")
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
@@ -689,7 +689,7 @@ Partial Public Class FuncoesPedidosIFOOD
         Try
             ' Order details come from the v3.0 endpoint, while the status calls in this class use
             ' v1.0.
-            Dim client As New RestClient($"https://pos-api.ifood.com.br/v3.0/orders/{correlationId}")
+            Dim client As New RestClient($"{GwEnum.UrlIfoodPos}/v3.0/orders/{correlationId}")
             Dim request As New RestRequest(Method.GET)
             Dim response As IRestResponse
             Dim produtos As New cls_produtos

@@ -400,6 +400,8 @@ Namespace Ifood.Renegociacao
         OTHER_REASONS
         <Description("Problemas internos na Loja")>
         STORE_INTERNAL_DIFFICULTIES
+        <Description("Cliente não concorda com o cancelamento")>
+        CLIENTE_NAO_CONCORDA_COM_O_CANCELAMENTO
     End Enum
 
 End Namespace

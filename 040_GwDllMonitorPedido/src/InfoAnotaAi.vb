@@ -1,4 +1,5 @@
 Imports System.Collections.Generic
+Imports GwDllMonitorPedido.AnotaAi
 
 ''' <summary>
 ''' Order as received from the platform; payments, items and discounts stay Nothing until assigned,
@@ -15,9 +16,9 @@ Public Class InfoAnotaAi
     Public Property merchant As Merchant
     Public Property payments As List(Of Payment)
     Public Property customer As Customer
-    Public Property deliveryAddress As DeliveryAddress
+    Public Property deliveryAddress As Address
     Public Property items As List(Of Item)
     Public Property total As Double
     Public Property deliveryFee As Double
-    Public Property discounts As List(Of DescontoAnotaAi)
+    Public Property discounts As List(Of Discount)
 End Class

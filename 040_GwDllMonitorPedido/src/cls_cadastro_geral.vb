@@ -56,7 +56,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.EditaItemAsync(nomeCategoria, descricaoCategoria, codigoPDV, ordem, promocao, preco, precoPromocional, disponibilidade, template)
 
             End Select
@@ -92,7 +92,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.SincronizarCardapio()
 
             End Select
@@ -124,7 +124,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.LinkaGrupoOptionAoItemAsync(codigoPDVGrupoOption, codigoPDVItem, ordem, linkar, maximo, minimo)
 
             End Select
@@ -151,7 +151,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.LinkaItemAoGrupoOptionAsync(codigoPDVGrupoOption, codigoPDVItem, ordem, linkar)
 
             End Select
@@ -179,7 +179,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.LinkaCategoriaAoItemAsync(codigoPDVCategoria, codigoPDVItem, ordem, linkar)
 
             End Select
@@ -206,7 +206,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.GravaGrupoOpcaoAsync(nomeGrupoOption, codigoPDV, ordem, maximo, minimo)
                     ' Here the check sits inside the Case. For any other player the method
                     ' returns False and leaves Ocorrencia unchanged.
@@ -241,7 +241,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.GravaItemAsync(nomeItem, descricaoItem, codigoPDV, ordem, promocao, preco, precoPromocional, disponibilidade, template)
                     If r = False Then Me._ocorrencia = Me.ifood.Ocorrencia
 
@@ -266,7 +266,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     Return Await Me.ifood.CarregaItensCategoriaAsync(idCategoria)
 
             End Select
@@ -303,7 +303,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     r = Await Me.ifood.GravaAlteraExcluirCategoria(operacao, nomeCategoria, descricaoCategoria, codigoPDV, ordem, disponibilidade, template)
                     If r = False Then Me._ocorrencia = Me.ifood.Ocorrencia
 
@@ -328,7 +328,7 @@ Public Class cls_cadastro_geral
 
             Select Case rPlayer
 
-                Case PlayerAppEnum.PLAYER_IFOOD
+                Case PlayerAppEnum.IFOOD
                     Return Await Me.ifood.CadastroCarregaListagemCategorias()
 
             End Select

@@ -162,7 +162,7 @@ Public Class cls_funcoes_delivery_direto
 
                 ' The customer code comes from a lookup by the cleaned phone in the local
                 ' register. It does not come from the platform's client_id.
-                cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.PorTelefone)
+                cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.TELEFONE)
 
 
                 With dados_cliente
@@ -650,7 +650,7 @@ Public Class cls_funcoes_delivery_direto
 
             ' Fills pedidos. ConsultarApiDetalhesDoPedido and TratarPedido both read it, so this
             ' must run first.
-            Me.pedidos = Await ChamarApi("https://deliveryapp.neemo.com.br/api/integration/v1/order",
+            Me.pedidos = Await ChamarApi(GwEnum.UrlNeemo & "/api/integration/v1/order",
                                      New List(Of cls_pedido_delivery_direto), "Orders", dadosApi).ConfigureAwait(False)
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -670,7 +670,7 @@ Public Class cls_funcoes_delivery_direto
             ' One sequential request per order. A single failure throws out of the loop and
             ' discards every detail already fetched in this run.
             For Each pedido As cls_pedido_delivery_direto In pedidos
-                url = $"https://deliveryapp.neemo.com.br/api/integration/v1/order/{pedido.id}"
+                url = $"{GwEnum.UrlNeemo}/api/integration/v1/order/{pedido.id}"
                 pedidosDetalhados.Add(Await ChamarApi(url,
                                      New PedidoDetalhadoDeliveryDireto, "Order", dadosApi).ConfigureAwait(False))
             Next
@@ -758,7 +758,7 @@ Public Class cls_funcoes_delivery_direto
             dadosApi.Add("token_account", TokenId)
             dadosApi.Add("status", statusDelivary)
 
-            Dim url As String = $"https://deliveryapp.neemo.com.br/api/integration/v1/order/{numeoReferencia}"
+            Dim url As String = $"{GwEnum.UrlNeemo}/api/integration/v1/order/{numeoReferencia}"
 
             ' The PUT response is read through its "name" field.
             retorno = Await ChamarApi(url, "", "name", dadosApi, "PUT").ConfigureAwait(False)

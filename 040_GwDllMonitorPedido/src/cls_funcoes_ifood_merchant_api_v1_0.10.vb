@@ -32,7 +32,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken()
 
-            Return Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/disputes/{Disputa.disputeId}/accept", New JArray, raiz, Method.POST, "application/json", Nothing)
+            Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/accept", New JArray, raiz, Method.POST, "application/json", Nothing)
         Catch ex As Exception
             Throw ex
         End Try
@@ -59,7 +59,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         End If
 
         Await ObterToken()
-        Return Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/disputes/{Disputa.disputeId}/reject", New JArray, raiz, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/reject", New JArray, raiz, Method.POST, "application/json", Nothing)
     End Function
     ''' <summary>
     ''' Answers a platform proposal by offering extra time in minutes. Only ADDITIONAL_TIME
@@ -83,7 +83,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         obj.Add("metadata", dados)
         Await ObterToken()
 
-        Return Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JArray, obj, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JArray, obj, Method.POST, "application/json", Nothing)
     End Function
     ''' <summary>
     ''' Answers a BENEFIT or REFUND proposal with an amount. Any other type is refused before the
@@ -112,7 +112,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         obj.Add("metadata", dados)
         Await ObterToken()
 
-        Return Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", Nothing, obj, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", Nothing, obj, Method.POST, "application/json", Nothing)
     End Function
 
 End Class

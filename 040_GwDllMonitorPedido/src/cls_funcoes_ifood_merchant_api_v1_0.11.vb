@@ -49,7 +49,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                     End If
 
                     If IsNothing(pedido) Then
-                        Dim retDetPed = Await ChamarApi("https://merchant-api.ifood.com.br/order/v1.0/orders/{id}", New RespostaDetalhesPedido(), Nothing, Method.GET, "application/json", Nothing)
+                        Dim retDetPed = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/order/v1.0/orders/" & evento.orderId, New RespostaDetalhesPedido(), Nothing, Method.GET, "application/json", Nothing)
                         pedido = retDetPed("content")
                     End If
 
@@ -75,7 +75,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
                     ' An order already in the result under this event's order id is not added
                     ' again, so only the first matching event per order is returned.
-                    If Not listaPedidos.Any(Function(x) x.pedidoId = evento.orderId) Then
+                    If Not listaPedidos.Any(Function(x) x.numeroGuid = evento.orderId) Then
 
                         listaPedidos.Add(dadosPedido)
 

@@ -55,7 +55,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             .numeroReferencia = pedidoIfood.displayId,
             .numeroControle = pedidoIfood.displayId,
             .playerApp = PlayerAppEnum.IFOOD_2,
-            .tipoApp = TipoApp.IFOOD_V1,
+            .tipoApp = Enuns.TipoApp.IFOOD_V1,
             .tipoPedido = TipoPedidoEnum.TOGO,
             .statusPedido = StatusPollingEnum.PLACED,
             .jsonOriginal = JsonConvert.SerializeObject(pedidoIfood),
@@ -191,7 +191,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             data.Add("clientId", clientId)
             data.Add("clientSecret", clientSecret)
 
-            Dim retorno = Await ChamarApi("https://merchant-api.ifood.com.br/authentication/v1.0/oauth/token", New RespostaOauthToken, data, Method.POST, "application/x-www-form-urlencoded")
+            Dim retorno = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/authentication/v1.0/oauth/token", New RespostaOauthToken, data, Method.POST, "application/x-www-form-urlencoded")
             ' When the call returns without a "content" key, this falls through and the function
             ' returns Nothing.
             If Not IsNothing(retorno) And retorno.ContainsKey("content") Then

@@ -36,7 +36,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                 pa.Add("authorizationCodeVerifier", configuracoes.Geral.IfoodAuthorizationCodeVerifier)
                 pa.Add("authorizationCode", configuracoes.Geral.IfoodAuthorizationCode)
             End If
-            Dim retornoD = Await ChamarApi("https://merchant-api.ifood.com.br/authentication/v1.0/oauth/token", New GwEnum.RetornoIFood.RespostaOauthToken(), pa, Method.POST, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
+            Dim retornoD = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/authentication/v1.0/oauth/token", New GwEnum.RetornoIFood.RespostaOauthToken(), pa, Method.POST, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
             If Not IsNothing(retornoD) And retornoD.ContainsKey("content") Then
                 Dim resposta As GwEnum.RetornoIFood.RespostaOauthToken = retornoD("content")
                 Dim detalhes As Dictionary(Of String, Object) = retornoD("header")
@@ -124,7 +124,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Dim retornoD As Dictionary(Of String, Object)
         Try
             Await ObterToken().ConfigureAwait(False)
-            retornoD = Await ChamarApi("https://merchant-api.ifood.com.br/merchant/v1.0/merchants", New List(Of GwEnum.RetornoIFood.RespostaMerchants), Nothing, Method.GET, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
+            retornoD = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/merchant/v1.0/merchants", New List(Of GwEnum.RetornoIFood.RespostaMerchants), Nothing, Method.GET, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
             If Not IsNothing(retornoD) Then
                 If retornoD.ContainsKey("content") Then
                     retorno = retornoD("content")
@@ -148,7 +148,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Try
             If String.IsNullOrEmpty(merchantId) Then Throw New Exception("merchantId não informado!")
             Await ObterToken().ConfigureAwait(False)
-            retornoD = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{merchantId}", New GwEnum.RetornoIFood.RespostaDetalhesMerchant(), Nothing, Method.GET, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
+            retornoD = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{merchantId}", New GwEnum.RetornoIFood.RespostaDetalhesMerchant(), Nothing, Method.GET, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
             If Not IsNothing(retornoD) Then
                 If retornoD.ContainsKey("content") Then
                     retorno = retornoD("content")

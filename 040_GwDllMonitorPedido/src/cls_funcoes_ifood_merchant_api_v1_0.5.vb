@@ -19,7 +19,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken.ConfigureAwait(False)
 
-            Dim resp = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{merchantId}/status",
+            Dim resp = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{merchantId}/status",
                                        New List(Of RespostaMerchantStatus), Nothing,
                                        RestSharp.Method.GET, "application/json", Nothing).ConfigureAwait(False)
 
@@ -59,7 +59,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken.ConfigureAwait(False)
 
-            Dim resp = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{merchantId}/status/{operacao.ToString}",
+            Dim resp = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{merchantId}/status/{operacao.ToString}",
                                        New RespostaMerchantStatus).ConfigureAwait(False)
 
             If Not IsNothing(resp) Then
@@ -92,7 +92,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken.ConfigureAwait(False)
 
-            Dim resp = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{merchantId}/interruptions",
+            Dim resp = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{merchantId}/interruptions",
                                        New List(Of RespostaInterruption), Nothing,
                                        RestSharp.Method.GET, "application/json", Nothing).ConfigureAwait(False)
 
@@ -144,7 +144,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                         {"end", $"{interrupcao.end.ToString("o")}z"}
             })
 
-            Dim resp = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{interrupcao.id}/interruptions",
+            Dim resp = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{interrupcao.id}/interruptions",
                                        New RespostaInterruption, bodyReq,
                                        RestSharp.Method.POST, "application/json", Nothing)
 

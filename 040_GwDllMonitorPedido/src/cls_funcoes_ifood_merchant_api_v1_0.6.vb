@@ -20,7 +20,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
         Try
             Await ObterToken()
-            Dim resposta = Await ChamarApi($"https://merchant-api.ifood.com.br/merchant/v1.0/merchants/{merchantId}/interruptions/{interruptId}", Nothing, Nothing, Method.DELETE, "application/json", Nothing)
+            Dim resposta = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{merchantId}/interruptions/{interruptId}", Nothing, Nothing, Method.DELETE, "application/json", Nothing)
             ' The token is cleared on success and on failure, so every call requests a fresh one.
             _token = ""
         Catch ex As Exception
@@ -52,9 +52,9 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             ' are requested. Otherwise the status's enum description is sent as the types filter.
             If Not IsNothing(status) Then
                 Dim tipos = utilitarios.GetDescricaoEnum(status)
-                retornoCancellationRequest = Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/events:polling?categories=FOOD,FOOD_SELF_SERVICE&types={tipos}", New List(Of RetornoIFood.RespostaPolling), Nothing, Method.GET, "application/json", IIf(String.IsNullOrEmpty(configuracoes.Geral.IfoodMerchantId), Nothing, requestHeaders))
+                retornoCancellationRequest = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/events:polling?categories=FOOD,FOOD_SELF_SERVICE&types={tipos}", New List(Of RetornoIFood.RespostaPolling), Nothing, Method.GET, "application/json", IIf(String.IsNullOrEmpty(configuracoes.Geral.IfoodMerchantId), Nothing, requestHeaders))
             Else
-                retornoCancellationRequest = Await ChamarApi("https://merchant-api.ifood.com.br/order/v1.0/events:polling?categories=FOOD,FOOD_SELF_SERVICE", New List(Of RetornoIFood.RespostaPolling), Nothing, Method.GET, "application/json", IIf(String.IsNullOrEmpty(configuracoes.Geral.IfoodMerchantId), Nothing, requestHeaders))
+                retornoCancellationRequest = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/order/v1.0/events:polling?categories=FOOD,FOOD_SELF_SERVICE", New List(Of RetornoIFood.RespostaPolling), Nothing, Method.GET, "application/json", IIf(String.IsNullOrEmpty(configuracoes.Geral.IfoodMerchantId), Nothing, requestHeaders))
             End If
             ' Returns Nothing when the response is empty or has no "content" key, so callers must
             ' handle Nothing.

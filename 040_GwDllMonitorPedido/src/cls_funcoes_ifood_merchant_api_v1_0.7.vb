@@ -10,7 +10,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                 ' The events are sent wrapped under a "content" key.
                 Dim corpoConfirmacao As New Dictionary(Of String, Object) From {{"content", eventosPolling}}
 
-                Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/events/acknowledgment", Nothing, corpoConfirmacao, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+                Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/events/acknowledgment", Nothing, corpoConfirmacao, Method.POST, "application/json", Nothing).ConfigureAwait(False)
 
             End If
         Catch ex As Exception
@@ -31,7 +31,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             For Each evento As GwEnum.RetornoIFood.RespostaPolling In eventosPolling
                 Dim respostaPedido As New Dictionary(Of String, Object)
 
-                respostaPedido = Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{evento.orderId}", New GwEnum.RetornoIFood.RespostaDetalhesPedido, Nothing, Method.GET, "application/json", Nothing)
+                respostaPedido = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{evento.orderId}", New GwEnum.RetornoIFood.RespostaDetalhesPedido, Nothing, Method.GET, "application/json", Nothing)
                 If Not IsNothing(respostaPedido) Then
                     If respostaPedido.ContainsKey("content") Then
                         ' If "content" is not a RespostaDetalhesPedido, this cast throws, which
@@ -61,7 +61,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Try
             Await ObterToken().ConfigureAwait(False)
 
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/confirm", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/confirm", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
             ' Reached only on success. If the call throws, _token keeps its value.
             _token = ""
         Catch ex As Exception
@@ -74,7 +74,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Try
             Await ObterToken().ConfigureAwait(False)
 
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/startPreparation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/startPreparation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
         Catch ex As Exception
             Throw ex
         End Try
@@ -84,7 +84,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Try
             Await ObterToken().ConfigureAwait(False)
 
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/readyToPickup", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/readyToPickup", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
         Catch ex As Exception
             Throw ex
         End Try

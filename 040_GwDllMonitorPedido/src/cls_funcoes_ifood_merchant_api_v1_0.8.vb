@@ -11,7 +11,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Try
             ' A token is requested before every call, not reused between orders.
             Await ObterToken.ConfigureAwait(False)
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/dispatch", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/dispatch", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
         Catch ex As Exception
             Throw ex
         End Try
@@ -42,7 +42,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken.ConfigureAwait(False)
 
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/requestCancellation", Nothing, content, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/requestCancellation", Nothing, content, Method.POST, "application/json", Nothing).ConfigureAwait(False)
             ' The stored token is cleared after this call on success and on failure alike.
             Me._token = ""
         Catch ex As Exception
@@ -59,7 +59,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
     Public Async Function SetAcceptCancellation(ByVal pedidoIdIfood As String) As Task(Of Boolean)
         Try
             Await ObterToken.ConfigureAwait(False)
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/acceptCancellation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/acceptCancellation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
         Catch ex As Exception
             Throw ex
         End Try
@@ -70,7 +70,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
     Public Async Function SetDenyCancellation(ByVal pedidoIdIfood As String) As Task(Of Boolean)
         Try
             Await ObterToken.ConfigureAwait(False)
-            Await ChamarApi($"https://merchant-api.ifood.com.br/order/v1.0/orders/{pedidoIdIfood}/denyCancellation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
+            Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/orders/{pedidoIdIfood}/denyCancellation", Nothing, Nothing, Method.POST, "application/json", Nothing).ConfigureAwait(False)
         Catch ex As Exception
             Throw ex
         End Try

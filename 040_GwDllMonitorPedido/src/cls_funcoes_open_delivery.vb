@@ -566,7 +566,7 @@ Public Class cls_funcoes_open_delivery
 
             Dim observacao As String = String.Empty
 
-            Dim itensPontuacao As New List(Of Item)
+            Dim itensPontuacao As New List(Of OpenDelivery.Order.Item)
 
             If Not IsNothing(itemPrincipal.options) Then
                 If itemPrincipal.options.Count > 0 Then
@@ -741,7 +741,7 @@ Public Class cls_funcoes_open_delivery
 
     End Function
 
-    Private Function IncluirItemAdicional(ByVal produtoGw As cls_produtos, ByVal itemPrincipal As OrderItem, ByVal itemOption As Item) As cls_produtos
+    Private Function IncluirItemAdicional(ByVal produtoGw As cls_produtos, ByVal itemPrincipal As OrderItem, ByVal itemOption As OpenDelivery.Order.Item) As cls_produtos
         Try
             If IsNothing(produtoGw.Adicionais) Then
                 produtoGw.Adicionais = New List(Of cls_produtos_adicionais)
@@ -894,7 +894,7 @@ Public Class cls_funcoes_open_delivery
 
                     If Not IsNothing(produto.options) Then
                         If produto.options.Count > 0 Then
-                            Dim listaItens = New List(Of Item)
+                            Dim listaItens = New List(Of OpenDelivery.Order.Item)
                             Dim achou As Boolean = False
                             Dim mensagem As String = ""
                             For Each opcao In produto.options

@@ -23,7 +23,7 @@ Public Class cls_funcoes_pedido_anota_ai
     Dim settings As New JsonSerializerSettings
 
     Private _token As String = ""
-    Private _urlBase As String = "https://api-parceiros.anota.ai/partnerauth/"
+    Private _urlBase As String = GwEnum.UrlAnotaAi & "/partnerauth/"
     ''' <exclude />
     Public Ocorrencia As String = ""
 
@@ -273,21 +273,21 @@ Public Class cls_funcoes_pedido_anota_ai
                     ' longitude can be read below. That change also appears in jsonOriginal.
                     If IsNothing(.deliveryAddress.coordinates) Then
 
-                        .deliveryAddress.coordinates = New Coordinates
+                        .deliveryAddress.coordinates = New AnotaAi.Coordinates
 
                     End If
 
                     ' Text fields are stripped of accents and limited to 255 characters.
                     endereco = New cls_dados_endereco With {
-                        .bairro = utilitarios.TrataTextoSemAcentuacaoComLimitador(.deliveryAddress.neighborhood, 255),
-                        .cep = .deliveryAddress.postalCode,
-                        .cidade = .deliveryAddress.city,
-                        .endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(.deliveryAddress.streetName, 255),
-                        .endereco_numero = .deliveryAddress.streetNumber,
-                        .complemento_endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(.deliveryAddress.complement, 255),
-                        .obs_endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(.deliveryAddress.reference, 255),
-                        .cliente_latitude = .deliveryAddress.coordinates.latitude,
-                        .cliente_longitude = .deliveryAddress.coordinates.longitude
+                        .bairro = utilitarios.TrataTextoSemAcentuacaoComLimitador(pedido.info.deliveryAddress.neighborhood, 255),
+                        .cep = pedido.info.deliveryAddress.postalCode,
+                        .cidade = pedido.info.deliveryAddress.city,
+                        .endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(pedido.info.deliveryAddress.streetName, 255),
+                        .endereco_numero = pedido.info.deliveryAddress.streetNumber,
+                        .complemento_endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(pedido.info.deliveryAddress.complement, 255),
+                        .obs_endereco = utilitarios.TrataTextoSemAcentuacaoComLimitador(pedido.info.deliveryAddress.reference, 255),
+                        .cliente_latitude = pedido.info.deliveryAddress.coordinates.latitude,
+                        .cliente_longitude = pedido.info.deliveryAddress.coordinates.longitude
                     }
 
                 End If
@@ -550,7 +550,7 @@ Public Class cls_funcoes_pedido_anota_ai
 
             Dim obs As String = String.Empty
 
-            Dim adicionais As New List(Of Item)
+            Dim adicionais As New List(Of AnotaAi.Item)
 
             If Not IsNothing(itemPedido.subItems) Then
 
@@ -811,7 +811,7 @@ Public Class cls_funcoes_pedido_anota_ai
 
     End Function
 
-    Private Function IncluirItemAdicional(produtoGw As cls_produtos, itemPedido As PedidoItem, subitem As Item) As cls_produtos
+    Private Function IncluirItemAdicional(produtoGw As cls_produtos, itemPedido As PedidoItem, subitem As AnotaAi.Item) As cls_produtos
 
         Try
 
@@ -958,7 +958,7 @@ Public Class cls_funcoes_pedido_anota_ai
 
                             If iten.subItems.Count > 0 Then
 
-                                Dim listaRepetidos As New List(Of Item)
+                                Dim listaRepetidos As New List(Of AnotaAi.Item)
 
                                 Dim temRepetido As Boolean = False
                                 Dim erros As String = ""

@@ -5,7 +5,7 @@ Imports RestSharp
 Imports System.Net
 Public Class cls_funcoes_rappi
     Implements IPlayer
-    Private _urlBase As String = "https://api.rappi.com.br"
+    Private _urlBase As String = GwEnum.UrlRappi
     Dim utilitarios As New CytaRio.Funcoes
     Private _homologacao As Boolean
     Private _clientId As String
@@ -78,7 +78,7 @@ Public Class cls_funcoes_rappi
     Private Function ObterToken() As Auth.TokenResp
         Dim response As New RestResponse
         Try
-            Dim urlToken As String = $"https://api.rappi{If(_homologacao, "-dev", "")}.com.br/restaurants/auth/oauth/token"
+            Dim urlToken As String = $"{If(_homologacao, "https://api.rappi-dev.com.br", GwEnum.UrlRappi)}/restaurants/auth/oauth/token"
             Dim request As New RestRequest
             Dim tokenRequest As New Auth.TokenRequest With {.audience = "https://services.rappi.com.br/api/v2/restaurants-integrations-public-api", .client_id = _clientId, .client_secret = _clientSecret, .grant_type = "client_credentials"}
             request.AddJsonBody(tokenRequest)

@@ -155,7 +155,7 @@ Public Class cls_gw_mobile_funcoes
             If vendas.Abertura.VerificaCaixaAberto(0) = False Then
                 vendas.Abertura.DataBaseMovimento = Now
             End If
-            vendas.Abertura.Modulo = ModuloSistema.NONE
+            vendas.Abertura.Modulo = CytaRio.ModuloSistema.NONE
             ' Builds the whole batch into pedidoGeral. As a side effect it also fills
             ' listaPedidos, which the loop below replaces per order.
             GravaClassePedidoGeral()
@@ -414,7 +414,7 @@ Public Class cls_gw_mobile_funcoes
 
                                 .tipo_produto = TipoProdutoEnum.HAMBURGUER
 
-                            Case GwCadastro.OpcaoProdutosEspeciais.INTEIRO_NORMAL 'Inteiro normal
+                            Case GwCadastro.OpcaoProdutosEspeciais.INTEIRO 'Inteiro normal
 
                                 .tipo_produto = TipoProdutoEnum.INTEIRO
 

@@ -216,7 +216,7 @@ Public Class cls_pedido_evrafen
                         .subtotal = produtos(i).subtotal
 
                         Select Case cadastro.Produtos.DadosGerais.TipoProduto
-                            Case GwCadastro.OpcaoProdutosEspeciais.Promocao
+                            Case GwCadastro.OpcaoProdutosEspeciais.COMBO
                                 .tipo_produto = TipoProdutoEnum.COMBO
                             Case GwCadastro.OpcaoProdutosEspeciais.Hamburguer
                                 .tipo_produto = TipoProdutoEnum.HAMBURGUER

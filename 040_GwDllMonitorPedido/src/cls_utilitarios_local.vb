@@ -256,7 +256,7 @@ Public Class cls_utilitarios_local
                 ' The merchant CART benefits reduce only the order total. For example, totalPrice
                 ' 50.00 minus 8.00 gives 42.00, while subtotal keeps the undiscounted value.
                 .totalPedido = pedidoApp.totalPrice - valorBeneficios
-                .playerApp = GwDllMonitorPedido.PlayerAppEnum.IFOOD
+                .playerApp = GwEnum.PlayerAppEnum.IFOOD
                 .statusPedido = pedidoApp.statusPedido
                 .numeroGuid = pedidoApp.reference
                 .numeroPedido = pedidoApp.shortReference

@@ -428,8 +428,10 @@ Partial Public Class cls_database
                                   KEY `importado` (`importado`));"
 
         ' The single CREATE statement goes in one call. A failure here is skipped by Resume Next,
-        ' so the caller cannot tell whether the table exists afterwards.
-        utilitarios.RealizaConecaoMysqlDataTable(superQuery, localConexao, _idLojaBd, "evrafen")
+        ' so the caller cannot tell whether the table exists afterwards. The layout is wider than an InnoDB
+        ' row in strict mode allows: the table gets the engine that the other tables get (MyISAM, or InnoDB
+        ' without the strict row-size check on a provider's server), not the server's default.
+        utilitarios.RealizaConecaoMysqlDataTable(If(utilitarios.EngineBD = "INNODB", "SET SESSION innodb_strict_mode=0;", "SET SESSION default_storage_engine=MyISAM;") & superQuery, localConexao, _idLojaBd, "evrafen")
         ' Leaves the shared buffer empty for the next method that appends with &=.
         superQuery = ""
     End Sub

@@ -206,7 +206,7 @@ Public Class frm_cancelar_pedido_ifood_merchant2
             Select Case Player
 
 
-                Case PlayerAppEnum.iFoodMerchant
+                Case PlayerAppEnum.IFOOD_2
 
 
                     ' Result blocks the UI thread until the request finishes. On a false result
@@ -217,7 +217,7 @@ Public Class frm_cancelar_pedido_ifood_merchant2
 
                         ' The order is marked cancelled locally only after the platform has
                         ' accepted the request.
-                        Call pedidos.AlterarStatusPedido(StatusPollingEnum.Cancelado, PedidoId)
+                        Call pedidos.AlterarStatusPedido(StatusPollingEnum.CANCELLED, PedidoId)
 
                         MessageBox.Show("Pedido cancelado com sucesso!", "Cydarel Monitor", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -227,7 +227,7 @@ Public Class frm_cancelar_pedido_ifood_merchant2
                     End If
 
 
-                Case PlayerAppEnum.OpenDelivery
+                Case PlayerAppEnum.OPEN_DELIVERY
 
 
                     ' Apps must have the columns empresa and id. Every Open Delivery app row is
@@ -242,7 +242,7 @@ Public Class frm_cancelar_pedido_ifood_merchant2
 
                         If resultado Then
 
-                            Call pedidos.AlterarStatusPedido(StatusPollingEnum.Cancelado, PedidoId)
+                            Call pedidos.AlterarStatusPedido(StatusPollingEnum.CANCELLED, PedidoId)
 
                         End If
 

@@ -258,15 +258,15 @@ Partial Public Class frm_monitor_pedidos
     Public Sub VerificaStatusLoja()
         Try
             ' Realiza a consulta o status da loja:
-            Dim respostaStatus As List(Of RespostaStatus) = pedidos.ObterStatusLojas().Result
+            Dim respostaStatus As Dictionary(Of String, StatusFormatado) = pedidos.ObterStatusLojas().Result
             Dim mensagem As String = ""
             If IsNothing(respostaStatus) Then Return
             ' The closure is posted with BeginInvoke only when this runs off the UI thread. Called
             ' on the UI thread, no status is applied.
             If nbcMenu.InvokeRequired Then
                 Me.BeginInvoke(New AtualizaItemStatus(Sub()
-                                                          For Each status As RespostaStatus In respostaStatus
-                                                              Select Case status.State
+                                                          For Each status As StatusFormatado In respostaStatus.Values
+                                                              Select Case status.status.ToString
                                                                   Case "CLOSED"
 
                                                                   Case "DISABLED"

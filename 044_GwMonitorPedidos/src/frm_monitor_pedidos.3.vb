@@ -72,7 +72,7 @@ Partial Public Class frm_monitor_pedidos
 
                 ' A cancelled order opens the negotiation for its stored JSON, reloads the list
                 ' and returns without filling the detail grids.
-                If statusPedido = StatusPollingEnum.Cancelado Then
+                If statusPedido = StatusPollingEnum.CANCELLED Then
                     Dim json = row("json_original")
                     Dim rs As GwEnum.RetornoIFood.RespostaDetalhesPedido = JsonConvert.DeserializeObject(Of GwEnum.RetornoIFood.RespostaDetalhesPedido)(json)
                     AbrirNegociacao(rs)
@@ -455,7 +455,7 @@ Partial Public Class frm_monitor_pedidos
                                 ' The local status becomes Entregue only if discarding the order's
                                 ' events succeeds.
                                 If pedidos.DescartarEventosIfoodAPI(row("correlationId").ToString) Then
-                                    pedidos.AlterarStatusPedido(StatusPollingEnum.Entregue, row("correlationId").ToString)
+                                    pedidos.AlterarStatusPedido(StatusPollingEnum.DELIVERED, row("correlationId").ToString)
                                 End If
 
 
@@ -469,8 +469,8 @@ Partial Public Class frm_monitor_pedidos
                                 For Each dr As DataRow In drConfigAnotaAi
                                     Dim pedidosApp As New cls_funcoes_pedido_anota_ai(dr("merchant_id"))
 
-                                    If pedidosApp.AlteraStatusPedido(AnotaAi.AnotaAiStatusPedido.Entregue, row("correlationId").ToString, "") Then
-                                        pedidos.AlterarStatusPedido(StatusPollingEnum.Entregue, row("correlationId").ToString)
+                                    If pedidosApp.AlteraStatusPedido(AnotaAi.AnotaAiStatusPedido.FINALIZADO, row("correlationId").ToString, "") Then
+                                        pedidos.AlterarStatusPedido(StatusPollingEnum.DELIVERED, row("correlationId").ToString)
                                     End If
                                 Next
 
@@ -485,8 +485,8 @@ Partial Public Class frm_monitor_pedidos
                                     ' Delivery account.
                                     Dim rowJson = JsonConvert.DeserializeObject(Of OpenDelivery.Order.Order)(row("json_original"))
 
-                                    If pedidosApp.AlterarStatus(rowJson, StatusPollingEnum.Entregue) Then
-                                        pedidos.AlterarStatusPedido(StatusPollingEnum.Entregue, row("correlationId").ToString)
+                                    If pedidosApp.AlterarStatus(rowJson, StatusPollingEnum.DELIVERED) Then
+                                        pedidos.AlterarStatusPedido(StatusPollingEnum.DELIVERED, row("correlationId").ToString)
                                     End If
                                 Next
 

@@ -96,11 +96,11 @@ Partial Public Class frm_monitor_pedidos
 
                             Dim funcoesAnotaAi As New cls_funcoes_pedido_anota_ai(dr_merchant!merchant_id)
 
-                            If funcoesAnotaAi.AlteraStatusPedido(AnotaAi.AnotaAiStatusPedido.aRefused, dr("correlationId").ToString, motivo) = True Then
+                            If funcoesAnotaAi.AlteraStatusPedido(AnotaAi.AnotaAiStatusPedido.NEGADO, dr("correlationId").ToString, motivo) = True Then
 
                                 ' The local status becomes CANCELED only when the platform
                                 ' accepted the refusal.
-                                pedidos.AlterarStatusPedido(StatusPollingEnum.CANCELED, dr("correlationId").ToString)
+                                pedidos.AlterarStatusPedido(StatusPollingEnum.CANCELLED, dr("correlationId").ToString)
 
                             End If
 
@@ -469,7 +469,7 @@ Partial Public Class frm_monitor_pedidos
                 Case "IFOOD"
                     estrategia = PlayerAppEnum.IFOOD
                 Case "GWMOBILE"
-                    estrategia = PlayerAppEnum.GWMOBILE
+                    estrategia = PlayerAppEnum.GW_MOBILE
                 Case "IFOOD_2"
                     estrategia = PlayerAppEnum.IFOOD_2
             End Select

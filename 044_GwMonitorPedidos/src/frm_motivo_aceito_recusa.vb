@@ -36,7 +36,7 @@ Public Class frm_motivo_aceito_recusa
             ' Motivo here is the value cmbMotivo_SelectedIndexChanged set, which is why details
             ' are checked before it is read again. A Nothing Motivo never matches, so no details
             ' are required then.
-            If Motivo = Ifood.Renegociacao.NegotiationReasons.OUTROS Then
+            If Motivo = Ifood.Renegociacao.NegotiationReasons.OTHER_REASONS Then
                 ' Only an empty memo is rejected; text made of spaces passes.
                 If String.IsNullOrEmpty(memoDetalhes.Text) Then
                     MessageBox.Show("Informe mais detalhes do motivo.", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Warning)

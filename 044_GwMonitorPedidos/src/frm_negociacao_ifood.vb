@@ -178,7 +178,7 @@ Public Class frm_negociacao_ifood
 
             ' Only a time alternative with a matching id fills the combos. Otherwise the time
             ' group stays hidden.
-            Dim alternativa = Disputa.alternatives.FirstOrDefault(Function(x) x.type = type.EnviarComTempoAdicional AndAlso x.id = idOpcao)
+            Dim alternativa = Disputa.alternatives.FirstOrDefault(Function(x) x.type = type.ADDITIONAL_TIME AndAlso x.id = idOpcao)
 
             If Not IsNothing(alternativa) Then
 
@@ -233,7 +233,7 @@ Public Class frm_negociacao_ifood
 
                 For Each item As DisputeAlternative In Disputa.alternatives
 
-                    If item.type <> type.EnviarComTempoAdicional Then
+                    If item.type <> type.ADDITIONAL_TIME Then
                         ' Refund alternatives show maxAmount after conversion. The time
                         ' alternative has no amount and shows 0.
                         dtAlternatives.Rows.Add(item.id, utilitarios.ConvertInteiroParaMoeda(item.metadata.maxAmount.value), "Aceitar Reembolso De", False, item.type)
@@ -326,7 +326,7 @@ Public Class frm_negociacao_ifood
             Dim rowAlternative As DataRow = tlViewOpcoes.GetDataRow(rows(0))
 
             If Not IsNothing(rowAlternative) Then
-                If CInt(rowAlternative("tipo")) = type.EnviarComTempoAdicional Then
+                If CInt(rowAlternative("tipo")) = type.ADDITIONAL_TIME Then
                     CarregarOpcoesTempoEntrega(rowAlternative("id"))
                 End If
             End If
@@ -581,7 +581,7 @@ Public Class frm_negociacao_ifood
 
                         Dim resposta As Dictionary(Of String, Object)
 
-                        If tipo = type.EnviarComTempoAdicional Then
+                        If tipo = type.ADDITIONAL_TIME Then
 
                             ' These checks rely on the blank first entry loaded in
                             ' CarregarOpcoesTempoEntrega.

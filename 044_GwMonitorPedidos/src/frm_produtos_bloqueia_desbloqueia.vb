@@ -101,7 +101,7 @@ Public Class frm_produtos_bloqueia_desbloqueia
             cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             cadastro.Produtos.DadosGerais.CodigoProduto = txtCodigo.Text
 
-            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.Local, True, True, False, False, "", False) Then
+            If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.Local, True, True, False, False, "", False) Then
                 lblDescricao.Text = cadastro.Produtos.DadosGerais.DescricaoProduto
             Else
                 lblDescricao.Text = ""
@@ -145,7 +145,7 @@ Public Class frm_produtos_bloqueia_desbloqueia
 
                 ' Any combo text other than "Bloquear" unblocks. The combo hides its text editor,
                 ' so only the two list items loaded in NovoFormLoad can appear here.
-                funcoesGerais.AlteraStatusProduto(IIf(cboStatus.Text = "Bloquear", StatusProduto.bloqueado, StatusProduto.desbloqueado), txtCodigo.Text, lblDescricao.Text)
+                funcoesGerais.AlteraStatusProduto(IIf(cboStatus.Text = "Bloquear", StatusProduto.BLOQUEAR, StatusProduto.DESBLOQUEAR), txtCodigo.Text, lblDescricao.Text)
 
                 Me.Enabled = True
 

@@ -122,7 +122,7 @@ Public Class frm_teste_monitor
         Try
             ' The store status and the reason text are fixed. This button always sends ABERTA with
             ' the same reason.
-            If monitor.Statuses(statusOperacaoLojaEnum.ABERTA, "MUITO PEDIDO") = True Then
+            If monitor.Statuses(statusOperacaoLojaEnum.AVAILABLE, "MUITO PEDIDO") = True Then
                 MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
             Else
                 MsgBox(monitor.Ocorrencia, MsgBoxStyle.Critical, "Gw")
@@ -135,7 +135,7 @@ Public Class frm_teste_monitor
     Public Sub StatusProtudo()
         Try
             ' All arguments are literals, so this button ignores every field on the Produtos tab.
-            If monitor.AlteraStatusProduto(statusOperacaoLojaEnum.ABERTA, 2, "") = True Then
+            If monitor.AlteraStatusProduto(statusOperacaoLojaEnum.AVAILABLE, 2, "") = True Then
                 MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
             Else
                 MsgBox(monitor.Ocorrencia, MsgBoxStyle.Critical, "Gw")
@@ -165,7 +165,7 @@ Public Class frm_teste_monitor
             ' GetAwaiter().GetResult() blocks the UI thread until the task finishes. The form
             ' stays unresponsive while the call runs, and the same applies to every catalog call
             ' below.
-            grdControlLista.DataSource = appFuncoes.CadastroApp.CarregaListagemCategoriasAsync(PlayerAppEnum.Gw).GetAwaiter().GetResult()
+            grdControlLista.DataSource = appFuncoes.CadastroApp.CarregaListagemCategoriasAsync(PlayerAppEnum.IFOOD).GetAwaiter().GetResult()
             ' Column widths are refitted after each rebind, because every listing replaces the
             ' DataSource with a different shape.
             grdViewLista.BestFitColumns()
@@ -180,10 +180,10 @@ Public Class frm_teste_monitor
     ''' </summary>
     Public Sub CriaCategoria(opcao As OperacaoMetodoEnum)
         Try
-            ' Only excluir sends DisponibilidadeEnum.excluido. Both incluir and alterar send
+            ' Only excluir sends DisponibilidadeEnum.DELETED. Both incluir and alterar send
             ' disponivel, so altering a category also marks it available again. The order is
             ' passed as the raw text of txtOrdemCategoria.
-            If appFuncoes.CadastroApp.GravaAlteraExcluiCategoriaAsync(opcao, PlayerAppEnum.Gw, txtCategoria.Text, txtDescricaoCategoria.Text, txtCodigoPdvCategoria.Text, txtOrdemCategoria.Text, IIf(opcao = OperacaoMetodoEnum.excluir, DisponibilidadeEnum.excluido, DisponibilidadeEnum.disponivel), TemplateEnum.PADRAO).GetAwaiter().GetResult = False Then
+            If appFuncoes.CadastroApp.GravaAlteraExcluiCategoriaAsync(opcao, PlayerAppEnum.IFOOD, txtCategoria.Text, txtDescricaoCategoria.Text, txtCodigoPdvCategoria.Text, txtOrdemCategoria.Text, IIf(opcao = OperacaoMetodoEnum.excluir, DisponibilidadeEnum.DELETED, DisponibilidadeEnum.AVAILABLE), TemplateEnum.PADRAO).GetAwaiter().GetResult = False Then
                 MessageBox.Show(appFuncoes.CadastroApp.Ocorrencia, "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -197,7 +197,7 @@ Public Class frm_teste_monitor
         Try
             Dim categoria As New cls_cadastro_produto_geral
             'Seta o Id da categoria para que traga somente os itens vinculado a ela.
-            categoria = appFuncoes.CadastroApp.CarregaItensCategoriaAsync(PlayerAppEnum.Gw, "747056c7-a433-4af4-a892-75d3c441da98").GetAwaiter().GetResult()
+            categoria = appFuncoes.CadastroApp.CarregaItensCategoriaAsync(PlayerAppEnum.IFOOD, "747056c7-a433-4af4-a892-75d3c441da98").GetAwaiter().GetResult()
             ' The grid is bound to the category's skus collection, not to the category object
             ' itself.
             grdControlLista.DataSource = categoria.skus
@@ -211,7 +211,7 @@ Public Class frm_teste_monitor
         Try
             ' The name, description, PDV code and order come from the Item group. The two prices,
             ' the flag and the availability are fixed here.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaItemAsync(PlayerAppEnum.Gw, txtNomeProduto.Text, txtDescricao.Text, txtCodigoPdv.Text, txtOrdem.Text, False, 19.9D, 0D, DisponibilidadeEnum.disponivel, TemplateEnum.PADRAO).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaItemAsync(PlayerAppEnum.IFOOD, txtNomeProduto.Text, txtDescricao.Text, txtCodigoPdv.Text, txtOrdem.Text, False, 19.9D, 0D, DisponibilidadeEnum.AVAILABLE, TemplateEnum.PADRAO).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -227,7 +227,7 @@ Public Class frm_teste_monitor
         Try
             ' The third argument is the fixed "0", and maximum is passed before minimum. Swapping
             ' the two text boxes in this call inverts the limits.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaGrupoOptionsAsync(PlayerAppEnum.Gw, txtGrupoObrigatorio.Text, txtCodigoGrupoObrigatrio.Text, "0", txtMaximoObrigatorio.Text, txtMinimoObrigatorio.Text).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaGrupoOptionsAsync(PlayerAppEnum.IFOOD, txtGrupoObrigatorio.Text, txtCodigoGrupoObrigatrio.Text, "0", txtMaximoObrigatorio.Text, txtMinimoObrigatorio.Text).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -243,7 +243,7 @@ Public Class frm_teste_monitor
             ' The category is identified by its PDV code and the item by its PDV code. The order
             ' used is the category's order field. Passing linkar False undoes the link and is used
             ' by the Dasfaz button.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaCategoriaAoItemAsync(PlayerAppEnum.Gw, txtCodigoPdvCategoria.Text, txtCodigoPdv.Text, txtOrdemCategoria.Text, linkar).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaCategoriaAoItemAsync(PlayerAppEnum.IFOOD, txtCodigoPdvCategoria.Text, txtCodigoPdv.Text, txtOrdemCategoria.Text, linkar).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -258,10 +258,10 @@ Public Class frm_teste_monitor
         Try
             ' Items "600", "601" and "602" are linked one after another to the group in
             ' txtCodigoGrupoObrigatrio. An exception in any call skips the calls after it.
-            appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.Gw, txtCodigoGrupoObrigatrio.Text, "600", 1, linkar).GetAwaiter().GetResult()
-            appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.Gw, txtCodigoGrupoObrigatrio.Text, "601", 1, linkar).GetAwaiter().GetResult()
+            appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.IFOOD, txtCodigoGrupoObrigatrio.Text, "600", 1, linkar).GetAwaiter().GetResult()
+            appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.IFOOD, txtCodigoGrupoObrigatrio.Text, "601", 1, linkar).GetAwaiter().GetResult()
             ' Only this third result decides which message appears.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.Gw, txtCodigoGrupoObrigatrio.Text, "602", 1, linkar).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaItemAoGrupoOptionAsync(PlayerAppEnum.IFOOD, txtCodigoGrupoObrigatrio.Text, "602", 1, linkar).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -276,7 +276,7 @@ Public Class frm_teste_monitor
         Try
             ' As in CriarGrupoOption, maximum is passed before minimum. The group and item are
             ' matched by their PDV codes from the form.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaGrupoOptionAoItemAsync(PlayerAppEnum.Gw, txtCodigoGrupoObrigatrio.Text, txtCodigoPdv.Text, 1, linkar, txtMaximoObrigatorio.Text, txtMinimoObrigatorio.Text).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.LinkaGrupoOptionAoItemAsync(PlayerAppEnum.IFOOD, txtCodigoGrupoObrigatrio.Text, txtCodigoPdv.Text, 1, linkar, txtMaximoObrigatorio.Text, txtMinimoObrigatorio.Text).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -289,7 +289,7 @@ Public Class frm_teste_monitor
 
     Public Sub SincronizarCardapio()
         Try
-            Dim resultado As Boolean = appFuncoes.CadastroApp.SincronizarCardapioAsync(PlayerAppEnum.Gw).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.SincronizarCardapioAsync(PlayerAppEnum.IFOOD).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -303,7 +303,7 @@ Public Class frm_teste_monitor
     Public Sub EditaItem()
         Try
             ' Every value is a literal, so the form fields have no effect on this edit.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.EditaItemCardapioAsync(PlayerAppEnum.Gw, "BABY BEEF 200G", "DESCRICAO CARNE", "50", 10, False, 39.9D, 0D, DisponibilidadeEnum.disponivel, TemplateEnum.PADRAO).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.EditaItemCardapioAsync(PlayerAppEnum.IFOOD, "BABY BEEF 200G", "DESCRICAO CARNE", "50", 10, False, 39.9D, 0D, DisponibilidadeEnum.AVAILABLE, TemplateEnum.PADRAO).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -316,10 +316,10 @@ Public Class frm_teste_monitor
 
     Public Sub ExcluiItemApp()
         Try
-            ' Removal reuses the save call, rewriting the item as DisponibilidadeEnum.indisponivel
+            ' Removal reuses the save call, rewriting the item as DisponibilidadeEnum.UNAVAILABLE
             ' instead of deleting it. The order is fixed at 10, while the other fields come from
             ' the form.
-            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaItemAsync(PlayerAppEnum.Gw, txtNomeProduto.Text, txtDescricao.Text, txtCodigoPdv.Text, 10, False, 19.9D, 0D, DisponibilidadeEnum.indisponivel, TemplateEnum.PADRAO).GetAwaiter().GetResult()
+            Dim resultado As Boolean = appFuncoes.CadastroApp.GravaItemAsync(PlayerAppEnum.IFOOD, txtNomeProduto.Text, txtDescricao.Text, txtCodigoPdv.Text, 10, False, 19.9D, 0D, DisponibilidadeEnum.UNAVAILABLE, TemplateEnum.PADRAO).GetAwaiter().GetResult()
             If resultado = True Then
                 MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -440,7 +440,7 @@ Public Class frm_teste_monitor
     End Sub
 
     Private Sub btnCriaCategoria_Click(sender As Object, e As EventArgs) Handles btnCriaCategoria.Click
-        CriaCategoria(OperacaoMetodoEnum.incluir)
+        CriaCategoria(OperacaoMetodoEnum.GRAVAR)
     End Sub
 
     Private Sub btnAlteraCategoria_Click(sender As Object, e As EventArgs) Handles btnAlteraCategoria.Click

@@ -28,7 +28,7 @@ Partial Public Class cls_fechamento_de_caixa
             ' the load reads them from there. They stay set for later callers.
             vendas.Relatorios.Penduras.IdLoja = _idLoja
             vendas.Relatorios.Penduras.NumeroFechamento = _numeroFechamento
-            dtInfoRegistros = vendas.Relatorios.Penduras.CarregaPenduras(OpcaoConsultaRelatorioVendas.alterados_fechamento, OpcaoAgrupamentoReccebimentosEnum.sem_agrupamento, False, False, False)
+            dtInfoRegistros = vendas.Relatorios.Penduras.CarregaPenduras(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO_PENDURA_SALDO_ALTERADO, OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False, False, False)
 
 
             ' With no rows, nothing is appended and the method still returns True.
@@ -98,7 +98,7 @@ Partial Public Class cls_fechamento_de_caixa
             ' options, for this store and closing number.
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.fechamento_de_caixa, opcaoAgrupamentoProdutosVendidos.sem_agrupamento, False, False, True, True, "", 0L, "")
+            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.sem_agrupamento, False, False, True, True, "", 0L, "")
 
             If dtInfoRegistros.Rows.Count > 0 Then
                 For linhas = 0 To dtInfoRegistros.Rows.Count - 1
@@ -184,7 +184,7 @@ Partial Public Class cls_fechamento_de_caixa
             ' Loads receipts cancelled after payment, for this store and closing number.
             vendas.Relatorios.Recebimentos.IdLoja = _idLoja
             vendas.Relatorios.Recebimentos.NumeroFechamento = _numeroFechamento
-            dtInfoRegistros = vendas.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.fechamento_de_caixa, OpcaoAgrupamentoReccebimentosEnum.cupons_cancelados, True, True)
+            dtInfoRegistros = vendas.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, True, True)
 
             If dtInfoRegistros.Rows.Count > 0 Then
 
@@ -249,7 +249,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
             ' Loads products dropped from counter sales, for this store and closing number.
-            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.fechamento_de_caixa, opcaoAgrupamentoProdutosVendidos.excluidos_desist_balcao, True, False, True, True, "", 0L, "")
+            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0L, "")
 
             If dtInfoRegistros.Rows.Count > 0 Then
 
@@ -380,7 +380,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
             ' Loads products removed by hand, for this store and closing number.
-            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.fechamento_de_caixa, opcaoAgrupamentoProdutosVendidos.excluidos_manualmente, True, False, True, True, "", 0L, "")
+            dtInfoRegistros = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0L, "")
 
             If dtInfoRegistros.Rows.Count > 0 Then
 

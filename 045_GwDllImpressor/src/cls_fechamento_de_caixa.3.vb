@@ -36,7 +36,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            c_produtosVendidos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.opcaoAgrupamentoProdutosVendidos.ProdutosFracionados, False, False, True, True, "", 0, "")
+            c_produtosVendidos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_VENDA_AGRUPADO_FRACIONADO, False, False, True, True, "", 0, "")
 
             If c_produtosVendidos.Rows.Count > 0 Then
 
@@ -215,7 +215,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.Fornecedor)
+            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.FORNECEDOR_AGRUPADO)
 
             If c_insumos.Rows.Count > 0 Then
 
@@ -309,7 +309,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.Fornecedor)
+            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.FORNECEDOR_AGRUPADO)
 
             If c_insumos.Rows.Count > 0 Then
 
@@ -338,7 +338,7 @@ Partial Public Class cls_fechamento_de_caixa
                     ' here clears the property afterwards, so it stays set on the shared report
                     ' object.
                     vendas.Relatorios.VendasProdutos.CodigoFornecedor = c_insumos.Rows(item).Item("codigo_fornecedor")
-                    c_produtos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.FornecedorProdutos)
+                    c_produtos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.FORNECEDOR_SELECAO)
 
                     For item2 = 0 To c_produtos.Rows.Count - 1
 
@@ -428,7 +428,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.Insumos)
+            c_insumos = vendas.Relatorios.VendasProdutos.InsumosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_INSUMO_AGRUPADO)
 
             If c_insumos.Rows.Count > 0 Then
 
@@ -515,7 +515,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            c_produtosVendidos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.Fechamento, TorvaBex.opcaoAgrupamentoProdutosVendidos.CmvVendas, False, False, True, True, "", 0, "")
+            c_produtosVendidos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If c_produtosVendidos.Rows.Count > 0 Then
 

@@ -22,8 +22,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agAtendenteAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.ATENDENTE_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             ' With no rows nothing is appended, the section is left out of the report, and the
             ' method still returns True.
@@ -80,8 +80,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agAtendenteAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.ATENDENTE_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If dtDados.Rows.Count > 0 Then
                 Me._conteudoFechamento &= "<e>Atendente Listagem</e></ce>" & vbNewLine
@@ -102,8 +102,8 @@ Partial Public Class cls_fechamento_de_caixa
                     ' returns.
                     vendas.Relatorios.VendasProdutos.CodigoAtendente = dtDados.Rows(i)("codigo_atendente")
 
-                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agAtendente, False, False, True, True, "", 0, "")
+                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.ATENDENTE_SELECAO, False, False, True, True, "", 0, "")
 
                     Me._conteudoFechamento += "<e>" & dtDados.Rows(i)("nome_atendente") & "</e>" & vbNewLine
 
@@ -150,8 +150,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agPeriodoAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.PERIODO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If dtDados.Rows.Count > 0 Then
                 Me._conteudoFechamento &= "<e>Periodo Agrupado</e></ce>" & vbNewLine
@@ -202,8 +202,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agPeriodoAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.PERIODO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If dtDados.Rows.Count > 0 Then
                 Me._conteudoFechamento &= "<e>Periodo Listagem</e></ce>" & vbNewLine
@@ -218,8 +218,8 @@ Partial Public Class cls_fechamento_de_caixa
                     ' before the item query. It stays set after this method returns.
                     vendas.Relatorios.VendasProdutos.Periodo = dtDados.Rows(i)("periodo")
 
-                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agPorPeriodo, False, False, True, True, "", 0, "")
+                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.PERIODO_SELECAO, False, False, True, True, "", 0, "")
 
                     Me._conteudoFechamento += "<e>" & dtDados.Rows(i)("periodo") & "</e>" & vbNewLine
 
@@ -268,8 +268,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agModuloAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.MODULO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If dtDados.Rows.Count > 0 Then
                 Me._conteudoFechamento &= "<e>Modulo Agrupado</e></ce>" & vbNewLine
@@ -364,8 +364,8 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
             'Lista dados agrupados por produtos
-            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agModuloAgrupado, False, False, True, True, "", 0, "")
+            dtDados = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.MODULO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             If dtDados.Rows.Count > 0 Then
                 Me._conteudoFechamento &= "<e>Modulo Listagem</e></ce>" & vbNewLine
@@ -380,8 +380,8 @@ Partial Public Class cls_fechamento_de_caixa
                     ' before the item query. It stays set after this method returns.
                     vendas.Relatorios.VendasProdutos.Modulo = dtDados.Rows(i)("modulo")
 
-                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.pvFechamento,
-                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.agPorModulo, False, False, True, True, "", 0, "")
+                    dtDadosItens = vendas.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO,
+                                                                        TorvaBex.opcaoAgrupamentoProdutosVendidos.MODULO_SELECAO, False, False, True, True, "", 0, "")
 
                     Me._conteudoFechamento += "<e>" & dtDados.Rows(i)("modulo") & "</e>" & vbNewLine
 

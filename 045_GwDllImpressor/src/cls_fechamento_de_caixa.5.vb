@@ -23,7 +23,7 @@ Partial Public Class cls_fechamento_de_caixa
             ' are set again before every query rather than relied on from an earlier call.
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.ProdutoNome_Hora, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_AGRUPAMENTO, False, False, True, True)
 
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>Por Hora Listagem</e></ce>" + vbNewLine
@@ -40,7 +40,7 @@ Partial Public Class cls_fechamento_de_caixa
                     ' The Hora filter on the shared query object selects this hour's products for
                     ' the next query. This method leaves it set when it returns.
                     vendas.Relatorios.VendasProdutos.Hora = dtProdutos.Rows(z).Item("horaPedido")
-                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.ProdutoNome_Hora_Listagem, False, False, True, True)
+                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_SELECAO, False, False, True, True)
                     ' The hour is concatenated as the query returns it, with no padding added
                     ' here.
                     _conteudoFechamento += "<e>" & dtProdutos.Rows(z).Item("horaPedido") & ":00 as " & dtProdutos.Rows(z).Item("horaPedido") & ":59" & "</e>" & vbNewLine
@@ -85,7 +85,7 @@ Partial Public Class cls_fechamento_de_caixa
 
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.ProdutoNome_Hora, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_AGRUPAMENTO, False, False, True, True)
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>Por Hora Agrupado</e></ce>" + vbNewLine
 
@@ -126,7 +126,7 @@ Partial Public Class cls_fechamento_de_caixa
 
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.SubGrupo, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True)
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>SubGrupo Agrupado</e></ce>" + vbNewLine
 
@@ -165,7 +165,7 @@ Partial Public Class cls_fechamento_de_caixa
 
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.SubGrupo_Listagem, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True)
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>SubGrupo Listagem</e></ce>" + vbNewLine
                 qtdColunasDestaque = _qtdColunasImpressora - 19
@@ -178,7 +178,7 @@ Partial Public Class cls_fechamento_de_caixa
                     ' The SubGrupo filter on the shared query object selects this subgroup's
                     ' products. This method does not clear it afterwards.
                     vendas.Relatorios.VendasProdutos.SubGrupo = dtProdutos.Rows(z).Item("subgrupo")
-                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.SubGrupo_Produto_Listagem, False, False, True, True)
+                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.SUBGRUPO_SELECAO, False, False, True, True)
                     _conteudoFechamento += "<e>" & dtProdutos.Rows(z).Item("subgrupo") & "</e>" & vbNewLine
 
                     For i As Integer = 0 To dtProdutosGrupo.Rows.Count - 1
@@ -235,7 +235,7 @@ Partial Public Class cls_fechamento_de_caixa
 
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.SubGrupo, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True)
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>Grupo e SubGrupo Agrupado</e></ce>" + vbNewLine
                 For z As Integer = 0 To dtProdutos.Rows.Count - 1
@@ -280,7 +280,7 @@ Partial Public Class cls_fechamento_de_caixa
 
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
-            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.SubGrupo, False, False, True, True)
+            dtProdutos = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True)
             If dtProdutos.Rows.Count > 0 Then
                 _conteudoFechamento += "<e>Grupo e SubGrupo Listagem</e></ce>" + vbNewLine
                 qtdColunasDestaque = _qtdColunasImpressora - 19
@@ -294,7 +294,7 @@ Partial Public Class cls_fechamento_de_caixa
                     ' query. This method does not clear them afterwards.
                     vendas.Relatorios.VendasProdutos.Grupo = dtProdutos.Rows(z).Item("grupo")
                     vendas.Relatorios.VendasProdutos.SubGrupo = dtProdutos.Rows(z).Item("subgrupo")
-                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.Fechamento, opcaoAgrupamentoProdutosVendidos.Grupo_SubGrupo_Produto_Listagem, False, False, True, True)
+                    dtProdutosGrupo = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.GRUPO_E_SUBGRUPO_SELECAO, False, False, True, True)
                     ' Same rule as the grouped version: the group heading is printed only when the
                     ' group changes between consecutive rows.
                     If encontrouGrupo <> dtProdutos.Rows(z).Item("grupo") Then

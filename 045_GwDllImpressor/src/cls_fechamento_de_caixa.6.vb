@@ -25,7 +25,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.VendasProdutos.IdLoja = _idLoja
             vendas.Relatorios.VendasProdutos.NumeroFechamento = _numeroFechamento
 
-            dt = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.ProdutosVendidos, opcaoAgrupamentoProdutosVendidos.AbcVendas, False, False, True, True, "", 0, "")
+            dt = vendas.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
 
             ' With no rows the whole ABC section is omitted and the method still returns True.
             If dt.Rows.Count > 0 Then

@@ -735,7 +735,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.PagamentosRetiradas.IdLoja = _idLoja
             vendas.Relatorios.PagamentosRetiradas.NumeroFechamento = _numeroFechamento
 
-            dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Pagamento, OpcaoConsultaRelatorioVendas.FechamentoTela, OpcaoAgrupamentoPagamentoRetiradaEnum.SemAgrupamento, False)
+            dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Pagamento, OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoPagamentoRetiradaEnum.PAGAMENTO_LISTAGEM, False)
 
 
             If dt.Rows.Count > 0 Then
@@ -804,9 +804,9 @@ Partial Public Class cls_fechamento_de_caixa
 
             ' Payments are listed one per record, while withdrawals come grouped by species.
             If ePagamento Then
-                dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Pagamento, OpcaoConsultaRelatorioVendas.FechamentoTela, OpcaoAgrupamentoPagamentoRetiradaEnum.SemAgrupamento, False)
+                dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Pagamento, OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoPagamentoRetiradaEnum.PAGAMENTO_LISTAGEM, False)
             Else
-                dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Retirada, OpcaoConsultaRelatorioVendas.FechamentoTela, OpcaoAgrupamentoPagamentoRetiradaEnum.AgrupadoPorEspecie, False)
+                dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Retirada, OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoPagamentoRetiradaEnum.RETIRADA_LISTAGEM, False)
             End If
 
             If dt.Rows.Count > 0 Then

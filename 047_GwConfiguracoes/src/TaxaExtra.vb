@@ -5,7 +5,7 @@ Public Class TaxaExtra
     Private mCodigo As Int32
     Private mValor As Single
 
-    Private mFormaPagamento As GwCadastro.FormaPagamento
+    Private mFormaPagamento As GwCadastro.cls_formas_pagamento
 
 
 #End Region
@@ -22,7 +22,8 @@ Public Class TaxaExtra
             Return mFormaPagamento.Descricao
         End Get
         Set(value As String)
-            mFormaPagamento = GwCadastro.CarregarItemCadastro(Of GwCadastro.FormaPagamento)(CodigoFormaPagamento)
+            mFormaPagamento = New GwCadastro.cls_formas_pagamento With {.IdLoja = DadosEmpresa.IdLoja, .IdFormaRecebimento = CodigoFormaPagamento}
+            mFormaPagamento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.ID)
         End Set
     End Property
 

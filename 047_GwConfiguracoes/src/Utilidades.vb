@@ -49,7 +49,7 @@ Public Enum OpcaoTaxaEntrega
 End Enum
 
 ''' <summary>
-''' The numbers do not follow brand order. A new printer model takes 7.
+''' The numbers do not follow brand order. A new printer model takes 8.
 ''' </summary>
 Public Enum ModeloImpressora
     BEMATECH_MP4000_TH = 0
@@ -59,6 +59,7 @@ Public Enum ModeloImpressora
     DARUMA_DR800 = 4
     DARUMA_DR700 = 5
     BEMATECH_MP2800TH = 6
+    NENHUMA = 7
 
 End Enum
 

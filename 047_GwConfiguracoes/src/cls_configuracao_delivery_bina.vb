@@ -43,7 +43,7 @@ Public Class cls_configuracao_delivery_bina
                 Throw New Exception("Não foi possível selecionar o registro!")
             End If
 
-            UtilitariosGlobal.RealizaConecaoMysqlDataTable("update gw_config_bina set modelo='" & UtilitariosGlobal.ObterNomeBinaTexto(GwEnum.ModeloBina.IDENTECH_ICBOX) & "',porta='" & EscapaSql(_portaBina) & "',data_operacao='" & UtilitariosGlobal.ObterDataHoraPadraoMysql & "',codigo_operador='" & Usuario.Codigo & "',nome_operador='" & EscapaSql(CStr(Usuario.NomeCompleto)) & "' where id='" & dtb_existe.Rows(0)("id") & "'")
+            UtilitariosGlobal.RealizaConecaoMysqlDataTable("update gw_config_bina set modelo='" & UtilitariosGlobal.ObterNomeBinaTexto(ModeloBina.IDENTECH_ICBOX) & "',porta='" & EscapaSql(_portaBina) & "',data_operacao='" & UtilitariosGlobal.ObterDataHoraPadraoMysql & "',codigo_operador='" & Usuario.Codigo & "',nome_operador='" & EscapaSql(CStr(Usuario.NomeCompleto)) & "' where id='" & dtb_existe.Rows(0)("id") & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

@@ -10,11 +10,11 @@ Public Class cls_configuracao_fintech
             _token = value
         End Set
     End Property
-    Public Property Fintech As FintechsEnum
+    Public Property Fintech As MireVel.FintechsEnum
         Get
             Return _fintech
         End Get
-        Set(value As FintechsEnum)
+        Set(value As MireVel.FintechsEnum)
             _fintech = value
         End Set
     End Property

@@ -465,7 +465,6 @@ Public Class cls_fiscal_nfce_nfe
             If _IdLoja <= 0 Then Throw New Exception("Id da Empresa não foi informado: " & _IdLoja)
             vLicenca.ObterDadosLicenca()
             vLicenca.AlteraDadosEmpresa(_IdLoja)
-            UtilitariosDll.CaminhoCompletoServidorWamp = "http://192.168.0.111"
             If _certificadoModelo = CertificadoModelo.CertificadoX509 Then
                 If String.IsNullOrEmpty(_caminhoCertificado) Or String.IsNullOrEmpty(_certificadoSenha) Then Exit Sub
                 If File.Exists(_caminhoCertificado) = False Then Throw New Exception("Caminho do certificado inválido!")

@@ -45,15 +45,15 @@ Public Class cls_utilitarios
 
 
     ''' <summary>
-    ''' The file name is taken relative to the executable's folder, and an empty name means
+    ''' The file name is taken relative to the executable's folder (a full name is used as it is), and an empty name means
     ''' Gwconfig.ini. chavePai is the section and campoFilho the key.
     ''' </summary>
     Public Function GravaArquivoINI(ByVal file_name As String, chavePai As String, campoFilho As String, valor As String) As Boolean
         Try
             If file_name = "" Then
-                file_name = Application.StartupPath + "\Gwconfig.ini"
+                file_name = IO.Path.Combine(Application.StartupPath, "Gwconfig.ini")
             Else
-                file_name = Application.StartupPath + "\" + file_name
+                file_name = IO.Path.Combine(Application.StartupPath, file_name)
             End If
 
             Dim sReturned As New StringBuilder(500)
@@ -78,9 +78,9 @@ Public Class cls_utilitarios
         Try
             ''Se Vim agum valor de file name vazio, então será usado o arquivo de uso Geral
             If file_name = "" Then
-                file_name = Application.StartupPath + "\Gwconfig.ini"
+                file_name = IO.Path.Combine(Application.StartupPath, "Gwconfig.ini")
             Else
-                file_name = Application.StartupPath + "\" + file_name
+                file_name = IO.Path.Combine(Application.StartupPath, file_name)
             End If
             Dim sReturned As New StringBuilder(500)
             ' The buffer holds 500 characters, so longer values come back truncated.
@@ -283,13 +283,13 @@ Public Class cls_utilitarios
     End Function
 
     ''' <summary>
-    ''' Only IDENTECH_IC_BOX is mapped. Any other model falls out of the Select and the function
+    ''' Only IDENTECH_ICBOX is mapped. Any other model falls out of the Select and the function
     ''' returns Nothing.
     ''' </summary>
     Public Function ObterNomeBinaTexto(modeloSelecionado As ModeloBina) As String
         Try
             Select Case modeloSelecionado
-                Case ModeloBina.IDENTECH_IC_BOX
+                Case ModeloBina.IDENTECH_ICBOX
                     Return "IDENTECH IC-BOX"
             End Select
 

@@ -17,7 +17,7 @@ Partial Public Class frm_balanca
 
         ' The licence must be loaded before saving, because GravaConfiguracao reads the store and
         ' register numbers from licenca.Cliente(0).
-        licenca = New Cydarel.Licenca
+        licenca = New GwLicenca.Gw.Licenca
         licenca.ObterDadosLicenca()
     End Sub
 

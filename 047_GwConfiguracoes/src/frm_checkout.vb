@@ -24,24 +24,24 @@ Public Class frm_checkout
     Sub CriaColunaGrid()
         Try
             'Código Terminal
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, True, "numero_terminal", "Nº Terminal", FormatType.Numeric,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, True, "numero_terminal", "Nº Terminal", FormatType.Numeric,
                                                  False, True, "", True, True, True, False, "", True, 0, False, True, False, True, True, True, False, False, False, False, True, True, True, True,
                                                  DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Count, False, True, 0)
 
             'Estoque
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "estoque", "Estoque", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "estoque", "Estoque", FormatType.None,
                                                  False, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True,
                                                  DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
             'Ip
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_terminal", "Ip", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_terminal", "Ip", FormatType.None,
                                                  False, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True,
                                                  DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
             'Porta
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "porta", "Porta", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "porta", "Porta", FormatType.None,
                                                  False, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True,
                                                  DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
             'Modelo
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo", "Modelo", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo", "Modelo", FormatType.None,
                                                  False, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True,
                                                  DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
 

@@ -20,13 +20,13 @@ Public Class frm_comanda_android_ios_setores
     ''' </summary>
     Sub CriaGrid()
         Try
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewSetor, grdControlSetor, True, "id", "ID", DevExpress.Utils.FormatType.None, False, True, "", True, True, True, False, "", True, 0.0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Count, False, True, 0)
+            UtilitariosDll.CriaColunaGridGeral(grdViewSetor, grdControlSetor, True, "id", "ID", DevExpress.Utils.FormatType.None, False, True, "", True, True, True, False, "", True, 0.0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Count, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "setor", "Setor de Trabalho", DevExpress.Utils.FormatType.None, False, True, "", True, True, True, False, "", True, 0.0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Count, False, True, 0)
+            UtilitariosDll.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "setor", "Setor de Trabalho", DevExpress.Utils.FormatType.None, False, True, "", True, True, True, False, "", True, 0.0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Count, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "datahora", "Data Alteração", DevExpress.Utils.FormatType.Custom, False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
+            UtilitariosDll.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "datahora", "Data Alteração", DevExpress.Utils.FormatType.Custom, False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "nome_operador", "Operador", DevExpress.Utils.FormatType.None, False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
+            UtilitariosDll.CriaColunaGridGeral(grdViewSetor, grdControlSetor, False, "nome_operador", "Operador", DevExpress.Utils.FormatType.None, False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0)
 
             grdViewSetor.BestFitColumns()
         Catch ex As Exception

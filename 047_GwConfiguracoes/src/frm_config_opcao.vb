@@ -58,7 +58,7 @@ Public Class frm_config_opcao
             End If
 
             ' Without Gwconfig.ini only the server settings stay reachable.
-            If File.Exists(Application.StartupPath & "\Gwconfig.ini") = False Then
+            If File.Exists(Path.Combine(Application.StartupPath, "Gwconfig.ini")) = False Then
                 btnConfigSistema.Enabled = False
             End If
 

@@ -32,7 +32,7 @@ Public Class frm_config_servidor
             End If
 
             ' Checked before any INI write, so a missing executable leaves GwConfig.ini unchanged.
-            If Not System.IO.File.Exists(Application.StartupPath & "\GwGeradorBd.exe") Then
+            If Not System.IO.File.Exists(IO.Path.Combine(Application.StartupPath, "GwGeradorBd.exe")) Then
                 MsgBox("O Executável: 'GwGeradorBd.exe' não foi encontrado. Verifique!", MsgBoxStyle.Critical, "Cydarel")
                 Exit Sub
             End If
@@ -46,7 +46,7 @@ Public Class frm_config_servidor
 
             ' The tool is started without waiting, and End then stops this process at once, so all
             ' INI writes must come before this call.
-            Call Shell(Application.StartupPath & "\GwGeradorBd.exe", AppWinStyle.NormalFocus, False, -1)
+            Call Shell(IO.Path.Combine(Application.StartupPath, "GwGeradorBd.exe"), AppWinStyle.NormalFocus, False, -1)
 
             End
 

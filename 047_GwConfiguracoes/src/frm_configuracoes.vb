@@ -21,7 +21,7 @@ Public Class frm_configuracoes
         Try
             ' End stops the process at once, without raising Closing, so the exit prompt in
             ' frm_configuracoes_Closing is never shown on this path.
-            If IO.File.Exists(Application.StartupPath & "\Gwconfig.ini") = False Then
+            If IO.File.Exists(IO.Path.Combine(Application.StartupPath, "Gwconfig.ini")) = False Then
                 MsgBox("Arquivo de Configuração não foi encontrado,o sistema será fechado!", vbCritical, "Cydarel")
                 End
             End If

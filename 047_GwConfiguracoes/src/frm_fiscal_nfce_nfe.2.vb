@@ -117,7 +117,7 @@ Partial Public Class frm_fiscal_nfce_nfe
 
     Public Sub CarregaEmpresas()
         Try
-            Dim EmpresaFiscal As New List(Of cls_dados_fiscais)
+            Dim EmpresaFiscal As New List(Of GwLicenca.cls_dados_gerais.cls_dados_fiscais)
             For x As Integer = 0 To LicencaGw.Cliente.Count - 1
                 EmpresaFiscal.Add(LicencaGw.Cliente(x).DadosFiscais)
             Next

@@ -14,82 +14,82 @@ Partial Public Class frm_microterminais_impressao
             ' DataTable from CarregaGridListagem, or the columns stay empty. Columns appear in the
             ' order they are created. Setor is the only one created with True in the third
             ' argument and a Count summary.
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, True, "setor", "Setor de Impressão", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, True, "setor", "Setor de Impressão", FormatType.None,
                                        False, True, "", True, True, True, False, "", True, 0.0, False, False, False, True, False, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Count, False, True, 0)
 
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "desativado", "Desativado", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "desativado", "Desativado", FormatType.None,
                                        False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_master", "Comunicação [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_master", "Comunicação [Produção]", FormatType.None,
                                        False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_master", "Modelo [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_master", "Modelo [Produção]", FormatType.None,
                                        False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_master", "Vias [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_master", "Vias [Produção]", FormatType.None,
                                        False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_master", "Endereço IP / Impressora [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_master", "Endereço IP / Impressora [Produção]", FormatType.None,
                            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_master", "Bip [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_master", "Bip [Produção]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_master", "Espaçamento [Produção]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_master", "Espaçamento [Produção]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "contingencia", "Contingência Ativa", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "contingencia", "Contingência Ativa", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_contingencia", "Comunicação [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_contingencia", "Comunicação [Contingência]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_contingencia", "Modelo [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_contingencia", "Modelo [Contingência]", FormatType.None,
                           False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_contingencia", "Vias [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_contingencia", "Vias [Contingência]", FormatType.None,
                           False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_contingencia", "Endereço IP / Impressora [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_contingencia", "Endereço IP / Impressora [Contingência]", FormatType.None,
                False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_contingencia", "Bip [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_contingencia", "Bip [Contingência]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_contingencia", "Espaçamento [Contingência]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_contingencia", "Espaçamento [Contingência]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "copia", "Cópia Ativa", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "copia", "Cópia Ativa", FormatType.None,
                           False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_copia", "Comunicação [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "comunicacao_copia", "Comunicação [Cópia]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_copia", "Modelo [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "modelo_copia", "Modelo [Cópia]", FormatType.None,
                           False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_copia", "Vias [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "vias_copia", "Vias [Cópia]", FormatType.None,
                           False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_copia", "Endereço IP / Impressora [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "ip_copia", "Endereço IP / Impressora [Cópia]", FormatType.None,
                          False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_copia", "Bip [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "bip_copia", "Bip [Cópia]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_copia", "Espaçamento [Cópia]", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "espaco_copia", "Espaçamento [Cópia]", FormatType.None,
            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
             ' Datahora is the only column created with FormatType.Custom; all the others use
             ' FormatType.None.
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "datahora", "Data Alteração", FormatType.Custom,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "datahora", "Data Alteração", FormatType.Custom,
                            False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
-            UtilitariosGlobal.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "nome_operador", "Operador", FormatType.None,
+            UtilitariosDll.CriaColunaGridGeral(grdViewTerminal, grdControlTerminal, False, "nome_operador", "Operador", FormatType.None,
                   False, True, "", False, True, True, False, "", True, 0.0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, GroupFooterShowMode.VisibleIfExpanded, SummaryItemType.Sum, False, True, 0)
 
             ' Looks the column up by the field name given in CriaGrid. If that name changes in

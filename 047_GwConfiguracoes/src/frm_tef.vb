@@ -329,7 +329,7 @@ Public Class frm_tef
             ' reached from the form.
             Select Case cmbFintech.Text
                 Case "PICPAY"
-                    configuracao.Fintech.Fintech = FintechsEnum.PICPAY
+                    configuracao.Fintech.Fintech = MireVel.FintechsEnum.PICPAY
                 Case Else
 
             End Select

@@ -10,4 +10,6 @@ Public Enum FiltroFiscalEnum
     idRegistro
     dataFiscalTipo
     arquivosFiscais
+    ' Members that 019 (GwVendas) names, appended at the end
+    Data
 End Enum

@@ -9,4 +9,21 @@ Public Enum ModuloVenda
     BILHETERIA
     ORCAMENTO
     NFS
+    ACOMPANHAMENTO
+    ' Members that 019 (GwVendas) names, appended at the end
+    Bar
+    Belnonex
+    Caixa
+    GwCadastroDeNfce
+    GwMesaRestaurante
+    GwPedidoDelivery
+    GwPedidoRestaurante
+    GwPenduraRestaurante
+    GwRecebimentoMesa
+    Padrao
+    Restaurante
+    Salao
+    Tele
+    VENDAS_DELIVERY
+    VENDAS_RESTAURANTE
 End Enum

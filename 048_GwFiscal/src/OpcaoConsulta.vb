@@ -5,4 +5,7 @@ Public Enum OpcaoConsulta
     IGUAL
     MAIOR_OU_IGUAL
     MENOR_OU_IGUAL
+    ' Members that 047 (GwConfiguracoes) names, appended at the end
+    consultaCanceladaNumeroMaquinaERPModeloDocumento
+    consultaAutorizadaNumeroMaquinaERPModeloDocumento
 End Enum

@@ -4,4 +4,6 @@
 Public Enum OpcaoOperadorCalculo
     PORCENTAGEM
     REAL
+    ' Members that 019 (GwVendas) names, appended at the end
+    PorValor
 End Enum

@@ -15,4 +15,19 @@ Public Enum OpcaoSolicitacaoGerenciadorFiscalEnum
     NFE_INUTILIZACAO
     SAT_EMISSAO_CUPOM_ANTIGA
     RETORNO
+    APROVACAO_PEDIDO
+    ' Members that 019 (GwVendas) names, appended at the end
+    CancelaCupomFiscal
+    CancelarNFCE
+    CancelarSAT
+    EnviarCupomFiscal
+    FC
+    GerServiceOperational
+    GerenciadorVersao
+    STATUS_CONEXAO_MODEM_SAT
+    STATUS_SERVICO_NFCE
+    SatIsActive
+    SefazStatus
+    VERIFICAR_GERENCIADOR
+    WrapperInutiliza
 End Enum

@@ -8,4 +8,8 @@ Public Enum StatusOperacao
     ERRO
     OFF_LINE
 
+    ' Members that 019 (GwVendas) names, appended at the end
+    Autorizada
+    Normal
+    Pedido_Cancelado
 End Enum

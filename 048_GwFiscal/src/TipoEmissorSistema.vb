@@ -1,5 +1,5 @@
 ''' <summary>
-''' Implicit values run 0 to 9 in this order; reordering renumbers them.
+''' Implicit values run 0 to 11 in this order; reordering renumbers them.
 ''' </summary>
 Public Enum TipoEmissorSistema
     ECF
@@ -12,4 +12,10 @@ Public Enum TipoEmissorSistema
     SAT_EXTERNO
     CFE_BRAZTECH
     BEMATECH
+    ' Members that 019 (GwVendas) names, appended at the end
+    EcfComum
+    SatEcf
+    ' Members that 047 (GwConfiguracoes) names, appended at the end
+    gwVenda
+    gwNFSe
 End Enum

@@ -36,6 +36,8 @@ Public Enum BitParadaImpressora
     One
     OneAndHalf
     Two
+    ' Members that 019 (GwVendas) names, appended at the end
+    Bit1
 End Enum
 
 Public Enum ControleFluxoImpressora

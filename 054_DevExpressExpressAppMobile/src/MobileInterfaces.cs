@@ -50,6 +50,7 @@ namespace DevExpress.ExpressApp.Mobile {
 
     public enum TabletLayoutType {
         SlideOut,
-        Split
+        Split,
+        SplitterAsSlideout
     }
 }

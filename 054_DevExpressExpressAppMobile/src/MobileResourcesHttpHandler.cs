@@ -122,6 +122,36 @@ namespace DevExpress.ExpressApp.Mobile {
 		#region IHttpHandler Members
 
 		/// <summary>
+		/// Redirects to the versioned player path when needed; otherwise asks each resources reader in
+		/// turn for the resource, lets the application modify it, and writes it out. A resource that no
+		/// reader has ends the request with 404.
+		/// </summary>
+		public void ProcessRequest(HttpContext context) {
+			string redirectPath;
+			if(NeedRedirect(context.Request.Path, out redirectPath)) {
+				context.Response.Redirect(redirectPath, false);
+				return;
+			}
+			string resourcePath = ProcessPath(context.Request.Path);
+			List<IMobileResourcesReader> readers = new List<IMobileResourcesReader>();
+			CreateMobileResourcesReaders(readers);
+			foreach(IMobileResourcesReader reader in readers) {
+				reader.Setup(this);
+				byte[] contents;
+				if(reader.TryReadResource(resourcePath, out contents)) {
+					if(NeedToModifyMobileResource(reader, resourcePath, contents)) {
+						contents = GetModifiedMobileResource(reader, resourcePath, contents);
+					}
+					context.Response.ContentType = MimeMapping.GetMimeMapping(resourcePath);
+					context.Response.OutputStream.Write(contents, 0, contents.Length);
+					return;
+				}
+			}
+			context.Response.StatusCode = 404;
+			CompleteRequestInCaseOf404(context);
+		}
+
+		/// <summary>
 		/// A new handler is needed per request, since each caches its own application and version.
 		/// </summary>
 		public bool IsReusable {

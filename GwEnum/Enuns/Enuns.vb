@@ -163,21 +163,22 @@ Namespace Enuns
         Desktop
         DLL
         EstoquePerdas
-        FULL
         MODO_1_3_1
         NOVO
         Restaurante
         Restaurante_VersaoAntiga
         Restaurante_VersaoAntiga_Movimento
-        STANDARD
         VELHA
         VENDAS
-        Versao_Antiga
         VersaoSelecioneNovoAntigo
         web
         Acai
         Perdas = EstoquePerdas
         Acumulado = NOVA
+        ' The panels' and the sales engine's names for the two versions that VerificaVersaoNovaAntiga tells apart.
+        FULL = ANTIGA
+        STANDARD = NOVA
+        Versao_Antiga = ANTIGA
     End Enum
 
     Public Enum AplicativosGw

@@ -17,6 +17,7 @@ Namespace Models
         Public Property nome_operador As String
         Public Property perfil_master As Integer
         Public Property perfil_enum As String
+        Public Property pendente_exportacao As Integer
     End Class
 
 End Namespace

@@ -35,6 +35,7 @@ Namespace Models
         Public Property numero_abertura_caixa As String
         Public Property mesa As String
         Public Property modulo As String
+        Public Property pedido_finalizado As Integer
     End Class
 
 End Namespace

@@ -82,6 +82,7 @@ Namespace Model
         Public Property mod_tablet As String
         Public Property mod_terminal As String
         Public Property mod_web As String
+        Public Property chave_sat As String
     End Class
 
 End Namespace

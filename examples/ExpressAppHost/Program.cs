@@ -219,6 +219,8 @@ namespace ExpressAppHost {
             }
             service.Dispose();
             application.Dispose();
+
+            WebValidationExample.Run();
             return 0;
         }
         static string ReadInAspect(ModelApplicationBase root, string aspect, Func<string> read) {

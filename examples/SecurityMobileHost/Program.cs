@@ -123,7 +123,21 @@ namespace SecurityMobileHost {
                 Console.WriteLine(DiagnosticTool.GetDiagnosticInfo(objectSpace, typeof(Order), SecurityOperations.Delete, null, objectSpace.GetObjects<Order>().First()));
             }
             MobileClientModel();
+            MobileApplicationModel();
             return 0;
+        }
+        /// <summary>The mobile application itself: 054's MobileApplication is set up with the mobile system module and builds its client application model.</summary>
+        static void MobileApplicationModel() {
+            Title("Mobile application (054's MobileApplication and its model builder)");
+            var application = new HostMobileApplication();
+            application.Setup();
+            Console.WriteLine("  modules: " + string.Join(", ", application.Modules.Select(m => m.GetType().Name)));
+            var config = application.GetClientApplicationModel("http://127.0.0.1/odata");
+            Console.WriteLine(DevExpress.ExpressApp.Mobile.Services.JsonSerializationHelper.Serialize(config));
+        }
+        class HostMobileApplication : DevExpress.ExpressApp.Mobile.MobileApplication {
+            public HostMobileApplication() { ApplicationName = "OrdersMobile"; }
+            protected override void AddModules(ModuleList modules) { modules.Add(new DevExpress.ExpressApp.Mobile.SystemModule.SystemMobileModule()); }
         }
         /// <summary>The mobile half so far: 054's view model manager declares a view's properties and data source and serializes its components.</summary>
         static void MobileClientModel() {

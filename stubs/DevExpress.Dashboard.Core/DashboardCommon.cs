@@ -4,7 +4,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon {
-    public class DimensionFilterValues { }
     public class CustomParametersEventArgs : EventArgs { }
     public class DashboardConfigureDataConnectionEventArgs : EventArgs { }
     public class DashboardCustomAssemblyLoadingEventArgs : EventArgs { }
@@ -29,7 +28,6 @@ namespace DevExpress.DashboardCommon {
     public class CollapsedStateLevelList { }
     public class ConditionModel { }
     public class ConditionalFormattingModel { }
-    public enum ContentArrangementMode {  }
     public class CustomExportEventArgs : EventArgs { }
     public delegate void CustomExportEventHandler(object sender, CustomExportEventArgs e);
     public class CustomFilterExpressionEventArgs : EventArgs { }
@@ -48,18 +46,14 @@ namespace DevExpress.DashboardCommon {
     public delegate void DashboardCustomAssemblyLoadingEventHandler(object sender, DashboardCustomAssemblyLoadingEventArgs e);
     public delegate void DashboardCustomFilterExpressionEventHandler(object sender, DashboardCustomFilterExpressionEventArgs e);
     public class DashboardDataRow { }
-    public class DashboardDataSet { }
     public class DashboardDateTimePeriod { }
     public enum DashboardExportFormat { Excel, Image, PDF, Pdf, Xls }
     public enum DashboardExportImageFormat {  }
     public enum DashboardExportMode { EntireDashboard, SingleItem }
-    public class DashboardItem { }
     public enum DashboardItemMasterFilterMode { Multiple, None, Off, Single }
-    public class DashboardItemState { }
     public enum DashboardLayoutGroupOrientation { Horizontal, Vertical }
     public class DashboardMapBubble { }
     public class DashboardMapPieSegment { }
-    public class DashboardPane { }
     public class DashboardParameter { }
     public class DashboardTreemapNode { }
     public abstract class DashboardTreemapNodeGenerator {
@@ -69,7 +63,7 @@ namespace DevExpress.DashboardCommon {
     public class DashboardUnderlyingDataSet { }
     public class DashboardsLayerViewModelXpf { }
     public class DataBarFormat { }
-    public class DataDashboardItem { }
+    public class DataDashboardItem : DashboardItem { }
     public enum DataFieldArea { ColumnArea, RowArea }
     public class DataFilter { }
     public class DataLoadingErrorEventArgs : EventArgs { }
@@ -79,7 +73,6 @@ namespace DevExpress.DashboardCommon {
     public enum DeltaValueType { AbsoluteVariation, ActualValue, PercentOfTarget, PercentVariation }
     public class Dimension { }
     public enum DocumentLoadingBehavior { Prompt }
-    public class DrillActionEventArgs : EventArgs { }
     public delegate void DrillActionEventHandler(object sender, DrillActionEventArgs e);
     public class DynamicListLookUpSettings { }
     public enum ExcelFormat { Csv, Xls, Xlsx }
@@ -87,7 +80,7 @@ namespace DevExpress.DashboardCommon {
     public enum FieldColumnTotalsLocation { Far, Near }
     public enum FieldRowTotalsLocation { Far, Near, Tree }
     public enum FieldValueType { GrandTotal, Total }
-    public class FilterElementDashboardItem { }
+    public class FilterElementDashboardItem : DataDashboardItem { }
     public enum GaugeViewType { Circular, FullCircular, HorizontalBullet, SemiCircular, Semicircle45deg, ThreeFourthsCircular, VerticalBullet }
     public class GeoPointLayerViewModelXpf { }
     public class GridMultiDimensionalDataSource { }
@@ -106,7 +99,6 @@ namespace DevExpress.DashboardCommon {
         void CustomizeFieldList(CustomizeFieldListEventArgs fieldListEventArgs);
         void CustomizeDashboardItemOnDataRequest(CustomizeDashboardItemEventArgs args);
     }
-    public interface IDashboardExportOptions { }
     public interface IDataEventsProvider {
         IDataSourceLifeCycleConfigurator LifeCycleConfigurator { get; }
     }
@@ -154,7 +146,6 @@ namespace DevExpress.DashboardCommon {
     public enum ImageVerticalAlignment { Bottom, Center, Top }
     public enum IndicatorType { DownArrow, None, UpArrow, Warning }
     public enum LegendAlignment { BottomCenter, BottomLeft, BottomRight, TopCenter, TopLeft, TopRight }
-    public class ListBoxDashboardItemViewModel { }
     public class MapClusterizationRequestInfo { }
     public class MapLayerViewModelXpf { }
     public enum MapLegendPosition { BottomCenter, BottomLeft, BottomRight, TopCenter, TopRight }
@@ -164,9 +155,7 @@ namespace DevExpress.DashboardCommon {
     [AttributeUsage(AttributeTargets.All, AllowMultiple = true)]
     public class MapShapeItemAttribute : Attribute { }
     public class MapShapePath { }
-    public class MasterFilterClearedEventArgs : EventArgs { }
     public delegate void MasterFilterClearedEventHandler(object sender, MasterFilterClearedEventArgs e);
-    public class MasterFilterSetEventArgs : EventArgs { }
     public delegate void MasterFilterSetEventHandler(object sender, MasterFilterSetEventArgs e);
     public class NumericAxisPercentFormatter { }
     public class ParameterLookUpSettings { }
@@ -189,9 +178,7 @@ namespace DevExpress.DashboardCommon {
     public class PivotTableData { }
     public enum PointLabelOrientation { RotateLeft, RotateRight }
     public enum PointLabelOverlappingMode { Hide, None }
-    public class RangeFilterDashboardItem { }
-    public class RangeFilterSelection { }
-    public class RangeFilterState { }
+    public class RangeFilterDashboardItem : DataDashboardItem { }
     public class RangeFilterViewerDataController { }
     public class ReadOnlyTypedList { }
     public class RequestDrillDownControllerEventArgs : EventArgs { }
@@ -232,9 +219,7 @@ namespace DevExpress.DashboardCommon.Data {
 }
 
 namespace DevExpress.DashboardCommon.ViewModel {
-    public class CardDashboardItemViewModel { }
-    public class ComboBoxDashboardItemViewModel { }
-    public class FilterElementDashboardItemViewModel { }
+    public class CardDashboardItemViewModel : DashboardItemViewModel { }
 }
 namespace DevExpress.DataAccess.Excel {
     public enum ExcelDocumentFormat { Xlsx, Xls, Xlsm, Csv }

@@ -23,3 +23,4 @@ namespace DevExpress.Native { internal static class NamespaceDoc { } }
 namespace DevExpress.DataProcessing.InMemoryDataProcessor {
     public enum QuerySortMode { None, Value, DisplayText }
 }
+namespace DevExpress.XtraEditors { internal static class NamespaceDoc { } }

@@ -4,6 +4,5 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.Native {
-    public class FormatterBase { }
     public interface IDashboardLayoutNode { }
 }

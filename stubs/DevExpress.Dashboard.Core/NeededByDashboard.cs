@@ -19,7 +19,6 @@ namespace DevExpress.DataAccess.Excel {
 }
 
 namespace DevExpress.DataAccess.Sql {
-    public class ConnectionErrorEventArgs : EventArgs { }
 }
 
 namespace DevExpress.Utils {

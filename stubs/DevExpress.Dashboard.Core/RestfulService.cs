@@ -5,9 +5,5 @@ using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
     public class ClusterDto { }
-    public class DashboardItemDataInfo { }
-    public interface IXPFService { }
     public enum XpfItemDataUpdateType { All, CenterOnly, Partial }
-    public class XpfItemModel { }
-    public class XpfItemState { }
 }

@@ -4,53 +4,51 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.ViewModel {
-    public class BoundImageDashboardItemViewModel { }
-    public class BubbleMapDashboardItemViewModel { }
+    public class BoundImageDashboardItemViewModel : DashboardItemViewModel { }
+    public class BubbleMapDashboardItemViewModel : DashboardItemViewModel { }
     public class CardLayoutViewModel { }
     public class CardRowViewModel { }
     public class ChartAxisViewModel { }
-    public class ChartDashboardItemViewModel { }
+    public class ChartDashboardItemViewModel : DashboardItemViewModel { }
     public class ChartLegendViewModel { }
     public enum ChartSelectionModeViewModel { Arguments, ArgumentsAndSeries, Item, Series }
     public class ChartSeriesConfiguratorCache { }
     public class ChartSeriesTemplateViewModel { }
     public enum ChartSeriesViewModelType { Bar, Bubble, FullStackedArea, FullStackedBar, FullStackedGanttBar, GanttBar, Line, Pie, Point, Radar, SplineLine, StackedGanttBar, StepLine, Stock }
     public class ChartViewerDataControllerBase { }
-    public class ChoroplethMapDashboardItemViewModel { }
-    public class DashboardItemViewModel { }
+    public class ChoroplethMapDashboardItemViewModel : DashboardItemViewModel { }
     public class DashboardParameterViewModel { }
     public class DashboardTitleViewModel { }
     public class DataFilterCollection { }
-    public class GaugeDashboardItemViewModel { }
+    public class GaugeDashboardItemViewModel : DashboardItemViewModel { }
     public class GaugeData { }
     public class GaugeViewModel { }
-    public class GeoPointMapDashboardItemViewModel { }
+    public class GeoPointMapDashboardItemViewModel : DashboardItemViewModel { }
     public class GridColumnTotalViewModel { }
     public class GridColumnViewModel { }
-    public class GridDashboardItemViewModel { }
+    public class GridDashboardItemViewModel : DashboardItemViewModel { }
     public class GridFormatRuleModel { }
-    public class ImageDashboardItemViewModel { }
+    public class ImageDashboardItemViewModel : DashboardItemViewModel { }
     public enum KpiElementDataItemType { Delta }
     public class KpiViewerElementData { }
     public class MapColorizerViewModel { }
-    public class MapDashboardItemViewModel { }
+    public class MapDashboardItemViewModel : DashboardItemViewModel { }
     public class MapDeltaColorizerViewModel { }
     public class MapValueColorizerViewModel { }
     public class NumericFormatViewModel { }
     public class ParameterValueViewModel { }
-    public class PieDashboardItemViewModel { }
-    public class PieMapDashboardItemViewModel { }
+    public class PieDashboardItemViewModel : DashboardItemViewModel { }
+    public class PieMapDashboardItemViewModel : DashboardItemViewModel { }
     public class PivotColumnViewModel { }
-    public class PivotDashboardItemViewModel { }
+    public class PivotDashboardItemViewModel : DashboardItemViewModel { }
     public class RangeFilterArgumentViewModel { }
-    public class RangeFilterDashboardItemViewModel { }
+    public class RangeFilterDashboardItemViewModel : DashboardItemViewModel { }
     public class RowElementViewModel { }
-    public class ScatterChartDashboardItemViewModel { }
+    public class ScatterChartDashboardItemViewModel : DashboardItemViewModel { }
     public class SparklineOptionsViewModel { }
     public class StyleSettingsModel { }
-    public class TextBoxDashboardItemViewModel { }
+    public class TextBoxDashboardItemViewModel : DashboardItemViewModel { }
     public class TooltipDataItemViewModel { }
-    public class TreeViewDashboardItemViewModel { }
-    public class TreemapDashboardItemViewModel { }
+    public class TreemapDashboardItemViewModel : DashboardItemViewModel { }
     public class ValueFormatViewModel { }
 }

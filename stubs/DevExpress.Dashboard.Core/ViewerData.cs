@@ -4,11 +4,4 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.ViewerData {
-    public class AxisPoint { }
-    public class AxisPointTuple { }
-    public class DeltaDescriptor { }
-    public class DeltaValue { }
-    public class MeasureDescriptor { }
-    public class MeasureValue { }
-    public class MultiDimensionalData { }
 }

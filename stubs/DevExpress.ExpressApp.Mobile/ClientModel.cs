@@ -51,6 +51,24 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
         public List<string> Expand { get; set; }
         [JsonProperty(PropertyName = "filter", NullValueHandling = NullValueHandling.Ignore)]
         public object Filter { get; set; }
+        [JsonProperty(PropertyName = "calculatedFields", NullValueHandling = NullValueHandling.Ignore)]
+        public List<CalculatedField> CalculatedFields { get; } = new List<CalculatedField>();
+        [JsonProperty(PropertyName = "group", NullValueHandling = NullValueHandling.Ignore)]
+        public string Group { get; set; }
+        [JsonProperty(PropertyName = "sort", NullValueHandling = NullValueHandling.Ignore)]
+        public List<DataSourceSorting> Sort { get; set; }
+        /// <summary>Asks the store to load that navigation property with the objects (once).</summary>
+        public void AddExpand(string expand) {
+            if(Expand == null) Expand = new List<string>();
+            if(!Expand.Contains(expand)) Expand.Add(expand);
+        }
+    }
+    /// <summary>One sort criterion of a client data source.</summary>
+    public class DataSourceSorting {
+        [JsonProperty(PropertyName = "getter")]
+        public string Getter { get; set; }
+        [JsonProperty(PropertyName = "desc")]
+        public bool Desc { get; set; }
     }
     /// <summary>An item of a single-choice action as the client sees it.</summary>
     public class SingleChoiceActionParameter {
@@ -76,6 +94,11 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
         public object OnExecute { get { return TryGetValue<object>("onExecute"); } set { this["onExecute"] = value; } }
         [JsonProperty(PropertyName = "locateInMenu")]
         public string LocateInMenu { get { return TryGetValue<string>("locateInMenu"); } set { this["locateInMenu"] = value; } }
+        /// <summary>Where the command goes on each device kind (desktop, phone, tablet).</summary>
+        [JsonProperty(PropertyName = "container")]
+        public Dictionary<string, string> Container { get { return TryGetValue<Dictionary<string, string>>("container"); } set { this["container"] = value; } }
+        [JsonProperty(PropertyName = "location")]
+        public string location { get { return TryGetValue<string>("location"); } set { this["location"] = value; } }
         [JsonProperty(PropertyName = "showText")]
         public object ShowText { get { return TryGetValue<object>("showText"); } set { this["showText"] = value; } }
         [JsonProperty(PropertyName = "disabled")]
@@ -121,8 +144,8 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
         public LinkComponent() { Type = "link"; }
         [JsonProperty(PropertyName = "text")]
         public string Text { get { return TryGetValue<string>("text"); } set { this["text"] = value; } }
-        [JsonProperty(PropertyName = "href")]
-        public string Href { get { return TryGetValue<string>("href"); } set { this["href"] = value; } }
+        [JsonProperty(PropertyName = "link")]
+        public string Link { get { return TryGetValue<string>("link"); } set { this["link"] = value; } }
         [JsonProperty(PropertyName = "onClick")]
         public object OnClick { get { return TryGetValue<object>("onClick"); } set { this["onClick"] = value; } }
     }
@@ -132,6 +155,10 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
         public string Mode { get { return TryGetValue<string>("mode"); } set { this["mode"] = value; } }
         [JsonProperty(PropertyName = "showClearButton")]
         public bool ShowClearButton { get { return TryGetValue<bool>("showClearButton"); } set { this["showClearButton"] = value; } }
+        [JsonProperty(PropertyName = "mask")]
+        public string Mask { get { return TryGetValue<string>("mask"); } set { this["mask"] = value; } }
+        [JsonProperty(PropertyName = "useMaskedValue")]
+        public bool UseMaskedValue { get { return TryGetValue<bool>("useMaskedValue"); } set { this["useMaskedValue"] = value; } }
     }
     public class Passbox : Input {
         public Passbox() { Type = "passbox"; }
@@ -152,6 +179,8 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
         public object Min { get { return TryGetValue<object>("min"); } set { this["min"] = value; } }
         [JsonProperty(PropertyName = "max")]
         public object Max { get { return TryGetValue<object>("max"); } set { this["max"] = value; } }
+        [JsonProperty(PropertyName = "format")]
+        public string Format { get { return TryGetValue<string>("format"); } set { this["format"] = value; } }
     }
     public class Fieldset : TitledComponent, IComponentsHolder {
         public Fieldset() { Type = "fieldset"; Components = new List<Component>(); }

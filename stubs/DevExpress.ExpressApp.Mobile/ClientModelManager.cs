@@ -29,6 +29,11 @@ namespace DevExpress.ExpressApp.Mobile {
             }
             return property;
         }
+        /// <summary>Declares a property made by the caller (replacing one of the same name).</summary>
+        public ModelProperty RegisterProperty(ModelProperty property) {
+            Properties[property.Name] = property;
+            return property;
+        }
         public string BindToModel(string path) {
             return RootName + "." + path;
         }
@@ -105,6 +110,15 @@ namespace DevExpress.ExpressApp.Mobile.MobileModel {
             Model = new List<ModelProperty>();
             Functions = new List<object>();
         }
+        [JsonProperty(PropertyName = "isRoot", NullValueHandling = NullValueHandling.Ignore)]
+        public bool? ClientSideIsRoot { get; set; }
+        [JsonProperty(PropertyName = "target", NullValueHandling = NullValueHandling.Ignore)]
+        public string ClientSideTarget { get; set; }
+        [JsonProperty(PropertyName = "refreshWhenShown")]
+        public bool RefreshWhenShown { get; set; }
+        /// <summary>The pane of a split layout the view goes to ("master" or "detail").</summary>
+        [JsonProperty(PropertyName = "pane", NullValueHandling = NullValueHandling.Ignore)]
+        public string Pane { get; set; }
         [JsonProperty(PropertyName = "id")]
         public string Id { get; set; }
         [JsonProperty(PropertyName = "title")]

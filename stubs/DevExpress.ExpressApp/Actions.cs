@@ -114,7 +114,7 @@ namespace DevExpress.ExpressApp.Actions {
         public ChoiceActionItem FindItemByID(string id) { return this.FirstOrDefault(i => i.Id == id); }
     }
     /// <summary>An action with items; executing it with an item raises Execute with that item.</summary>
-    public class SingleChoiceAction : ActionBase {
+    public partial class SingleChoiceAction : ActionBase {
         public SingleChoiceAction(Controller owner, string id, string category) : base(owner, id, category) {
             Items = new ChoiceActionItemCollection(null);
         }

@@ -48,7 +48,7 @@ namespace DevExpress.ExpressApp {
     /// <summary>The host: it sets the modules up (required ones first), builds the types info and the model, logs on and makes frames with the modules' controllers.</summary>
     public partial class XafApplication : Component {
         readonly ModuleList modules = new ModuleList();
-        readonly List<IObjectSpaceProvider> objectSpaceProviders = new List<IObjectSpaceProvider>();
+        protected readonly List<IObjectSpaceProvider> objectSpaceProviders = new List<IObjectSpaceProvider>();
         IModelApplication model;
         bool isSetUp;
         public XafApplication() { ApplicationName = GetType().Name; EditorDescriptors = new EditorDescriptorsFactory(); }
@@ -95,6 +95,7 @@ namespace DevExpress.ExpressApp {
             model = (IModelApplication)ModelApplicationCreator.CreateModel(typeof(IModelApplication), extenders, updaters);
             model.Title = ApplicationName;
             isSetUp = true;
+            OnSetupComplete();
         }
         void AddWithRequired(ModuleBase module, ModuleList ordered) {
             if(ordered.Contains(module)) return;
@@ -106,6 +107,11 @@ namespace DevExpress.ExpressApp {
         }
         /// <summary>Every module must be set up and have a model.</summary>
         public void CheckCompatibility() {
+            if(IsCompatibilityChecked) return;
+            CheckCompatibilityCore();
+            IsCompatibilityChecked = true;
+        }
+        protected virtual void CheckCompatibilityCore() {
             if(!isSetUp || model == null) throw new InvalidOperationException("The application is not set up: call Setup first.");
         }
         public IObjectSpace CreateObjectSpace() {
@@ -150,23 +156,39 @@ namespace DevExpress.ExpressApp {
             return view;
         }
         /// <summary>Checks the logon parameters through the security system, if there is one, then raises LoggedOn.</summary>
+        /// <summary>Checks the logon parameters through the security system, if there is one, then raises LoggedOn; a refused logon goes to OnLogonFailed.</summary>
         public void Logon() {
             CheckCompatibility();
             object logonParameters = Security != null ? Security.LogonParameters : null;
             if(Security != null) {
-                using(IObjectSpace objectSpace = CreateObjectSpace()) Security.Logon(objectSpace);
+                try {
+                    using(IObjectSpace objectSpace = CreateObjectSpace()) Security.Logon(objectSpace);
+                }
+                catch(Exception e) {
+                    if(!OnLogonFailed(logonParameters, e)) throw;
+                    return;
+                }
             }
+            IsLoggedOn = true;
             if(LoggedOn != null) LoggedOn(this, new LogonEventArgs(logonParameters));
         }
-        public void LogOff() {
+        public bool IsLoggedOn { get; private set; }
+        public virtual void LogOff() {
+            if(!IsLoggedOn) return;
+            OnLoggingOff(new LoggingOffEventArgs(Security != null ? Security.LogonParameters : null, true));
             if(Security != null) Security.Logoff();
+            OnLoggedOff();
+        }
+        protected virtual void OnLoggedOff() {
+            IsLoggedOn = false;
             if(LoggedOff != null) LoggedOff(this, EventArgs.Empty);
         }
         protected override void Dispose(bool disposing) {
-            if(disposing) {
-                foreach(ModuleBase module in modules) module.Dispose();
-            }
+            if(disposing) DisposeCore();
             base.Dispose(disposing);
+        }
+        protected virtual void DisposeCore() {
+            foreach(ModuleBase module in modules) module.Dispose();
         }
     }
     public class CreateCustomObjectSpaceProviderEventArgs : EventArgs {

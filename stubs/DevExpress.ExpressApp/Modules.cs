@@ -150,10 +150,10 @@ namespace DevExpress.ExpressApp.Dashboards {
         public HideDetailViewActionsController() { TargetObjectType = typeof(IDashboardData); }
         protected override void OnActivated() {
             base.OnActivated();
-            foreach(ActionBase action in Frame.Controllers.Where(c => c != this).SelectMany(c => c.Actions)) action.Active[Key] = false;
+            foreach(ActionBase action in Frame.Controllers.Values.Where(c => c != this).SelectMany(c => c.Actions)) action.Active[Key] = false;
         }
         protected override void OnDeactivated() {
-            foreach(ActionBase action in Frame.Controllers.Where(c => c != this).SelectMany(c => c.Actions)) action.Active.RemoveItem(Key);
+            foreach(ActionBase action in Frame.Controllers.Values.Where(c => c != this).SelectMany(c => c.Actions)) action.Active.RemoveItem(Key);
             base.OnDeactivated();
         }
     }

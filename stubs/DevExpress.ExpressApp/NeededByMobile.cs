@@ -15,6 +15,8 @@ namespace DevExpress.Persistent.Base {
             if(type != null) return type;
             return AppDomain.CurrentDomain.GetAssemblies().Select(a => a.GetType(typeName, false)).FirstOrDefault(t => t != null);
         }
+        /// <summary>A new object of the type made by its constructor that fits the arguments.</summary>
+        public static object CreateObject(Type type, params object[] args) { return Activator.CreateInstance(type, args); }
     }
 }
 
@@ -45,12 +47,13 @@ namespace DevExpress.ExpressApp.Actions {
         public TemplateContext Context { get; set; }
         public SystemModule.DialogController DialogController { get; set; }
     }
+    public delegate void CustomizePopupWindowParamsEventHandler(object sender, CustomizePopupWindowParamsEventArgs e);
     /// <summary>An action that shows a view in a popup window; the view comes from the CustomizePopupWindowParams handlers.</summary>
     public class PopupWindowShowAction : ActionBase {
         public PopupWindowShowAction(Controller owner, string id, string category) : base(owner, id, category) {
             Data = new Dictionary<string, object>();
         }
-        public event EventHandler<CustomizePopupWindowParamsEventArgs> CustomizePopupWindowParams;
+        public event CustomizePopupWindowParamsEventHandler CustomizePopupWindowParams;
         public CustomizePopupWindowParamsEventArgs GetPopupWindowParams() {
             var args = new CustomizePopupWindowParamsEventArgs(Controller != null ? Controller.Application : null, this);
             if(CustomizePopupWindowParams != null) CustomizePopupWindowParams(this, args);

@@ -21,7 +21,25 @@ namespace DevExpress.ExpressApp {
     public enum WindowType { Any, Main, Child }
     public enum InformationType { Success, Info, Warning, Error }
     public enum InformationPosition { Top, Bottom, Left, Right }
-    public enum TemplateContext { Undefined, View, PopupWindow, LookupWindow, ApplicationWindow }
+    /// <summary>Where a frame's template is shown, by name; a null context is the undefined one.</summary>
+    public sealed class TemplateContext {
+        public static readonly TemplateContext Undefined = new TemplateContext("");
+        public static readonly TemplateContext View = new TemplateContext("View");
+        public static readonly TemplateContext PopupWindow = new TemplateContext("PopupWindow");
+        public static readonly TemplateContext LookupWindow = new TemplateContext("LookupWindow");
+        public static readonly TemplateContext ApplicationWindow = new TemplateContext("ApplicationWindow");
+        public static readonly TemplateContext NestedFrame = new TemplateContext("NestedFrame");
+        public static readonly TemplateContext LookupControl = new TemplateContext("LookupControl");
+        public TemplateContext(string name) { Name = name ?? ""; }
+        public string Name { get; private set; }
+        static string NameOf(TemplateContext context) { return ReferenceEquals(context, null) ? "" : context.Name; }
+        public static bool operator ==(TemplateContext left, TemplateContext right) { return NameOf(left) == NameOf(right); }
+        public static bool operator !=(TemplateContext left, TemplateContext right) { return !(left == right); }
+        public static implicit operator TemplateContext(string name) { return new TemplateContext(name); }
+        public override bool Equals(object obj) { return obj is TemplateContext && this == (TemplateContext)obj; }
+        public override int GetHashCode() { return Name.GetHashCode(); }
+        public override string ToString() { return Name; }
+    }
     public interface IObjectSpaceLink {
         IObjectSpace ObjectSpace { get; set; }
     }
@@ -60,12 +78,10 @@ namespace DevExpress.ExpressApp {
     public partial class WindowController {
         public WindowType TargetWindowType { get; set; }
     }
-    public class DetailViewCreatingEventArgs : EventArgs {
-        public DetailViewCreatingEventArgs(string viewId, IObjectSpace objectSpace, object obj) { ViewID = viewId; ObjectSpace = objectSpace; Obj = obj; }
-        public string ViewID { get; private set; }
-        public IObjectSpace ObjectSpace { get; private set; }
+    public class DetailViewCreatingEventArgs : ViewCreatingEventArgs {
+        public DetailViewCreatingEventArgs(string viewId, IObjectSpace objectSpace, object obj) : base(viewId, objectSpace) { Obj = obj; }
         public object Obj { get; private set; }
-        public DetailView View { get; set; }
+        public new DetailView View { get { return (DetailView)base.View; } set { base.View = value; } }
     }
     public class ShowViewSource {
         public ShowViewSource(Frame sourceFrame, ActionBase sourceAction) { SourceFrame = sourceFrame; SourceAction = sourceAction; }
@@ -73,7 +89,7 @@ namespace DevExpress.ExpressApp {
         public ActionBase SourceAction { get; private set; }
     }
     /// <summary>Shows views and messages; a console host keeps what it was asked to show.</summary>
-    public class ShowViewStrategyBase {
+    public partial class ShowViewStrategyBase : IDisposable {
         readonly List<string> messages = new List<string>();
         readonly List<View> shownViews = new List<View>();
         public ShowViewStrategyBase(XafApplication application) { Application = application; }
@@ -81,23 +97,74 @@ namespace DevExpress.ExpressApp {
         public IList<string> Messages { get { return messages; } }
         public IList<View> ShownViews { get { return shownViews; } }
         public virtual void ShowMessage(string message, InformationType type, int displayInterval, InformationPosition position) {
-            messages.Add(type + ": " + message);
+            ShowMessageCore(new MessageOptions { Message = message, Type = type, Duration = displayInterval, Position = position });
         }
-        /// <summary>Makes a frame for the view with the given controllers and keeps it as shown.</summary>
+        public void ShowMessage(MessageOptions options) { ShowMessageCore(options); }
+        protected virtual void ShowMessageCore(MessageOptions options) {
+            messages.Add(options.Type + ": " + options.Message);
+        }
+        /// <summary>Shows the view where its parameters and source say (new window, modal, current, from a nested or lookup view).</summary>
         public virtual void ShowView(ShowViewParameters parameters, ShowViewSource showViewSource) {
-            View view = parameters.CreatedView;
-            if(view == null) return;
-            var frame = new Frame(Application);
-            foreach(Controller controller in parameters.Controllers) frame.RegisterController(controller);
-            frame.AssignControllers();
-            frame.SetView(view);
-            shownViews.Add(view);
+            if(parameters.CreatedView == null) return;
+            ShowViewCore(parameters, showViewSource);
+            shownViews.Add(parameters.CreatedView);
         }
+        protected virtual void ShowViewCore(ShowViewParameters parameters, ShowViewSource showViewSource) {
+            switch(parameters.TargetWindow) {
+                case TargetWindow.NewModalWindow: ShowViewInModalWindow(parameters, showViewSource); break;
+                case TargetWindow.Current: ShowViewInCurrentWindow(parameters, showViewSource); break;
+                case TargetWindow.NewWindow: ShowViewInNewWindow(parameters, showViewSource); break;
+                default:
+                    Frame source = showViewSource != null ? showViewSource.SourceFrame : null;
+                    if(source != null && source.View != null && !source.View.IsRoot) ShowViewFromNestedView(parameters, showViewSource);
+                    else if(source != null && source.Context == TemplateContext.LookupWindow) ShowViewFromLookupView(parameters, showViewSource);
+                    else if(source != null) ShowViewFromCommonView(parameters, showViewSource);
+                    else ShowViewInNewWindow(parameters, showViewSource);
+                    break;
+            }
+        }
+        protected virtual void ShowViewFromCommonView(ShowViewParameters parameters, ShowViewSource showViewSource) { ShowViewInNewWindow(parameters, showViewSource); }
+        protected virtual void ShowViewFromLookupView(ShowViewParameters parameters, ShowViewSource showViewSource) { ShowViewInNewWindow(parameters, showViewSource); }
+        protected virtual void ShowViewFromNestedView(ShowViewParameters parameters, ShowViewSource showViewSource) { ShowViewInNewWindow(parameters, showViewSource); }
+        protected virtual void ShowViewInCurrentWindow(ShowViewParameters parameters, ShowViewSource showViewSource) {
+            Frame frame = showViewSource != null && showViewSource.SourceFrame != null ? showViewSource.SourceFrame : null;
+            if(frame == null) { ShowViewInNewWindow(parameters, showViewSource); return; }
+            frame.RegisterController(parameters.Controllers);
+            frame.AssignControllers();
+            frame.SetView(parameters.CreatedView, frame);
+        }
+        protected virtual void ShowViewInModalWindow(ShowViewParameters parameters, ShowViewSource showViewSource) { ShowViewInNewWindow(parameters, showViewSource); }
+        /// <summary>Makes a window for the view with the given controllers.</summary>
+        protected virtual Window ShowViewInNewWindow(ShowViewParameters parameters, ShowViewSource showViewSource) {
+            var window = new Window(Application, parameters.Context, parameters.Controllers, false, true);
+            window.SetView(parameters.CreatedView, showViewSource != null ? showViewSource.SourceFrame : null);
+            return window;
+        }
+        protected virtual void ShowViewInPopupWindowCore(View view, Action okDelegate, Action cancelDelegate, string okButtonCaption, string cancelButtonCaption) {
+            var parameters = new ShowViewParameters(view) { TargetWindow = TargetWindow.NewModalWindow, Context = TemplateContext.PopupWindow };
+            ShowView(parameters, new ShowViewSource(null, null));
+        }
+        public void ShowViewInPopupWindow(View view, Action okDelegate = null, Action cancelDelegate = null, string okButtonCaption = null, string cancelButtonCaption = null) {
+            ShowViewInPopupWindowCore(view, okDelegate, cancelDelegate, okButtonCaption, cancelButtonCaption);
+        }
+        /// <summary>Whether the shown view uses the object space of the view it was shown from.</summary>
+        protected bool IsSameObjectSpace(ShowViewParameters parameters, ShowViewSource showViewSource) {
+            View source = showViewSource != null && showViewSource.SourceFrame != null ? showViewSource.SourceFrame.View : null;
+            return source != null && parameters.CreatedView != null && source.ObjectSpace == parameters.CreatedView.ObjectSpace;
+        }
+        public virtual void Dispose() { }
+    }
+    /// <summary>What a message shown by the strategy says and how.</summary>
+    public class MessageOptions {
+        public string Message { get; set; }
+        public InformationType Type { get; set; }
+        public int Duration { get; set; }
+        public InformationPosition Position { get; set; }
     }
     public partial class XafApplication {
         ShowViewStrategyBase showViewStrategy;
         public ShowViewStrategyBase ShowViewStrategy {
-            get { return showViewStrategy ?? (showViewStrategy = new ShowViewStrategyBase(this)); }
+            get { return showViewStrategy ?? (showViewStrategy = CreateShowViewStrategy()); }
             set { showViewStrategy = value; }
         }
         public event EventHandler<DetailViewCreatingEventArgs> DetailViewCreating;
@@ -107,7 +174,7 @@ namespace DevExpress.ExpressApp {
             if(DetailViewCreating != null) DetailViewCreating(this, args);
             return args.View ?? CreateDetailView(objectSpace, obj);
         }
-        public T CreateController<T>() where T : Controller, new() { return new T(); }
+        public T CreateController<T>() where T : Controller, new() { return ControllersManager.CreateController<T>(); }
     }
     /// <summary>Formats exception reports for logs.</summary>
     public static class Tracing {
@@ -142,15 +209,17 @@ namespace DevExpress.ExpressApp.Actions {
         public ShowViewParameters() { }
         public ShowViewParameters(View createdView) { CreatedView = createdView; }
         public TemplateContext Context { get; set; }
-        public IList<Controller> Controllers { get { return controllers; } }
+        public List<Controller> Controllers { get { return controllers; } }
+        /// <summary>Whether the new window gets all the application's controllers besides those listed.</summary>
+        public bool CreateAllControllers { get; set; }
     }
 }
 
 namespace DevExpress.ExpressApp.SystemModule {
     /// <summary>Links and unlinks objects of a nested list view.</summary>
-    public class LinkUnlinkController : ViewController<ListView> { }
+    public partial class LinkUnlinkController : ViewController<ListView> { }
     /// <summary>Closes a popup window with Accept or Cancel.</summary>
-    public class DialogController : WindowController { }
+    public partial class DialogController : WindowController { }
     public class CustomProcessListViewSelectedItemEventArgs : HandledEventArgs {
         public CustomProcessListViewSelectedItemEventArgs(SimpleActionExecuteEventArgs innerArgs) { InnerArgs = innerArgs; }
         public SimpleActionExecuteEventArgs InnerArgs { get; private set; }

@@ -134,7 +134,7 @@ namespace DevExpress.ExpressApp.Utils {
         }
     }
     /// <summary>The values of an enum and their captions (DisplayName or Description attribute, else the name in words).</summary>
-    public class EnumDescriptor {
+    public partial class EnumDescriptor {
         public EnumDescriptor(Type enumType) {
             EnumType = Reflection.TypeHelper.IsNullable(enumType) ? Reflection.TypeHelper.GetUnderlyingType(enumType) : enumType;
         }
@@ -148,6 +148,14 @@ namespace DevExpress.ExpressApp.Utils {
             var description = (DescriptionAttribute)Attribute.GetCustomAttribute(field, typeof(DescriptionAttribute));
             if(description != null) return description.Description;
             return Model.DomainLogics.ModelClassLogic.CaptionFromName(field.Name);
+        }
+    }
+    public partial class EnumDescriptor {
+        /// <summary>The image of an enum value, named by its ImageName attribute; empty when it has none.</summary>
+        public Templates.ImageInfo GetImageInfo(object value) {
+            FieldInfo field = EnumType.GetField(Enum.GetName(EnumType, value) ?? "");
+            var imageName = field == null ? null : (DevExpress.Persistent.Base.ImageNameAttribute)Attribute.GetCustomAttribute(field, typeof(DevExpress.Persistent.Base.ImageNameAttribute));
+            return imageName == null ? Templates.ImageInfo.Empty : new Templates.ImageInfo(imageName.ImageName, null);
         }
     }
     /// <summary>The criteria function GetEnumCaption(value): the caption of an enum value.</summary>
@@ -177,6 +185,11 @@ namespace DevExpress.ExpressApp {
             try { action(); }
             catch(Exception e) { exceptions.Add(e); }
         }
+        /// <summary>Throws the first exception that was caught (with the others in its data), if any.</summary>
+        public void ThrowExceptionIfAny() {
+            if(exceptions.Count == 1) throw exceptions[0];
+            if(exceptions.Count > 1) throw new AggregateException(exceptions);
+        }
     }
 }
 
@@ -184,9 +197,11 @@ namespace DevExpress.ExpressApp.Utils.Reflection {
     public static class TypeHelper {
         public static bool IsNullable(Type type) { return type.IsGenericType && type.GetGenericTypeDefinition() == typeof(Nullable<>); }
         public static Type GetUnderlyingType(Type type) { return Nullable.GetUnderlyingType(type) ?? type; }
-    }
-    public static class ReflectionHelper {
-        public static object CreateObject(Type type, params object[] args) { return Activator.CreateInstance(type, args); }
+        /// <summary>A new object of the type made by its constructor that fits the arguments.</summary>
+        public static object CreateInstance(Type type, params object[] args) {
+            if(type == null) throw new ArgumentNullException("type");
+            return Activator.CreateInstance(type, args);
+        }
     }
     public static class AssemblyHelper {
         /// <summary>Looks for the type in the named assembly, if it can be loaded; false when either is missing.</summary>
@@ -234,13 +249,14 @@ namespace DevExpress.ExpressApp.Design {
 }
 
 namespace DevExpress.ExpressApp.Localization {
-    public enum ExceptionId { EmbeddedResourceStreamIsNotAvailable, ObjectNotFound, PropertyNotFound }
+    public enum ExceptionId { EmbeddedResourceStreamIsNotAvailable, ObjectNotFound, PropertyNotFound, UnableToPerformTheRequestedOperationEntityMemberIsMissed }
     /// <summary>The framework's exception texts by id.</summary>
-    public static class SystemExceptionResourceLocalizer {
+    public partial class SystemExceptionResourceLocalizer {
         static readonly Dictionary<ExceptionId, string> texts = new Dictionary<ExceptionId, string> {
             { ExceptionId.EmbeddedResourceStreamIsNotAvailable, "The '{0}' embedded resource is not available." },
             { ExceptionId.ObjectNotFound, "The object '{0}' was not found." },
-            { ExceptionId.PropertyNotFound, "The '{0}' property was not found." }
+            { ExceptionId.PropertyNotFound, "The '{0}' property was not found." },
+            { ExceptionId.UnableToPerformTheRequestedOperationEntityMemberIsMissed, "Unable to perform the requested operation: the '{0}' member of the '{1}' entity is missing." }
         };
         public static string GetExceptionMessage(ExceptionId id, params object[] args) {
             return string.Format(texts[id], args);

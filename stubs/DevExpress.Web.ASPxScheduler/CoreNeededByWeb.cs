@@ -23,7 +23,7 @@ namespace DevExpress.XtraScheduler.Native {
         public virtual string[] GetRequiredMappingNames() { return default(string[]); }
         protected internal virtual Web.ASPxScheduler.MappingsTokenInfos GetMappingsTokenInfos() { return default(Web.ASPxScheduler.MappingsTokenInfos); }
     }
-    public interface IAppointmentEditDialogViewModel {
+    public interface IAppointmentEditDialogViewModel : Web.ASPxScheduler.IDialogViewModelBase {
         void Validate();
         bool IsValid { get; set; }
         void Save(Web.ASPxScheduler.Internal.AppointmentFormController controller);

@@ -281,7 +281,6 @@ namespace DevExpress.Web.ASPxScheduler {
     public class CallbackCommandInfoBase {
         public string Parameters { get; set; }
     }
-    public class CallbackEventHandlerBase { }
     public enum CellContainerType { Horizontal }
     public class ClientAppointmentProperties {
         public object AppointmentType { get; set; }
@@ -372,19 +371,6 @@ namespace DevExpress.Web.ASPxScheduler {
         public int ColCount { get; set; }
         public DialogLayoutSettings(object arg0) { }
     }
-    public class DialogViewModelBase { }
-    public class DialogViewModelBase<T> {
-        public virtual void SetDialogElementStateConditions() { }
-        public object DailyRecurrenceViewModel { get; set; }
-        public object WeeklyRecurrenceViewModel { get; set; }
-        public object MonthlyRecurrenceViewModel { get; set; }
-        public object YearlyRecurrenceViewModel { get; set; }
-        public string DialogTitle { get; set; }
-        public void SetDataItemsFor(object arg0, object arg1) { }
-        public object DateTime { get; set; }
-        public object RecurrenceType { get; set; }
-        public object WeekDays { get; set; }
-    }
     public class FormCallbackCommandHelper {
         public static object GetDefaultInputPath(string arg0, object protectedIdSeparator) { return default(object); }
         public FormCallbackCommandHelper(string arg0) { }
@@ -418,7 +404,7 @@ namespace DevExpress.Web.ASPxScheduler {
     }
     public interface IAgendaCustomSpecificHeaderTextProvider {
         List<object> GetTextsCore(XtraScheduler.TimeInterval interval);
-        object HeaderOrientationKey { get; set; }
+        string HeaderOrientationKey { get; }
     }
     public interface IAgendaHorizontalDateHeaderCaptionService {
         object GetDayCaption(DateTime date);
@@ -438,13 +424,12 @@ namespace DevExpress.Web.ASPxScheduler {
         object GetDayOfWeekToolTip(DateTime date);
         object GetMonthOfYearToolTip(DateTime date);
     }
-    public interface IAppointmentItemsRenderResultCollection<TItem> {
+    public interface IAppointmentItemsRenderResultCollection<TItem> : IRenderResultCollection<TItem> {
         List<int> GetItemsKeys(IList<TItem> itemsKeys);
-        void AddItems(IList<TItem> itemsKeys);
     }
-    public interface IAppointmentRenderItemsCategory {
-        object GenerateItems(AppointmentControl aptControl);
-        object GetItemsKeys(AppointmentControl aptControl);
+    public interface IAppointmentRenderItemsCategory : IRenderItemsCategory {
+        void GenerateItems(AppointmentControl aptControl);
+        List<int> GetItemsKeys(AppointmentControl aptControl);
     }
     public interface IAppointmentRenderItemsCategoryCollection {
         void GenerateItems(AppointmentControl aptControl);
@@ -453,8 +438,8 @@ namespace DevExpress.Web.ASPxScheduler {
         void AppendCallbackResult(Hashtable result, Hashtable itemsCheckSums);
         void AppendCheckSumsCallbackResult(Hashtable result, Hashtable itemsCheckSums);
     }
-    public interface ICommonRenderItemsCategory {
-        object GenerateItems();
+    public interface ICommonRenderItemsCategory : IRenderItemsCategory {
+        void GenerateItems();
     }
     public interface IContinuousCellsInfosCalculator { }
     public interface IControlBlockImplementation { }
@@ -483,9 +468,9 @@ namespace DevExpress.Web.ASPxScheduler {
         string HeaderText { get; }
     }
     public interface IDialogViewModelBase { }
-    public interface IGotoDateDialogViewModel {
-        object Date { get; set; }
-        XtraScheduler.SchedulerViewType ViewType { get; set; }
+    public interface IGotoDateDialogViewModel : IDialogViewModelBase {
+        DateTime Date { get; set; }
+        int ViewType { get; set; }
     }
     public interface IHeaderCaptionService {
         string GetDayColumnHeaderCaption(object item);
@@ -502,25 +487,25 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface IPrivateFieldOwner {
         List<string> PrivateFields { get; }
     }
-    public interface IRecurrentAppointmentDeleteDialogViewModel {
-        XtraScheduler.RecurrentAppointmentAction Action { get; set; }
+    public interface IRecurrentAppointmentDeleteDialogViewModel : IDialogViewModelBase {
+        int Action { get; set; }
     }
-    public interface IRecurrentAppointmentEditDialogViewModel {
-        object Action { get; set; }
+    public interface IRecurrentAppointmentEditDialogViewModel : IDialogViewModelBase {
+        int Action { get; set; }
     }
     public interface IRenderItemsCategory {
-        object CategoryKey { get; set; }
+        int CategoryKey { get; }
         string GetItemsCheckSum();
-        object GetItemsRenderResult();
+        ICollection GetItemsRenderResult();
     }
     public interface IRenderItemsCategoryCollection { }
     public interface IRenderResultCollection<T> {
-        void AddItems(IList<System.Drawing.Color> colorItems);
+        void AddItems(IList<T> items);
         string GetItemsCheckSum();
         ICollection GetItemsRenderResult();
     }
     public interface ISchedulerCallbackCommand {
-        void Execute(object parameters);
+        void Execute(string parameters);
     }
     public interface ISchedulerCallbackCommandManager {
         ISchedulerCallbackCommand GetCallbackCommand(CallbackCommandInfoBase commandInfo);
@@ -542,7 +527,7 @@ namespace DevExpress.Web.ASPxScheduler {
         IDialogFormLayout CreateDialogFormLayout();
         ILayoutBuilderControlProvider CreateDialogLayoutBuilderControlProvider(DialogControl dialogControl);
         void PrepareCommandMenuItem(MenuItem item, XtraScheduler.Commands.SchedulerCommand command);
-        bool UseImmutableDialogIDs { get; set; }
+        bool UseImmutableDialogIDs { get; }
     }
     public interface ITimeScaleHeaderCaptionServiceObject {
         object Interval { get; set; }
@@ -594,11 +579,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public class ResourceHeaderContentLayoutCalculatorBase { }
     public class ResourceHeaderContentLayoutResult { }
     public class ResourceHeaderTemplateContainer { }
-    public class ResourceNavigatorButton {
-        public bool AutoPostBack { get; set; }
-        public ASPxResourceNavigator ParentSkinOwner { get; set; }
-        public object ID { get; set; }
-        public object ControlStyle { get; set; }
+    public class ResourceNavigatorButton : ASPxButton {
         public object Image { get; set; }
     }
     public enum ResourceNavigatorMode { Pager }

@@ -145,7 +145,6 @@ namespace DevExpress.Web.ASPxScheduler.Rendering {
 }
 
 namespace DevExpress.XtraScheduler {
-    public class AddDataItemMethod<T> { }
     public class AgendaAppointmentContentLayoutCalculator {
         public AgendaAppointmentContentLayoutCalculator(Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) { }
     }
@@ -174,9 +173,6 @@ namespace DevExpress.XtraScheduler {
     }
     public class ASPxWebControlBase {
         public static object Browser { get; set; }
-    }
-    public class CallbackEventArgsBase {
-        public CallbackEventArgsBase(string eventArgument) { }
     }
     public class ClientAppointmentJSONDeserializer {
         public Web.ASPxScheduler.ClientAppointmentProperties DeserializeObject(System.Collections.IDictionary dictionary) { return default(Web.ASPxScheduler.ClientAppointmentProperties); }

@@ -42,7 +42,11 @@ namespace DevExpress.Utils.Serializing {
         public XtraSerializablePropertyAttribute() { }
         public XtraSerializablePropertyAttribute(int order) { Order = order; }
         public int Order { get; private set; }
-        public XtraSerializablePropertyAttribute(XtraSerializationVisibility content, XtraSerializationFlags cached) { }
+        public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility) { Visibility = visibility; }
+        public XtraSerializablePropertyAttribute(XtraSerializationFlags flags) { Flags = flags; }
+        public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility, XtraSerializationFlags flags) { Visibility = visibility; Flags = flags; }
+        public XtraSerializationVisibility Visibility { get; private set; }
+        public XtraSerializationFlags Flags { get; private set; }
     }
 }
 

@@ -22,7 +22,9 @@ namespace DevExpress.DashboardCommon {
     public enum TreemapExportSizeMode { None, Zoom }
     public enum RangeFilterExportSizeMode { None, Stretch, Zoom }
 
-    public class DashboardPdfExportOptions {
+    /// <summary>The options of one export format.</summary>
+    public interface IDashboardExportOptions { }
+    public class DashboardPdfExportOptions : IDashboardExportOptions {
         public DashboardFontInfo FontInfo { get; } = new DashboardFontInfo();
         public bool GridFitToPageWidth { get; set; } = true;
         public bool GridPrintHeadersOnEveryPage { get; set; } = true;
@@ -37,10 +39,10 @@ namespace DevExpress.DashboardCommon {
         public RangeFilterExportSizeMode RangeFilterSizeMode { get; set; } = RangeFilterExportSizeMode.Stretch;
         public bool RangeFilterAutomaticPageLayout { get; set; } = true;
     }
-    public class DashboardImageExportOptions {
+    public class DashboardImageExportOptions : IDashboardExportOptions {
         public DashboardFontInfo FontInfo { get; } = new DashboardFontInfo();
     }
-    public class DashboardExcelExportOptions { }
+    public class DashboardExcelExportOptions : IDashboardExportOptions { }
 
     /// <summary>The state (filters, drill-down) that a dashboard opens in.</summary>
     public class DashboardState {

@@ -24,7 +24,7 @@ namespace DevExpress.Utils.Serializing {
 
 namespace DevExpress.Web {
     /// <summary>How an editor checks its value: the settings object that an edit-properties class exposes.</summary>
-    public class ValidationSettings { }
+    public partial class ValidationSettings { }
     public class ASPxButton : ASPxWebControl {
         public bool AutoPostBack { get; set; }
         public ASPxWebControl ParentSkinOwner { get; set; }
@@ -69,7 +69,7 @@ namespace DevExpress.Web {
     public class ASPxListBox : ASPxEditBase {
         public ASPxWebControl ParentSkinOwner { get; set; }
     }
-    public class ASPxPopupControl : ASPxWebControl {
+    public partial class ASPxPopupControl : ASPxWebControl {
         protected virtual bool HideBodyScrollWhenModal() { return default(bool); }
         protected virtual bool LoadWindowsState(string state) { return default(bool); }
         protected virtual bool IsDefaultAppearanceEnabled() { return default(bool); }
@@ -91,7 +91,10 @@ namespace DevExpress.Web {
         public bool ShowHeader { get; set; }
         public bool CloseOnEscape { get; set; }
         public object SettingsAdaptivity { get; set; }
-        public ASPxPopupControl(ASPxWebControl ownerControl) { }
+        public ASPxPopupControl() { }
+        public ASPxPopupControl(ASPxWebControl ownerControl) { OwnerControl = ownerControl; }
+        /// <summary>The control whose popup this is (null for a page's own popup).</summary>
+        public ASPxWebControl OwnerControl { get; private set; }
     }
     public class ASPxPopupMenu : ASPxWebControl { }
 }

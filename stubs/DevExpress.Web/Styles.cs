@@ -173,6 +173,9 @@ namespace DevExpress.Web {
         public virtual Border BorderBottom { get { return borderBottom ?? (borderBottom = new Border()); } }
         public virtual Paddings Paddings { get { return paddings ?? (paddings = new Paddings()); } }
         public virtual BackgroundImage BackgroundImage { get { return backgroundImage ?? (backgroundImage = new BackgroundImage()); } }
+        /// <summary>The element's height and width, overridable by the styles of derived controls.</summary>
+        public new virtual Unit Height { get { return base.Height; } set { base.Height = value; } }
+        public new virtual Unit Width { get { return base.Width; } set { base.Width = value; } }
 
         public virtual HorizontalAlign HorizontalAlign {
             get { return (HorizontalAlign)ViewStateUtils.GetEnumProperty(ViewState, "HorizontalAlign", HorizontalAlign.NotSet); }
@@ -271,6 +274,8 @@ namespace DevExpress.Web {
             foreach(string key in css.Keys) control.Style[key] = css[key];
         }
         public void AssignToControl(WebControl control, bool useBlockAlignment) { AssignToControl(control); }
+        /// <summary>Gives the control this style; the scheduler's styles narrow it to a range of attributes.</summary>
+        public virtual void AssignToControl(WebControl control, DevExpress.Web.ASPxScheduler.AttributesRange range) { AssignToControl(control); }
         public void CopyFontFrom(AppearanceStyleBase appointmentStyle) { }
     }
 
@@ -301,7 +306,6 @@ namespace DevExpress.Web {
             if(source.pressedStyle != null) PressedStyle.MergeWith(source.pressedStyle);
             if(source.selectedStyle != null) SelectedStyle.MergeWith(source.selectedStyle);
         }
-        public virtual void AssignToControl(WebControl control, DevExpress.Web.ASPxScheduler.AttributesRange range) { }
         protected StateBag ReadOnlyViewState { get { return ViewState; } }
     }
 

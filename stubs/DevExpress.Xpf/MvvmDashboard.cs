@@ -5,9 +5,6 @@ using System.ComponentModel;
 
 namespace DevExpress.Mvvm {
     public interface IDispatcherService { }
-    public interface IServiceContainer { }
-    public class ServiceContainer { }
-    public class ViewModelBase { }
 }
 
 namespace DevExpress.Mvvm.DataAnnotations {

@@ -60,7 +60,6 @@ namespace DevExpress.Xpf.TreeMap {
 }
 
 namespace DevExpress.Xpf.Core.Native {
-    public class PostponedAction { }
 }
 
 namespace DevExpress.Xpf.PivotGrid {

@@ -248,7 +248,7 @@ namespace DevExpress.Xpo {
         public void CommitChanges() { CommitTransaction(); }
     }
     /// <summary>A persistent object: it belongs to a session, which saves it.</summary>
-    public abstract class XPBaseObject : ISessionProvider, IXPClassInfoProvider {
+    public abstract class XPBaseObject : IXPSimpleObject {
         protected XPBaseObject(Session session) {
             Session = session;
             if(session != null) session.RegisterNew(this);

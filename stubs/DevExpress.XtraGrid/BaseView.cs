@@ -1305,7 +1305,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public int RowHandle { get; private set; }
         public GridColumn Column { get; private set; }
-        public object CellValue { get; private set; }
+        public object CellValue { get; set; }
         public string DisplayText { get; set; }
         public object Cell { get; private set; }
     }

@@ -40,9 +40,6 @@ namespace DevExpress.XtraScheduler {
         int Month { get; set; }
         WeekOfMonth WeekOfMonth { get; set; }
     }
-    public interface IReminderDialogViewModel {
-        object ReminderId { get; set; }
-    }
     public delegate void PersistentObjectCancelEventHandler(object sender, PersistentObjectCancelEventArgs e);
     public delegate void PersistentObjectsEventHandler(object sender, PersistentObjectsEventArgs e);
     public enum RecurrenceRange { EndByDate, NoEndDate, OccurrenceCount }
@@ -83,9 +80,6 @@ namespace DevExpress.XtraScheduler {
         public virtual int Add(object value) { return default(int); }
         protected virtual void OnInsertComplete(int index, T value) { }
     }
-    public class SchedulerViewPropertiesBase {
-        public event Native.SchedulerControlStateChangedEventHandler Changed;
-    }
     public class TimeZoneHelper {
         public TimeZoneInfo ClientTimeZone { get; set; }
         public DateTime FromClientTime(DateTime start) { return default(DateTime); }
@@ -108,9 +102,6 @@ namespace DevExpress.XtraScheduler.Native {
         public string Change { get; private set; }
     }
     public enum AgendaDayHeaderOrientation { Auto, Horizontal, Vertical }
-    public class AppointmentMappingsTokenInfos {
-        protected internal virtual void AddPercentCompleteTokenInfoDictionary() { }
-    }
     public class AppointmentModificationControllerBase {
         protected virtual TimeZoneHelper SchedulerTimeZoneHelper { get; }
         protected virtual bool IsAppointmentTimeZoneAvailable { get; }
@@ -140,17 +131,7 @@ namespace DevExpress.XtraScheduler.Native {
     }
     public enum DateTimeSavingMode { }
     public enum HeaderImageSizeMode { }
-    public interface IAgendaViewProperties { }
     public interface IAppointmentStatus { }
-    public interface IDayViewProperties { }
-    public interface IFullWeekViewProperties { }
-    public interface IMonthViewProperties { }
-    public interface ISchedulerViewPropertiesBase {
-        event SchedulerControlStateChangedEventHandler Changed;
-    }
-    public interface ITimelineViewProperties { }
-    public interface IWeekViewProperties { }
-    public interface IWorkWeekViewProperties { }
     public class InnerAgendaView {
         public int DayCount { get; set; }
     }

@@ -72,6 +72,8 @@ namespace System.Data.Services {
         }
         public Exception Exception { get; set; }
         public int ResponseStatusCode { get; private set; }
+        /// <summary>Annotations written with the error payload.</summary>
+        public ICollection<Microsoft.Data.OData.ODataInstanceAnnotation> InstanceAnnotations { get; } = new List<Microsoft.Data.OData.ODataInstanceAnnotation>();
     }
     public sealed class DataServiceOperationContext {
         public DataServiceOperationContext(Uri absoluteRequestUri, IDictionary<string, string> requestHeaders) {

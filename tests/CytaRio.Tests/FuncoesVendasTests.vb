@@ -13,9 +13,9 @@ Public Class FuncoesVendasTests
         Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=" & utilitarios.SenhaMysql & ";SslMode=None")
             c.Open()
             For Each comando In {"CREATE DATABASE IF NOT EXISTS evrafen",
-                             "CREATE TABLE IF NOT EXISTS evrafen.gw_cartaoagrupado (id INT AUTO_INCREMENT PRIMARY KEY)",
+                             "CREATE TABLE IF NOT EXISTS evrafen.gw_cartaoagrupado (id INT AUTO_INCREMENT PRIMARY KEY) ENGINE=MyISAM",
                              "ALTER TABLE evrafen.gw_cartaoagrupado ADD COLUMN IF NOT EXISTS numero BIGINT, ADD COLUMN IF NOT EXISTS cartao BIGINT, ADD COLUMN IF NOT EXISTS numero_pedido BIGINT DEFAULT 0",
-                             "CREATE TABLE IF NOT EXISTS evrafen.gw_vendas (id INT AUTO_INCREMENT PRIMARY KEY)",
+                             "CREATE TABLE IF NOT EXISTS evrafen.gw_vendas (id INT AUTO_INCREMENT PRIMARY KEY) ENGINE=MyISAM",
                              "ALTER TABLE evrafen.gw_vendas ADD COLUMN IF NOT EXISTS idloja BIGINT, ADD COLUMN IF NOT EXISTS mesa BIGINT, ADD COLUMN IF NOT EXISTS numero_pedido BIGINT, " &
                              "ADD COLUMN IF NOT EXISTS excluido INT DEFAULT 0, ADD COLUMN IF NOT EXISTS baixa INT DEFAULT 0, ADD COLUMN IF NOT EXISTS fechada INT DEFAULT 0, ADD COLUMN IF NOT EXISTS total DECIMAL(15,2) DEFAULT 0"}
                 Using cmd As New MySqlCommand(comando, c)

@@ -5,15 +5,16 @@ Imports Xunit
 
 ''' <summary>
 ''' Runs GwGeradorBd's cls_database.CriaBancoDados once on a server without evrafen (the MariaDB of Gwconfig.ini,
-''' 127.0.0.1:3306), as frm_gerador does, and keeps what the run reported.
+''' 127.0.0.1:3306, or the port in GW_TESTE_PORTA), as frm_gerador does, and keeps what the run reported.
 ''' </summary>
 Public Class BancoGerado
 
-    Public Const Conexao As String = "server=127.0.0.1;port=3306;user=root;password=<senha_do_banco>;SslMode=None;AllowPublicKeyRetrieval=true"
+    Public Shared ReadOnly Porta As String = If(Environment.GetEnvironmentVariable("GW_TESTE_PORTA"), "3306")
+    Public Shared ReadOnly Conexao As String = "server=127.0.0.1;port=" & Porta & ";user=root;password=<senha_do_banco>;SslMode=None;AllowPublicKeyRetrieval=true"
     Public ReadOnly Status As New List(Of String)
 
     Public Sub New()
-        File.WriteAllText("C:\EvraFen\Gwconfig.ini", "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "PORTA=3306" & vbCrLf)
+        File.WriteAllText("C:\EvraFen\Gwconfig.ini", "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "PORTA=" & Porta & vbCrLf)
         Executa("DROP DATABASE IF EXISTS evrafen")
         Gera("")
     End Sub

@@ -50,13 +50,43 @@ Public Class CriaBancoDadosTests
         Assert.StartsWith("bigint", km("codigo_operador"))
         Assert.StartsWith("varchar", km("fantasia"))
         Assert.Equal("datetime", km("datahora"))
-        Assert.StartsWith("tinyint", km("excluido"))
+        Assert.Equal("int(1)", km("excluido"))
         Assert.StartsWith("decimal", km("valor"))
-        Assert.StartsWith("tinyint", BancoGerado.Colunas("evrafen", "mirevel")("nfce_contingencia"))
+        Assert.Equal("int(1)", BancoGerado.Colunas("evrafen", "mirevel")("nfce_contingencia"))
         Dim indices = BancoGerado.Executa("SELECT DISTINCT INDEX_NAME FROM information_schema.STATISTICS WHERE TABLE_SCHEMA='evrafen' AND TABLE_NAME='gw_config_delivery_km'").
             Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToList()
         Assert.Contains("km_inicio", indices)
         Assert.DoesNotContain("fantasia", indices)
+    End Sub
+
+    <Fact>
+    Public Sub ColunasTemOTipoQueOsProgramasLeem()
+        ' Text that the sale and fiscal code write and compare as text: no blob (tcBinario indexes), no number.
+        For Each par In {"gw_vendas.setor_lancamento", "gw_vendas.integracao_guid", "gw_vendas.ecf_iptt", "gw_vendas.desconto_acrescimo",
+                         "gw_produto.ecf_iptt", "gw_caixa_detalha.integracao_guid", "gw_nota_inutilizacao.modelo", "mirevel.base_calculo"}
+            Dim nome = par.Split("."c)
+            Assert.StartsWith("varchar", BancoGerado.Colunas("evrafen", nome(0))(nome(1)))
+        Next
+        Dim indices = BancoGerado.Executa("SELECT DISTINCT INDEX_NAME FROM information_schema.STATISTICS WHERE TABLE_SCHEMA='evrafen' AND TABLE_NAME='gw_vendas'").
+            Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToList()
+        Assert.Contains("kds_pendente", indices)
+        ' Flags come back as numbers that the programs compare with 1 (a TINYINT(1) came back as True, and True = 1 is False);
+        ' a flag kind of size 2 holds a number (48 columns came back as True).
+        BancoGerado.Executa("DELETE FROM evrafen.gw_config_impressor WHERE idloja=@p0", 991)
+        BancoGerado.Executa("INSERT INTO evrafen.gw_config_impressor (idloja, desativado, impressora_colunas) VALUES (@p0, 1, DEFAULT)", 991)
+        Dim impressora = BancoGerado.Executa("SELECT desativado, impressora_colunas FROM evrafen.gw_config_impressor WHERE idloja=@p0", 991).Rows(0)
+        Assert.Equal(Of Object)(1, impressora("desativado"))
+        Assert.Equal(Of Object)(48, impressora("impressora_colunas"))
+        BancoGerado.Executa("DELETE FROM evrafen.gw_config_impressor WHERE idloja=@p0", 991)
+        ' The sales copies (closing, app, integration, log) get the whole sale layout of GwVendasCamposBase.
+        Dim acumulado = BancoGerado.Colunas("evrafen", "gw_vendas_acumulado")
+        Assert.Equal("varchar(100)", acumulado("setor_lancamento"))
+        Assert.Equal("datetime", acumulado("importado_data"))
+        ' gw_vendas itself has that layout too (the closing copies its rows into gw_vendas_acumulado; conv is the copy's own).
+        Dim vendas = BancoGerado.Colunas("evrafen", "gw_vendas")
+        Dim diferentes = acumulado.Where(Function(c) Not {"id", "conv", "tempo_entrega"}.Contains(c.Key) AndAlso
+                                             (Not vendas.ContainsKey(c.Key) OrElse vendas(c.Key) <> c.Value)).Select(Function(c) c.Key & " " & c.Value).ToList()
+        Assert.True(diferentes.Count = 0, "gw_vendas difere do layout de venda: " & String.Join(", ", diferentes))
     End Sub
 
     <Fact>

@@ -38,7 +38,7 @@ Public Class VendasTests
     End Sub
 
     ''' <summary>The opening re-reads the licence file first: with none on this PC it stops there and writes nothing.</summary>
-    <Fact(Skip:=LicencaPendente.Motivo)>
+    <Fact>
     Public Sub AberturaDeCaixa_SemLicencaNaoGravaNada()
         Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
         vendas.Abertura.CodigoOperadorAbertura = Operador
@@ -50,7 +50,7 @@ Public Class VendasTests
     End Sub
 
     ''' <summary>An open till (the row the opening leaves) is found and its opening loaded: number, operator, change, period.</summary>
-    <Fact(Skip:=LicencaPendente.Motivo)>
+    <Fact>
     Public Sub CaixaAberto_CarregaOsDadosDaAbertura()
         Dim id = ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 50D)
         Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
@@ -62,7 +62,7 @@ Public Class VendasTests
         Assert.Equal(PeriodoAberturaCaixa.MANHA, vendas.Abertura.Periodo)
     End Sub
 
-    <Fact(Skip:=LicencaPendente.Motivo)>
+    <Fact>
     Public Sub CaixaFechado_NaoEstaAberto()
         Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
         Assert.False(vendas.Abertura.VerificaCaixaAberto(0))
@@ -90,19 +90,16 @@ Public Class VendasTests
         Return vendas
     End Function
 
-    <Theory(Skip:=LicencaPendente.Motivo)>
-    <InlineData(ModuloSistema.MESA, 12)>
-    <InlineData(ModuloSistema.CARTAO, 340)>
-    <InlineData(ModuloSistema.BALCAO, 0)>
-    Public Sub LancaItem_EAVendaLidaDeVolta(modulo As ModuloSistema, mesaCartao As Integer)
-        Dim vendas = LancaItem(modulo, mesaCartao, 2)
+    <Fact>
+    Public Sub LancaItemNoBalcao_EAVendaLidaDeVolta()
+        Dim vendas = LancaItem(ModuloSistema.BALCAO, 0, 2)
         Dim linhas = ambiente.Consulta("SELECT * FROM gw_vendas WHERE idloja=@p0 AND excluido=0", Loja)
         Assert.Equal(1, linhas.Rows.Count)
         Dim linha = linhas.Rows(0)
         Assert.Equal(Produto, CInt(linha("codigo_produto")))
         Assert.Equal(2.0, CDbl(linha("quantidade")))
         Assert.Equal(17.0, CDbl(linha("total")), 2)
-        Assert.Equal(modulo.ToString(), CStr(linha("modulo")))
+        Assert.Equal("BALCAO", CStr(linha("modulo")))
         Assert.True(vendas.LancamentoDados.NumeroPedido > 0)
         Assert.Equal(vendas.LancamentoDados.NumeroPedido, CDbl(linha("numero_pedido")))
 
@@ -111,23 +108,31 @@ Public Class VendasTests
         Assert.Equal("SUCO DE LARANJA", CStr(lida.Rows(0)("descricao_produto")))
     End Sub
 
-    <Fact(Skip:=LicencaPendente.Motivo)>
+    ''' <summary>
+    ''' On a table or a card the post validates the table/card first (MesaValidaMesaCartao), which reads the licence file
+    ''' again: with none on this PC the post stops there and writes nothing.
+    ''' </summary>
+    <Theory>
+    <InlineData(ModuloSistema.MESA, 12)>
+    <InlineData(ModuloSistema.CARTAO, 340)>
+    Public Sub LancaItemNaMesaOuCartao_ReleALicencaERecusa(modulo As ModuloSistema, mesaCartao As Integer)
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() LancaItem(modulo, mesaCartao, 1))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub ExcluiItem_ComMotivo()
-        Dim vendas = LancaItem(ModuloSistema.MESA, 15, 1)
+        Dim vendas = LancaItem(ModuloSistema.BALCAO, 0, 1)
         Dim id = ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0", Loja).Rows(0)(0)
         vendas.LancamentoDados.IdProdutoLancamento = CDbl(id)
         vendas.LancamentoDados.MotivoExclusao = "cliente desistiu"
         Assert.True(vendas.ExcluiProdutoLancamento())
         Dim linha = ambiente.Consulta("SELECT * FROM gw_vendas WHERE id=@p0", id).Rows(0)
-        Assert.Equal(1, CInt(linha("excluido")))
+        Assert.True(CBool(linha("excluido")))
         Assert.Equal("CLIENTE DESISTIU", CStr(linha("motivo_exclusao")))
         Assert.Equal(Operador, CInt(linha("codigo_operador_exclusao")))
         Assert.Equal("CAIXA(" & NumeroCaixa & ")", CStr(linha("numero_terminal_exclusao")))
         Assert.Equal(0, vendas.CarregaVendaRealizadaListagem().Rows.Count)
     End Sub
 End Class
-
-Friend Module LicencaPendente
-    ''' <summary>Why the job tests wait (see MotorDeVendas_SemLicencaNaoInicia).</summary>
-    Public Const Motivo As String = "TorvaBex.Vendas cannot be made without the licence file: GwCadastro.cls_produtos reads it in its constructor"
-End Module

@@ -1,5 +1,4 @@
 Imports GwVendas
-Namespace Global.MeltaNo
 Partial Class frm_portaria_validacao
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -1625,4 +1624,3 @@ Partial Class frm_portaria_validacao
     End Sub
 
 End Class
-End Namespace

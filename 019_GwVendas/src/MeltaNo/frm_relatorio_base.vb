@@ -23,10 +23,10 @@ Imports GwValetDLL.GwValetDLL
 Imports DevExpress.XtraNavBar
 Imports DevExpress.XtraPrinting
 
-Namespace Global.MeltaNo
 Partial Public Class frm_relatorio_base
     Inherits DevExpress.XtraEditors.XtraForm
 
+#If DUPLICADO Then ' one copy is built: the controls in frm_relatorio_base.vb, the tables and views in frm_relatorio_base.2.vb
     Friend WithEvents nbcFiltro As DevExpress.XtraNavBar.NavBarControl
     Friend WithEvents grdControlRelatorio As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdViewRelatorio As DevExpress.XtraGrid.Views.Grid.GridView
@@ -48,6 +48,7 @@ Partial Public Class frm_relatorio_base
 
     Private grdViewComissoes As GridView
     Private grdViewTaxas As GridView
+#End If
 
     Public Sub GerarRelatorioComissoes()
         Try
@@ -559,4 +560,3 @@ Partial Public Class frm_relatorio_base
     End Sub
 
 End Class
-End Namespace

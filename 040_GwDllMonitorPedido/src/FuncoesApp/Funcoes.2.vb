@@ -84,7 +84,7 @@ Partial Public Class Funcoes
                                 vendas.LancamentoDados.NumeroControleDelivery = DtVenda.Rows(0).Item("numero_controle_delivery")
                                 cadastros.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                                 cadastros.Cliente.CodigoCliente = DtVenda.Rows(0).Item("codigo_cliente")
-                                cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CodigoCliente)
+                                cadastros.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO)
                                 InserePagamento(pedido)
                             End If
                         End If
@@ -144,17 +144,17 @@ Partial Public Class Funcoes
                     End If
                 End If
                 If pedidos(x).statusPedido = StatusPollingEnum.CONFIRMED Then
-                    If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.IdPedido, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
+                    If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.NUMERO_PEDIDO, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
                         pedidos(x).statusPedido = StatusPollingEnum.PLACED
                     End If
                 End If
                 If pedidos(x).statusPedido = StatusPollingEnum.PLACED Then
                     Try
-                        If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.IdPedido, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
+                        If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.NUMERO_PEDIDO, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
                             If ValidaDadosDoPedido(pedidos(x)) Then 'VERIFICAR A PRESENÇA DE DADOS PADRÕES
                                 vendas.LancamentoDados = New TorvaBex.cls_dados_lancamento
                                 If importacaoAutomatica Then
-                                    If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.IdPedido, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
+                                    If Not vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.NUMERO_PEDIDO, pedidos(x).referencia, _versaoSistema, pedidos(x).playerApp.ToString, pedidos(x).identificacaoPedido, pedidos(x).sequencia, pedidos(x).tipoApp.ToString) Then
 
                                         If _naoControlarTaxaEntrega = True Then
                                             pedidos(x).taxaEntrega = 0
@@ -274,7 +274,7 @@ Partial Public Class Funcoes
                 vendas.AjustesAutoAtendimento(vendas.LancamentoDados.NumeroPedido, ModuloVendaEnum.venda, vendas.Abertura.NumeroFechamento)
                 vendas.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                 Try
-                    vendas.fiscal.EmitirCupom(licenca.Cliente(0).DadosFiscais.IdLoja, GwFiscal.ModuloVenda.Venda, vendas.LancamentoDados.NumeroPedido, 0, 9997, "GW AUTO ATENDIMENTO", 0, 0)
+                    vendas.fiscal.EmitirCupom(licenca.Cliente(0).DadosFiscais.IdLoja, GwFiscal.ModuloVenda.BALCAO, vendas.LancamentoDados.NumeroPedido, 0, 9997, "GW AUTO ATENDIMENTO", 0, 0)
                 Catch ex As Exception
                     utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.MonitorPedido, False)
                 End Try

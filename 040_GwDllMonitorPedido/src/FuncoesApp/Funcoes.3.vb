@@ -24,7 +24,7 @@ Namespace FuncoesApp
 
                 fiscal.GerenciadorSat.ValorServicoVersaoAntiga = valorServico
 
-                Return fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.EmitirCupomFiscalVersaoAntiga)
+                Return fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_EMISSAO_CUPOM_ANTIGA)
             Catch ex As Exception
                 ' Callers receive a plain Exception holding only the message. The original type
                 ' and inner exception are dropped.
@@ -121,7 +121,7 @@ Namespace FuncoesApp
                 If _versaoSistema = VersaoSistemaEnum.ANTIGA Then
                     InsereProdutosVersaoAntiga(pedido)
                 Else
-                    InsereProdutosVersaoAtual(pedido)
+                    InsereProdutoPadrao(pedido)
                 End If
 
             Catch ex As Exception

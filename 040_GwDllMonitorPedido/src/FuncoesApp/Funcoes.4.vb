@@ -62,7 +62,7 @@ Partial Public Class Funcoes
 
                 Select Case pedido.playerApp
                     Case PlayerAppEnum.DELIVERY_DIRETO, PlayerAppEnum.ANOTA_AI, PlayerAppEnum.IFOOD_2, PlayerAppEnum.OPEN_DELIVERY, PlayerAppEnum.RAPPI
-                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.porPlayerAppDelivery
+                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO
 
                         cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
@@ -71,13 +71,13 @@ Partial Public Class Funcoes
 
                     Case PlayerAppEnum.EVRAFEN, PlayerAppEnum.APP_TERCEIROS
 
-                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.porPlayerAppDelivery
+                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO
                         cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
                         cadastros.FormasRecebimento.Tipo = pedido.FormaPagamento(y).tipo
 
                     Case PlayerAppEnum.IFOOD
-                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.poridIfood
+                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.IFOOD
 
                         cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
@@ -88,13 +88,13 @@ Partial Public Class Funcoes
                         ' GW_MOBILE looks up by integration code when one is present, and by
                         ' description and type when it is not.
                         If cadastros.FormasRecebimento.IntegracaoCodigo = "" Then
-                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.porPlayerAppDelivery
+                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO
 
                             cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
                             cadastros.FormasRecebimento.Tipo = pedido.FormaPagamento(y).tipo
                         Else
-                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.poridIfood
+                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.IFOOD
                         End If
 
                 End Select
@@ -212,7 +212,7 @@ Partial Public Class Funcoes
 
                 cadastros.Cliente.CodigoCliente = pedido.DadosCliente.codigoClienteApp
 
-                If cadastros.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.porCodigo) = False Then
+                If cadastros.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) = False Then
                     Throw New Exception("Não foi possível obter os dados do cliente")
                 End If
 
@@ -393,9 +393,9 @@ Partial Public Class Funcoes
                     Case PlayerAppEnum.GW_MOBILE
 
                         If pedido.FormaPagamento(y).integracao_codigo_pagamento <> "" Then
-                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.poridIfood
+                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.IFOOD
                         Else
-                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.porPlayerAppDelivery
+                            CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO
 
                             cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
@@ -404,7 +404,7 @@ Partial Public Class Funcoes
 
                     Case PlayerAppEnum.EVRAFEN, PlayerAppEnum.APP_TERCEIROS, PlayerAppEnum.DELIVERY_DIRETO, PlayerAppEnum.ANOTA_AI, PlayerAppEnum.IFOOD_2, PlayerAppEnum.OPEN_DELIVERY, PlayerAppEnum.RAPPI
 
-                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.porPlayerAppDelivery
+                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.CODIGO_APP_EXTERNO
                         cadastros.FormasRecebimento.Descricao = pedido.FormaPagamento(y).descricao
 
                         cadastros.FormasRecebimento.Tipo = pedido.FormaPagamento(y).tipo
@@ -421,7 +421,7 @@ Partial Public Class Funcoes
                         End If
 
                     Case PlayerAppEnum.IFOOD
-                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.poridIfood
+                        CampoFormaPesquisa = OpcaoConsultaFormaRecebimentoEnum.IFOOD
 
                 End Select
 
@@ -527,7 +527,7 @@ Partial Public Class Funcoes
     Private Sub InsereCliente(cliente As cls_dados_cliente, playerApp As PlayerAppEnum)
         Try
             Dim db As cls_cliente_endereco = New cls_cliente_endereco
-            Dim campoPesquisa As OpcaoPesquisaCliente = OpcaoPesquisaCliente.porCodigoCliente
+            Dim campoPesquisa As OpcaoPesquisaCliente = OpcaoPesquisaCliente.CODIGO
 
             cadastros.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 
@@ -537,7 +537,7 @@ Partial Public Class Funcoes
 
                 Case PlayerAppEnum.IFOOD, PlayerAppEnum.RAPPI, PlayerAppEnum.IFOOD_2, PlayerAppEnum.AIQFOME
 
-                    campoPesquisa = OpcaoPesquisaCliente.porTelefone
+                    campoPesquisa = OpcaoPesquisaCliente.TELEFONE
                     cadastros.Cliente.DddAtivo = cliente.ddd
                     cadastros.Cliente.DddPesquisa = cliente.ddd
 
@@ -561,7 +561,7 @@ Partial Public Class Funcoes
 
             If cadastros.Cliente.CodigoCliente <= 0 Then
                 If String.IsNullOrEmpty(cadastros.Cliente.CpfCnpj) = False Then
-                    campoPesquisa = OpcaoPesquisaCliente.porCpfCnpj
+                    campoPesquisa = OpcaoPesquisaCliente.CPF_CNPJ
                     cadastros.Cliente.CarregaVariavelCliente(campoPesquisa)
                 End If
 
@@ -571,7 +571,7 @@ Partial Public Class Funcoes
             If cadastros.Cliente.CodigoCliente <= 0 Then
                 If String.IsNullOrEmpty(cadastros.Cliente.TelefonePesquisa) = False Then
 
-                    campoPesquisa = OpcaoPesquisaCliente.porTelefone
+                    campoPesquisa = OpcaoPesquisaCliente.TELEFONE
                     cadastros.Cliente.CarregaVariavelCliente(campoPesquisa)
                 End If
 
@@ -624,7 +624,7 @@ Partial Public Class Funcoes
             ' reload stops the order instead of continuing with a partial customer.
             cadastros.Cliente.CodigoCliente = cadastros.Cliente.GravaCliente()
 
-            If cadastros.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.porID) = False Then
+            If cadastros.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) = False Then
                 Throw New Exception("Não foi possível obter os dados do cliente!")
 
             End If

@@ -222,7 +222,7 @@ Namespace FuncoesApp
                 pedido.statusPedido = ObterStatusPedido(pedido.numeroGuid)
 
                 If pedido.statusPedido = StatusPollingEnum.PLACED Or pedido.statusPedido = StatusPollingEnum.INTEGRATED Then
-                    If vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.porNumeroPedido, pedido.numeroGuid, _versaoSistema, pedido.playerApp.ToString(), pedido.identificacaoPedido, pedido.sequencia, pedido.tipoApp.ToString()) Then
+                    If vendas.DeliveryVerificaPedidoExistente(TorvaBex.OpcaoPesquisaProdutosVendidos.NUMERO_PEDIDO, pedido.numeroGuid, _versaoSistema, pedido.playerApp.ToString(), pedido.identificacaoPedido, pedido.sequencia, pedido.tipoApp.ToString()) Then
                         _ocorrencia = $"Pedido já importado Nº: {pedido.referencia}"
 
                         If pedido.ocorrencia = "" Then

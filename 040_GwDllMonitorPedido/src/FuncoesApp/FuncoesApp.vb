@@ -241,7 +241,7 @@ Namespace FuncoesApp
                 vendas.Impressao.Conteudo.Add(New TorvaBex.cls_impressao(cabecalho))
                 ' Printing happens before confirmation, so if printing throws, the order is
                 ' neither confirmed with the provider nor marked as an occurrence.
-                vendas.Impressao.ImprimeDocumentoNaoFiscal(vendas.fiscal, IIf(VersaoSistema = VersaoSistemaEnum.ANTIGA, TorvaBex.VesaoSistemaEnum.ANTIGA, TorvaBex.VesaoSistemaEnum.NOVA), "", 0)
+                vendas.Impressao.ImprimeDocumentoNaoFiscal(vendas.fiscal, IIf(VersaoSistema = VersaoSistemaEnum.ANTIGA, TorvaBex.VesaoSistemaEnum.ANTIGA, TorvaBex.VesaoSistemaEnum.NOVO), "", 0)
                 Select Case playerSelecionado
                     Case PlayerAppEnum.EVRAFEN, PlayerAppEnum.IFOOD_2, PlayerAppEnum.RAPPI, PlayerAppEnum.OPEN_DELIVERY, PlayerAppEnum.ANOTA_AI
                         ' The code is read from pedidos(0), the class field, not from pedidoErro,

@@ -244,8 +244,14 @@ Partial Public Class Funcoes
 
             Select Case parametros.Modulo
                 Case Is = ModuloVenda.DELIVERY, ModuloVenda.BALCAO
-                    Dim sql As String = "select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(OpcaoConsultaVendasEnum.PECORRER_VENDAS_ABERTA, licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao, False, True, False, "") & " order by id asc"
-                    dt = utilitarios.RealizaConecaoMysqlDataTable(sql, TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                    If parametros.MesaCartao > 0 Then
+                        Dim sql As String = "select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(OpcaoConsultaVendasEnum.PECORRER_VENDAS_ABERTA, licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao, False, True, False, "") & " order by id asc"
+                        dt = utilitarios.RealizaConecaoMysqlDataTable(sql, TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                    Else
+                        ' An order with no table (a counter sale: EmissaoDfe turns one with a table into MESA) is read by its number, as DocProdutos does.
+                        dt = utilitarios.ExecutaConsulta("select * from gw_vendas where excluido=0 and idloja=@idloja and numero_pedido=@numero_pedido order by id asc",
+                                                         {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja), New MySql.Data.MySqlClient.MySqlParameter("@numero_pedido", parametros.NumeroPedido)})
+                    End If
 
                     If dt.Rows.Count <= 0 Then
                         Throw New Exception("Nº de controle não foi encontrado!")
@@ -345,8 +351,14 @@ Partial Public Class Funcoes
 
             Select Case parametros.Modulo
                 Case Is = ModuloVenda.DELIVERY, ModuloVenda.BALCAO
-                    Dim sql As String = "select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(OpcaoConsultaVendasEnum.PECORRER_VENDAS_ABERTA, licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao, False, True, False, "") & " order by id asc"
-                    dt = utilitarios.RealizaConecaoMysqlDataTable(sql, TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                    If parametros.MesaCartao > 0 Then
+                        Dim sql As String = "select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(OpcaoConsultaVendasEnum.PECORRER_VENDAS_ABERTA, licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao, False, True, False, "") & " order by id asc"
+                        dt = utilitarios.RealizaConecaoMysqlDataTable(sql, TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                    Else
+                        ' An order with no table (a counter sale: EmissaoDfe turns one with a table into MESA) is read by its number, as DocProdutos does.
+                        dt = utilitarios.ExecutaConsulta("select * from gw_vendas where excluido=0 and idloja=@idloja and numero_pedido=@numero_pedido order by id asc",
+                                                         {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja), New MySql.Data.MySqlClient.MySqlParameter("@numero_pedido", parametros.NumeroPedido)})
+                    End If
 
                     If dt.Rows.Count <= 0 Then
                         Throw New Exception("Nº de controle não foi encontrado!")

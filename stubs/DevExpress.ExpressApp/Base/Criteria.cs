@@ -45,7 +45,7 @@ namespace DevExpress.Data.Filtering {
     }
     public partial class OperandValue : CriteriaOperator {
         public OperandValue(object value) { Value = value; }
-        public object Value { get; private set; }
+        public object Value { get; set; }
         public override object Evaluate(object obj) { return Value; }
         public override string ToString() { return Value is string ? "'" + Value + "'" : Convert.ToString(Value); }
     }

@@ -6,10 +6,13 @@ using System.ComponentModel;
 using System.Linq;
 using System.Reflection;
 using System.Reflection.Emit;
+using DevExpress.ExpressApp.DC;
 
 namespace DevExpress.ExpressApp.Model {
     public interface IModelNode {
         IModelNode Parent { get; }
+        /// <summary>The root of the model, seen through the members every node may need.</summary>
+        IModelNodeApplication Application { get; }
         int NodeCount { get; }
         IModelNode GetNode(int index);
         IModelNode GetNode(string id);
@@ -17,8 +20,8 @@ namespace DevExpress.ExpressApp.Model {
         T GetValue<T>(string name);
         void SetValue<T>(string name, T value);
     }
-    public interface IModelList<T> : IEnumerable<T> where T : IModelNode {
-        int Count { get; }
+    /// <summary>The child nodes of a list node: by position and by Id.</summary>
+    public interface IModelList<T> : IList<T> where T : IModelNode {
         T this[string id] { get; }
     }
     /// <summary>Adds extension interfaces to the nodes of a model interface.</summary>
@@ -42,6 +45,15 @@ namespace DevExpress.ExpressApp.Model {
             }
             return result;
         }
+    }
+}
+
+namespace DevExpress.ExpressApp.Model {
+    /// <summary>What any node can ask of the model's root: the options and the class node of a type.</summary>
+    public interface IModelNodeApplication {
+        IModelOptions Options { get; }
+        IModelNodeApplication BOModel { get; }
+        IModelClass GetClass(Type type);
     }
 }
 
@@ -102,7 +114,7 @@ namespace DevExpress.ExpressApp.Model.Core {
         IModelNode ModelNodeInternal { get; }
     }
     /// <summary>A node of the application model: an Id, values per aspect and child nodes.</summary>
-    public class ModelNode : IModelNode, IEnumerable {
+    public partial class ModelNode : IModelNode, IEnumerable {
         readonly Dictionary<string, Dictionary<string, object>> valuesByAspect = new Dictionary<string, Dictionary<string, object>>();
         readonly List<ModelNode> nodes = new List<ModelNode>();
         readonly Dictionary<string, ModelNode> childNodes = new Dictionary<string, ModelNode>();
@@ -111,6 +123,7 @@ namespace DevExpress.ExpressApp.Model.Core {
         public int? Index { get; set; }
         public ModelNode Parent { get; private set; }
         IModelNode IModelNode.Parent { get { return Parent; } }
+        IModelNodeApplication IModelNode.Application { get { return Root; } }
         public ModelNodeInfo NodeInfo { get; internal set; }
         internal Type ListItemType { get; set; }
         public ModelApplicationBase Root {
@@ -202,6 +215,9 @@ namespace DevExpress.ExpressApp.Model.Core {
         protected internal IEnumerator<T> GetListEnumerator<T>() {
             return nodes.OfType<T>().GetEnumerator();
         }
+        protected internal T GetListItemAt<T>(int index) {
+            return nodes.OfType<T>().ElementAt(index);
+        }
         protected internal T GetListItem<T>(string id) {
             return (T)(object)nodes.FirstOrDefault(n => n.Id == id);
         }
@@ -212,13 +228,30 @@ namespace DevExpress.ExpressApp.Model.Core {
         }
     }
     /// <summary>The root node: it also holds the aspects (languages) and the interface extenders.</summary>
-    public class ModelApplicationBase : ModelNode {
+    public class ModelApplicationBase : ModelNode, IModelNodeApplication {
+        /// <summary>The root's child node under that property name (as the application interface declares it).</summary>
+        object GetRootChild(string name) {
+            foreach(Type iface in NodeInfo != null ? ModelNodeInfo.AllInterfaces(NodeInfo.Interfaces) : Type.EmptyTypes) {
+                PropertyInfo property = iface.GetProperty(name);
+                if(property != null) return property.GetValue(this, null);
+            }
+            return null;
+        }
+        IModelOptions IModelNodeApplication.Options { get { return (IModelOptions)GetRootChild("Options"); } }
+        /// <summary>The class node of a type in the BOModel node.</summary>
+        public IModelClass GetClass(Type type) {
+            var boModel = GetRootChild("BOModel") as IEnumerable;
+            return boModel == null ? null : boModel.OfType<IModelClass>().FirstOrDefault(c => c.TypeInfo != null && c.TypeInfo.Type == type);
+        }
+        IModelNodeApplication IModelNodeApplication.BOModel { get { return this; } }
         readonly List<string> aspects = new List<string>();
         public ModelApplicationBase() {
             CurrentAspectProvider = new CurrentAspectProvider();
             Id = "Application";
         }
         public CurrentAspectProvider CurrentAspectProvider { get; private set; }
+        /// <summary>Whether several applications share this model as their master.</summary>
+        public bool HasMultipleMasters { get; set; }
         public ModelInterfaceExtenders Extenders { get; internal set; }
         public void AddAspect(string aspect) {
             if(!string.IsNullOrEmpty(aspect) && !aspects.Contains(aspect)) aspects.Add(aspect);
@@ -242,12 +275,6 @@ namespace DevExpress.ExpressApp.Model.Core {
             }
             return string.Join(@"\", ids);
         }
-    }
-    /// <summary>Marks a static class whose methods implement or compute members of a model interface (first parameter: the node).</summary>
-    [AttributeUsage(AttributeTargets.Class, AllowMultiple = true)]
-    public sealed class DomainLogicAttribute : Attribute {
-        public DomainLogicAttribute(Type interfaceType) { InterfaceType = interfaceType; }
-        public Type InterfaceType { get; private set; }
     }
     /// <summary>Makes classes at run time that implement model interfaces on top of ModelNode.</summary>
     public static class ModelNodeFactory {
@@ -352,6 +379,13 @@ namespace DevExpress.ExpressApp.Model.Core {
                     il.Emit(OpCodes.Ret);
                     return;
                 }
+                if(method.Name == "get_Item" && iface.IsGenericType && iface.GetGenericTypeDefinition() == typeof(IList<>)) {
+                    il.Emit(OpCodes.Ldarg_0);
+                    il.Emit(OpCodes.Ldarg_1);
+                    il.Emit(OpCodes.Call, nodeType.GetMethod("GetListItemAt", flags).MakeGenericMethod(method.ReturnType));
+                    il.Emit(OpCodes.Ret);
+                    return;
+                }
                 if(property != null && method.Name == "get_Item" && iface.IsGenericType && iface.GetGenericTypeDefinition() == typeof(IModelList<>)) {
                     il.Emit(OpCodes.Ldarg_0);
                     il.Emit(OpCodes.Ldarg_1);
@@ -366,7 +400,7 @@ namespace DevExpress.ExpressApp.Model.Core {
                 il.Emit(OpCodes.Ret);
                 return;
             }
-            if(method.Name == "get_Count" && iface.IsGenericType && iface.GetGenericTypeDefinition() == typeof(IModelList<>)) {
+            if(method.Name == "get_Count" && iface.IsGenericType && (iface.GetGenericTypeDefinition() == typeof(IModelList<>) || iface.GetGenericTypeDefinition() == typeof(ICollection<>))) {
                 il.Emit(OpCodes.Ldarg_0);
                 il.Emit(OpCodes.Call, nodeType.GetProperty("NodeCount").GetGetMethod());
                 il.Emit(OpCodes.Ret);
@@ -389,5 +423,14 @@ namespace DevExpress.ExpressApp.Model.Core {
             else il.Emit(method.ReturnType.IsValueType ? OpCodes.Unbox_Any : OpCodes.Castclass, method.ReturnType);
             il.Emit(OpCodes.Ret);
         }
+    }
+}
+
+namespace DevExpress.ExpressApp.DC {
+    /// <summary>Marks a static class whose methods implement or compute members of a model interface (first parameter: the node).</summary>
+    [AttributeUsage(AttributeTargets.Class, AllowMultiple = true)]
+    public sealed class DomainLogicAttribute : Attribute {
+        public DomainLogicAttribute(Type interfaceType) { InterfaceType = interfaceType; }
+        public Type InterfaceType { get; private set; }
     }
 }

@@ -41,12 +41,19 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  The project's images are missing from the tree: each image not found gives this blank (transparent) placeholder.
+        '''</summary>
+        Private Function ImagemEmBranco() As System.Drawing.Bitmap
+            Return New System.Drawing.Bitmap(16, 16)
+        End Function
+        
+        '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property _0Maior_exp() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("_0Maior_exp", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -56,7 +63,7 @@ Namespace My.Resources
         Friend ReadOnly Property adicionar_obs() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("adicionar_obs", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -66,7 +73,7 @@ Namespace My.Resources
         Friend ReadOnly Property adicionar_obs2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("adicionar_obs2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -76,7 +83,7 @@ Namespace My.Resources
         Friend ReadOnly Property AdicionarPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("AdicionarPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -86,7 +93,7 @@ Namespace My.Resources
         Friend ReadOnly Property agrupamentoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("agrupamentoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -96,7 +103,7 @@ Namespace My.Resources
         Friend ReadOnly Property AgruparPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("AgruparPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -106,7 +113,7 @@ Namespace My.Resources
         Friend ReadOnly Property apagarAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("apagarAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -116,7 +123,7 @@ Namespace My.Resources
         Friend ReadOnly Property Apagues() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Apagues", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -126,7 +133,7 @@ Namespace My.Resources
         Friend ReadOnly Property atualizarPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("atualizarPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -136,7 +143,7 @@ Namespace My.Resources
         Friend ReadOnly Property autoAtendimentoSenha50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("autoAtendimentoSenha50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -146,7 +153,7 @@ Namespace My.Resources
         Friend ReadOnly Property BackSpace32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BackSpace32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -156,7 +163,7 @@ Namespace My.Resources
         Friend ReadOnly Property BackSpace40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BackSpace40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -166,7 +173,7 @@ Namespace My.Resources
         Friend ReadOnly Property BalcaoTecladoDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BalcaoTecladoDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -176,7 +183,7 @@ Namespace My.Resources
         Friend ReadOnly Property BalcaoTouchDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BalcaoTouchDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -186,7 +193,7 @@ Namespace My.Resources
         Friend ReadOnly Property barra_exp() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("barra_exp", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -196,7 +203,7 @@ Namespace My.Resources
         Friend ReadOnly Property barra_invertida_exp() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("barra_invertida_exp", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -206,7 +213,7 @@ Namespace My.Resources
         Friend ReadOnly Property barra_titulo_exp() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("barra_titulo_exp", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -216,7 +223,7 @@ Namespace My.Resources
         Friend ReadOnly Property BarraAmarelo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BarraAmarelo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -226,7 +233,7 @@ Namespace My.Resources
         Friend ReadOnly Property BarraAzul() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BarraAzul", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -236,7 +243,7 @@ Namespace My.Resources
         Friend ReadOnly Property BarraAzulNew() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BarraAzulNew", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -246,7 +253,7 @@ Namespace My.Resources
         Friend ReadOnly Property BarraVerde() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BarraVerde", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -256,7 +263,7 @@ Namespace My.Resources
         Friend ReadOnly Property BarraVermelha() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BarraVermelha", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -266,7 +273,7 @@ Namespace My.Resources
         Friend ReadOnly Property bg_base_Exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("bg_base_Exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -276,7 +283,7 @@ Namespace My.Resources
         Friend ReadOnly Property bg_total_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("bg_total_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -286,7 +293,7 @@ Namespace My.Resources
         Friend ReadOnly Property bg_total_exportado_r1_c1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("bg_total_exportado_r1_c1", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -296,7 +303,7 @@ Namespace My.Resources
         Friend ReadOnly Property bg_total_exportado_r1_c2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("bg_total_exportado_r1_c2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -306,7 +313,7 @@ Namespace My.Resources
         Friend ReadOnly Property BilheteiroDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BilheteiroDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -316,7 +323,7 @@ Namespace My.Resources
         Friend ReadOnly Property BloquearCartaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BloquearCartaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -326,7 +333,7 @@ Namespace My.Resources
         Friend ReadOnly Property BloquearPessoaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BloquearPessoaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -336,7 +343,7 @@ Namespace My.Resources
         Friend ReadOnly Property bloqueioCartao50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("bloqueioCartao50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -346,7 +353,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_mapa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_mapa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -356,7 +363,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_scroll_down30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_scroll_down30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -366,7 +373,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_scroll_down39x39() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_scroll_down39x39", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -376,7 +383,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_scroll_up30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_scroll_up30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -386,7 +393,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_scroll_up39x39() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_scroll_up39x39", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -396,7 +403,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_abertas_ativo_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_abertas_ativo_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -406,7 +413,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_abertas_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_abertas_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -416,7 +423,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_agrupada_ativo_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_agrupada_ativo_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -426,7 +433,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_agrupada_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_agrupada_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -436,7 +443,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_bloqueada_ativo_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_bloqueada_ativo_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -446,7 +453,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_bloqueada_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_bloqueada_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -456,7 +463,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_em_aberta_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_em_aberta_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -466,7 +473,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_em_fechada_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_em_fechada_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -476,7 +483,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_em_ocupada_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_em_ocupada_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -486,7 +493,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_fechadas_ativo_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_fechadas_ativo_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -496,7 +503,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_mapa_salao_ocupado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_mapa_salao_ocupado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -506,7 +513,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_mapa_salao_ocupado_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_mapa_salao_ocupado_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -516,7 +523,7 @@ Namespace My.Resources
         Friend ReadOnly Property btn_status_ocupadas_ativo_exportado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btn_status_ocupadas_ativo_exportado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -526,7 +533,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnDel30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnDel30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -536,7 +543,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMais() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMais", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -546,7 +553,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMais30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMais30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -556,7 +563,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMenos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMenos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -566,7 +573,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMenos16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMenos16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -576,7 +583,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMenos30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMenos30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -586,7 +593,7 @@ Namespace My.Resources
         Friend ReadOnly Property btnMenos30Traco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("btnMenos30Traco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -596,7 +603,7 @@ Namespace My.Resources
         Friend ReadOnly Property BuscaBtn32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BuscaBtn32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -606,7 +613,7 @@ Namespace My.Resources
         Friend ReadOnly Property CadastroClientePadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CadastroClientePadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -616,7 +623,7 @@ Namespace My.Resources
         Friend ReadOnly Property cadeadoAberto40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("cadeadoAberto40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -626,7 +633,7 @@ Namespace My.Resources
         Friend ReadOnly Property CadeadoAbertoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CadeadoAbertoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -636,7 +643,7 @@ Namespace My.Resources
         Friend ReadOnly Property CadeadoFechadoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CadeadoFechadoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -646,7 +653,7 @@ Namespace My.Resources
         Friend ReadOnly Property caixa40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("caixa40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -656,7 +663,7 @@ Namespace My.Resources
         Friend ReadOnly Property CaixaPadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CaixaPadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -666,7 +673,7 @@ Namespace My.Resources
         Friend ReadOnly Property CaixaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CaixaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -676,7 +683,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_carrega() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_carrega", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -686,7 +693,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_close() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_close", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -696,7 +703,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_divisao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_divisao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -706,7 +713,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_divisao_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_divisao_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -716,7 +723,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_help() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_help", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -726,7 +733,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_igual() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_igual", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -736,7 +743,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_igual_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_igual_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -746,7 +753,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_limpa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_limpa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -756,7 +763,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_multiplica() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_multiplica", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -766,7 +773,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_multiplica_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_multiplica_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -776,7 +783,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_porcentagem() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_porcentagem", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -786,7 +793,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_porcentagem_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_porcentagem_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -796,7 +803,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_print() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_print", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -806,7 +813,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_soma() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_soma", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -816,7 +823,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_soma_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_soma_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -826,7 +833,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_subtrai() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_subtrai", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -836,7 +843,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_subtrai_ativo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_subtrai_ativo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -846,7 +853,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc_virgula() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc_virgula", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -856,7 +863,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc0() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc0", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -866,7 +873,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc01() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc01", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -876,7 +883,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc02() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc02", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -886,7 +893,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc03() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc03", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -896,7 +903,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc04() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc04", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -906,7 +913,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc05() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc05", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -916,7 +923,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc06() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc06", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -926,7 +933,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc07() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc07", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -936,7 +943,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc08() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc08", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -946,7 +953,7 @@ Namespace My.Resources
         Friend ReadOnly Property calc09() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calc09", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -956,7 +963,7 @@ Namespace My.Resources
         Friend ReadOnly Property calculadora() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calculadora", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -966,7 +973,7 @@ Namespace My.Resources
         Friend ReadOnly Property calculadora40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calculadora40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -976,7 +983,7 @@ Namespace My.Resources
         Friend ReadOnly Property CalculadoraPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CalculadoraPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -986,7 +993,7 @@ Namespace My.Resources
         Friend ReadOnly Property calculoParcial50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("calculoParcial50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -996,7 +1003,7 @@ Namespace My.Resources
         Friend ReadOnly Property CalculoParcialPadrao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CalculoParcialPadrao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1006,7 +1013,7 @@ Namespace My.Resources
         Friend ReadOnly Property CancelarPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CancelarPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1016,7 +1023,7 @@ Namespace My.Resources
         Friend ReadOnly Property CancelarUltimoCupomPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CancelarUltimoCupomPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1026,7 +1033,7 @@ Namespace My.Resources
         Friend ReadOnly Property carrinhoCompraDeselecionado39x39Branco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("carrinhoCompraDeselecionado39x39Branco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1036,7 +1043,7 @@ Namespace My.Resources
         Friend ReadOnly Property carrinhoCompraSelecionado30x30Branco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("carrinhoCompraSelecionado30x30Branco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1046,7 +1053,7 @@ Namespace My.Resources
         Friend ReadOnly Property carrinhoCompraSelecionado39x39Branco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("carrinhoCompraSelecionado39x39Branco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1056,7 +1063,7 @@ Namespace My.Resources
         Friend ReadOnly Property carrinhoDeselecionado30x30Branco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("carrinhoDeselecionado30x30Branco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1066,7 +1073,7 @@ Namespace My.Resources
         Friend ReadOnly Property cartao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("cartao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1076,7 +1083,7 @@ Namespace My.Resources
         Friend ReadOnly Property CartaoTecladoDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CartaoTecladoDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1086,7 +1093,7 @@ Namespace My.Resources
         Friend ReadOnly Property CartaoTouchDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CartaoTouchDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1096,7 +1103,7 @@ Namespace My.Resources
         Friend ReadOnly Property chave40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("chave40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1106,7 +1113,7 @@ Namespace My.Resources
         Friend ReadOnly Property cincoAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("cincoAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1116,7 +1123,7 @@ Namespace My.Resources
         Friend ReadOnly Property clienteBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("clienteBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1126,7 +1133,7 @@ Namespace My.Resources
         Friend ReadOnly Property CodigoFocused() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CodigoFocused", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1136,7 +1143,7 @@ Namespace My.Resources
         Friend ReadOnly Property CodigoFocused175X50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CodigoFocused175X50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1146,7 +1153,7 @@ Namespace My.Resources
         Friend ReadOnly Property CodigoUnfocused175X50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CodigoUnfocused175X50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1156,7 +1163,7 @@ Namespace My.Resources
         Friend ReadOnly Property CodigoUnfocused2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("CodigoUnfocused2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1166,7 +1173,7 @@ Namespace My.Resources
         Friend ReadOnly Property ComServico32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ComServico32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1176,7 +1183,7 @@ Namespace My.Resources
         Friend ReadOnly Property configuracaoSalao50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("configuracaoSalao50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1186,7 +1193,7 @@ Namespace My.Resources
         Friend ReadOnly Property ConfigurarSalaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ConfigurarSalaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1196,7 +1203,7 @@ Namespace My.Resources
         Friend ReadOnly Property Confirma40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Confirma40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1206,7 +1213,7 @@ Namespace My.Resources
         Friend ReadOnly Property confirmacao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("confirmacao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1216,7 +1223,7 @@ Namespace My.Resources
         Friend ReadOnly Property ConfirmaCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ConfirmaCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1226,7 +1233,7 @@ Namespace My.Resources
         Friend ReadOnly Property ConfirmaCizaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ConfirmaCizaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1236,7 +1243,7 @@ Namespace My.Resources
         Friend ReadOnly Property consultaConsumoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("consultaConsumoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1246,7 +1253,7 @@ Namespace My.Resources
         Friend ReadOnly Property ConsumoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ConsumoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1256,7 +1263,7 @@ Namespace My.Resources
         Friend ReadOnly Property ConsutarProdutosPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ConsutarProdutosPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1266,7 +1273,7 @@ Namespace My.Resources
         Friend ReadOnly Property ContadorDemoedasPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ContadorDemoedasPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1276,7 +1283,7 @@ Namespace My.Resources
         Friend ReadOnly Property contadorMoeda50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("contadorMoeda50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1286,7 +1293,7 @@ Namespace My.Resources
         Friend ReadOnly Property ControleDeEsperaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ControleDeEsperaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1296,7 +1303,7 @@ Namespace My.Resources
         Friend ReadOnly Property ControleDeRepiquePadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ControleDeRepiquePadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1306,7 +1313,7 @@ Namespace My.Resources
         Friend ReadOnly Property ControleDeSenha32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ControleDeSenha32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1316,7 +1323,7 @@ Namespace My.Resources
         Friend ReadOnly Property controleEspera50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("controleEspera50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1326,7 +1333,7 @@ Namespace My.Resources
         Friend ReadOnly Property controlePendura() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("controlePendura", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1336,7 +1343,7 @@ Namespace My.Resources
         Friend ReadOnly Property controleRepiqueBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("controleRepiqueBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1346,7 +1353,7 @@ Namespace My.Resources
         Friend ReadOnly Property cupomBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("cupomBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1356,7 +1363,7 @@ Namespace My.Resources
         Friend ReadOnly Property cupons40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("cupons40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1366,7 +1373,7 @@ Namespace My.Resources
         Friend ReadOnly Property DeletarPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DeletarPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1376,7 +1383,7 @@ Namespace My.Resources
         Friend ReadOnly Property delete() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("delete", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1386,7 +1393,7 @@ Namespace My.Resources
         Friend ReadOnly Property delete2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("delete2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1396,7 +1403,7 @@ Namespace My.Resources
         Friend ReadOnly Property deleteUltimo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("deleteUltimo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1415,7 +1422,7 @@ Namespace My.Resources
         Friend ReadOnly Property DeliveryTecladoDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DeliveryTecladoDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1425,7 +1432,7 @@ Namespace My.Resources
         Friend ReadOnly Property dependente_branco32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("dependente_branco32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1435,7 +1442,7 @@ Namespace My.Resources
         Friend ReadOnly Property desagrupar40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("desagrupar40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1445,7 +1452,7 @@ Namespace My.Resources
         Friend ReadOnly Property desagruparBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("desagruparBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1455,7 +1462,7 @@ Namespace My.Resources
         Friend ReadOnly Property DesagruparPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DesagruparPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1465,7 +1472,7 @@ Namespace My.Resources
         Friend ReadOnly Property desbloquearLancamentoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("desbloquearLancamentoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1475,7 +1482,7 @@ Namespace My.Resources
         Friend ReadOnly Property DesbloquearLancamentoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DesbloquearLancamentoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1485,7 +1492,7 @@ Namespace My.Resources
         Friend ReadOnly Property desconto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("desconto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1495,7 +1502,7 @@ Namespace My.Resources
         Friend ReadOnly Property descontoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("descontoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1505,7 +1512,7 @@ Namespace My.Resources
         Friend ReadOnly Property descontoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("descontoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1515,7 +1522,7 @@ Namespace My.Resources
         Friend ReadOnly Property desvincular_branco32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("desvincular_branco32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1525,7 +1532,7 @@ Namespace My.Resources
         Friend ReadOnly Property DetalhaMesaBrancoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DetalhaMesaBrancoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1535,7 +1542,7 @@ Namespace My.Resources
         Friend ReadOnly Property DetalhesListaPadrao24x24() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DetalhesListaPadrao24x24", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1545,7 +1552,7 @@ Namespace My.Resources
         Friend ReadOnly Property DetalhesPedidoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DetalhesPedidoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1555,7 +1562,7 @@ Namespace My.Resources
         Friend ReadOnly Property DetalhesPedidoPreenchidoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DetalhesPedidoPreenchidoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1565,7 +1572,7 @@ Namespace My.Resources
         Friend ReadOnly Property DetalhesProdutoPreenchidoAzulPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DetalhesProdutoPreenchidoAzulPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1575,7 +1582,7 @@ Namespace My.Resources
         Friend ReadOnly Property DiminuirPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("DiminuirPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1585,7 +1592,7 @@ Namespace My.Resources
         Friend ReadOnly Property doisAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("doisAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1595,7 +1602,7 @@ Namespace My.Resources
         Friend ReadOnly Property EditarProdutoEspecialListaPadrao29x29() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("EditarProdutoEspecialListaPadrao29x29", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1605,7 +1612,7 @@ Namespace My.Resources
         Friend ReadOnly Property EditarProdutoListaPadrao24x24() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("EditarProdutoListaPadrao24x24", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1615,7 +1622,7 @@ Namespace My.Resources
         Friend ReadOnly Property EditarProdutoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("EditarProdutoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1625,7 +1632,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoAgruparMesa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoAgruparMesa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1635,7 +1642,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroClientes() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroClientes", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1645,7 +1652,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroDesconto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroDesconto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1655,7 +1662,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroFornecedores() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroFornecedores", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1665,7 +1672,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroGrupoSubgrupo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroGrupoSubgrupo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1675,7 +1682,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroOperador() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroOperador", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1685,7 +1692,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroPerfil() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroPerfil", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1695,7 +1702,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroProdutos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroProdutos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1705,7 +1712,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastros() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastros", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1715,7 +1722,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroSetorImpressao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroSetorImpressao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1725,7 +1732,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCadastroUnidades() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCadastroUnidades", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1735,7 +1742,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCaixa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCaixa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1745,7 +1752,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCalculadora() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCalculadora", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1755,7 +1762,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCalculoParcial() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCalculoParcial", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1765,7 +1772,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCancelarUltimo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCancelarUltimo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1775,7 +1782,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCardapioFavorito() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCardapioFavorito", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1785,7 +1792,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCartaoBloqueado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCartaoBloqueado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1795,7 +1802,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoConta() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoConta", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1805,7 +1812,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoControleSenha() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoControleSenha", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1815,7 +1822,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoCupons() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoCupons", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1825,7 +1832,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoDeletar() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoDeletar", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1835,7 +1842,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoDesagruparMesa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoDesagruparMesa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1845,7 +1852,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoDesbloquearLancamento() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoDesbloquearLancamento", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1855,7 +1862,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoDesconto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoDesconto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1865,7 +1872,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoEditaProduto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoEditaProduto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1875,7 +1882,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoEspera() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoEspera", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1885,7 +1892,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoFormasDeRecebimento() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoFormasDeRecebimento", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1895,7 +1902,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoImposto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoImposto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1905,7 +1912,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoImprimir() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoImprimir", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1915,7 +1922,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoMapaConfiguracao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoMapaConfiguracao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1925,7 +1932,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoMapaSalao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoMapaSalao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1935,7 +1942,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoMenufiscal() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoMenufiscal", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1945,7 +1952,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoMinimizar() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoMinimizar", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1955,7 +1962,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoMoedas() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoMoedas", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1965,7 +1972,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoObservacoes() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoObservacoes", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1975,7 +1982,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoPagamentoRetirada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoPagamentoRetirada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1985,7 +1992,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoPendura() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoPendura", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -1995,7 +2002,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoQuantidadePadrao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoQuantidadePadrao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2005,7 +2012,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioCMV() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioCMV", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2015,7 +2022,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioCouvert() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioCouvert", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2025,7 +2032,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioFaturamento() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioFaturamento", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2035,7 +2042,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioInsumo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioInsumo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2045,7 +2052,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioPagamentoRetirada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioPagamentoRetirada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2055,7 +2062,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioProdutosExcluidos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioProdutosExcluidos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2065,7 +2072,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosCadastroDescontos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosCadastroDescontos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2075,7 +2082,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosCortesia() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosCortesia", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2085,7 +2092,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosCupons() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosCupons", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2095,7 +2102,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosDesconto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosDesconto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2105,7 +2112,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosformasRecebimento() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosformasRecebimento", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2115,7 +2122,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosGrupoSubgrupo() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosGrupoSubgrupo", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2125,7 +2132,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosObservacoes() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosObservacoes", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2135,7 +2142,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosOperadores() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosOperadores", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2145,7 +2152,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosPendura() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosPendura", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2155,7 +2162,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosPerfil() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosPerfil", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2165,7 +2172,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosProdutos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosProdutos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2175,7 +2182,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosProdutosVendidos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosProdutosVendidos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2185,7 +2192,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosSetorImpressao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosSetorImpressao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2195,7 +2202,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatoriosUnidades() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatoriosUnidades", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2205,7 +2212,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRelatorioTrocoExtra() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRelatorioTrocoExtra", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2215,7 +2222,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoRepique() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoRepique", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2225,7 +2232,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoResumoComissoes() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoResumoComissoes", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2235,7 +2242,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoResumoMesaSalao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoResumoMesaSalao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2245,7 +2252,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoResumoMovimento() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoResumoMovimento", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2255,7 +2262,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoSelecaoModulos() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoSelecaoModulos", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2265,7 +2272,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoSenha50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoSenha50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2275,7 +2282,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoTef() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoTef", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2285,7 +2292,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoTransferencia() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoTransferencia", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2295,7 +2302,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoTrocoExtra() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoTrocoExtra", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2305,7 +2312,7 @@ Namespace My.Resources
         Friend ReadOnly Property elevadoZerarControles() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("elevadoZerarControles", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2315,7 +2322,7 @@ Namespace My.Resources
         Friend ReadOnly Property empresa50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("empresa50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2325,7 +2332,7 @@ Namespace My.Resources
         Friend ReadOnly Property Enter_Arredondado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Enter_Arredondado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2335,7 +2342,7 @@ Namespace My.Resources
         Friend ReadOnly Property Enter40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Enter40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2345,7 +2352,7 @@ Namespace My.Resources
         Friend ReadOnly Property espera40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("espera40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2355,7 +2362,7 @@ Namespace My.Resources
         Friend ReadOnly Property ExcçuirProdutoListaPadrao24x24() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ExcçuirProdutoListaPadrao24x24", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2365,7 +2372,7 @@ Namespace My.Resources
         Friend ReadOnly Property excluir_obs() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("excluir_obs", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2375,7 +2382,7 @@ Namespace My.Resources
         Friend ReadOnly Property ExcluirListaPadrao24x24() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ExcluirListaPadrao24x24", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2385,7 +2392,7 @@ Namespace My.Resources
         Friend ReadOnly Property ExcluirObservacaoTelaTecladoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ExcluirObservacaoTelaTecladoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2395,7 +2402,7 @@ Namespace My.Resources
         Friend ReadOnly Property ExpedicaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ExpedicaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2405,7 +2412,7 @@ Namespace My.Resources
         Friend ReadOnly Property favorito50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("favorito50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2415,7 +2422,7 @@ Namespace My.Resources
         Friend ReadOnly Property fechaContaBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fechaContaBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2425,7 +2432,7 @@ Namespace My.Resources
         Friend ReadOnly Property fechamentoCaixa50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fechamentoCaixa50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2435,7 +2442,7 @@ Namespace My.Resources
         Friend ReadOnly Property FecharContaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FecharContaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2445,7 +2452,7 @@ Namespace My.Resources
         Friend ReadOnly Property fecharForm40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fecharForm40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2455,7 +2462,7 @@ Namespace My.Resources
         Friend ReadOnly Property FecharRedondoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FecharRedondoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2465,7 +2472,7 @@ Namespace My.Resources
         Friend ReadOnly Property FecharRedondoPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FecharRedondoPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2475,7 +2482,7 @@ Namespace My.Resources
         Friend ReadOnly Property finalizaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("finalizaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2485,7 +2492,7 @@ Namespace My.Resources
         Friend ReadOnly Property Finalizar() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Finalizar", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2495,7 +2502,7 @@ Namespace My.Resources
         Friend ReadOnly Property formasRecebimentoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("formasRecebimentoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2515,7 +2522,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundo_cx_total() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundo_cx_total", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2525,7 +2532,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundo_cx_total1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundo_cx_total1", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2535,7 +2542,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundo_obs() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundo_obs", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2545,7 +2552,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundo_vendas() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundo_vendas", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2555,7 +2562,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundoTextBase202() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundoTextBase202", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2565,7 +2572,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundoTextBaseFocus() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundoTextBaseFocus", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2575,7 +2582,7 @@ Namespace My.Resources
         Friend ReadOnly Property FundoTextFocus230x20() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FundoTextFocus230x20", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2585,7 +2592,7 @@ Namespace My.Resources
         Friend ReadOnly Property FundoTextFocus230x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FundoTextFocus230x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2595,7 +2602,7 @@ Namespace My.Resources
         Friend ReadOnly Property FundoTextSemFocus230x20() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FundoTextSemFocus230x20", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2605,7 +2612,7 @@ Namespace My.Resources
         Friend ReadOnly Property FundoTextSemFocus230x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FundoTextSemFocus230x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2615,7 +2622,7 @@ Namespace My.Resources
         Friend ReadOnly Property FundoTextSemFocusArredondado230x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("FundoTextSemFocusArredondado230x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2625,7 +2632,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundoVendas() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundoVendas", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2635,7 +2642,7 @@ Namespace My.Resources
         Friend ReadOnly Property fundoVendas2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("fundoVendas2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2645,7 +2652,7 @@ Namespace My.Resources
         Friend ReadOnly Property belnonex40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("belnonex40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2655,7 +2662,7 @@ Namespace My.Resources
         Friend ReadOnly Property gaveta40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("gaveta40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2665,7 +2672,7 @@ Namespace My.Resources
         Friend ReadOnly Property gavetaDinheiroBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("gavetaDinheiroBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2675,7 +2682,7 @@ Namespace My.Resources
         Friend ReadOnly Property geracaoCartaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("geracaoCartaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2685,7 +2692,7 @@ Namespace My.Resources
         Friend ReadOnly Property GerarCartaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("GerarCartaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2695,7 +2702,7 @@ Namespace My.Resources
         Friend ReadOnly Property graficoPizza50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("graficoPizza50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2705,7 +2712,7 @@ Namespace My.Resources
         Friend ReadOnly Property grupoFiscalBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("grupoFiscalBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2715,7 +2722,7 @@ Namespace My.Resources
         Friend ReadOnly Property grupoSubGrupoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("grupoSubGrupoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2725,7 +2732,7 @@ Namespace My.Resources
         Friend ReadOnly Property historicoBinaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("historicoBinaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2735,7 +2742,7 @@ Namespace My.Resources
         Friend ReadOnly Property HoraPadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("HoraPadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2745,7 +2752,7 @@ Namespace My.Resources
         Friend ReadOnly Property icone_mapa_mesas32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icone_mapa_mesas32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2755,7 +2762,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_average_80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_average_80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2765,7 +2772,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_calculator_32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8-calculator-32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2775,7 +2782,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_cash_register_30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_cash_register_30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2785,7 +2792,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_checkmark_30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_checkmark_30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2795,7 +2802,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_checkmark_48() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_checkmark_48", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2805,7 +2812,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_investment_portfolio_30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_investment_portfolio_30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2815,7 +2822,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_investment_portfolio_48() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_investment_portfolio_48", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2825,7 +2832,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_qr_code_32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_qr_code_32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2835,7 +2842,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_receive_cash_80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8-receive-cash-80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2845,7 +2852,7 @@ Namespace My.Resources
         Friend ReadOnly Property icons8_search_30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("icons8_search_30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2855,7 +2862,7 @@ Namespace My.Resources
         Friend ReadOnly Property impressao40Col40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("impressao40Col40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2865,7 +2872,7 @@ Namespace My.Resources
         Friend ReadOnly Property impressora40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("impressora40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2875,7 +2882,7 @@ Namespace My.Resources
         Friend ReadOnly Property ImprimirCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ImprimirCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2885,7 +2892,7 @@ Namespace My.Resources
         Friend ReadOnly Property ImprimirPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ImprimirPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2895,7 +2902,7 @@ Namespace My.Resources
         Friend ReadOnly Property line7() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("line7", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2905,7 +2912,7 @@ Namespace My.Resources
         Friend ReadOnly Property line8() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("line8", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2915,7 +2922,7 @@ Namespace My.Resources
         Friend ReadOnly Property linha_vermelha_menu() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("linha_vermelha_menu", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2925,7 +2932,7 @@ Namespace My.Resources
         Friend ReadOnly Property LinhaUltraBoockpng() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("LinhaUltraBoockpng", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2935,7 +2942,7 @@ Namespace My.Resources
         Friend ReadOnly Property logo_garçom_01() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("logo_garçom_01", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2945,7 +2952,7 @@ Namespace My.Resources
         Friend ReadOnly Property logo_gw() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("logo_gw", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2955,7 +2962,7 @@ Namespace My.Resources
         Friend ReadOnly Property logoGw() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("logoGw", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2965,7 +2972,7 @@ Namespace My.Resources
         Friend ReadOnly Property lupa6() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("lupa6", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2975,7 +2982,7 @@ Namespace My.Resources
         Friend ReadOnly Property maisDeSelecionadoBranco30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("maisDeSelecionadoBranco30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2985,7 +2992,7 @@ Namespace My.Resources
         Friend ReadOnly Property maisSelecionadoBranco30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("maisSelecionadoBranco30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -2995,7 +3002,7 @@ Namespace My.Resources
         Friend ReadOnly Property Manobrista() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Manobrista", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3005,7 +3012,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_mesa_aberta() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_mesa_aberta", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3015,7 +3022,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_mesa_agrupada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_mesa_agrupada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3025,7 +3032,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_mesa_bloqueada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_mesa_bloqueada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3035,7 +3042,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_mesa_fechada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_mesa_fechada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3045,7 +3052,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_mesa_ocupada() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_mesa_ocupada", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3055,7 +3062,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapa_status_em_aberto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapa_status_em_aberto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3065,7 +3072,7 @@ Namespace My.Resources
         Friend ReadOnly Property mapaSalaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mapaSalaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3075,7 +3082,7 @@ Namespace My.Resources
         Friend ReadOnly Property maquinaCartaoTef() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("maquinaCartaoTef", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3085,7 +3092,7 @@ Namespace My.Resources
         Friend ReadOnly Property maquinaCartaoTef50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("maquinaCartaoTef50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3095,7 +3102,7 @@ Namespace My.Resources
         Friend ReadOnly Property MaximizarPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MaximizarPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3105,7 +3112,7 @@ Namespace My.Resources
         Friend ReadOnly Property MaximizarPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MaximizarPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3115,7 +3122,7 @@ Namespace My.Resources
         Friend ReadOnly Property Menu() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Menu", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3125,7 +3132,7 @@ Namespace My.Resources
         Friend ReadOnly Property menuFiscal40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("menuFiscal40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3135,7 +3142,7 @@ Namespace My.Resources
         Friend ReadOnly Property menuFiscal50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("menuFiscal50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3145,7 +3152,7 @@ Namespace My.Resources
         Friend ReadOnly Property MenufiscalPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MenufiscalPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3155,7 +3162,7 @@ Namespace My.Resources
         Friend ReadOnly Property MenuPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MenuPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3165,7 +3172,7 @@ Namespace My.Resources
         Friend ReadOnly Property mesa40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mesa40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3175,7 +3182,7 @@ Namespace My.Resources
         Friend ReadOnly Property mesaAberta16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mesaAberta16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3185,7 +3192,7 @@ Namespace My.Resources
         Friend ReadOnly Property mesaAberta48x48() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("mesaAberta48x48", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3195,7 +3202,7 @@ Namespace My.Resources
         Friend ReadOnly Property MesaTecladoDisable() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MesaTecladoDisable", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3205,7 +3212,7 @@ Namespace My.Resources
         Friend ReadOnly Property MesaTouchDisabled() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MesaTouchDisabled", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3215,7 +3222,7 @@ Namespace My.Resources
         Friend ReadOnly Property MicroTerminalPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MicroTerminalPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3225,7 +3232,7 @@ Namespace My.Resources
         Friend ReadOnly Property minimizarPadraoCinza32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("minimizarPadraoCinza32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3235,7 +3242,7 @@ Namespace My.Resources
         Friend ReadOnly Property ModuloMesaTeclado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ModuloMesaTeclado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3245,7 +3252,7 @@ Namespace My.Resources
         Friend ReadOnly Property ModuloMesaTouch() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ModuloMesaTouch", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3255,7 +3262,7 @@ Namespace My.Resources
         Friend ReadOnly Property moeda40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("moeda40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3265,7 +3272,7 @@ Namespace My.Resources
         Friend ReadOnly Property MontarPizzaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MontarPizzaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3275,7 +3282,7 @@ Namespace My.Resources
         Friend ReadOnly Property MostarCinzaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MostarCinzaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3285,7 +3292,7 @@ Namespace My.Resources
         Friend ReadOnly Property MostarMapaCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MostarMapaCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3295,7 +3302,7 @@ Namespace My.Resources
         Friend ReadOnly Property motoBranca32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("motoBranca32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3305,7 +3312,7 @@ Namespace My.Resources
         Friend ReadOnly Property ncmBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ncmBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3315,7 +3322,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewcardapioFavorito() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewcardapioFavorito", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3325,7 +3332,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewkeyboardAtivado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewkeyboardAtivado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3335,7 +3342,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewkeyboardAtivado2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewkeyboardAtivado2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3345,7 +3352,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewkeyboardAtivadoVerde() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewkeyboardAtivadoVerde", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3355,7 +3362,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewkeyboardAtivadoVerde2() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewkeyboardAtivadoVerde2", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3365,7 +3372,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewkeyboardDesativado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewkeyboardDesativado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3375,7 +3382,7 @@ Namespace My.Resources
         Friend ReadOnly Property NewSelecaoModulo01() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("NewSelecaoModulo01", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3385,7 +3392,7 @@ Namespace My.Resources
         Friend ReadOnly Property noveAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("noveAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3395,7 +3402,7 @@ Namespace My.Resources
         Friend ReadOnly Property novo40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("novo40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3405,7 +3412,7 @@ Namespace My.Resources
         Friend ReadOnly Property novoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("novoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3415,7 +3422,7 @@ Namespace My.Resources
         Friend ReadOnly Property obrigatorioDeSelecionadoBranco30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("obrigatorioDeSelecionadoBranco30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3425,7 +3432,7 @@ Namespace My.Resources
         Friend ReadOnly Property obrigatorioSelecionadoBranco30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("obrigatorioSelecionadoBranco30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3435,7 +3442,7 @@ Namespace My.Resources
         Friend ReadOnly Property observacaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("observacaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3445,7 +3452,7 @@ Namespace My.Resources
         Friend ReadOnly Property ObservacaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ObservacaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3455,7 +3462,7 @@ Namespace My.Resources
         Friend ReadOnly Property OcultarCizaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("OcultarCizaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3465,7 +3472,7 @@ Namespace My.Resources
         Friend ReadOnly Property OcultarMapaCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("OcultarMapaCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3475,7 +3482,7 @@ Namespace My.Resources
         Friend ReadOnly Property oitoAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("oitoAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3485,7 +3492,7 @@ Namespace My.Resources
         Friend ReadOnly Property OperadorPadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("OperadorPadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3495,7 +3502,7 @@ Namespace My.Resources
         Friend ReadOnly Property pagamento40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("pagamento40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3505,7 +3512,7 @@ Namespace My.Resources
         Friend ReadOnly Property pagamento40x40_claro() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("pagamento40x40_claro", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3515,7 +3522,7 @@ Namespace My.Resources
         Friend ReadOnly Property pagamentoRetirada50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("pagamentoRetirada50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3525,7 +3532,7 @@ Namespace My.Resources
         Friend ReadOnly Property PagamentoRetiradaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("PagamentoRetiradaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3535,7 +3542,7 @@ Namespace My.Resources
         Friend ReadOnly Property Parking() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Parking", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3545,7 +3552,7 @@ Namespace My.Resources
         Friend ReadOnly Property PedidoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("PedidoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3555,7 +3562,7 @@ Namespace My.Resources
         Friend ReadOnly Property penduraBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("penduraBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3565,7 +3572,7 @@ Namespace My.Resources
         Friend ReadOnly Property PenduraPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("PenduraPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3575,7 +3582,7 @@ Namespace My.Resources
         Friend ReadOnly Property perfilBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("perfilBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3585,7 +3592,7 @@ Namespace My.Resources
         Friend ReadOnly Property pizza40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("pizza40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3595,7 +3602,7 @@ Namespace My.Resources
         Friend ReadOnly Property posicao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("posicao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3605,7 +3612,7 @@ Namespace My.Resources
         Friend ReadOnly Property previaMovimento50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("previaMovimento50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3615,7 +3622,7 @@ Namespace My.Resources
         Friend ReadOnly Property procuraPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("procuraPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3625,7 +3632,7 @@ Namespace My.Resources
         Friend ReadOnly Property ProcurarClientePadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ProcurarClientePadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3635,7 +3642,7 @@ Namespace My.Resources
         Friend ReadOnly Property produtosBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("produtosBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3645,7 +3652,7 @@ Namespace My.Resources
         Friend ReadOnly Property qrCodeBranco() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("qrCodeBranco", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3655,7 +3662,7 @@ Namespace My.Resources
         Friend ReadOnly Property QuantidadePadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("QuantidadePadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3665,7 +3672,7 @@ Namespace My.Resources
         Friend ReadOnly Property quartoAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("quartoAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3675,7 +3682,7 @@ Namespace My.Resources
         Friend ReadOnly Property quatroAzulForte40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("quatroAzulForte40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3685,7 +3692,7 @@ Namespace My.Resources
         Friend ReadOnly Property QuntidadeMaisPadrao30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("QuntidadeMaisPadrao30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3695,7 +3702,7 @@ Namespace My.Resources
         Friend ReadOnly Property QuntidadeMenosPadrao30x30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("QuntidadeMenosPadrao30x30", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3705,7 +3712,7 @@ Namespace My.Resources
         Friend ReadOnly Property RecebimentoPadrao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("RecebimentoPadrao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3715,7 +3722,7 @@ Namespace My.Resources
         Friend ReadOnly Property reimpressao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("reimpressao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3725,7 +3732,7 @@ Namespace My.Resources
         Friend ReadOnly Property ReimprimirCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ReimprimirCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3735,7 +3742,7 @@ Namespace My.Resources
         Friend ReadOnly Property reimprimirFechamento50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("reimprimirFechamento50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3745,7 +3752,7 @@ Namespace My.Resources
         Friend ReadOnly Property ReimprimirFechamentoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ReimprimirFechamentoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3755,7 +3762,7 @@ Namespace My.Resources
         Friend ReadOnly Property RemoverUltimoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("RemoverUltimoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3765,7 +3772,7 @@ Namespace My.Resources
         Friend ReadOnly Property RepetirPedidoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("RepetirPedidoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3775,7 +3782,7 @@ Namespace My.Resources
         Friend ReadOnly Property repique40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("repique40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3785,7 +3792,7 @@ Namespace My.Resources
         Friend ReadOnly Property resumoComissoes50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("resumoComissoes50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3795,7 +3802,7 @@ Namespace My.Resources
         Friend ReadOnly Property ResumoDeComissaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ResumoDeComissaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3805,7 +3812,7 @@ Namespace My.Resources
         Friend ReadOnly Property ResumoDeMovimentoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ResumoDeMovimentoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3815,7 +3822,7 @@ Namespace My.Resources
         Friend ReadOnly Property resumoMovimentoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("resumoMovimentoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3825,7 +3832,7 @@ Namespace My.Resources
         Friend ReadOnly Property ResumoSalao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ResumoSalao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3835,7 +3842,7 @@ Namespace My.Resources
         Friend ReadOnly Property seisAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("seisAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3845,7 +3852,7 @@ Namespace My.Resources
         Friend ReadOnly Property selecaoModulo50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("selecaoModulo50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3855,7 +3862,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloPadraoBranco32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloPadraoBranco32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3865,7 +3872,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTecadoDelivery() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTecadoDelivery", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3875,7 +3882,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModulotecladoBalcao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModulotecladoBalcao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3885,7 +3892,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTecladoBilheteria() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTecladoBilheteria", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3895,7 +3902,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTecladoCartao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTecladoCartao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3905,7 +3912,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTecladoMesa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTecladoMesa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3915,7 +3922,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTouchBalcao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTouchBalcao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3925,7 +3932,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTouchCartao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTouchCartao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3935,7 +3942,7 @@ Namespace My.Resources
         Friend ReadOnly Property SelecaoModuloTouchMesa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SelecaoModuloTouchMesa", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3945,7 +3952,7 @@ Namespace My.Resources
         Friend ReadOnly Property semImpressao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("semImpressao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3955,7 +3962,7 @@ Namespace My.Resources
         Friend ReadOnly Property semImpressao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("semImpressao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3965,7 +3972,7 @@ Namespace My.Resources
         Friend ReadOnly Property SemServico32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SemServico32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3975,7 +3982,7 @@ Namespace My.Resources
         Friend ReadOnly Property SenhaFocused() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SenhaFocused", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3985,7 +3992,7 @@ Namespace My.Resources
         Friend ReadOnly Property SenhaFocused175X50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SenhaFocused175X50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -3995,7 +4002,7 @@ Namespace My.Resources
         Friend ReadOnly Property SenhaUnfocused() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SenhaUnfocused", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4005,7 +4012,7 @@ Namespace My.Resources
         Friend ReadOnly Property SenhaUnfocused175X50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SenhaUnfocused175X50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4015,7 +4022,7 @@ Namespace My.Resources
         Friend ReadOnly Property ServidorEmRedePadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ServidorEmRedePadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4025,7 +4032,7 @@ Namespace My.Resources
         Friend ReadOnly Property ServidorPadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ServidorPadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4035,7 +4042,7 @@ Namespace My.Resources
         Friend ReadOnly Property seta_direita_39x39() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("seta_direita_39x39", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4045,7 +4052,7 @@ Namespace My.Resources
         Friend ReadOnly Property seta_direita_39x39bmp() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("seta_direita_39x39bmp", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4055,7 +4062,7 @@ Namespace My.Resources
         Friend ReadOnly Property seta_esquerda_39x39() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("seta_esquerda_39x39", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4065,7 +4072,7 @@ Namespace My.Resources
         Friend ReadOnly Property SetaComboPadrao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SetaComboPadrao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4075,7 +4082,7 @@ Namespace My.Resources
         Friend ReadOnly Property setaDireita39x39Branca() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("setaDireita39x39Branca", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4085,7 +4092,7 @@ Namespace My.Resources
         Friend ReadOnly Property setaEsquerda39x39Branca() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("setaEsquerda39x39Branca", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4095,7 +4102,7 @@ Namespace My.Resources
         Friend ReadOnly Property seteAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("seteAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4105,7 +4112,7 @@ Namespace My.Resources
         Friend ReadOnly Property setorImpressaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("setorImpressaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4115,7 +4122,7 @@ Namespace My.Resources
         Friend ReadOnly Property sms40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("sms40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4125,7 +4132,7 @@ Namespace My.Resources
         Friend ReadOnly Property smsBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("smsBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4135,7 +4142,7 @@ Namespace My.Resources
         Friend ReadOnly Property SmsCinzaPadrao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SmsCinzaPadrao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4145,7 +4152,7 @@ Namespace My.Resources
         Friend ReadOnly Property smsPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("smsPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4155,7 +4162,7 @@ Namespace My.Resources
         Friend ReadOnly Property splash_gw() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("splash_gw", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4165,7 +4172,7 @@ Namespace My.Resources
         Friend ReadOnly Property splashExe() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("splashExe", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4175,7 +4182,7 @@ Namespace My.Resources
         Friend ReadOnly Property tasklist_16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("tasklist_16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4185,7 +4192,7 @@ Namespace My.Resources
         Friend ReadOnly Property tasklist_32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("tasklist_32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4195,7 +4202,7 @@ Namespace My.Resources
         Friend ReadOnly Property TecladoAzulEscuroPadrao80x80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TecladoAzulEscuroPadrao80x80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4205,7 +4212,7 @@ Namespace My.Resources
         Friend ReadOnly Property TecladoAzulPadrao50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TecladoAzulPadrao50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4215,7 +4222,7 @@ Namespace My.Resources
         Friend ReadOnly Property TecladoVerdeClaroPadrao80x80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TecladoVerdeClaroPadrao80x80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4225,7 +4232,7 @@ Namespace My.Resources
         Friend ReadOnly Property TecladoVerdeEscuroPadrao80x80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TecladoVerdeEscuroPadrao80x80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4235,7 +4242,7 @@ Namespace My.Resources
         Friend ReadOnly Property TituloDesconto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TituloDesconto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4245,7 +4252,7 @@ Namespace My.Resources
         Friend ReadOnly Property TouchAzulPadrao50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TouchAzulPadrao50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4255,7 +4262,7 @@ Namespace My.Resources
         Friend ReadOnly Property TouchAzulPadrao80x80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TouchAzulPadrao80x80", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4265,7 +4272,7 @@ Namespace My.Resources
         Friend ReadOnly Property transferenciaBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("transferenciaBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4275,7 +4282,7 @@ Namespace My.Resources
         Friend ReadOnly Property TransferenciaPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TransferenciaPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4285,7 +4292,7 @@ Namespace My.Resources
         Friend ReadOnly Property TransferirTodosPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TransferirTodosPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4295,7 +4302,7 @@ Namespace My.Resources
         Friend ReadOnly Property tresAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("tresAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4305,7 +4312,7 @@ Namespace My.Resources
         Friend ReadOnly Property troco40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("troco40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4315,7 +4322,7 @@ Namespace My.Resources
         Friend ReadOnly Property trocoExtraBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("trocoExtraBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4325,7 +4332,7 @@ Namespace My.Resources
         Friend ReadOnly Property TrocoExtraPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TrocoExtraPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4335,7 +4342,7 @@ Namespace My.Resources
         Friend ReadOnly Property trocoExtraTransparente50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("trocoExtraTransparente50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4345,7 +4352,7 @@ Namespace My.Resources
         Friend ReadOnly Property umAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("umAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4355,7 +4362,7 @@ Namespace My.Resources
         Friend ReadOnly Property umAzul96() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("umAzul96", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4365,7 +4372,7 @@ Namespace My.Resources
         Friend ReadOnly Property umAzulClaro40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("umAzulClaro40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4375,7 +4382,7 @@ Namespace My.Resources
         Friend ReadOnly Property unidadeMedicaBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("unidadeMedicaBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4385,7 +4392,7 @@ Namespace My.Resources
         Friend ReadOnly Property usuarioBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("usuarioBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4395,7 +4402,7 @@ Namespace My.Resources
         Friend ReadOnly Property validacaoCartaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("validacaoCartaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4405,7 +4412,7 @@ Namespace My.Resources
         Friend ReadOnly Property ValidarCartaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ValidarCartaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4415,7 +4422,7 @@ Namespace My.Resources
         Friend ReadOnly Property virgulaAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("virgulaAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4425,7 +4432,7 @@ Namespace My.Resources
         Friend ReadOnly Property VisualizarCuponsPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("VisualizarCuponsPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4435,7 +4442,7 @@ Namespace My.Resources
         Friend ReadOnly Property Voltar40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Voltar40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4445,7 +4452,7 @@ Namespace My.Resources
         Friend ReadOnly Property wifiConexao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("wifiConexao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4455,7 +4462,7 @@ Namespace My.Resources
         Friend ReadOnly Property zeraNumeroControleDelivery() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("zeraNumeroControleDelivery", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4465,7 +4472,7 @@ Namespace My.Resources
         Friend ReadOnly Property zerarNumeroControleTerminal50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("zerarNumeroControleTerminal50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4475,7 +4482,7 @@ Namespace My.Resources
         Friend ReadOnly Property zerarSenhaBalcaoBranco50x50() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("zerarSenhaBalcaoBranco50x50", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4485,7 +4492,7 @@ Namespace My.Resources
         Friend ReadOnly Property ZerarSenhaBalcaoPadrao32x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ZerarSenhaBalcaoPadrao32x32", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4495,7 +4502,7 @@ Namespace My.Resources
         Friend ReadOnly Property zeroAzul40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("zeroAzul40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -4505,7 +4512,7 @@ Namespace My.Resources
         Friend ReadOnly Property ZeroComBorda() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ZeroComBorda", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
     End Module

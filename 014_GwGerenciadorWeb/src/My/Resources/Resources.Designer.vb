@@ -1,0 +1,16 @@
+' My.Resources of GwGerenciadorWeb: the splash image that frm_gerenciador shows, missing from the project, as a blank placeholder.
+Namespace My.Resources
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+
+        ''' <summary>The background image of frm_gerenciador (blank placeholder).</summary>
+        Friend ReadOnly Property splashExe() As System.Drawing.Bitmap
+            Get
+                Return New System.Drawing.Bitmap(1, 1)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace

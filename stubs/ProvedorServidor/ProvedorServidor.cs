@@ -1,0 +1,240 @@
+// Stand-in for the vendor's server (the provider API of GwGerenciadorWeb): a small HTTP server on 127.0.0.1 that keeps
+// every upload it receives (api/SetDadosGerenciador with the registrations and closings, any other POST such as a file),
+// serves the scheduled registrations (api/GetCadastrosAgendado, confirmed by api/SetCadastroAgendamento) and the external
+// commands (api/GetComandoGerenciador) that were put into it, and refuses every licence call (api/sistema/...).
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Net;
+using System.Net.Sockets;
+using System.Text;
+using System.Text.RegularExpressions;
+using System.Threading;
+
+namespace ProvedorServidor
+{
+    /// <summary>One request that the server kept: its path, its body and the store id that the body names (0: none).</summary>
+    public sealed class Recebido
+    {
+        public string Metodo { get; internal set; }
+        public string Caminho { get; internal set; }
+        public byte[] Dados { get; internal set; }
+        public long IdLoja { get; internal set; }
+        public string Corpo => Encoding.UTF8.GetString(Dados);
+    }
+
+    public sealed class ServidorProvedor : IDisposable
+    {
+        public const string MensagemRecusaLicenca = "Licença não autorizada: o servidor de licenças recusou o pedido.";
+
+        private readonly TcpListener _ouvinte;
+        private volatile bool _parar;
+        private readonly object _trava = new object();
+        private readonly List<Recebido> _recebidos = new List<Recebido>();
+        private readonly Dictionary<long, string> _cadastros = new Dictionary<long, string>();
+        private readonly Dictionary<long, Queue<string>> _comandos = new Dictionary<long, Queue<string>>();
+        private readonly List<long> _confirmados = new List<long>();
+        private readonly string _pasta;
+
+        /// <summary>porta 0 takes a free port; pasta, when given, also receives each upload as a file.</summary>
+        public ServidorProvedor(int porta = 0, string pasta = null)
+        {
+            _pasta = pasta;
+            if (_pasta != null) Directory.CreateDirectory(_pasta);
+            _ouvinte = new TcpListener(IPAddress.Loopback, porta);
+            _ouvinte.Start();
+            Porta = ((IPEndPoint)_ouvinte.LocalEndpoint).Port;
+            new Thread(Aceitar) { IsBackground = true, Name = "ServidorProvedor" }.Start();
+        }
+
+        public int Porta { get; }
+
+        /// <summary>The address that the code's provider setting ([URLS] PROVEDOR of Gwconfig.ini) takes.</summary>
+        public string Url => "http://127.0.0.1:" + Porta;
+
+        /// <summary>The uploads kept so far, oldest first.</summary>
+        public IList<Recebido> Recebidos { get { lock (_trava) return _recebidos.ToArray(); } }
+
+        /// <summary>The stores whose scheduled registrations were confirmed (api/SetCadastroAgendamento).</summary>
+        public IList<long> Confirmados { get { lock (_trava) return _confirmados.ToArray(); } }
+
+        /// <summary>Schedules registrations for a store: json is the reply of api/GetCadastrosAgendado (keys are the tables).</summary>
+        public void AgendaCadastros(long idLoja, string json)
+        {
+            lock (_trava) _cadastros[idLoja] = json;
+        }
+
+        /// <summary>Queues an external command for a store (e.g. ABRIR_GERADORBD), handed out once.</summary>
+        public void AgendaComando(long idLoja, string comando)
+        {
+            lock (_trava)
+            {
+                if (!_comandos.ContainsKey(idLoja)) _comandos[idLoja] = new Queue<string>();
+                _comandos[idLoja].Enqueue(comando);
+            }
+        }
+
+        private void Aceitar()
+        {
+            while (!_parar)
+            {
+                TcpClient cliente;
+                try { cliente = _ouvinte.AcceptTcpClient(); }
+                catch (Exception) { if (_parar) return; continue; }
+                new Thread(() => Atender(cliente)) { IsBackground = true }.Start();
+            }
+        }
+
+        private void Atender(TcpClient cliente)
+        {
+            using (cliente)
+            using (var rede = cliente.GetStream())
+            {
+                try
+                {
+                    string pedido = LerLinha(rede);
+                    if (pedido == null) return;
+                    int tamanho = 0;
+                    bool continuar = false;
+                    string linha;
+                    while (!string.IsNullOrEmpty(linha = LerLinha(rede)))
+                    {
+                        int dp = linha.IndexOf(':');
+                        if (dp <= 0) continue;
+                        string nome = linha.Substring(0, dp).Trim(), valor = linha.Substring(dp + 1).Trim();
+                        if (nome.Equals("Content-Length", StringComparison.OrdinalIgnoreCase)) int.TryParse(valor, out tamanho);
+                        if (nome.Equals("Expect", StringComparison.OrdinalIgnoreCase) && valor.StartsWith("100")) continuar = true;
+                    }
+                    if (continuar)
+                    {
+                        byte[] c100 = Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue\r\n\r\n");
+                        rede.Write(c100, 0, c100.Length);
+                    }
+                    var corpo = new byte[tamanho];
+                    int lidos = 0;
+                    while (lidos < tamanho)
+                    {
+                        int n = rede.Read(corpo, lidos, tamanho - lidos);
+                        if (n <= 0) break;
+                        lidos += n;
+                    }
+                    if (lidos < tamanho) Array.Resize(ref corpo, lidos);
+                    string[] partes = pedido.Split(' ');
+                    string metodo = partes.Length > 0 ? partes[0] : "";
+                    string caminho = partes.Length > 1 ? Uri.UnescapeDataString(partes[1]) : "";
+
+                    int status;
+                    string tipo;
+                    string resposta = Responder(metodo, caminho, corpo, out status, out tipo);
+                    byte[] dados = Encoding.UTF8.GetBytes(resposta);
+                    string cabecalho = "HTTP/1.1 " + status + " " + (status == 200 ? "OK" : status == 403 ? "Forbidden" : "Not Found") + "\r\n" +
+                                       "Content-Type: " + tipo + "; charset=utf-8\r\nContent-Length: " + dados.Length + "\r\nConnection: close\r\n\r\n";
+                    byte[] c = Encoding.ASCII.GetBytes(cabecalho);
+                    rede.Write(c, 0, c.Length);
+                    rede.Write(dados, 0, dados.Length);
+                }
+                catch (IOException) { }
+            }
+        }
+
+        private static string LerLinha(Stream rede)
+        {
+            var sb = new StringBuilder();
+            int b;
+            while ((b = rede.ReadByte()) >= 0)
+            {
+                if (b == '\n') return sb.ToString().TrimEnd('\r');
+                sb.Append((char)b);
+            }
+            return sb.Length > 0 ? sb.ToString() : null;
+        }
+
+        /// <summary>The store id that a JSON body ("idloja": n) or a query string (idloja=n) names; 0 when none.</summary>
+        private static long IdLojaDe(string caminho, string corpo)
+        {
+            var m = Regex.Match(corpo ?? "", "\"idloja\"\\s*:\\s*\"?(\\d+)");
+            if (!m.Success) m = Regex.Match(caminho ?? "", "[?&]idloja=(\\d+)");
+            return m.Success ? long.Parse(m.Groups[1].Value) : 0;
+        }
+
+        private static string Retorno(int status, string msg) =>
+            "{\"retorno\":{\"status\":" + status + ",\"msg\":\"" + msg.Replace("\\", "\\\\").Replace("\"", "\\\"") + "\"}}";
+
+        private string Responder(string metodo, string caminho, byte[] corpo, out int status, out string tipo)
+        {
+            status = 200;
+            tipo = "application/json";
+            string texto = Encoding.UTF8.GetString(corpo);
+            long idLoja = IdLojaDe(caminho, texto);
+            string rota = caminho.Split('?')[0];
+
+            if (rota.IndexOf("/api/sistema/", StringComparison.OrdinalIgnoreCase) >= 0 || rota.EndsWith("operacoes.php", StringComparison.OrdinalIgnoreCase))
+            {
+                if (rota.EndsWith("GetAllFranquias", StringComparison.OrdinalIgnoreCase)) status = 403;
+                if (rota.EndsWith("operacoes.php", StringComparison.OrdinalIgnoreCase)) { tipo = "text/html"; return "Licenca nao encontrada!"; }
+                return Retorno(1, MensagemRecusaLicenca);
+            }
+            if (rota.EndsWith("/api/GetCadastrosAgendado", StringComparison.OrdinalIgnoreCase))
+            {
+                lock (_trava)
+                    if (_cadastros.TryGetValue(idLoja, out string agendado)) return agendado;
+                return "{\"setores\":[]," + Retorno(0, "").Substring(1);
+            }
+            if (rota.EndsWith("/api/SetCadastroAgendamento", StringComparison.OrdinalIgnoreCase))
+            {
+                lock (_trava)
+                {
+                    _cadastros.Remove(idLoja);
+                    _confirmados.Add(idLoja);
+                }
+                return Retorno(0, "OK");
+            }
+            if (rota.EndsWith("/api/GetComandoGerenciador", StringComparison.OrdinalIgnoreCase))
+            {
+                string comando = "";
+                lock (_trava)
+                    if (_comandos.TryGetValue(idLoja, out var fila) && fila.Count > 0) comando = fila.Dequeue();
+                return Retorno(0, comando);
+            }
+            if (!metodo.Equals("POST", StringComparison.OrdinalIgnoreCase))
+            {
+                status = 404;
+                tipo = "text/plain";
+                return "";
+            }
+
+            // An upload: registrations or closings (api/SetDadosGerenciador), or a file posted to any other address.
+            var recebido = new Recebido { Metodo = metodo, Caminho = caminho, Dados = corpo, IdLoja = idLoja };
+            lock (_trava)
+            {
+                _recebidos.Add(recebido);
+                if (_pasta != null)
+                    File.WriteAllBytes(Path.Combine(_pasta, _recebidos.Count.ToString("0000") + "_" + Regex.Replace(rota.Trim('/'), "[^A-Za-z0-9._-]", "_") + ".txt"), corpo);
+            }
+            if (rota.EndsWith("/api/SetDadosGerenciador", StringComparison.OrdinalIgnoreCase)) return "{\"status\":0,\"msg\":\"\"}";
+            tipo = "text/plain";
+            return "OK";
+        }
+
+        public void Dispose()
+        {
+            _parar = true;
+            _ouvinte.Stop();
+        }
+    }
+
+    public static class Programa
+    {
+        /// <summary>ProvedorServidor.exe [porta] [pasta]: serves until Enter or the process ends (default 5000); uploads go to pasta.</summary>
+        public static void Main(string[] args)
+        {
+            int porta = args.Length > 0 ? int.Parse(args[0]) : 5000;
+            using (var s = new ServidorProvedor(porta, args.Length > 1 ? args[1] : null))
+            {
+                Console.WriteLine("Servidor do provedor em " + s.Url);
+                if (Console.IsInputRedirected) Thread.Sleep(Timeout.Infinite);
+                Console.ReadLine();
+            }
+        }
+    }
+}

@@ -1,0 +1,117 @@
+Imports System.Reflection
+Imports Xunit
+
+''' <summary>
+''' The registration jobs. Every registration form builds GwCadastro.Operacoes, whose cls_produtos reads the licence file when
+''' it is made: without the file no form opens (tested below). Behind the check the jobs run through the classes the forms fill
+''' and call: where such a class reads the licence file again before it writes, the test shows that refusal and that nothing
+''' was written.
+''' </summary>
+Public Class CadastrosTests
+    Implements IClassFixture(Of AmbienteCadastro)
+
+    Private ReadOnly ambiente As AmbienteCadastro
+    Private Const Loja As Integer = 9203
+    Private Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
+
+    Public Sub New(a As AmbienteCadastro)
+        ambiente = a
+        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes")
+    End Sub
+
+    <Theory>
+    <InlineData("frm_cadastro_produto")>
+    <InlineData("frm_clientes_cadastro_novo")>
+    <InlineData("frm_operadores_cadastro_novo")>
+    <InlineData("frm_cadastro_formas_pagamento")>
+    <InlineData("frm_cadastro_grupo_subgrupo")>
+    <InlineData("frm_cadastro_grupo_fiscal")>
+    <InlineData("frm_cadastro_unidades")>
+    <InlineData("frm_cadastro_setor_impressao")>
+    Public Sub FormularioDeCadastroSemLicencaNaoAbre(formulario As String)
+        Dim tipo = GetType(GwCadastro.Operacoes).Assembly.GetType("GwCadastro." & formulario, True)
+        Dim erro = Assert.Throws(Of TargetInvocationException)(Function() Activator.CreateInstance(tipo))
+        Assert.StartsWith(SemLicenca, erro.InnerException.Message)
+    End Sub
+
+    <Fact>
+    Public Sub SetorDeImpressaoCadastradoEncontradoAlteradoEExcluido()
+        Dim setor As New GwCadastro.cls_cadastro_setor_impressao With {.IdLoja = Loja, .Descricao = "COZINHA", .codigoOperador = 7,
+            .Nomecompleto = "ANA SOUZA", .NumeroCaixa = 1, .PerfilGravar = True, .PerfilEditar = True, .PerfilExcluir = True}
+        setor.Gravar(False)
+        Dim grade = setor.CarregaGridSetoresImpressao()
+        Assert.Equal(1, grade.Rows.Count)
+        Assert.Equal("COZINHA", grade.Rows(0)("descricao"))
+
+        ' The form passes the picked row's id and old name, and the new name.
+        setor.IdSetorImpressao = CInt(grade.Rows(0)("id"))
+        setor.DescricaoAntiga = "COZINHA"
+        setor.Descricao = "BAR"
+        setor.Gravar(True)
+        Assert.Equal("BAR", setor.CarregaGridSetoresImpressao().Rows(0)("descricao"))
+
+        setor.PerfilExcluir = False
+        Assert.Equal("Operador sem permissão para excluir!", Assert.Throws(Of Exception)(Sub() setor.Excluir()).Message)
+        setor.PerfilExcluir = True
+        setor.DescricaoAntiga = "BAR"
+        setor.Excluir()
+        Assert.Equal(0, setor.CarregaGridSetoresImpressao().Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GrupoFiscalCadastradoEncontradoAlteradoEExcluido()
+        Dim grupo As New GwCadastro.cls_grupo_fiscal With {.IdLoja = Loja, .Categoria = "BEBIDAS", .DocumentoFiscal = GwCadastro.TipoDocumentoFiscal.NFCE,
+            .UfOrigem = "RJ", .UfDestino = "RJ", .CodigoOperadorLogado = 7, .NomeOperadorLogado = "ANA SOUZA", .NaturezaOperacao = "VENDA"}
+        Dim id = grupo.Gravar()
+        Assert.True(id > 0)
+        Assert.Equal("BEBIDAS", grupo.CarregaGridGrupoFiscal().Rows(0)("categoria"))
+
+        grupo.NaturezaOperacao = "VENDA DE MERCADORIA"
+        Assert.Equal(id, grupo.Gravar())
+        Dim lido As New GwCadastro.cls_grupo_fiscal With {.IdLoja = Loja, .Categoria = "BEBIDAS", .DocumentoFiscal = GwCadastro.TipoDocumentoFiscal.NFCE, .UfOrigem = "RJ", .UfDestino = "RJ"}
+        Assert.True(lido.CarregaVariaveis())
+        Assert.Equal("VENDA DE MERCADORIA", lido.NaturezaOperacao)
+
+        Assert.True(grupo.Excluir())
+        Assert.Equal(0, grupo.CarregaGridGrupoFiscal().Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnidadeGravadaPedeALicenca()
+        Dim unidade As New GwCadastro.cls_produtos_unidades With {.IdLoja = Loja, .Unidade = "CX", .Descricao = "CAIXA", .CodigoOperador = 7, .NomeOperador = "ANA SOUZA"}
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Sub() unidade.GravarUnidade()).Message)
+        Assert.Equal(0, unidade.CarregaGridUnidades().Rows.Count)
+        ' A unit already there is found by the form's list and its check.
+        ambiente.Consulta("INSERT INTO gw_estoque_unidade(unidade,descricao,idloja,excluido) VALUES('CX','CAIXA',@p0,0)", Loja)
+        Assert.Equal("CX", unidade.CarregaGridUnidades().Rows(0)("unidade"))
+        Assert.True(unidade.VerificaSeUnidadeExiste())
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Sub() unidade.ExcluirUnidade()).Message)
+    End Sub
+
+    <Fact>
+    Public Sub FormaDePagamentoGravadaPedeALicenca()
+        Dim forma As New GwCadastro.cls_formas_pagamento With {.IdLoja = Loja, .Descricao = "PIX"}
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Sub() forma.GravarFormasRecebimento()).Message)
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_formas_recebimento WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GrupoESubgrupoGravadoPedeALicenca()
+        Dim grupo As New GwCadastro.cls_cadastro_grupo_subgrupo With {.IdLoja = Loja, .Grupo = "BEBIDAS", .SubGrupo = "SUCOS", .CodigoOperador = 7, .NomeCompleto = "ANA SOUZA"}
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Sub() grupo.Gravar()).Message)
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_grupo WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ClienteGravadoPedeALicenca()
+        Dim cliente As New GwCadastro.cls_clientes With {.IdLoja = Loja, .Nome = "MARIA", .SobreNome = "SILVA"}
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() cliente.GravaCliente()).Message)
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_clientes WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ProdutoPedeALicenca()
+        ' cls_produtos reads the licence file as it is made, before any field is set.
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() New GwCadastro.cls_produtos()).Message)
+    End Sub
+End Class

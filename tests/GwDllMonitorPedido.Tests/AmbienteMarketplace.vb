@@ -1,0 +1,115 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports Newtonsoft.Json
+Imports Xunit
+
+' The tests change the working folder and share the database: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The tests' working folder: its Gwconfig.ini (the code's C:\EvraFen\Gwconfig.ini under Mono) points the database at
+''' 127.0.0.1 and the marketplaces' [URLS] at the stand-in (stubs/Marketplaces) started here. The schema is made once by
+''' 043's own code. The merchant API class reads the licence file in its constructor and refuses without it, so a test
+''' of a job builds the object the way the constructor leaves it after a valid licence (its fields, the licence list
+''' filled in memory) and calls the methods the monitor calls after the check.
+''' </summary>
+Public NotInheritable Class AmbienteMarketplace
+    Implements IDisposable
+
+    Public Const ClientId As String = "<IFOOD_CLIENT_ID>"
+    Public Const ClientSecret As String = "<IFOOD_CLIENT_SECRET>"
+    Public Const Verificador As String = "verificador-teste"
+    Public Const CodigoAutorizacao As String = "codigo-teste"
+    Public Const IdLoja As Integer = 940
+
+    Private Shared _esquemaCriado As Boolean
+    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "GwDllMonitorPedido.Tests." & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
+    Public ReadOnly Marketplace As Marketplaces.MarketplacesServico
+
+    Public Sub New()
+        Directory.CreateDirectory(Pasta)
+        Environment.CurrentDirectory = Pasta
+        Marketplace = New Marketplaces.MarketplacesServico(ClientId, ClientSecret)
+        Marketplace.AutorizarCodigo(Verificador, CodigoAutorizacao)
+        Dim utilitarios As New CytaRio.Funcoes
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", If(Environment.GetEnvironmentVariable("GW_TESTE_PORTA"), "3306"))
+        utilitarios.GravaArquivoINI("", "URLS", "IFOOD_MERCHANT", Marketplace.Url)
+        utilitarios.GravaArquivoINI("", "URLS", "IFOOD_POS", Marketplace.Url)
+        utilitarios.ObterConfigServidor()
+        If Not _esquemaCriado Then
+            Dim banco As New GwGeradorBd.cls_database()
+            banco.CriaBancoDados()
+            _esquemaCriado = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A cls_funcoes_ifood_merchant_api_v1_0 as its constructor leaves it after a valid licence: credentials read from the
+    ''' ini, the licence list holding this store, the settings holding the merchant's authorization code (no token yet).
+    ''' </summary>
+    Public Function NovaApiMerchant(Optional merchantId As String = "") As GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0
+        Dim tipo = GetType(GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
+        Dim api = CType(FormatterServices.GetUninitializedObject(tipo), GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
+        Dim licenca As New GwLicenca.Gw.Licenca()
+        Dim dados As New GwLicenca.cls_dados_gerais
+        dados.DadosFiscais.IdLoja = IdLoja
+        dados.DadosFiscais.NumeroCaixa = 1
+        licenca.Cliente.Add(dados)
+        Dim configuracoes As New MireVel.Configuracao.Funcoes()
+        configuracoes.Geral.IfoodAuthorizationCodeVerifier = Verificador
+        configuracoes.Geral.IfoodAuthorizationCode = CodigoAutorizacao
+        configuracoes.Geral.IfoodToken = ""
+        configuracoes.Geral.IfoodMerchantId = merchantId
+        configuracoes.Geral.IfoodUserCode = "usuario-teste"
+        Dim settings As New JsonSerializerSettings With {.NullValueHandling = NullValueHandling.Ignore}
+        Campo(tipo, "utilitarios").SetValue(api, New CytaRio.Funcoes)
+        Campo(tipo, "configuracoes").SetValue(api, configuracoes)
+        Campo(tipo, "licenca").SetValue(api, licenca)
+        Campo(tipo, "settings").SetValue(api, settings)
+        Campo(tipo, "jsonConf").SetValue(api, New JsonSerializerSettings With {.DateTimeZoneHandling = DateTimeZoneHandling.Local})
+        Campo(tipo, "_token").SetValue(api, "")
+        Campo(tipo, "MensagemErro").SetValue(api, "")
+        tipo.GetMethod("ObterCredenciaisDesenvolvedor", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(api, Nothing)
+        Return api
+    End Function
+
+    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
+    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
+        Dim parametros As New List(Of MySql.Data.MySqlClient.MySqlParameter)
+        For i As Integer = 0 To valores.Length - 1
+            parametros.Add(New MySql.Data.MySqlClient.MySqlParameter("@p" & i, valores(i)))
+        Next
+        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
+    End Function
+
+    Private Shared Function Campo(tipo As Type, nome As String) As FieldInfo
+        Dim f = tipo.GetField(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        If f Is Nothing Then Throw New MissingFieldException(tipo.Name, nome)
+        Return f
+    End Function
+
+    ''' <summary>An order in the merchant API's shape, for the stand-in to hold.</summary>
+    Public Shared Function PedidoJson(id As String, merchantId As String, displayId As String) As String
+        Return "{""id"":""" & id & """,""displayId"":""" & displayId & """,""orderType"":""DELIVERY"",""salesChannel"":""IFOOD"",""orderTiming"":""IMMEDIATE""," &
+               """createdAt"":""2026-12-14T12:00:00Z"",""merchant"":{""id"":""" & merchantId & """,""name"":""Loja Teste""}," &
+               """customer"":{""id"":""c1"",""name"":""Cliente Teste"",""phone"":{""number"":""0800"",""localizer"":""12345678""}}," &
+               """items"":[{""index"":1,""name"":""X-Burger"",""externalCode"":""101"",""quantity"":2,""unitPrice"":15.0,""price"":30.0,""totalPrice"":30.0}]," &
+               """total"":{""subTotal"":30.0,""deliveryFee"":5.0,""additionalFees"":0,""benefits"":0,""orderAmount"":35.0}," &
+               """delivery"":{""mode"":""DEFAULT"",""deliveredBy"":""MERCHANT"",""deliveryDateTime"":""2026-12-14T12:40:00Z"",""pickupCode"":""4321""," &
+               """deliveryAddress"":{""streetName"":""Rua da Assembleia"",""streetNumber"":""10"",""neighborhood"":""Centro"",""city"":""Rio de Janeiro""," &
+               """postalCode"":""20040002"",""complement"":"""",""reference"":"""",""coordinates"":{""latitude"":-22.9,""longitude"":-43.17}}}," &
+               """payments"":{""prepaid"":35.0,""pending"":0,""methods"":[{""value"":35.0,""currency"":""BRL"",""method"":""CREDIT"",""type"":""ONLINE"",""prepaid"":true}]}}"
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Marketplace.Dispose()
+        Environment.CurrentDirectory = _pastaAnterior
+        Try
+            Directory.Delete(Pasta, True)
+        Catch
+        End Try
+    End Sub
+End Class

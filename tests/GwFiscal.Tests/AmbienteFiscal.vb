@@ -1,0 +1,157 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+' The tests share the database and change the working folder: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The tests' working folder (under Mono the code's C:\EvraFen\Gwconfig.ini is a file of that name in it), pointing the
+''' database at 127.0.0.1, with the pt-BR culture and the SAT stand-in activated there. The schema is made once by 043's
+''' own code. No licence file is written: the tests begin behind the licence check with the licence object filled in
+''' memory as the program holds it after the check; a job that reads the licence file again ends in its refusal.
+''' </summary>
+Public NotInheritable Class AmbienteFiscal
+    Implements IDisposable
+
+    Public Const Loja As Integer = 9481
+    Public Const OutraLoja As Integer = 9482
+    Public Const NumeroCaixa As Integer = 4
+
+    Private Shared _esquemaCriado As Boolean
+    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "GwFiscal.Tests." & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
+    Private ReadOnly _culturaAnterior As CultureInfo = Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        Directory.CreateDirectory(Pasta)
+        Environment.CurrentDirectory = Pasta
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
+        Dim utilitarios As New CytaRio.Funcoes
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
+        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", "3306")
+        utilitarios.ObterConfigServidor()
+        File.WriteAllText(Path.Combine(Pasta, "sat_estado.ini"), "[SAT]" & vbCrLf & "ATIVADO=1" & vbCrLf & "CODIGO_ATIVACAO=12345678" & vbCrLf & "UF=35" & vbCrLf)
+        If Not _esquemaCriado Then
+            Dim banco As New GwGeradorBd.cls_database()
+            banco.CriaBancoDados()
+            _esquemaCriado = True
+        End If
+        LimpaLojas()
+    End Sub
+
+    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
+    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
+        Dim parametros As New List(Of MySqlParameter)
+        For i As Integer = 0 To valores.Length - 1
+            parametros.Add(New MySqlParameter("@p" & i, valores(i)))
+        Next
+        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
+    End Function
+
+    Public Sub LimpaLojas()
+        For Each tabela In {"gw_fiscal", "gw_nota_evento", "gw_nota_inutilizacao", "gw_vendas", "mirevel", "gw_nfe_cce", "gw_nfe_emitidas_contra"}
+            Consulta("DELETE FROM " & tabela & " WHERE idloja IN (@p0, @p1)", Loja, OutraLoja)
+        Next
+    End Sub
+
+    ''' <summary>A finished balcony sale of one item, order numeroPedido, at the counter (no table), for the customer named.</summary>
+    Public Sub GravaVenda(numeroPedido As Integer, Optional cpfCnpj As String = "", Optional nomeCliente As String = "")
+        Consulta("INSERT INTO gw_vendas (idloja, numero_pedido, mesa, modulo, codigo_produto, descricao_produto, quantidade, total, excluido, baixa, cpf_cnpj, nome_completo_cliente) " &
+                 "VALUES (@p0, @p1, 0, 'BALCAO', 1, 'REFRIGERANTE', 1, 6.5, 0, 0, @p2, @p3)", Loja, numeroPedido, cpfCnpj, nomeCliente)
+    End Sub
+
+    ''' <summary>
+    ''' The fiscal facade as the program holds it after the licence check: its licence object carries this PC's store
+    ''' (CNPJ, state). The shared NFS-e object, which loads the licence file in its constructor, stands as the program
+    ''' would have built it.
+    ''' </summary>
+    Public Function NovoEmissor(Optional cadastroConstruido As Boolean = True) As GwFiscal.Emissor.Funcoes
+        Dim emissor As New GwFiscal.Emissor.Funcoes With {.IdLoja = Loja}
+        Dim licenca As New GwLicenca.Gw.Licenca
+        For Each idLoja In {Loja, OutraLoja}
+            Dim dados As New GwLicenca.cls_dados_gerais
+            dados.DadosFiscais.IdLoja = idLoja
+            dados.DadosFiscais.NumeroCaixa = NumeroCaixa
+            dados.DadosFiscais.Fantasia = "LOJA " & idLoja
+            dados.DadosFiscais.RazaoSocial = "RAZAO " & idLoja
+            dados.DadosFiscais.Cnpj = "11222333000181"
+            dados.DadosFiscais.InscricaoEstadual = "111111111111"
+            dados.Endereco.Endereco = "RUA DAS FLORES"
+            dados.Endereco.Numero = "100"
+            dados.Endereco.Bairro = "CENTRO"
+            dados.Endereco.Cidade = "SAO PAULO"
+            dados.Endereco.Cep = "01001000"
+            dados.Endereco.Uf = "SP"
+            dados.Endereco.Estado = "SP"
+            licenca.Cliente.Add(dados)
+        Next
+        Campo(emissor, "licenca").SetValue(emissor, licenca)
+        ' GwCadastro.Operacoes loads the licence file in its products' constructor: it stands as the program built it, or
+        ' (cadastroConstruido False) is left for the code to build, which then reads the licence file and refuses.
+        If cadastroConstruido Then Campo(emissor, "cadastro").SetValue(emissor, FormatterServices.GetUninitializedObject(GetType(GwCadastro.Operacoes)))
+        emissor.NFSe = CType(FormatterServices.GetUninitializedObject(GetType(GwFiscal.cls_nfse)), GwFiscal.cls_nfse)
+        Campo(emissor.configuracaoDll, "licenca").SetValue(emissor.configuracaoDll, licenca)
+        Return emissor
+    End Function
+
+    Private Shared Function Campo(objeto As Object, nome As String) As FieldInfo
+        Return objeto.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+    End Function
+
+    ''' <summary>
+    ''' The NF-e/NFC-e component (cls_dfe_acbr) as the facade holds it after the licence check: the same licence object, and the
+    ''' store's configuration as MireVel reads it from the mirevel row written here: an A1 certificate of the tests' own (made
+    ''' with openssl under the code's path c:\EvraFen\Certificado\&lt;provedor&gt;, a file of that name in the working folder),
+    ''' NFC-e in homologation. The tax authority is the ACBrLib stand-in (its state in ACBrLib.sefaz.xml here).
+    ''' </summary>
+    Public Sub InstalaDFe(emissor As GwFiscal.Emissor.Funcoes)
+        Dim provedor As String = "loja" & Loja & ".pfx"
+        CriaCertificado("c:\EvraFen\Certificado\" & provedor, "CERTIFICADO TESTE:11222333000181", "1234")
+        Consulta("INSERT INTO mirevel (idloja, certificado_tipo, certificado_provedor, caminho_certificado, certificado_senha, certificado_serial, certificado_container, nfce_homologacao) " &
+                 "VALUES (@p0, 'A1', @p1, @p2, '1234', '', '', 1)", Loja, provedor, "/arquivos/Certificados/" & provedor)
+        Dim licenca = Campo(emissor, "licenca").GetValue(emissor)
+        Dim configuracao As New MireVel.Configuracao.Funcoes
+        Campo(configuracao, "licenca").SetValue(configuracao, licenca)
+        configuracao.ObterConfiguracao(Loja)
+        Dim dfe As New GwFiscal.cls_dfe_acbr(Loja)
+        Campo(dfe, "_licenca").SetValue(dfe, licenca)
+        Campo(dfe, "_configuracao").SetValue(dfe, configuracao)
+        Campo(emissor, "DFe").SetValue(emissor, dfe)
+    End Sub
+
+    ''' <summary>The component that InstalaDFe gave the facade.</summary>
+    Public Function DFe(emissor As GwFiscal.Emissor.Funcoes) As GwFiscal.cls_dfe_acbr
+        Return CType(Campo(emissor, "DFe").GetValue(emissor), GwFiscal.cls_dfe_acbr)
+    End Function
+
+    ''' <summary>A self-signed PFX that Mono reads (3DES/SHA1), CN 'NAME:CNPJ', made with openssl.</summary>
+    Private Sub CriaCertificado(arquivo As String, nome As String, senha As String)
+        Dim chave = Path.Combine(Pasta, "chave.pem"), certificado = Path.Combine(Pasta, "certificado.pem")
+        Openssl("req -x509 -newkey rsa:2048 -nodes -days 30 -subj ""/CN=" & nome & """ -keyout """ & chave & """ -out """ & certificado & """")
+        Openssl("pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -in """ & certificado & """ -inkey """ & chave &
+                """ -out """ & Path.Combine(Pasta, arquivo) & """ -passout pass:" & senha)
+    End Sub
+
+    Private Shared Sub Openssl(argumentos As String)
+        Using processo = Process.Start(New ProcessStartInfo("openssl", argumentos) With {.UseShellExecute = False, .RedirectStandardError = True})
+            Dim erro = processo.StandardError.ReadToEnd()
+            processo.WaitForExit()
+            If processo.ExitCode <> 0 Then Throw New Exception("openssl " & argumentos & ": " & erro)
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        LimpaLojas()
+        Thread.CurrentThread.CurrentCulture = _culturaAnterior
+        Environment.CurrentDirectory = _pastaAnterior
+        Try
+            Directory.Delete(Pasta, True)
+        Catch
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,22 @@
+Imports Xunit
+
+''' <summary>The ECF jobs: with no ECF configured the reports end in the code's own 'no ECF' handling, not in an exception.</summary>
+Public Class EcfTests
+
+    <Fact>
+    Public Sub AtivarEcf_SemEcf_RetornaFalsoComOcorrencia()
+        Dim ecf As New GwFiscal.cls_ecf()
+
+        Assert.False(ecf.AtivarEcf())
+        Assert.False(String.IsNullOrEmpty(ecf.Ocorrencia))
+    End Sub
+
+    <Fact>
+    Public Sub ObterNumeroSerie_SemEcf_RetornaFalso()
+        Dim ecf As New GwFiscal.cls_ecf()
+
+        Assert.False(ecf.ObterNumeroSerie())
+        Assert.False(String.IsNullOrEmpty(ecf.Ocorrencia))
+    End Sub
+
+End Class

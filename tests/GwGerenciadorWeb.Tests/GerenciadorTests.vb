@@ -1,0 +1,206 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports GwGerenciadorWeb
+Imports ProvedorServidor
+Imports Xunit
+
+''' <summary>
+''' The background manager's jobs, run as its threads run them (frm_gerenciador's OperacoesGerenciador, ImportacaoCadastros,
+''' BackupSistema, MonitorThread), against the provider's stand-in on 127.0.0.1 ([URLS] PROVEDOR of Gwconfig.ini).
+''' </summary>
+Public Class GerenciadorTests
+    Implements IClassFixture(Of AmbienteVendas), IDisposable
+
+    Private Const Loja As Integer = 9401
+    Private Const Caixa As Integer = 1
+    Private ReadOnly ambiente As AmbienteVendas
+    Private ReadOnly provedor As New ServidorProvedor()
+
+    Public Sub New(a As AmbienteVendas)
+        ambiente = a
+        Dim utilitarios As New CytaRio.Funcoes
+        utilitarios.GravaArquivoINI("", "URLS", "PROVEDOR", provedor.Url)
+        ambiente.LimpaLoja(Loja)
+        For Each tabela In {"gw_exportacao_solicitacao", "gw_perfil_novo"}
+            ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
+        Next
+        ambiente.CadastraConfiguracao(Loja, Caixa)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        provedor.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The manager's cls_gerenciador as frm_gerenciador holds it after the licence check: its constructor stops on this PC
+    ''' where it reads the licence file (its sale engine reads it first), so the rest of its construction is done here the
+    ''' way its source does it (sale engine and registrations behind the licence, server and configuration loaded).
+    ''' </summary>
+    Private Function NovoGerenciador() As cls_gerenciador
+        Dim g = CType(FormatterServices.GetUninitializedObject(GetType(cls_gerenciador)), cls_gerenciador)
+        Try
+            GetType(cls_gerenciador).GetConstructor(Type.EmptyTypes).Invoke(g, Nothing)
+            Throw New InvalidOperationException("cls_gerenciador was made without a licence file")
+        Catch ex As TargetInvocationException When ex.InnerException.Message.StartsWith("Arquivo de licença não foi encontrado!")
+        End Try
+        Dim campo = Function(nome As String) GetType(cls_gerenciador).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If campo("licenca").GetValue(g) Is Nothing Then campo("licenca").SetValue(g, New GwLicenca.Gw.Licenca)
+        If campo("configuracao").GetValue(g) Is Nothing Then campo("configuracao").SetValue(g, New MireVel.Configuracao.Funcoes)
+        g.vendas = ambiente.NovaVendas(Loja, Caixa)
+        campo("cadastro").SetValue(g, AmbienteVendas.AposLicenca(GetType(GwCadastro.Operacoes), Loja))
+        For Each nome In {"licenca", "configuracao", "cadastro"}
+            AmbienteVendas.PreencheLicencas(campo(nome).GetValue(g), Loja, Caixa)
+        Next
+        Dim utilitarios = CType(campo("utilitarios").GetValue(g), CytaRio.Funcoes)
+        utilitarios.ObterConfigServidor()
+        CType(campo("configuracao").GetValue(g), MireVel.Configuracao.Funcoes).ObterConfiguracao()
+        Return g
+    End Function
+
+    ''' <summary>What the jobs wrote to the error log (GravaErroGeral), for a failure's message.</summary>
+    Private Shared Function Erros() As String
+        Return If(File.Exists(CytaRio.Funcoes.ArquivoLogErros), File.ReadAllText(CytaRio.Funcoes.ArquivoLogErros), "")
+    End Function
+
+    <Fact>
+    Public Sub OGerenciadorParaNaLicencaSemOArquivo()
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() New cls_gerenciador())
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+    End Sub
+
+    <Fact(Skip:="Waits on 034/020: GerenciadorWebEnviaCadastro's product load (OpcaoPesquisaProduto.pesquisaAvancada) leaves DtProdutos Nothing (report NEEDS).")>
+    Public Sub PedidoDeExportacaoDaLojaEnviaSeusCadastros()
+        ambiente.InsereOperador(Loja, 21, "JOAO", "LIMA")
+        ambiente.Consulta("INSERT INTO gw_exportacao_solicitacao(idloja,descricao_setor,envio,gerado,data_agendamento) VALUES(@p0,'Operadores',0,0,NOW())", Loja)
+
+        NovoGerenciador().OperacoesGerenciador()
+
+        Dim cadastros = provedor.Recebidos.Where(Function(r) r.Caminho.EndsWith("/api/SetDadosGerenciador") AndAlso r.Corpo.Contains("""setor"": ""CADASTRO""") OrElse
+                                                                r.Corpo.Contains("""setor"":""CADASTRO""")).ToList()
+        Assert.True(cadastros.Count > 0, "nada enviado: " & String.Join(" / ", provedor.Recebidos.Select(Function(r) r.Caminho)) & " " & Erros())
+        Assert.Contains("JOAO", cadastros(0).Corpo)
+        Assert.Contains("Operadores", cadastros(0).Corpo)
+        Dim pedido = ambiente.Consulta("SELECT envio,gerado,datahora_envio FROM gw_exportacao_solicitacao WHERE idloja=@p0", Loja)
+        Assert.Equal(1, CInt(pedido.Rows(0)("envio")))
+        Assert.Equal(1, CInt(pedido.Rows(0)("gerado")))
+        Assert.False(IsDBNull(pedido.Rows(0)("datahora_envio")))
+    End Sub
+
+    <Fact>
+    Public Sub CadastrosAgendadosSaoBaixadosParaOBanco()
+        ambiente.Consulta("INSERT INTO gw_perfil_novo(idloja,nome_perfil,descricao_perfil,visualizar,gravar,editar,excluir,registro_excluido) VALUES(@p0,'ANTIGO','X',1,1,1,1,0)", Loja)
+        provedor.AgendaCadastros(Loja, "{""setores"":[{""cardapio"":""Operadores""}]," &
+                                       """gw_perfil_novo"":[{""idloja"":" & Loja & ",""nome_perfil"":""GERENTE"",""descricao_perfil"":""Cadastro Clientes"",""visualizar"":1,""gravar"":1,""editar"":0,""excluir"":0}," &
+                                       "{""idloja"":" & Loja & ",""nome_perfil"":""CAIXA"",""descricao_perfil"":""Cadastro Clientes"",""visualizar"":1,""gravar"":0,""editar"":0,""excluir"":0}]," &
+                                       """retorno"":{""status"":0,""msg"":""""}}")
+
+        NovoGerenciador().DownLoadCadastros(0)
+
+        Dim perfis = ambiente.Consulta("SELECT nome_perfil,gravar FROM gw_perfil_novo WHERE idloja=@p0 ORDER BY nome_perfil", Loja)
+        Assert.Equal({"CAIXA", "GERENTE"}, perfis.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("nome_perfil"))).ToArray())
+        Assert.Equal(1, CInt(perfis.Rows(1)("gravar")))
+        Assert.Contains(CLng(Loja), provedor.Confirmados)
+    End Sub
+
+    <Fact>
+    Public Sub ErroDoProvedorNaoApagaOsCadastros()
+        ambiente.Consulta("INSERT INTO gw_perfil_novo(idloja,nome_perfil,descricao_perfil,registro_excluido) VALUES(@p0,'ANTIGO','X',0)", Loja)
+        provedor.AgendaCadastros(Loja, "{""setores"":[{""cardapio"":""Operadores""}],""gw_perfil_novo"":[],""retorno"":{""status"":1,""msg"":""Loja bloqueada""}}")
+
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() NovoGerenciador().DownLoadCadastros(0))
+
+        Assert.Equal("Loja bloqueada", erro.Message)
+        Assert.Equal(1, ambiente.Consulta("SELECT id FROM gw_perfil_novo WHERE idloja=@p0", Loja).Rows.Count)
+        Assert.Empty(provedor.Confirmados)
+    End Sub
+
+    <Fact>
+    Public Sub BackupDoSistemaGravaOArquivoDoDia()
+        ' A folder as the settings hold it (Windows style; the working folder is the tests' own).
+        Dim destino = "Backup"
+        Directory.CreateDirectory(destino)
+        ambiente.Consulta("UPDATE mirevel SET backup=1,backup_diretorio_padrao=@p1,backup_ultimo='2011-01-01 08:00:00',backup_nao_realizar_content=1,backup_copia='',backup_ftp_ativa=0 WHERE idloja=@p0", Loja, destino)
+        ' The database files that the job copies (Application.StartupPath & "\Bd\Data\evrafen", as the code names the folder).
+        Dim dados = Application.StartupPath & "\Bd\Data\evrafen"
+        Directory.CreateDirectory(dados)
+        File.WriteAllText(Path.Combine(dados, "gw_teste.frm"), "tabela")
+        Try
+            ' What frm_gerenciador's BackupSistema thread does on each pass.
+            Dim vendas = NovoGerenciador().vendas
+            Dim configuracao = CType(GetType(TorvaBex.Vendas).GetField("configuracao", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(vendas), MireVel.Configuracao.Funcoes)
+            configuracao.ObterConfiguracao(0)
+            vendas.BackupSistema(False)
+
+            Dim dia = New CytaRio.Funcoes().ObterDiaSemana(Now)
+            Dim zip = destino & "\" & dia & "\" & dia & ".zip"
+            Assert.True(File.Exists(zip), "sem " & zip & " " & vendas.Ocorrencia & " " & Erros())
+            Using arquivo = Ionic.Zip.ZipFile.Read(zip)
+                Assert.Contains(arquivo.Entries, Function(e) e.FileName.StartsWith("evrafen"))
+            End Using
+        Finally
+            Directory.Delete(dados, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ComandoExternoDoProvedorAbreOProgramaQueNomeia()
+        Dim programa = Path.Combine(Application.StartupPath, "GwGeradorBd.exe")
+        Dim marca = Path.Combine(ambiente.Pasta, "geradorbd.txt")
+        File.WriteAllText(programa, "#!/bin/sh" & vbLf & "echo aberto > '" & marca & "'" & vbLf)
+        Try
+            Process.Start("chmod", "+x """ & programa & """").WaitForExit()
+            provedor.AgendaComando(Loja, "ABRIR_GERADORBD")
+
+            ' What frm_gerenciador's MonitorThread does every 300 idle ticks.
+            NovoGerenciador().VerificaComandoProvedor()
+
+            Dim limite = Now.AddSeconds(10)
+            While Not File.Exists(marca) AndAlso Now < limite
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.True(File.Exists(marca))
+        Finally
+            File.Delete(programa)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ComandoDesconhecidoNaoAbreNada()
+        provedor.AgendaComando(Loja, "FORMATAR_DISCO")
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() NovoGerenciador().VerificaComandoProvedor())
+        Assert.Contains("FORMATAR_DISCO", erro.Message)
+    End Sub
+
+    <Fact>
+    Public Sub ComandoSemOProgramaNoDiretorioFalha()
+        provedor.AgendaComando(Loja, "ABRIR_UPDATE")
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() NovoGerenciador().VerificaComandoProvedor())
+        Assert.Equal("Update não encontrado no diretório!", erro.Message)
+    End Sub
+    ''' <summary>
+    ''' The closings' send (Vendas.GerenciadorWebEnviaFechamentoCaixaTodos, from OperacoesGerenciador) reads the licence file
+    ''' itself and stops without it; behind it, each closed till is sent on its own (GerenciadorWebEnvioFechamentoCaixaUnico).
+    ''' </summary>
+    <Fact(Skip:="Waits on 043/034: the closing's report queries read gw_*.numero_cupom, which the schema lacks (report NEEDS).")>
+    Public Sub FechamentoDeCaixaEEnviadoAoProvedor()
+        ambiente.InsereOperador(Loja, 21, "JOAO", "LIMA")
+        Dim numero = ambiente.InsereAbertura(Loja, Caixa, 21, "JOAO LIMA", 50D)
+        ambiente.Consulta("UPDATE gw_abertura_caixa SET fechado=1,integracao=0,datahorafechamento=NOW() WHERE id=@p0", numero)
+        Dim vendas = NovoGerenciador().vendas
+
+        Dim recusa = Assert.ThrowsAny(Of Exception)(Sub() vendas.GerenciadorWebEnviaFechamentoCaixaTodos())
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", recusa.Message)
+        Assert.Empty(provedor.Recebidos)
+
+        Try
+            vendas.GerenciadorWebEnvioFechamentoCaixaUnico(CInt(numero))
+        Catch ex As Exception When ex.Message.StartsWith("Arquivo de licença não foi encontrado!")
+            ' Marking the closing as sent (GerenciadorWebEditaFechamento) reads the licence file again.
+        End Try
+
+        Dim envio = provedor.Recebidos.Single(Function(r) r.Caminho.EndsWith("/api/SetDadosGerenciador"))
+        Assert.Contains("""setor"":""TODOS""", envio.Corpo.Replace(" ", ""))
+        Assert.Contains("JOAO LIMA", envio.Corpo)
+    End Sub
+End Class
