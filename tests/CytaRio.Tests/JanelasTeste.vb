@@ -1,6 +1,6 @@
 Imports Xunit
 
-' The tests of this assembly share Gwconfig.ini, the database and WinForms: they run one at a time.
+' The tests of each assembly that builds this file share Gwconfig.ini, the database and WinForms: they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
