@@ -213,7 +213,7 @@ Partial Public Class Funcoes
     End Function
 
     ''' <summary>The value padded with caracter up to tamanho, at the side that posicao names (left by default).</summary>
-    Public Function PreencheValorComCaracter(valor As Object, caracter As String, tamanho As Integer, Optional posicao As PosicaoConteudo = 0) As String
+    Public Function PreencheValorComCaracter(valor As Object, caracter As String, tamanho As Integer, Optional posicao As PosicaoConteudo = PosicaoConteudo.ESQUERDA) As String
         Dim texto As String = If(valor Is Nothing OrElse IsDBNull(valor), "", valor.ToString())
         Dim c As Char = If(String.IsNullOrEmpty(caracter), " "c, caracter(0))
         If texto.Length >= tamanho Then Return texto

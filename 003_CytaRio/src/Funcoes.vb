@@ -203,8 +203,16 @@ Partial Public Class Funcoes
         Return ExecutaConsulta(sql, parametros, idLoja, BancoPadrao)
     End Function
 
+    ''' <summary>
+    ''' The query runs on the caller's thread and the task comes back finished (as the MySQL connector's own async calls do):
+    ''' the screens that wait on it from the UI thread (GetAwaiter().GetResult()) do not wait on their own thread.
+    ''' </summary>
     Public Function RealizaConecaoMysqlDataTableAsync(SqlBanco As String, Optional tipoConexao As TipoConexaoBancoDados = TipoConexaoBancoDados.SERVIDOR, Optional idLoja As String = "", Optional banco As String = BancoPadrao) As Task(Of DataTable)
-        Return Task.Run(Function() RealizaConecaoMysqlDataTable(SqlBanco, tipoConexao, idLoja, banco))
+        Try
+            Return Task.FromResult(RealizaConecaoMysqlDataTable(SqlBanco, tipoConexao, idLoja, banco))
+        Catch ex As Exception
+            Return Task.FromException(Of DataTable)(ex)
+        End Try
     End Function
 
     ''' <summary>Runs sql with its parameters and returns the first result that has columns.</summary>

@@ -70,7 +70,7 @@ Public Class cls_gerenciador
         configuracao.ObterConfiguracao()
         licenca.ObterDadosLicenca()
 
-        _caminhoProvedorArquivosFiscais = "http://provedor.example/funcoesgw/"
+        _caminhoProvedorArquivosFiscais = Urls.UrlProvedorBase & "/funcoesgw/"
 
         cadastro = New GwCadastro.Operacoes
 
@@ -577,13 +577,13 @@ Public Class cls_gerenciador
             zip.Save(Application.StartupPath & "\Temp\MOVIMENTO" & licenca.Cliente(0).DadosFiscais.IdLoja & licenca.Cliente(0).DadosFiscais.NumeroCaixa & ".xml.zip")
             zip = Nothing
 
-            Dim responseBytes = webClientUpload.UploadFile("http://www.provedor.example/fechamentos/salvararquivo.php?caminho=", Application.StartupPath & "\Temp\MOVIMENTO" & licenca.Cliente(0).DadosFiscais.IdLoja & licenca.Cliente(0).DadosFiscais.NumeroCaixa & ".xml.zip")
+            Dim responseBytes = webClientUpload.UploadFile(Urls.UrlProvedorBase & "/fechamentos/salvararquivo.php?caminho=", Application.StartupPath & "\Temp\MOVIMENTO" & licenca.Cliente(0).DadosFiscais.IdLoja & licenca.Cliente(0).DadosFiscais.NumeroCaixa & ".xml.zip")
 
             resultado = System.Text.Encoding.ASCII.GetString(responseBytes)
 
             If resultado = "OK" Then
 
-                client = New RestClient("http://www.provedor.example/fechamentos/gravacadastrospadrao.php?arquivo=MOVIMENTO" & licenca.Cliente(0).DadosFiscais.IdLoja & licenca.Cliente(0).DadosFiscais.NumeroCaixa & ".xml&idloja=" & licenca.Cliente(0).DadosFiscais.IdLoja & "&excluir=SIM")
+                client = New RestClient(Urls.UrlProvedorBase & "/fechamentos/gravacadastrospadrao.php?arquivo=MOVIMENTO" & licenca.Cliente(0).DadosFiscais.IdLoja & licenca.Cliente(0).DadosFiscais.NumeroCaixa & ".xml&idloja=" & licenca.Cliente(0).DadosFiscais.IdLoja & "&excluir=SIM")
                 client.Proxy = Nothing
                 request.Parameters.Clear()
 
@@ -758,7 +758,7 @@ Public Class cls_gerenciador
                     _statusOperacao = "Baixando fechamento nº " & listagem(pos).numero_abertura & vbCrLf & _statusOperacao
                     Application.DoEvents()
 
-                    utilitarios.DownLoadArquivo("http://www.servidor.example/fechamentos/" & Replace(listagem(pos).arquivo, ".zlib", ""), Application.StartupPath & "\Fechamento\" & Replace(listagem(pos).arquivo, ".zlib", ""))
+                    utilitarios.DownLoadArquivo(Urls.UrlProvedorBase & "/fechamentos/" & Replace(listagem(pos).arquivo, ".zlib", ""), Application.StartupPath & "\Fechamento\" & Replace(listagem(pos).arquivo, ".zlib", ""))
 
                     _statusOperacao = "Importando fechamento nº " & listagem(pos).numero_abertura & vbCrLf & _statusOperacao & " Fechamento " & pos + 1 & " de " & listagem.Count
                     Application.DoEvents()
@@ -788,16 +788,16 @@ Public Class cls_gerenciador
     Private Sub ConfirmaFechamentoProvedor(nomeArquivo As String, numeroFechamentoBaixa As Long, idlojaBaixa As Long)
         Try
 
-            Dim response = utilitarios.WebService("http://servidor.example/fechamentos/confirmabaixafechamento.php?idloja=" & idlojaBaixa & "&fechamento=" & numeroFechamentoBaixa, New RestRequest With {
+            Dim response = utilitarios.WebService(Urls.UrlProvedorBase & "/fechamentos/confirmabaixafechamento.php?idloja=" & idlojaBaixa & "&fechamento=" & numeroFechamentoBaixa, New RestRequest With {
                     .Method = Method.GET
                     })
 
             If response.StatusCode = HttpStatusCode.OK Then
-                response = utilitarios.WebService("http://servidor.example/fechamentos/excluirarquivo.php?caminho=" & nomeArquivo, New RestRequest With {
+                response = utilitarios.WebService(Urls.UrlProvedorBase & "/fechamentos/excluirarquivo.php?caminho=" & nomeArquivo, New RestRequest With {
                             .Method = Method.GET
                             })
                 If response.StatusCode = HttpStatusCode.OK Then
-                    response = utilitarios.WebService("http://servidor.example/fechamentos/excluirarquivo.php?caminho=" & Replace(nomeArquivo, ".zlib", ""), New RestRequest With {
+                    response = utilitarios.WebService(Urls.UrlProvedorBase & "/fechamentos/excluirarquivo.php?caminho=" & Replace(nomeArquivo, ".zlib", ""), New RestRequest With {
                                 .Method = Method.GET
                                 })
                     If response.StatusCode = HttpStatusCode.OK Then
@@ -821,7 +821,7 @@ Public Class cls_gerenciador
 
             Dim request As New RestRequest(Method.GET)
             Dim response As IRestResponse
-            response = utilitarios.WebService("http://servidor.example/fechamentos/carregalistafechamentos.php?idloja=" & idlojaBaixa & "&setor=FECHAMENTO DE CAIXA", request)
+            response = utilitarios.WebService(Urls.UrlProvedorBase & "/fechamentos/carregalistafechamentos.php?idloja=" & idlojaBaixa & "&setor=FECHAMENTO DE CAIXA", request)
 
             If response.StatusCode = HttpStatusCode.OK Then
 
@@ -935,7 +935,7 @@ Public Class cls_gerenciador
             Dim response As IRestResponse
             Dim resultado As String = "", retorno As New cls_retorno
 
-            client = New RestClient("http://www.servidor.example/fechamentos/gravanumerofechamento.php?arquivo=" & nomeArquivo & "&idloja=" & licenca.Cliente(0).DadosFiscais.IdLoja & "&setor=FECHAMENTO DE CAIXA&numero_caixa=" & numeroCaixa & "&numero_fechamento=" & numeroFechamento)
+            client = New RestClient(Urls.UrlProvedorBase & "/fechamentos/gravanumerofechamento.php?arquivo=" & nomeArquivo & "&idloja=" & licenca.Cliente(0).DadosFiscais.IdLoja & "&setor=FECHAMENTO DE CAIXA&numero_caixa=" & numeroCaixa & "&numero_fechamento=" & numeroFechamento)
             client.Proxy = Nothing
             request.Parameters.Clear()
 
@@ -960,7 +960,7 @@ Public Class cls_gerenciador
             Dim response As IRestResponse
             Dim resultado As String = "", retorno As New cls_retorno
 
-            client = New RestClient("http://www.servidor.example/fechamentos/fechamento.php")
+            client = New RestClient(Urls.UrlProvedorBase & "/fechamentos/fechamento.php")
 
             client.Proxy = Nothing
             request.Parameters.Clear()

@@ -296,10 +296,10 @@ Partial Public Class frm_cupons_emitidos
                 vendasPos.LancamentoDados.NumeroPedido = dr("numero_pedido").ToString
                 vendasPos.LancamentoDados.MesaCartao = dr("mesa").ToString
                 vendasPos.LancamentoDados.Modulo = vendasFuncoes.LancamentoDados.Modulo
-                grdControlProdutosExcluidos.DataSource = vendasPos.CarregaVendaRealizadaListagem(False, True, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, True, False, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.tabela_original, "", True, False, CLng(dr("numero_caixa").ToString), True, True)
+                grdControlProdutosExcluidos.DataSource = vendasPos.CarregaVendaRealizadaListagem(False, True, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, True, False, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, CLng(dr("numero_caixa").ToString), True, True)
                 vendasPos.LancamentoDados.NumeroPedido = Nothing
             Else
-                grdControlProdutosExcluidos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, True, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, True, False, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.tabela_original, "", True, False, 0, True, True)
+                grdControlProdutosExcluidos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, True, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, True, False, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
             End If
 
             grdViewProdutosExcluidos.BestFitColumns()
@@ -348,13 +348,13 @@ Partial Public Class frm_cupons_emitidos
                 vendasPos.LancamentoDados.MesaCartao = dr("mesa").ToString
                 vendasPos.LancamentoDados.Modulo = vendasFuncoes.LancamentoDados.Modulo
 
-                grdControlProdutos.DataSource = vendasPos.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.tabela_original, "", True, False, CInt(dr("numero_caixa").ToString))
+                grdControlProdutos.DataSource = vendasPos.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, CInt(dr("numero_caixa").ToString))
                 ' The order number and table are cleared on vendasPos right after its query, so
                 ' the next receipt starts without them.
                 vendasPos.LancamentoDados.NumeroPedido = Nothing
                 vendasPos.LancamentoDados.MesaCartao = Nothing
             Else
-                grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.tabela_original, "", True)
+                grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.requisicao, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhum, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.todos, dr("mesa_agrupamento_numero_pedido").ToString(), False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True)
             End If
             grdViewProdutos.BestFitColumns()
 

@@ -95,7 +95,7 @@ Public Class frm_fechamento_caixa
 
             ' The store id comes from the first licensed client entry.
             cadastro.FormasRecebimento.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
-            Me.grdControlPagamentos.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.TODAS)
+            Me.grdControlPagamentos.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.TODOS)
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
@@ -178,7 +178,7 @@ Public Class frm_fechamento_caixa
             vendasFuncoes.FechamentoCaixa.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
 
             ' Only entries for the current closing number and this register are listed.
-            dtResult = vendasFuncoes.FechamentoCaixa.FechamentoCarregaListagemPreLancamento(vendasFuncoes.Abertura.NumeroFechamento, CInt(licenca.Cliente(0).DadosFiscais.NumeroCaixa), GwEnum.Enuns.VersaoSistemaEnum.VENDAS)
+            dtResult = vendasFuncoes.FechamentoCaixa.FechamentoCarregaListagemPreLancamento(vendasFuncoes.Abertura.NumeroFechamento, CInt(licenca.Cliente(0).DadosFiscais.NumeroCaixa), GwEnum.Enuns.VersaoSistemaEnum.VersaoSelecioneNovoAntigo)
 
             Me.lblTotal.Text = " R$ 0,00" & Space(2)
 
@@ -242,7 +242,7 @@ Public Class frm_fechamento_caixa
                     Exit Sub
                 End If
             End If
-            If vendasFuncoes.FechamentoCaixa.ObtemResumoFechamento(GwEnum.Enuns.VersaoSistemaEnum.VENDAS) = False Then
+            If vendasFuncoes.FechamentoCaixa.ObtemResumoFechamento(GwEnum.Enuns.VersaoSistemaEnum.VersaoSelecioneNovoAntigo) = False Then
                 MsgBox("Não foi possível obter os dados do fechamento do caixa!", MsgBoxStyle.Critical, "Cydarel")
                 Exit Sub
             End If

@@ -52,17 +52,17 @@ Partial Public Class frm_mesa_cartao_balcao_touch
     Private FromularioInstanciado As Boolean
     ''' <summary>
     ''' Dim at class level is Private. These repository items are not WithEvents, so their events
-    ''' can only be attached with AddHandler. btn below is WithEvents and can use Handles.
+    ''' can only be attached with AddHandler. btn below is WithEvents and can use Handles. CriaGrid
+    ''' configures them and puts them on the grid's columns.
     ''' </summary>
-    Dim rpBtn As RepositoryItemButtonEdit
-    Dim rpBtn2 As RepositoryItemButtonEdit
-    Dim rpBtn3 As RepositoryItemButtonEdit
-    Dim rpBtn4 As RepositoryItemButtonEdit
-    Dim rpChk As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Dim rpBtn As New RepositoryItemButtonEdit
+    Dim rpBtn2 As New RepositoryItemButtonEdit
+    Dim rpBtn3 As New RepositoryItemButtonEdit
+    Dim rpBtn4 As New RepositoryItemButtonEdit
+    Dim rpChk As New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     ''' <summary>
-    ''' Nothing until a list is assigned; calling a member on it before then throws
-    ''' NullReferenceException.
+    ''' The cart cards ticked on the touch screen; emptied whenever the list of items is reloaded.
     ''' </summary>
-    Private ProdutosSelecionados As List(Of gw_vendas)
+    Private ProdutosSelecionados As New List(Of gw_vendas)
 
 End Class

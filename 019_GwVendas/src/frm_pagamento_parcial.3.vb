@@ -536,7 +536,7 @@ Partial Public Class frm_pagamento_parcial
             ' The store id is set on the shared FormasRecebimento object before the load call that
             ' runs on that same object.
             cadastro.FormasRecebimento.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-            cboPagamento.Properties.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.PagamentoParcial)
+            cboPagamento.Properties.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.PDV)
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try

@@ -159,7 +159,7 @@ Partial Public Class frm_pagamento_parcial
             'carrega pedido
             dt = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.CODIGO_LANCAMENTO, False, False, True,
                                                              False, False, False, opcaoAgrupamentoProdutosVendidos.NENHUM, False, False, True,
-                                                             OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "",
+                                                             OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "",
                                                              True, False, 0L, True, True)
 
             dt.Columns.Add("qtdConsumo", GetType(String))

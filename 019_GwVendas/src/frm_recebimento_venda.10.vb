@@ -41,7 +41,7 @@ Partial Public Class frm_recebimento_venda
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Balcao
                     Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Tele
-                    Case CytaRio.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.MESA
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Restaurante
                 End Select
 
@@ -107,7 +107,7 @@ Partial Public Class frm_recebimento_venda
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Balcao
                     Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Tele
-                    Case CytaRio.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.MESA
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Restaurante
                 End Select
 
@@ -316,7 +316,7 @@ Partial Public Class frm_recebimento_venda
 
                     Case CytaRio.ModuloSistema.Tele
 
-                    Case CytaRio.ModuloSistema.Restaurante
+                    Case CytaRio.ModuloSistema.MESA
 
                     Case CytaRio.ModuloSistema.Padrao
 
@@ -350,11 +350,11 @@ Partial Public Class frm_recebimento_venda
                         formaRecebimentoResumidoCupom = "Cartao"
                     Case TipoPagamentos.Credito
                         formaRecebimentoResumidoCupom = "Cartao"
-                    Case TipoPagamentos.Dinheiro
+                    Case TipoPagamentos.ESPECIE
                         formaRecebimentoResumidoCupom = "Dinheiro"
                     Case TipoPagamentos.Pendura
                         formaRecebimentoResumidoCupom = "Pendura"
-                    Case TipoPagamentos.BoletoBancario
+                    Case TipoPagamentos.BOLETO
                         ' Bank slip is sent as "Dinheiro".
                         formaRecebimentoResumidoCupom = "Dinheiro"
                     Case TipoPagamentos.Ticket

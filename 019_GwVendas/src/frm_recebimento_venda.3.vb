@@ -52,7 +52,7 @@ Partial Public Class frm_recebimento_venda
             ' MODULO_BOX has no branch of its own and keeps the default layout above.
             Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                Case ModuloSistema.MODULO_BALCAO
+                Case ModuloSistema.BALCAO
 
                     lciBtnNovo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                     lciNumeroPedido.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -81,7 +81,7 @@ Partial Public Class frm_recebimento_venda
 
                 Case ModuloSistema.MODULO_BOX
 
-                Case ModuloSistema.MODULO_CARTAO
+                Case ModuloSistema.CARTAO
 
                     lciMesa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     ' The same field holds the table number, the card number ("Cartão") or the
@@ -95,7 +95,7 @@ Partial Public Class frm_recebimento_venda
 
                     lciGridMesas.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-                Case ModuloSistema.MODULO_DELIVERY
+                Case ModuloSistema.DELIVERY
 
                     lciMesa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     lciMesa.Text = "Nº Ctrl"
@@ -112,7 +112,7 @@ Partial Public Class frm_recebimento_venda
                     ' field to fill in.
                     txtMesa.Select()
 
-                Case ModuloSistema.MODULO_MESA
+                Case ModuloSistema.MESA
                     If configuracao.Geral.MesaPosicaoMesa Then
                         lciPosicao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     End If
@@ -206,7 +206,7 @@ Partial Public Class frm_recebimento_venda
 
             ' Only counter sales on a touch screen get the on-screen keyboard. This check reads
             ' Abertura.Modulo, while the layout method reads LancamentoDados.Modulo.
-            If vendasFuncoes.Abertura.Modulo = ModuloSistema.MODULO_BALCAO And vendasFuncoes.Abertura.ETelaTouch = True Then
+            If vendasFuncoes.Abertura.Modulo = ModuloSistema.BALCAO And vendasFuncoes.Abertura.ETelaTouch = True Then
                 ' The flag is set before the keyboard is shown, so a second focus event does not
                 ' open it again.
                 If configuracao.Geral.BalcaoIdentificarVenda And campoFocadoTecladoAlfaNumerico = False Then
@@ -254,7 +254,7 @@ Partial Public Class frm_recebimento_venda
             If baixaCreditoPendura = True Then
                 grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.CREDITO_CLIENTE)
             Else
-                grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.FORMA_RECEBIMENTO_COMPLETO)
+                grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.PDV)
             End If
 
         Catch ex As Exception
@@ -285,7 +285,7 @@ Partial Public Class frm_recebimento_venda
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
                 'Verifica se tem produtos lançados no pedido
-                Case ModuloSistema.MODULO_BALCAO
+                Case ModuloSistema.BALCAO
                     If vendasFuncoes.LancamentoDados.NumeroPedido > 0 Then
                         grdControlLancadas.DataSource = vendasFuncoes.CarregaPagamentosLancados(vendasFuncoes.LancamentoDados.Modulo, OrdenacaoProdutosVendidos.Item, False, False, False, False, "", True, 0L, Enuns.AgrupamentoRecebimento.NENHUM, "")
                         lblRecebimento.Text = utilitarios.FormataMoedaBrasil(CDec(vendasFuncoes.Recebimento.TotalRecebimento), True, 2)
@@ -298,7 +298,7 @@ Partial Public Class frm_recebimento_venda
                     End If
 
                 'Verifica se tem produtos lançados no pedido
-                Case ModuloSistema.MODULO_CARTAO, ModuloSistema.MODULO_MESA
+                Case ModuloSistema.CARTAO, ModuloSistema.MESA
                     If vendasFuncoes.LancamentoDados.MesaCartao > 0 Then
                         ' This call differs from the counter and delivery calls only in the fifth
                         ' argument.
@@ -317,7 +317,7 @@ Partial Public Class frm_recebimento_venda
                         grdControlLancadas.DataSource = Nothing
                     End If
 
-                Case ModuloSistema.MODULO_DELIVERY
+                Case ModuloSistema.DELIVERY
                     'Verifica se tem produtos lançados no pedido
                     If vendasFuncoes.LancamentoDados.NumeroControleDelivery > 0 Then
                         grdControlLancadas.DataSource = vendasFuncoes.CarregaPagamentosLancados(vendasFuncoes.LancamentoDados.Modulo, OrdenacaoProdutosVendidos.Item, False, False, False, False, "", True, 0L, Enuns.AgrupamentoRecebimento.NENHUM, "")

@@ -23,7 +23,7 @@ Partial Public Class frm_recebimento_venda
             Select Case vendasFuncoes.LancamentoDados.Modulo
 
                 Case CytaRio.ModuloSistema.Balcao
-                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
+                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                     ' Labels change only when Total is above zero. A zero or empty sale leaves the
                     ' previous amounts on screen.
                     If vendasFuncoes.LancamentoDados.Total > 0 Then
@@ -45,9 +45,9 @@ Partial Public Class frm_recebimento_venda
                             ' position through the extra filter argument. Otherwise the whole
                             ' grouped set is loaded.
                             If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Comanda And IsNumeric(txtPosicaoMesa.Text) Then
-                                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, " and posicao='" & txtPosicaoMesa.Text & "'", True, False, 0, True, True)
+                                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, " and posicao='" & txtPosicaoMesa.Text & "'", True, False, 0, True, True)
                             Else
-                                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
+                                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                             End If
                             If vendasFuncoes.LancamentoDados.Total > 0 Then
                                 lblSubTotal.Text = utilitarios.FormataMoedaBrasil(vendasFuncoes.LancamentoDados.SubTotal + txtTotalVoucher, True, 2)
@@ -65,7 +65,7 @@ Partial Public Class frm_recebimento_venda
                             End If
                         End If
                     Else
-                        vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
+                        vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                         ' This branch only updates the labels when SubTotal is above zero. The
                         ' other branches check Total.
                         If vendasFuncoes.LancamentoDados.SubTotal > 0 Then
@@ -87,7 +87,7 @@ Partial Public Class frm_recebimento_venda
                     ' Anything else leaves the labels unchanged.
                     If IsNumeric(txtMesa.Text) Then
                         If CInt(txtMesa.Text) > 0 Then
-                            tabelaPedidosDelivery = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.TabelaVendasRealizadasItensPedidos, "", True, False, 0, True, True)
+                            tabelaPedidosDelivery = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                             If vendasFuncoes.LancamentoDados.Total > 0 Then
                                 lblSubTotal.Text = utilitarios.FormataMoedaBrasil(vendasFuncoes.LancamentoDados.SubTotal + txtTotalVoucher, True, 2)
                                 lblDesconto.Text = utilitarios.FormataMoedaBrasil(vendasFuncoes.LancamentoDados.Desconto + txtDescontoVoucher, True, 2)

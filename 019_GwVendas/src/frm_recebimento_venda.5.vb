@@ -73,9 +73,9 @@ Partial Public Class frm_recebimento_venda
 
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.PortariaRecreacao
+                Case ModuloSistema.BALCAO
 
-                    ' Recreation entry must be fully paid including service. Restaurant and
+                    ' A counter sale must be fully paid including service. Tables, cards and
                     ' delivery only require the total without service here.
                     If vendasFuncoes.Recebimento.TotalRecebimento < vendasFuncoes.LancamentoDados.TotalComServico Then
                         MsgBox("Valores pendentes para a baixa!", MsgBoxStyle.Critical, "Cydarel")
@@ -91,7 +91,7 @@ Partial Public Class frm_recebimento_venda
                         End If
                     End If
 
-                Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
 
                     If vendasFuncoes.Recebimento.TotalRecebimento < vendasFuncoes.LancamentoDados.Total Then
 
@@ -211,9 +211,9 @@ Partial Public Class frm_recebimento_venda
 
                 Try
 
-                    ' A customer already on the sale is kept. Recreation entry always keeps its
+                    ' A customer already on the sale is kept. The counter always keeps its
                     ' code, even zero, and never looks up by CPF.
-                    If vendasFuncoes.LancamentoDados.CodigoCliente <= 0 And vendasFuncoes.LancamentoDados.Modulo <> ModuloSistema.PortariaRecreacao Then
+                    If vendasFuncoes.LancamentoDados.CodigoCliente <= 0 And vendasFuncoes.LancamentoDados.Modulo <> ModuloSistema.BALCAO Then
 
                         'cliente=0
                         dtCliente = cadastro.Cliente.PesquisaCliente(6, txtCpf.Text)
@@ -339,10 +339,10 @@ Partial Public Class frm_recebimento_venda
                             End If
 
 
-                        Case GwCadastro.TipoPagamentos.Pre_pago
+                        Case GwCadastro.TipoPagamentos.PREPAGO
                             ' A prepaid row is validated once for the current customer, and Exit
                             ' For stops scanning any rows after it.
-                            vendasFuncoes.ValidacaoPrePagoPendura(cadastro.Cliente.CodigoCliente, 0, GwCadastro.TipoPagamentos.Pre_pago)
+                            vendasFuncoes.ValidacaoPrePagoPendura(cadastro.Cliente.CodigoCliente, 0, GwCadastro.TipoPagamentos.PREPAGO)
                             Exit For
                     End Select
                 Next
@@ -362,9 +362,9 @@ Partial Public Class frm_recebimento_venda
             End If
 
             ' The number of people is always at least 1. When the field is not numeric, a
-            ' restaurant counts the rows in the table/card list, and other modules use 1.
+            ' a table counts the rows in the table/card list, and other modules use 1.
             If IsNumeric(txtNumeroPessoas.Text) = False Then
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante Then
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Then
                     vendasFuncoes.LancamentoDados.NumeroPessoas = tlvMesasCartoes.RowCount
                     If vendasFuncoes.LancamentoDados.NumeroPessoas <= 0 Then
                         vendasFuncoes.LancamentoDados.NumeroPessoas = 1
@@ -384,10 +384,10 @@ Partial Public Class frm_recebimento_venda
             ' here.
             If divisaoCupomEfetuada = False Then
 
-                ' A restaurant settlement with portaria registration, zero total, no payments and
+                ' A table settlement with portaria registration, zero total, no payments and
                 ' at least one card lists each card generated at the portaria for confirmation.
                 ' Every card shows the same customer name.
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante And configuracao.Geral.HabilitarCadastroPortaria = True And
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA And configuracao.Geral.HabilitarCadastroPortaria = True And
                     vendasFuncoes.LancamentoDados.Total = 0 And dtRecebimentos.Rows.Count = 0 And tlvMesasCartoes.RowCount > 0 Then
                     '07/04/2020
 
@@ -559,15 +559,15 @@ Partial Public Class frm_recebimento_venda
 
             Try
 
-                ' This is the zero-consumption path: a restaurant with portaria registration, or
-                ' recreation entry with parking, both with zero total and no payments. No fiscal
+                ' This is the zero-consumption path: a table with portaria registration, or
+                ' the counter with parking, both with zero total and no payments. No fiscal
                 ' receipt is issued, and the path ends at the BaixaConcluida below.
-                If (vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante And configuracao.Geral.HabilitarCadastroPortaria = True And
+                If (vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA And configuracao.Geral.HabilitarCadastroPortaria = True And
                      vendasFuncoes.LancamentoDados.Total = 0 And dtRecebimentos.Rows.Count = 0 And tlvMesasCartoes.RowCount > 0) Or
-                     (vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.PortariaRecreacao And configuracao.Geral.EstacionamentoHabilitado = True And
+                     (vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO And configuracao.Geral.EstacionamentoHabilitado = True And
                      vendasFuncoes.LancamentoDados.Total = 0 And dtRecebimentos.Rows.Count = 0) Then
 
-                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante Then
+                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Then
 
                         funcoesLocais.BarraStatus(Me, 1, 2, "Baixa sem consumo portaria")
                         funcoesLocais.FocaFormulario(Me)
@@ -644,7 +644,7 @@ Partial Public Class frm_recebimento_venda
 
                     End If
 
-                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.PortariaRecreacao Then
+                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO Then
                         funcoesLocais.BarraStatus(Me, 1, 2, "Registrando pagamento do ticket...")
                         funcoesLocais.FocaFormulario(Me)
 
@@ -664,10 +664,10 @@ Partial Public Class frm_recebimento_venda
 
                         Dim arInformacoes() As String
                         ' dr is still empty here, so Split returns one empty element. For
-                        ' recreation entry that element is replaced by the order number.
+                        ' the counter that element is replaced by the order number.
                         arInformacoes = Split(dr, ",")
 
-                        If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.PortariaRecreacao Then arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
+                        If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO Then arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
                         For Each inf As String In arInformacoes
 
                             Try
@@ -693,12 +693,12 @@ Partial Public Class frm_recebimento_venda
                             arInformacoes = Split(dr, ",")
 
                             Select Case vendasFuncoes.LancamentoDados.Modulo
-                                Case ModuloSistema.Restaurante
+                                Case ModuloSistema.MESA
 
-                                Case ModuloSistema.ControleComanda
+                                Case ModuloSistema.CARTAO
 
-                                Case ModuloSistema.Delivery, ModuloSistema.PortariaRecreacao
-                                    ' For delivery and recreation entry, the first element is
+                                Case ModuloSistema.Delivery, ModuloSistema.BALCAO
+                                    ' For delivery and the counter, the first element is
                                     ' replaced by the order number, because dr is empty at this
                                     ' point.
                                     arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
@@ -734,11 +734,11 @@ Partial Public Class frm_recebimento_venda
 
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda, ModuloSistema.Delivery
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO, ModuloSistema.Delivery
                     funcoesLocais.BarraStatus(Me, 1, 2, "Ajustando serviço...")
                     funcoesLocais.FocaFormulario(Me)
                     ' Service values are adjusted before the fiscal receipt. From here on, a
-                    ' failure for restaurant or comanda must call MesaVoltaServicoOriginal to undo
+                    ' failure for table or card must call MesaVoltaServicoOriginal to undo
                     ' this.
                     If vendasFuncoes.MesaAjustaServicoBaixa() = False Then
                         funcoesLocais.BarraFechar()
@@ -752,9 +752,9 @@ Partial Public Class frm_recebimento_venda
 
             End Select
             Dim cv As DataTable
-            ' For recreation entry with parking, a sale whose only product is code 9991 skips the
+            ' For the counter with parking, a sale whose only product is code 9991 skips the
             ' fiscal receipt. Any other product on the sale still requires it.
-            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.PortariaRecreacao And configuracao.Geral.EstacionamentoHabilitado = True And
+            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO And configuracao.Geral.EstacionamentoHabilitado = True And
                      vendasFuncoes.LancamentoDados.Total > 0 Then
 
                 cv = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nenhum, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.CodigoProduto, False, False, True, OpcaoSmsProdutoVendidos.Nao, "")
@@ -799,7 +799,7 @@ Partial Public Class frm_recebimento_venda
             ' sale open.
             If EmissaoCupomFiscal() = False Then
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                    Case ModuloSistema.MESA, ModuloSistema.CARTAO
                         vendasFuncoes.MesaVoltaServicoOriginal()
                 End Select
                 funcoesLocais.BarraFechar()
@@ -853,7 +853,7 @@ ConcluiBaixa:
 
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     ' This is the comma list of grouped order numbers, for example "101,102". It
                     ' drives stock updates, pendura/cortesia recording and the parking steps
                     ' below.
@@ -873,7 +873,7 @@ ConcluiBaixa:
 
             If ConcluiBaixa() = False Then
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                    Case ModuloSistema.MESA, ModuloSistema.CARTAO
                         vendasFuncoes.MesaVoltaServicoOriginal()
                 End Select
 
@@ -903,7 +903,7 @@ ConcluiBaixa:
                 vendasFuncoes.FechamentoCaixa.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                    Case ModuloSistema.MESA, ModuloSistema.CARTAO
 
                         Dim arInformacoes() As String
                         arInformacoes = Split(dr, ",")
@@ -947,9 +947,9 @@ ConcluiBaixa:
 
 
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.PortariaRecreacao
+                    Case ModuloSistema.BALCAO
 
-                        ' Recreation entry stores the typed name only when no customer record was
+                        ' The counter stores the typed name only when no customer record was
                         ' found.
                         If cadastro.Cliente.CodigoCliente <= 0 And Trim(txtNome.Text) <> "" Then
 
@@ -1081,21 +1081,21 @@ ConcluiBaixa:
                             .IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                             .LocalImpressao = "CAIXA"
 
-                            ' ControleComanda maps to VENDA_RAPIDA and VendaRapida to RECREACAO,
+                            ' the card maps to VENDA_RAPIDA and VendaRapida to RECREACAO,
                             ' as set here. Other modules keep the default ModuloVenda.
                             Select Case vendasFuncoes.LancamentoDados.Modulo
-                                Case ModuloSistema.PortariaRecreacao
+                                Case ModuloSistema.BALCAO
                                     .ModuloVenda = ModuloVendaEnum.RECREACAO
 
                                 Case ModuloSistema.VendaRapida
                                     .ModuloVenda = ModuloVendaEnum.RECREACAO
-                                Case ModuloSistema.Restaurante
+                                Case ModuloSistema.MESA
                                     .ModuloVenda = ModuloVendaEnum.RESTAURANTE
 
                                 Case ModuloSistema.Delivery
                                     .ModuloVenda = ModuloVendaEnum.DELIVERY
 
-                                Case ModuloSistema.ControleComanda
+                                Case ModuloSistema.CARTAO
                                     .ModuloVenda = ModuloVendaEnum.VENDA_RAPIDA
 
                             End Select
@@ -1176,22 +1176,22 @@ ConcluiBaixa2:
             funcoesLocais.FocaFormulario(Me)
             Try
 
-                ' Recreation entry prints production only when BalcaoimprimirProducao is set.
-                ' Restaurant and comanda always print it. Delivery and quick sale print nothing
+                ' The counter prints production only when BalcaoimprimirProducao is set.
+                ' Tables and cards always print it. Delivery and quick sale print nothing
                 ' here, because delivery items were printed at conclusion.
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.PortariaRecreacao
+                    Case ModuloSistema.BALCAO
                         If configuracao.Geral.BalcaoimprimirProducao = True Then
                             vendasFuncoes.ImprimePedido(True)
                         End If
 
                     Case ModuloSistema.VendaRapida
 
-                    Case ModuloSistema.Restaurante
+                    Case ModuloSistema.MESA
                         vendasFuncoes.ImprimePedido(True)
 
                     Case ModuloSistema.Delivery
-                    Case ModuloSistema.ControleComanda
+                    Case ModuloSistema.CARTAO
                         vendasFuncoes.ImprimePedido(True)
 
                 End Select
@@ -1276,8 +1276,8 @@ ConcluiBaixa2:
 
             Try
                 ' The zero-consumption path printed its free pass and exited earlier, so this one
-                ' only prints for paid restaurant settlements.
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante And configuracao.Geral.ImprimirFreePass Then
+                ' only prints for paid table settlements.
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA And configuracao.Geral.ImprimirFreePass Then
                     funcoesLocais.BarraStatus(Me, 1, 2, "Free Pass...")
                     funcoesLocais.FocaFormulario(Me)
                     vendasFuncoes.ImprimeFreePass(vendasFuncoes.LancamentoDados.NumeroPedido)
@@ -1297,11 +1297,11 @@ ConcluiBaixa2:
 
             Try
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                    Case ModuloSistema.MESA, ModuloSistema.CARTAO
 
                         ' Each card releases the turnstile separately. A communication error on
                         ' one card is shown, and the others are still released.
-                        If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Restaurante And configuracao.Geral.Catraca = True Then
+                        If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA And configuracao.Geral.Catraca = True Then
                             funcoesLocais.BarraStatus(Me, 1, 2, "Liberando catraca...")
                             funcoesLocais.FocaFormulario(Me)
 
@@ -1336,7 +1336,7 @@ ConcluiBaixa2:
 
             Try
                 Select Case vendasFuncoes.LancamentoDados.Modulo
-                    Case ModuloSistema.Restaurante, ModuloSistema.ControleComanda
+                    Case ModuloSistema.MESA, ModuloSistema.CARTAO
 
                         funcoesLocais.BarraStatus(Me, 1, 2, "Baixa portaria...")
                         funcoesLocais.FocaFormulario(Me)
@@ -1370,8 +1370,8 @@ ConcluiBaixa2:
                 Dim arInformacoes() As String
                 arInformacoes = Split(dr, ",")
 
-                ' For recreation entry, the order number replaces the first element of dr.
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.PortariaRecreacao Then arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
+                ' For the counter, the order number replaces the first element of dr.
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO Then arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
                 For Each inf As String In arInformacoes
 
                     Try
@@ -1399,11 +1399,11 @@ ConcluiBaixa2:
                     arInformacoes = Split(dr, ",")
 
                     Select Case vendasFuncoes.LancamentoDados.Modulo
-                        Case ModuloSistema.Restaurante
+                        Case ModuloSistema.MESA
 
-                        Case ModuloSistema.ControleComanda
+                        Case ModuloSistema.CARTAO
 
-                        Case ModuloSistema.Delivery, ModuloSistema.PortariaRecreacao
+                        Case ModuloSistema.Delivery, ModuloSistema.BALCAO
                             arInformacoes(0) = vendasFuncoes.LancamentoDados.NumeroPedido
                     End Select
 

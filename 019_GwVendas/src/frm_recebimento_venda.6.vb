@@ -461,7 +461,7 @@ Partial Public Class frm_recebimento_venda
             If Not baixaCreditoPendura Then
                 vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Descricao, False, False, False, False, False, False,
                                                             opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False,
-                                                            OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
+                                                            OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
             End If
 
             ' Once at least one method is entered and the received total reaches the total with
@@ -498,7 +498,7 @@ Partial Public Class frm_recebimento_venda
 
             ' The method's details must load before the receipt is written. Otherwise nothing is
             ' recorded.
-            If Not cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.PorId) Then
+            If Not cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(GwCadastro.OpcaoConsultaFormaRecebimentoEnum.ID) Then
                 MsgBox("Não foi possível selecionar os dados da forma de pagamento!", MsgBoxStyle.Critical, "Cydarel")
                 txtValor.Focus()
                 Exit Sub

@@ -340,7 +340,7 @@ Partial Public Class frm_recebimento_venda
                 table = vendasFuncoes.CarregaPagamentosLancados(vendasFuncoes.LancamentoDados.Modulo, OrdenacaoProdutosVendidos.Inclusao, False, False, False, False, "", True, Nothing, Enuns.AgrupamentoRecebimento.SemAgrupamento, " AND tef=0 ")
                 For x As Integer = 0 To table.Rows.Count - 1
                     Select Case cadastro.FormasRecebimento.ObtemTipoPagamentoRetornoVariavel(table.Rows(x).Item("tipo"))
-                        Case TipoPagamentos.CartaoCredito, TipoPagamentos.CartaoDebito, TipoPagamentos.Ticket
+                        Case TipoPagamentos.CREDITO, TipoPagamentos.DEBITO, TipoPagamentos.Ticket
                             ' The confirmation appears only when the first pending row is a card
                             ' or PIX type. Answering No returns True, so the sale goes ahead
                             ' without the terminal.

@@ -115,7 +115,7 @@ Public Class frm_transferencia_posicao_mesa
 
     Public Function TransferePosicao() As Boolean
         Try
-            Dim setor As TorvaBex.SetorTransferenciaPosicaoEnum = TorvaBex.SetorTransferenciaPosicaoEnum.transferencia
+            Dim setor As TorvaBex.SetorTransferenciaPosicaoEnum = TorvaBex.SetorTransferenciaPosicaoEnum.PARA_OUTRA_MESA
 
             If Not ValidaCampos() Then
                 Return False
@@ -130,9 +130,9 @@ Public Class frm_transferencia_posicao_mesa
             ' Index 0 is "Para Mesa" and anything else is "Para Posição". This choice overrides
             ' the default set when setor was declared.
             If optOpcao.SelectedIndex = 0 Then
-                setor = TorvaBex.SetorTransferenciaPosicaoEnum.transferencia
+                setor = TorvaBex.SetorTransferenciaPosicaoEnum.PARA_OUTRA_MESA
             Else
-                setor = TorvaBex.SetorTransferenciaPosicaoEnum.alteracao_posicao
+                setor = TorvaBex.SetorTransferenciaPosicaoEnum.PARA_MESMA_MESA
             End If
             vendasFuncoes.MesaTransferenciaPosicao(CInt(txtMesa.Text), CInt(txtPosicao.Text), CInt(txtDestino.Text), setor)
             MessageBox.Show("Operação concluída com sucesso!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -25,6 +25,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                 ' text.
                 raiz.Add("reason", motivo.ToString())
                 raiz.Add("detailReason", detalhes)
+                ' ChamarApi sends only the "content" entry as the JSON body.
+                raiz = New Dictionary(Of String, Object) From {{"content", raiz}}
             End If
 
             Dim Headers As New Dictionary(Of String, String)
@@ -56,6 +58,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             ' Only the detalhes text is sent, under "reason". The motivo value just decides
             ' whether a body exists.
             raiz.Add("reason", detalhes)
+            ' ChamarApi sends only the "content" entry as the JSON body.
+            raiz = New Dictionary(Of String, Object) From {{"content", raiz}}
         End If
 
         Await ObterToken()
@@ -81,6 +85,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         ' Serialized with these property names as the JSON keys inside "metadata".
         Dim dados = New With {.additionalTimeInMinutes = tempoAdicional, .additionalTimeReason = justificativa.ToString}
         obj.Add("metadata", dados)
+        obj = New Dictionary(Of String, Object) From {{"content", obj}}
         Await ObterToken()
 
         Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JArray, obj, Method.POST, "application/json", Nothing)
@@ -110,6 +115,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         Dim obj As New Dictionary(Of String, Object)
         obj.Add("type", propostaTipo.ToString())
         obj.Add("metadata", dados)
+        obj = New Dictionary(Of String, Object) From {{"content", obj}}
         Await ObterToken()
 
         Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", Nothing, obj, Method.POST, "application/json", Nothing)

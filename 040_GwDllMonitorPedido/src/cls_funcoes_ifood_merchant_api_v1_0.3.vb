@@ -91,7 +91,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             If Not IsNothing(dados) Then
                 ' contentType sets both the Accept header and how dados is sent. For JSON, only
-                ' the "content" entry is serialized and other keys are ignored. Any other type
+                ' the "content" entry is serialized (callers put their body under it) and other keys are ignored. Any other type
                 ' sends no body.
                 Select Case contentType
                     Case "application/x-www-form-urlencoded"

@@ -14,10 +14,10 @@ Module mdl_funcoes
 
     ''' <summary>
     ''' These forms are built when the module is first touched, so they already exist when Main
-    ''' starts.
+    ''' starts (form_empresa, which reads the licence, is made in Main).
     ''' </summary>
     Public form_barra As New frm_barra_progresso
-    Public form_empresa As New frm_empresa
+    Public form_empresa As frm_empresa
     Public form_produto_bloqueio As New frm_produtos_bloqueia_desbloqueia
     Public form_teste As frm_teste_monitor
     Public form_monitor As frm_monitor_pedidos
@@ -44,8 +44,15 @@ Module mdl_funcoes
         Dim isRunning As Boolean = Process.GetProcessesByName(currentProcess.ProcessName).Any(Function(P) P.Id <> currentProcess.Id)
         ' End exits before any window is created, so the copy already running keeps the monitor.
         If isRunning Then End
-        form_monitor = New frm_monitor_pedidos
-        Application.Run(form_monitor)
+        Try
+            ' The company form and the monitor build GwDllMonitorPedido's functions, which read the licence file when they are
+            ' made, and refuse without it.
+            form_empresa = New frm_empresa
+            form_monitor = New frm_monitor_pedidos
+            Application.Run(form_monitor)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
+        End Try
     End Sub
 
     Public Sub GravaErro(errorSistema As Exception)

@@ -85,6 +85,7 @@ Public Class frm_config_opcao
     End Sub
     Sub ChamaLogin()
         Try
+            If IsNothing(Cadastro) Then Cadastro = New GwCadastro.Operacoes
             Cadastro.Operadores.IdLoja = CInt(DadosEmpresa.IdLoja)
             Cadastro.Operadores.SetorPermissao = DescricaoPerfilEnum.Configuracao_Desktop
             Cadastro.Operadores.ModuloSistema = ModuloSistemaAcesso.Principal_Desktop

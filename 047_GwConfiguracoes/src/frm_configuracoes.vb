@@ -177,6 +177,7 @@ Public Class frm_configuracoes
                     Call AbreFormularios(SelecaoFormulario.ComandaAndroidIosSetores, form_comanda_android_ios_setores)
 
                 Case "Controle Interno"
+                    If IsNothing(form_controle_interno) = True Then form_controle_interno = New frm_controle_interno
                     Call AbreFormularios(SelecaoFormulario.ControleInterno, form_controle_interno)
 
                 Case "Integração"
@@ -189,6 +190,7 @@ Public Class frm_configuracoes
                     Call AbreFormularios(SelecaoFormulario.Tef, form_tef)
 
                 Case "Balança"
+                    If IsNothing(form_balanca) = True Then form_balanca = New frm_balanca
                     Call AbreFormularios(SelecaoFormulario.Balanca, form_balanca)
 
                 Case "Terminal Consulta Preço"
@@ -205,6 +207,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnDeliveryMapa_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnDeliveryMapa.LinkClicked
+        If IsNothing(form_delivery_mapa) = True Then form_delivery_mapa = New frm_delivery_mapa
         Call AbreFormularios(SelecaoFormulario.DeliveryMapa, form_delivery_mapa)
     End Sub
 
@@ -263,6 +266,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnVisualizacaoModulos_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnVisualizacaoModulos.LinkClicked
+        If IsNothing(form_controle_vendas_visualizacao_modulos) = True Then form_controle_vendas_visualizacao_modulos = New frm_controle_vendas_visualizacao_modulos
         Call AbreFormularios(SelecaoFormulario.ControleVendasVisualizacaoModulos, form_controle_vendas_visualizacao_modulos)
     End Sub
 
@@ -283,6 +287,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnControleInterno_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnControleInterno.LinkClicked
+        If IsNothing(form_controle_interno) = True Then form_controle_interno = New frm_controle_interno
         Call AbreFormularios(SelecaoFormulario.ControleInterno, form_controle_interno)
     End Sub
     Private Sub btnMicroterminais_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnMicroterminais.LinkClicked
@@ -300,6 +305,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnBalanca_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnBalanca.LinkClicked
+        If IsNothing(form_balanca) = True Then form_balanca = New frm_balanca
         Call AbreFormularios(SelecaoFormulario.Balanca, form_balanca)
     End Sub
 
@@ -328,6 +334,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub grupoBalanca_ItemChanged(sender As Object, e As EventArgs) Handles grupoBalanca.ItemChanged
+        If IsNothing(form_balanca) = True Then form_balanca = New frm_balanca
         Call AbreFormularios(SelecaoFormulario.Balanca, form_balanca)
     End Sub
 
@@ -359,6 +366,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnConfiguracaoBoqueta_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnConfiguracaoBoqueta.LinkClicked
+        If IsNothing(form_configuracao_boqueta) = True Then form_configuracao_boqueta = New frm_impressora_configuracao_boqueta
         Call AbreFormularios(SelecaoFormulario.ConfiguracaoBoqueta, form_configuracao_boqueta)
     End Sub
 
@@ -384,6 +392,7 @@ Public Class frm_configuracoes
     End Sub
 
     Private Sub btnKds_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnKds.LinkClicked
+        If IsNothing(form_kds) = True Then form_kds = New frm_kds
         Call AbreFormularios(SelecaoFormulario.Kds, form_kds)
     End Sub
 End Class

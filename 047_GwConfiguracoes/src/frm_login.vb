@@ -77,6 +77,7 @@ Public Class frm_login
 
             ' Store, permission area and module are set before AbreTelaLogin; ConfirmacaoSenha and
             ' the operator fields are read only after that call.
+            If IsNothing(Cadastro) Then Cadastro = New GwCadastro.Operacoes
             Cadastro.Operadores.IdLoja = DadosEmpresa.IdLoja
             Cadastro.Operadores.SetorPermissao = "configuracoes"
             Cadastro.Operadores.ModuloSistema = 1

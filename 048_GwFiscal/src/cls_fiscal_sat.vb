@@ -938,9 +938,9 @@ Public Class cls_fiscal_sat
             End Select
             dtConfiguracao = utilitarios.RealizaConecaoMysqlDataTable("select mensagem1,mensagem2,mensagem3 from mirevel where idloja='" & _idLoja & "'", 0, "", "evrafen")
             If dtConfiguracao.Rows.Count > 0 Then
-                Return utilitarios.FormataTextoRodapeCupomFiscal(modVenda, EmissorFiscalEnum.SAT, DtDadosVendas, cadastro.Produtos.Ncm.TextoRetorno, dtConfiguracao.Rows(0)("mensagem1"), dtConfiguracao.Rows(0)("mensagem2"), dtConfiguracao.Rows(0)("mensagem3"))
+                Return "<infAdic>" & vbCrLf & "<infCpl>" & utilitarios.FormataTextoRodapeCupomFiscal(modVenda, EmissorFiscalEnum.SAT, DtDadosVendas, cadastro.Produtos.Ncm.TextoRetorno, dtConfiguracao.Rows(0)("mensagem1"), dtConfiguracao.Rows(0)("mensagem2"), dtConfiguracao.Rows(0)("mensagem3")) & "</infCpl>" & vbCrLf & "</infAdic>" & vbCrLf
             End If
-            Return utilitarios.FormataTextoRodapeCupomFiscal(modVenda, EmissorFiscalEnum.SAT, DtDadosVendas, cadastro.Produtos.Ncm.TextoRetorno, "")
+            Return "<infAdic>" & vbCrLf & "<infCpl>" & utilitarios.FormataTextoRodapeCupomFiscal(modVenda, EmissorFiscalEnum.SAT, DtDadosVendas, cadastro.Produtos.Ncm.TextoRetorno, "") & "</infCpl>" & vbCrLf & "</infAdic>" & vbCrLf
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

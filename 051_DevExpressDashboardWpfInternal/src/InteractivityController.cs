@@ -156,7 +156,7 @@ namespace DevExpress.DashboardWpf.Internal {
 		/// Does nothing for an empty list. The first tuple's length limits how many dimensions are
 		/// reported, so shorter later tuples would throw when indexed.
 		/// </summary>
-		public static void FillMasterFilterValues(IList<object[]> values, IInteractivityClient interactivityClient, IList<Dimension> interactivityDimensions, List<DimensionFilterValues> filterValues, bool useRootPath) {
+		public static void FillMasterFilterValues(this IList<object[]> values, IInteractivityClient interactivityClient, IList<Dimension> interactivityDimensions, List<DimensionFilterValues> filterValues, bool useRootPath) {
 			if (values.Count > 0) {
 				MultiDimensionalData multiDimensionalData = interactivityClient.MultiDimensionalData;
 				int count = Math.Min(interactivityDimensions.Count, values[0].Length);

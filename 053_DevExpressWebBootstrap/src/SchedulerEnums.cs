@@ -122,7 +122,8 @@ namespace DevExpress.Web.Bootstrap {
 	/// </summary>
 	public enum BootstrapMode {
 		Bootstrap3 = 3,
-		Bootstrap4 = 4
+		Bootstrap4 = 4,
+		v3 = Bootstrap3
 	}
 	public enum BootstrapProgressBarRenderOption {
 		None,

@@ -221,6 +221,9 @@ namespace ExpressAppHost {
             application.Dispose();
 
             WebValidationExample.Run();
+            WebDashboardsExample.Run();
+            OfficeWinExample.Run();
+            DashboardsWinExample.Run();
             return 0;
         }
         static string ReadInAspect(ModelApplicationBase root, string aspect, Func<string> read) {

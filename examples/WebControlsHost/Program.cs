@@ -1,4 +1,4 @@
-// Example host: does a web page's part for the web fragments (041, 008, 042, 029): creates their controls, sets the properties
+// Example host: does a web page's part for the web fragments (041, 008, 042, 029, 004, 053): creates their controls, sets the properties
 // that their code reads, runs the page's life cycle, renders them to HTML and prints the markup and results.
 using System;
 using System.Collections;
@@ -55,6 +55,32 @@ namespace WebControlsHost {
             ((TreeListTextColumn)TreeList.Columns["Department"]).SortOrder = DevExpress.Data.ColumnSortOrder.Ascending;
             if(Filter != null) ((TreeListDataColumn)TreeList.Columns["Budget"]).AutoFilterBy(Filter);
             Controls.Add(TreeList);
+        }
+    }
+
+    /// <summary>A page holding a scheduler with a few appointments and its go-to-date dialog (004), as an .aspx page would.</summary>
+    class SchedulerPage : Page {
+        public DevExpress.Web.ASPxScheduler.ASPxScheduler Scheduler;
+        public DevExpress.Web.ASPxScheduler.Dialogs.GotoDateDialogLayout Dialog;
+        protected override void OnInit(EventArgs e) {
+            base.OnInit(e);
+            Scheduler = new DevExpress.Web.ASPxScheduler.ASPxScheduler { ID = "scheduler1" };
+            Scheduler.Start = new DateTime(2026, 12, 14);
+            Scheduler.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.WorkWeek;
+            Scheduler.Selection.Interval = new DevExpress.XtraScheduler.TimeInterval(new DateTime(2026, 12, 15, 9, 0, 0), TimeSpan.FromMinutes(30));
+            Scheduler.Views.FullWeekView.Enabled = false;
+            string[] subjects = { "Stock count", "Supplier <visit>", "Close the month" };
+            for(int i = 0; i < subjects.Length; i++) {
+                DevExpress.XtraScheduler.Appointment apt = Scheduler.Storage.CreateAppointment(DevExpress.XtraScheduler.AppointmentType.Normal);
+                apt.Id = i + 1;
+                apt.Subject = subjects[i];
+                apt.Start = new DateTime(2026, 12, 14 + 2 * i, 9 + i, 0, 0);
+                apt.End = apt.Start.AddHours(1.5);
+                Scheduler.Storage.Appointments.Add(apt);
+            }
+            Controls.Add(Scheduler);
+            Dialog = new DevExpress.Web.ASPxScheduler.Dialogs.GotoDateDialogLayout(Scheduler) { ID = "GotoDateForm" };
+            Controls.Add(Dialog);
         }
     }
 
@@ -124,6 +150,27 @@ namespace WebControlsHost {
             Console.WriteLine(RenderPage(new TreeListPage()));
             Console.WriteLine("== 029 ASPxTreeList filtered by Budget = 300: markup");
             Console.WriteLine(RenderPage(new TreeListPage { Filter = "300" }));
+
+            // 004: the scheduler's go-to-date dialog on a page: the fragment's layout settings, view model and dialog control
+            SchedulerPage schedulerPage = new SchedulerPage();
+            Console.WriteLine("== 004 GotoDateDialogLayout (with the scheduler it belongs to): markup");
+            Console.WriteLine(RenderPage(schedulerPage));
+            Console.WriteLine("== 004 dialog title: " + ((DevExpress.Web.ASPxScheduler.IDialogMetadata)schedulerPage.Dialog).HeaderText);
+            // 004: the client's "go to date" callback runs the fragment's GotoDateCallbackCommand
+            ICallbackEventHandler schedulerCallback = schedulerPage.Scheduler;
+            schedulerCallback.RaiseCallbackEvent("GOTODATE|2027-01-20T00:00:00");
+            Console.WriteLine("== 004 callback GOTODATE answered: " + schedulerCallback.GetCallbackResult());
+
+            // 053: a Bootstrap button with an icon and a badge, rendered to HTML (its inner controls and classes are 053's)
+            Console.WriteLine("== 053 BootstrapButton: markup");
+            DevExpress.Web.Bootstrap.BootstrapButton button = new DevExpress.Web.Bootstrap.BootstrapButton { ID = "save1", Text = "Save <draft>", UseSubmitBehavior = false };
+            button.SettingsBootstrap.RenderOption = DevExpress.Web.Bootstrap.BootstrapRenderOption.Primary;
+            button.CssClasses.Icon = "fa fa-save";
+            button.Badge.Text = "2";
+            StringWriter buttonHtml = new StringWriter();
+            using(HtmlTextWriter writer = new HtmlTextWriter(buttonHtml))
+                button.RenderControl(writer);
+            Console.WriteLine(buttonHtml.ToString());
             return 0;
         }
     }

@@ -4,24 +4,23 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon {
-    public class CustomParametersEventArgs : EventArgs { }
-    public class DashboardConfigureDataConnectionEventArgs : EventArgs { }
-    public class DashboardCustomAssemblyLoadingEventArgs : EventArgs { }
-    public class DashboardCustomFilterExpressionEventArgs : EventArgs { }
-    public class DataLoadingEventArgs : EventArgs { }
+    public partial class CustomParametersEventArgs : EventArgs { }
+    public partial class DashboardConfigureDataConnectionEventArgs : EventArgs { }
+    public partial class DashboardCustomAssemblyLoadingEventArgs : EventArgs { }
+    public partial class DashboardCustomFilterExpressionEventArgs : EventArgs { }
+    public partial class DataLoadingEventArgs : EventArgs { }
     public class AxesChartViewerDataController { }
     public class BeforeExportDocumentEventArgs : EventArgs { }
     public delegate void BeforeExportDocumentEventHandler(object sender, BeforeExportDocumentEventArgs e);
-    public class BeforeLoadCustomAssemblyEventArgs : EventArgs { }
+    public partial class BeforeLoadCustomAssemblyEventArgs : EventArgs { }
     public class BubbleColorListLegend { }
     public class BubbleColorScaleLegend { }
     public class BubbleLayerViewModelXpf { }
     public class BubbleMapMultiDimensionalDataSource { }
     public class BubbleSizeLegend { }
-    public class CardContentArranger { }
+    public partial class CardContentArranger { }
     public enum CardRowElementType { AbsoluteVariation, PercentVariation, Sparkline, Subtitle, Title, Value, Variation }
     public enum CardVerticalAlignment { Center, Top }
-    public enum ChartArgumentType { Arguments, DateTime, Decimal, Discrete, Double, Float, Integer, Qualitative }
     public class ChartPointLabelStrings { }
     public class ChoroplethMapViewerDataController { }
     public class ClusteredGeoPointLayerViewModelXpf { }
@@ -30,7 +29,7 @@ namespace DevExpress.DashboardCommon {
     public class ConditionalFormattingModel { }
     public class CustomExportEventArgs : EventArgs { }
     public delegate void CustomExportEventHandler(object sender, CustomExportEventArgs e);
-    public class CustomFilterExpressionEventArgs : EventArgs { }
+    public partial class CustomFilterExpressionEventArgs : EventArgs { }
     public class CustomPaletteEventArgs : EventArgs { }
     public delegate void CustomPaletteEventHandler(object sender, CustomPaletteEventArgs e);
     public delegate void CustomParametersEventHandler(object sender, CustomParametersEventArgs e);
@@ -45,7 +44,7 @@ namespace DevExpress.DashboardCommon {
     public delegate void DashboardConfigureDataConnectionEventHandler(object sender, DashboardConfigureDataConnectionEventArgs e);
     public delegate void DashboardCustomAssemblyLoadingEventHandler(object sender, DashboardCustomAssemblyLoadingEventArgs e);
     public delegate void DashboardCustomFilterExpressionEventHandler(object sender, DashboardCustomFilterExpressionEventArgs e);
-    public class DashboardDataRow { }
+    public partial class DashboardDataRow { }
     public class DashboardDateTimePeriod { }
     public enum DashboardExportFormat { Excel, Image, PDF, Pdf, Xls }
     public enum DashboardExportImageFormat {  }
@@ -54,33 +53,31 @@ namespace DevExpress.DashboardCommon {
     public enum DashboardLayoutGroupOrientation { Horizontal, Vertical }
     public class DashboardMapBubble { }
     public class DashboardMapPieSegment { }
-    public class DashboardParameter { }
-    public class DashboardTreemapNode { }
-    public abstract class DashboardTreemapNodeGenerator {
+    public partial class DashboardParameter { }
+    public partial class DashboardTreemapNode { }
+    public abstract partial class DashboardTreemapNodeGenerator {
         protected abstract DashboardTreemapNode CreateNode(DevExpress.DashboardCommon.ViewerData.MeasureDescriptor measure, string label, DevExpress.DashboardCommon.ViewerData.MeasureValue measureValue, object colorARGB, string toolTip);
         protected abstract DashboardTreemapNode CreateNode(DevExpress.DashboardCommon.ViewerData.AxisPoint point, object value, IList<DashboardTreemapNode> children, string label, string toolTip);
     }
     public class DashboardUnderlyingDataSet { }
     public class DashboardsLayerViewModelXpf { }
     public class DataBarFormat { }
-    public class DataDashboardItem : DashboardItem { }
+    public partial class DataDashboardItem : DashboardItem { }
     public enum DataFieldArea { ColumnArea, RowArea }
     public class DataFilter { }
-    public class DataLoadingErrorEventArgs : EventArgs { }
+    public partial class DataLoadingErrorEventArgs : EventArgs { }
     public delegate void DataLoadingErrorEventHandler(object sender, DataLoadingErrorEventArgs e);
     public delegate void DataLoadingEventHandler(object sender, DataLoadingEventArgs e);
     public enum DeltaColorType { Bad, Good, None, Warning }
     public enum DeltaValueType { AbsoluteVariation, ActualValue, PercentOfTarget, PercentVariation }
-    public class Dimension { }
-    public enum DocumentLoadingBehavior { Prompt }
+    public partial class Dimension { }
     public delegate void DrillActionEventHandler(object sender, DrillActionEventArgs e);
-    public class DynamicListLookUpSettings { }
-    public enum ExcelFormat { Csv, Xls, Xlsx }
+    public partial class DynamicListLookUpSettings { }
     public class ExpandingModel { }
     public enum FieldColumnTotalsLocation { Far, Near }
     public enum FieldRowTotalsLocation { Far, Near, Tree }
     public enum FieldValueType { GrandTotal, Total }
-    public class FilterElementDashboardItem : DataDashboardItem { }
+    public partial class FilterElementDashboardItem : DataDashboardItem { }
     public enum GaugeViewType { Circular, FullCircular, HorizontalBullet, SemiCircular, Semicircle45deg, ThreeFourthsCircular, VerticalBullet }
     public class GeoPointLayerViewModelXpf { }
     public class GridMultiDimensionalDataSource { }
@@ -115,8 +112,13 @@ namespace DevExpress.DashboardCommon {
     public interface IDataSourceLifeCycleConfigurator {
         TimeSpan GetRefreshTimeout(string dashboardId, string dataSourceId, string queryName, TimeSpan defaultRefreshTimeout);
     }
-    public interface IDrillDownController { }
-    public interface IElementContainer { }
+    public partial interface IDrillDownController { }
+    /// <summary>An item made of several elements (map layers, pies, gauges) that the user can switch between.</summary>
+    public interface IElementContainer {
+        IList<string> ElementNames { get; }
+        int SelectedElementIndex { get; set; }
+        bool ElementSelectionEnabled { get; }
+    }
     public interface IExportDocumentCustomizationService {
         void OnCustomExport(string dashboardId, CustomExportEventArgs args);
         void OnCustomizeExportDocument(string dashboardId, CustomizeExportDocumentEventArgs args);
@@ -157,14 +159,13 @@ namespace DevExpress.DashboardCommon {
     public class MapShapePath { }
     public delegate void MasterFilterClearedEventHandler(object sender, MasterFilterClearedEventArgs e);
     public delegate void MasterFilterSetEventHandler(object sender, MasterFilterSetEventArgs e);
-    public class NumericAxisPercentFormatter { }
-    public class ParameterLookUpSettings { }
+    public partial class ParameterLookUpSettings { }
     public class PieColorListLegend { }
     public class PieColorScale { }
     public class PieItem { }
     public class PieLabelControllerBase { }
     public class PieLayerViewModelXpf { }
-    public class PiePointItem { }
+    public partial class PiePointItem { }
     public class PieSeriesItem { }
     public class PieSizeLegend { }
     public enum PieValueType { All, ArgumentsAndPercent, ArgumentsAndValues, NoValue, PercentOfTotal, PointArguments, Value, ValueAndPercent }
@@ -178,14 +179,14 @@ namespace DevExpress.DashboardCommon {
     public class PivotTableData { }
     public enum PointLabelOrientation { RotateLeft, RotateRight }
     public enum PointLabelOverlappingMode { Hide, None }
-    public class RangeFilterDashboardItem : DataDashboardItem { }
+    public partial class RangeFilterDashboardItem : DataDashboardItem { }
     public class RangeFilterViewerDataController { }
     public class ReadOnlyTypedList { }
-    public class RequestDrillDownControllerEventArgs : EventArgs { }
-    public class RequestDrillDownParametersEventArgs : EventArgs { }
+    public partial class RequestDrillDownControllerEventArgs : EventArgs { }
+    public partial class RequestDrillDownParametersEventArgs : EventArgs { }
     public class SparklineStyleSettings { }
     public class SparklineTooltipValues { }
-    public class ValidateDashboardCustomSqlQueryEventArgs : EventArgs { }
+    public partial class ValidateDashboardCustomSqlQueryEventArgs : EventArgs { }
     public delegate void ValidateDashboardCustomSqlQueryEventHandler(object sender, ValidateDashboardCustomSqlQueryEventArgs e);
 }
 
@@ -195,8 +196,8 @@ namespace DevExpress.DashboardCommon.Localization {
 
 namespace DevExpress.DashboardCommon.Viewer {
     public interface ISeries { }
-    public class CardLayoutData { }
-    public class ChartMultiDimensionalDataSourceBase { }
+    public partial class CardLayoutData { }
+    public partial class ChartMultiDimensionalDataSourceBase { }
     public class GaugeModel { }
     public class GaugeRangeModel { }
     public class GeoPointData { }
@@ -219,7 +220,7 @@ namespace DevExpress.DashboardCommon.Data {
 }
 
 namespace DevExpress.DashboardCommon.ViewModel {
-    public class CardDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class CardDashboardItemViewModel : DashboardItemViewModel { }
 }
 namespace DevExpress.DataAccess.Excel {
     public enum ExcelDocumentFormat { Xlsx, Xls, Xlsm, Csv }
@@ -230,5 +231,6 @@ namespace DevExpress.XtraRichEdit.API.Native { internal static class NamespaceDo
 // The dashboard model is declared in the viewer's namespace: the viewer's files live in DevExpress.DashboardWpf(.Internal), where
 // a bare "Dashboard" would otherwise resolve to the namespace DevExpress.Dashboard.
 namespace DevExpress.DashboardWpf {
-    public class Dashboard { }
+    /// <summary>The dashboard model (DevExpress.DashboardCommon.Dashboard) under the name the viewer's files see.</summary>
+    public partial class Dashboard : DevExpress.DashboardCommon.Dashboard { }
 }

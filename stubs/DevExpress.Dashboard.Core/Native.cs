@@ -4,5 +4,12 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.Native {
-    public interface IDashboardLayoutNode { }
+    /// <summary>A node of a dashboard's layout tree: an item, or a group of nodes laid out along an orientation.</summary>
+    public interface IDashboardLayoutNode {
+        bool IsGroup { get; }
+        string DashboardItemName { get; }
+        DashboardLayoutGroupOrientation? Orientation { get; }
+        double Weight { get; }
+        IList<IDashboardLayoutNode> ChildNodes { get; }
+    }
 }

@@ -15,7 +15,7 @@ namespace DevExpress.Data.Filtering {
 }
 
 namespace DevExpress.DataAccess.Excel {
-    public class BeforeFillEventArgs : EventArgs { }
+    public partial class BeforeFillEventArgs : EventArgs { }
 }
 
 namespace DevExpress.DataAccess.Sql {
@@ -29,5 +29,5 @@ namespace DevExpress.XtraPrinting {
 }
 
 namespace DevExpress.XtraRichEdit {
-    public class CalculateDocumentVariableEventArgs : EventArgs { }
+    public partial class CalculateDocumentVariableEventArgs : EventArgs { }
 }

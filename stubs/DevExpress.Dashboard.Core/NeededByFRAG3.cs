@@ -7,30 +7,6 @@ using DevExpress.DashboardCommon.ViewerData;
 using DevExpress.DashboardCommon.ViewModel;
 
 namespace DevExpress.DashboardCommon {
-    /// <summary>The interactive state of one dashboard item: its selected master-filter values, drill-down path and range selection.</summary>
-    public class DashboardItemState {
-        public DashboardItemState() : this(null) { }
-        public DashboardItemState(string itemName) {
-            ItemName = itemName;
-            MasterFilterValues = new List<object[]>();
-            DrillDownValues = new List<object>();
-            RangeFilterState = new RangeFilterState();
-        }
-        public string ItemName { get; set; }
-        public List<object[]> MasterFilterValues { get; set; }
-        public List<object> DrillDownValues { get; set; }
-        public RangeFilterState RangeFilterState { get; set; }
-    }
-    /// <summary>The selected range of a range filter; empty while nothing is selected.</summary>
-    public class RangeFilterState {
-        public RangeFilterSelection Selection { get; set; }
-        public bool IsEmpty { get { return Selection == null; } }
-    }
-    public class RangeFilterSelection {
-        public RangeFilterSelection(object minimum, object maximum) { Minimum = minimum; Maximum = maximum; }
-        public object Minimum { get; private set; }
-        public object Maximum { get; private set; }
-    }
     public enum MasterFilterValueType { Default, Range }
     /// <summary>A value shown in a master-filter caption, with the format it is shown in (a range has its two ends).</summary>
     public class FormattableValue {
@@ -60,7 +36,7 @@ namespace DevExpress.DataAccess.Sql {
             ConnectionName = connectionName; ConnectionParameters = connectionParameters; Exception = exception;
         }
         public string ConnectionName { get; private set; }
-        public DevExpress.DataAccess.ConnectionParameters.DataConnectionParametersBase ConnectionParameters { get; private set; }
+        public DevExpress.DataAccess.ConnectionParameters.DataConnectionParametersBase ConnectionParameters { get; set; }
         public Exception Exception { get; private set; }
         public bool Cancel { get; set; }
         public bool Handled { get; set; }
@@ -74,11 +50,21 @@ namespace DevExpress.DashboardCommon.ViewerData {
         public string DisplayFormat { get; set; }
     }
     /// <summary>The dimension an axis point belongs to.</summary>
+    /// <summary>The dimensions of an axis, in their order.</summary>
+    public class DimensionDescriptorCollection : List<DimensionDescriptor> {
+        public DimensionDescriptorCollection() { }
+        public DimensionDescriptorCollection(IEnumerable<DimensionDescriptor> dimensions) : base(dimensions) { }
+    }
     public class DimensionDescriptor {
         public DimensionDescriptor(string id, string name) { ID = id; Name = name; InternalDescriptor = new DescriptorInternal(); }
         public string ID { get; private set; }
         public string Name { get; private set; }
         public DescriptorInternal InternalDescriptor { get; private set; }
+    }
+    /// <summary>The measures of a data set, in their order.</summary>
+    public class MeasureDescriptorCollection : List<MeasureDescriptor> {
+        public MeasureDescriptorCollection() { }
+        public MeasureDescriptorCollection(IEnumerable<MeasureDescriptor> measures) : base(measures) { }
     }
     public class MeasureDescriptor {
         public MeasureDescriptor(string id, string name) { ID = id; Name = name; InternalDescriptor = new DescriptorInternal(); }
@@ -121,7 +107,7 @@ namespace DevExpress.DashboardCommon.ViewerData {
         public MeasureValue IndicatorType { get; private set; }
     }
     /// <summary>An axis of the data: its dimensions, in level order, and the tree of points under its root.</summary>
-    public class DataAxis {
+    public partial class DataAxis {
         public DataAxis(string name, IEnumerable<DimensionDescriptor> dimensions) {
             Name = name;
             Dimensions = dimensions.ToList();
@@ -169,10 +155,10 @@ namespace DevExpress.DashboardCommon.ViewerData {
             AxisPoint root = GetAxisRoot(axisName);
             return root == null ? new List<AxisPoint>() : root.GetAxisPoints().Skip(1).ToList();
         }
-        public IList<DimensionDescriptor> GetDimensions(string axisName) { DataAxis axis = GetAxis(axisName); return axis == null ? new List<DimensionDescriptor>() : axis.Dimensions; }
+        public DimensionDescriptorCollection GetDimensions(string axisName) { DataAxis axis = GetAxis(axisName); return axis == null ? new DimensionDescriptorCollection() : new DimensionDescriptorCollection(axis.Dimensions); }
         public IList<DimensionDescriptor> GetDimensions() { return axes.Values.SelectMany(a => a.Dimensions).ToList(); }
         public DimensionDescriptor GetDimensionDescriptorByID(string id) { return GetDimensions().FirstOrDefault(d => d.ID == id); }
-        public IList<MeasureDescriptor> GetMeasures() { return measures; }
+        public MeasureDescriptorCollection GetMeasures() { return new MeasureDescriptorCollection(measures); }
         public MeasureDescriptor GetMeasureDescriptorByID(string id) { return measures.FirstOrDefault(m => m.ID == id); }
         public MeasureDescriptor GetZeroPositionMeasureDescriptorByID(string id) { return GetMeasureDescriptorByID(id); }
         public IList<DeltaDescriptor> GetDeltas() { return deltas; }
@@ -372,7 +358,7 @@ namespace DevExpress.DashboardCommon {
         public DashboardItemGroup() { InteractivityOptions = new DashboardItemGroupInteractivityOptions(); }
         public DashboardItemGroupInteractivityOptions InteractivityOptions { get; private set; }
     }
-    public class DashboardItemGroupInteractivityOptions {
+    public partial class DashboardItemGroupInteractivityOptions {
         public bool IsMasterFilter { get; set; }
     }
     /// <summary>Rows of values under named columns.</summary>
@@ -407,7 +393,7 @@ namespace DevExpress.DashboardCommon {
     }
     public enum DashboardPaneType { Dashboard, Panes, Item }
     /// <summary>The layout tree of a dashboard: groups of panes, each pane an item or a group.</summary>
-    public class DashboardPane {
+    public partial class DashboardPane {
         public DashboardPaneType Type { get; set; }
         public string Name { get; set; }
         public List<DashboardPane> Panes { get; set; }
@@ -479,7 +465,7 @@ namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
         public IList<ClusterDto> ClustersContent { get; set; }
     }
     /// <summary>The model of an item the viewer shows.</summary>
-    public class XpfItemModel {
+    public partial class XpfItemModel {
         public XpfItemModel(DashboardItem dashboardItem) { DashboardItem = dashboardItem; }
         public DashboardItem DashboardItem { get; private set; }
     }

@@ -4,6 +4,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
-    public class ClusterDto { }
+    public partial class ClusterDto { }
     public enum XpfItemDataUpdateType { All, CenterOnly, Partial }
 }

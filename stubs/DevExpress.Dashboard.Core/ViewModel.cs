@@ -4,7 +4,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 
 namespace DevExpress.DashboardCommon.ViewModel {
-    public class BoundImageDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class BoundImageDashboardItemViewModel : DashboardItemViewModel { }
     public class BubbleMapDashboardItemViewModel : DashboardItemViewModel { }
     public class CardLayoutViewModel { }
     public class CardRowViewModel { }
@@ -15,10 +15,10 @@ namespace DevExpress.DashboardCommon.ViewModel {
     public class ChartSeriesConfiguratorCache { }
     public class ChartSeriesTemplateViewModel { }
     public enum ChartSeriesViewModelType { Bar, Bubble, FullStackedArea, FullStackedBar, FullStackedGanttBar, GanttBar, Line, Pie, Point, Radar, SplineLine, StackedGanttBar, StepLine, Stock }
-    public class ChartViewerDataControllerBase { }
+    public partial class ChartViewerDataControllerBase { }
     public class ChoroplethMapDashboardItemViewModel : DashboardItemViewModel { }
-    public class DashboardParameterViewModel { }
-    public class DashboardTitleViewModel { }
+    public partial class DashboardParameterViewModel { }
+    public partial class DashboardTitleViewModel { }
     public class DataFilterCollection { }
     public class GaugeDashboardItemViewModel : DashboardItemViewModel { }
     public class GaugeData { }
@@ -27,8 +27,8 @@ namespace DevExpress.DashboardCommon.ViewModel {
     public class GridColumnTotalViewModel { }
     public class GridColumnViewModel { }
     public class GridDashboardItemViewModel : DashboardItemViewModel { }
-    public class GridFormatRuleModel { }
-    public class ImageDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class GridFormatRuleModel { }
+    public partial class ImageDashboardItemViewModel : DashboardItemViewModel { }
     public enum KpiElementDataItemType { Delta }
     public class KpiViewerElementData { }
     public class MapColorizerViewModel { }
@@ -47,7 +47,7 @@ namespace DevExpress.DashboardCommon.ViewModel {
     public class ScatterChartDashboardItemViewModel : DashboardItemViewModel { }
     public class SparklineOptionsViewModel { }
     public class StyleSettingsModel { }
-    public class TextBoxDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class TextBoxDashboardItemViewModel : DashboardItemViewModel { }
     public class TooltipDataItemViewModel { }
     public class TreemapDashboardItemViewModel : DashboardItemViewModel { }
     public class ValueFormatViewModel { }

@@ -191,13 +191,6 @@ namespace DevExpress.ExpressApp.Security.ClientServer {
             }
         }
     }
-    public static class DataManipulationRight {
-        /// <summary>The object's handle in its object space, or null for no object (a type-level request).</summary>
-        public static string GetTargetObjectHandle(IObjectSpace objectSpace, object targetObject) {
-            if(targetObject == null || objectSpace == null || objectSpace.IsNewObject(targetObject)) return null;
-            return objectSpace.GetObjectHandle(targetObject);
-        }
-    }
     public static class DictionaryHelper {
         /// <summary>Makes the target hold exactly the source's items.</summary>
         public static void AssignDictionaryItems(Dictionary<string, object> source, Dictionary<string, object> target) {

@@ -8,6 +8,7 @@ using System.Web.UI.WebControls;
 using DevExpress.ExpressApp.DC;
 using DevExpress.ExpressApp.Editors;
 using DevExpress.ExpressApp.Templates;
+using DevExpress.ExpressApp.Utils;
 using DevExpress.Web;
 
 namespace DevExpress.ExpressApp.Web {

@@ -44,7 +44,7 @@ namespace DevExpress.ExpressApp.Actions {
             Enabled = new BoolList();
             if(owner != null) owner.RegisterAction(this);
         }
-        public string Id { get; private set; }
+        public string Id { get; set; }
         public string Caption { get; set; }
         public string Category { get; set; }
         public string ImageName { get; set; }
@@ -81,7 +81,7 @@ namespace DevExpress.ExpressApp.Actions {
         }
         public override string ToString() { return Id; }
     }
-    public class SimpleAction : ActionBase {
+    public partial class SimpleAction : ActionBase {
         public SimpleAction(Controller owner, string id, string category) : base(owner, id, category) { }
         public event SimpleActionExecuteEventHandler Execute;
         public void DoExecute() {

@@ -19,7 +19,7 @@ namespace DevExpress.ExpressApp {
         public ModuleBase FindModule(Type moduleType) { return this.FirstOrDefault(m => moduleType.IsInstanceOfType(m)); }
     }
     /// <summary>A module lists its controllers, its business types and the modules it needs, and may change the types info and the model.</summary>
-    public class ModuleBase : Component {
+    public partial class ModuleBase : Component {
         public XafApplication Application { get; private set; }
         public virtual void Setup(XafApplication application) { Application = application; }
         protected virtual IEnumerable<Type> GetRegularTypes() { return Type.EmptyTypes; }
@@ -146,8 +146,9 @@ namespace DevExpress.ExpressApp {
         }
         public DetailView CreateDetailView(IObjectSpace objectSpace, object obj) {
             ITypeInfo typeInfo = TypesInfo.FindTypeInfo(obj.GetType());
-            var view = new DetailView(typeInfo.Name + "_DetailView", objectSpace, obj);
+            var view = new DetailView(GetDefaultDetailViewId(obj) ?? typeInfo.Name + "_DetailView", objectSpace, obj);
             view.Application = this;
+            OnDetailViewCreated(view);
             return view;
         }
         public ListView CreateListView(IObjectSpace objectSpace, Type objectType) {

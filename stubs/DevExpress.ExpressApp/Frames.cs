@@ -138,10 +138,11 @@ namespace DevExpress.ExpressApp {
         protected virtual void OnViewControlsCreated() { }
         View subscribedView;
         internal void SubscribeToViewControls() {
-            if(subscribedView != null) subscribedView.ControlsCreated -= View_ControlsCreated;
+            if(subscribedView != null) { subscribedView.ControlsCreated -= View_ControlsCreated; subscribedView.ControlsDestroying -= View_ControlsDestroying; }
             subscribedView = IsActive ? View : null;
             if(subscribedView != null) {
                 subscribedView.ControlsCreated += View_ControlsCreated;
+                subscribedView.ControlsDestroying += View_ControlsDestroying;
                 if(subscribedView.IsControlCreated) OnViewControlsCreated();
             }
         }
@@ -249,7 +250,9 @@ namespace DevExpress.ExpressApp {
         /// <summary>Closes the window: its view goes and the window is disposed.</summary>
         public virtual bool Close(bool isForceRefresh) {
             if(Closing != null) Closing(this, EventArgs.Empty);
+            View view = View;
             Dispose();
+            if(view != null) view.RaiseClosed();
             return true;
         }
         public bool Close() { return Close(true); }
@@ -279,7 +282,7 @@ namespace DevExpress.ExpressApp {
         }
         protected virtual void CreateControlsCore() { }
         /// <summary>Forgets the controls (they are made again on the next CreateControls).</summary>
-        public void BreakLinksToControls() { IsControlCreated = false; }
+        public void BreakLinksToControls() { if(IsControlCreated) OnControlsDestroying(); IsControlCreated = false; }
         /// <summary>The shortcut of this view and the key of its current object.</summary>
         public ViewShortcut CreateViewShortcut() {
             object key = CurrentObject != null && ObjectSpace != null ? ObjectSpace.GetKeyValue(CurrentObject) : null;
@@ -328,7 +331,7 @@ namespace DevExpress.ExpressApp {
             foreach(IMemberInfo member in ObjectTypeInfo.Members.Where(m => m.IsVisible)) AddItem(new PropertyEditor(member));
         }
         public ViewEditMode ViewEditMode { get; set; }
-        public override object CurrentObject { get { return currentObject; } set { currentObject = value; } }
+        public override object CurrentObject { get { return currentObject; } set { currentObject = value; OnCurrentObjectChanged(); } }
     }
     /// <summary>Shows the objects of a type that its object space holds.</summary>
     public partial class ListView : CompositeView {

@@ -130,13 +130,16 @@ namespace DevExpress.ExpressApp.Dashboards {
     public static class ModelDashboardNavigationItemDomainLogic { }
     public class DashboardNavigationController : WindowController { }
     /// <summary>Adds a dashboard of the current view's dashboard type and shows it.</summary>
-    public class NewDashboardController : ViewController {
+    public partial class NewDashboardController : ViewController {
         public NewDashboardController() {
             TargetObjectType = typeof(IDashboardData);
             NewDashboardAction = new SimpleAction(this, "NewDashboard", "ObjectsCreation");
             NewDashboardAction.Caption = "New Dashboard";
             NewDashboardAction.Execute += (s, e) => {
-                var data = (IDashboardData)View.ObjectSpace.CreateObject(((ObjectView)View).ObjectTypeInfo.Type);
+                var creating = new ObjectCreatingEventArgs(View.ObjectSpace, ((ObjectView)View).ObjectTypeInfo.Type);
+                ProcessObjectCreating(creating);
+                if(creating.Cancel) return;
+                var data = (IDashboardData)creating.ObjectSpace.CreateObject(creating.ObjectType);
                 data.Title = "New Dashboard";
                 data.SynchronizeTitle = true;
                 e.ShowViewParameters.CreatedView = Application.CreateDetailView(View.ObjectSpace, data);

@@ -129,7 +129,7 @@ namespace DevExpress.ExpressApp {
         }
         /// <summary>A popup action that shows the logon parameters in a detail view.</summary>
         protected PopupWindowShowAction CreateLogonAction() {
-            var action = new PopupWindowShowAction(null, "Logon", PredefinedCategory.PopupActions.ToString());
+            var action = new PopupWindowShowAction(null, "Logon", Persistent.Base.PredefinedCategory.PopupActions.ToString());
             action.CustomizePopupWindowParams += (s, e) => {
                 object logonParameters = SecuritySystem.LogonParameters;
                 if(logonParameters == null) return;
@@ -184,8 +184,6 @@ namespace DevExpress.ExpressApp {
             return CreatePropertyCollectionSourceCore(objectSpace, masterObjectType, masterObject, memberInfo, CollectionSourceDataAccessMode.Client, CollectionSourceMode.Normal);
         }
     }
-    /// <summary>Messages kept per category of predefined action containers.</summary>
-    public enum PredefinedCategory { View, Edit, RecordEdit, RecordsNavigation, ObjectsCreation, Save, Export, Reports, Search, Filters, FullTextSearch, Tools, Options, Diagnostic, Appearance, PopupActions, Menu, Unspecified, RecordCaption, FileOperations, Security, Navigation, Scheduler, QuickAccess, Files }
 }
 
 namespace DevExpress.ExpressApp.Core {

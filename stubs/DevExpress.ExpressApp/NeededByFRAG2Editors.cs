@@ -288,13 +288,6 @@ namespace DevExpress.ExpressApp.Templates {
         public IActionContainer DefaultContainer { get { return containers.FirstOrDefault(); } }
         public void SetView(View view) { }
     }
-    public partial class ImageInfo {
-        public static readonly ImageInfo Empty = new ImageInfo(null, null);
-        public ImageInfo(string imageName, Image image) { ImageName = imageName; Image = image; }
-        public string ImageName { get; private set; }
-        public Image Image { get; private set; }
-        public bool IsEmpty { get { return Image == null && string.IsNullOrEmpty(ImageUrl); } }
-    }
     /// <summary>Keeps a control in step with an action: caption, image, tool tip, enabled and visible.</summary>
     public abstract class ActionBaseItem : IDisposable {
         protected ActionBaseItem(ActionBase action) { Action = action; }
@@ -496,5 +489,15 @@ namespace DevExpress.ExpressApp.Layout {
             if(string.IsNullOrEmpty(caption) || string.IsNullOrEmpty(CaptionColon) || caption.EndsWith(CaptionColon)) return caption;
             return caption + CaptionColon;
         }
+    }
+}
+
+namespace DevExpress.ExpressApp.Utils {
+    public partial class ImageInfo {
+        public static readonly ImageInfo Empty = new ImageInfo(null, null);
+        public ImageInfo(string imageName, Image image) { ImageName = imageName; Image = image; }
+        public string ImageName { get; private set; }
+        public Image Image { get; private set; }
+        public bool IsEmpty { get { return Image == null && string.IsNullOrEmpty(ImageUrl); } }
     }
 }

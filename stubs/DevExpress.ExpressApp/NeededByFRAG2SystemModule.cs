@@ -145,7 +145,7 @@ namespace DevExpress.ExpressApp.SystemModule {
     /// <summary>Accept and Cancel for a popup window; Accept commits when SaveOnAccept.</summary>
     public partial class DialogController {
         public DialogController() {
-            AcceptAction = new SimpleAction(this, "DialogOK", "PopupActions") { Caption = "OK" };
+            AcceptAction = CreateAcceptAction();
             CancelAction = new SimpleAction(this, "DialogCancel", "PopupActions") { Caption = "Cancel" };
             SaveOnAccept = true;
             AcceptAction.Execute += (s, e) => {

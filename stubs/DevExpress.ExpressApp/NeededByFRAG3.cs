@@ -103,7 +103,7 @@ namespace DevExpress.Persistent.Base {
         }
     }
     /// <summary>Converts between a class and its full name; offers the persistent classes, shown by their captions.</summary>
-    public class LocalizedClassInfoTypeConverter : System.ComponentModel.TypeConverter {
+    public partial class LocalizedClassInfoTypeConverter : System.ComponentModel.TypeConverter {
         public override bool CanConvertFrom(System.ComponentModel.ITypeDescriptorContext context, Type sourceType) { return sourceType == typeof(string) || base.CanConvertFrom(context, sourceType); }
         public override bool CanConvertTo(System.ComponentModel.ITypeDescriptorContext context, Type destinationType) { return destinationType == typeof(string) || base.CanConvertTo(context, destinationType); }
         public override object ConvertFrom(System.ComponentModel.ITypeDescriptorContext context, System.Globalization.CultureInfo culture, object value) {
@@ -121,7 +121,7 @@ namespace DevExpress.Persistent.Base {
         static string CaptionOf(Type type) { return DevExpress.ExpressApp.Model.DomainLogics.ModelClassLogic.CaptionFromName(type.Name); }
         public override bool GetStandardValuesSupported(System.ComponentModel.ITypeDescriptorContext context) { return true; }
         public override StandardValuesCollection GetStandardValues(System.ComponentModel.ITypeDescriptorContext context) {
-            return new StandardValuesCollection(DevExpress.ExpressApp.XafTypesInfo.Instance.PersistentTypes.Select(t => t.Type).Where(t => t != null).ToList());
+            return new StandardValuesCollection(GetSourceCollection(context));
         }
     }
 }

@@ -9,6 +9,7 @@ using System.Text.RegularExpressions;
 using DevExpress.ExpressApp;
 using DevExpress.ExpressApp.Editors;
 using DevExpress.ExpressApp.Templates;
+using DevExpress.ExpressApp.Utils;
 using DevExpress.Persistent.Validation;
 
 namespace DevExpress.Persistent.Validation {
@@ -365,7 +366,7 @@ namespace DevExpress.ExpressApp {
     }
 }
 
-namespace DevExpress.ExpressApp.Templates {
+namespace DevExpress.ExpressApp.Utils {
     public partial class ImageInfo {
         /// <summary>Where a browser loads the image from (web platform).</summary>
         public string ImageUrl { get; set; }

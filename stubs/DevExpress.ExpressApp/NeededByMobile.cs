@@ -49,7 +49,7 @@ namespace DevExpress.ExpressApp.Actions {
     }
     public delegate void CustomizePopupWindowParamsEventHandler(object sender, CustomizePopupWindowParamsEventArgs e);
     /// <summary>An action that shows a view in a popup window; the view comes from the CustomizePopupWindowParams handlers.</summary>
-    public class PopupWindowShowAction : ActionBase {
+    public partial class PopupWindowShowAction : ActionBase {
         public PopupWindowShowAction(Controller owner, string id, string category) : base(owner, id, category) {
             Data = new Dictionary<string, object>();
         }

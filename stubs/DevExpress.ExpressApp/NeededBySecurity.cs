@@ -386,7 +386,7 @@ namespace DevExpress.ExpressApp.DC.ClassGeneration {
 }
 
 namespace DevExpress.ExpressApp.Localization {
-    public class XafResourceManagerParameters : IXafResourceManagerParameters {
+    public partial class XafResourceManagerParameters : IXafResourceManagerParameters {
         public XafResourceManagerParameters(string localizationGroupPath, string localizationResourceName, string resourceItemPrefix, Assembly localizationResourceAssembly) {
             LocalizationGroupPath = localizationGroupPath.Split(new[] { '\\' }, StringSplitOptions.RemoveEmptyEntries);
             LocalizationResourceName = localizationResourceName;
@@ -399,7 +399,7 @@ namespace DevExpress.ExpressApp.Localization {
         public string LocalizationResourceName { get; private set; }
         public string ResourceItemPrefix { get; private set; }
         public Assembly LocalizationResourceAssembly { get; private set; }
-        public IXmlResourceLocalizer XmlResourceLocalizer { get { return null; } }
+        public IXmlResourceLocalizer XmlResourceLocalizer { get; private set; }
         public Predicate<string> ResourceItemNameFilter { get; private set; }
     }
     /// <summary>Texts of an enum of message ids: the model's localization group when it has the item, else the id's Description attribute, else the id in words.</summary>

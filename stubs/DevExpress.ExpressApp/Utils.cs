@@ -152,10 +152,10 @@ namespace DevExpress.ExpressApp.Utils {
     }
     public partial class EnumDescriptor {
         /// <summary>The image of an enum value, named by its ImageName attribute; empty when it has none.</summary>
-        public Templates.ImageInfo GetImageInfo(object value) {
+        public ImageInfo GetImageInfo(object value) {
             FieldInfo field = EnumType.GetField(Enum.GetName(EnumType, value) ?? "");
             var imageName = field == null ? null : (DevExpress.Persistent.Base.ImageNameAttribute)Attribute.GetCustomAttribute(field, typeof(DevExpress.Persistent.Base.ImageNameAttribute));
-            return imageName == null ? Templates.ImageInfo.Empty : new Templates.ImageInfo(imageName.ImageName, null);
+            return imageName == null ? ImageInfo.Empty : new ImageInfo(imageName.ImageName, null);
         }
     }
     /// <summary>The criteria function GetEnumCaption(value): the caption of an enum value.</summary>

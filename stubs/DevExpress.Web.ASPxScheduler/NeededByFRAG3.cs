@@ -37,6 +37,13 @@ namespace DevExpress.Web.ASPxScheduler {
             fill((text, value) => items.Add(new KeyValuePair<string, object>(text, value)));
             dataItems[fieldName] = items;
         }
+        readonly Dictionary<string, Action<System.Web.UI.Control>> controlPreparers = new Dictionary<string, Action<System.Web.UI.Control>>();
+        protected void SetControlPreparer(string fieldName, Action<System.Web.UI.Control> prepare) { controlPreparers[fieldName] = prepare; }
+        /// <summary>Lets the view model set up the editor made for a field (when it asked to).</summary>
+        public void PrepareControl(string fieldName, System.Web.UI.Control control) {
+            Action<System.Web.UI.Control> prepare;
+            if(control != null && controlPreparers.TryGetValue(fieldName, out prepare)) prepare(control);
+        }
         protected void SetVisibilityCondition(string itemName, string fieldName, object value) {
             visibilityConditions[itemName] = new KeyValuePair<string, object>(fieldName, value);
         }
@@ -51,6 +58,10 @@ namespace DevExpress.Web.ASPxScheduler {
         protected void SetDataItemsFor<TValue>(Expression<Func<T, TValue>> field, Action<AddDataItemMethod<TValue>> fill) {
             SetDataItems(MemberName(field), fill);
         }
+        /// <summary>Asks that the editor made for the field (of the given kind) be set up by the action.</summary>
+        protected void PrepareControlFor<TValue, TControl>(Expression<Func<T, TValue>> field, Action<TControl> prepare) where TControl : System.Web.UI.Control {
+            SetControlPreparer(MemberName(field), control => { TControl typed = control as TControl; if(typed != null) prepare(typed); });
+        }
         protected void SetItemVisibilityCondition<TItem, TValue>(Expression<Func<T, TItem>> item, Expression<Func<T, TValue>> field, TValue value) {
             SetVisibilityCondition(MemberName(item), MemberName(field), value);
         }
@@ -62,33 +73,56 @@ namespace DevExpress.Web.ASPxScheduler {
 }
 
 namespace DevExpress.Web.ASPxScheduler.Dialogs {
-    /// <summary>The appointment edit form's view model; the fragment closes it over itself.</summary>
+    /// <summary>The appointment edit form's view model: the edited copy's values, its recurrence part; Save writes them back.</summary>
     public abstract class AppointmentEditDialogViewModel<T> : DialogViewModel<T>, XtraScheduler.Native.IAppointmentEditDialogViewModel where T : AppointmentEditDialogViewModel<T> {
         public virtual bool IsValid { get; set; }
         public virtual string ErrorMessage { get; set; }
         public virtual string Subject { get; set; }
-        public virtual DateTime StartDate { get; set; }
-        public virtual DateTime EndDate { get; set; }
+        public virtual string Location { get; set; }
+        public virtual string Description { get; set; }
+        public virtual bool IsAllDay { get; set; }
+        public virtual DateTime StartTime { get; set; }
+        public virtual DateTime EndTime { get; set; }
+        public virtual object LabelKey { get; set; }
+        public virtual object StatusKey { get; set; }
+        public virtual List<object> ResourceIds { get; set; } = new List<object>();
+        /// <summary>How long before the start the reminder comes (null: no reminder).</summary>
+        public virtual TimeSpan? Reminder { get; set; }
+        public virtual string TimeZoneId { get; set; }
+        public virtual bool IsRecurring { get; set; }
+        public virtual RecurrenceEditDialogViewModel RecurrenceViewModel { get; set; } = new RecurrenceEditDialogViewModel();
         /// <summary>Reads the edited appointment of the scheduler's form controller.</summary>
         public override void Load(ASPxScheduler control) {
-            var controller = control.AppointmentFormController;
-            DialogTitle = controller != null && controller.EditedAppointmentCopy != null ? controller.EditedAppointmentCopy.Subject : DialogTitle;
-            if(controller == null || controller.EditedAppointmentCopy == null) return;
-            Subject = controller.EditedAppointmentCopy.Subject;
-            StartDate = controller.EditedAppointmentCopy.Start;
-            EndDate = controller.EditedAppointmentCopy.End;
+            if(control.AppointmentFormController != null) Load(control.AppointmentFormController);
+        }
+        public virtual void Load(Internal.AppointmentFormController controller) {
+            Appointment apt = controller.EditedAppointmentCopy;
+            if(apt == null) return;
+            DialogTitle = string.IsNullOrEmpty(apt.Subject) ? "Appointment" : apt.Subject;
+            Subject = apt.Subject; Location = apt.Location; Description = apt.Description;
+            IsAllDay = apt.AllDay; StartTime = apt.Start; EndTime = apt.End;
+            LabelKey = apt.LabelKey; StatusKey = apt.StatusKey;
+            ResourceIds = new List<object>(apt.ResourceIds);
+            Reminder = apt.HasReminder ? (TimeSpan?)apt.Reminder.TimeBeforeStart : null;
+            TimeZoneId = controller.TimeZoneId;
+            IsRecurring = controller.EditedPattern != null;
+            if(RecurrenceViewModel != null) RecurrenceViewModel.Load(controller);
         }
         /// <summary>The end must not come before the start.</summary>
         public virtual void Validate() {
-            IsValid = EndDate >= StartDate;
+            IsValid = EndTime >= StartTime;
             ErrorMessage = IsValid ? null : "The end must not come before the start.";
         }
         public virtual void Save(Internal.AppointmentFormController controller) {
-            var appointment = controller.EditedAppointmentCopy;
-            if(appointment == null) return;
-            appointment.Subject = Subject;
-            appointment.Start = StartDate;
-            appointment.End = EndDate;
+            Appointment apt = controller.EditedAppointmentCopy;
+            if(apt == null) return;
+            apt.Subject = Subject; apt.Location = Location; apt.Description = Description;
+            apt.AllDay = IsAllDay; apt.Start = StartTime; apt.End = EndTime;
+            apt.LabelKey = LabelKey; apt.StatusKey = StatusKey;
+            apt.ResourceIds.Clear(); if(ResourceIds != null) apt.ResourceIds.AddRange(ResourceIds);
+            if(Reminder.HasValue) { if(!apt.HasReminder) apt.CreateReminder(); apt.Reminder.TimeBeforeStart = Reminder.Value; } else apt.Reminder = null;
+            controller.TimeZoneId = TimeZoneId;
+            if(IsRecurring && RecurrenceViewModel != null && controller.EditedPattern != null) RecurrenceViewModel.Save(controller.EditedPattern.RecurrenceInfo);
         }
     }
 }
@@ -104,14 +138,28 @@ namespace DevExpress.XtraScheduler {
         protected internal void RaiseChanged(string change) {
             if(Changed != null) Changed(this, new Native.SchedulerControlStateChangedEventArgs(change));
         }
+        protected internal void RaiseChanged(SchedulerControlChangeType change) { RaiseChanged(change.ToString()); }
+        public event EventHandler<PropertyChangedEventArgs<object>> PropertyChanged;
+        protected internal void RaisePropertyChanged<T>(string name, T oldValue, T newValue) {
+            if(PropertyChanged != null) PropertyChanged(this, new PropertyChangedEventArgs<object>(name, oldValue, newValue));
+        }
+        bool enabled = true;
+        /// <summary>Whether the view can be chosen.</summary>
+        public bool Enabled {
+            get { return enabled; }
+            set { if(enabled == value) return; enabled = value; RaisePropertyChanged("Enabled", !value, value); RaiseChanged(SchedulerControlChangeType.Other); }
+        }
+    }
+    public class PropertyChangedEventArgs<T> : EventArgs {
+        public PropertyChangedEventArgs(string name, T oldValue, T newValue) { Name = name; OldValue = oldValue; NewValue = newValue; }
+        public string Name { get; private set; }
+        public T OldValue { get; private set; }
+        public T NewValue { get; private set; }
     }
 }
 
 namespace DevExpress.XtraScheduler.Native {
     /// <summary>The base of the mapping token lists; a derived list adds the tokens it supports.</summary>
-    public class AppointmentMappingsTokenInfos {
-        protected internal virtual void AddPercentCompleteTokenInfoDictionary() { }
-    }
     public interface ISchedulerViewPropertiesBase {
         event SchedulerControlStateChangedEventHandler Changed;
     }

@@ -3,71 +3,44 @@
 using System;
 using System.Collections;
 using System.Collections.Generic;
+using System.Linq;
 using System.ComponentModel;
 using System.Web.UI;
 using System.Web.UI.WebControls;
 
 namespace DevExpress.Web.ASPxScheduler {
-    public class ASPxDateNavigatorBase : ASPxWebControl {
-        public DateNavigatorProperties PropertiesInternal { get; set; }
+    /// <summary>The date navigator: a calendar of months that shows (bold) the days with appointments of a scheduler's storage.</summary>
+    public class ASPxDateNavigatorBase : ASPxWebControl, IDateNavigatorControllerOwner, IASPxDateNavigatorControllerOwner {
+        Internal.ASPxDateNavigatorCalendar calendar;
+        public ASPxDateNavigatorBase() { }
+        public Internal.ASPxDateNavigatorCalendar Calendar {
+            get { if(calendar == null) { calendar = new Internal.ASPxDateNavigatorCalendar(); calendar.ID = "calendar"; } return calendar; }
+        }
+        public DateNavigatorProperties PropertiesInternal { get { return (DateNavigatorProperties)Calendar.Properties; } }
+        public AppointmentDatesHighlightMode AppointmentDatesHighlightMode { get; set; } = AppointmentDatesHighlightMode.Bold;
+        public bool IsAppointmentDatesHighlightEnabled() { return AppointmentDatesHighlightMode != AppointmentDatesHighlightMode.None; }
+        /// <summary>From the first day of the first month shown to the day after the last one.</summary>
+        public XtraScheduler.TimeInterval GetCalendarVisibleInterval() {
+            DateTime first = new DateTime(Calendar.VisibleDate.Year, Calendar.VisibleDate.Month, 1);
+            return new XtraScheduler.TimeInterval(first, first.AddMonths(Calendar.Columns * Calendar.Rows));
+        }
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+        protected override void CreateControlHierarchy() { Controls.Add(Calendar); }
+        protected override string GetClientObjectClassName() { return "ASPxClientDateNavigator"; }
     }
-    /// <summary>The base of the web scheduler's views (day, week, month, timeline, agenda): their options, styles and templates.</summary>
-    public class SchedulerViewBase : StateManager {
-        protected virtual int DefaultViewSelectorItemAdaptivePriority { get; }
-        public virtual XtraScheduler.SchedulerViewType Type { get; }
-        public virtual string MoreButtonHTML { get; set; }
-        protected internal virtual XtraScheduler.Native.InnerSchedulerViewBase CreateInnerView() { return default(XtraScheduler.Native.InnerSchedulerViewBase); }
-        protected internal virtual Internal.ViewFactoryHelper CreateFactoryHelper() { return default(Internal.ViewFactoryHelper); }
-        protected internal virtual ASPxSchedulerStylesBase CreateStyles() { return default(ASPxSchedulerStylesBase); }
-        protected internal virtual SchedulerTemplates CreateTemplates() { return default(SchedulerTemplates); }
-        protected virtual AspLayoutContextBase CreateLayoutContext() { return default(AspLayoutContextBase); }
-        protected internal virtual AppointmentDisplayOptions CreateAppointmentDisplayOptionsCore() { return default(AppointmentDisplayOptions); }
-        public virtual void Assign(SchedulerViewBase source) { }
-        protected internal virtual void Initialize() { }
-        protected internal virtual void Reset() { }
-        public SchedulerViewBase(ASPxScheduler control) { }
-        public XtraScheduler.Native.InnerAgendaView InnerView { get; set; }
-        public ASPxAgendaViewAppointmentDisplayOptions AppointmentDisplayOptionsInternal { get; set; }
-        public AgendaViewTemplates InnerTemplates { get; set; }
-        public AgendaViewStyles InnerStyles { get; set; }
-        public TimeSpan NavigationButtonAppointmentSearchInterval { get; set; }
-        public XtraScheduler.Native.NavigationButtonVisibility NavigationButtonVisibility { get; set; }
-        public int ResourcesPerPage { get; set; }
-        public bool ShowMoreButtons { get; set; }
-    }
-    public class ASPxScheduler : ASPxWebControl {
-        public object ResourceColorSchemas { get; set; }
-        public object Images { get; set; }
-        public XtraScheduler.Appointment GetEditedAppointment() { return default(XtraScheduler.Appointment); }
-        public object Storage { get; set; }
-        public object OptionsForms { get; set; }
-        public object Services { get; set; }
-        public object InnerControl { get; set; }
-        public object Selection { get; set; }
-        public int ActiveViewType { get; set; }
-        public object ReminderState { get; set; }
-        public void RaiseInitClientAppointment(XtraScheduler.Appointment appointment, Dictionary<string, object> result) { }
-        public object Views { get; set; }
-        public bool CanGenerateStyleSheetForEntityStyles() { return default(bool); }
-        public object GetLabelColor(object labelKey) { return default(object); }
-    }
-    public class ASPxResourceNavigator : ASPxWebControl {
-        public bool AllowSelectorShowResourceColor() { return default(bool); }
-        public object Properties { get; set; }
-        public object Styles { get; set; }
-        public object Images { get; set; }
-    }
-    public enum ASPxSchedulerChangeAction { NotifyResourceIntervalChanged, RenderNavigationButtons }
+    public enum ASPxSchedulerChangeAction { None = 0, NotifyResourceIntervalChanged = 1, RenderNavigationButtons = 2 }
+    /// <summary>A block of the scheduler's markup (the resource navigator, the views' toolbar ...).</summary>
     public class ASPxSchedulerControlBlock {
-        public virtual string ContentControlID { get; }
-        public virtual ASPxSchedulerChangeAction RenderActions { get; }
+        public ASPxSchedulerControlBlock(ASPxScheduler owner) { Owner = owner; IsBlockVisible = true; }
+        public ASPxScheduler Owner { get; private set; }
+        public virtual string ContentControlID { get { return GetType().Name; } }
+        public virtual ASPxSchedulerChangeAction RenderActions { get { return ASPxSchedulerChangeAction.None; } }
         protected internal virtual void CreateControlHierarchyCore(Control parent) { }
         protected internal virtual void FinalizeCreateControlHierarchyCore(Control parent) { }
         protected internal virtual void PrepareControlHierarchyCore() { }
         public bool IsBlockVisible { get; set; }
-        public void SetupRelatedControl(ASPxResourceNavigator resourceNavigator) { }
-        public object Owner { get; set; }
-        public ASPxSchedulerControlBlock(ASPxScheduler owner) { }
+        /// <summary>Ties a control to the scheduler: it takes the scheduler's look.</summary>
+        public void SetupRelatedControl(ASPxWebControl control) { control.ID = ContentControlID; }
     }
     public class ASPxSchedulerDataDeletedEventArgs { }
     public delegate void ASPxSchedulerDataDeletedEventHandler(object sender, ASPxSchedulerDataDeletedEventArgs e);
@@ -81,70 +54,6 @@ namespace DevExpress.Web.ASPxScheduler {
     public delegate void ASPxSchedulerDataUpdatedEventHandler(object sender, ASPxSchedulerDataUpdatedEventArgs e);
     public class ASPxSchedulerDataUpdatingEventArgs { }
     public delegate void ASPxSchedulerDataUpdatingEventHandler(object sender, ASPxSchedulerDataUpdatingEventArgs e);
-    public class ASPxSchedulerServices {
-        public object GetService(Type arg0) { return default(object); }
-    }
-    public class ASPxSchedulerStorage {
-        public object Appointments { get; set; }
-        public object GetAppointments(XtraScheduler.TimeInterval fetchInterval, bool arg1) { return default(object); }
-        public object Resources { get; set; }
-        public XtraScheduler.Appointment CreateAppointment(object value) { return default(XtraScheduler.Appointment); }
-        public object AppointmentDataProvider { get; set; }
-        public event ASPxSchedulerDataInsertingEventHandler AppointmentRowInserting;
-        public event ASPxSchedulerDataInsertedEventHandler AppointmentRowInserted;
-        public event ASPxSchedulerDataUpdatingEventHandler AppointmentRowUpdating;
-        public event ASPxSchedulerDataUpdatedEventHandler AppointmentRowUpdated;
-        public event ASPxSchedulerDataDeletingEventHandler AppointmentRowDeleting;
-        public event ASPxSchedulerDataDeletedEventHandler AppointmentRowDeleted;
-        public event EventHandler AppointmentCollectionLoaded;
-        public event EventHandler AppointmentCollectionCleared;
-        public event XtraScheduler.CancelListChangedEventHandler AppointmentCollectionAutoReloading;
-        public event XtraScheduler.PersistentObjectCancelEventHandler AppointmentInserting;
-        public event XtraScheduler.PersistentObjectsEventHandler AppointmentsInserted;
-        public object TimeZoneEngine { get; set; }
-        public event XtraScheduler.PersistentObjectCancelEventHandler AppointmentChanging;
-        public event XtraScheduler.PersistentObjectsEventHandler AppointmentsChanged;
-        public event XtraScheduler.PersistentObjectCancelEventHandler AppointmentDeleting;
-        public event XtraScheduler.PersistentObjectsEventHandler AppointmentsDeleted;
-        public event XtraScheduler.PersistentObjectCancelEventHandler FilterAppointment;
-        public event EventHandler<XtraScheduler.ReminderCancelEventArgs> FilterReminderAlert;
-        public event EventHandler ResourceCollectionLoaded;
-        public event EventHandler ResourceCollectionCleared;
-        public event XtraScheduler.CancelListChangedEventHandler ResourceCollectionAutoReloading;
-        public event XtraScheduler.PersistentObjectCancelEventHandler ResourceInserting;
-        public event XtraScheduler.PersistentObjectsEventHandler ResourcesInserted;
-        public event XtraScheduler.PersistentObjectCancelEventHandler ResourceChanging;
-        public event XtraScheduler.PersistentObjectsEventHandler ResourcesChanged;
-        public event XtraScheduler.PersistentObjectCancelEventHandler ResourceDeleting;
-        public event XtraScheduler.PersistentObjectsEventHandler ResourcesDeleted;
-        public event XtraScheduler.PersistentObjectCancelEventHandler FilterResource;
-        public event XtraScheduler.ReminderEventHandler ReminderAlert;
-        public event XtraScheduler.FetchAppointmentsEventHandler FetchAppointments;
-        public object GetFilteredResources(bool arg0) { return default(object); }
-        public event EventHandler AfterFetchAppointments;
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-        public void Dispose() { }
-        public XtraScheduler.ResourceBaseCollection GetVisibleResources(bool arg0) { return default(XtraScheduler.ResourceBaseCollection); }
-        public object GetAppointmentDatesCore(XtraScheduler.TimeInterval fetchDatesInterval, Internal.StorageFetchAppointmentDates arg1, XtraScheduler.Native.AppointmentResourcesMatchFilter filter) { return default(object); }
-        public object GetLastInsertedId() { return default(object); }
-        public void RaiseAppointmentRowInserting(ASPxSchedulerDataInsertingEventArgs e) { }
-        public void RaiseAppointmentRowInserted(ASPxSchedulerDataInsertedEventArgs e) { }
-        public void RaiseAppointmentRowUpdating(ASPxSchedulerDataUpdatingEventArgs e) { }
-        public void RaiseAppointmentRowUpdated(ASPxSchedulerDataUpdatedEventArgs e) { }
-        public void RaiseAppointmentRowDeleting(ASPxSchedulerDataDeletingEventArgs e) { }
-        public void RaiseAppointmentRowDeleted(ASPxSchedulerDataDeletedEventArgs e) { }
-        public DataSourceView GetAppointmentData() { return default(DataSourceView); }
-        public object CreateAppointmentExternalFilterPredicate() { return default(object); }
-        public object ResourceSharing { get; set; }
-        public ASPxSchedulerStorage(ASPxSchedulerDataWebControlBase arg0) { }
-    }
-    public class ASPxSchedulerStorageControl {
-        public Internal.ReminderState ReminderState { get; set; }
-        public ASPxSchedulerStorage Storage { get; set; }
-        public XtraScheduler.TimeZoneHelper TimeZoneHelper { get; set; }
-        public XtraScheduler.Native.WorkDaysCollection WorkDays { get; set; }
-    }
     public class ASPxSchedulerStylesBase : StylesBase {
         public HeaderStyle DateHeader { get; set; }
         public HeaderStyle AlternateDateHeader { get; set; }
@@ -158,28 +67,27 @@ namespace DevExpress.Web.ASPxScheduler {
         public LeftTopCornerStyle LeftTopCorner { get; set; }
         public GroupSeparatorStyle GroupSeparatorHorizontal { get; set; }
         public GroupSeparatorStyle GroupSeparatorVertical { get; set; }
-        public ASPxSchedulerStylesBase(ASPxScheduler scheduler) { }
+        public ASPxSchedulerStylesBase(ASPxScheduler scheduler) : base(scheduler) { }
         public StateBag ReadOnlyViewState { get; set; }
     }
-    public enum AdjustColorMode { }
-    public class AgendaAppointmentCellStyle {
-        public void CopyFrom(object arg0) { }
+    public class AgendaAppointmentCellStyle : AppearanceStyle { }
+    public class AgendaAppointmentEndArrowIconCellItem : Drawing.AgendaAppointmentTemplateItemBase {
+        public AgendaAppointmentEndArrowIconCellItem(Rendering.ISchedulerWebViewInfoBase viewInfo) : base(viewInfo) { }
+        protected internal override AppearanceStyleBase GetStyle(AppearanceStyleBase appointmentStyle) { return new AgendaAppointmentCellStyle(); }
     }
-    public class AgendaAppointmentEndArrowIconCellItem {
-        public void RefreshStyle(AgendaAppointmentCellStyle endArrowCellStyle) { }
+    public class AgendaAppointmentIconCellItem : Drawing.AgendaAppointmentTemplateItemBase {
+        public AgendaAppointmentIconCellItem(Rendering.ISchedulerWebViewInfoBase viewInfo) : base(viewInfo) { }
+        protected internal override AppearanceStyleBase GetStyle(AppearanceStyleBase appointmentStyle) { return new AgendaAppointmentCellStyle(); }
     }
-    public class AgendaAppointmentIconCellItem {
-        public void RefreshStyle(AgendaAppointmentCellStyle iconCellStyle) { }
+    public class AgendaAppointmentMainContentCellItem : Drawing.AgendaAppointmentTemplateItemBase {
+        public AgendaAppointmentMainContentCellItem(Rendering.ISchedulerWebViewInfoBase viewInfo) : base(viewInfo) { }
+        protected internal override AppearanceStyleBase GetStyle(AppearanceStyleBase appointmentStyle) { return new AgendaAppointmentCellStyle(); }
     }
-    public class AgendaAppointmentMainContentCellItem {
-        public void RefreshStyle(AgendaAppointmentCellStyle mainContentCellStyle) { }
+    public class AgendaAppointmentResourceCellItem : Drawing.AgendaAppointmentTemplateItemBase {
+        public AgendaAppointmentResourceCellItem(Rendering.ISchedulerWebViewInfoBase viewInfo) : base(viewInfo) { }
+        protected internal override AppearanceStyleBase GetStyle(AppearanceStyleBase appointmentStyle) { return new AgendaAppointmentCellStyle(); }
     }
-    public class AgendaAppointmentResourceCellItem {
-        public void RefreshStyle(AgendaAppointmentCellStyle resourceCellStyle) { }
-    }
-    public class AgendaEmptyCellStyle {
-        public void CopyFrom(AgendaEmptyCellStyle emptyCell) { }
-    }
+    public class AgendaEmptyCellStyle : AppearanceStyle { }
     public class AgendaHorizontalDateHeaderStyles {
         public void CopyFrom(AgendaHorizontalDateHeaderStyles horizontalDateHeader) { }
         public AgendaHorizontalDateHeaderStyles(ASPxScheduler scheduler) { }
@@ -187,7 +95,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public enum AgendaIconCellVisibility { AnyIconShown }
     public enum AgendaResourceLocation { Auto }
     public class AgendaStylesBase : StylesBase {
-        public AgendaStylesBase(ISkinOwner owner) { }
+        public AgendaStylesBase(ISkinOwner owner) : base(owner) { }
     }
     public class AgendaTodayHorizontalDateHeaderStyles {
         public void CopyFrom(AgendaTodayHorizontalDateHeaderStyles todayHorizontalDateHeader) { }
@@ -201,198 +109,170 @@ namespace DevExpress.Web.ASPxScheduler {
         public void CopyFrom(AgendaVerticalDateHeaderStyles verticalDateHeader) { }
         public AgendaVerticalDateHeaderStyles(ASPxScheduler scheduler) { }
     }
-    public class AgendaViewAppointmentDisplayOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public int AppointmentHeight { get; set; }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public AdjustColorMode AutoAdjustForeColor { get; set; }
-        public int SubjectAreaHeight { get; set; }
-        public bool AllowMultiLineSubject { get; set; }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-    }
+    /// <summary>The agenda view's templates for the client: the css classes of its cells.</summary>
     public class AgendaViewStylesJSONHelper {
-        public List<object> GetTemplatesJson() { return default(List<object>); }
-        public AgendaViewStylesJSONHelper(AgendaView view, Internal.WebAgendaViewInfo arg1, object styles) { }
+        readonly AgendaView view;
+        public AgendaViewStylesJSONHelper(AgendaView view, Internal.WebAgendaViewInfo viewInfo, ASPxSchedulerStylesBase styles) { this.view = view; }
+        public List<object> GetTemplatesJson() {
+            List<object> result = new List<object>();
+            AgendaViewStyles styles = view.Styles;
+            if(styles == null) return result;
+            foreach(string name in styles.GetStyleNames()) {
+                AppearanceStyleBase style = styles.GetStyle(name);
+                result.Add(new object[] { name, style == null ? null : style.CssClass });
+            }
+            return result;
+        }
     }
-    public class AgendaViewTemplates { }
+    public class AgendaViewTemplates : SchedulerTemplates { }
     public class AllDayAreaTemplateContainer { }
     public class AppointmentBaseLayoutCalculator { }
     public class AppointmentContentLayoutCalculator { }
-    public class AppointmentControl {
-        public object Appointment { get; set; }
-        public object GetAppointmentType() { return default(object); }
-        public object GetTemplateItemsRenderParameters() { return default(object); }
-        public object GetViewInfoRenderParameters() { return default(object); }
-        public AppointmentViewInfo ViewInfo { get; set; }
-        public object TemplateItems { get; set; }
+    /// <summary>The control that shows one appointment of a view: the appointment, its view info and template items.</summary>
+    public class AppointmentControl : WebControl {
+        public AppointmentControl(AppointmentViewInfo viewInfo, Drawing.AppointmentTemplateItems templateItems) : base(HtmlTextWriterTag.Div) { ViewInfo = viewInfo; TemplateItems = templateItems; }
+        public XtraScheduler.Appointment Appointment { get { return ViewInfo == null ? null : ViewInfo.Appointment; } }
+        public AppointmentViewInfo ViewInfo { get; private set; }
+        public Drawing.AppointmentTemplateItems TemplateItems { get; private set; }
+        public int GetAppointmentType() { return Appointment == null ? 0 : (int)Appointment.Type; }
+        /// <summary>Which template items are visible (title, start, end), as the client reads them.</summary>
+        public List<object> GetTemplateItemsRenderParameters() {
+            Drawing.AppointmentTemplateItems items = TemplateItems;
+            if(items == null) return new List<object>();
+            return new List<object> { items.Title != null && items.Title.Visible, items.StartTimeText != null && items.StartTimeText.Visible, items.EndTimeText != null && items.EndTimeText.Visible };
+        }
+        /// <summary>The appointment's start and end, as the client reads them.</summary>
+        public List<object> GetViewInfoRenderParameters() {
+            return Appointment == null ? new List<object>() : new List<object> { Appointment.Start, Appointment.End };
+        }
     }
     public enum AppointmentDatesHighlightMode { Bold, None }
-    public class AppointmentDisplayOptions { }
-    public class AppointmentFormTemplateContainer { }
     public class AppointmentImageInfoCollection {
         public AppointmentImageInfoCollection(AppointmentImageProvider appointmentImageProvider) { }
     }
     public class AppointmentImageProvider { }
     public enum AppointmentImageType { }
-    public class AppointmentInnerBordersStyle { }
-    public class AppointmentInplaceEditorTemplateContainer { }
+    public class AppointmentInnerBordersStyle : AppearanceStyle { }
     public enum AppointmentSelectionAppearanceMode { Auto }
-    public class AppointmentStatusControl { }
-    public class AppointmentStyle { }
+    public class AppointmentStatusControl : WebControl {
+        public AppointmentStatusControl() : base(HtmlTextWriterTag.Div) { }
+    }
+    public class AppointmentStyle : AppearanceStyle { }
     public class AppointmentTemplateContainer { }
+    /// <summary>An appointment as a view lays it out: its style, status and colours.</summary>
     public class AppointmentViewInfo {
-        public object AppointmentStyle { get; set; }
+        public AppointmentViewInfo(XtraScheduler.Appointment appointment) { Appointment = appointment; AppointmentStyle = new AppearanceStyleBase(); }
+        public AppearanceStyleBase AppointmentStyle { get; set; }
         public System.Drawing.Color StatusColor { get; set; }
-        public object StatusBackgroundColor { get; set; }
-        public object Appointment { get; set; }
-        public object Status { get; set; }
+        public System.Drawing.Color StatusBackgroundColor { get; set; }
+        public XtraScheduler.Appointment Appointment { get; private set; }
+        public IUserInterfaceObject Status { get; set; }
     }
-    public class AppointmentsBlock {
-        public ControlCollection GetAppointmentControls() { return default(ControlCollection); }
-        public AppointmentsBlock(ASPxScheduler control) { }
+    /// <summary>The block of a scheduler that holds its appointment controls.</summary>
+    public class AppointmentsBlock : WebControl {
+        public AppointmentsBlock(ASPxScheduler control) : base(HtmlTextWriterTag.Div) { Scheduler = control; }
+        public ASPxScheduler Scheduler { get; private set; }
+        public ControlCollection GetAppointmentControls() { return Controls; }
     }
+    /// <summary>Writes the script that gives the client the appointments' render items (styles, images, recurrence).</summary>
     public class AppointmentsJsonSerializerBase {
-        protected virtual Internal.ServerItemsJsonSerializerBase CreateRenderItemsSerializer() { return default(Internal.ServerItemsJsonSerializerBase); }
-        public virtual void GenerateScript(System.Text.StringBuilder sb, string localVarName) { }
-        public ASPxScheduler Owner { get; set; }
-        public object AppointmentControls { get; set; }
-        public void GenerateItems() { }
-        public IEnumerable<XtraScheduler.Appointment> GetDistinctRecurrencePatterns(object appointments) { return default(IEnumerable<XtraScheduler.Appointment>); }
-        public AppointmentsJsonSerializerBase(AppointmentsBlock appointmentsBlock, ASPxScheduler owner) { }
+        Internal.ServerItemsJsonSerializerBase renderItemsSerializer;
+        public AppointmentsJsonSerializerBase(AppointmentsBlock appointmentsBlock, ASPxScheduler owner) { AppointmentsBlock = appointmentsBlock; Owner = owner; }
+        protected AppointmentsBlock AppointmentsBlock { get; private set; }
+        public ASPxScheduler Owner { get; private set; }
+        public ControlCollection AppointmentControls { get { return AppointmentsBlock.GetAppointmentControls(); } }
+        /// <summary>The appointments of the block's controls.</summary>
+        public List<XtraScheduler.Appointment> Appointments {
+            get {
+                List<XtraScheduler.Appointment> result = new List<XtraScheduler.Appointment>();
+                foreach(Control control in AppointmentControls) { AppointmentControl aptControl = control as AppointmentControl; if(aptControl != null && aptControl.Appointment != null) result.Add(aptControl.Appointment); }
+                return result;
+            }
+        }
+        protected Internal.ServerItemsJsonSerializerBase RenderItemsSerializer { get { if(renderItemsSerializer == null) renderItemsSerializer = CreateRenderItemsSerializer(); return renderItemsSerializer; } }
+        protected virtual Internal.ServerItemsJsonSerializerBase CreateRenderItemsSerializer() { return new Internal.DefaultRenderItemsJsonSerializer(AppointmentsBlock, Owner); }
+        public virtual void GenerateScript(System.Text.StringBuilder sb, string localVarName) { RenderItemsSerializer.GenerateScript(sb, localVarName); }
+        public void GenerateItems() { RenderItemsSerializer.GenerateRenderItems(); }
+        public IEnumerable<XtraScheduler.Appointment> GetDistinctRecurrencePatterns(IEnumerable<XtraScheduler.Appointment> appointments) { return XtraScheduler.DistinctRecurrencePatternsProvider.GetFromAppointments(appointments); }
     }
     public class AspLayoutContextBase {
         public AspLayoutContextBase(AgendaView view) { }
     }
-    public class CalendarClientSideEvents { }
-    public class CalendarProperties : EditPropertiesBase {
-        public virtual bool ShowClearButton { get; set; }
-        public virtual string ClearButtonText { get; set; }
-        public virtual string CssFilePath { get; set; }
-        public virtual string CssPostfix { get; set; }
-        public CalendarClientSideEvents ClientSideEvents { get; set; }
-        public string ClientInstanceName { get; set; }
-        public bool ConvertEmptyStringToNull { get; set; }
-        public bool EnableClientSideAPI { get; set; }
-        public ValidationSettings ValidationSettings { get; set; }
-        public CalendarProperties(IPropertiesOwner owner) { }
-    }
-    public class CallbackCommandInfoBase {
-        public string Parameters { get; set; }
-    }
     public enum CellContainerType { Horizontal }
+    /// <summary>An appointment's values as the client sent them (null where not sent).</summary>
     public class ClientAppointmentProperties {
-        public object AppointmentType { get; set; }
-        public object Id { get; set; }
+        public string Id { get; set; }
+        public XtraScheduler.AppointmentType? AppointmentType { get; set; }
+        public string Subject { get; set; }
+        public string Description { get; set; }
+        public string Location { get; set; }
+        public DateTime? Start { get; set; }
+        public TimeSpan? Duration { get; set; }
+        public bool? AllDay { get; set; }
+        public object LabelKey { get; set; }
+        public object StatusKey { get; set; }
     }
     public class ClientSideEvents : ClientSideEventsBase { }
-    public class DataColumnInfoCollection {
-        public int Count { get; set; }
-        public void Add(DevExpress.Data.DataColumnInfo arg0) { }
-    }
-    public class DataHelper {
-        protected virtual DataSourceSelectArguments CreateDataSourceSelectArguments() { return default(DataSourceSelectArguments); }
-        protected virtual void ConnectToData() { }
-        public object DataSource { get; set; }
-        public string DataSourceID { get; set; }
-        public string DataMember { get; set; }
-        public void PerformSelect() { }
-        public IDataSource GetDataSource() { return default(IDataSource); }
-        public DataHelper(ASPxSchedulerDataWebControlBase control, string name) { }
-    }
+    /// <summary>The fields of a list's items.</summary>
+    public class DataColumnInfoCollection : List<DevExpress.Data.DataColumnInfo> { }
     public class DateCellBodyTemplateContainer { }
     public class DateCellHeaderTemplateContainer { }
     public class DateHeaderTemplateContainer { }
+    /// <summary>Keeps the days of the visible interval that have appointments (of the visible resources) for a date navigator.</summary>
     public class DateNavigatorController {
-        protected virtual bool CanFillAppointmentDatesMap() { return default(bool); }
-        protected virtual void PopulateAppointmentDatesMap(XtraScheduler.TimeInterval filterInterval, XtraScheduler.ResourceBaseCollection visibleResources) { }
-        protected virtual XtraScheduler.TimeZoneHelper TimeZoneHelper { get; }
+        readonly HashSet<DateTime> appointmentDates = new HashSet<DateTime>();
+        public DateNavigatorController(IDateNavigatorControllerOwner owner) { Owner = owner; }
+        public IDateNavigatorControllerOwner Owner { get; private set; }
+        public ASPxSchedulerStorage Storage { get; set; }
+        public XtraScheduler.Native.InnerSchedulerControl InnerControl { get; set; }
+        public ICollection<DateTime> AppointmentDates { get { return appointmentDates; } }
+        protected virtual XtraScheduler.TimeZoneHelper TimeZoneHelper { get { return InnerControl == null ? null : InnerControl.TimeZoneHelper; } }
+        protected virtual bool CanFillAppointmentDatesMap() { return true; }
+        protected virtual bool CanObtainVisibleAppointments() { return Storage != null; }
+        protected virtual XtraScheduler.TimeInterval GetVisibleInterval() { return null; }
+        protected virtual XtraScheduler.ResourceBaseCollection GetVisibleResources() { return new XtraScheduler.ResourceBaseCollection(); }
+        /// <summary>Marks the days of the interval on which an appointment of the storage falls.</summary>
+        protected virtual void PopulateAppointmentDatesMap(XtraScheduler.TimeInterval filterInterval, XtraScheduler.ResourceBaseCollection visibleResources) {
+            foreach(XtraScheduler.Appointment apt in Storage.GetAppointments(filterInterval, false))
+                for(DateTime day = apt.Start.Date; day < apt.End || day == apt.Start.Date; day = day.AddDays(1)) appointmentDates.Add(day);
+        }
         protected internal virtual void SubscribeEvents() { }
         protected internal virtual void UnsubscribeEvents() { }
-        protected virtual bool CanObtainVisibleAppointments() { return default(bool); }
-        protected virtual XtraScheduler.TimeInterval GetVisibleInterval() { return default(XtraScheduler.TimeInterval); }
-        protected virtual XtraScheduler.ResourceBaseCollection GetVisibleResources() { return default(XtraScheduler.ResourceBaseCollection); }
-        public IASPxDateNavigatorControllerOwner Owner { get; set; }
-        public bool CanUpdateAppointmentDatesMap() { return default(bool); }
-        public ASPxSchedulerStorage Storage { get; set; }
-        public void UpdateAppointmentDatesMapCore() { }
-        public object InnerControl { get; set; }
-        public DateNavigatorController(IDateNavigatorControllerOwner owner) { }
+        public bool CanUpdateAppointmentDatesMap() { return CanObtainVisibleAppointments(); }
+        public void UpdateAppointmentDatesMapCore() {
+            appointmentDates.Clear();
+            if(!CanUpdateAppointmentDatesMap() || !CanFillAppointmentDatesMap()) return;
+            XtraScheduler.TimeInterval interval = GetVisibleInterval();
+            if(interval != null) PopulateAppointmentDatesMap(interval, GetVisibleResources());
+        }
     }
     public class DayOfWeekHeaderTemplateContainer { }
-    public class DayView {
-        public void Assign(DayView dayView) { }
-        public DayView(ASPxScheduler control) { }
-    }
-    public class DayViewAppointmentDisplayOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public AdjustColorMode AutoAdjustForeColor { get; set; }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-        public object ColumnPadding { get; set; }
-    }
-    public class DayViewStylesHelper {
-        public DayViewStylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) { }
-    }
-    public class DialogButton { }
-    public class DialogControl { }
-    public class DialogControl<T> {
-        protected virtual void PrepareControlHierarchy() { }
-        protected virtual IDialogCallbackPanel CreateCallbackPanel() { return default(IDialogCallbackPanel); }
-        protected virtual IDialogFormLayout CreateDialogFormLayout() { return default(IDialogFormLayout); }
-        protected virtual ILayoutBuilderControlProvider CreateLayoutBuilderControlProvider() { return default(ILayoutBuilderControlProvider); }
-        public virtual string UniqueID { get; }
-        public virtual string ClientID { get; }
-        protected virtual string GetDialogInitClientFunc() { return default(string); }
-        protected virtual IDialogLayoutSettings GetLayoutSettings() { return default(IDialogLayoutSettings); }
-        protected virtual void PrepareModel(T model) { }
-        public object CssClass { get; set; }
-        public object DialogLayout { get; set; }
-        public Func<string> IdSeparator { get; set; }
-        public Func<string> ClientIDSeparator { get; set; }
-        public object ID { get; set; }
-        public DialogControl(ASPxScheduler scheduler) { }
+    public class DayViewStylesHelper : StylesHelper {
+        public DayViewStylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) : base(view, viewInfo, controlStyles) { }
     }
     public enum DialogFieldEditorType { CalendarPopup, CheckColumEditor, ComboBox, ComboBoxEdit, Hidden, RadioButtonList }
-    public class DialogFieldGroup { }
-    public class DialogLayoutElementCollection<T> {
-        public DialogButton CreateButton(string arg0, string arg1, object arg2) { return default(DialogButton); }
-        public DialogFieldGroup CreateGroup(string arg0, object arg1) { return default(DialogFieldGroup); }
-        public DialogButton CreateButton(string arg0, string arg1) { return default(DialogButton); }
-    }
-    public class DialogLayoutSettings { }
-    public class DialogLayoutSettings<T1, T2> {
-        protected virtual void PopulateDefaultLayoutElements(T2 result) { }
-        public virtual T1 ViewModel { get; set; }
-        protected virtual DialogLayoutSettings GetLayoutSettings(Type type) { return default(DialogLayoutSettings); }
-        public int ColCount { get; set; }
-        public DialogLayoutSettings(object arg0) { }
-    }
+    /// <summary>Where a form's default inputs are found: directly in its template container, by id.</summary>
     public class FormCallbackCommandHelper {
-        public static object GetDefaultInputPath(string arg0, object protectedIdSeparator) { return default(object); }
-        public FormCallbackCommandHelper(string arg0) { }
+        public FormCallbackCommandHelper(string formPath) { FormPath = formPath; }
+        public string FormPath { get; private set; }
+        public static string GetDefaultInputPath(string id, string idSeparator) { return id; }
     }
-    public class FullWeekView {
-        public void Assign(FullWeekView fullWeekView) { }
-        public FullWeekView(ASPxScheduler control) { }
-    }
-    public class GotoDateFormTemplateContainer { }
     public class GroupSeparatorStyle { }
+    /// <summary>The captions of a view's headers: dates, days of the week and time scales in the current culture.</summary>
     public class HeaderCaptionFormatProviderBase {
-        public virtual string GetDayColumnHeaderCaption(IHeaderCaptionServiceObject header) { return default(string); }
-        public virtual string GetDayOfWeekHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return default(string); }
-        public virtual string GetHorizontalWeekCellHeaderCaption(IHeaderCaptionServiceObject header) { return default(string); }
-        public virtual string GetVerticalWeekCellHeaderCaption(IHeaderCaptionServiceObject header) { return default(string); }
-        public virtual string GetTimeScaleHeaderCaption(ITimeScaleHeaderCaptionServiceObject header) { return default(string); }
-        public virtual string GetDayOfWeekAbbreviatedHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return default(string); }
+        static System.Globalization.DateTimeFormatInfo Format { get { return System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat; } }
+        public virtual string GetDayColumnHeaderCaption(IHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("ddd d", Format); }
+        public virtual string GetDayOfWeekHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return Format.GetDayName(header.DayOfWeek); }
+        public virtual string GetHorizontalWeekCellHeaderCaption(IHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("d MMM", Format); }
+        public virtual string GetVerticalWeekCellHeaderCaption(IHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("dddd, d MMMM", Format); }
+        public virtual string GetTimeScaleHeaderCaption(ITimeScaleHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("t", Format); }
+        public virtual string GetDayOfWeekAbbreviatedHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return Format.GetAbbreviatedDayName(header.DayOfWeek); }
     }
+    /// <summary>The images of an appointment's clock: a face, and hands pointing at the hour (12 steps) and minute (5-minute steps).</summary>
     public class HorizontalAppointmentContentLayoutCalculator {
-        public ImageProperties GetClockFaceImage(DateTime time) { return default(ImageProperties); }
-        public ImageProperties GetHourArrowImage(DateTime time) { return default(ImageProperties); }
-        public ImageProperties GetMinuteArrowImage(DateTime time) { return default(ImageProperties); }
+        public ImageProperties GetClockFaceImage(DateTime time) { return new ImageProperties(time.Hour < 12 ? "ClockFaceAM.png" : "ClockFacePM.png"); }
+        public ImageProperties GetHourArrowImage(DateTime time) { return new ImageProperties("HourArrow" + (time.Hour % 12) + ".png"); }
+        public ImageProperties GetMinuteArrowImage(DateTime time) { return new ImageProperties("MinuteArrow" + (time.Minute / 5 * 5) + ".png"); }
     }
     public class HorizontalResourceHeaderStyle { }
     public interface IASPxDateNavigatorControllerOwner {
@@ -402,27 +282,27 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface IAgendaCustomHeaderTextProvider {
         List<object> GetTexts(XtraScheduler.TimeInterval interval);
     }
-    public interface IAgendaCustomSpecificHeaderTextProvider {
+    public interface IAgendaCustomSpecificHeaderTextProvider : IAgendaCustomHeaderTextProvider {
         List<object> GetTextsCore(XtraScheduler.TimeInterval interval);
         string HeaderOrientationKey { get; }
     }
     public interface IAgendaHorizontalDateHeaderCaptionService {
-        object GetDayCaption(DateTime date);
-        object GetYearCaption(DateTime date);
+        string GetDayCaption(DateTime date);
+        string GetYearCaption(DateTime date);
     }
     public interface IAgendaHorizontalDateHeaderToolTipService {
-        object GetDayToolTip(DateTime date);
-        object GetYearToolTip(DateTime date);
+        string GetDayToolTip(DateTime date);
+        string GetYearToolTip(DateTime date);
     }
     public interface IAgendaVerticalDateHeaderCaptionService {
-        object GetDateCaption(DateTime date);
-        object GetDayOfWeekCaption(DateTime date);
-        object GetMonthOfYearCaption(DateTime date);
+        string GetDateCaption(DateTime date);
+        string GetDayOfWeekCaption(DateTime date);
+        string GetMonthOfYearCaption(DateTime date);
     }
     public interface IAgendaVerticalDateHeaderToolTipService {
-        object GetDateToolTip(DateTime date);
-        object GetDayOfWeekToolTip(DateTime date);
-        object GetMonthOfYearToolTip(DateTime date);
+        string GetDateToolTip(DateTime date);
+        string GetDayOfWeekToolTip(DateTime date);
+        string GetMonthOfYearToolTip(DateTime date);
     }
     public interface IAppointmentItemsRenderResultCollection<TItem> : IRenderResultCollection<TItem> {
         List<int> GetItemsKeys(IList<TItem> itemsKeys);
@@ -452,8 +332,8 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface IDateNavigatorCalendarProperties { }
     public interface IDateNavigatorControllerOwner { }
     public interface IDayOfWeekHeaderCaptionServiceObject {
-        object DayOfWeek { get; set; }
-        object Resource { get; set; }
+        DayOfWeek DayOfWeek { get; }
+        XtraScheduler.Resource Resource { get; }
     }
     public interface IDefaultRenderItemsCategoryCollection {
         void GenerateItems();
@@ -461,9 +341,6 @@ namespace DevExpress.Web.ASPxScheduler {
         void AppendCallbackResult(Hashtable result, Hashtable itemsCheckSums);
         void AppendCheckSumsCallbackResult(Hashtable result, Hashtable itemsCheckSums);
     }
-    public interface IDialogCallbackPanel { }
-    public interface IDialogFormLayout { }
-    public interface IDialogLayoutSettings { }
     public interface IDialogMetadata {
         string HeaderText { get; }
     }
@@ -480,10 +357,9 @@ namespace DevExpress.Web.ASPxScheduler {
         string GetTimeScaleHeaderCaption(object item);
     }
     public interface IHeaderCaptionServiceObject {
-        object Interval { get; set; }
-        object Resource { get; set; }
+        XtraScheduler.TimeInterval Interval { get; }
+        XtraScheduler.Resource Resource { get; }
     }
-    public interface ILayoutBuilderControlProvider { }
     public interface IPrivateFieldOwner {
         List<string> PrivateFields { get; }
     }
@@ -504,15 +380,13 @@ namespace DevExpress.Web.ASPxScheduler {
         string GetItemsCheckSum();
         ICollection GetItemsRenderResult();
     }
-    public interface ISchedulerCallbackCommand {
-        void Execute(string parameters);
-    }
     public interface ISchedulerCallbackCommandManager {
         ISchedulerCallbackCommand GetCallbackCommand(CallbackCommandInfoBase commandInfo);
         bool IsCustomCommand(CallbackCommandInfoBase commandInfo);
     }
     public interface ISchedulerMappingFieldChecker {
         bool HasFields();
+        bool Contains(string field);
     }
     public interface ISchedulerRenderService {
         object GetAppointmentImageRenderResult(Drawing.AppointmentImageItem appointmentImageItem);
@@ -530,129 +404,146 @@ namespace DevExpress.Web.ASPxScheduler {
         bool UseImmutableDialogIDs { get; }
     }
     public interface ITimeScaleHeaderCaptionServiceObject {
-        object Interval { get; set; }
-        object Scale { get; set; }
+        XtraScheduler.TimeInterval Interval { get; }
+        TimeSpan Scale { get; }
     }
     public interface ITimeZoneHost {
         TimeZoneInfo TimeZone { get; }
     }
-    public interface IUserInterfaceObject { }
     public interface IViewInfoTextItem { }
     public interface IWebCellContainer { }
-    public interface IWebSchedulerDataProvider { }
+    public interface IWebSchedulerDataProvider {
+        object GetLastInsertedId();
+    }
     public interface IWebTimeCell { }
     public interface IWebViewInfo { }
     public class LeftTopCornerStyle { }
+    /// <summary>Reads the rows (list items) of a list source by field.</summary>
     public class ListSourceDataController {
-        protected virtual bool IsDetailDescriptorAllow { get; }
-        public DataColumnInfoCollection Columns { get; set; }
-        public int ListSourceRowCount { get; set; }
-        public object GetRowValue(int rowIndex, string fieldName) { return default(object); }
+        IList list;
+        PropertyDescriptorCollection properties;
+        protected virtual bool IsDetailDescriptorAllow { get { return true; } }
+        public bool AllowNew { get { return list != null && !list.IsReadOnly && !list.IsFixedSize; } }
+        public bool AllowRemove { get { return list != null && !list.IsReadOnly && !list.IsFixedSize; } }
+        public bool AllowEdit { get { return list != null && !list.IsReadOnly; } }
+        /// <summary>Takes the items of the data source (a list source's list, a list, or any sequence copied into a list).</summary>
+        public void SetListSource(object context, IEnumerable data, string dataMember) {
+            IListSource listSource = data as IListSource;
+            list = listSource != null ? listSource.GetList() : data as IList ?? new ArrayList(data.Cast<object>().ToList());
+            ITypedList typed = list as ITypedList;
+            properties = typed != null ? typed.GetItemProperties(null) : list.Count > 0 ? TypeDescriptor.GetProperties(list[0]) : new PropertyDescriptorCollection(null);
+        }
+        public DataColumnInfoCollection Columns {
+            get {
+                DataColumnInfoCollection result = new DataColumnInfoCollection();
+                if(properties != null) foreach(PropertyDescriptor property in properties) if(IsDetailDescriptorAllow || !typeof(IList).IsAssignableFrom(property.PropertyType)) result.Add(new DevExpress.Data.DataColumnInfo(property, true));
+                return result;
+            }
+        }
+        public int ListSourceRowCount { get { return list == null ? 0 : list.Count; } }
+        public object GetRowValue(int rowIndex, string fieldName) {
+            object row = list[rowIndex];
+            PropertyDescriptor property = properties == null ? null : properties.Find(fieldName, false);
+            return property == null ? null : property.GetValue(row);
+        }
     }
-    public class MappingsTokenInfos { }
+    /// <summary>Token names of the mapped fields (for the insert and update statements a host writes), by field.</summary>
+    public class MappingsTokenInfos : Dictionary<string, TokenInfoDictionary> { }
     public class MasterControlDefaultImplementation { }
     public class MergingContainerBase { }
-    public class MonthView {
-        public void Assign(MonthView monthView) { }
-        public ASPxSchedulerStylesBase InnerStyles { get; set; }
-        public MonthView(ASPxScheduler control) { }
-    }
-    public class MonthViewAppointmentDisplayOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public AdjustColorMode AutoAdjustForeColor { get; set; }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-    }
     public class MoreButtonStyle { }
-    public class RecurrentAppointmentDeleteFormTemplateContainer {
-        public object FindControl(object arg0) { return default(object); }
-    }
-    public class ReminderClientId {
-        public ReminderClientId(XtraScheduler.Reminder reminder) { }
-    }
-    public class RemindersFormTemplateContainer {
-        public Control FindControl(object arg0) { return default(Control); }
-    }
     public enum ResourceColorFillArea { TimeCells }
     public class ResourceHeaderContentLayoutCalculatorBase { }
     public class ResourceHeaderContentLayoutResult { }
     public class ResourceHeaderTemplateContainer { }
     public class ResourceNavigatorButton : ASPxButton {
-        public object Image { get; set; }
+        public ImageProperties Image { get; } = new ImageProperties();
     }
     public enum ResourceNavigatorMode { Pager }
     public class RightTopCornerStyle { }
     public class RightTopCornerTemplateContainer { }
-    public class SchedulerCallbackCommandCollection {
-        public void AddRange(SchedulerCallbackCommandCollection arg0) { }
-    }
-    public class SchedulerCallbackCommandManagerBase {
-        protected internal virtual SchedulerCallbackCommandCollection CreateCallbackCommands() { return default(SchedulerCallbackCommandCollection); }
-        protected internal virtual ISchedulerCallbackCommand LookupCallbackCommand(CallbackCommandInfoBase commandInfo) { return default(ISchedulerCallbackCommand); }
-    }
+    /// <summary>The colours of a resource's cells and header.</summary>
     public class SchedulerColorSchema {
-        public object CellLight { get; set; }
-        public object Cell { get; set; }
-        public object CellLightBorderDark { get; set; }
-        public object CellBorderDark { get; set; }
-        public object CellLightBorder { get; set; }
-        public object CellBorder { get; set; }
-        public object ResourceHeaderBackground { get; set; }
-        public object ResourceHeaderText { get; set; }
+        public SchedulerColorSchema() : this(System.Drawing.Color.FromArgb(0xE6, 0xEE, 0xF8)) { }
+        public SchedulerColorSchema(System.Drawing.Color baseColor) {
+            BaseColor = baseColor;
+            CellLight = Blend(baseColor, 0.6); Cell = baseColor;
+            CellLightBorder = Blend(baseColor, -0.1); CellBorder = Blend(baseColor, -0.2);
+            CellLightBorderDark = Blend(baseColor, -0.3); CellBorderDark = Blend(baseColor, -0.4);
+            ResourceHeaderBackground = Blend(baseColor, -0.1); ResourceHeaderText = System.Drawing.Color.Black;
+        }
+        /// <summary>Towards white (amount above 0) or black (below 0).</summary>
+        static System.Drawing.Color Blend(System.Drawing.Color color, double amount) {
+            Func<int, int> channel = c => amount >= 0 ? (int)(c + (255 - c) * amount) : (int)(c * (1 + amount));
+            return System.Drawing.Color.FromArgb(channel(color.R), channel(color.G), channel(color.B));
+        }
+        public System.Drawing.Color BaseColor { get; private set; }
+        public System.Drawing.Color CellLight { get; set; }
+        public System.Drawing.Color Cell { get; set; }
+        public System.Drawing.Color CellLightBorderDark { get; set; }
+        public System.Drawing.Color CellBorderDark { get; set; }
+        public System.Drawing.Color CellLightBorder { get; set; }
+        public System.Drawing.Color CellBorder { get; set; }
+        public System.Drawing.Color ResourceHeaderBackground { get; set; }
+        public System.Drawing.Color ResourceHeaderText { get; set; }
     }
-    public class SchedulerColumnPadding { }
+    /// <summary>Holds back DataBound while a group of selects runs; remembers that it was raised meanwhile.</summary>
     public class SchedulerDataBoundLocker {
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-        public bool Locked { get; set; }
-        public void SetOnDataBoundRaised() { }
-        public SchedulerDataBoundLocker(ASPxSchedulerDataWebControlBase arg0) { }
+        readonly ASPxSchedulerDataWebControlBase control;
+        int lockCount;
+        public SchedulerDataBoundLocker(ASPxSchedulerDataWebControlBase control) { this.control = control; }
+        public bool Locked { get { return lockCount > 0; } }
+        public bool DataBoundRaised { get; private set; }
+        public void BeginUpdate() { if(lockCount++ == 0) DataBoundRaised = false; }
+        /// <summary>At the last EndUpdate, raises the DataBound that was held back (once).</summary>
+        public void EndUpdate() {
+            if(lockCount == 0 || --lockCount > 0 || !DataBoundRaised) return;
+            DataBoundRaised = false;
+            control.ProtectedRaiseDataBound();
+        }
+        public void SetOnDataBoundRaised() { DataBoundRaised = true; }
     }
-    public class SchedulerFormCallbackCommand {
-        protected internal virtual SchedulerFormVisibility FormVisibility { get; }
-        public virtual string Id { get; }
-        protected virtual string FormId { get; }
-        protected internal virtual void ParseParameters(string parameters) { }
-        protected internal virtual void ExecuteCore() { }
-        protected internal virtual bool CanContinueExecute() { return default(bool); }
-        protected internal virtual bool CanCloseForm { get; }
-        protected internal virtual void FinalizeExecute() { }
-        public virtual bool RequiresControlHierarchy { get; }
-        public object FindControl(string dateEditId) { return default(object); }
-        public SchedulerFormCallbackCommand(ASPxScheduler control) { }
-    }
-    public class SchedulerFormCloseCallbackCommand {
-        public virtual string Id { get; }
-        protected internal virtual SchedulerFormVisibility FormVisibility { get; }
-        protected virtual string FormId { get; }
-        public object Control { get; set; }
-        public SchedulerFormCloseCallbackCommand(ASPxScheduler control) { }
-    }
-    public class SchedulerFormTemplateContainer { }
     public enum SchedulerFormVisibility { FillControlArea, PopupWindow }
-    public class SchedulerNotificationOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-    }
     public class SchedulerTable { }
     public enum ScrollBarMode { Auto }
     public class SelectionBarTemplateContainer { }
+    /// <summary>The styles of a view's elements: the view's styles over the control's.</summary>
     public class StylesHelper {
-        public virtual AppearanceStyleBase GetStyle(WebElementType type, XtraScheduler.Drawing.ITimeCell timeCell, bool isAlternate) { return default(AppearanceStyleBase); }
-        protected internal virtual ASPxSchedulerStylesBase InnerStyles { get; }
-        public object ViewInfo { get; set; }
-        public object ResourceColorSchemas { get; set; }
-        public HeaderStyle CreateHeaderStyle() { return default(HeaderStyle); }
-        public AppointmentInnerBordersStyle GetAppointmentInnerBordersStyle() { return default(AppointmentInnerBordersStyle); }
-        public object GetAppointmentHorizontalSeparatorStyle() { return default(object); }
-        public object GetAppointmentStyle() { return default(object); }
-        public static StylesHelper Create(object view, Rendering.ISchedulerWebViewInfoBase viewInfo, object styles) { return default(StylesHelper); }
-        public StylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) { }
+        readonly SchedulerViewBase view;
+        readonly ASPxSchedulerStylesBase controlStyles;
+        public StylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) { this.view = view; ViewInfo = viewInfo; this.controlStyles = controlStyles; }
+        public static StylesHelper Create(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase styles) {
+            if(view is AgendaView) return new XtraScheduler.AgendaViewStylesHelper(view, viewInfo, styles);
+            if(view is MonthView) return new Internal.MonthViewStylesHelper(view, viewInfo, styles);
+            if(view is FullWeekView) return new Internal.FullWeekViewStylesHelper(view, viewInfo, styles);
+            if(view is WorkWeekView) return new Internal.WorkWeekViewStylesHelper(view, viewInfo, styles);
+            if(view is WeekView) return new Internal.WeekViewStylesHelper(view, viewInfo, styles);
+            if(view is DayView) return new DayViewStylesHelper(view, viewInfo, styles);
+            return new StylesHelper(view, viewInfo, styles);
+        }
+        public SchedulerViewBase View { get { return view; } }
+        public Rendering.ISchedulerWebViewInfoBase ViewInfo { get; private set; }
+        protected internal virtual ASPxSchedulerStylesBase InnerStyles { get { return view != null ? view.InnerStyles : controlStyles; } }
+        public SchedulerColorSchemaCollection ResourceColorSchemas { get { return view != null && view.Control != null ? view.Control.ResourceColorSchemas : null; } }
+        public virtual AppearanceStyleBase GetStyle(WebElementType type, XtraScheduler.Drawing.ITimeCell timeCell, bool isAlternate) {
+            AppearanceStyleBase result = new AppearanceStyleBase();
+            if(view != null && view.Control != null) view.Control.RaiseCustomizeElementStyle(result, type, timeCell, isAlternate);
+            return result;
+        }
+        public HeaderStyle CreateHeaderStyle() { return new HeaderStyle(); }
+        public AppointmentInnerBordersStyle GetAppointmentInnerBordersStyle() {
+            AppointmentInnerBordersStyle result = new AppointmentInnerBordersStyle();
+            if(controlStyles != null) result.CopyFrom(controlStyles.AppointmentInnerBorders);
+            return result;
+        }
+        public XtraScheduler.AppointmentHorizontalSeparatorStyle GetAppointmentHorizontalSeparatorStyle() { return new XtraScheduler.AppointmentHorizontalSeparatorStyle(); }
+        /// <summary>The appointment style of the control, then of the view, over each other.</summary>
+        public AppearanceStyleBase GetAppointmentStyle() {
+            AppearanceStyleBase result = new AppointmentStyle();
+            if(controlStyles != null) result.CopyFrom(controlStyles.Appointment);
+            if(view != null && view.InnerStyles != controlStyles) result.CopyFrom(view.InnerStyles.Appointment);
+            return result;
+        }
     }
     public class TimeCellBodyTemplateContainer { }
     public class TimeRulerHeaderTemplateContainer { }
@@ -660,137 +551,129 @@ namespace DevExpress.Web.ASPxScheduler {
     public class TimeRulerMinuteItemTemplateContainer { }
     public class TimelineCellBodyTemplateContainer { }
     public class TimelineDateHeaderTemplateContainer { }
-    public class TimelineView {
-        public void Assign(TimelineView timelineView) { }
-        public TimelineView(ASPxScheduler control) { }
-    }
-    public class TimelineViewAppointmentDisplayOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public AdjustColorMode AutoAdjustForeColor { get; set; }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-    }
-    public class TokenInfoDictionary {
-        public void Add(string arg0, object tokenInfo) { }
-    }
+    public class TokenInfoDictionary : Dictionary<string, XtraScheduler.Native.TokenInfo> { }
     public class ToolbarViewNavigatorTemplateContainer { }
     public class ToolbarViewSelectorTemplateContainer { }
     public class ToolbarViewVisibleIntervalTemplateContainer { }
     public class VerticalResourceHeaderStyle { }
+    /// <summary>A part of a view info as the client reads it, with its check sum.</summary>
     public class ViewInfoJsonWithCheckSum {
-        public object Json { get; set; }
-        public string CheckSum { get; set; }
-        public ViewInfoJsonWithCheckSum(List<object> viewInfo, string checkSum) { }
+        public ViewInfoJsonWithCheckSum(List<object> json, string checkSum) { Json = json; CheckSum = checkSum; }
+        public List<object> Json { get; private set; }
+        public string CheckSum { get; private set; }
     }
-    public class WebDateCellCollection {
-        public void Add(object arg0) { }
-        public int Count { get; set; }
-    }
+    /// <summary>The cells of a row of a view.</summary>
+    public class WebDateCellCollection : List<IWebTimeCell> { }
+    /// <summary>Opens the edit form for a recurring appointment: its whole series (the pattern) or just the occurrence.</summary>
     public class WebEditRecurrentAppointmentCommand {
-        public void Execute() { }
-        public bool CanExecute() { return default(bool); }
-        public WebEditRecurrentAppointmentCommand(object control, object arg1) { }
+        readonly ASPxScheduler control;
+        readonly XtraScheduler.RecurrentAppointmentAction action;
+        public WebEditRecurrentAppointmentCommand(ASPxScheduler control, XtraScheduler.RecurrentAppointmentAction action) { this.control = control; this.action = action; }
+        public bool CanExecute() { XtraScheduler.Appointment apt = control.GetEditedAppointment(); return apt != null && apt.IsRecurring && action != XtraScheduler.RecurrentAppointmentAction.Cancel; }
+        public void Execute() {
+            if(!CanExecute()) return;
+            XtraScheduler.Appointment apt = control.GetEditedAppointment();
+            if(action == XtraScheduler.RecurrentAppointmentAction.Series && apt.RecurrencePattern != null) control.SetEditableAppointment(apt.RecurrencePattern);
+            control.ShowForm(Internal.SchedulerFormType.Appointment);
+        }
     }
     public enum WebElementType { DateCellBody, DateCellHeader }
-    public class WebSchedulerDataController {
-        public void Initialize(IWebSchedulerDataProvider dataProvider) { }
+    /// <summary>The data controller of a web scheduler: it reads through the provider the control gives it.</summary>
+    public class WebSchedulerDataController : XtraScheduler.Native.SchedulerDataController {
+        public IWebSchedulerDataProvider DataProvider { get; private set; }
+        public void Initialize(IWebSchedulerDataProvider dataProvider) { DataProvider = dataProvider; }
     }
-    public class WebViewInfoBase<T> {
-        public virtual XtraScheduler.ResourceBaseCollection Resources { get; }
-        protected internal virtual IWebViewInfo CreateAdditionalViewElements() { return default(IWebViewInfo); }
-        protected internal virtual ResourceHeaderContentLayoutResult CalculateResourceHeadersContentLayout() { return default(ResourceHeaderContentLayoutResult); }
-        protected internal virtual IWebViewInfo CreateResourceHeader(XtraScheduler.Resource resource) { return default(IWebViewInfo); }
-        protected internal virtual MergingContainerBase CreateMergingContainer() { return default(MergingContainerBase); }
-        protected internal virtual T CreateCellContainer(XtraScheduler.TimeInterval interval, XtraScheduler.Resource resource) { return default(T); }
-        protected internal virtual MergingContainerBase CreateResourceHeaderAndCellContainersMergingContainer() { return default(MergingContainerBase); }
-        protected internal virtual MergingContainerBase CreateCellContainersMergingContainer() { return default(MergingContainerBase); }
-        protected internal virtual IWebCellContainer GetWebCellContainer(T resourceContainer) { return default(IWebCellContainer); }
-        protected internal virtual ResourceHeaderContentLayoutCalculatorBase CreateResourceHeaderContentLayoutCalculator(ASPxSchedulerResourceHeaderOptions resourceHeaderOptions) { return default(ResourceHeaderContentLayoutCalculatorBase); }
-        protected virtual List<object> GetCommonSettingsJsonWithCheckSums() { return default(List<object>); }
-        protected virtual List<object> GetViewSettingsJson() { return default(List<object>); }
-        protected virtual List<object> GetResourcesJson() { return default(List<object>); }
-        protected virtual List<object> GetTemplateItemsJson() { return default(List<object>); }
-        protected virtual Hashtable GetCustomDateHeaders() { return default(Hashtable); }
-        protected virtual List<object> GetCustomHeaderCaptions(XtraScheduler.Resource resource, XtraScheduler.TimeInterval interval) { return default(List<object>); }
-        protected virtual List<object> GetCustomHeaderToolTips(XtraScheduler.Resource resource, XtraScheduler.TimeInterval interval) { return default(List<object>); }
-        public AgendaView View { get; set; }
-        public static XtraScheduler.ResourceBaseCollection EmptyResourceCollection { get; set; }
-        public object GetVisibleIntervalsJsonWithCheckSum() { return default(object); }
-        public object GetResourcesJsonWithCheckSum() { return default(object); }
-        public IEnumerable<XtraScheduler.Resource> ActualResources { get; set; }
-        public object GetResourceJsonCore(XtraScheduler.Resource resource) { return default(object); }
-        public WebViewInfoBase(AgendaView view) { }
+    /// <summary>A view's layout for the client: rows (cell containers) of its visible interval per resource, the resources and
+    /// the settings, each part with a check sum so the client only asks again for what changed.</summary>
+    public class WebViewInfoBase<T> : Rendering.ISchedulerWebViewInfoBase where T : class {
+        readonly List<T> containers = new List<T>();
+        public WebViewInfoBase(SchedulerViewBase view) { View = view; }
+        public SchedulerViewBase View { get; private set; }
+        SchedulerViewBase Rendering.ISchedulerWebViewInfoBase.View { get { return View; } }
+        public static XtraScheduler.ResourceBaseCollection EmptyResourceCollection { get { return new XtraScheduler.ResourceBaseCollection { XtraScheduler.ResourceBase.Empty }; } }
+        public virtual XtraScheduler.ResourceBaseCollection Resources { get { return View.VisibleResources.Count > 0 ? View.VisibleResources : EmptyResourceCollection; } }
+        public IEnumerable<XtraScheduler.Resource> ActualResources { get { return Resources.Where(r => r != XtraScheduler.ResourceBase.Empty); } }
+        public IList<T> CellContainers { get { return containers; } }
+        public XtraScheduler.TimeInterval VisibleInterval { get { return View.GetVisibleInterval(View.Control == null ? DateTime.Today : View.Control.Start); } }
+        /// <summary>One cell container per resource over the visible interval.</summary>
+        public virtual void Create() {
+            containers.Clear();
+            foreach(XtraScheduler.Resource resource in Resources) {
+                T container = CreateCellContainer(VisibleInterval, resource);
+                if(container != null) containers.Add(container);
+            }
+        }
+        protected internal virtual IWebViewInfo CreateAdditionalViewElements() { return new XtraScheduler.EmptyWebViewInfo(); }
+        protected internal virtual ResourceHeaderContentLayoutResult CalculateResourceHeadersContentLayout() { return null; }
+        protected internal virtual IWebViewInfo CreateResourceHeader(XtraScheduler.Resource resource) { return new XtraScheduler.EmptyWebViewInfo(); }
+        protected internal virtual MergingContainerBase CreateMergingContainer() { return new MergingContainerBase(); }
+        protected internal virtual T CreateCellContainer(XtraScheduler.TimeInterval interval, XtraScheduler.Resource resource) { return null; }
+        protected internal virtual MergingContainerBase CreateResourceHeaderAndCellContainersMergingContainer() { return new MergingContainerBase(); }
+        protected internal virtual MergingContainerBase CreateCellContainersMergingContainer() { return new MergingContainerBase(); }
+        protected internal virtual IWebCellContainer GetWebCellContainer(T resourceContainer) { return resourceContainer as IWebCellContainer; }
+        protected internal virtual ResourceHeaderContentLayoutCalculatorBase CreateResourceHeaderContentLayoutCalculator(ASPxSchedulerResourceHeaderOptions resourceHeaderOptions) { return null; }
+        protected virtual List<object> GetCommonSettingsJsonWithCheckSums() { return new List<object> { GetVisibleIntervalsJsonWithCheckSum(), GetResourcesJsonWithCheckSum() }; }
+        protected virtual List<object> GetViewSettingsJson() { return new List<object>(); }
+        protected virtual List<object> GetResourcesJson() { return ActualResources.Select(r => (object)GetResourceJsonCore(r)).ToList(); }
+        protected virtual List<object> GetTemplateItemsJson() { return new List<object>(); }
+        protected virtual Hashtable GetCustomDateHeaders() { return GetCustomDateHeaders(Resources); }
+        /// <summary>For each day of the visible interval (key: its date text): the custom captions and tool tips of its header.</summary>
+        protected Hashtable GetCustomDateHeaders(XtraScheduler.ResourceBaseCollection resources) {
+            Hashtable result = new Hashtable();
+            XtraScheduler.TimeInterval interval = VisibleInterval;
+            foreach(XtraScheduler.Resource resource in resources)
+                for(DateTime day = interval.Start.Date; day < interval.End; day = day.AddDays(1)) {
+                    XtraScheduler.TimeInterval dayInterval = new XtraScheduler.TimeInterval(day, day.AddDays(1));
+                    string key = Internal.SchedulerWebUtils.ToJavaScriptDate(day);
+                    if(!result.ContainsKey(key)) result[key] = new List<object> { GetCustomHeaderCaptions(resource, dayInterval), GetCustomHeaderToolTips(resource, dayInterval) };
+                }
+            return result;
+        }
+        protected virtual List<object> GetCustomHeaderCaptions(XtraScheduler.Resource resource, XtraScheduler.TimeInterval interval) { return new List<object>(); }
+        protected virtual List<object> GetCustomHeaderToolTips(XtraScheduler.Resource resource, XtraScheduler.TimeInterval interval) { return new List<object>(); }
+        public ViewInfoJsonWithCheckSum GetVisibleIntervalsJsonWithCheckSum() {
+            XtraScheduler.TimeInterval interval = VisibleInterval;
+            List<object> json = new List<object> { Internal.SchedulerWebUtils.ToJavaScriptDate(interval.Start), Internal.SchedulerWebUtils.ToJavaScriptDurationString(interval.Duration) };
+            return new ViewInfoJsonWithCheckSum(json, HashValueBase.CalcCollectionHashString(json));
+        }
+        public ViewInfoJsonWithCheckSum GetResourcesJsonWithCheckSum() {
+            List<object> json = GetResourcesJson();
+            return new ViewInfoJsonWithCheckSum(json, HashValueBase.CalcCollectionHashString(json));
+        }
+        /// <summary>A resource as the client reads it: id, caption and colour.</summary>
+        public List<object> GetResourceJsonCore(XtraScheduler.Resource resource) {
+            return new List<object> { Internal.SchedulerIdHelper.GenerateResourceId(resource), resource.Caption, System.Drawing.ColorTranslator.ToHtml(resource.Color) };
+        }
+        /// <summary>Everything the client needs to draw the view: common settings, view settings, template items and date headers.</summary>
+        public List<object> GetViewInfoJson() {
+            return new List<object> { GetCommonSettingsJsonWithCheckSums(), GetViewSettingsJson(), GetTemplateItemsJson(), GetCustomDateHeaders() };
+        }
     }
+    /// <summary>Draws a view from its view info.</summary>
     public class WebViewRenderer {
-        public WebViewRenderer(object view, Rendering.ISchedulerWebViewInfoBase viewInfo) { }
+        public WebViewRenderer(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo) { View = view; ViewInfo = viewInfo; }
+        public SchedulerViewBase View { get; private set; }
+        public Rendering.ISchedulerWebViewInfoBase ViewInfo { get; private set; }
     }
-    public class WeekView {
-        public ASPxSchedulerStylesBase InnerStyles { get; set; }
-        public void Assign(WeekView weekView) { }
-        public WeekView(ASPxScheduler control) { }
-    }
-    public class WeekViewAppointmentDisplayOptions {
-        public virtual void Assign(Utils.Controls.BaseOptions options) { }
-        protected internal virtual void ResetCore() { }
-        public void OnChanged(Utils.Controls.BaseOptionChangedEventArgs arg0) { }
-        public AdjustColorMode AutoAdjustForeColor { get; set; }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
-    }
-    public class WeekViewStyles {
-        public Style GetDefaultDateCellBodyStyle() { return default(Style); }
-        public Style DateCellBody { get; set; }
-        public Style GetDefaultTodayCellHeaderStyle() { return default(Style); }
-        public Style TodayCellHeader { get; set; }
-        public Style GetDefaultDateCellHeaderStyle() { return default(Style); }
-        public Style DateCellHeader { get; set; }
-    }
-    public class WorkWeekView {
-        public void Assign(WorkWeekView workWeekView) { }
-        public WorkWeekView(ASPxScheduler control) { }
+    /// <summary>The styles of the week views: the date cells and headers.</summary>
+    public class WeekViewStyles : ASPxSchedulerStylesBase {
+        public WeekViewStyles(ASPxScheduler scheduler) : base(scheduler) { }
+        public AppearanceStyle GetDefaultDateCellBodyStyle() { return new AppearanceStyle { CssClass = "dxsc-date-cell-body-default" }; }
+        public AppearanceStyle DateCellBody { get; } = new AppearanceStyle();
+        public AppearanceStyle GetDefaultTodayCellHeaderStyle() { return new AppearanceStyle { CssClass = "dxsc-today-cell-head-default" }; }
+        public AppearanceStyle TodayCellHeader { get; } = new AppearanceStyle();
+        public AppearanceStyle GetDefaultDateCellHeaderStyle() { return new AppearanceStyle { CssClass = "dxsc-date-cell-head-default" }; }
+        public AppearanceStyle DateCellHeader { get; } = new AppearanceStyle();
     }
 }
 
 namespace DevExpress.Web.ASPxScheduler.Internal {
-    public class ASPxSchedulerLicenseProvider { }
-    public class AppointmentFormController {
-        public void ApplyChanges() { }
-        public object SourceAppointment { get; set; }
-        public object EditedAppointmentCopy { get; set; }
-        public bool IsConflictResolved() { return default(bool); }
-        public object EditedPattern { get; set; }
-        public bool TimeZonesEnabled { get; set; }
-        public object Control { get; set; }
-        public object TimeZoneId { get; set; }
-        public AppointmentFormController(object control, XtraScheduler.Appointment apt) { }
-    }
-    public class ReminderState {
-        public object GetExpiredReminders() { return default(object); }
-        public void RemoveReminder(XtraScheduler.Reminder reminder) { }
-        public object FindByClientId(string parameters) { return default(object); }
-        public void LoadExpiredReminders() { }
-        public object ClientReminderIgnoredStatusHash { get; set; }
-        public void Reset() { }
-        public void AddIgnoredReminder(object reminder) { }
-        public void AddReminder(object reminder) { }
-        public bool FutureRemindersExist() { return default(bool); }
-        public object GetNearestFutureReminderTime() { return default(object); }
-        public bool ExpiredRemindersExist() { return default(bool); }
-        public ReminderState(ASPxSchedulerStorage storage) { }
-    }
-    public class SchedulerCallbackCommand {
-        public virtual bool RequiresControlHierarchy { get; }
-        public virtual string Id { get; }
-        protected internal virtual void ExecuteCore() { }
-        protected internal virtual bool CanContinueExecute() { return default(bool); }
-        public virtual void Execute() { }
-        protected internal virtual void FinalizeExecute() { }
-        protected internal virtual void ParseParameters(string parameters) { }
-        public object Control { get; set; }
-        public object ReminderProcessor { get; set; }
-        public SchedulerCallbackCommand(ASPxScheduler control) { }
+    /// <summary>The scheduler's licence provider. No licence exists: every request is refused.</summary>
+    public class ASPxSchedulerLicenseProvider : System.ComponentModel.LicenseProvider {
+        public override System.ComponentModel.License GetLicense(System.ComponentModel.LicenseContext context, Type type, object instance, bool allowExceptions) {
+            if(allowExceptions) throw new System.ComponentModel.LicenseException(type, instance, "No licence for " + type.Name + ".");
+            return null;
+        }
     }
 }
 
@@ -798,7 +681,7 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
 namespace DevExpress.Web.ASPxScheduler.Rendering {
     public interface ISchedulerWebViewInfoBase {
         void Create();
-        object View { get; set; }
+        SchedulerViewBase View { get; }
     }
 }
 
@@ -806,6 +689,13 @@ namespace DevExpress.Web.ASPxScheduler.Localization {
     public enum ASPxSchedulerStringId { Agenda_NoAppointmentsToDisplay, Caption_Day, Caption_Days, Caption_DeleteRecurrentApt, Caption_EndDate, Caption_Every, Caption_EveryWeekday, Caption_GotoDate, Caption_Months, Caption_Occurrences, Caption_Of, Caption_OfEvery, Caption_OpenRecurrentApt, Caption_RecurEvery, Caption_RecurrenceRange_EndBy, Caption_RecurrenceRange_NoEndDate, Caption_RecurrenceRange_OccurrenceCount, Caption_RecurrenceType_Daily, Caption_RecurrenceType_Monthly, Caption_RecurrenceType_Weekly, Caption_RecurrenceType_Yearly, Caption_ShowMore, Caption_The, Caption_WeeksOn, Form_ButtonCancel, Form_ButtonDelete, Form_ButtonDismiss, Form_ButtonDismissAll, Form_ButtonOk, Form_ButtonOpenItem, Form_ButtonSnooze, Form_ConfirmDelete, Form_ConfirmEdit, Form_Date, Form_Occurrence, Form_Recurrence, Form_Series, Form_ShowIn, Form_SnoozeInfo, Resources_ShowFilterWindow }
     /// <summary>The scheduler's texts: the id's words after its group prefix, split at capitals.</summary>
     public static class ASPxSchedulerLocalizer {
+        /// <summary>The months of the year by name, with their numbers (1 to 12) as values.</summary>
+        public static List<DevExpress.Web.ListEditItem> GetMonthsItems() {
+            System.Globalization.DateTimeFormatInfo format = System.Globalization.CultureInfo.CurrentUICulture.DateTimeFormat;
+            List<DevExpress.Web.ListEditItem> result = new List<DevExpress.Web.ListEditItem>();
+            for(int month = 1; month <= 12; month++) result.Add(new DevExpress.Web.ListEditItem(format.GetMonthName(month), month));
+            return result;
+        }
         public static string GetString(ASPxSchedulerStringId id) {
             string name = id.ToString();
             int underscore = name.IndexOf('_');

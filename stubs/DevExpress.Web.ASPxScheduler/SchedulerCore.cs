@@ -1,312 +1,559 @@
-// Stand-in for the web scheduler's core types that fragment 004's method bodies use (declared from those callers).
+// Stand-in for the web scheduler's core helpers that fragment 004's method bodies use: check sums, render-item collections,
+// id and date formats of the client, colour schemas, header items, popups, the appointment operations and the localizer.
 using System;
+using System.Collections;
 using System.Collections.Generic;
+using System.Globalization;
+using System.Linq;
+using System.Web.UI;
+using System.Web.UI.WebControls;
+using DevExpress.Web.ASPxScheduler.Drawing;
+using DevExpress.Web.ASPxScheduler.Internal;
+using DevExpress.Web.Internal;
+using DevExpress.XtraScheduler;
 
 namespace DevExpress.Web.ASPxScheduler {
-    public class AppointmentLabel { }
-    public class AppointmentLabelCollection {
-        public AppointmentLabel GetById(object labelKey) { return default(AppointmentLabel); }
-        public int IndexOf(AppointmentLabel label) { return default(int); }
-    }
+    /// <summary>What the user may do with an appointment, as bits: 1 edit, 2 delete, 4 drag, 8 resize.</summary>
     public class AppointmentOperationFlags {
-        public int Serialize() { return default(int); }
+        public bool CanEdit { get; set; }
+        public bool CanDelete { get; set; }
+        public bool CanDrag { get; set; }
+        public bool CanResize { get; set; }
+        public int Serialize() { return (CanEdit ? 1 : 0) | (CanDelete ? 2 : 0) | (CanDrag ? 4 : 0) | (CanResize ? 8 : 0); }
     }
     public class AppointmentOperationFlagsHelper {
-        public AppointmentOperationFlags CalculateAppointmentFlags(object innerControl, XtraScheduler.Appointment appointment) { return default(AppointmentOperationFlags); }
+        public AppointmentOperationFlags CalculateAppointmentFlags(XtraScheduler.Native.InnerSchedulerControl innerControl, Appointment appointment) {
+            XtraScheduler.Native.AppointmentOperationHelper helper = new XtraScheduler.Native.AppointmentOperationHelper(innerControl);
+            bool canEdit = helper.CanEditAppointment(appointment);
+            return new AppointmentOperationFlags { CanEdit = canEdit, CanDelete = helper.CanDeleteAppointment(appointment), CanDrag = canEdit, CanResize = canEdit };
+        }
     }
-    public class AppointmentStatus {
-        public static object Empty { get; set; }
+    /// <summary>The scheduler's common images (one category: the images' urls).</summary>
+    internal class CommonImagesRenderItemsCategoryCollection : DefaultRenderItemsCategoryCollectionBase {
+        readonly ASPxSchedulerImages images;
+        public CommonImagesRenderItemsCategoryCollection(ASPxSchedulerImages images) { this.images = images; }
+        protected override List<ICommonRenderItemsCategory> CreateRenderItemsCategoryCollection() { return new List<ICommonRenderItemsCategory>(); }
     }
-    public class AppointmentStatusCollection {
-        public AppointmentStatus GetById(object statusKey) { return default(AppointmentStatus); }
-        public int IndexOf(AppointmentStatus status) { return default(int); }
+    /// <summary>The appointments' images (category 3).</summary>
+    internal class ImagesRenderItemsCategoryCollection : AppointmentRenderItemsCategoryCollectionBase {
+        protected override List<IAppointmentRenderItemsCategory> CreateRenderItemsCategoryCollection() { return new List<IAppointmentRenderItemsCategory> { new ImageRenderItemsCategory() }; }
     }
-    public class CommonImagesRenderItemsCategoryCollection {
-        public CommonImagesRenderItemsCategoryCollection(object images) { }
+    /// <summary>The recurrence rules of the appointments (category 4).</summary>
+    internal class RecurrenceInfoRenderItemsCategoryCollection : AppointmentRenderItemsCategoryCollectionBase {
+        protected override List<IAppointmentRenderItemsCategory> CreateRenderItemsCategoryCollection() { return new List<IAppointmentRenderItemsCategory> { new RecurrenceInfoRenderItemsCategory() }; }
     }
-    public class ImagesRenderItemsCategoryCollection { }
-    public class RecurrenceInfoRenderItemsCategoryCollection { }
-    public class StylesRenderItemsCategoryCollection { }
-    public enum AnimationType { Fade, Slide }
-    public enum CloseAction { CloseButton }
-    public enum PopupAdaptiveHorizontalAlign { Center }
-    public enum PopupAdaptiveVerticalAlign { Center }
-    public enum PopupAnimationType {  }
-    public enum PopupControlAdaptivityMode { OnWindowInnerWidth }
+    /// <summary>The appointments' styles: the base style (category 0) and the borders (category 1).</summary>
+    internal class StylesRenderItemsCategoryCollection : AppointmentRenderItemsCategoryCollectionBase {
+        protected override List<IAppointmentRenderItemsCategory> CreateRenderItemsCategoryCollection() { return new List<IAppointmentRenderItemsCategory> { new BaseStyleRenderItemsCategory(), new BorderStyleRenderItemsCategory() }; }
+    }
+    internal class ImageRenderItemsCategory : AppointmentRenderItemsCategoryBase<AppointmentImageItem> {
+        public override int CategoryKey { get { return 3; } }
+        protected override IAppointmentItemsRenderResultCollection<AppointmentImageItem> CreateRenderResultCollection() {
+            return new ItemsRenderResultCollection<AppointmentImageItem>(item => item.ImageProperties == null ? null : item.ImageProperties.Url);
+        }
+        protected override IList<AppointmentImageItem> GetRenderItems(AppointmentControl control) { return control.TemplateItems == null ? new List<AppointmentImageItem>() : control.TemplateItems.Images.ToList(); }
+    }
+    internal class RecurrenceInfoRenderItemsCategory : AppointmentRenderItemsCategoryBase<IRecurrenceInfo> {
+        public override int CategoryKey { get { return 4; } }
+        protected override IAppointmentItemsRenderResultCollection<IRecurrenceInfo> CreateRenderResultCollection() {
+            RecurrenceInfoRenderResultProvider provider = new RecurrenceInfoRenderResultProvider();
+            return new ItemsRenderResultCollection<IRecurrenceInfo>(info => provider.GetRenderResult(info));
+        }
+        protected override IList<IRecurrenceInfo> GetRenderItems(AppointmentControl control) {
+            Appointment apt = control.Appointment;
+            return apt == null || apt.RecurrenceInfo == null ? new List<IRecurrenceInfo>() : new List<IRecurrenceInfo> { apt.RecurrenceInfo };
+        }
+    }
+    /// <summary>Distinct items with their render results; an item's key is its position; the check sum covers the results.</summary>
+    public class ItemsRenderResultCollection<T> : IAppointmentItemsRenderResultCollection<T> {
+        readonly Func<T, object> render;
+        readonly List<object> results = new List<object>();
+        readonly List<string> keys = new List<string>();
+        public ItemsRenderResultCollection(Func<T, object> render) { this.render = render; }
+        int IndexOf(T item) { return keys.IndexOf(HtmlConvertor.ToJSON(render(item))); }
+        public void AddItems(IList<T> items) {
+            foreach(T item in items) {
+                object result = render(item);
+                string key = HtmlConvertor.ToJSON(result);
+                if(!keys.Contains(key)) { keys.Add(key); results.Add(result); }
+            }
+        }
+        public List<int> GetItemsKeys(IList<T> items) { return items.Select(IndexOf).ToList(); }
+        public string GetItemsCheckSum() { return HashValueBase.CalcCollectionHashString(results); }
+        public ICollection GetItemsRenderResult() { return results.ToArray(); }
+    }
+    /// <summary>The styles of the appointments, each rendered as its CSS class and inline style.</summary>
+    public class StyleTemplatesRenderCollection : ItemsRenderResultCollection<AppearanceStyleBase> {
+        public StyleTemplatesRenderCollection(Func<AppearanceStyleBase, object> render) : base(render) { }
+        internal static object RenderStyle(AppearanceStyleBase style) {
+            return style == null ? null : new object[] { style.CssClass, System.Drawing.ColorTranslator.ToHtml(style.BackColor), System.Drawing.ColorTranslator.ToHtml(style.ForeColor) };
+        }
+        internal static object RenderBorders(AppearanceStyleBase style) {
+            return style == null ? null : new object[] { System.Drawing.ColorTranslator.ToHtml(style.BorderColor), style.BorderStyle.ToString(), style.BorderWidth.ToString() };
+        }
+    }
+    public enum PopupAnimationType { None, Fade, Slide, Auto }
+    /// <summary>Check sums of rendered data: a hex hash of the JSON text.</summary>
     public static class HashValueBase {
-        public static string CalcCollectionHashString(List<object> viewInfo) { return default(string); }
+        public static string CalcCollectionHashString(IEnumerable items) {
+            string json = HtmlConvertor.ToJSON(items == null ? new object[0] : items.Cast<object>().ToArray());
+            unchecked {
+                int hash = 17;
+                foreach(char c in json) hash = hash * 31 + c;
+                return hash.ToString("x8");
+            }
+        }
     }
+    /// <summary>The keys of an appointment control's render items of a category, and callback results of the render items.</summary>
     public static class RenderItemsSerilizer {
-        public static object GetRenderItemsKeys(AppointmentControl aptControl, int arg1) { return default(object); }
-        public static object GetRenderItemsCallbackResult(System.Collections.Hashtable renderItemsCheckSums) { return default(object); }
-        public static object GetRenderItemsCheckSumCallbackResult(System.Collections.Hashtable renderItemsCheckSums) { return default(object); }
+        public static List<int> GetRenderItemsKeys(AppointmentControl aptControl, int category) {
+            List<int> result = new List<int>();
+            if(aptControl == null || aptControl.TemplateItems == null) return result;
+            if(category == 3) for(int i = 0; i < aptControl.TemplateItems.Images.Count; i++) result.Add(i);
+            if(category == 0 && aptControl.TemplateItems.AppointmentStyle != null) result.Add(0);
+            return result;
+        }
+        public static Hashtable GetRenderItemsCallbackResult(Hashtable renderItemsCheckSums) { return new Hashtable(renderItemsCheckSums ?? new Hashtable()); }
+        public static Hashtable GetRenderItemsCheckSumCallbackResult(Hashtable renderItemsCheckSums) { return new Hashtable(renderItemsCheckSums ?? new Hashtable()); }
     }
-    public static class RequestCallbackKeys {
-        public static int RenderItemsCheckSums { get; set; }
-        public static int AppointmentsCheckSums { get; set; }
-        public static int ViewInfosCheckSums { get; set; }
-        public static int PatternAppointmentsCheckSums { get; set; }
-    }
+    /// <summary>The keys under which the client sends its check sums in a callback.</summary>
+    public enum RequestCallbackKeys { RenderItemsCheckSums = 0, AppointmentsCheckSums = 1, ViewInfosCheckSums = 2, PatternAppointmentsCheckSums = 3 }
     public static class SchedulerColorUtils {
-        public static bool IsWhiteColor(System.Drawing.Color color) { return default(bool); }
+        /// <summary>True for a colour at least as light as 250 in each channel.</summary>
+        public static bool IsWhiteColor(System.Drawing.Color color) { return !color.IsEmpty && color.R >= 250 && color.G >= 250 && color.B >= 250; }
+    }
+    public class ASPxImage : WebControl {
+        public ASPxImage() : base(HtmlTextWriterTag.Img) { }
+        public string ImageUrl { get; set; }
+        public string AlternateText { get; set; }
+        protected override void AddAttributesToRender(HtmlTextWriter writer) {
+            base.AddAttributesToRender(writer);
+            writer.AddAttribute(HtmlTextWriterAttribute.Src, ImageUrl ?? string.Empty);
+            writer.AddAttribute(HtmlTextWriterAttribute.Alt, AlternateText ?? string.Empty);
+        }
+    }
+    /// <summary>Shows the warnings and errors that the scheduler's commands report.</summary>
+    public class ASPxSchedulerStatusInfo : WebControl {
+        public ASPxSchedulerStatusInfo() : base(HtmlTextWriterTag.Div) { }
+        /// <summary>Which messages are shown: those of this priority or higher.</summary>
+        public int Priority { get; set; }
+        public ASPxScheduler MasterControl { get; set; }
+        protected override void RenderContents(HtmlTextWriter writer) {
+            if(MasterControl == null) return;
+            foreach(string message in SchedulerStatusInfoHelper.GetMessages(MasterControl)) {
+                writer.RenderBeginTag(HtmlTextWriterTag.Div);
+                writer.WriteEncodedText(message);
+                writer.RenderEndTag();
+            }
+        }
     }
 }
 
 namespace DevExpress.Web.ASPxScheduler.Dialogs {
     public interface IClientObjectOwner {
-        object JSProperties { get; set; }
+        Dictionary<string, object> JSProperties { get; }
     }
-    public interface IViewModelOwner<T> {
-        object GetViewModel();
+    public interface IViewModelOwner<out T> {
+        T GetViewModel();
     }
 }
 
 namespace DevExpress.Web.ASPxScheduler.Drawing {
-    public class AppointmentClockItemControl {
-        public AppointmentClockItemControl(ImageProperties clockFaceImage, ImageProperties hourArrowImage, ImageProperties minuteArrowImage) { }
+    /// <summary>A clock face with its hour and minute hands, drawn by three images on top of each other.</summary>
+    public class AppointmentClockItemControl : WebControl {
+        public AppointmentClockItemControl(ImageProperties clockFaceImage, ImageProperties hourArrowImage, ImageProperties minuteArrowImage) : base(HtmlTextWriterTag.Div) {
+            foreach(ImageProperties image in new[] { clockFaceImage, hourArrowImage, minuteArrowImage })
+                if(image != null) Controls.Add(new ASPxImage { ImageUrl = image.Url, AlternateText = image.AlternateText });
+        }
     }
-    public class ASPxDialogCallbackPanel { }
-    public class ASPxDialogFormLayout { }
-    public class ASPxSchedulerMenuItem { }
-    public class ASPxSchedulerPopupMenu {
+    public class ASPxDialogCallbackPanel : WebControl, IDialogCallbackPanel {
+        public ASPxDialogCallbackPanel() : base(HtmlTextWriterTag.Div) { }
+    }
+    public class ASPxDialogFormLayout : WebControl, IDialogFormLayout, Dialogs.IClientObjectOwner {
+        public ASPxDialogFormLayout() : base(HtmlTextWriterTag.Div) { }
+        public Dictionary<string, object> JSProperties { get; } = new Dictionary<string, object>();
+    }
+    public class ASPxSchedulerMenuItem : MenuItem { }
+    /// <summary>The scheduler's popup menu (its items are the commands).</summary>
+    public class ASPxSchedulerPopupMenu : ASPxPopupMenu {
+        public ASPxSchedulerPopupMenu(ASPxScheduler scheduler) { Scheduler = scheduler; }
+        public ASPxScheduler Scheduler { get; private set; }
         public ASPxScheduler ParentSkinOwner { get; set; }
-        public ASPxSchedulerPopupMenu(ASPxScheduler scheduler) { }
+        public List<MenuItem> Items { get; } = new List<MenuItem>();
     }
-    public class BaseStyleTemplatesRenderCollection { }
-    public class BordersStyleTemplateRenderCollection { }
+    internal class BaseStyleTemplatesRenderCollection : StyleTemplatesRenderCollection {
+        public BaseStyleTemplatesRenderCollection() : base(RenderStyle) { }
+    }
+    internal class BordersStyleTemplateRenderCollection : StyleTemplatesRenderCollection {
+        public BordersStyleTemplateRenderCollection() : base(RenderBorders) { }
+    }
 }
 
 namespace DevExpress.Web.ASPxScheduler.Internal {
-    public class ASPxSchedulerInnerAgendaView {
-        public ASPxSchedulerInnerAgendaView(AgendaView arg0, XtraScheduler.Native.AgendaViewProperties arg1) { }
+    /// <summary>The agenda's inner view: its day count comes from the agenda's properties.</summary>
+    public class ASPxSchedulerInnerAgendaView : XtraScheduler.Native.InnerAgendaView {
+        public ASPxSchedulerInnerAgendaView(AgendaView view, XtraScheduler.Native.AgendaViewProperties properties) {
+            View = view;
+            Properties = properties;
+            DayCount = properties.DayCount;
+        }
+        public AgendaView View { get; private set; }
+        public XtraScheduler.Native.AgendaViewProperties Properties { get; private set; }
     }
-    public class DefaultColorsRenderResultCollection { }
-    public class SchedulerStorage {
-        public static object Appointments { get; set; }
-        public static bool UnboundMode { get; set; }
-        public static bool EnableTimeZones { get; set; }
+    /// <summary>Colours rendered as HTML colour texts.</summary>
+    public class DefaultColorsRenderResultCollection : ItemsRenderResultCollection<System.Drawing.Color>, IRenderResultCollection<System.Drawing.Color> {
+        public DefaultColorsRenderResultCollection() : base(color => System.Drawing.ColorTranslator.ToHtml(color)) { }
     }
     public interface ISupportCollectionDataSourceService {
-        bool IsSupported(System.Collections.IEnumerable data);
+        bool IsSupported(IEnumerable data);
     }
     /// <summary>Finds an appointment of a set by the id that the client knows it by.</summary>
     public class AppointmentSearchHelper {
-        readonly XtraScheduler.Resource resource;
-        readonly System.Collections.IEnumerable appointments;
-        public AppointmentSearchHelper(XtraScheduler.Resource resource, object appointments) {
+        readonly Resource resource;
+        readonly IEnumerable appointments;
+        public AppointmentSearchHelper(Resource resource, object appointments) {
             this.resource = resource;
-            this.appointments = appointments as System.Collections.IEnumerable;
+            this.appointments = appointments as IEnumerable;
         }
-        public static string GetAppointmentClientId(XtraScheduler.Appointment appointment) { return appointment == null ? null : Convert.ToString(appointment.Id); }
-        public XtraScheduler.Appointment FindAppointmentByClientId(string appointmentId) {
+        public static string GetAppointmentClientId(Appointment appointment) { return appointment == null ? null : Convert.ToString(appointment.Id, CultureInfo.InvariantCulture); }
+        public Appointment FindAppointmentByClientId(string appointmentId) {
             if(appointments == null || string.IsNullOrEmpty(appointmentId)) return null;
             foreach(object item in appointments) {
-                XtraScheduler.Appointment appointment = item as XtraScheduler.Appointment;
-                if(appointment != null && GetAppointmentClientId(appointment) == appointmentId) return appointment;
+                Appointment appointment = item as Appointment;
+                if(appointment == null || GetAppointmentClientId(appointment) != appointmentId) continue;
+                if(resource == null || resource == ResourceBase.Empty || appointment.ResourceIds.Contains(resource.Id)) return appointment;
             }
             return null;
         }
     }
+    /// <summary>The colour schema of a resource: the one at its position in the view's resources (cycling through the schemas).</summary>
     public static class ResourceColorSchemaHelper {
-        public static SchedulerColorSchema GetResourceColorSchema(XtraScheduler.Resource resource, Rendering.ISchedulerWebViewInfoBase view, object resourceColorSchemas) { return default(SchedulerColorSchema); }
-        public static System.Drawing.Color GetResourceHeaderColor(XtraScheduler.Resource resource, Rendering.ISchedulerWebViewInfoBase view, object resourceColorSchemas) { return default(System.Drawing.Color); }
-        public static System.Drawing.Color GetResourceHeaderTextColor(XtraScheduler.Resource resource, Rendering.ISchedulerWebViewInfoBase view, object resourceColorSchemas) { return default(System.Drawing.Color); }
+        public static SchedulerColorSchema GetResourceColorSchema(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) {
+            if(schemas == null || schemas.Count == 0) return new SchedulerColorSchema();
+            int index = 0;
+            if(view != null && view.View != null && resource != null) index = Math.Max(0, view.View.VisibleResources.IndexOf(resource));
+            System.Drawing.Color color = resource == null ? System.Drawing.Color.Empty : resource.Color;
+            return schemas.GetSchema(color, index);
+        }
+        public static System.Drawing.Color GetResourceHeaderColor(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderBackground; }
+        public static System.Drawing.Color GetResourceHeaderTextColor(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderText; }
     }
+    /// <summary>The ids of resources as the client knows them.</summary>
     public static class SchedulerIdHelper {
-        public static object GenerateResourceId(XtraScheduler.Resource resource) { return default(object); }
-        public static int GenerateResourceIds(object resourceIds) { return default(int); }
+        public static string GenerateResourceId(Resource resource) { return resource == null || resource == ResourceBase.Empty ? "null" : Convert.ToString(resource.Id, CultureInfo.InvariantCulture); }
+        public static IEnumerable<object> GenerateResourceIds(IEnumerable<object> resourceIds) { return resourceIds.Select(id => (object)Convert.ToString(id, CultureInfo.InvariantCulture)); }
     }
+    /// <summary>The client's formats: dates as "yyyy-MM-ddTHH:mm:ss", durations as milliseconds, intervals as "start|duration".</summary>
     public static class SchedulerWebUtils {
-        public static XtraScheduler.TimeInterval ToTimeInterval(string arg0) { return default(XtraScheduler.TimeInterval); }
-        public static object GetImageRenderResult(ImageProperties imageProperties) { return default(object); }
-        public static TimeSpan ToTimeSpan(string parameters) { return default(TimeSpan); }
-        public static string ToJavaScriptDate(DateTime start) { return default(string); }
-        public static string ToJavaScriptDurationString(TimeSpan duration) { return default(string); }
-        public static DateTime ToDateTime(string callbackParams) { return default(DateTime); }
+        const string DateFormat = "yyyy-MM-dd'T'HH:mm:ss";
+        public static DateTime ToDateTime(string value) {
+            DateTime result;
+            if(DateTime.TryParseExact(value, DateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, out result)) return result;
+            return DateTime.Parse(value, CultureInfo.InvariantCulture);
+        }
+        public static TimeSpan ToTimeSpan(string value) { return TimeSpan.FromMilliseconds(double.Parse(value, CultureInfo.InvariantCulture)); }
+        public static string ToJavaScriptDate(DateTime value) { return value.ToString(DateFormat, CultureInfo.InvariantCulture); }
+        public static string ToJavaScriptDurationString(TimeSpan duration) { return duration.TotalMilliseconds.ToString(CultureInfo.InvariantCulture); }
+        public static TimeInterval ToTimeInterval(string value) {
+            string[] parts = value.Split('|');
+            DateTime start = ToDateTime(parts[0]);
+            return parts.Length > 1 ? new TimeInterval(start, ToTimeSpan(parts[1])) : new TimeInterval(start, start.AddDays(1));
+        }
+        public static object GetImageRenderResult(ImageProperties image) { return image == null ? null : new Hashtable { { "url", image.Url }, { "alt", image.AlternateText } }; }
     }
 }
 
 namespace DevExpress.Web.ASPxScheduler.Rendering {
-    public class WebDateCellHeader {
-        public WebDateCellHeader(object interval, object resource, bool arg2, ASPxScheduler scheduler) { }
+    /// <summary>A header item of a view that a caption service formats: its interval (or day) and resource.</summary>
+    public class WebHeaderItemBase {
+        public WebHeaderItemBase(TimeInterval interval, Resource resource, ASPxScheduler scheduler) { Interval = interval; Resource = resource; Scheduler = scheduler; }
+        public TimeInterval Interval { get; private set; }
+        public Resource Resource { get; private set; }
+        public ASPxScheduler Scheduler { get; private set; }
     }
-    public class WebDateHeader {
-        public WebDateHeader(object interval, object resource, ASPxScheduler scheduler) { }
+    public class WebDateCellHeader : WebHeaderItemBase {
+        public WebDateCellHeader(TimeInterval interval, Resource resource, bool isVertical, ASPxScheduler scheduler) : base(interval, resource, scheduler) { IsVertical = isVertical; }
+        public bool IsVertical { get; private set; }
     }
-    public class WebDayOfWeekHeader {
-        public WebDayOfWeekHeader(object dayOfWeek, object resource, ASPxScheduler scheduler) { }
+    public class WebDateHeader : WebHeaderItemBase {
+        public WebDateHeader(TimeInterval interval, Resource resource, ASPxScheduler scheduler) : base(interval, resource, scheduler) { }
     }
-    public class WebTimeScaleHeader {
-        public WebTimeScaleHeader(object interval, object scale, ASPxScheduler scheduler) { }
+    public class WebDayOfWeekHeader : WebHeaderItemBase {
+        public WebDayOfWeekHeader(DayOfWeek dayOfWeek, Resource resource, ASPxScheduler scheduler) : base(null, resource, scheduler) { DayOfWeek = dayOfWeek; }
+        public DayOfWeek DayOfWeek { get; private set; }
+    }
+    public class WebTimeScaleHeader : WebHeaderItemBase {
+        public WebTimeScaleHeader(TimeInterval interval, TimeSpan scale, ASPxScheduler scheduler) : base(interval, null, scheduler) { Scale = scale; }
+        public TimeSpan Scale { get; private set; }
     }
     public static class Guard {
-        public static void ArgumentNotNull(IHeaderCaptionService service, string arg1) { }
+        public static void ArgumentNotNull(object value, string name) { if(value == null) throw new ArgumentNullException(name); }
     }
 }
 
 namespace DevExpress.XtraScheduler {
-    public class AgendaAppointmentContentLayoutCalculator {
-        public AgendaAppointmentContentLayoutCalculator(Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) { }
+    using DevExpress.Web.ASPxScheduler;
+    public class AgendaAppointmentContentLayoutCalculator : AppointmentContentLayoutCalculator {
+        public AgendaAppointmentContentLayoutCalculator(Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) { ViewInfo = viewInfo; }
+        public Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase ViewInfo { get; private set; }
     }
-    public class AgendaViewAppointmentLayoutCalculator {
-        public AgendaViewAppointmentLayoutCalculator(Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo, Web.ASPxScheduler.AppointmentContentLayoutCalculator contentCalculator) { }
+    public class AgendaViewAppointmentLayoutCalculator : AppointmentBaseLayoutCalculator {
+        public AgendaViewAppointmentLayoutCalculator(Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo, AppointmentContentLayoutCalculator contentCalculator) { ViewInfo = viewInfo; ContentCalculator = contentCalculator; }
+        public Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase ViewInfo { get; private set; }
+        public AppointmentContentLayoutCalculator ContentCalculator { get; private set; }
     }
-    public class AgendaViewStylesHelper {
-        public Web.AppearanceStyleBase GetAppointmentTimeCellStyle() { return default(Web.AppearanceStyleBase); }
-        public Web.AppearanceStyleBase GetAppointmentStartArrowIconCellStyle() { return default(Web.AppearanceStyleBase); }
-        public Web.AppearanceStyleBase GetAppointmentStatusCellStyle() { return default(Web.AppearanceStyleBase); }
+    /// <summary>The agenda view's styles: its appointment cells' styles over the appointment style.</summary>
+    public class AgendaViewStylesHelper : StylesHelper {
+        public AgendaViewStylesHelper(Web.ASPxScheduler.SchedulerViewBase view, Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) : base(view, viewInfo, controlStyles) { }
+        Web.AppearanceStyleBase GetCellStyle(string cssClass) {
+            Web.AppearanceStyleBase style = new AgendaAppointmentCellStyle();
+            style.CopyFrom(GetAppointmentStyle());
+            style.CssClass = cssClass;
+            return style;
+        }
+        public Web.AppearanceStyleBase GetAppointmentTimeCellStyle() { return GetCellStyle("dxsc-agenda-time-cell"); }
+        public Web.AppearanceStyleBase GetAppointmentStartArrowIconCellStyle() { return GetCellStyle("dxsc-agenda-start-arrow-cell"); }
+        public Web.AppearanceStyleBase GetAppointmentStatusCellStyle() { return GetCellStyle("dxsc-agenda-status-cell"); }
     }
-    public class AgendaViewVisuallyContinuousCellsInfosCalculator { }
-    public class AgendaViewWebRenderer {
-        public AgendaViewWebRenderer(Web.ASPxScheduler.AgendaView arg0, Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) { }
+    public class AgendaViewVisuallyContinuousCellsInfosCalculator : IContinuousCellsInfosCalculator { }
+    public class AgendaViewWebRenderer : WebViewRenderer {
+        public AgendaViewWebRenderer(AgendaView view, Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) : base(view, viewInfo) { }
     }
-    public class AppointmentHorizontalSeparatorStyle {
-        public void CopyFrom(Web.ASPxScheduler.AppointmentInnerBordersStyle bordersStyle) { }
-        public object BorderTop { get; set; }
+    /// <summary>The separator line between an appointment's parts: a top border.</summary>
+    public class AppointmentHorizontalSeparatorStyle : Web.AppearanceStyleBase {
+        public BorderTopStyle BorderTop { get; } = new BorderTopStyle();
     }
-    public class AppointmentNotFoundException {
-        public AppointmentNotFoundException(string arg0) { }
+    public class BorderTopStyle {
+        public System.Drawing.Color BorderColor { get; set; }
+        public BorderStyle BorderStyle { get; set; }
+        public Unit BorderWidth { get; set; }
+        public bool IsEmpty { get { return BorderColor.IsEmpty && BorderStyle == BorderStyle.NotSet && BorderWidth.IsEmpty; } }
     }
-    public class ASPxCheckBoxList { }
-    public class ASPxRadioButtonList {
-        public object Value { get; set; }
+    public class AppointmentNotFoundException : Exception {
+        public AppointmentNotFoundException(string message) : base(message) { }
     }
+    /// <summary>The browser that the request came from (none outside a request).</summary>
     public class ASPxWebControlBase {
-        public static object Browser { get; set; }
+        public static BrowserInfo Browser { get { return new BrowserInfo(System.Web.HttpContext.Current == null ? null : System.Web.HttpContext.Current.Request.UserAgent); } }
     }
+    public class BrowserInfo {
+        public BrowserInfo(string userAgent) { Platform = new BrowserPlatform(userAgent); }
+        public BrowserPlatform Platform { get; private set; }
+    }
+    public class BrowserPlatform {
+        public BrowserPlatform(string userAgent) { IsMobileUI = userAgent != null && (userAgent.Contains("Mobile") || userAgent.Contains("Android")); }
+        public bool IsMobileUI { get; private set; }
+    }
+    /// <summary>Reads an appointment that the client sent (JSON): id, type, subject, start, duration ...</summary>
     public class ClientAppointmentJSONDeserializer {
-        public Web.ASPxScheduler.ClientAppointmentProperties DeserializeObject(System.Collections.IDictionary dictionary) { return default(Web.ASPxScheduler.ClientAppointmentProperties); }
-        public ClientAppointmentJSONDeserializer(TimeZoneHelper timeZoneHelper) { }
+        readonly TimeZoneHelper timeZoneHelper;
+        public ClientAppointmentJSONDeserializer(TimeZoneHelper timeZoneHelper) { this.timeZoneHelper = timeZoneHelper; }
+        static string Text(IDictionary values, string key) { return values.Contains(key) && values[key] != null ? Convert.ToString(values[key], CultureInfo.InvariantCulture) : null; }
+        public ClientAppointmentProperties DeserializeObject(IDictionary values) {
+            ClientAppointmentProperties result = new ClientAppointmentProperties();
+            result.Id = Text(values, "id");
+            string type = Text(values, "type");
+            if(type != null) result.AppointmentType = (AppointmentType)int.Parse(type, CultureInfo.InvariantCulture);
+            result.Subject = Text(values, "subject");
+            result.Description = Text(values, "description");
+            result.Location = Text(values, "location");
+            string start = Text(values, "start");
+            if(start != null) {
+                DateTime clientStart = Web.ASPxScheduler.Internal.SchedulerWebUtils.ToDateTime(start);
+                result.Start = timeZoneHelper == null ? clientStart : timeZoneHelper.FromClientTime(clientStart);
+            }
+            string duration = Text(values, "duration");
+            if(duration != null) result.Duration = Web.ASPxScheduler.Internal.SchedulerWebUtils.ToTimeSpan(duration);
+            string allDay = Text(values, "allDay");
+            if(allDay != null) result.AllDay = bool.Parse(allDay);
+            result.LabelKey = values.Contains("labelId") ? values["labelId"] : null;
+            result.StatusKey = values.Contains("statusId") ? values["statusId"] : null;
+            return result;
+        }
     }
+    /// <summary>Writes the client's values into the edited copy of an appointment.</summary>
     public class ClientAppointmentPropertiesAssigner {
-        public void AssignProperties(Web.ASPxScheduler.ClientAppointmentProperties appointmentProperties, bool arg1) { }
-        public ClientAppointmentPropertiesAssigner(Web.ASPxScheduler.ASPxSchedulerStorage storage, TimeZoneHelper timeZoneHelper, Web.ASPxScheduler.Internal.StorageAppointmentModificationController controller) { }
+        readonly Web.ASPxScheduler.Internal.StorageAppointmentModificationController controller;
+        public ClientAppointmentPropertiesAssigner(ASPxSchedulerStorage storage, TimeZoneHelper timeZoneHelper, Web.ASPxScheduler.Internal.StorageAppointmentModificationController controller) { this.controller = controller; }
+        public void AssignProperties(ClientAppointmentProperties properties, bool assignId) {
+            Appointment target = controller.EditedAppointmentCopy;
+            if(target == null || properties == null) return;
+            if(assignId && properties.Id != null) target.Id = properties.Id;
+            if(properties.Subject != null) target.Subject = properties.Subject;
+            if(properties.Description != null) target.Description = properties.Description;
+            if(properties.Location != null) target.Location = properties.Location;
+            if(properties.Start.HasValue) { TimeSpan length = target.Duration; target.Start = properties.Start.Value; target.End = target.Start + length; }
+            if(properties.Duration.HasValue) target.End = target.Start + properties.Duration.Value;
+            if(properties.AllDay.HasValue) target.AllDay = properties.AllDay.Value;
+            if(properties.LabelKey != null) target.LabelKey = properties.LabelKey;
+            if(properties.StatusKey != null) target.StatusKey = properties.StatusKey;
+        }
     }
-    public class EmptyWebViewInfo { }
-    public class HorizontalAppointmentStatusControl { }
-    public class HorizontalMergingContainer { }
+    public class EmptyWebViewInfo : IWebViewInfo { }
+    public class HorizontalAppointmentStatusControl : AppointmentStatusControl { }
+    public class HorizontalMergingContainer : MergingContainerBase { }
+    /// <summary>A recurrence rule as the client reads it: type, range, periodicity, days, end and count.</summary>
     public class RecurrenceInfoRenderResultProvider {
-        public object GetRenderResult(IRecurrenceInfo i) { return default(object); }
+        public object GetRenderResult(IRecurrenceInfo info) {
+            if(info == null) return null;
+            return new object[] { (int)info.Type, (int)info.Range, info.Periodicity, (int)info.WeekDays, info.DayNumber, info.Month, (int)info.WeekOfMonth,
+                Web.ASPxScheduler.Internal.SchedulerWebUtils.ToJavaScriptDate(info.Start), Web.ASPxScheduler.Internal.SchedulerWebUtils.ToJavaScriptDate(info.End), info.OccurrenceCount };
+        }
     }
-    public class RecurrentAppointmentEditFormTemplateContainer {
-        public ASPxRadioButtonList FindControl(object arg0) { return default(ASPxRadioButtonList); }
-    }
-    public class ReminderAlertNotification {
-        public bool Ignore { get; set; }
-        public bool Handled { get; set; }
-        public object Reminder { get; set; }
-    }
-    public class ReminderAlertNotificationCollection {
-        public int Count { get; set; }
-    }
-    public class RemindersFormDefaultActionEventArgs {
+    public class RemindersFormDefaultActionEventArgs : EventArgs {
+        public RemindersFormDefaultActionEventArgs(ReminderAlertNotificationCollection alertNotifications) { AlertNotifications = alertNotifications; }
+        public ReminderAlertNotificationCollection AlertNotifications { get; private set; }
         public bool Cancel { get; set; }
-        public RemindersFormDefaultActionEventArgs(ReminderAlertNotificationCollection info) { }
     }
-    public class ReminderSnoozeAllDialogCommand {
-        public ReminderSnoozeAllDialogCommand(object control) { }
+    public static class ResourceEmpty {
+        public static Resource Resource { get { return ResourceBase.Empty; } }
     }
-    public class ResourceEmpty {
-        public static Resource Resource { get; set; }
-    }
+    /// <summary>Finds a resource by the id the client knows it by.</summary>
     public class ResourceSearchHelper {
-        public object GetResourceByIdString(string resourceId) { return default(object); }
-        public ResourceSearchHelper(object resources) { }
+        readonly IEnumerable<Resource> resources;
+        public ResourceSearchHelper(IEnumerable<Resource> resources) { this.resources = resources; }
+        public Resource GetResourceByIdString(string resourceId) {
+            if(resourceId == "null") return ResourceBase.Empty;
+            return resources.FirstOrDefault(r => Web.ASPxScheduler.Internal.SchedulerIdHelper.GenerateResourceId(r) == resourceId);
+        }
     }
-    public class VerticalAppointmentStatusControl { }
-    public class WebDateCell {
-        public WebDateCell(TimeInterval interval, Resource resource, bool arg2, object control) { }
+    public class VerticalAppointmentStatusControl : AppointmentStatusControl { }
+    /// <summary>A cell of a view: an interval of a resource.</summary>
+    public class WebDateCell : IWebTimeCell, XtraScheduler.Drawing.ITimeCell {
+        public WebDateCell(TimeInterval interval, Resource resource, bool isAlternate, ASPxScheduler control) { Interval = interval; Resource = resource; IsAlternate = isAlternate; Control = control; }
+        public TimeInterval Interval { get; set; }
+        public Resource Resource { get; set; }
+        public bool IsAlternate { get; private set; }
+        public ASPxScheduler Control { get; private set; }
     }
+    /// <summary>Deletes the scheduler's selected appointments.</summary>
     public class WebDeleteAppointmentsCommand {
-        public void Execute() { }
-        public WebDeleteAppointmentsCommand(object control) { }
+        readonly ASPxScheduler control;
+        public WebDeleteAppointmentsCommand(ASPxScheduler control) { this.control = control; }
+        public void Execute() {
+            foreach(Appointment apt in control.SelectedAppointments.ToList()) apt.Delete();
+            control.SelectedAppointments.Clear();
+        }
     }
+    /// <summary>Creates a new appointment over the interval and resource and opens it for editing in place.</summary>
     public class WebNewAppointmentViaInplaceEditorCommand {
-        public void Execute() { }
-        public WebNewAppointmentViaInplaceEditorCommand(object control, TimeInterval arg1, Resource resource) { }
+        readonly ASPxScheduler control;
+        readonly TimeInterval interval;
+        readonly Resource resource;
+        public WebNewAppointmentViaInplaceEditorCommand(ASPxScheduler control, TimeInterval interval, Resource resource) { this.control = control; this.interval = interval; this.resource = resource; }
+        public void Execute() {
+            Appointment apt = control.Storage.CreateAppointment(AppointmentType.Normal);
+            apt.Start = interval.Start;
+            apt.End = interval.End;
+            if(resource != null && resource != ResourceBase.Empty) apt.ResourceId = resource.Id;
+            control.SetEditableAppointment(apt);
+            control.ShowForm(Web.ASPxScheduler.Internal.SchedulerFormType.AppointmentInplace);
+        }
     }
-    public class WebWeekBase { }
-    public delegate void DayCellPreparedEventHanlder();
+    public class WebWeekBase : IWebCellContainer { }
+    public delegate void DayCellPreparedEventHanlder(object sender, EventArgs e);
     public enum ASPxperienceStringId { Loading }
     public enum RemindersFormDefaultAction { Custom, DismissAll, SnoozeAll }
     public enum SchedulerControlChangeType { Other }
-    public enum SchedulerFormType { None, RecurrentAppointmentEdit, Reminder }
-    public enum SchedulerStringId { AppointmentNotFound, Error_IncorrectFormFields, Msg_ConflictResolveFailed, Msg_FutureRepeat, TimeBeforeStart, Win_Reminders_Count1, Win_Reminders_CountN }
-    public interface IAppointmentLabel { }
     public interface IAppointmentSelectionService {
-        void SelectAppointment(object sourceAppointment);
+        void SelectAppointment(Appointment appointment);
         void ClearSelection();
     }
-    public interface IIdProvider {
-        void SetId(string arg0);
-    }
     public interface IInternalSchedulerStorageBase {
-        ResourceBaseCollection GetVisibleResources(bool arg0);
-    }
-    public interface IPersistentObject {
-        object Id { get; set; }
+        ResourceBaseCollection GetVisibleResources(bool filtered);
+        Native.ReminderEngine RemindersEngine { get; }
     }
     public interface ISelectionService {
         Resource SelectedResource { get; set; }
-        void SetSelection(TimeInterval arg0, Resource resouce);
+        void SetSelection(TimeInterval interval, Resource resource);
     }
     public static class ASPxperienceLocalizer {
-        public static string GetString(ASPxperienceStringId loading) { return default(string); }
+        public static string GetString(ASPxperienceStringId id) { return id == ASPxperienceStringId.Loading ? "Loading…" : id.ToString(); }
     }
+    /// <summary>The recurrence patterns of a set of appointments (an occurrence stands for its pattern), each once.</summary>
     public static class DistinctRecurrencePatternsProvider {
-        public static IEnumerable<Appointment> GetFromAppointments(IEnumerable<Appointment> appointments) { return default(IEnumerable<Appointment>); }
+        public static IEnumerable<Appointment> GetFromAppointments(IEnumerable<Appointment> appointments) {
+            return appointments.Select(a => a.Type == AppointmentType.Pattern ? a : a.RecurrencePattern).Where(p => p != null).Distinct().ToList();
+        }
     }
     public static class FindControlHelper {
         /// <summary>The control of that id within the given control's tree (depth first), or null.</summary>
-        public static System.Web.UI.Control LookupControlRecursive(System.Web.UI.Control control, string id) {
+        public static Control LookupControlRecursive(Control control, string id) {
             if(control == null) return null;
             if(control.ID == id) return control;
-            foreach(System.Web.UI.Control child in control.Controls) {
-                System.Web.UI.Control found = LookupControlRecursive(child, id);
+            foreach(Control child in control.Controls) {
+                Control found = LookupControlRecursive(child, id);
                 if(found != null) return found;
             }
             return null;
         }
     }
-    public static class SchedulerLocalizer {
-        public static object GetString(SchedulerStringId appointmentNotFound) { return default(object); }
-    }
+    /// <summary>The warnings and errors reported for a scheduler, kept for its status info.</summary>
     public static class SchedulerStatusInfoHelper {
-        public static void AddWarning(object control, object arg1) { }
-        public static void AddError(object control, string message) { }
+        static readonly System.Runtime.CompilerServices.ConditionalWeakTable<ASPxScheduler, List<string>> messages = new System.Runtime.CompilerServices.ConditionalWeakTable<ASPxScheduler, List<string>>();
+        public static void AddWarning(ASPxScheduler control, string message) { messages.GetOrCreateValue(control).Add("Warning: " + message); }
+        public static void AddError(ASPxScheduler control, string message) { messages.GetOrCreateValue(control).Add("Error: " + message); }
+        public static IList<string> GetMessages(ASPxScheduler control) { return messages.GetOrCreateValue(control).AsReadOnly(); }
     }
     public static class StorageBaseExtension {
-        public static object CreateAppointmentExternalFilterPredicate(Web.ASPxScheduler.ASPxSchedulerStorage storage) { return default(object); }
+        public static Func<Appointment, bool> CreateAppointmentExternalFilterPredicate(ASPxSchedulerStorage storage) { return storage.CreateAppointmentExternalFilterPredicate(); }
+    }
+}
+
+namespace DevExpress.XtraScheduler.Localization {
+    public enum SchedulerStringId { AppointmentNotFound, Error_IncorrectFormFields, Msg_ConflictResolveFailed, Msg_FutureRepeat, TimeBeforeStart, Win_Reminders_Count1, Win_Reminders_CountN,
+        WeekDays_EveryDay, WeekDays_WeekendDays, WeekDays_WorkDays, WeekOfMonthFirst, WeekOfMonthSecond, WeekOfMonthThird, WeekOfMonthFourth, WeekOfMonthLast,
+        WeekOfMonth_First, WeekOfMonth_Second, WeekOfMonth_Third, WeekOfMonth_Fourth, WeekOfMonth_Last }
+    /// <summary>The scheduler's texts.</summary>
+    public static class SchedulerLocalizer {
+        static readonly Dictionary<SchedulerStringId, string> texts = new Dictionary<SchedulerStringId, string> {
+            { SchedulerStringId.AppointmentNotFound, "The appointment was not found." },
+            { SchedulerStringId.Error_IncorrectFormFields, "Some fields of the form are not filled in correctly." },
+            { SchedulerStringId.Msg_ConflictResolveFailed, "The appointment conflicts with another one." },
+            { SchedulerStringId.Msg_FutureRepeat, "Later occurrences follow." },
+            { SchedulerStringId.TimeBeforeStart, "{0} before start" },
+            { SchedulerStringId.Win_Reminders_Count1, "1 Reminder" },
+            { SchedulerStringId.Win_Reminders_CountN, "{0} Reminders" },
+            { SchedulerStringId.WeekDays_EveryDay, "day" },
+            { SchedulerStringId.WeekDays_WeekendDays, "weekend day" },
+            { SchedulerStringId.WeekDays_WorkDays, "weekday" },
+        };
+        public static string GetString(SchedulerStringId id) {
+            string text;
+            if(texts.TryGetValue(id, out text)) return text;
+            string name = id.ToString();
+            return name.Substring(name.StartsWith("WeekOfMonth_") ? 12 : 11).ToLowerInvariant();
+        }
     }
 }
 
 namespace DevExpress.XtraScheduler.Native {
+    using DevExpress.Web.ASPxScheduler;
+    /// <summary>What the user may do with appointments, after the scheduler's customization options.</summary>
     public class AppointmentOperationHelper {
-        public bool CanDeleteAppointment(Appointment apt) { return default(bool); }
-        public bool CanDeleteAppointments(object appointments) { return default(bool); }
-        public bool CanEditAppointments(object apts) { return default(bool); }
-        public bool CanCreateAppointment(object editedAppointmentCopy) { return default(bool); }
-        public bool CanEditAppointment(object editedAppointmentCopy) { return default(bool); }
-        public bool CanCreateAppointmentViaInplaceEditor(TimeInterval arg0, Resource resource) { return default(bool); }
-        public AppointmentOperationHelper(object innerControl) { }
+        readonly InnerSchedulerControl innerControl;
+        public AppointmentOperationHelper(InnerSchedulerControl innerControl) { this.innerControl = innerControl; }
+        SchedulerOptionsCustomization Options { get { return innerControl.OptionsCustomization; } }
+        static bool Allows(UsedAppointmentType allowed, Appointment apt) {
+            if(apt == null) return false;
+            switch(allowed) {
+                case UsedAppointmentType.All: return true;
+                case UsedAppointmentType.None: return false;
+                case UsedAppointmentType.Recurring: return apt.IsRecurring;
+                case UsedAppointmentType.NonRecurring: return !apt.IsRecurring;
+                default: return true;
+            }
+        }
+        public bool CanDeleteAppointment(Appointment apt) { return Allows(Options.AllowAppointmentDelete, apt); }
+        public bool CanDeleteAppointments(IEnumerable<Appointment> appointments) { return appointments.All(CanDeleteAppointment); }
+        public bool CanEditAppointments(IEnumerable<Appointment> appointments) { return appointments.All(CanEditAppointment); }
+        public bool CanCreateAppointment(Appointment apt) { return Allows(Options.AllowAppointmentCreate, apt); }
+        public bool CanEditAppointment(Appointment apt) { return Allows(Options.AllowAppointmentEdit, apt); }
+        public bool CanCreateAppointmentViaInplaceEditor(TimeInterval interval, Resource resource) { return Options.AllowAppointmentCreate != UsedAppointmentType.None && interval != null; }
     }
-    public class TokenInfo { }
     public static class Exceptions {
-        public static void ThrowArgumentException(string arg0, int value) { }
-        public static void ThrowInternalException() { }
-        public static void ThrowArgumentNullException(string arg0) { }
+        public static void ThrowArgumentException(string name, object value) { throw new ArgumentException(string.Format(CultureInfo.InvariantCulture, "The value {0} is not valid for {1}.", value, name), name); }
+        public static void ThrowInternalException() { throw new InvalidOperationException("Internal error of the scheduler."); }
+        public static void ThrowArgumentNullException(string name) { throw new ArgumentNullException(name); }
     }
 }
-
-namespace DevExpress.XtraScheduler.Services {
-    public interface IDateTimeNavigationService {
-        void GoToDate(object date, SchedulerViewType arg1);
-        void GoToDate(DateTime newDate);
-    }
-}
-
-namespace DevExpress.Web.ASPxScheduler {
-    public class ASPxImage { }
-    public class ASPxSchedulerStatusInfo { }
-}
-

@@ -2,6 +2,13 @@
 using System;
 
 namespace System.ComponentModel {
+    /// <summary>The property is taken over when a theme's auto-format is applied.</summary>
+    [AttributeUsage(AttributeTargets.Property | AttributeTargets.Class)]
+    public sealed class AutoFormatEnableAttribute : Attribute {
+        public AutoFormatEnableAttribute() { }
+        public AutoFormatEnableAttribute(bool enable) { Enable = enable; }
+        public bool Enable { get; private set; } = true;
+    }
     /// <summary>Names the documentation entry of a member ("Type,Member").</summary>
     [AttributeUsage(AttributeTargets.All, AllowMultiple = false)]
     public sealed class DXDescriptionAttribute : DescriptionAttribute {
@@ -15,13 +22,6 @@ namespace DevExpress.Web {
     [AttributeUsage(AttributeTargets.Property | AttributeTargets.Class)]
     public sealed class AutoFormatDisableAttribute : Attribute { }
 
-    /// <summary>The property is taken over when a theme's auto-format is applied.</summary>
-    [AttributeUsage(AttributeTargets.Property | AttributeTargets.Class)]
-    public sealed class AutoFormatEnableAttribute : Attribute {
-        public AutoFormatEnableAttribute() { }
-        public AutoFormatEnableAttribute(bool enable) { Enable = enable; }
-        public bool Enable { get; private set; } = true;
-    }
 
     /// <summary>The property holds a URL that an auto-format rewrites relative to the theme.</summary>
     [AttributeUsage(AttributeTargets.Property)]

@@ -42,10 +42,10 @@ namespace DevExpress.DashboardCommon {
     public class DashboardImageExportOptions : IDashboardExportOptions {
         public DashboardFontInfo FontInfo { get; } = new DashboardFontInfo();
     }
-    public class DashboardExcelExportOptions : IDashboardExportOptions { }
+    public partial class DashboardExcelExportOptions : IDashboardExportOptions { }
 
     /// <summary>The state (filters, drill-down) that a dashboard opens in.</summary>
-    public class DashboardState {
+    public partial class DashboardState {
         public XElement SaveToXml() { return new XElement("DashboardState"); }
     }
 

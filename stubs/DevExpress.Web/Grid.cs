@@ -197,7 +197,7 @@ namespace DevExpress.Web.Internal {
     /// <summary>The grid columns' collection: items are columns, the owner is told of changes.</summary>
     public class WebColumnCollectionBase : Collection<WebColumnBase> {
         public WebColumnCollectionBase(IWebControlObject owner) : base(owner) { }
-        protected virtual Type GetKnownType() { return typeof(WebColumnBase); }
+        protected override Type GetKnownType() { return typeof(WebColumnBase); }
         public WebColumnBase this[string name] { get { return this.FirstOrDefault(c => c.Name == name); } }
         public override void Insert(int index, CollectionItem item) {
             if(!GetKnownType().IsInstanceOfType(item)) throw new ArgumentException("The collection takes items of type " + GetKnownType().Name + ".");
@@ -633,7 +633,10 @@ namespace DevExpress.Web {
         public string Text { get { return GetStringProperty("Text", "Loading&hellip;"); } set { SetStringProperty("Text", "Loading&hellip;", value); } }
         public int Delay { get { return GetIntProperty("Delay", 300); } set { SetIntProperty("Delay", 300, value); } }
         public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); } }
+        public bool ShowImage { get { return GetBoolProperty("ShowImage", true); } set { SetBoolProperty("ShowImage", true, value); } }
+        public ImagePosition ImagePosition { get { return (ImagePosition)GetObjectProperty("ImagePosition", ImagePosition.Left); } set { SetObjectProperty("ImagePosition", ImagePosition.Left, value); } }
     }
+    public enum ImagePosition { Left, Top, Right, Bottom }
 
     /// <summary>Pager settings: visibility, position, numeric buttons.</summary>
     public class PagerSettingsEx : PropertiesBase {

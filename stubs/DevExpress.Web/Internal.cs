@@ -33,6 +33,7 @@ namespace DevExpress.Web.Internal {
                 else WriteString(sb, s);
                 return;
             }
+            if(value is JSONScriptValue script) { sb.Append(script.Script); return; }
             if(value is bool b) { sb.Append(b ? "true" : "false"); return; }
             if(value is Enum) { sb.Append(Convert.ToInt64(value, CultureInfo.InvariantCulture).ToString(CultureInfo.InvariantCulture)); return; }
             if(value is char || value is Guid) { WriteString(sb, value.ToString()); return; }
@@ -128,6 +129,13 @@ namespace DevExpress.Web.Internal {
     /// <summary>Script and css resources that controls ask the page to include.</summary>
     public static class ResourceManager {
         const string ItemsKey = "DevExpress.Web.Internal.ResourceManager.Scripts";
+        /// <summary>The url the page serves a resource of the assembly at.</summary>
+        public static string GetResourceUrl(Page page, Type type, string resourceName) { return "DXR.axd?r=" + type.Assembly.GetName().Name + "_" + resourceName; }
+        /// <summary>The url as the client requests it (relative to the application).</summary>
+        public static string ResolveClientUrl(Control control, string url) { return control != null && control.Page != null ? control.ResolveClientUrl(url) : url; }
+        public static void RegisterCssResource(Page page, Type type, string resourceName) {
+            GetRegisteredScripts(page).Add("css:" + type.Assembly.GetName().Name + ":" + resourceName);
+        }
         public static void RegisterScriptResource(Page page, Type type, string resourceName) {
             GetRegisteredScripts(page).Add(type.Assembly.GetName().Name + ":" + resourceName);
         }

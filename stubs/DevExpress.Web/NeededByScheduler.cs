@@ -10,11 +10,9 @@ namespace DevExpress.Utils {
     public sealed class DXBrowsableAttribute : Attribute {
         public DXBrowsableAttribute(bool arg0) { }
     }
-    public class DXCollection<T> { }
-    public class DXCollectionBase<T> {
-        public void ForEach(object arg0) { }
-        public object IndexOf(object item) { return default(object); }
-    }
+    /// <summary>A list of items (labels, statuses, shortcuts ...) of a control.</summary>
+    public class DXCollectionBase<T> : List<T> { }
+    public class DXCollection<T> : DXCollectionBase<T> { }
 }
 
 namespace DevExpress.Utils.Serializing {
@@ -25,78 +23,108 @@ namespace DevExpress.Utils.Serializing {
 namespace DevExpress.Web {
     /// <summary>How an editor checks its value: the settings object that an edit-properties class exposes.</summary>
     public partial class ValidationSettings { }
-    public class ASPxButton : ASPxWebControl {
-        public bool AutoPostBack { get; set; }
-        public ASPxWebControl ParentSkinOwner { get; set; }
-        public string ClientInstanceName { get; set; }
-        public bool ClientVisible { get; set; }
+    /// <summary>An item of a list editor: its text and value.</summary>
+    public class ListEditItem {
+        public ListEditItem() { }
+        public ListEditItem(string text, object value) { Text = text; Value = value; }
         public string Text { get; set; }
+        public object Value { get; set; }
     }
-    public class ASPxCalendar : ASPxEditBase {
-        protected virtual EditPropertiesBase CreateProperties() { return default(EditPropertiesBase); }
-        protected virtual bool AllowClientSideRendering() { return default(bool); }
-        public virtual void RegisterEditorIncludeScripts() { }
-        protected virtual DateTime GetActualTodayDate() { return default(DateTime); }
-        public void RegisterIncludeScript(Type arg0, string schedulerCalendarScriptResourceName) { }
-        public DateTime EffectiveVisibleDate { get; set; }
-        public object Columns { get; set; }
-        public object Rows { get; set; }
+    public class ListEditItemCollection : List<ListEditItem> {
+        public ListEditItem Add(string text, object value) { ListEditItem item = new ListEditItem(text, value); Add(item); return item; }
     }
-    public class ASPxComboBox : ASPxEditBase { }
-    public class ASPxDataWebControl : ASPxWebControl {
-        public virtual string DataMember { get; set; }
-        public virtual object DataSource { get; set; }
-        public virtual string DataSourceID { get; set; }
-        protected virtual void OnDataBound(EventArgs e) { }
-        protected virtual void PerformDataBinding(string dataHelperName, IEnumerable data) { }
-        protected virtual void RegisterDataHelpers() { }
-        protected virtual DevExpress.XtraScheduler.DataHelperBase CreateDataHelper(string name) { return null; }
-        public object DataContainer { get; set; }
-        public void RaiseDataBound() { }
-        public DataSourceView GetData(string appointmentsDataHelperName) { return default(DataSourceView); }
-        public void RegisterIncludeScript(Type arg0, string arg1) { }
-        public object Hashtable { get; set; }
+    /// <summary>An editor that picks from a list of items; Value is the selected item's value.</summary>
+    public class ASPxListEdit : ASPxEditBase {
+        public ListEditItemCollection Items { get; } = new ListEditItemCollection();
+        public ListEditItem SelectedItem { get { return Items.Find(i => Equals(i.Value, Value)); } }
     }
-    public class ASPxDateEdit : ASPxEditBase {
-        public DateTime Date { get; set; }
+    public class ASPxComboBox : ASPxListEdit { }
+    public class ASPxRadioButtonList : ASPxListEdit { }
+    public class ASPxCheckBoxList : ASPxListEdit {
+        /// <summary>How many items a row shows (0: all in one row).</summary>
+        public int RepeatColumns { get; set; }
     }
+    /// <summary>A control that a library control builds inside itself: the parts are made (CreateControlHierarchy), then styled
+    /// (PrepareControlHierarchy) right before rendering.</summary>
     public class ASPxInternalWebControl : ASPxWebControl {
         protected virtual void ClearControlFields() { }
         protected virtual void PrepareControlHierarchy() { }
         protected virtual void PrepareResourcesListBox() { }
-        public object ShowSizeGrip { get; set; }
+        protected override void CreateChildControls() { ClearControlFields(); base.CreateChildControls(); }
+        protected override void Render(HtmlTextWriter writer) {
+            EnsureChildControls();
+            PrepareControlHierarchy();
+            base.Render(writer);
+        }
     }
-    public class ASPxListBox : ASPxEditBase {
+    public class ASPxListBox : ASPxListEdit {
         public ASPxWebControl ParentSkinOwner { get; set; }
     }
+    public enum AnimationType { None, Fade, Slide, Auto }
+    public enum CloseAction { None, CloseButton, OuterMouseClick, MouseOut }
+    public enum ShowSizeGrip { Auto, True, False }
+    public enum PopupAdaptiveHorizontalAlign { Left, Center, Right }
+    public enum PopupAdaptiveVerticalAlign { Top, Center, Bottom }
+    public enum PopupControlAdaptivityMode { Disabled, OnWindowInnerWidth, Always }
+    /// <summary>How a popup adapts to a small window.</summary>
+    public class PopupControlAdaptivitySettings {
+        public PopupControlAdaptivityMode Mode { get; set; }
+        public PopupAdaptiveVerticalAlign VerticalAlign { get; set; }
+        public PopupAdaptiveHorizontalAlign HorizontalAlign { get; set; }
+    }
+    /// <summary>A popup window: a header, the content, a footer; shown modal or not, where its alignment says.</summary>
     public partial class ASPxPopupControl : ASPxWebControl {
-        protected virtual bool HideBodyScrollWhenModal() { return default(bool); }
-        protected virtual bool LoadWindowsState(string state) { return default(bool); }
-        protected virtual bool IsDefaultAppearanceEnabled() { return default(bool); }
+        protected virtual bool HideBodyScrollWhenModal() { return Modal; }
+        protected virtual bool LoadWindowsState(string state) { return !string.IsNullOrEmpty(state); }
+        protected virtual bool IsDefaultAppearanceEnabled() { return true; }
         public bool AccessibilityCompliant { get; set; }
-        public object PopupElementID { get; set; }
+        public string PopupElementID { get; set; }
         public ASPxWebControl ParentSkinOwner { get; set; }
         public bool ShowFooter { get; set; }
         public ITemplate FooterContentTemplate { get; set; }
-        public object ShowSizeGrip { get; set; }
+        public ShowSizeGrip ShowSizeGrip { get; set; }
         public bool AllowResize { get; set; }
-        public object FooterStyle { get; set; }
+        public AppearanceStyle FooterStyle { get; } = new AppearanceStyle();
         public bool EnableClientSideAPI { get; set; }
-        public object PopupAnimationType { get; set; }
-        public object CloseAnimationType { get; set; }
+        public AnimationType PopupAnimationType { get; set; }
+        public AnimationType CloseAnimationType { get; set; }
+        public CloseAction CloseAction { get; set; } = CloseAction.OuterMouseClick;
         public PopupHorizontalAlign PopupHorizontalAlign { get; set; }
         public PopupVerticalAlign PopupVerticalAlign { get; set; }
-        public object Modal { get; set; }
+        public bool Modal { get; set; }
         public bool AllowDragging { get; set; }
-        public bool ShowHeader { get; set; }
+        public bool ShowHeader { get; set; } = true;
+        public string HeaderText { get; set; }
         public bool CloseOnEscape { get; set; }
-        public object SettingsAdaptivity { get; set; }
+        public PopupControlAdaptivitySettings SettingsAdaptivity { get; } = new PopupControlAdaptivitySettings();
         public ASPxPopupControl() { }
         public ASPxPopupControl(ASPxWebControl ownerControl) { OwnerControl = ownerControl; }
         /// <summary>The control whose popup this is (null for a page's own popup).</summary>
         public ASPxWebControl OwnerControl { get; private set; }
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+        protected override void AddAttributesToRender(HtmlTextWriter writer) {
+            base.AddAttributesToRender(writer);
+            writer.AddAttribute("data-modal", Modal ? "true" : "false");
+        }
+        protected override void RenderContents(HtmlTextWriter writer) {
+            if(ShowHeader && !string.IsNullOrEmpty(HeaderText)) {
+                writer.AddAttribute(HtmlTextWriterAttribute.Class, "dxpc-header");
+                writer.RenderBeginTag(HtmlTextWriterTag.Div);
+                writer.WriteEncodedText(HeaderText);
+                writer.RenderEndTag();
+            }
+            base.RenderContents(writer);
+        }
     }
     public class ASPxPopupMenu : ASPxWebControl { }
+    /// <summary>An item of a menu: its name, text and image.</summary>
+    public class MenuItem {
+        public MenuItem() { }
+        public MenuItem(string text, string name) { Text = text; Name = name; }
+        public string Name { get; set; }
+        public string Text { get; set; }
+        public ImageProperties Image { get; } = new ImageProperties();
+    }
 }
 
 namespace DevExpress.Web.Internal {
@@ -104,12 +132,29 @@ namespace DevExpress.Web.Internal {
         public static string ToHexColor(System.Drawing.Color color) {
             return color.IsEmpty ? null : string.Format("#{0:X2}{1:X2}{2:X2}", color.R, color.G, color.B);
         }
+        /// <summary>Reads a colour name or a #rgb/#rrggbb text; false when it is neither.</summary>
+        public static bool TryParseColor(string text, ref System.Drawing.Color color) {
+            if(string.IsNullOrWhiteSpace(text)) return false;
+            text = text.Trim();
+            try {
+                System.Drawing.Color parsed = System.Drawing.ColorTranslator.FromHtml(text);
+                if(parsed.IsEmpty) return false;
+                color = parsed;
+                return true;
+            } catch(Exception) { return false; }
+        }
+        /// <summary>Reads "rgb(r,g,b)" or "rgba(r,g,b,a)" (a from 0 to 1); Color.Empty when the text is neither.</summary>
+        public static System.Drawing.Color ParseRGBAColor(string text) {
+            System.Text.RegularExpressions.Match m = System.Text.RegularExpressions.Regex.Match(text ?? string.Empty, @"^\s*rgba?\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*(?:,\s*([\d.]+)\s*)?\)\s*$");
+            if(!m.Success) return System.Drawing.Color.Empty;
+            int alpha = m.Groups[4].Success ? (int)Math.Round(255 * double.Parse(m.Groups[4].Value, System.Globalization.CultureInfo.InvariantCulture)) : 255;
+            Func<int, int> clamp = v => Math.Max(0, Math.Min(255, v));
+            return System.Drawing.Color.FromArgb(clamp(alpha), clamp(int.Parse(m.Groups[1].Value)), clamp(int.Parse(m.Groups[2].Value)), clamp(int.Parse(m.Groups[3].Value)));
+        }
     }
 }
 
-namespace DevExpress.XtraScheduler {
-    public class DataHelperBase { }
-}
+
 
 namespace DevExpress.Web.ASPxScheduler {
     public class AttributesRange { }

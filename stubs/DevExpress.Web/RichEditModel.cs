@@ -12,13 +12,27 @@ namespace DevExpress.Utils.Controls {
     public class BaseOptionChangedEventArgs : EventArgs {
         public BaseOptionChangedEventArgs(string name) { Name = name; }
         public string Name { get; private set; }
-        public BaseOptionChangedEventArgs(string arg0, bool oldValue, bool value) { }
+        public BaseOptionChangedEventArgs(string name, object oldValue, object newValue) { Name = name; OldValue = oldValue; NewValue = newValue; }
+        public object OldValue { get; private set; }
+        public object NewValue { get; private set; }
     }
     public delegate void BaseOptionChangedEventHandler(object sender, BaseOptionChangedEventArgs e);
     /// <summary>A group of options; raises Changed when one is written through OnChanged.</summary>
     public class BaseOptions {
         public event BaseOptionChangedEventHandler Changed;
-        protected void OnChanged(string name) { if(Changed != null) Changed(this, new BaseOptionChangedEventArgs(name)); }
+        int updateCount;
+        bool changedWhileLocked;
+        protected void OnChanged(string name) { OnChanged(new BaseOptionChangedEventArgs(name)); }
+        /// <summary>Raises Changed now, or once at the last EndUpdate when an update is open.</summary>
+        public void OnChanged(BaseOptionChangedEventArgs e) {
+            if(updateCount > 0) { changedWhileLocked = true; return; }
+            if(Changed != null) Changed(this, e);
+        }
+        public void BeginUpdate() { updateCount++; }
+        public void EndUpdate() {
+            if(updateCount > 0 && --updateCount == 0 && changedWhileLocked) { changedWhileLocked = false; OnChanged(new BaseOptionChangedEventArgs(string.Empty)); }
+        }
+        public bool IsUpdateLocked { get { return updateCount > 0; } }
         public virtual void Assign(BaseOptions options) { }
         /// <summary>Allowed unless disabled or hidden.</summary>
         protected internal static bool IsAllowed(DevExpress.XtraRichEdit.DocumentCapability capability) {

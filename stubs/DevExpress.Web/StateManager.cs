@@ -130,7 +130,7 @@ namespace DevExpress.Web {
 
         protected override void OnPropertyChanged(string key) { Changed(); }
 
-        protected internal virtual void Changed() {
+        protected virtual void Changed() {
             if(IsLocked) {
                 changedWhileLocked = true;
                 return;
@@ -152,7 +152,7 @@ namespace DevExpress.Web {
                 ViewState[key] = source.ViewState[key];
         }
         protected override void OnPropertyChanged(string key) { Changed(); }
-        protected internal virtual void Changed() {
+        protected virtual void Changed() {
             if(Collection != null) Collection.OnItemChanged(this);
         }
         void IPropertiesOwner.Changed(PropertiesBase properties) { Changed(); }
@@ -172,7 +172,10 @@ namespace DevExpress.Web {
         public CollectionItem GetItem(int index) { return items[index]; }
 
         public virtual void Add(CollectionItem item) { Insert(items.Count, item); }
+        /// <summary>The kind of item the collection takes.</summary>
+        protected virtual Type GetKnownType() { return typeof(CollectionItem); }
         public virtual void Insert(int index, CollectionItem item) {
+            if(item != null && !GetKnownType().IsInstanceOfType(item)) throw new ArgumentException("The collection takes items of type " + GetKnownType().Name + ".");
             items.Insert(index, item);
             item.Collection = this;
             if(IsTrackingViewState) ((IStateManager)item).TrackViewState();
@@ -240,6 +243,13 @@ namespace DevExpress.Web {
             return item;
         }
         public void AddRange(IEnumerable<T> items) { foreach(T item in items) Add(item); }
+        /// <summary>Removes the items that match; returns how many.</summary>
+        public int RemoveAll(Predicate<T> match) {
+            List<T> matching = new List<T>();
+            foreach(T item in this) if(match(item)) matching.Add(item);
+            foreach(T item in matching) Remove(item);
+            return matching.Count;
+        }
         public int IndexOf(T item) { return base.IndexOf(item); }
         public void Remove(T item) { base.Remove(item); }
         public T Find(Predicate<T> match) {

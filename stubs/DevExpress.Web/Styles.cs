@@ -52,11 +52,34 @@ namespace DevExpress.Web.Internal {
             if(control != null && !value.IsEmpty) control.Style[name] = value.ToString();
         }
         public static WebControl CreateDiv() { return new WebControl(System.Web.UI.HtmlTextWriterTag.Div); }
+        public static WebControl CreateWebControl(System.Web.UI.HtmlTextWriterTag tag) { return new WebControl(tag); }
+        /// <summary>Copies the source's id, tool tip, style, tab index and extra attributes onto the target.</summary>
+        public static void AssignAttributes(WebControl source, WebControl target) {
+            if(source == null || target == null) return;
+            if(!string.IsNullOrEmpty(source.ID)) target.ID = source.ID + "_I";
+            if(!string.IsNullOrEmpty(source.ToolTip)) target.ToolTip = source.ToolTip;
+            if(source.TabIndex != 0) target.TabIndex = source.TabIndex;
+            foreach(string key in source.Style.Keys) target.Style[key] = source.Style[key];
+            foreach(string key in source.Attributes.Keys) if(target.Attributes[key] == null) target.Attributes[key] = source.Attributes[key];
+        }
+        public static void SetStringAttribute(WebControl control, string name, string value) { if(control != null) control.Attributes[name] = value; }
+        public static void SetStyleStringAttribute(WebControl control, string name, string value) { if(control != null && !string.IsNullOrEmpty(value)) control.Style[name] = value; }
+        public static System.Web.UI.LiteralControl CreateLiteralControl() { return new System.Web.UI.LiteralControl(); }
+        /// <summary>The text, HTML-encoded, with runs of spaces kept (every second one a no-break space).</summary>
+        public static string ProtectTextWhitespaces(string text) {
+            if(string.IsNullOrEmpty(text)) return "&nbsp;";
+            return System.Web.HttpUtility.HtmlEncode(text).Replace("  ", " &nbsp;");
+        }
         public static void AppendCssClass(AppearanceStyleBase style, string cssClass) {
             if(style == null || string.IsNullOrEmpty(cssClass)) return;
             style.CssClass = string.IsNullOrEmpty(style.CssClass) ? cssClass : style.CssClass + " " + cssClass;
         }
-        public static object CombineCssClasses(object cssClass, string dialogCssClass) { return default(object); }
+        public static void AppendCssClass(Style style, string cssClass) {
+            if(style == null || string.IsNullOrEmpty(cssClass)) return;
+            style.CssClass = string.IsNullOrEmpty(style.CssClass) ? cssClass : style.CssClass + " " + cssClass;
+        }
+        /// <summary>The classes joined by a space (empty ones left out).</summary>
+        public static string CombineCssClasses(params string[] cssClasses) { return string.Join(" ", System.Linq.Enumerable.Where(cssClasses, c => !string.IsNullOrEmpty(c))); }
     }
 }
 
@@ -169,6 +192,10 @@ namespace DevExpress.Web {
         public virtual BorderWrapper Border { get { return border ?? (border = new BorderWrapper(this)); } }
         public virtual Border BorderLeft { get { return borderLeft ?? (borderLeft = new Border()); } }
         public virtual Border BorderTop { get { return borderTop ?? (borderTop = new Border()); } }
+        /// <summary>The top border's colour, style and width: the top side's own, else the style's.</summary>
+        public Color GetBorderColorTop() { return borderTop != null && !borderTop.BorderColor.IsEmpty ? borderTop.BorderColor : BorderColor; }
+        public BorderStyle GetBorderStyleTop() { return borderTop != null && borderTop.BorderStyle != BorderStyle.NotSet ? borderTop.BorderStyle : BorderStyle; }
+        public Unit GetBorderWidthTop() { return borderTop != null && !borderTop.BorderWidth.IsEmpty ? borderTop.BorderWidth : BorderWidth; }
         public virtual Border BorderRight { get { return borderRight ?? (borderRight = new Border()); } }
         public virtual Border BorderBottom { get { return borderBottom ?? (borderBottom = new Border()); } }
         public virtual Paddings Paddings { get { return paddings ?? (paddings = new Paddings()); } }
@@ -276,7 +303,8 @@ namespace DevExpress.Web {
         public void AssignToControl(WebControl control, bool useBlockAlignment) { AssignToControl(control); }
         /// <summary>Gives the control this style; the scheduler's styles narrow it to a range of attributes.</summary>
         public virtual void AssignToControl(WebControl control, DevExpress.Web.ASPxScheduler.AttributesRange range) { AssignToControl(control); }
-        public void CopyFontFrom(AppearanceStyleBase appointmentStyle) { }
+        /// <summary>Takes the font (and its colour) of another style.</summary>
+        public void CopyFontFrom(AppearanceStyleBase source) { if(source == null) return; Font.CopyFrom(source.Font); if(!source.ForeColor.IsEmpty) ForeColor = source.ForeColor; }
     }
 
     /// <summary>The style of an element that also has hover, pressed and selected looks.</summary>

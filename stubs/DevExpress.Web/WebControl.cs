@@ -77,7 +77,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Base of the library's controls.</summary>
-    public class ASPxWebControl : WebControl, IPropertiesOwner, ISkinOwner, IPostBackEventHandler, ICallbackEventHandler, IWebControlObject {
+    public partial class ASPxWebControl : WebControl, IPropertiesOwner, ISkinOwner, IPostBackEventHandler, ICallbackEventHandler, IWebControlObject {
         protected static readonly object EventCustomJsProperties = new object();
         protected static readonly object EventCustomDataCallback = new object();
 
@@ -86,9 +86,36 @@ namespace DevExpress.Web {
         bool rendering;
 
         public ASPxWebControl() : base() { }
+        protected override void AddAttributesToRender(HtmlTextWriter writer) {
+            if(appearance != null) appearance.AssignToControl(this);
+            base.AddAttributesToRender(writer);
+        }
 
         /// <summary>False when the licence check found no licence for this control's type.</summary>
         public bool IsLicensed { get { return LicenseUtils.IsLicensed(GetLicenseType()); } }
+        /// <summary>Whether the control is on a designer's surface (other controls read it too).</summary>
+        public new bool DesignMode { get { return base.DesignMode; } }
+
+        // appearance of the control: theme, css file and postfix, cursor, borders and background (written into its style)
+        AppearanceStyle appearance;
+        protected AppearanceStyle Appearance { get { return appearance ?? (appearance = new AppearanceStyle()); } }
+        public virtual string Theme { get { return GetStringProperty("Theme", string.Empty); } set { SetStringProperty("Theme", string.Empty, value); } }
+        public virtual string CssFilePath { get { return GetStringProperty("CssFilePath", string.Empty); } set { SetStringProperty("CssFilePath", string.Empty, value); } }
+        public virtual string CssPostfix { get { return GetStringProperty("CssPostfix", string.Empty); } set { SetStringProperty("CssPostfix", string.Empty, value); } }
+        public virtual string Cursor { get { return Appearance.Cursor; } set { Appearance.Cursor = value; } }
+        public virtual BorderWrapper Border { get { return new BorderWrapper(ControlStyle); } }
+        public virtual Border BorderTop { get { return Appearance.BorderTop; } }
+        public virtual Border BorderLeft { get { return Appearance.BorderLeft; } }
+        public virtual Border BorderRight { get { return Appearance.BorderRight; } }
+        public virtual Border BorderBottom { get { return Appearance.BorderBottom; } }
+        public virtual BackgroundImage BackgroundImage { get { return Appearance.BackgroundImage; } }
+        /// <summary>Asks the page for the control's css file (CssFilePath) when it has one.</summary>
+        public virtual void RegisterStyleSheets() { if(!string.IsNullOrEmpty(CssFilePath)) ResourceManager.RegisterCssResource(Page, GetType(), CssFilePath); }
+        protected virtual IStateManager[] GetStateManagedObjects() { return new IStateManager[] { Appearance }; }
+        protected virtual string[] GetDesignTimeHiddenPropertyNames() { return new string[0]; }
+        protected virtual string GetControlDesignerType() { return null; }
+        protected virtual bool IsStateIncludeScriptEnabled() { return false; }
+        public virtual bool IsClientSideAPIEnabled() { return HasFunctionalityScripts(); }
 
         protected virtual Type GetLicenseType() { return GetType(); }
 
@@ -107,6 +134,8 @@ namespace DevExpress.Web {
         protected object GetEnumProperty(string key, Enum defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected void SetEnumProperty(string key, Enum defaultValue, Enum value) { SetObjectProperty(key, defaultValue, value); }
 
+        /// <summary>The text HTML-encoded when the control encodes its texts (EncodeHtml), else as it is.</summary>
+        protected string HtmlEncode(string text) { return EncodeHtml ? System.Web.HttpUtility.HtmlEncode(text) : text; }
         public virtual bool EncodeHtml {
             get { return GetBoolProperty("EncodeHtml", true); }
             set { SetBoolProperty("EncodeHtml", true, value); }
@@ -149,7 +178,8 @@ namespace DevExpress.Web {
 
         protected bool IsMvcRender() { return false; }
         protected internal virtual bool IsCallBacksEnabled() { return false; }
-        protected virtual bool HasRootTag() { return true; }
+        /// <summary>A control that renders through its own children (ISimpleRenderControl) writes no root tag of its own.</summary>
+        protected virtual bool HasRootTag() { return !(this is ISimpleRenderControl); }
         protected virtual bool HasFunctionalityScripts() { return false; }
         protected virtual string GetClientObjectClassName() { return "ASPxClientControl"; }
 
@@ -170,6 +200,7 @@ namespace DevExpress.Web {
             GetCreateClientObjectProperties(properties);
             string name = GetClientInstanceName();
             script.AppendFormat("var {0} = new {1}('{2}', {3});\n", name, GetClientObjectClassName(), ClientID, HtmlConvertor.ToJSON(properties));
+            GetCreateClientObjectPropertiesScript(script, name, name);
             foreach(KeyValuePair<string, string> pair in ClientSideEventsInternal.GetHandlers())
                 script.AppendFormat("{0}.{1}.AddHandler({2});\n", name, pair.Key, pair.Value);
             return script.ToString();
@@ -182,6 +213,14 @@ namespace DevExpress.Web {
         }
 
         protected virtual void RegisterIncludeScripts() { }
+        /// <summary>Asks the page to include a script resource that the control's client object needs.</summary>
+        public void RegisterIncludeScript(Type type, string resourceName) { ResourceManager.RegisterScriptResource(Page, type, resourceName); }
+        /// <summary>The state that the client object posted back (a JSON object), by key; null before a postback.</summary>
+        public System.Collections.Hashtable ClientObjectState { get; set; }
+        protected T GetClientObjectStateValue<T>(string key) {
+            if(ClientObjectState == null || !ClientObjectState.ContainsKey(key)) return default(T);
+            return (T)ClientObjectState[key];
+        }
         protected virtual void RegisterScriptBlocks() { }
         protected virtual void RegisterDefaultRenderCssFile() { }
 

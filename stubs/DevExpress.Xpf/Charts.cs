@@ -27,7 +27,7 @@ namespace DevExpress.Xpf.Charts {
         protected override Freezable CreateInstanceCore() { return (Freezable)Activator.CreateInstance(GetType()); }
     }
 
-    public class ChartControl : Control {
+    public partial class ChartControl : Control {
         public static readonly DependencyProperty DiagramProperty = DependencyProperty.Register("Diagram", typeof(Diagram), typeof(ChartControl), new PropertyMetadata(null, (d, e) => ((ChartControl)d).Adopt(e.NewValue)));
         public static readonly DependencyProperty LegendProperty = DependencyProperty.Register("Legend", typeof(Legend), typeof(ChartControl), new PropertyMetadata(null, (d, e) => ((ChartControl)d).Adopt(e.NewValue)));
         public static readonly DependencyProperty CrosshairOptionsProperty = DependencyProperty.Register("CrosshairOptions", typeof(CrosshairOptions), typeof(ChartControl), new PropertyMetadata(null));
@@ -70,13 +70,13 @@ namespace DevExpress.Xpf.Charts {
 
     public class SeriesCollection : ObservableCollection<Series> { }
 
-    public abstract class Diagram : ChartElement {
+    public abstract partial class Diagram : ChartElement {
         readonly SeriesCollection series = new SeriesCollection();
         protected Diagram() { series.CollectionChanged += (s, e) => { if(e.NewItems != null) foreach(Series item in e.NewItems) item.Owner = this; }; }
         public SeriesCollection Series { get { return series; } }
     }
 
-    public class XYDiagram2D : Diagram {
+    public partial class XYDiagram2D : Diagram {
         public static readonly DependencyProperty AxisXProperty = DependencyProperty.Register("AxisX", typeof(AxisX2D), typeof(XYDiagram2D), new PropertyMetadata(null, OnPartChanged));
         public static readonly DependencyProperty AxisYProperty = DependencyProperty.Register("AxisY", typeof(AxisY2D), typeof(XYDiagram2D), new PropertyMetadata(null, OnPartChanged));
         public static readonly DependencyProperty DefaultPaneProperty = DependencyProperty.Register("DefaultPane", typeof(Pane), typeof(XYDiagram2D), new PropertyMetadata(null, OnPartChanged));
@@ -109,20 +109,20 @@ namespace DevExpress.Xpf.Charts {
         public double NewXZoomPercent { get; private set; }
     }
 
-    public class Pane : ChartElement {
+    public partial class Pane : ChartElement {
         public StackedBarTotalLabel StackedBarTotalLabel { get; set; }
     }
-    public class StackedBarTotalLabel : ChartElement { }
+    public partial class StackedBarTotalLabel : ChartElement { }
     public class CrosshairOptions : ChartDependencyObject {
         public bool ShowArgumentLine { get; set; } = true;
         public bool ShowValueLine { get; set; }
     }
 
-    public class AxisTitle : ChartElement {
+    public partial class AxisTitle : ChartElement {
         public static readonly DependencyProperty ContentProperty = DependencyProperty.Register("Content", typeof(object), typeof(AxisTitle), new PropertyMetadata(null));
         public object Content { get { return GetValue(ContentProperty); } set { SetValue(ContentProperty, value); } }
     }
-    public class AxisLabel : ChartElement { }
+    public partial class AxisLabel : ChartElement { }
     public class AxisLabelItem {
         public AxisLabelItem(AxisLabel label, object value, string text) { Label = label; Value = value; Text = text; }
         public AxisLabel Label { get; private set; }
@@ -135,7 +135,7 @@ namespace DevExpress.Xpf.Charts {
         public bool AllowHide { get; set; } = true;
     }
 
-    public class Range : ChartDependencyObject {
+    public partial class Range : ChartDependencyObject {
         public object MinValue { get; set; }
         public object MaxValue { get; set; }
         public bool AutoSideMargins { get; set; } = true;
@@ -158,7 +158,7 @@ namespace DevExpress.Xpf.Charts {
         public DateTimeMeasureUnit MeasureUnit { get; set; } = DateTimeMeasureUnit.Day;
     }
 
-    public abstract class AxisBase : ChartElement {
+    public abstract partial class AxisBase : ChartElement {
         public static readonly DependencyProperty LabelProperty = DependencyProperty.Register("Label", typeof(AxisLabel), typeof(AxisBase), new PropertyMetadata(null, OnOwnedChanged));
         public static readonly DependencyProperty TitleProperty = DependencyProperty.Register("Title", typeof(AxisTitle), typeof(AxisBase), new PropertyMetadata(null, OnOwnedChanged));
         protected static void OnOwnedChanged(DependencyObject d, DependencyPropertyChangedEventArgs e) {
@@ -173,7 +173,7 @@ namespace DevExpress.Xpf.Charts {
         public bool GridLinesVisible { get; set; }
     }
 
-    public abstract class Axis2D : AxisBase {
+    public abstract partial class Axis2D : AxisBase {
         public static readonly DependencyProperty VisualRangeProperty = DependencyProperty.Register("VisualRange", typeof(Range), typeof(Axis2D), new PropertyMetadata(null));
         public static readonly DependencyProperty ResolveOverlappingOptionsProperty = DependencyProperty.RegisterAttached("ResolveOverlappingOptions", typeof(AxisLabelResolveOverlappingOptions), typeof(Axis2D), new PropertyMetadata(null));
         public static readonly DependencyProperty WholeRangeProperty = DependencyProperty.Register("WholeRange", typeof(Range), typeof(Axis2D), new PropertyMetadata(null));
@@ -225,8 +225,8 @@ namespace DevExpress.Xpf.Charts {
         public double ActualMinValueInternal { get; private set; }
         public double ActualMaxValueInternal { get; private set; }
     }
-    public class AxisX2D : Axis2D { }
-    public class AxisY2D : Axis2D { }
+    public partial class AxisX2D : Axis2D { }
+    public partial class AxisY2D : Axis2D { }
 
     public class SeriesPoint : ChartDependencyObject {
         public SeriesPoint() { }
@@ -245,7 +245,7 @@ namespace DevExpress.Xpf.Charts {
         public Brush PointBrush { get; private set; }
     }
 
-    public abstract class Series : ChartElement {
+    public abstract partial class Series : ChartElement {
         readonly ObservableCollection<SeriesPoint> points = new ObservableCollection<SeriesPoint>();
         protected Series() { points.CollectionChanged += (s, e) => { if(e.NewItems != null) foreach(SeriesPoint point in e.NewItems) point.Owner = this; }; }
         public ObservableCollection<SeriesPoint> Points { get { return points; } }

@@ -61,13 +61,13 @@ namespace DevExpress.Xpf.Charts {
     }
 
     /// <summary>A chart part that shows text: its content and whether it is shown (font and colours come from Control).</summary>
-    public abstract class TitleBase : ChartElement {
+    public abstract partial class TitleBase : ChartElement {
         public static readonly DependencyProperty ContentProperty = DependencyProperty.Register("Content", typeof(object), typeof(TitleBase), new PropertyMetadata(null));
         public static readonly DependencyProperty VisibleProperty = DependencyProperty.Register("Visible", typeof(bool?), typeof(TitleBase), new PropertyMetadata(null));
         public object Content { get { return GetValue(ContentProperty); } set { SetValue(ContentProperty, value); } }
         public bool? Visible { get { return (bool?)GetValue(VisibleProperty); } set { SetValue(VisibleProperty, value); } }
     }
-    public class Title : TitleBase {
+    public partial class Title : TitleBase {
         public static readonly DependencyProperty DockProperty = DependencyProperty.Register("Dock", typeof(Dock), typeof(Title), new PropertyMetadata(Dock.Top));
         public Dock Dock { get { return (Dock)GetValue(DockProperty); } set { SetValue(DockProperty, value); } }
     }
@@ -78,7 +78,7 @@ namespace DevExpress.Xpf.Charts {
         public ConstantLineTitleAlignment Alignment { get { return (ConstantLineTitleAlignment)GetValue(AlignmentProperty); } set { SetValue(AlignmentProperty, value); } }
         public bool ShowBelowLine { get { return (bool)GetValue(ShowBelowLineProperty); } set { SetValue(ShowBelowLineProperty, value); } }
     }
-    public class PieTotalLabel : ChartElement {
+    public partial class PieTotalLabel : ChartElement {
         public static readonly DependencyProperty TextPatternProperty = DependencyProperty.Register("TextPattern", typeof(string), typeof(PieTotalLabel), new PropertyMetadata("{TV}"));
         public string TextPattern { get { return (string)GetValue(TextPatternProperty); } set { SetValue(TextPatternProperty, value); } }
     }
@@ -86,14 +86,14 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty VisibleProperty = DependencyProperty.Register("Visible", typeof(bool), typeof(IndicatorLabel), new PropertyMetadata(true));
         public bool Visible { get { return (bool)GetValue(VisibleProperty); } set { SetValue(VisibleProperty, value); } }
     }
-    public class SeriesLabel : ChartElement {
+    public partial class SeriesLabel : ChartElement {
         public static readonly DependencyProperty VisibleProperty = DependencyProperty.Register("Visible", typeof(bool), typeof(SeriesLabel), new PropertyMetadata(false));
         public static readonly DependencyProperty TextPatternProperty = DependencyProperty.Register("TextPattern", typeof(string), typeof(SeriesLabel), new PropertyMetadata(null));
         public bool Visible { get { return (bool)GetValue(VisibleProperty); } set { SetValue(VisibleProperty, value); } }
         public string TextPattern { get { return (string)GetValue(TextPatternProperty); } set { SetValue(TextPatternProperty, value); } }
     }
 
-    public class CustomLegendItem : ChartElement {
+    public partial class CustomLegendItem : ChartElement {
         public static readonly DependencyProperty TextProperty = DependencyProperty.Register("Text", typeof(string), typeof(CustomLegendItem), new PropertyMetadata(null));
         public static readonly DependencyProperty MarkerBrushProperty = DependencyProperty.Register("MarkerBrush", typeof(Brush), typeof(CustomLegendItem), new PropertyMetadata(null));
         public string Text { get { return (string)GetValue(TextProperty); } set { SetValue(TextProperty, value); } }
@@ -101,7 +101,7 @@ namespace DevExpress.Xpf.Charts {
     }
     public class CustomLegendItemCollection : ObservableCollection<CustomLegendItem> { }
 
-    public class Legend : ChartElement {
+    public partial class Legend : ChartElement {
         public static readonly DependencyProperty ReverseItemsProperty = DependencyProperty.Register("ReverseItems", typeof(bool), typeof(Legend), new PropertyMetadata(false));
         public static readonly DependencyProperty HorizontalPositionProperty = DependencyProperty.Register("HorizontalPosition", typeof(HorizontalPosition), typeof(Legend), new PropertyMetadata(HorizontalPosition.RightOutside));
         public static readonly DependencyProperty VerticalPositionProperty = DependencyProperty.Register("VerticalPosition", typeof(VerticalPosition), typeof(Legend), new PropertyMetadata(VerticalPosition.Top));
@@ -150,7 +150,7 @@ namespace DevExpress.Xpf.Charts {
         public double Angle { get { return (double)GetValue(AngleProperty); } set { SetValue(AngleProperty, value); } }
         public double ConnectorLength { get { return (double)GetValue(ConnectorLengthProperty); } set { SetValue(ConnectorLengthProperty, value); } }
     }
-    public class Annotation : ChartElement {
+    public partial class Annotation : ChartElement {
         public static readonly DependencyProperty ContentProperty = DependencyProperty.Register("Content", typeof(object), typeof(Annotation), new PropertyMetadata(null));
         public static readonly DependencyProperty VisibleProperty = DependencyProperty.Register("Visible", typeof(bool), typeof(Annotation), new PropertyMetadata(true));
         public static readonly DependencyProperty ShapePositionProperty = DependencyProperty.Register("ShapePosition", typeof(AnnotationShapePosition), typeof(Annotation), new PropertyMetadata(null));
@@ -222,7 +222,7 @@ namespace DevExpress.Xpf.Charts {
     }
     public class TimeIntervalCollection : ObservableCollection<TimeInterval> { }
     /// <summary>The working hours of a date, or of the given weekdays when Date is null.</summary>
-    public class WorkTimeRule {
+    public partial class WorkTimeRule {
         readonly TimeIntervalCollection workIntervals = new TimeIntervalCollection();
         public DateTime? Date { get; set; }
         public Weekday Weekdays { get; set; }
@@ -243,20 +243,20 @@ namespace DevExpress.Xpf.Charts {
     public class SecondaryAxisY2D : AxisY2D { }
     public class SecondaryAxisXCollection : ObservableCollection<SecondaryAxisX2D> { }
     public class SecondaryAxisYCollection : ObservableCollection<SecondaryAxisY2D> { }
-    public class XYDiagram3D : Diagram { }
-    public class CircularDiagram2D : Diagram { }
-    public class CircularAxisY2D : AxisBase { }
+    public partial class XYDiagram3D : Diagram { }
+    public partial class CircularDiagram2D : Diagram { }
+    public partial class CircularAxisY2D : AxisBase { }
 }
 
 namespace DevExpress.Xpf.Charts {
-    public class ConstantLine : ChartElement {
+    public partial class ConstantLine : ChartElement {
         public static readonly DependencyProperty ValueProperty = DependencyProperty.Register("Value", typeof(object), typeof(ConstantLine), new PropertyMetadata(null));
         public static readonly DependencyProperty TitleProperty = DependencyProperty.Register("Title", typeof(ConstantLineTitle), typeof(ConstantLine), new PropertyMetadata(null));
         public object Value { get { return GetValue(ValueProperty); } set { SetValue(ValueProperty, value); } }
         public ConstantLineTitle Title { get { return (ConstantLineTitle)GetValue(TitleProperty); } set { SetValue(TitleProperty, value); } }
     }
     public class ConstantLineCollection : ObservableCollection<ConstantLine> { }
-    public class Strip : ChartElement {
+    public partial class Strip : ChartElement {
         public static readonly DependencyProperty MinLimitProperty = DependencyProperty.Register("MinLimit", typeof(object), typeof(Strip), new PropertyMetadata(null));
         public static readonly DependencyProperty MaxLimitProperty = DependencyProperty.Register("MaxLimit", typeof(object), typeof(Strip), new PropertyMetadata(null));
         public static readonly DependencyProperty LegendTextProperty = DependencyProperty.Register("LegendText", typeof(string), typeof(Strip), new PropertyMetadata(null));
@@ -265,7 +265,7 @@ namespace DevExpress.Xpf.Charts {
         public string LegendText { get { return (string)GetValue(LegendTextProperty); } set { SetValue(LegendTextProperty, value); } }
     }
     public class StripCollection : ObservableCollection<Strip> { }
-    public class CustomAxisLabel : ChartElement {
+    public partial class CustomAxisLabel : ChartElement {
         public static readonly DependencyProperty ValueProperty = DependencyProperty.Register("Value", typeof(object), typeof(CustomAxisLabel), new PropertyMetadata(null));
         public static readonly DependencyProperty ContentProperty = DependencyProperty.Register("Content", typeof(object), typeof(CustomAxisLabel), new PropertyMetadata(null));
         public object Value { get { return GetValue(ValueProperty); } set { SetValue(ValueProperty, value); } }

@@ -8,7 +8,7 @@ using System.Windows.Media;
 namespace DevExpress.Xpf.Charts {
     public class IndicatorCollection : ObservableCollection<Indicator> { }
     // Indicators drawn over a series or in a pane of their own.
-    public abstract class Indicator : ChartElement {
+    public abstract partial class Indicator : ChartElement {
         public static readonly DependencyProperty BrushProperty = DependencyProperty.Register("Brush", typeof(Brush), typeof(Indicator), new PropertyMetadata(null));
         public Brush Brush { get { return (Brush)GetValue(BrushProperty); } set { SetValue(BrushProperty, value); } }
         public static readonly DependencyProperty LegendTextProperty = DependencyProperty.Register("LegendText", typeof(string), typeof(Indicator), new PropertyMetadata(null));

@@ -6,13 +6,13 @@ using System.Windows.Media;
 
 namespace DevExpress.Xpf.Charts {
     // Series families: XY, line, area and bar series (the ones that dashboards also build).
-    public abstract class XYSeries : Series {
+    public abstract partial class XYSeries : Series {
         public static readonly DependencyProperty ColorEachProperty = DependencyProperty.Register("ColorEach", typeof(bool), typeof(XYSeries), new PropertyMetadata(false));
         public bool ColorEach { get { return (bool)GetValue(ColorEachProperty); } set { SetValue(ColorEachProperty, value); } }
         public static readonly DependencyProperty AggregateFunctionProperty = DependencyProperty.Register("AggregateFunction", typeof(SeriesAggregateFunction), typeof(XYSeries), new PropertyMetadata(SeriesAggregateFunction.Default));
         public SeriesAggregateFunction AggregateFunction { get { return (SeriesAggregateFunction)GetValue(AggregateFunctionProperty); } set { SetValue(AggregateFunctionProperty, value); } }
     }
-    public abstract class XYSeries2D : XYSeries {
+    public abstract partial class XYSeries2D : XYSeries {
         public static readonly DependencyProperty CrosshairEnabledProperty = DependencyProperty.Register("CrosshairEnabled", typeof(bool?), typeof(XYSeries2D), new PropertyMetadata(null));
         public bool? CrosshairEnabled { get { return (bool?)GetValue(CrosshairEnabledProperty); } set { SetValue(CrosshairEnabledProperty, value); } }
         public static readonly DependencyProperty CrosshairLabelVisibilityProperty = DependencyProperty.Register("CrosshairLabelVisibility", typeof(bool?), typeof(XYSeries2D), new PropertyMetadata(null));
@@ -34,7 +34,7 @@ namespace DevExpress.Xpf.Charts {
         readonly IndicatorCollection indicators = new IndicatorCollection();
         public IndicatorCollection Indicators { get { return indicators; } }
     }
-    public class LineSeries2D : XYSeries2D {
+    public partial class LineSeries2D : XYSeries2D {
         public static readonly DependencyProperty MarkerModelProperty = DependencyProperty.Register("MarkerModel", typeof(Marker2DModel), typeof(LineSeries2D), new PropertyMetadata(null));
         public Marker2DModel MarkerModel { get { return (Marker2DModel)GetValue(MarkerModelProperty); } set { SetValue(MarkerModelProperty, value); } }
         public static readonly DependencyProperty MarkerSizeProperty = DependencyProperty.Register("MarkerSize", typeof(int), typeof(LineSeries2D), new PropertyMetadata(7));
@@ -51,8 +51,8 @@ namespace DevExpress.Xpf.Charts {
         public LineStyle LineStyle { get { return (LineStyle)GetValue(LineStyleProperty); } set { SetValue(LineStyleProperty, value); } }
     }
     public class LineStackedSeries2D : LineSeries2D { }
-    public class LineFullStackedSeries2D : LineStackedSeries2D { }
-    public class AreaSeries2D : XYSeries2D {
+    public partial class LineFullStackedSeries2D : LineStackedSeries2D { }
+    public partial class AreaSeries2D : XYSeries2D {
         public static readonly DependencyProperty MarkerModelProperty = DependencyProperty.Register("MarkerModel", typeof(Marker2DModel), typeof(AreaSeries2D), new PropertyMetadata(null));
         public Marker2DModel MarkerModel { get { return (Marker2DModel)GetValue(MarkerModelProperty); } set { SetValue(MarkerModelProperty, value); } }
         public static readonly DependencyProperty MarkerSizeProperty = DependencyProperty.Register("MarkerSize", typeof(int), typeof(AreaSeries2D), new PropertyMetadata(7));
@@ -68,7 +68,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty BorderProperty = DependencyProperty.Register("Border", typeof(SeriesBorder), typeof(AreaSeries2D), new PropertyMetadata(null));
         public SeriesBorder Border { get { return (SeriesBorder)GetValue(BorderProperty); } set { SetValue(BorderProperty, value); } }
     }
-    public class AreaStackedSeries2D : XYSeries2D {
+    public partial class AreaStackedSeries2D : XYSeries2D {
         public static readonly DependencyProperty PointAnimationProperty = DependencyProperty.Register("PointAnimation", typeof(AreaStacked2DFadeInAnimation), typeof(AreaStackedSeries2D), new PropertyMetadata(null));
         public AreaStacked2DFadeInAnimation PointAnimation { get { return (AreaStacked2DFadeInAnimation)GetValue(PointAnimationProperty); } set { SetValue(PointAnimationProperty, value); } }
         public static readonly DependencyProperty SeriesAnimationProperty = DependencyProperty.Register("SeriesAnimation", typeof(Area2DAnimationBase), typeof(AreaStackedSeries2D), new PropertyMetadata(null));
@@ -78,14 +78,14 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty BorderProperty = DependencyProperty.Register("Border", typeof(SeriesBorder), typeof(AreaStackedSeries2D), new PropertyMetadata(null));
         public SeriesBorder Border { get { return (SeriesBorder)GetValue(BorderProperty); } set { SetValue(BorderProperty, value); } }
     }
-    public class AreaFullStackedSeries2D : AreaStackedSeries2D { }
-    public abstract class BarSeries2D : BarSeries2DBase {
+    public partial class AreaFullStackedSeries2D : AreaStackedSeries2D { }
+    public abstract partial class BarSeries2D : BarSeries2DBase {
         public static readonly DependencyProperty ModelProperty = DependencyProperty.Register("Model", typeof(Bar2DModel), typeof(BarSeries2D), new PropertyMetadata(null));
         public Bar2DModel Model { get { return (Bar2DModel)GetValue(ModelProperty); } set { SetValue(ModelProperty, value); } }
     }
-    public class BarSideBySideSeries2D : BarSeries2D { }
-    public class BarStackedSeries2D : BarSeries2D { }
-    public class BarFullStackedSeries2D : BarStackedSeries2D { }
+    public partial class BarSideBySideSeries2D : BarSeries2D { }
+    public partial class BarStackedSeries2D : BarSeries2D { }
+    public partial class BarFullStackedSeries2D : BarStackedSeries2D { }
     // Markers, bars, pies and financial models: how a point of a series is drawn.
     public abstract class Marker2DModel : ChartDependencyObject { }
     public abstract class Marker3DModel : ChartDependencyObject { }
@@ -121,7 +121,7 @@ namespace DevExpress.Xpf.Charts {
     public class Pie2DSpinAnimation : Pie2DSeriesAnimationBase { }
     public class Pie2DSpinZoomInAnimation : Pie2DSeriesAnimationBase { }
     // Series kinds and their settings.
-    public abstract class MarkerSeries2D : XYSeries2D {
+    public abstract partial class MarkerSeries2D : XYSeries2D {
         public static readonly DependencyProperty MarkerModelProperty = DependencyProperty.Register("MarkerModel", typeof(Marker2DModel), typeof(MarkerSeries2D), new PropertyMetadata(null));
         public Marker2DModel MarkerModel { get { return (Marker2DModel)GetValue(MarkerModelProperty); } set { SetValue(MarkerModelProperty, value); } }
         public static readonly DependencyProperty MarkerSizeProperty = DependencyProperty.Register("MarkerSize", typeof(int), typeof(MarkerSeries2D), new PropertyMetadata(10));
@@ -130,7 +130,7 @@ namespace DevExpress.Xpf.Charts {
         public Marker2DAnimationBase PointAnimation { get { return (Marker2DAnimationBase)GetValue(PointAnimationProperty); } set { SetValue(PointAnimationProperty, value); } }
     }
     public class PointSeries2D : MarkerSeries2D { }
-    public class BubbleSeries2D : XYSeries2D {
+    public partial class BubbleSeries2D : XYSeries2D {
         public static readonly DependencyProperty MarkerModelProperty = DependencyProperty.Register("MarkerModel", typeof(Marker2DModel), typeof(BubbleSeries2D), new PropertyMetadata(null));
         public Marker2DModel MarkerModel { get { return (Marker2DModel)GetValue(MarkerModelProperty); } set { SetValue(MarkerModelProperty, value); } }
         public static readonly DependencyProperty MaxSizeProperty = DependencyProperty.Register("MaxSize", typeof(double), typeof(BubbleSeries2D), new PropertyMetadata(0.9));
@@ -174,7 +174,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty PointAnimationProperty = DependencyProperty.Register("PointAnimation", typeof(Bar2DAnimationBase), typeof(BarSeries2DBase), new PropertyMetadata(null));
         public Bar2DAnimationBase PointAnimation { get { return (Bar2DAnimationBase)GetValue(PointAnimationProperty); } set { SetValue(PointAnimationProperty, value); } }
     }
-    public class RangeBarSeries2D : BarSeries2DBase {
+    public partial class RangeBarSeries2D : BarSeries2DBase {
         public static readonly DependencyProperty LabelValueSeparatorProperty = DependencyProperty.Register("LabelValueSeparator", typeof(string), typeof(RangeBarSeries2D), new PropertyMetadata(null));
         public string LabelValueSeparator { get { return (string)GetValue(LabelValueSeparatorProperty); } set { SetValue(LabelValueSeparatorProperty, value); } }
         public static readonly DependencyProperty LegendValueSeparatorProperty = DependencyProperty.Register("LegendValueSeparator", typeof(string), typeof(RangeBarSeries2D), new PropertyMetadata(null));
@@ -204,7 +204,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty StackedGroupProperty = DependencyProperty.Register("StackedGroup", typeof(object), typeof(BarSideBySideFullStackedSeries2D), new PropertyMetadata(null));
         public object StackedGroup { get { return (object)GetValue(StackedGroupProperty); } set { SetValue(StackedGroupProperty, value); } }
     }
-    public abstract class FinancialSeries2D : XYSeries2D {
+    public abstract partial class FinancialSeries2D : XYSeries2D {
         public static readonly DependencyProperty CloseValueDataMemberProperty = DependencyProperty.Register("CloseValueDataMember", typeof(string), typeof(FinancialSeries2D), new PropertyMetadata(null));
         public string CloseValueDataMember { get { return (string)GetValue(CloseValueDataMemberProperty); } set { SetValue(CloseValueDataMemberProperty, value); } }
         public static readonly DependencyProperty HighValueDataMemberProperty = DependencyProperty.Register("HighValueDataMember", typeof(string), typeof(FinancialSeries2D), new PropertyMetadata(null));
@@ -218,7 +218,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty ReductionOptionsProperty = DependencyProperty.Register("ReductionOptions", typeof(ReductionStockOptions), typeof(FinancialSeries2D), new PropertyMetadata(null));
         public ReductionStockOptions ReductionOptions { get { return (ReductionStockOptions)GetValue(ReductionOptionsProperty); } set { SetValue(ReductionOptionsProperty, value); } }
     }
-    public class CandleStickSeries2D : FinancialSeries2D {
+    public partial class CandleStickSeries2D : FinancialSeries2D {
         public static readonly DependencyProperty CandleWidthProperty = DependencyProperty.Register("CandleWidth", typeof(double), typeof(CandleStickSeries2D), new PropertyMetadata(0.6));
         public double CandleWidth { get { return (double)GetValue(CandleWidthProperty); } set { SetValue(CandleWidthProperty, value); } }
         public static readonly DependencyProperty ModelProperty = DependencyProperty.Register("Model", typeof(CandleStick2DModel), typeof(CandleStickSeries2D), new PropertyMetadata(null));
@@ -236,13 +236,13 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty PointAnimationProperty = DependencyProperty.Register("PointAnimation", typeof(CircularMarkerAnimationBase), typeof(CircularSeriesBase2D), new PropertyMetadata(null));
         public CircularMarkerAnimationBase PointAnimation { get { return (CircularMarkerAnimationBase)GetValue(PointAnimationProperty); } set { SetValue(PointAnimationProperty, value); } }
     }
-    public abstract class CircularSeries2D : CircularSeriesBase2D {
+    public abstract partial class CircularSeries2D : CircularSeriesBase2D {
         public static readonly DependencyProperty MarkerModelProperty = DependencyProperty.Register("MarkerModel", typeof(Marker2DModel), typeof(CircularSeries2D), new PropertyMetadata(null));
         public Marker2DModel MarkerModel { get { return (Marker2DModel)GetValue(MarkerModelProperty); } set { SetValue(MarkerModelProperty, value); } }
         public static readonly DependencyProperty MarkerSizeProperty = DependencyProperty.Register("MarkerSize", typeof(int), typeof(CircularSeries2D), new PropertyMetadata(7));
         public int MarkerSize { get { return (int)GetValue(MarkerSizeProperty); } set { SetValue(MarkerSizeProperty, value); } }
     }
-    public class CircularAreaSeries2D : CircularSeries2D {
+    public partial class CircularAreaSeries2D : CircularSeries2D {
         public static readonly DependencyProperty MarkerVisibleProperty = DependencyProperty.Register("MarkerVisible", typeof(bool), typeof(CircularAreaSeries2D), new PropertyMetadata(false));
         public bool MarkerVisible { get { return (bool)GetValue(MarkerVisibleProperty); } set { SetValue(MarkerVisibleProperty, value); } }
         public static readonly DependencyProperty SeriesAnimationProperty = DependencyProperty.Register("SeriesAnimation", typeof(CircularAreaAnimationBase), typeof(CircularAreaSeries2D), new PropertyMetadata(null));
@@ -252,7 +252,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty BorderProperty = DependencyProperty.Register("Border", typeof(SeriesBorder), typeof(CircularAreaSeries2D), new PropertyMetadata(null));
         public SeriesBorder Border { get { return (SeriesBorder)GetValue(BorderProperty); } set { SetValue(BorderProperty, value); } }
     }
-    public class CircularLineSeries2D : CircularSeries2D {
+    public partial class CircularLineSeries2D : CircularSeries2D {
         public static readonly DependencyProperty ClosedProperty = DependencyProperty.Register("Closed", typeof(bool), typeof(CircularLineSeries2D), new PropertyMetadata(true));
         public bool Closed { get { return (bool)GetValue(ClosedProperty); } set { SetValue(ClosedProperty, value); } }
         public static readonly DependencyProperty MarkerVisibleProperty = DependencyProperty.Register("MarkerVisible", typeof(bool), typeof(CircularLineSeries2D), new PropertyMetadata(false));
@@ -264,7 +264,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty LineStyleProperty = DependencyProperty.Register("LineStyle", typeof(LineStyle), typeof(CircularLineSeries2D), new PropertyMetadata(null));
         public LineStyle LineStyle { get { return (LineStyle)GetValue(LineStyleProperty); } set { SetValue(LineStyleProperty, value); } }
     }
-    public class CircularRangeAreaSeries2D : CircularSeriesBase2D {
+    public partial class CircularRangeAreaSeries2D : CircularSeriesBase2D {
         public static readonly DependencyProperty LabelValueSeparatorProperty = DependencyProperty.Register("LabelValueSeparator", typeof(string), typeof(CircularRangeAreaSeries2D), new PropertyMetadata(null));
         public string LabelValueSeparator { get { return (string)GetValue(LabelValueSeparatorProperty); } set { SetValue(LabelValueSeparatorProperty, value); } }
         public static readonly DependencyProperty LegendValueSeparatorProperty = DependencyProperty.Register("LegendValueSeparator", typeof(string), typeof(CircularRangeAreaSeries2D), new PropertyMetadata(null));
@@ -292,7 +292,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty Border2Property = DependencyProperty.Register("Border2", typeof(SeriesBorder), typeof(CircularRangeAreaSeries2D), new PropertyMetadata(null));
         public SeriesBorder Border2 { get { return (SeriesBorder)GetValue(Border2Property); } set { SetValue(Border2Property, value); } }
     }
-    public abstract class PieSeries : Series {
+    public abstract partial class PieSeries : Series {
         public static readonly DependencyProperty HoleRadiusPercentProperty = DependencyProperty.Register("HoleRadiusPercent", typeof(double), typeof(PieSeries), new PropertyMetadata(0.0));
         public double HoleRadiusPercent { get { return (double)GetValue(HoleRadiusPercentProperty); } set { SetValue(HoleRadiusPercentProperty, value); } }
         public static readonly DependencyProperty LabelsResolveOverlappingMinIndentProperty = DependencyProperty.Register("LabelsResolveOverlappingMinIndent", typeof(int), typeof(PieSeries), new PropertyMetadata(-1));
@@ -322,18 +322,18 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty WeightProperty = DependencyProperty.Register("Weight", typeof(double), typeof(NestedDonutSeries2D), new PropertyMetadata(1.0));
         public double Weight { get { return (double)GetValue(WeightProperty); } set { SetValue(WeightProperty, value); } }
     }
-    public class PieSeries3D : PieSeries {
+    public partial class PieSeries3D : PieSeries {
         public static readonly DependencyProperty ModelProperty = DependencyProperty.Register("Model", typeof(Pie3DModel), typeof(PieSeries3D), new PropertyMetadata(null));
         public Pie3DModel Model { get { return (Pie3DModel)GetValue(ModelProperty); } set { SetValue(ModelProperty, value); } }
     }
     public abstract class XYSeries3D : XYSeries { }
-    public class BarSeries3D : XYSeries3D {
+    public partial class BarSeries3D : XYSeries3D {
         public static readonly DependencyProperty BarWidthProperty = DependencyProperty.Register("BarWidth", typeof(double), typeof(BarSeries3D), new PropertyMetadata(0.6));
         public double BarWidth { get { return (double)GetValue(BarWidthProperty); } set { SetValue(BarWidthProperty, value); } }
         public static readonly DependencyProperty ModelProperty = DependencyProperty.Register("Model", typeof(Bar3DModel), typeof(BarSeries3D), new PropertyMetadata(null));
         public Bar3DModel Model { get { return (Bar3DModel)GetValue(ModelProperty); } set { SetValue(ModelProperty, value); } }
     }
-    public abstract class MarkerSeries3D : XYSeries3D {
+    public abstract partial class MarkerSeries3D : XYSeries3D {
         public static readonly DependencyProperty ModelProperty = DependencyProperty.Register("Model", typeof(Marker3DModel), typeof(MarkerSeries3D), new PropertyMetadata(null));
         public Marker3DModel Model { get { return (Marker3DModel)GetValue(ModelProperty); } set { SetValue(ModelProperty, value); } }
     }
@@ -341,7 +341,7 @@ namespace DevExpress.Xpf.Charts {
         public static readonly DependencyProperty MarkerSizeProperty = DependencyProperty.Register("MarkerSize", typeof(double), typeof(PointSeries3D), new PropertyMetadata(0.2));
         public double MarkerSize { get { return (double)GetValue(MarkerSizeProperty); } set { SetValue(MarkerSizeProperty, value); } }
     }
-    public class BubbleSeries3D : MarkerSeries3D {
+    public partial class BubbleSeries3D : MarkerSeries3D {
         public static readonly DependencyProperty MaxSizeProperty = DependencyProperty.Register("MaxSize", typeof(double), typeof(BubbleSeries3D), new PropertyMetadata(0.9));
         public double MaxSize { get { return (double)GetValue(MaxSizeProperty); } set { SetValue(MaxSizeProperty, value); } }
         public static readonly DependencyProperty MinSizeProperty = DependencyProperty.Register("MinSize", typeof(double), typeof(BubbleSeries3D), new PropertyMetadata(0.3));

@@ -6,19 +6,19 @@ using System.Windows;
 using System.Windows.Controls;
 
 namespace DevExpress.Xpf.Docking {
-    public abstract class BaseLayoutItem : ContentControl {
+    public abstract partial class BaseLayoutItem : ContentControl {
         public static readonly DependencyProperty CaptionProperty = DependencyProperty.Register("Caption", typeof(object), typeof(BaseLayoutItem), new PropertyMetadata(null));
         public object Caption { get { return GetValue(CaptionProperty); } set { SetValue(CaptionProperty, value); } }
         public LayoutGroup Parent { get; internal set; }
         public DockLayoutManager Manager { get; internal set; }
     }
 
-    public class LayoutControlItem : BaseLayoutItem {
+    public partial class LayoutControlItem : BaseLayoutItem {
         public static readonly DependencyProperty ControlProperty = DependencyProperty.Register("Control", typeof(UIElement), typeof(LayoutControlItem), new PropertyMetadata(null));
         public UIElement Control { get { return (UIElement)GetValue(ControlProperty); } set { SetValue(ControlProperty, value); } }
     }
 
-    public class LayoutGroup : BaseLayoutItem {
+    public partial class LayoutGroup : BaseLayoutItem {
         readonly ObservableCollection<BaseLayoutItem> items = new ObservableCollection<BaseLayoutItem>();
         public LayoutGroup() {
             items.CollectionChanged += (s, e) => {
@@ -30,7 +30,7 @@ namespace DevExpress.Xpf.Docking {
         public Orientation Orientation { get; set; }
     }
 
-    public class DockLayoutManager : Control {
+    public partial class DockLayoutManager : Control {
         public static readonly DependencyProperty LayoutRootProperty = DependencyProperty.Register("LayoutRoot", typeof(LayoutGroup), typeof(DockLayoutManager), new PropertyMetadata(null, (d, e) => { LayoutGroup g = e.NewValue as LayoutGroup; if(g != null) g.Manager = (DockLayoutManager)d; }));
         public DockLayoutManager() {
             LayoutRoot = CreateLayoutGroup();

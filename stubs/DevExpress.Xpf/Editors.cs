@@ -11,7 +11,7 @@ namespace DevExpress.Xpf.Editors {
         string DisplayText { get; }
     }
 
-    public abstract class BaseEdit : Control, IBaseEdit {
+    public abstract partial class BaseEdit : Control, IBaseEdit {
         public static readonly DependencyProperty EditValueProperty = DependencyProperty.Register("EditValue", typeof(object), typeof(BaseEdit), new FrameworkPropertyMetadata(null, FrameworkPropertyMetadataOptions.AffectsRender, (d, e) => ((BaseEdit)d).OnEditValueChanged(e.OldValue, e.NewValue)));
         public static readonly DependencyProperty DisplayFormatStringProperty = DependencyProperty.Register("DisplayFormatString", typeof(string), typeof(BaseEdit), new PropertyMetadata(null));
         public static readonly DependencyProperty IsReadOnlyProperty = DependencyProperty.Register("IsReadOnly", typeof(bool), typeof(BaseEdit), new PropertyMetadata(false));
@@ -38,20 +38,20 @@ namespace DevExpress.Xpf.Editors {
         protected virtual string GetCustomDisplayText(object editValue, string displayText) { return displayText; }
     }
 
-    public class TextEditBase : BaseEdit { }
-    public class TextEdit : TextEditBase { }
-    public class ButtonEdit : TextEdit { }
-    public class PopupBaseEdit : ButtonEdit { }
-    public class LookUpEditBase : PopupBaseEdit {
+    public partial class TextEditBase : BaseEdit { }
+    public partial class TextEdit : TextEditBase { }
+    public partial class ButtonEdit : TextEdit { }
+    public partial class PopupBaseEdit : ButtonEdit { }
+    public partial class LookUpEditBase : PopupBaseEdit {
         public static readonly DependencyProperty ItemsSourceProperty = DependencyProperty.Register("ItemsSource", typeof(object), typeof(LookUpEditBase), new PropertyMetadata(null));
         public object ItemsSource { get { return GetValue(ItemsSourceProperty); } set { SetValue(ItemsSourceProperty, value); } }
         public string DisplayMember { get; set; }
         public string ValueMember { get; set; }
     }
-    public class ComboBoxEdit : LookUpEditBase { }
+    public partial class ComboBoxEdit : LookUpEditBase { }
 
     /// <summary>A list of items with one selected item; SelectedIndexChanged follows the selection.</summary>
-    public class ListBoxEdit : BaseEdit {
+    public partial class ListBoxEdit : BaseEdit {
         readonly System.Collections.ObjectModel.ObservableCollection<object> items = new System.Collections.ObjectModel.ObservableCollection<object>();
         int selectedIndex = -1;
         public ListBoxEdit() {
@@ -116,7 +116,7 @@ namespace DevExpress.Xpf.Editors.Settings {
     using DevExpress.Xpf.Editors.Helpers;
 
     /// <summary>Describes an editor for a grid column and creates it on demand.</summary>
-    public abstract class BaseEditSettings : DependencyObject {
+    public abstract partial class BaseEditSettings : DependencyObject {
         public static readonly DependencyProperty DisplayFormatProperty = DependencyProperty.Register("DisplayFormat", typeof(string), typeof(BaseEditSettings), new PropertyMetadata(null));
         public string DisplayFormat { get { return (string)GetValue(DisplayFormatProperty); } set { SetValue(DisplayFormatProperty, value); } }
         public abstract IBaseEdit CreateEditor(bool assignEditorSettings, IDefaultEditorViewInfo defaultViewInfo, EditorOptimizationMode optimizationMode);
@@ -124,7 +124,7 @@ namespace DevExpress.Xpf.Editors.Settings {
         protected void AssignTo(BaseEdit edit) { if(edit != null && DisplayFormat != null) edit.DisplayFormatString = DisplayFormat; }
     }
 
-    public class TextEditSettings : BaseEditSettings {
+    public partial class TextEditSettings : BaseEditSettings {
         public override IBaseEdit CreateEditor(bool assignEditorSettings, IDefaultEditorViewInfo defaultViewInfo, EditorOptimizationMode optimizationMode) {
             TextEdit edit = new TextEdit();
             if(assignEditorSettings) AssignTo(edit);
@@ -133,7 +133,7 @@ namespace DevExpress.Xpf.Editors.Settings {
     }
 
     /// <summary>A sparkline in a grid cell: the series of values it draws, and whether the ends are marked.</summary>
-    public class SparklineStyleSettings : DependencyObject {
+    public partial class SparklineStyleSettings : DependencyObject {
         public bool HighlightStartPoint { get; set; }
         public bool HighlightEndPoint { get; set; }
         public bool HighlightMinPoint { get; set; }

@@ -17,7 +17,7 @@ namespace DevExpress.Xpf.Grid {
         public GridColumnUnitType UnitType { get; }
     }
 
-    public abstract class ColumnBase : FrameworkContentElement {
+    public abstract partial class ColumnBase : FrameworkContentElement {
         public static readonly DependencyProperty FieldNameProperty = DependencyProperty.Register("FieldName", typeof(string), typeof(ColumnBase), new PropertyMetadata(null));
         public static readonly DependencyProperty WidthProperty = DependencyProperty.Register("Width", typeof(GridColumnWidth), typeof(ColumnBase), new PropertyMetadata(new GridColumnWidth(0, GridColumnUnitType.Auto)));
         public static readonly DependencyProperty HeaderProperty = DependencyProperty.Register("Header", typeof(object), typeof(ColumnBase), new PropertyMetadata(null));
@@ -57,7 +57,7 @@ namespace DevExpress.Xpf.Grid {
         public bool TotalValueReady { get; set; }
     }
 
-    public abstract class DataControlBase : Control {
+    public abstract partial class DataControlBase : Control {
         public static readonly DependencyProperty ItemsSourceProperty = DependencyProperty.Register("ItemsSource", typeof(object), typeof(DataControlBase), new PropertyMetadata(null, (d, e) => ((DataControlBase)d).OnItemsSourceChanged(e.OldValue, e.NewValue)));
         public object ItemsSource { get { return GetValue(ItemsSourceProperty); } set { SetValue(ItemsSourceProperty, value); } }
         public event EventHandler<ItemsSourceChangedEventArgs> ItemsSourceChanged;
@@ -67,11 +67,11 @@ namespace DevExpress.Xpf.Grid {
         }
     }
 
-    public abstract class DataViewBase : Control {
+    public abstract partial class DataViewBase : Control {
         public DataControlBase DataControl { get; internal set; }
     }
-    public class GridViewBase : DataViewBase { }
-    public class TableView : GridViewBase {
+    public partial class GridViewBase : DataViewBase { }
+    public partial class TableView : GridViewBase {
         /// <summary>Sizes the column to its widest text: the header and the values of the grid's rows.</summary>
         public void BestFitColumn(ColumnBase column) {
             GridControl grid = DataControl as GridControl;
@@ -84,7 +84,7 @@ namespace DevExpress.Xpf.Grid {
         static double MeasureText(string text) { return string.IsNullOrEmpty(text) ? 0 : text.Length * 7 + 12; }
     }
 
-    public class GridControl : DataControlBase {
+    public partial class GridControl : DataControlBase {
         public static readonly DependencyProperty ViewProperty = DependencyProperty.Register("View", typeof(DataViewBase), typeof(GridControl), new PropertyMetadata(null, (d, e) => {
             GridControl grid = (GridControl)d;
             DataViewBase view = e.NewValue as DataViewBase;

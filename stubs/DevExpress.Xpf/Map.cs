@@ -11,13 +11,13 @@ namespace DevExpress.Xpf.Map {
         public double Longitude { get; set; }
         public override string ToString() { return string.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}, {1}", Latitude, Longitude); }
     }
-    public abstract class LayerBase : Control { }
-    public class VectorLayer : LayerBase {
+    public abstract partial class LayerBase : Control { }
+    public partial class VectorLayer : LayerBase {
         readonly ObservableCollection<object> items = new ObservableCollection<object>();
         public ObservableCollection<object> Items { get { return items; } }
     }
-    public abstract class MapLegendBase : Control { }
-    public abstract class ItemsLayerLegend : MapLegendBase {
+    public abstract partial class MapLegendBase : Control { }
+    public abstract partial class ItemsLayerLegend : MapLegendBase {
         public LayerBase Layer { get; set; }
     }
     public class ColorListLegend : ItemsLayerLegend { }
@@ -28,7 +28,7 @@ namespace DevExpress.Xpf.Map {
         public object Value { get; private set; }
         public string Text { get; private set; }
     }
-    public class MapControl : Control {
+    public partial class MapControl : Control {
         readonly ObservableCollection<LayerBase> layers = new ObservableCollection<LayerBase>();
         readonly ObservableCollection<MapLegendBase> legends = new ObservableCollection<MapLegendBase>();
         public ObservableCollection<LayerBase> Layers { get { return layers; } }

@@ -36,7 +36,7 @@ namespace DevExpress.Mvvm.UI.Interactivity {
     public class BehaviorCollection : ObservableCollection<Behavior> { }
 
     /// <summary>Attaches behaviours to the element that holds them.</summary>
-    public static class Interaction {
+    public static partial class Interaction {
         static readonly DependencyProperty BehaviorsProperty = DependencyProperty.RegisterAttached("BehaviorsInternal", typeof(BehaviorCollection), typeof(Interaction), new PropertyMetadata(null));
         public static BehaviorCollection GetBehaviors(DependencyObject d) {
             BehaviorCollection behaviors = (BehaviorCollection)d.GetValue(BehaviorsProperty);

@@ -21,7 +21,7 @@ namespace DevExpress.Mvvm {
     public interface ISupportParentViewModel {
         object ParentViewModel { get; set; }
     }
-    public class ServiceContainer : IServiceContainer {
+    public partial class ServiceContainer : IServiceContainer {
         readonly List<object> services = new List<object>();
         readonly object owner;
         public ServiceContainer(object owner) { this.owner = owner; }
@@ -83,7 +83,7 @@ namespace DevExpress.Mvvm.POCO {
         public static T Create<T>() where T : class, new() { return new T(); }
     }
     /// <summary>The services and parent of any view model: its own when it keeps them, else kept here beside it.</summary>
-    public static class POCOViewModelExtensions {
+    public static partial class POCOViewModelExtensions {
         sealed class Links : ISupportServices, ISupportParentViewModel {
             public Links(object owner) { ServiceContainer = new ServiceContainer(owner); }
             public IServiceContainer ServiceContainer { get; private set; }
@@ -189,7 +189,7 @@ namespace DevExpress.Xpf.Editors.Flyout.Native {
     }
 }
 
-namespace DevExpress.Xpf.Core {
+namespace DevExpress.Xpf.Utils {
     public static class KeyboardHelper {
         public static bool IsControlPressed { get { return (Keyboard.Modifiers & ModifierKeys.Control) != 0; } }
         public static bool IsShiftPressed { get { return (Keyboard.Modifiers & ModifierKeys.Shift) != 0; } }

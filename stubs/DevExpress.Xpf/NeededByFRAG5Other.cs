@@ -174,25 +174,6 @@ namespace DevExpress.Xpf {
 	}
 	public partial class ControlAbout : global::System.Windows.Controls.UserControl {
 	}
-	public partial class ReportDesigner : global::System.Windows.DependencyObject {
-		public static readonly global::System.Windows.DependencyProperty ActiveDocumentProperty = global::System.Windows.DependencyProperty.RegisterAttached("ActiveDocument", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerDocument), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty ActualCommandsProperty = global::System.Windows.DependencyProperty.RegisterAttached("ActualCommands", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerCommands), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty CommandsProperty = global::System.Windows.DependencyProperty.RegisterAttached("Commands", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerCommands), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DesignerProperty = global::System.Windows.DependencyProperty.RegisterAttached("Designer", typeof(global::DevExpress.Xpf.ReportDesigner), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DesignerPaneTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("DesignerPaneTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DocumentProperty = global::System.Windows.DependencyProperty.RegisterAttached("Document", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DocumentSelectorProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentSelector", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DocumentSourceProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentSource", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty DocumentTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty PreviewTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("PreviewTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty PropertyGridIsActiveProperty = global::System.Windows.DependencyProperty.RegisterAttached("PropertyGridIsActive", typeof(bool), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty PropertyGridOptionsProperty = global::System.Windows.DependencyProperty.RegisterAttached("PropertyGridOptions", typeof(global::DevExpress.Xpf.Reports.UserDesigner.PropertyGridOptions), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty RibbonStatusBarTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("RibbonStatusBarTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty RibbonTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("RibbonTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty ScriptEditorTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("ScriptEditorTemplate", typeof(object), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty UseOfficeInspiredRibbonStyleProperty = global::System.Windows.DependencyProperty.RegisterAttached("UseOfficeInspiredRibbonStyle", typeof(bool), typeof(ReportDesigner));
-		public static readonly global::System.Windows.DependencyProperty ViewProperty = global::System.Windows.DependencyProperty.RegisterAttached("View", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerViewBase), typeof(ReportDesigner));
-	}
 	public partial class ToolAbout : global::System.Windows.Controls.UserControl {
 	}
 }
@@ -310,5 +291,26 @@ namespace DevExpress.XtraSpreadsheet.Commands {
 }
 namespace System.Windows.Controls.Primitives {
 	public partial class SelectiveScrollingOrientation {
+	}
+}
+namespace DevExpress.Xpf.Reports.UserDesigner {
+	public partial class ReportDesigner : global::System.Windows.DependencyObject {
+		public static readonly global::System.Windows.DependencyProperty ActiveDocumentProperty = global::System.Windows.DependencyProperty.RegisterAttached("ActiveDocument", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerDocument), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty ActualCommandsProperty = global::System.Windows.DependencyProperty.RegisterAttached("ActualCommands", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerCommands), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty CommandsProperty = global::System.Windows.DependencyProperty.RegisterAttached("Commands", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerCommands), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DesignerProperty = global::System.Windows.DependencyProperty.RegisterAttached("Designer", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesigner), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DesignerPaneTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("DesignerPaneTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DocumentProperty = global::System.Windows.DependencyProperty.RegisterAttached("Document", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DocumentSelectorProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentSelector", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DocumentSourceProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentSource", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty DocumentTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("DocumentTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty PreviewTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("PreviewTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty PropertyGridIsActiveProperty = global::System.Windows.DependencyProperty.RegisterAttached("PropertyGridIsActive", typeof(bool), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty PropertyGridOptionsProperty = global::System.Windows.DependencyProperty.RegisterAttached("PropertyGridOptions", typeof(global::DevExpress.Xpf.Reports.UserDesigner.PropertyGridOptions), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty RibbonStatusBarTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("RibbonStatusBarTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty RibbonTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("RibbonTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty ScriptEditorTemplateProperty = global::System.Windows.DependencyProperty.RegisterAttached("ScriptEditorTemplate", typeof(object), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty UseOfficeInspiredRibbonStyleProperty = global::System.Windows.DependencyProperty.RegisterAttached("UseOfficeInspiredRibbonStyle", typeof(bool), typeof(ReportDesigner));
+		public static readonly global::System.Windows.DependencyProperty ViewProperty = global::System.Windows.DependencyProperty.RegisterAttached("View", typeof(global::DevExpress.Xpf.Reports.UserDesigner.ReportDesignerViewBase), typeof(ReportDesigner));
 	}
 }

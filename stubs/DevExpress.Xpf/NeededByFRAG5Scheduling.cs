@@ -296,8 +296,6 @@ namespace DevExpress.Xpf.Scheduling.Visual {
 	}
 	public partial class MonthViewGroupByResourceControl : global::DevExpress.Xpf.Scheduling.Visual.MonthViewControlBase {
 	}
-	public partial class MonthViewVisualData {
-	}
 	public partial class RecurrenceWindow {
 	}
 	public partial class RemindersWindow {

@@ -6,8 +6,6 @@ namespace DevExpress.Xpf.Spreadsheet {
 	}
 	public partial class Comment {
 	}
-	public partial class DocumentUnit {
-	}
 	public partial class NameBoxItemDisplayMode {
 	}
 	public partial class Picture {

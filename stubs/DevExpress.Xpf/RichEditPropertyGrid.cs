@@ -8,7 +8,7 @@ using System.Windows.Controls;
 using System.Windows.Forms;
 
 namespace DevExpress.Xpf.RichEdit {
-    public class RichEditControl : System.Windows.Controls.Control {
+    public partial class RichEditControl : System.Windows.Controls.Control {
         readonly HashSet<Keys> shortcuts = new HashSet<Keys> { Keys.F | Keys.Control, Keys.H | Keys.Control, Keys.P | Keys.Control, Keys.S | Keys.Control };
         public string Text { get; set; }
         public bool ReadOnly { get; set; }

@@ -28,7 +28,7 @@ namespace DevExpress.Xpf.TreeMap {
     public abstract class TreeMapColorizerBase : TreeMapDependencyObject {
         public abstract Color? GetItemColor(TreeMapItem item, TreeMapItemGroupInfo group);
     }
-    public class TreeMapControl : Control {
+    public partial class TreeMapControl : Control {
         public static readonly DependencyProperty ColorizerProperty = DependencyProperty.Register("Colorizer", typeof(TreeMapColorizerBase), typeof(TreeMapControl), new PropertyMetadata(null));
         readonly ObservableCollection<TreeMapItem> items = new ObservableCollection<TreeMapItem>();
         public TreeMapColorizerBase Colorizer { get { return (TreeMapColorizerBase)GetValue(ColorizerProperty); } set { SetValue(ColorizerProperty, value); } }

@@ -46,7 +46,7 @@ namespace DevExpress.Xpf.Core.Native {
     [AttributeUsage(AttributeTargets.Field | AttributeTargets.Property, AllowMultiple = false)]
     public sealed class IgnoreDependencyPropertiesConsistencyCheckerAttribute : Attribute { }
 
-    public static class DependencyObjectExtensions {
+    public static partial class DependencyObjectExtensions {
         /// <summary>True when the property has a value of its own on the object (local, style, template, binding), not only its default.</summary>
         public static bool IsPropertySet(this DependencyObject o, DependencyProperty property) {
             return DependencyPropertyHelper.GetValueSource(o, property).BaseValueSource != BaseValueSource.Default;

@@ -6,7 +6,7 @@ using System.Windows.Forms;
 namespace DevExpress.XtraRichEdit
 {
     /// <summary>The document of an editor: its plain text, read and written through the editor's box.</summary>
-    public class Document
+    public partial class Document
     {
         private readonly RichTextBox _caixa;
         internal Document(RichTextBox caixa) { _caixa = caixa; }
@@ -19,7 +19,7 @@ namespace DevExpress.XtraRichEdit
     }
 
     /// <summary>A rich-text editor: a RichTextBox filling the control; Text and Document.Text are the same text.</summary>
-    public class RichEditControl : Control, ISupportInitialize
+    public partial class RichEditControl : Control, ISupportInitialize
     {
         private readonly RichTextBox _caixa = new RichTextBox { Dock = DockStyle.Fill, BorderStyle = BorderStyle.None };
 

@@ -39,52 +39,69 @@ namespace DevExpress.XtraScheduler {
         int DayNumber { get; set; }
         int Month { get; set; }
         WeekOfMonth WeekOfMonth { get; set; }
+        DateTime Start { get; set; }
     }
     public delegate void PersistentObjectCancelEventHandler(object sender, PersistentObjectCancelEventArgs e);
     public delegate void PersistentObjectsEventHandler(object sender, PersistentObjectsEventArgs e);
     public enum RecurrenceRange { EndByDate, NoEndDate, OccurrenceCount }
     public enum RecurrenceType { Daily, Monthly, Weekly, Yearly }
+    /// <summary>An alert due TimeBeforeStart ahead of its appointment's start; Dismiss removes it from the appointment.</summary>
     public class Reminder {
-        public object Appointment { get; set; }
-        public object TimeBeforeStart { get; set; }
-        public object AlertTime { get; set; }
+        public Reminder(Appointment appointment) { Appointment = appointment; TimeBeforeStart = TimeSpan.FromMinutes(15); CustomFields = new Native.CustomFieldCollection(); }
+        public Appointment Appointment { get; private set; }
+        public TimeSpan TimeBeforeStart { get; set; }
+        public DateTime AlertTime { get { return Appointment.Start - TimeBeforeStart; } }
         public Native.CustomFieldCollection CustomFields { get; set; }
-        public void Dismiss() { }
-        public object Subject { get; set; }
+        public void Dismiss() { if(Appointment.Reminder == this) Appointment.Reminder = null; }
+        public string Subject { get { return Appointment.Subject; } }
     }
     public class ReminderCancelEventArgs { }
-    public class ReminderCollection {
-        public void AddRange(object arg0) { }
-        public void ForEach(object processReminder) { }
-        public void Add(object arg0) { }
-        public void Clear() { }
-        public int Count { get; set; }
+    public class ReminderCollection : List<Reminder> { }
+    /// <summary>A reminder that came due; a handler may mark it handled, or ignored.</summary>
+    public class ReminderAlertNotification {
+        public ReminderAlertNotification(Reminder reminder) { Reminder = reminder; }
+        public bool Ignore { get; set; }
+        public bool Handled { get; set; }
+        public Reminder Reminder { get; private set; }
     }
-    public class ReminderEventArgs {
-        public object AlertNotifications { get; set; }
+    public class ReminderAlertNotificationCollection : List<ReminderAlertNotification> { }
+    public class ReminderEventArgs : EventArgs {
+        public ReminderEventArgs(ReminderAlertNotificationCollection alertNotifications) { AlertNotifications = alertNotifications; }
+        public ReminderAlertNotificationCollection AlertNotifications { get; private set; }
     }
     public delegate void ReminderEventHandler(object sender, ReminderEventArgs e);
     public class ResourceBase {
-        public static Resource Empty { get; set; }
+        public static Resource Empty { get; } = new Resource { Caption = "(Any)" };
         public System.Drawing.Color Color { get; set; }
         public System.Drawing.Image Image { get; set; }
         public ResourceBase(object id, string caption) { }
         public ResourceBase(object id, string caption, object parentId) { }
         public ResourceBase() { }
     }
-    public class ResourceBaseCollection {
-        public void Add(object resource) { }
-    }
+    public class ResourceBaseCollection : List<Resource> { }
     public enum ResourceNavigatorVisibility { Auto }
-    public class SchedulerColorSchemaCollectionBase<T> {
-        public virtual int Add(object value) { return default(int); }
+    /// <summary>A list of colour schemas, found by colour (or by position when there is none for it).</summary>
+    public class SchedulerColorSchemaCollectionBase<T> : System.Collections.ObjectModel.Collection<T> {
+        public virtual int Add(object value) { Add((T)value); return Count - 1; }
+        protected override void InsertItem(int index, T item) { base.InsertItem(index, item); OnInsertComplete(index, item); }
         protected virtual void OnInsertComplete(int index, T value) { }
+        public T GetSchema(int index) { return Count == 0 ? default(T) : this[index % Count]; }
+        /// <summary>The schema at the position (cycling); the colour (ARGB) is for a derived list that keeps colour schemas.</summary>
+        public virtual T GetSchema(int argb, int index) { return GetSchema(index); }
     }
+    /// <summary>Converts times between the scheduler's operation time zone and the client's.</summary>
     public class TimeZoneHelper {
-        public TimeZoneInfo ClientTimeZone { get; set; }
-        public DateTime FromClientTime(DateTime start) { return default(DateTime); }
-        public object OperationTimeZone { get; set; }
-        public TimeInterval ToClientTime(object arg0, object id, bool arg2) { return default(TimeInterval); }
+        public TimeZoneInfo ClientTimeZone { get; set; } = TimeZoneInfo.Local;
+        public TimeZoneInfo OperationTimeZone { get; set; } = TimeZoneInfo.Local;
+        public DateTime FromClientTime(DateTime time) { return TimeZoneInfo.ConvertTime(DateTime.SpecifyKind(time, DateTimeKind.Unspecified), ClientTimeZone, OperationTimeZone); }
+        public DateTime ToClientTime(DateTime time) { return TimeZoneInfo.ConvertTime(DateTime.SpecifyKind(time, DateTimeKind.Unspecified), OperationTimeZone, ClientTimeZone); }
+        public DateTime FromOperationTime(DateTime time, string timeZoneId) { return TimeZoneInfo.ConvertTime(DateTime.SpecifyKind(time, DateTimeKind.Unspecified), OperationTimeZone, TimeZoneInfo.FindSystemTimeZoneById(timeZoneId)); }
+        /// <summary>The interval in the client's time; the time zone id names the zone the interval is kept in.</summary>
+        public TimeInterval ToClientTime(TimeInterval interval, string timeZoneId, bool allDay) {
+            TimeZoneInfo from = string.IsNullOrEmpty(timeZoneId) ? OperationTimeZone : TimeZoneInfo.FindSystemTimeZoneById(timeZoneId);
+            DateTime start = TimeZoneInfo.ConvertTime(DateTime.SpecifyKind(interval.Start, DateTimeKind.Unspecified), from, ClientTimeZone);
+            return new TimeInterval(start, start + interval.Duration);
+        }
     }
     public enum WeekOfMonth { None = 0, First = 1, Second = 2, Third = 3, Fourth = 4, Last = 5 }
 }
@@ -92,7 +109,7 @@ namespace DevExpress.XtraScheduler {
 namespace DevExpress.XtraScheduler {
     public partial class Appointment { }
     public class AppointmentBaseCollection : List<Appointment> { }
-    public enum RecurrentAppointmentAction { Occurrence, Series }
+    public enum RecurrentAppointmentAction { Cancel = 0, Series = 1, Occurrence = 2 }
 }
 
 namespace DevExpress.XtraScheduler.Native {
@@ -102,66 +119,96 @@ namespace DevExpress.XtraScheduler.Native {
         public string Change { get; private set; }
     }
     public enum AgendaDayHeaderOrientation { Auto, Horizontal, Vertical }
-    public class AppointmentModificationControllerBase {
-        protected virtual TimeZoneHelper SchedulerTimeZoneHelper { get; }
-        protected virtual bool IsAppointmentTimeZoneAvailable { get; }
-        protected virtual bool ResourceSharingEnabled { get; }
-        protected virtual DayOfWeek FirstDayOfWeek { get; }
-        public virtual void DeleteAppointment() { }
-        public void Initialize(object storage, Appointment appointment) { }
-        public bool IsNewAppointment { get; set; }
-        public object SourceAppointment { get; set; }
-    }
-    public class AppointmentOriginalOccurrenceEndMapping {
-        protected virtual object GetDateTimeValue(Appointment apt) { return default(object); }
-        public object DateTime { get; set; }
-        public AppointmentOriginalOccurrenceEndMapping(DateTimeSavingMode dateTimeSavingMode) { }
-    }
-    public class AppointmentResourcesMatchFilter {
-        public object MatchAppointmentResourceIds(object apt) { return default(object); }
-        public object TimeZoneHelper { get; set; }
-        public ResourceBaseCollection Resources { get; set; }
-        public object AppointmentExternalFilter { get; set; }
-        public object ResourceSharing { get; set; }
-        public object ShowOnlyResourceAppointments { get; set; }
+    /// <summary>Reads an appointment's original occurrence end for the data source.</summary>
+    public class AppointmentOriginalOccurrenceEndMapping : MappingBase {
+        public AppointmentOriginalOccurrenceEndMapping(DateTimeSavingMode dateTimeSavingMode) { Name = "OriginalOccurrenceEnd"; SavingMode = dateTimeSavingMode; }
+        public DateTimeSavingMode SavingMode { get; private set; }
+        protected virtual object GetDateTimeValue(Appointment apt) { return apt.OriginalOccurrenceEnd; }
+        public override object GetValue(Appointment apt) { return GetDateTimeValue(apt); }
+        protected TResult GetValueViaConverter<TValue, TResult>(TValue value, Appointment apt, Func<TValue, TResult> convert) { return convert(value); }
+        protected DateTime GetDateValue(DateTime value, TimeZoneEngine engine, string timeZoneId) { return engine == null ? value : engine.FromOperationTime(value, timeZoneId); }
+        protected string CalculateTimeZoneId(Appointment apt) { return apt.TimeZoneId; }
     }
     public enum AutoHeightMode { None }
-    public class CustomFieldCollection {
-        public object Fields { get; set; }
+    /// <summary>The custom fields of an object, by name.</summary>
+    public class CustomField {
+        public CustomField(string name, object value) { Name = name; Value = value; }
+        public string Name { get; private set; }
+        public object Value { get; set; }
     }
-    public enum DateTimeSavingMode { }
-    public enum HeaderImageSizeMode { }
-    public interface IAppointmentStatus { }
-    public class InnerAgendaView {
+    public class CustomFieldCollection {
+        public List<CustomField> Fields { get; } = new List<CustomField>();
+        public object this[string name] {
+            get { CustomField field = Fields.Find(f => f.Name == name); return field == null ? null : field.Value; }
+            set { CustomField field = Fields.Find(f => f.Name == name); if(field == null) Fields.Add(new CustomField(name, value)); else field.Value = value; }
+        }
+    }
+    public enum DateTimeSavingMode { Appointment, Storage }
+    public enum HeaderImageSizeMode { Normal, Stretch, ZoomImage }
+    public class InnerAgendaView : InnerSchedulerViewBase {
         public int DayCount { get; set; }
     }
-    public class InnerSchedulerViewBase { }
+    /// <summary>The scheduler core's side of a view: its type, name and whether it can be chosen.</summary>
+    public class InnerSchedulerViewBase {
+        public SchedulerViewType Type { get; set; }
+        public string DisplayName { get; set; }
+        public bool Enabled { get; set; } = true;
+    }
+    /// <summary>A scheduler object's property bound to a data field (Member).</summary>
     public class MappingBase {
-        public bool CommitToDataSource { get; set; }
-    }
-    public class MappingCollection { }
-    public enum NavigationButtonVisibility { }
-    public class ReminderEngine {
-        public virtual bool Enabled { get; set; }
-        public ReminderEngine(TimeZoneEngine tze) { }
-    }
-    public class ResourceIdMapping {
         public virtual string Name { get; set; }
+        public string Member { get; set; }
+        public bool CommitToDataSource { get; set; } = true;
+        public virtual object GetValue(Appointment apt) { return null; }
+    }
+    public class MappingCollection : List<MappingBase> {
+        public MappingBase this[string name] { get { return Find(m => m.Name == name); } }
+    }
+    public enum NavigationButtonVisibility { Auto, Always, Never }
+    /// <summary>Raises alerts for reminders that are due (when enabled).</summary>
+    public class ReminderEngine {
+        public ReminderEngine(TimeZoneEngine tze) { TimeZoneEngine = tze; }
+        public ReminderEngine() : this(new TimeZoneEngine()) { }
+        public TimeZoneEngine TimeZoneEngine { get; private set; }
+        public virtual bool Enabled { get; set; } = true;
+        /// <summary>A notification for each reminder given.</summary>
+        public void FillAlertNotifications(ReminderAlertNotificationCollection notifications, IEnumerable<Reminder> reminders) {
+            foreach(Reminder reminder in reminders) notifications.Add(new ReminderAlertNotification(reminder));
+        }
+    }
+    public class ResourceIdMapping : MappingBase {
+        public ResourceIdMapping() { Name = "Id"; }
     }
     public delegate void SchedulerControlStateChangedEventHandler(object sender, SchedulerControlStateChangedEventArgs e);
     public class SchedulerDataController { }
     public enum SchedulerFormAction { }
     public class TimeIndicatorDisplayOptionsBase { }
-    public class TimeZoneEngine { }
+    /// <summary>Time zone conversions of the stored times (kept in the local zone).</summary>
+    public class TimeZoneEngine {
+        public TimeZoneInfo OperationTimeZone { get; set; } = TimeZoneInfo.Local;
+        public DateTime FromOperationTime(DateTime time, string timeZoneId) {
+            TimeZoneInfo target = string.IsNullOrEmpty(timeZoneId) ? TimeZoneInfo.Local : TimeZoneInfo.FindSystemTimeZoneById(timeZoneId);
+            return TimeZoneInfo.ConvertTime(DateTime.SpecifyKind(time, DateTimeKind.Unspecified), OperationTimeZone, target);
+        }
+    }
+    /// <summary>The working days of the week and the holidays.</summary>
     public class WorkDaysCollection {
-        public WeekDays GetWeekDays() { return default(WeekDays); }
-        public object Calculator { get; set; }
+        public WeekDays WeekDays { get; set; } = WeekDays.WorkDays;
+        public WeekDays GetWeekDays() { return WeekDays; }
+        public WorkDaysCalculator Calculator { get; } = new WorkDaysCalculator();
+    }
+    public class WorkDaysCalculator {
+        public Dictionary<DateTime, string> Holidays { get; } = new Dictionary<DateTime, string>();
     }
 }
 
 namespace DevExpress.Services.Internal {
+    /// <summary>The services that a host registered, by type.</summary>
     public class ServiceManager {
-        public object GetService(Type serviceType) { return null; }
+        readonly Dictionary<Type, object> services = new Dictionary<Type, object>();
+        public void AddService(Type serviceType, object service) { services[serviceType] = service; }
+        public void RemoveService(Type serviceType) { services.Remove(serviceType); }
+        public object GetService(Type serviceType) { object service; return services.TryGetValue(serviceType, out service) ? service : null; }
     }
 }
 
@@ -170,13 +217,13 @@ namespace DevExpress.XtraScheduler.Data {
 
 namespace DevExpress.XtraScheduler.Drawing {
     public interface ITimeCell {
-        object Resource { get; set; }
-        object Interval { get; set; }
+        Resource Resource { get; set; }
+        TimeInterval Interval { get; set; }
     }
 }
 
 namespace DevExpress.XtraScheduler.Commands {
     public class SchedulerCommand {
-        public object ImageName { get; set; }
+        public string ImageName { get; set; }
     }
 }

@@ -1,5 +1,6 @@
 // Stand-in for the vendor's server (the provider API of GwGerenciadorWeb): a small HTTP server on 127.0.0.1 that keeps
-// every upload it receives (api/SetDadosGerenciador with the registrations and closings, any other POST such as a file),
+// every upload it receives (api/SetDadosGerenciador with the registrations and closings, any other POST such as a file,
+// whose multipart file it also keeps by name; fechamentos/fechamento.php and gravanumerofechamento.php answered as 014 reads them),
 // serves the scheduled registrations (api/GetCadastrosAgendado, confirmed by api/SetCadastroAgendamento) and the external
 // commands (api/GetComandoGerenciador) that were put into it, and refuses every licence call (api/sistema/...).
 using System;
@@ -21,6 +22,9 @@ namespace ProvedorServidor
         public byte[] Dados { get; internal set; }
         public long IdLoja { get; internal set; }
         public string Corpo => Encoding.UTF8.GetString(Dados);
+        /// <summary>A file sent as multipart/form-data: its name (without folders) and its bytes; null when the body holds none.</summary>
+        public string NomeArquivo { get; internal set; }
+        public byte[] Arquivo { get; internal set; }
     }
 
     public sealed class ServidorProvedor : IDisposable
@@ -205,15 +209,39 @@ namespace ProvedorServidor
 
             // An upload: registrations or closings (api/SetDadosGerenciador), or a file posted to any other address.
             var recebido = new Recebido { Metodo = metodo, Caminho = caminho, Dados = corpo, IdLoja = idLoja };
+            ArquivoDe(recebido);
             lock (_trava)
             {
                 _recebidos.Add(recebido);
                 if (_pasta != null)
                     File.WriteAllBytes(Path.Combine(_pasta, _recebidos.Count.ToString("0000") + "_" + Regex.Replace(rota.Trim('/'), "[^A-Za-z0-9._-]", "_") + ".txt"), corpo);
+                if (_pasta != null && recebido.NomeArquivo != null)
+                    File.WriteAllBytes(Path.Combine(_pasta, Regex.Replace(recebido.NomeArquivo, "[^A-Za-z0-9._-]", "_")), recebido.Arquivo);
             }
             if (rota.EndsWith("/api/SetDadosGerenciador", StringComparison.OrdinalIgnoreCase)) return "{\"status\":0,\"msg\":\"\"}";
+            // The closings' endpoints (…/fechamentos/): the file upload answers in JSON, the closing's registration in XML.
+            if (rota.EndsWith("/fechamentos/fechamento.php", StringComparison.OrdinalIgnoreCase))
+                return recebido.NomeArquivo != null ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
             tipo = "text/plain";
+            if (rota.EndsWith("/fechamentos/gravanumerofechamento.php", StringComparison.OrdinalIgnoreCase)) return "<resp>OK</resp>";
             return "OK";
+        }
+
+        /// <summary>Takes the first file part of a multipart/form-data body (its boundary is the body's first line).</summary>
+        private static void ArquivoDe(Recebido recebido)
+        {
+            string texto = Encoding.GetEncoding("ISO-8859-1").GetString(recebido.Dados);
+            int fimLinha = texto.IndexOf("\r\n", StringComparison.Ordinal);
+            if (!texto.StartsWith("--") || fimLinha < 0) return;
+            var parte = Regex.Match(texto, "filename=\"([^\"]*)\"[^\r]*\r\n(?:[^\r]+\r\n)*\r\n");
+            if (!parte.Success) return;
+            int inicio = parte.Index + parte.Length;
+            int fim = texto.IndexOf("\r\n" + texto.Substring(0, fimLinha), inicio, StringComparison.Ordinal);
+            if (fim < 0) return;
+            string nome = parte.Groups[1].Value;
+            recebido.NomeArquivo = nome.Substring(Math.Max(nome.LastIndexOf('/'), nome.LastIndexOf('\\')) + 1);
+            recebido.Arquivo = new byte[fim - inicio];
+            Array.Copy(recebido.Dados, inicio, recebido.Arquivo, 0, fim - inicio);
         }
 
         public void Dispose()

@@ -175,16 +175,20 @@ static int name_char(char c)
     return (c >= 'a' && c <= 'z') || (c >= 'A' && c <= 'Z') || (c >= '0' && c <= '9') || c == '_' || c == ':' || c == '-' || c == '.';
 }
 
-/* Well-formed: one root, tags nested and closed, attributes quoted. Returns NULL or what is wrong. */
+/* Well-formed: one root, tags nested and closed, attributes quoted, and (as the layout's schema has it) no text beside
+   child elements: a group holds elements, a field holds text. Returns NULL or what is wrong. */
 static const char *xml_check(const char *s, char *root, size_t rootsz)
 {
-    char stack[64][64];
+    char stack[64][64], texto[64] = { 0 }, filho[64] = { 0 };
     int depth = 0, roots = 0;
     const char *p = s;
     root[0] = 0;
     while (*p) {
         if (*p != '<') {
-            if (depth == 0 && !(*p == ' ' || *p == '\t' || *p == '\r' || *p == '\n')) return "texto fora do elemento raiz";
+            int branco = *p == ' ' || *p == '\t' || *p == '\r' || *p == '\n';
+            if (depth == 0 && !branco) return "texto fora do elemento raiz";
+            if (depth > 0 && !branco && filho[depth - 1]) return "texto fora de um campo";
+            if (depth > 0 && !branco) texto[depth - 1] = 1;
             p++;
             continue;
         }
@@ -208,14 +212,20 @@ static const char *xml_check(const char *s, char *root, size_t rootsz)
         if (closing) {
             if (depth == 0 || strlen(stack[depth - 1]) != nl || strncmp(stack[depth - 1], n, nl) != 0) return "marca de fechamento sem abertura";
             depth--;
-        } else if (q[-1] != '/') {
-            if (depth == 0 && roots++) return "mais de um elemento raiz";
-            if (depth == 64) return "aninhamento profundo demais";
-            memcpy(stack[depth], n, nl);
-            stack[depth][nl] = 0;
-            if (depth == 0) snprintf(root, rootsz, "%s", stack[0]);
-            depth++;
-        } else if (depth == 0 && roots++) return "mais de um elemento raiz";
+        } else {
+            if (depth > 0 && texto[depth - 1]) return "texto fora de um campo";
+            if (depth > 0) filho[depth - 1] = 1;
+            if (q[-1] == '/') { if (depth == 0 && roots++) return "mais de um elemento raiz"; }
+            else {
+                if (depth == 0 && roots++) return "mais de um elemento raiz";
+                if (depth == 64) return "aninhamento profundo demais";
+                memcpy(stack[depth], n, nl);
+                stack[depth][nl] = 0;
+                texto[depth] = filho[depth] = 0;
+                if (depth == 0) snprintf(root, rootsz, "%s", stack[0]);
+                depth++;
+            }
+        }
         p = q + 1;
     }
     if (depth) return "elemento não fechado";

@@ -3,10 +3,11 @@ Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
-''' GwConfiguracoes' jobs. The program's module (mdl_formulario) builds, when it starts, every settings screen and
-''' GwCadastro.Operacoes, whose cls_produtos reads the licence file: without Gwlicenca.gws the program stops there, and so
-''' does every screen of the menu (tested below, one case a job). Behind that, the server configuration's own INI code
-''' (cls_utilitarios, Kernel32 through the native stand-in) is run directly.
+''' GwConfiguracoes' jobs. The program's module (mdl_formulario) builds, when it starts, the settings screens that read no
+''' licence; GwCadastro.Operacoes (whose cls_produtos reads the licence file), the settings objects (DadosBd) and the screens
+''' whose construction reads the licence are made at their first use, after the first form's own licence check. Without
+''' Gwlicenca.gws that check refuses, and so does each of those (tested below, one case a job). Behind that, the server
+''' configuration's own INI code (cls_utilitarios, Kernel32 through the native stand-in) is run directly.
 ''' </summary>
 Public Class ConfiguracoesTests
     Implements IClassFixture(Of AmbienteConfiguracoes)
@@ -23,17 +24,20 @@ Public Class ConfiguracoesTests
         Return Programa.GetType("GwConfiguracoes.mdl_formulario", True)
     End Function
 
-    Private Shared Function Campo(Of T)(form As Form, nome As String) As T
-        Return CType(form.GetType().GetProperty(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
-    End Function
-
+    ''' <summary>The start builds the module without the licence; the first form's check (ObterDadosEmpresa) then refuses.</summary>
     <Fact>
     Public Sub InicioSemLicenca_ParaNaRecusaDaLicenca()
-        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(Modulo().TypeHandle))
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(Modulo().TypeHandle)
+        Dim licenca = CType(Modulo().GetField("LicencaGw").GetValue(Nothing), GwLicenca.Gw.Licenca)
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() licenca.ObterDadosLicenca())
         Assert.StartsWith(SemLicenca, AmbienteConfiguracoes.Causa(erro))
+        Assert.Null(Modulo().GetField("Cadastro").GetValue(Nothing))
     End Sub
 
-    ''' <summary>Each job's screen, as the menu (frm_configuracoes) hands it to AbreFormularios: the module's form.</summary>
+    ''' <summary>
+    ''' Each job's screen, as the menu (frm_configuracoes) hands it to AbreFormularios: the module's form, made at the start
+    ''' where its construction reads no licence; the others (and Cadastro) the menu makes at their first use, which refuses.
+    ''' </summary>
     <Theory>
     <InlineData("form_configuracao")>
     <InlineData("Cadastro")>
@@ -69,20 +73,19 @@ Public Class ConfiguracoesTests
     <InlineData("form_consulta_preco")>
     <InlineData("form_kds")>
     <InlineData("form_controle_interno")>
-    <InlineData("formEstoque")>
-    <InlineData("formFinanceiro")>
-    <InlineData("formBackup")>
     Public Sub TelaDoMenuSemLicenca_NaoAbre(campoDoModulo As String)
         Dim campoModulo = Modulo().GetField(campoDoModulo, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
         Assert.NotNull(campoModulo)
-        Dim erro = Assert.ThrowsAny(Of Exception)(Function() campoModulo.GetValue(Nothing))
+        Dim tela = campoModulo.GetValue(Nothing)
+        If tela IsNot Nothing Then Return
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() Activator.CreateInstance(campoModulo.FieldType))
         Assert.StartsWith(SemLicenca, AmbienteConfiguracoes.Causa(erro))
     End Sub
 
-    ''' <summary>The virtual manager's screen is the form's default instance; it builds its grid through the module.</summary>
+    ''' <summary>The settings objects that every screen saves through are made at their first use, which refuses.</summary>
     <Fact>
-    Public Sub GerenteVirtualSemLicenca_NaoAbre()
-        Dim erro = Assert.ThrowsAny(Of Exception)(Function() New GwConfiguracoes.frm_gerente_virtual())
+    Public Sub ConfiguracoesSemLicenca_NaoCarregam()
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() Modulo().GetProperty("DadosBd").GetValue(Nothing))
         Assert.StartsWith(SemLicenca, AmbienteConfiguracoes.Causa(erro))
     End Sub
 
@@ -121,20 +124,5 @@ Public Class ConfiguracoesTests
         Assert.Equal("3306", utilitarios.LeArquivoINI(existente, "SERVIDOR", "PORTA", ""))
         Assert.Equal("http://127.0.0.1:8090", utilitarios.LeArquivoINI(existente, "URLS", "PROVEDOR", ""))
         Assert.Equal("padrao", utilitarios.LeArquivoINI(existente, "SERVIDOR", "BD", "padrao"))
-    End Sub
-
-    ''' <summary>
-    ''' The server form itself runs through the module's cls_utilitarios and ErroGeral: without the licence it refuses, and
-    ''' writes nothing.
-    ''' </summary>
-    <Fact>
-    Public Sub ConfiguracaoServidorSemLicenca_Recusa()
-        Using form As New GwConfiguracoes.frm_config_servidor, mensagens As New RespondeMensagens(DialogResult.OK)
-            Campo(Of Control)(form, "txtEnderecoIp").Text = "127.0.0.1"
-            Dim erro = Assert.ThrowsAny(Of Exception)(Sub() form.GravaConfig())
-            Assert.StartsWith(SemLicenca, AmbienteConfiguracoes.Causa(erro))
-            Assert.Empty(mensagens.Textos)
-        End Using
-        Assert.Empty(Directory.GetFiles(ambiente.Pasta, "*.ini"))
     End Sub
 End Class

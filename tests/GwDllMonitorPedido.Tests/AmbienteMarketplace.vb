@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.Serialization
 Imports Newtonsoft.Json
@@ -8,14 +7,13 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The tests' working folder: its Gwconfig.ini (the code's C:\EvraFen\Gwconfig.ini under Mono) points the database at
-''' 127.0.0.1 and the marketplaces' [URLS] at the stand-in (stubs/Marketplaces) started here. The schema is made once by
-''' 043's own code. The merchant API class reads the licence file in its constructor and refuses without it, so a test
-''' of a job builds the object the way the constructor leaves it after a valid licence (its fields, the licence list
-''' filled in memory) and calls the methods the monitor calls after the check.
+''' The shared working folder, Gwconfig.ini and schema (tests/Comum/Ambiente.vb), the Gwconfig.ini's marketplace [URLS]
+''' pointing at the stand-in (stubs/Marketplaces) started here. The merchant API class reads the licence file in its
+''' constructor and refuses without it, so a test of a job builds the object the way the constructor leaves it after a valid
+''' licence (its fields, the licence list filled in memory) and calls the methods the monitor calls after the check.
 ''' </summary>
 Public NotInheritable Class AmbienteMarketplace
-    Implements IDisposable
+    Inherits Ambiente
 
     Public Const ClientId As String = "<IFOOD_CLIENT_ID>"
     Public Const ClientSecret As String = "<IFOOD_CLIENT_SECRET>"
@@ -23,27 +21,15 @@ Public NotInheritable Class AmbienteMarketplace
     Public Const CodigoAutorizacao As String = "codigo-teste"
     Public Const IdLoja As Integer = 940
 
-    Private Shared _esquemaCriado As Boolean
-    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "GwDllMonitorPedido.Tests." & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
     Public ReadOnly Marketplace As Marketplaces.MarketplacesServico
 
     Public Sub New()
-        Directory.CreateDirectory(Pasta)
-        Environment.CurrentDirectory = Pasta
+        MyBase.New("GwDllMonitorPedido.Tests")
         Marketplace = New Marketplaces.MarketplacesServico(ClientId, ClientSecret)
         Marketplace.AutorizarCodigo(Verificador, CodigoAutorizacao)
         Dim utilitarios As New CytaRio.Funcoes
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", If(Environment.GetEnvironmentVariable("GW_TESTE_PORTA"), "3306"))
         utilitarios.GravaArquivoINI("", "URLS", "IFOOD_MERCHANT", Marketplace.Url)
         utilitarios.GravaArquivoINI("", "URLS", "IFOOD_POS", Marketplace.Url)
-        utilitarios.ObterConfigServidor()
-        If Not _esquemaCriado Then
-            Dim banco As New GwGeradorBd.cls_database()
-            banco.CriaBancoDados()
-            _esquemaCriado = True
-        End If
     End Sub
 
     ''' <summary>
@@ -54,10 +40,7 @@ Public NotInheritable Class AmbienteMarketplace
         Dim tipo = GetType(GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
         Dim api = CType(FormatterServices.GetUninitializedObject(tipo), GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
         Dim licenca As New GwLicenca.Gw.Licenca()
-        Dim dados As New GwLicenca.cls_dados_gerais
-        dados.DadosFiscais.IdLoja = IdLoja
-        dados.DadosFiscais.NumeroCaixa = 1
-        licenca.Cliente.Add(dados)
+        licenca.Cliente.Add(DadosLicenca(IdLoja))
         Dim configuracoes As New MireVel.Configuracao.Funcoes()
         configuracoes.Geral.IfoodAuthorizationCodeVerifier = Verificador
         configuracoes.Geral.IfoodAuthorizationCode = CodigoAutorizacao
@@ -74,15 +57,6 @@ Public NotInheritable Class AmbienteMarketplace
         Campo(tipo, "MensagemErro").SetValue(api, "")
         tipo.GetMethod("ObterCredenciaisDesenvolvedor", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(api, Nothing)
         Return api
-    End Function
-
-    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
-    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
-        Dim parametros As New List(Of MySql.Data.MySqlClient.MySqlParameter)
-        For i As Integer = 0 To valores.Length - 1
-            parametros.Add(New MySql.Data.MySqlClient.MySqlParameter("@p" & i, valores(i)))
-        Next
-        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
     End Function
 
     Private Shared Function Campo(tipo As Type, nome As String) As FieldInfo
@@ -104,12 +78,8 @@ Public NotInheritable Class AmbienteMarketplace
                """payments"":{""prepaid"":35.0,""pending"":0,""methods"":[{""value"":35.0,""currency"":""BRL"",""method"":""CREDIT"",""type"":""ONLINE"",""prepaid"":true}]}}"
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         Marketplace.Dispose()
-        Environment.CurrentDirectory = _pastaAnterior
-        Try
-            Directory.Delete(Pasta, True)
-        Catch
-        End Try
+        MyBase.Dispose()
     End Sub
 End Class

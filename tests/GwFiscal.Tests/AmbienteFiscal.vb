@@ -1,60 +1,31 @@
-Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.Serialization
-Imports System.Threading
-Imports MySql.Data.MySqlClient
 Imports Xunit
 
 ' The tests share the database and change the working folder: they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The tests' working folder (under Mono the code's C:\EvraFen\Gwconfig.ini is a file of that name in it), pointing the
-''' database at 127.0.0.1, with the pt-BR culture and the SAT stand-in activated there. The schema is made once by 043's
-''' own code. No licence file is written: the tests begin behind the licence check with the licence object filled in
+''' The shared working folder, Gwconfig.ini, pt-BR culture and schema (tests/Comum/Ambiente.vb), with the SAT stand-in
+''' activated there. No licence file is written: the tests begin behind the licence check with the licence object filled in
 ''' memory as the program holds it after the check; a job that reads the licence file again ends in its refusal.
 ''' </summary>
 Public NotInheritable Class AmbienteFiscal
-    Implements IDisposable
+    Inherits Ambiente
 
     Public Const Loja As Integer = 9481
     Public Const OutraLoja As Integer = 9482
     Public Const NumeroCaixa As Integer = 4
 
-    Private Shared _esquemaCriado As Boolean
-    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "GwFiscal.Tests." & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
-    Private ReadOnly _culturaAnterior As CultureInfo = Thread.CurrentThread.CurrentCulture
-
     Public Sub New()
-        Directory.CreateDirectory(Pasta)
-        Environment.CurrentDirectory = Pasta
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-        Dim utilitarios As New CytaRio.Funcoes
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", "3306")
-        utilitarios.ObterConfigServidor()
+        MyBase.New("GwFiscal.Tests")
         File.WriteAllText(Path.Combine(Pasta, "sat_estado.ini"), "[SAT]" & vbCrLf & "ATIVADO=1" & vbCrLf & "CODIGO_ATIVACAO=12345678" & vbCrLf & "UF=35" & vbCrLf)
-        If Not _esquemaCriado Then
-            Dim banco As New GwGeradorBd.cls_database()
-            banco.CriaBancoDados()
-            _esquemaCriado = True
-        End If
         LimpaLojas()
     End Sub
 
-    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
-    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
-        Dim parametros As New List(Of MySqlParameter)
-        For i As Integer = 0 To valores.Length - 1
-            parametros.Add(New MySqlParameter("@p" & i, valores(i)))
-        Next
-        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
-    End Function
-
     Public Sub LimpaLojas()
-        For Each tabela In {"gw_fiscal", "gw_nota_evento", "gw_nota_inutilizacao", "gw_vendas", "mirevel", "gw_nfe_cce", "gw_nfe_emitidas_contra"}
+        For Each tabela In {"gw_fiscal", "gw_nota_evento", "gw_nota_inutilizacao", "gw_vendas", "mirevel", "gw_nfe_cce", "gw_nfe_emitidas_contra", "gw_produto", "gw_caixa_detalha", "gw_produto_imposto"}
             Consulta("DELETE FROM " & tabela & " WHERE idloja IN (@p0, @p1)", Loja, OutraLoja)
         Next
     End Sub
@@ -72,6 +43,18 @@ Public NotInheritable Class AmbienteFiscal
     ''' </summary>
     Public Function NovoEmissor(Optional cadastroConstruido As Boolean = True) As GwFiscal.Emissor.Funcoes
         Dim emissor As New GwFiscal.Emissor.Funcoes With {.IdLoja = Loja}
+        Dim licenca = LicencaAposVerificacao()
+        Campo(emissor, "licenca").SetValue(emissor, licenca)
+        ' GwCadastro.Operacoes loads the licence file in its products' constructor: it stands as the program built it, or
+        ' (cadastroConstruido False) is left for the code to build, which then reads the licence file and refuses.
+        If cadastroConstruido Then Campo(emissor, "cadastro").SetValue(emissor, FormatterServices.GetUninitializedObject(GetType(GwCadastro.Operacoes)))
+        emissor.NFSe = CType(FormatterServices.GetUninitializedObject(GetType(GwFiscal.cls_nfse)), GwFiscal.cls_nfse)
+        Campo(emissor.configuracaoDll, "licenca").SetValue(emissor.configuracaoDll, licenca)
+        Return emissor
+    End Function
+
+    ''' <summary>A licence object as ObterDadosLicenca leaves it after a valid file: this PC's two stores (CNPJ, state).</summary>
+    Public Shared Function LicencaAposVerificacao() As GwLicenca.Gw.Licenca
         Dim licenca As New GwLicenca.Gw.Licenca
         For Each idLoja In {Loja, OutraLoja}
             Dim dados As New GwLicenca.cls_dados_gerais
@@ -90,16 +73,10 @@ Public NotInheritable Class AmbienteFiscal
             dados.Endereco.Estado = "SP"
             licenca.Cliente.Add(dados)
         Next
-        Campo(emissor, "licenca").SetValue(emissor, licenca)
-        ' GwCadastro.Operacoes loads the licence file in its products' constructor: it stands as the program built it, or
-        ' (cadastroConstruido False) is left for the code to build, which then reads the licence file and refuses.
-        If cadastroConstruido Then Campo(emissor, "cadastro").SetValue(emissor, FormatterServices.GetUninitializedObject(GetType(GwCadastro.Operacoes)))
-        emissor.NFSe = CType(FormatterServices.GetUninitializedObject(GetType(GwFiscal.cls_nfse)), GwFiscal.cls_nfse)
-        Campo(emissor.configuracaoDll, "licenca").SetValue(emissor.configuracaoDll, licenca)
-        Return emissor
+        Return licenca
     End Function
 
-    Private Shared Function Campo(objeto As Object, nome As String) As FieldInfo
+    Public Shared Function Campo(objeto As Object, nome As String) As FieldInfo
         Return objeto.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
     End Function
 
@@ -145,13 +122,8 @@ Public NotInheritable Class AmbienteFiscal
         End Using
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         LimpaLojas()
-        Thread.CurrentThread.CurrentCulture = _culturaAnterior
-        Environment.CurrentDirectory = _pastaAnterior
-        Try
-            Directory.Delete(Pasta, True)
-        Catch
-        End Try
+        MyBase.Dispose()
     End Sub
 End Class

@@ -55,8 +55,8 @@ Public Class ManutencaoTests
         Try
             Dim f As New GwManutencao.frm_alteracao_id_loja
             f.Show()
-            Janela.Controle(Of Control)(f, "txtDe").Text = CStr(Loja)
-            Janela.Controle(Of Control)(f, "txtPara").Text = CStr(OutraLoja)
+            Teclas.Campo(Of Control)(f, "txtDe").Text = CStr(Loja)
+            Teclas.Campo(Of Control)(f, "txtPara").Text = CStr(OutraLoja)
             Using mensagens As New RespondeMensagens(DialogResult.Yes)
                 f.AlteraIdLojaTb()
             End Using
@@ -77,8 +77,8 @@ Public Class ManutencaoTests
         ambiente.InsereProduto(Loja, 1, "PRODUTO A", 10D)
         Dim f As New GwManutencao.frm_alteracao_id_loja
         f.Show()
-        Janela.Controle(Of Control)(f, "txtDe").Text = CStr(Loja)
-        Janela.Controle(Of Control)(f, "txtPara").Text = CStr(Loja)
+        Teclas.Campo(Of Control)(f, "txtDe").Text = CStr(Loja)
+        Teclas.Campo(Of Control)(f, "txtPara").Text = CStr(Loja)
         Using mensagens As New RespondeMensagens(DialogResult.Yes)
             f.AlteraIdLojaTb()
             Assert.Contains(mensagens.Textos, Function(t) t.Contains("Numeros de ids iguais!"))
@@ -131,11 +131,11 @@ Public Class ManutencaoTests
             If cadastro.Produtos.PlanoVersaoAntiga Is Nothing Then cadastro.Produtos.PlanoVersaoAntiga = New GwCadastro.cls_plano_conta
             AmbienteVendas.PreencheLicencas(cadastro.Produtos.PlanoVersaoAntiga, Loja, 1)
             ' What ObterArquivo does with the file the operator picks, and the combos as CarregarInformacoes fills them.
-            Janela.Controle(Of DevExpress.XtraGrid.GridControl)(f, "grdControlImpPlano").DataSource = cadastro.Produtos.PlanoVersaoAntiga.TrataArquivoCSVPlanoContas(csv)
-            Dim empresa = Janela.Controle(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cboEmpresa")
+            Teclas.Campo(Of DevExpress.XtraGrid.GridControl)(f, "grdControlImpPlano").DataSource = cadastro.Produtos.PlanoVersaoAntiga.TrataArquivoCSVPlanoContas(csv)
+            Dim empresa = Teclas.Campo(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cboEmpresa")
             empresa.Properties.Items.Add(CLng(Loja))
             empresa.SelectedItem = CLng(Loja)
-            Dim setor = Janela.Controle(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cboSetorFincanceiro")
+            Dim setor = Teclas.Campo(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cboSetorFincanceiro")
             If Not setor.Properties.Items.Contains("RECEITAS") Then setor.Properties.Items.Add("RECEITAS")
             setor.SelectedItem = "RECEITAS"
             f.Importar()

@@ -20,8 +20,14 @@ Partial Public Class Funcoes
             Dim dhsaida As DateTimeOffset = CDate(Date.Now.ToString("yyyy-MM-ddTHH:mm:sszzz"))
             Select Case parametros.Modulo
                 Case ModuloVenda.MESA, ModuloVenda.CARTAO, ModuloVenda.DELIVERY
+                    If parametros.Modulo = ModuloVenda.DELIVERY AndAlso parametros.MesaCartao <= 0 Then
+                        ' A delivery order with no table is read by its number, as DocDestinatario and DocProdutos do.
+                        dtDoc = utilitarios.ExecutaConsulta("select * from gw_vendas where excluido=0 and idloja=@idloja and numero_pedido=@numero_pedido order by id asc",
+                                                            {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja), New MySql.Data.MySqlClient.MySqlParameter("@numero_pedido", parametros.NumeroPedido)})
+                    Else
                     dtDoc = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(CytaRio.OpcaoConsultaVendasEnum.NaoDefinido,
                     licenca.Cliente(0).DadosFiscais.IdLoja, parametros.MesaCartao) & " order by id asc")
+                    End If
                     If dtDoc.Rows.Count <= 0 Then Throw New Exception("Mesa/Cartão não foi encontrado!")
                 Case ModuloVenda.ORCAMENTO
                     dtDoc = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_nota_identificacao where excluido=0 and " &

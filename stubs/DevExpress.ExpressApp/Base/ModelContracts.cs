@@ -248,10 +248,10 @@ namespace DevExpress.ExpressApp.Model.DomainLogics {
     }
 }
 
-namespace DevExpress.ExpressApp.Model.Core {
-    public class ModelReadOnlyCalculator { }
+namespace DevExpress.ExpressApp.Model {
+    using DevExpress.ExpressApp.Model.Core;
     /// <summary>Fills a node's children when the model is made.</summary>
-    public abstract class ModelNodesGeneratorBase {
+    public abstract partial class ModelNodesGeneratorBase {
         public void GenerateNodes(ModelNode node, ModelNodesGeneratorUpdaters updaters) {
             GenerateNodesCore(node);
             if(updaters != null) {
@@ -262,6 +262,10 @@ namespace DevExpress.ExpressApp.Model.Core {
         }
         protected abstract void GenerateNodesCore(ModelNode node);
     }
+}
+
+namespace DevExpress.ExpressApp.Model.Core {
+    public class ModelReadOnlyCalculator { }
     public interface IModelNodesGeneratorUpdater {
         Type GeneratorType { get; }
         void UpdateNode(ModelNode node);

@@ -14,11 +14,23 @@ using DevExpress.Xpf.Scheduling.Internal;
 using DevExpress.Xpf.Scheduling.Visual;
 using DevExpress.XtraScheduler;
 
+// The hit-test kinds and the attached hit-test marker live in the scheduler's root namespace, where the input code (inside it) and
+// the typed styles (which import it) both see them.
+namespace DevExpress.Xpf.Scheduling {
+    [Flags]
+    public enum SchedulerHitTestType { None = 0, Appointment = 1, Cell = 2, AllDayArea = 4, DayHeader = 8, ResourceHeader = 16, TimeRuler = 32, AnyScheduler = Appointment | Cell | AllDayArea | DayHeader | ResourceHeader | TimeRuler }
+
+    /// <summary>Marks elements of the scheduler's template with the kind of hit they stand for.</summary>
+    public static class HitTestBehavior {
+        public static readonly DependencyProperty HitTestTypeProperty = DependencyProperty.RegisterAttached("HitTestType", typeof(SchedulerHitTestType?), typeof(HitTestBehavior), new PropertyMetadata(null));
+        public static SchedulerHitTestType? GetHitTestType(DependencyObject d) { return (SchedulerHitTestType?)d.GetValue(HitTestTypeProperty); }
+        public static void SetHitTestType(DependencyObject d, SchedulerHitTestType? value) { d.SetValue(HitTestTypeProperty, value); }
+    }
+}
+
 namespace DevExpress.Xpf.Scheduling.Input {
     public enum ResizedSide { AtStartTime, AtEndTime }
     public enum SchedulerMouseEventType { MouseDown, MouseUp, MouseMove, DragEnter, DragOver, DragLeave, DragDrop }
-    [Flags]
-    public enum SchedulerHitTestType { None = 0, Appointment = 1, Cell = 2, AllDayArea = 4, DayHeader = 8, ResourceHeader = 16, TimeRuler = 32, AnyScheduler = Appointment | Cell | AllDayArea | DayHeader | ResourceHeader | TimeRuler }
     public enum AppointmentDragStateMode { None, Initialize, Do, Cancel }
 
     public interface ISelectableInterval {
@@ -51,12 +63,6 @@ namespace DevExpress.Xpf.Scheduling.Input {
         }
     }
 
-    /// <summary>Marks elements of the scheduler's template with the kind of hit they stand for.</summary>
-    public static class HitTestBehavior {
-        public static readonly DependencyProperty HitTestTypeProperty = DependencyProperty.RegisterAttached("HitTestType", typeof(SchedulerHitTestType?), typeof(HitTestBehavior), new PropertyMetadata(null));
-        public static SchedulerHitTestType? GetHitTestType(DependencyObject d) { return (SchedulerHitTestType?)d.GetValue(HitTestTypeProperty); }
-        public static void SetHitTestType(DependencyObject d, SchedulerHitTestType? value) { d.SetValue(HitTestTypeProperty, value); }
-    }
 
     public interface IResizableAppointment {
         bool IsMouseOverLeftArea();
@@ -432,7 +438,7 @@ namespace DevExpress.Xpf.Scheduling.Visual {
             return result;
         }
     }
-    public class CellControl : Control {
+    public partial class CellControl : Control {
         public VisualData.CellViewModel ViewModel { get { return DataContext as VisualData.CellViewModel; } }
     }
 }

@@ -18,7 +18,7 @@ using DevExpress.Xpf.Scheduling.Internal;
 using DevExpress.XtraScheduler;
 
 namespace DevExpress.Xpf.Scheduling {
-    public class SchedulerControl : Control {
+    public partial class SchedulerControl : Control {
         readonly ViewCollection views = new ViewCollection();
         readonly AppointmentItemCollection appointmentItems = new AppointmentItemCollection();
         readonly ObservableCollection<AppointmentItem> selectedAppointments = new ObservableCollection<AppointmentItem>();
@@ -213,7 +213,7 @@ namespace DevExpress.Xpf.Scheduling {
     public enum ContextMenuType { CellContextMenu, AppointmentContextMenu, DragContextMenu }
 
     /// <summary>The data source that binds appointments to a list of objects.</summary>
-    public class DataSource {
+    public partial class DataSource {
         public DataSource() { AppointmentSourceObjectManager = new AppointmentSourceObjectManager(); }
         public AppointmentSourceObjectManager AppointmentSourceObjectManager { get; private set; }
     }

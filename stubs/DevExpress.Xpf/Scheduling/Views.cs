@@ -12,7 +12,7 @@ using DevExpress.XtraScheduler;
 
 
 namespace DevExpress.Xpf.Scheduling {
-    public abstract class ViewBase : FrameworkElement {
+    public abstract partial class ViewBase : FrameworkElement {
         ILimitIntervalCalculator limitIntervalCalculator;
         public SchedulerControl Scheduler { get; internal set; }
         internal bool HasLimitInterval { get { return Scheduler != null && Scheduler.IsCustomLimitInterval; } }

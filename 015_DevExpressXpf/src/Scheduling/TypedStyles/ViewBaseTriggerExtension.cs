@@ -7,6 +7,8 @@ namespace DevExpress.Xpf.Scheduling.TypedStyles {
     using System.Windows.Controls;
     using DevExpress.XtraScheduler;
     using DevExpress.Xpf.Scheduling.VisualData;
+    // The scheduler's view, not the WPF list-view base that System.Windows.Controls also brings in.
+    using ViewBase = DevExpress.Xpf.Scheduling.ViewBase;
     
     
     /// <summary>

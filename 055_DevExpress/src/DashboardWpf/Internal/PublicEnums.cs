@@ -21,7 +21,12 @@ namespace DevExpress.DashboardWpf.Internal {
         RangeFilter = 14,
         Chart = 15,
         Text = 16,
-        Custom = 17
+        Custom = 17,
+        // The names the dashboard view-models of 051 (a later version of these items) give the same kinds: they share their values.
+        Scatter = ScatterChart,
+        ComboBox = Combobox,
+        TextBox = Text,
+        CustomItem = Custom
     }
 
     /// <summary>

@@ -1,0 +1,97 @@
+Imports CytaRio
+Imports TorvaBex
+Imports Xunit
+
+''' <summary>
+''' Receiving a counter sale on frm_recebimento_venda (payment tiles, the value field, GravaFormaPagamento, BaixaRecebimento).
+''' Store 9502, till 5; the till's emitter is none (electronic coupon with SAT and NFC-e off).
+''' </summary>
+Public Class RecebimentoTests
+    Implements IDisposable
+
+    Private ReadOnly caixa As New AmbienteCaixa(9502, 5, 22, "DIEGO", "MOTA")
+
+    Public Sub New()
+        caixa.Ambiente.InsereProduto(caixa.Loja, 702, "PASTEL", 7.5D)
+        caixa.DefineEmissor()
+        caixa.AbreCaixa(100D)
+        caixa.VendaNoBalcao(702, 2)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        caixa.Dispose()
+    End Sub
+
+    ''' <summary>Picks the payment tile at posicao, types the value and presses Enter's action.</summary>
+    Private Shared Sub Paga(form As GwVendas.frm_recebimento_venda, posicao As Integer, valor As String)
+        form.tvFormasPagamento.FocusedRowHandle = posicao
+        form.txtValor.Text = valor
+        form.GravaFormaPagamento()
+    End Sub
+
+    Private Function Pagamentos() As DataTable
+        Return caixa.Ambiente.Consulta("SELECT descricao, tipo, valor FROM gw_caixa_detalha WHERE idloja=@p0 AND excluido=0 ORDER BY id", caixa.Loja)
+    End Function
+
+    ''' <summary>Cash and card on a 15,00 sale: each payment is a row of the till, the change falls to zero, and the close asks and then stops at the licence re-read.</summary>
+    <Fact>
+    Public Sub RecebeEmDinheiroECartao()
+        Using mensagens As New Mensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Assert.Equal("15,00", form.lblTotal.Text)
+            Assert.Equal("-15,00", form.lblTroco.Text)
+            Paga(form, 0, "10")
+            Assert.Equal("-5,00", form.lblTroco.Text)
+            Paga(form, 1, "5")
+            Assert.Equal("0,00", form.lblTroco.Text)
+            Assert.Equal(2, form.tvLancadas.RowCount)
+            Dim pagos = Pagamentos()
+            Assert.Equal({"DINHEIRO", "VISA"}, pagos.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("descricao"))).ToArray())
+            Assert.Equal(15D, pagos.Rows.Cast(Of DataRow).Sum(Function(l) CDec(l("valor"))))
+
+            form.BaixaRecebimento()
+            Assert.True(mensagens.Disse("Você confirma a baixa desta conta?"))
+            Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"))
+        End Using
+        Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT baixa FROM gw_vendas WHERE idloja=@p0", caixa.Loja).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PagamentoMenorQueOTotal_DizQueHaValoresPendentes()
+        Using mensagens As New Mensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Paga(form, 0, "10")
+            form.BaixaRecebimento()
+            Assert.True(mensagens.Disse("Valores pendentes para a baixa!"))
+            Assert.False(mensagens.Disse("Você confirma a baixa desta conta?"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PagamentoAlemDoTotalQuitado_ERecusado()
+        Using mensagens As New Mensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Paga(form, 0, "15")
+            Paga(form, 1, "3")
+            Assert.True(mensagens.Disse("Valor lançado já compõe o total da conta!"))
+        End Using
+        Assert.Equal(1, Pagamentos().Rows.Count)
+    End Sub
+
+    ''' <summary>Enter with no value on an unpaid sale takes the whole remainder in the chosen form.</summary>
+    <Fact>
+    Public Sub EnterSemValor_LancaORestante()
+        Using mensagens As New Mensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Paga(form, 0, "4")
+            Paga(form, 1, "")
+        End Using
+        Dim pagos = Pagamentos()
+        Assert.Equal(2, pagos.Rows.Count)
+        Assert.Equal(11D, CDec(pagos.Rows(1)("valor")))
+    End Sub
+End Class
