@@ -158,8 +158,8 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                                                                  "")
             vendasFuncoes.LancamentoDados.ObservacaoPedido = vendasFuncoes.LancamentoDados.ObservacaoPedido.Replace("'", "")
             vendasFuncoes.LancamentoDados.Quantidade = qtd
-            vendasFuncoes.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.NORMAL
-            vendasFuncoes.LancamentoDados.TipoProduto = TorvaBex.TipoProdutoVenda.NORMAL
+            vendasFuncoes.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.CAIXA
+            vendasFuncoes.LancamentoDados.TipoProduto = TorvaBex.TipoProdutoVenda.INTEIRO
 
             ' With IgnorarProdutosEspeciais set, no special form opens and every product is
             ' recorded directly.
@@ -207,7 +207,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             End If
             ' Only items that opened no special form are recorded here.
             If Not formularioEspecialAberto Then
-                If Not vendasFuncoes.GravaProdutoVenda(TorvaBex.SetorLancamento.NORMAL, False, False) Then
+                If Not vendasFuncoes.GravaProdutoVenda(TorvaBex.SetorLancamento.CAIXA, False, False) Then
                     MsgBox("Erro no lançamento do produto!", MsgBoxStyle.Critical, "Cydarel")
                     Return False
                 End If

@@ -412,31 +412,31 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                 Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     If vendasFuncoes.LancamentoDados.MesaCartao > 0 Then
                         Me.grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False,
-                                                                                                       OrdenacaoProdutosVendidos.data_mais_recente_primeiro, False, False, True, False, False, False,
-                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhuma, False, False,
-                                                                                                       True, OpcaoSmsProdutoVendidos.todos, "", False, OpcaoTabelaProdutosVendidosEnum.finalizados,
+                                                                                                       OrdenacaoProdutosVendidos.ID_DESC, False, False, True, False, False, False,
+                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False,
+                                                                                                       True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS,
                                                                                                        "", True, somenteProdutosNaoFinalizados, 0, True, True)
                         Me.grdControlProdutosCv.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False,
-                                                                                                       OrdenacaoProdutosVendidos.data_mais_recente_primeiro, False, False, True, False, False, False,
-                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhuma, False, False,
-                                                                                                       True, OpcaoSmsProdutoVendidos.todos, "", False, OpcaoTabelaProdutosVendidosEnum.finalizados,
+                                                                                                       OrdenacaoProdutosVendidos.ID_DESC, False, False, True, False, False, False,
+                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False,
+                                                                                                       True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS,
                                                                                                        "", True, somenteProdutosNaoFinalizados, 0, True, True)
                     End If
 
-                Case ModuloSistema.VENDA
+                Case ModuloSistema.VENDA, ModuloSistema.BALCAO
                     ' Counter sales are attributed to the operator who opened the cash register.
                     vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
                     vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
 
                     Me.grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False,
-                                                                                                       OrdenacaoProdutosVendidos.data_mais_recente_primeiro, False, False, True, False, False, False,
-                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhuma, False, False,
-                                                                                                       True, OpcaoSmsProdutoVendidos.todos, "", False, OpcaoTabelaProdutosVendidosEnum.finalizados,
+                                                                                                       OrdenacaoProdutosVendidos.ID_DESC, False, False, True, False, False, False,
+                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False,
+                                                                                                       True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS,
                                                                                                        "", True, False, 0, True, True)
                     Me.grdControlProdutosCv.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False,
-                                                                                                       OrdenacaoProdutosVendidos.data_mais_recente_primeiro, False, False, True, False, False, False,
-                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.nenhuma, False, False,
-                                                                                                       True, OpcaoSmsProdutoVendidos.todos, "", False, OpcaoTabelaProdutosVendidosEnum.finalizados,
+                                                                                                       OrdenacaoProdutosVendidos.ID_DESC, False, False, True, False, False, False,
+                                                                                                       TorvaBex.opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False,
+                                                                                                       True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS,
                                                                                                        "", True, False, 0, True, True)
                 Case Else
 

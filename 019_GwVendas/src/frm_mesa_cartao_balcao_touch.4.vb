@@ -54,7 +54,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
     ''' </summary>
     Sub RealizaRecebimento()
         Try
-            vendasFuncoes.CarregaVendaRealizadaListagem(False, False, TorvaBex.OrdenacaoProdutosVendidos.SEQUENCIA, False, False, True, False, False, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.NENHUM, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.NENHUM, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.VENDA, "", True, False, 0, True, True)
+            vendasFuncoes.CarregaVendaRealizadaListagem(False, False, TorvaBex.OrdenacaoProdutosVendidos.ID_ASC, False, False, True, False, False, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.TODOS, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
             Select Case vendasFuncoes.LancamentoDados.Modulo
                 Case CytaRio.ModuloSistema.BALCAO
                     ' A launch-only terminal never shows the payment form. It just starts a new

@@ -167,9 +167,9 @@ Public Class frm_pendura_debito_acerto
             ' printed with that number.
             vendasFuncoes.GeraNumeroPedido()
             If operacao = OperacaoPedura.ACERTO Then
-                vendasFuncoes.Pendura.OpcaoPendura = TipoOperacaoPendura.AcertoSaldoPendura
+                vendasFuncoes.Pendura.OpcaoPendura = TipoOperacaoPendura.ACERTO
             Else
-                vendasFuncoes.Pendura.OpcaoPendura = TipoOperacaoPendura.InclusaoDebito
+                vendasFuncoes.Pendura.OpcaoPendura = TipoOperacaoPendura.DEBITO
             End If
 
             vendasFuncoes.Pendura.MotivoDebitoAcerto = txtMotivoNew.txt.Text

@@ -61,10 +61,15 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             vendasFuncoes.LancamentoDados.IdProdutoLancamento = 0
             vendasFuncoes.LancamentoDados.CodigoProduto = codigoProdutoSelecionado
             vendasFuncoes.LancamentoDados.NumeroTerminalLancamento = licenca.Cliente(0).DadosFiscais.NumeroCaixa
+            ' A sale with no attendant (the counter) is the till operator's, as on the keyboard screen.
+            If vendasFuncoes.LancamentoDados.CodigoAtendente <= 0 Then
+                vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
+                vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
+            End If
             vendasFuncoes.LancamentoDados.ObservacaoPedido = ""
             vendasFuncoes.LancamentoDados.Quantidade = quantidade
-            vendasFuncoes.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.NORMAL
-            vendasFuncoes.LancamentoDados.TipoProduto = TorvaBex.TipoProdutoVenda.NORMAL
+            vendasFuncoes.LancamentoDados.SetorLancamentoPedido = TorvaBex.SetorLancamento.CAIXA
+            vendasFuncoes.LancamentoDados.TipoProduto = TorvaBex.TipoProdutoVenda.INTEIRO
 
             Dim formularioEspecialAberto As Boolean = False
             If Not configuracao.Caixa.IgnorarProdutosEspeciais Then
@@ -97,7 +102,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             End If
 
             If Not formularioEspecialAberto Then
-                If Not vendasFuncoes.GravaProdutoVenda(TorvaBex.SetorLancamento.NORMAL, False, False) Then
+                If Not vendasFuncoes.GravaProdutoVenda(TorvaBex.SetorLancamento.CAIXA, False, False) Then
                     MsgBox("Erro no lançamento do produto!", MsgBoxStyle.Critical, "Cydarel")
                     Exit Sub
                 End If

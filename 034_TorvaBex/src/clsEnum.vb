@@ -100,17 +100,13 @@ Public Enum OpcaoConsultaRelatorioVendas
     RESUMO_GERAL_CAIXA_TODAS
     NUMERO_FECHAMENTO_STR
     ' Members that 019 (GwVendas) names, appended at the end
-    APARTIRDEHORARIO
     Baixada
     BaixadasPorHorario
     DataEspecifica
     DataHoje
-    DiaDia
-    HoraDia
     PorMovimentoAtual
     PorPeriodo
     PreVendas
-    TODOSOSDIAS
     Todas
     TodasAsVendasComHora
     TodasAsVendasSemHora
@@ -123,6 +119,12 @@ Public Enum OpcaoConsultaRelatorioVendas
     itensPedido
     opcaoListarPedidosVenda
     terminal_caixaeberto
+    ' The pairs that the reports pass for their date filter stand for the filters they mean (last, so that no member after
+    ' them takes their numbers): by the till's date (hour filter off) and by the order's date and hour (hour filter on).
+    TODOSOSDIAS = DATA_SISTEMA
+    APARTIRDEHORARIO = DATA_PEDIDO
+    DiaDia = DATA_SISTEMA
+    HoraDia = DATA_PEDIDO
 End Enum
 
 ''' <Summary>

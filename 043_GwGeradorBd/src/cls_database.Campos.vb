@@ -211,6 +211,25 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "numero_pedido", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "senha", TipoCampoTabela.texto)
         superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "total", TipoCampoTabela.Decimal)
+        ' The columns of the live file's copy of the sales (cls_gerenciador.TrataTabelaLive).
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "gravando", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "numero_caixa", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "codigo_produto", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "descricao_produto", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "grupo", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "subgrupo", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "unitario", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "qtd", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "subtotal", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "desconto", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "acrescimo", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "servico", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "numero_abertura", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "codigo_operador", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "nome_operador", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "data_base", TipoCampoTabela.DATA)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "unidade", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "datavenda", TipoCampoTabela.DATA)
 
         superQuery += utilitarios.CriaQueryProcedure("gw_balcao_temp", "idloja", TipoCampoTabela.Indice)
 
@@ -653,7 +672,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "tipo_cliente", TipoCampoTabela.VARCHAR, 100)
         superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "titulo", TipoCampoTabela.texto)
         superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "uf", TipoCampoTabela.texto)
-        superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "valortaxa", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "valortaxa", TipoCampoTabela.Decimal)
         ' The columns of the customer search (cls_clientes.PesquisaClienteAsync) and save (GravaCliente) that the list above lacked.
         superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "aceitar_negativo", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_clientes", "alterar_endereco", TipoCampoTabela.checkbox, 1)
@@ -2255,6 +2274,15 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "excluido", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "idloja", TipoCampoTabela.tpBigInt, 20)
+        ' The columns that cls_plano_conta.Gravar looks up, writes and stamps.
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "plano1", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "plano2", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "plano3", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "plano4", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "numero_cx", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "codigo_operador", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "nome_operador", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "datahora", TipoCampoTabela.datahora)
 
         superQuery += utilitarios.CriaQueryProcedure("gw_planodespesa", "idloja", TipoCampoTabela.Indice)
 
@@ -2270,6 +2298,15 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "excluido", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "idloja", TipoCampoTabela.tpBigInt, 20)
+        ' The columns that cls_plano_conta.Gravar looks up, writes and stamps.
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "plano1", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "plano2", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "plano3", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "plano4", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "numero_cx", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "codigo_operador", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "nome_operador", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "datahora", TipoCampoTabela.datahora)
 
         superQuery += utilitarios.CriaQueryProcedure("gw_planoreceita", "idloja", TipoCampoTabela.Indice)
 
@@ -2294,6 +2331,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "cpf", TipoCampoTabela.VARCHAR, 100)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "data_aniversario", TipoCampoTabela.DATA)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "ddd", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "datahora", TipoCampoTabela.datahora)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "email", TipoCampoTabela.texto)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "excluido", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_cadastro", "excluido_codigo_operador", TipoCampoTabela.VARCHAR, 100)

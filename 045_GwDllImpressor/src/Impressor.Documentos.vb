@@ -52,6 +52,7 @@ Partial Public Class Impressor
                 Case OperacaoSolicitadaImpressaoEnum.I_COMPLETA, OperacaoSolicitadaImpressaoEnum.CupomNaoFiscalVinculado,
                      OperacaoSolicitadaImpressaoEnum.IMPRESSAO_CUPOM_PRINCIPAL, OperacaoSolicitadaImpressaoEnum.IMPRESSAO_CUPOM_FINALIZACAO,
                      OperacaoSolicitadaImpressaoEnum.TIQUETE_IMPRESSAO_GERAL
+                    If DadosPesquisa.OperacaoSolicitada = OperacaoSolicitadaImpressaoEnum.I_COMPLETA AndAlso PedidoDaMesa() Then Return ImprimePedidoProducao()
                     ConfigurarImpressora(DadosPesquisa.MasterCopiaOuContingencia)
                     Return ImprimeDocumento(DocumentoPedido("CUPOM NAO FISCAL", False))
 
@@ -81,6 +82,15 @@ Partial Public Class Impressor
     Private Function IdLojaPesquisa() As String
         If Not IsNothing(DadosPesquisa) AndAlso IsNumeric(DadosPesquisa.IdLoja) AndAlso CLng(DadosPesquisa.IdLoja) > 0 Then Return DadosPesquisa.IdLoja
         Return IdLojaLicenca
+    End Function
+
+    ''' <summary>
+    ''' The kitchen order that a table or card sends when it is finished (Vendas.MesaFinalizaPedido): its control number is
+    ''' the table/card, whose items not yet printed go to their production printers.
+    ''' </summary>
+    Private Function PedidoDaMesa() As Boolean
+        Return DadosPesquisa.SetorOperacaoImpressao = SetorOperacaoImpressaoEnum.COZINHA AndAlso
+            (DadosPesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.MESA OrElse DadosPesquisa.ModuloVenda = CytaRio.ModuloVendaEnum.CARTAO)
     End Function
 
     Private Function NumeroControlePesquisa() As Long
@@ -155,7 +165,7 @@ Partial Public Class Impressor
     ''' </summary>
     Private Function ImprimePedidoProducao() As Boolean
         Dim numeroPedido As Long = NumeroControlePesquisa()
-        Dim itens As DataTable = Consulta("select * from gw_vendas where idloja=@p0 and numero_pedido=@p1 and excluido=0 and impressao=0 order by id", IdLojaPesquisa(), numeroPedido)
+        Dim itens As DataTable = Consulta("select * from gw_vendas where idloja=@p0 and " & If(PedidoDaMesa(), "mesa=@p1 and baixa=0", "numero_pedido=@p1") & " and excluido=0 and impressao=0 order by id", IdLojaPesquisa(), numeroPedido)
         Dim localPedido As String = If(DadosPesquisa.LocalImpressao, "").Trim
         Dim locais As New List(Of String)
         For Each item As DataRow In itens.Rows

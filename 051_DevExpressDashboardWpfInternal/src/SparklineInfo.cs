@@ -3,6 +3,7 @@ namespace DevExpress.DashboardWpf.Internal {
 	using DevExpress.DashboardCommon.Data;
 	using DevExpress.DashboardCommon.ViewModel;
 	using DevExpress.Xpf.Editors;
+	using DevExpress.Xpf.Editors.Settings;
 
 	public class SparklineInfo {
 		/// <summary>

@@ -9,7 +9,7 @@ namespace DevExpress.DashboardCommon {
     public partial class DashboardCustomAssemblyLoadingEventArgs : EventArgs { }
     public partial class DashboardCustomFilterExpressionEventArgs : EventArgs { }
     public partial class DataLoadingEventArgs : EventArgs { }
-    public class AxesChartViewerDataController { }
+    public partial class AxesChartViewerDataController : DevExpress.DashboardCommon.ViewModel.ChartViewerDataControllerBase { }
     public class BeforeExportDocumentEventArgs : EventArgs { }
     public delegate void BeforeExportDocumentEventHandler(object sender, BeforeExportDocumentEventArgs e);
     public partial class BeforeLoadCustomAssemblyEventArgs : EventArgs { }
@@ -21,7 +21,7 @@ namespace DevExpress.DashboardCommon {
     public partial class CardContentArranger { }
     public enum CardRowElementType { AbsoluteVariation, PercentVariation, Sparkline, Subtitle, Title, Value, Variation }
     public enum CardVerticalAlignment { Center, Top }
-    public class ChartPointLabelStrings { }
+    public partial class ChartPointLabelStrings { }
     public class ChoroplethMapViewerDataController { }
     public class ClusteredGeoPointLayerViewModelXpf { }
     public class CollapsedStateLevelList { }
@@ -80,7 +80,7 @@ namespace DevExpress.DashboardCommon {
     public partial class FilterElementDashboardItem : DataDashboardItem { }
     public enum GaugeViewType { Circular, FullCircular, HorizontalBullet, SemiCircular, Semicircle45deg, ThreeFourthsCircular, VerticalBullet }
     public class GeoPointLayerViewModelXpf { }
-    public class GridMultiDimensionalDataSource { }
+    public partial class GridMultiDimensionalDataSource { }
     public interface IBarInfoProvider { }
     public interface ICustomPaletteProvider {
         void RequestCustomPalette(string dashboardId, CustomPaletteEventArgs eventArgs);
@@ -169,7 +169,6 @@ namespace DevExpress.DashboardCommon {
     public class PieSeriesItem { }
     public class PieSizeLegend { }
     public enum PieValueType { All, ArgumentsAndPercent, ArgumentsAndValues, NoValue, PercentOfTotal, PointArguments, Value, ValueAndPercent }
-    public class PieViewerDataControllerBase { }
     public class PivotAreaExpandCollapseState { }
     public enum PivotDashboardItemArea { ColumnItems, DataItems, RowItems }
     public class PivotFieldViewModelXpf { }
@@ -180,11 +179,9 @@ namespace DevExpress.DashboardCommon {
     public enum PointLabelOrientation { RotateLeft, RotateRight }
     public enum PointLabelOverlappingMode { Hide, None }
     public partial class RangeFilterDashboardItem : DataDashboardItem { }
-    public class RangeFilterViewerDataController { }
-    public class ReadOnlyTypedList { }
+    public partial class ReadOnlyTypedList { }
     public partial class RequestDrillDownControllerEventArgs : EventArgs { }
     public partial class RequestDrillDownParametersEventArgs : EventArgs { }
-    public class SparklineStyleSettings { }
     public class SparklineTooltipValues { }
     public partial class ValidateDashboardCustomSqlQueryEventArgs : EventArgs { }
     public delegate void ValidateDashboardCustomSqlQueryEventHandler(object sender, ValidateDashboardCustomSqlQueryEventArgs e);
@@ -198,10 +195,10 @@ namespace DevExpress.DashboardCommon.Viewer {
     public interface ISeries { }
     public partial class CardLayoutData { }
     public partial class ChartMultiDimensionalDataSourceBase { }
-    public class GaugeModel { }
-    public class GaugeRangeModel { }
-    public class GeoPointData { }
-    public class GeoPointMapMultiDimensionalDataSource { }
+    public partial class GaugeModel { }
+    public partial class GaugeRangeModel { }
+    public partial class GeoPointData { }
+    public partial class GeoPointMapMultiDimensionalDataSource { }
     public abstract class ReadOnlyPropertyDescriptor : PropertyDescriptor {
         protected ReadOnlyPropertyDescriptor(string name) : base(name, null) { }
         public override Type ComponentType { get { return typeof(object); } }

@@ -285,6 +285,8 @@ namespace DevExpress.DashboardCommon.Native {
         public static FormatterBase CreateFormatter(ValueFormatViewModel format) { return new FormatterBase(format); }
         public virtual string Format(object value) {
             if(value == null) return string.Empty;
+            if(ValueFormat != null && ValueFormat.NumericFormat != null && value is IConvertible && !(value is string) && !(value is DateTime))
+                return ValueFormat.NumericFormat.Format(Convert.ToDecimal(value, CultureInfo.InvariantCulture));
             var formattable = value as IFormattable;
             return formattable != null ? formattable.ToString(null, CultureInfo.CurrentCulture) : value.ToString();
         }
@@ -459,7 +461,7 @@ namespace DevExpress.DashboardCommon.ViewerData {
 
 namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
     /// <summary>What the viewer loads for an item: its multidimensional data and view model (and map clusters).</summary>
-    public class DashboardItemDataInfo {
+    public partial class DashboardItemDataInfo {
         public ViewerData.MultiDimensionalData MDData { get; set; }
         public ViewModel.DashboardItemViewModel ViewModel { get; set; }
         public IList<ClusterDto> ClustersContent { get; set; }

@@ -305,7 +305,7 @@ namespace DevExpress.DashboardCommon.Native {
         }
     }
     /// <summary>Axis labels whose precision follows the visible range: a narrow range gets more decimals.</summary>
-    public class NumericFormatter {
+    public partial class NumericFormatter {
         readonly System.Globalization.CultureInfo culture;
         readonly int decimals;
         NumericFormatter(System.Globalization.CultureInfo culture, int decimals) { this.culture = culture; this.decimals = decimals; }
@@ -315,6 +315,8 @@ namespace DevExpress.DashboardCommon.Native {
             return new NumericFormatter(culture, decimals);
         }
         public string Format(object value) {
+            if(format != null && value is IConvertible && !(value is string))
+                return format.Format(Convert.ToDecimal(value, culture));
             return value is IConvertible ? Convert.ToDouble(value, culture).ToString("N" + decimals, culture) : Convert.ToString(value, culture);
         }
     }
@@ -874,5 +876,316 @@ namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
         public void PerformExport(System.IO.Stream stream, string itemName, DashboardExportFormat format, DashboardExportMode exportMode, IDashboardExportOptions options, IEnumerable<DashboardItemState> itemStates, int width, int height) {
             throw new NotSupportedException("Exporting a dashboard needs the dashboard engine's document builder, which this viewer stand-in does not hold.");
         }
+    }
+}
+
+namespace DevExpress.DashboardCommon.ViewModel {
+    public partial class ChartViewerDataControllerBase {
+        public ChartViewerDataControllerBase() { }
+        protected ChartViewerDataControllerBase(DashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode) {
+            ItemViewModel = viewModel; Data = data; ConfiguratorCache = configuratorCache; DrillDownState = drillDownState; IsDesignMode = isDesignMode;
+        }
+        public DashboardItemViewModel ItemViewModel { get; private set; }
+        public MultiDimensionalData Data { get; private set; }
+        public ChartSeriesConfiguratorCache ConfiguratorCache { get; private set; }
+        public IDictionary<string, IList> DrillDownState { get; private set; }
+        public bool IsDesignMode { get; private set; }
+    }
+    public partial class PieDashboardItemViewModel {
+        /// <summary>The pies show the measures as their arguments (no argument dimension).</summary>
+        public bool ProvideValuesAsArguments { get; set; }
+        /// <summary>The member the pies are split by; null when there is one pie.</summary>
+        public string SummarySeriesMember { get; set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
+    /// <summary>The data controllers of the chart-like items: each keeps the item's view model, data and drill-down state for the viewer.</summary>
+    public class ChartViewerDataController : AxesChartViewerDataController {
+        public ChartViewerDataController(ChartDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    public class ScatterChartViewerDataController : AxesChartViewerDataController {
+        public ScatterChartViewerDataController(ScatterChartDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    public class PieViewerDataControllerBase : ChartViewerDataControllerBase {
+        public PieViewerDataControllerBase(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+        public PieDashboardItemViewModel PieViewModel { get { return (PieDashboardItemViewModel)ItemViewModel; } }
+    }
+    /// <summary>Pies whose values are their arguments.</summary>
+    public class PieViewerOnlySeriesDataController : PieViewerDataControllerBase {
+        public PieViewerOnlySeriesDataController(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    /// <summary>One pie split by its arguments.</summary>
+    public class PieViewerOnlyArgumentsDataController : PieViewerDataControllerBase {
+        public PieViewerOnlyArgumentsDataController(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    /// <summary>Pies whose elements (one pie each) can be selected.</summary>
+    public class PieViewerElementSelectionEnabledDataController : PieViewerDataControllerBase {
+        public PieViewerElementSelectionEnabledDataController(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    /// <summary>Pies split by series, each split by arguments.</summary>
+    public class PieViewerArgumentsAndSeriesDataController : PieViewerDataControllerBase {
+        public PieViewerArgumentsAndSeriesDataController(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+    public partial class RangeFilterViewerDataController : ChartViewerDataControllerBase {
+        public RangeFilterViewerDataController(RangeFilterDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
+            : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
+    }
+}
+
+namespace DevExpress.DashboardCommon {
+    /// <summary>Rows of an item's data with the columns (properties) to read from each row.</summary>
+    public partial class ReadOnlyTypedList {
+        readonly List<object> rows = new List<object>();
+        public ReadOnlyTypedList() : this(new PropertyDescriptorCollection(null)) { }
+        public ReadOnlyTypedList(PropertyDescriptorCollection properties) { Properties = properties; }
+        public PropertyDescriptorCollection Properties { get; private set; }
+        public int Count { get { return rows.Count; } }
+        public object this[int index] { get { return rows[index]; } }
+        public void AddRow(object row) { rows.Add(row); }
+    }
+    /// <summary>A grid item's rows; bar columns scale their values between the column's minimum and maximum.</summary>
+    public partial class GridMultiDimensionalDataSource : ReadOnlyTypedList {
+        public const string DeltaDescriptorPostFix = "_Delta";
+        public const string SparklineStartDisplayText = "_SparklineStart";
+        public const string SparklineEndDisplayText = "_SparklineEnd";
+        readonly Dictionary<string, Native.DecimalMinMaxCalculator> barCalculators = new Dictionary<string, Native.DecimalMinMaxCalculator>();
+        public GridMultiDimensionalDataSource() { }
+        public GridMultiDimensionalDataSource(PropertyDescriptorCollection properties) : base(properties) { }
+        /// <summary>The bar scale of a column, computed over the column's values on first use.</summary>
+        public Native.DecimalMinMaxCalculator GetBarCalculator(string columnId) {
+            Native.DecimalMinMaxCalculator calculator;
+            if(!barCalculators.TryGetValue(columnId, out calculator)) {
+                PropertyDescriptor column = Properties[columnId];
+                var values = new List<decimal>();
+                for(int i = 0; i < Count; i++) {
+                    object value = column == null ? null : column.GetValue(this[i]);
+                    if(value is IConvertible) { try { values.Add(Convert.ToDecimal(value)); } catch(FormatException) { } catch(InvalidCastException) { } }
+                }
+                barCalculators[columnId] = calculator = new Native.DecimalMinMaxCalculator(values);
+            }
+            return calculator;
+        }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Native {
+    /// <summary>Scales values to [-1, 1] by the largest absolute value of a column; the zero position is where 0 falls on the bar (0..1).</summary>
+    public class DecimalMinMaxCalculator {
+        readonly decimal min, max;
+        public DecimalMinMaxCalculator(IEnumerable<decimal> values) {
+            var list = values.ToList();
+            min = list.Count == 0 ? 0 : Math.Min(0, list.Min());
+            max = list.Count == 0 ? 0 : Math.Max(0, list.Max());
+        }
+        decimal Span { get { return max - min; } }
+        public decimal AbsoluteZeroPosition { get { return Span == 0 ? 0 : -min / Span; } }
+        public decimal NormalizeValue(decimal value) { return Span == 0 ? 0 : value / Span; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
+    public partial class DashboardItemDataInfo {
+        /// <summary>The item's rows as the viewer binds them (a grid's data source).</summary>
+        public object Data { get; set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
+    /// <summary>A geo-point map's rows: one per point (or cluster), with columns named after what they hold (Latitude, Longitude, Value ...).</summary>
+    public partial class GeoPointMapMultiDimensionalDataSource : ReadOnlyTypedList {
+        public GeoPointMapMultiDimensionalDataSource() { }
+        public GeoPointMapMultiDimensionalDataSource(PropertyDescriptorCollection properties) : base(properties) { }
+        /// <summary>The value of the named column in a row; null when the data has no such column.</summary>
+        public object GetValue(int index, string columnName) {
+            PropertyDescriptor column = Properties[columnName];
+            return column == null ? null : column.GetValue(this[index]);
+        }
+    }
+    /// <summary>One point of a geo-point map read from its row: location, value, the points it clusters and its tooltip.</summary>
+    public partial class GeoPointData {
+        readonly GeoPointMapMultiDimensionalDataSource data;
+        readonly int index;
+        public GeoPointData(GeoPointMapDashboardItemViewModel viewModel, GeoPointMapMultiDimensionalDataSource data, int index) {
+            ViewModel = viewModel; this.data = data; this.index = index;
+        }
+        public GeoPointMapDashboardItemViewModel ViewModel { get; private set; }
+        object Get(string column) { return data == null ? null : data.GetValue(index, column); }
+        public object Latitude { get { return Get("Latitude"); } }
+        public object Longitude { get { return Get("Longitude"); } }
+        /// <summary>The location the point selects by: its own, or the cluster's when it stands for several points.</summary>
+        public object LatitudeSelection { get { return Get("LatitudeSelection") ?? Latitude; } }
+        public object LongitudeSelection { get { return Get("LongitudeSelection") ?? Longitude; } }
+        public object Value { get { return Get("Value"); } }
+        public string DisplayText { get { return Convert.ToString(Get("DisplayText") ?? Value, System.Globalization.CultureInfo.CurrentCulture); } }
+        /// <summary>How many points the cluster gathers (1 for a single point).</summary>
+        public int ClusteredCount { get { object count = Get("ClusteredCount"); return count == null ? 1 : Convert.ToInt32(count, System.Globalization.CultureInfo.InvariantCulture); } }
+        public IList<string> MainTooltip { get { return AsList<string>(Get("MainTooltip")); } }
+        public IList<string> TooltipDimensions { get { return AsList<string>(Get("TooltipDimensions")); } }
+        public IList<object> TooltipMeasures { get { return AsList<object>(Get("TooltipMeasures")); } }
+        static IList<T> AsList<T>(object value) {
+            var list = value as IEnumerable;
+            return list == null || value is string ? new List<T>() : list.Cast<object>().Select(x => x is T ? (T)x : default(T)).ToList();
+        }
+    }
+}
+
+namespace DevExpress.DashboardCommon.ViewModel {
+    /// <summary>A colour as the engine passes it (ARGB bytes).</summary>
+    public class ColorModel {
+        public ColorModel() { }
+        public ColorModel(byte a, byte r, byte g, byte b) { A = a; R = r; G = g; B = b; }
+        public byte A { get; set; }
+        public byte R { get; set; }
+        public byte G { get; set; }
+        public byte B { get; set; }
+    }
+    public partial class MapColorizerViewModel {
+        /// <summary>The colorizer's own colours; null to use the theme's.</summary>
+        public IList<ColorModel> Colors { get; set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.ViewModel {
+    public enum DashboardTreemapLayoutAlgorithm { SliceAndDice, Squarified, Striped }
+    public enum DashboardTreemapLayoutDirection { TopLeftToBottomRight, TopRightToBottomLeft, BottomLeftToTopRight, BottomRightToTopLeft }
+    public partial class TreemapDashboardItemViewModel {
+        public TreemapDashboardItemViewModel() { ValueDataMembers = new List<string>(); }
+        public DashboardTreemapLayoutAlgorithm LayoutAlgorithm { get; set; }
+        public DashboardTreemapLayoutDirection LayoutDirection { get; set; }
+        /// <summary>The measures that size the tiles.</summary>
+        public IList<string> ValueDataMembers { get; private set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon {
+    public abstract partial class DashboardTreemapNodeGenerator {
+        /// <summary>
+        /// The tiles of the data: a node per point of the first axis, holding its child points, sized by the value measure; with no
+        /// dimension, one tile per measure.
+        /// </summary>
+        public IList<DashboardTreemapNode> Generate() {
+            var result = new List<DashboardTreemapNode>();
+            DataAxis axis = Data == null ? null : Data.GetAxis("Default") ?? Data.Axes.Values.FirstOrDefault();
+            if(axis == null || axis.RootPoint.ChildItems.Count == 0) {
+                if(Data != null)
+                    foreach(MeasureDescriptor measure in Data.GetMeasures()) {
+                        MeasureValue value = Data.GetValue(measure);
+                        result.Add(CreateNode(measure, measure.Name, value, null, measure.Name + ": " + value.DisplayText));
+                    }
+                return result;
+            }
+            foreach(AxisPoint point in axis.RootPoint.ChildItems) result.Add(CreatePointNode(point));
+            return result;
+        }
+        DashboardTreemapNode CreatePointNode(AxisPoint point) {
+            var children = point.ChildItems.Select(CreatePointNode).ToList();
+            MeasureValue value = Data.GetSlice(point).GetValue(ValueDescriptor);
+            return CreateNode(point, value.Value, children, point.DisplayText, point.DisplayText + ": " + value.DisplayText);
+        }
+        /// <summary>The nodes (at any depth) that stand for the axis point.</summary>
+        public static IEnumerable<DashboardTreemapNode> GetDashboardTreemapNode(IEnumerable<DashboardTreemapNode> nodes, AxisPoint point) {
+            foreach(DashboardTreemapNode node in nodes ?? Enumerable.Empty<DashboardTreemapNode>()) {
+                if(node.AxisPoint == point) yield return node;
+                foreach(DashboardTreemapNode child in GetDashboardTreemapNode(node.Children, point)) yield return child;
+            }
+        }
+    }
+}
+
+namespace DevExpress.DashboardCommon.ViewModel {
+    public enum NumericFormatType { General, Number, Currency, Scientific, Percent }
+    public enum DataItemNumericUnit { Auto, Ones, Thousands, Millions, Billions }
+    /// <summary>How numbers are shown: kind, precision, unit (thousands ...), group separator, sign and currency culture.</summary>
+    public partial class NumericFormatViewModel {
+        public NumericFormatViewModel() { FormatType = NumericFormatType.General; Precision = 2; }
+        public NumericFormatViewModel(NumericFormatType formatType, int precision, DataItemNumericUnit unit, bool includeGroupSeparator, bool forcePlusSign, int significantDigits, string currencyCulture) {
+            FormatType = formatType; Precision = precision; Unit = unit; IncludeGroupSeparator = includeGroupSeparator; ForcePlusSign = forcePlusSign;
+            SignificantDigits = significantDigits; CurrencyCulture = currencyCulture;
+        }
+        public NumericFormatType FormatType { get; set; }
+        public int Precision { get; set; }
+        public DataItemNumericUnit Unit { get; set; }
+        public bool IncludeGroupSeparator { get; set; }
+        public bool ForcePlusSign { get; set; }
+        public int SignificantDigits { get; set; }
+        public string CurrencyCulture { get; set; }
+        /// <summary>The value's text in this format (Auto unit shows the value as it is).</summary>
+        public string Format(decimal value) {
+            var culture = System.Globalization.CultureInfo.CurrentCulture;
+            string suffix = string.Empty;
+            switch(Unit) {
+                case DataItemNumericUnit.Thousands: value /= 1000m; suffix = "K"; break;
+                case DataItemNumericUnit.Millions: value /= 1000000m; suffix = "M"; break;
+                case DataItemNumericUnit.Billions: value /= 1000000000m; suffix = "B"; break;
+            }
+            string text;
+            switch(FormatType) {
+                case NumericFormatType.Currency:
+                    var currency = string.IsNullOrEmpty(CurrencyCulture) ? culture : System.Globalization.CultureInfo.GetCultureInfo(CurrencyCulture);
+                    text = value.ToString("C" + Precision, currency); break;
+                case NumericFormatType.Scientific: text = value.ToString("E" + Precision, culture); break;
+                case NumericFormatType.Percent: text = value.ToString("P" + Precision, culture); break;
+                case NumericFormatType.Number: text = value.ToString((IncludeGroupSeparator ? "N" : "F") + Precision, culture); break;
+                default: text = value.ToString(culture); break;
+            }
+            return (ForcePlusSign && value > 0 ? "+" : string.Empty) + text + suffix;
+        }
+    }
+    public partial class ValueFormatViewModel {
+        public ValueFormatViewModel() { }
+        public ValueFormatViewModel(NumericFormatViewModel numericFormat) { NumericFormat = numericFormat; }
+        public NumericFormatViewModel NumericFormat { get; set; }
+    }
+    public partial class RangeFilterArgumentViewModel {
+        public ChartArgumentType Type { get; set; }
+        public ValueFormatViewModel AxisXLabelFormat { get; set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
+    public partial class RangeFilterViewerDataController {
+        /// <summary>The unit the argument's numbers are best shown in: by the largest absolute argument value.</summary>
+        public DataItemNumericUnit GetArgumentDataItemNumericUnit() {
+            decimal max = 0;
+            if(Data != null)
+                foreach(AxisPoint point in Data.Axes.Values.SelectMany(a => a.RootPoint.GetAxisPoints()))
+                    if(point.Dimension != null && point.Value is IConvertible && !(point.Value is string) && !(point.Value is DateTime)) {
+                        try { max = Math.Max(max, Math.Abs(Convert.ToDecimal(point.Value, System.Globalization.CultureInfo.InvariantCulture))); } catch(OverflowException) { }
+                    }
+            return max >= 1000000000m ? DataItemNumericUnit.Billions : max >= 1000000m ? DataItemNumericUnit.Millions : max >= 1000m ? DataItemNumericUnit.Thousands : DataItemNumericUnit.Ones;
+        }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
+    /// <summary>What a gauge shows: its value and target on a range, its labels and the delta indicator.</summary>
+    public partial class GaugeModel {
+        public GaugeModel() { Range = new GaugeRangeModel(); SeriesLabel = new string[0]; ValueLabel = new string[0]; }
+        public float Value { get; set; }
+        public float? Target { get; set; }
+        public GaugeRangeModel Range { get; set; }
+        /// <summary>The gauge's caption and sub-caption.</summary>
+        public string[] SeriesLabel { get; set; }
+        public string[] ValueLabel { get; set; }
+        public IndicatorType DeltaIndicatorType { get; set; }
+    }
+    public partial class GaugeRangeModel {
+        public double MinRangeValue { get; set; }
+        public double MaxRangeValue { get; set; }
+    }
+}
+
+namespace DevExpress.DashboardCommon.Native {
+    public partial class NumericFormatter {
+        /// <summary>The .NET number pattern this formatter uses (e.g. "N2").</summary>
+        public string GetFormatPattern(double value) { return "N" + decimals; }
     }
 }

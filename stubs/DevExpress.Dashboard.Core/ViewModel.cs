@@ -6,23 +6,23 @@ using System.ComponentModel;
 namespace DevExpress.DashboardCommon.ViewModel {
     public partial class BoundImageDashboardItemViewModel : DashboardItemViewModel { }
     public class BubbleMapDashboardItemViewModel : DashboardItemViewModel { }
-    public class CardLayoutViewModel { }
-    public class CardRowViewModel { }
-    public class ChartAxisViewModel { }
-    public class ChartDashboardItemViewModel : DashboardItemViewModel { }
-    public class ChartLegendViewModel { }
+    public partial class CardLayoutViewModel { }
+    public partial class CardRowViewModel { }
+    public partial class ChartAxisViewModel { }
+    public partial class ChartDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class ChartLegendViewModel { }
     public enum ChartSelectionModeViewModel { Arguments, ArgumentsAndSeries, Item, Series }
     public class ChartSeriesConfiguratorCache { }
-    public class ChartSeriesTemplateViewModel { }
+    public partial class ChartSeriesTemplateViewModel { }
     public enum ChartSeriesViewModelType { Bar, Bubble, FullStackedArea, FullStackedBar, FullStackedGanttBar, GanttBar, Line, Pie, Point, Radar, SplineLine, StackedGanttBar, StepLine, Stock }
     public partial class ChartViewerDataControllerBase { }
     public class ChoroplethMapDashboardItemViewModel : DashboardItemViewModel { }
     public partial class DashboardParameterViewModel { }
     public partial class DashboardTitleViewModel { }
     public class DataFilterCollection { }
-    public class GaugeDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class GaugeDashboardItemViewModel : DashboardItemViewModel { }
     public class GaugeData { }
-    public class GaugeViewModel { }
+    public partial class GaugeViewModel { }
     public class GeoPointMapDashboardItemViewModel : DashboardItemViewModel { }
     public class GridColumnTotalViewModel { }
     public class GridColumnViewModel { }
@@ -31,24 +31,24 @@ namespace DevExpress.DashboardCommon.ViewModel {
     public partial class ImageDashboardItemViewModel : DashboardItemViewModel { }
     public enum KpiElementDataItemType { Delta }
     public class KpiViewerElementData { }
-    public class MapColorizerViewModel { }
+    public partial class MapColorizerViewModel { }
     public class MapDashboardItemViewModel : DashboardItemViewModel { }
     public class MapDeltaColorizerViewModel { }
     public class MapValueColorizerViewModel { }
-    public class NumericFormatViewModel { }
+    public partial class NumericFormatViewModel { }
     public class ParameterValueViewModel { }
-    public class PieDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class PieDashboardItemViewModel : DashboardItemViewModel { }
     public class PieMapDashboardItemViewModel : DashboardItemViewModel { }
     public class PivotColumnViewModel { }
     public class PivotDashboardItemViewModel : DashboardItemViewModel { }
-    public class RangeFilterArgumentViewModel { }
-    public class RangeFilterDashboardItemViewModel : DashboardItemViewModel { }
-    public class RowElementViewModel { }
-    public class ScatterChartDashboardItemViewModel : DashboardItemViewModel { }
-    public class SparklineOptionsViewModel { }
+    public partial class RangeFilterArgumentViewModel { }
+    public partial class RangeFilterDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class RowElementViewModel { }
+    public partial class ScatterChartDashboardItemViewModel : ChartDashboardItemViewModel { }
+    public partial class SparklineOptionsViewModel { }
     public class StyleSettingsModel { }
     public partial class TextBoxDashboardItemViewModel : DashboardItemViewModel { }
     public class TooltipDataItemViewModel { }
-    public class TreemapDashboardItemViewModel : DashboardItemViewModel { }
-    public class ValueFormatViewModel { }
+    public partial class TreemapDashboardItemViewModel : DashboardItemViewModel { }
+    public partial class ValueFormatViewModel { }
 }

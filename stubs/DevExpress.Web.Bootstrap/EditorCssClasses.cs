@@ -2,7 +2,7 @@
 // compiled into 053's assembly because it derives from 053's BootstrapCssClasses.
 namespace DevExpress.Web.Bootstrap {
     /// <summary>The css classes of an editor's parts (caption, check box, radio button ...), kept by key like the other class sets.</summary>
-    public class BootstrapEditorCssClassesBase : BootstrapCssClasses {
+    public partial class BootstrapEditorCssClassesBase : BootstrapCssClasses {
         public BootstrapEditorCssClassesBase(ASPxWebControl control) : base(control) { }
         public string Caption { get { return GetCssClass("Caption"); } set { SetCssClass("Caption", value); } }
         public string CheckBox { get { return GetCssClass("CheckBox"); } set { SetCssClass("CheckBox", value); } }

@@ -45,6 +45,12 @@ namespace DevExpress.Utils.Serializing {
         public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility) { Visibility = visibility; }
         public XtraSerializablePropertyAttribute(XtraSerializationFlags flags) { Flags = flags; }
         public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility, XtraSerializationFlags flags) { Visibility = visibility; Flags = flags; }
+        public XtraSerializablePropertyAttribute(XtraSerializationVisibility visibility, bool useCreateItem, bool useFindItem, bool clearCollection) {
+            Visibility = visibility; UseCreateItem = useCreateItem; UseFindItem = useFindItem; ClearCollection = clearCollection;
+        }
+        public bool UseCreateItem { get; private set; }
+        public bool UseFindItem { get; private set; }
+        public bool ClearCollection { get; private set; }
         public XtraSerializationVisibility Visibility { get; private set; }
         public XtraSerializationFlags Flags { get; private set; }
     }

@@ -71,7 +71,7 @@ namespace DevExpress.Web {
         }
     }
     /// <summary>A control that binds to data through named data helpers: DataBind selects each helper's rows.</summary>
-    public class ASPxDataWebControl : ASPxWebControl {
+    public partial class ASPxDataWebControl : ASPxWebControl {
         DataContainer dataContainer;
         public virtual string DataMember { get; set; }
         public virtual object DataSource { get; set; }
@@ -84,7 +84,7 @@ namespace DevExpress.Web {
         }
         protected virtual void RegisterDataHelpers() { DataContainer.RegisterDataHelper(CreateDataHelper(string.Empty)); }
         protected virtual DevExpress.XtraScheduler.DataHelperBase CreateDataHelper(string name) { return new DataHelper(this, name); }
-        protected virtual void PerformDataBinding(string dataHelperName, IEnumerable data) { }
+        protected internal virtual void PerformDataBinding(string dataHelperName, IEnumerable data) { }
         internal void PerformDataBindingInternal(string dataHelperName, IEnumerable data) { PerformDataBinding(dataHelperName, data); }
         public event EventHandler DataBound;
         protected virtual void OnDataBound(EventArgs e) { if(DataBound != null) DataBound(this, e); }
@@ -97,10 +97,17 @@ namespace DevExpress.Web {
         }
         public DataSourceView GetData(string dataHelperName) { DevExpress.XtraScheduler.DataHelperBase helper = DataContainer[dataHelperName]; return helper == null ? null : helper.GetView(); }
     }
-    public enum FastNavigationDisplayMode { Inline, Popup }
-    public class CalendarFastNavProperties {
-        public FastNavigationDisplayMode DisplayMode { get; set; }
-        public bool Enabled { get; set; } = true;
+    public enum FastNavigationDisplayMode { Inline, Popup, Advanced }
+    public class CalendarFastNavProperties : PropertiesBase {
+        public CalendarFastNavProperties() { }
+        public CalendarFastNavProperties(IPropertiesOwner owner) : base(owner) { }
+        public virtual FastNavigationDisplayMode DisplayMode {
+            get { return (FastNavigationDisplayMode)GetEnumProperty("DisplayMode", GetDefaultDisplayMode()); }
+            set { SetEnumProperty("DisplayMode", GetDefaultDisplayMode(), value); }
+        }
+        protected virtual FastNavigationDisplayMode GetDefaultDisplayMode() { return FastNavigationDisplayMode.Inline; }
+        public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); } }
+        public bool EnablePopupAnimation { get { return GetBoolProperty("EnablePopupAnimation", true); } set { SetBoolProperty("EnablePopupAnimation", true, value); } }
     }
     public class CalendarClientSideEvents : ClientSideEventsBase {
         public CalendarClientSideEvents() { }
@@ -119,7 +126,9 @@ namespace DevExpress.Web {
         public bool ConvertEmptyStringToNull { get { return GetBoolProperty("ConvertEmptyStringToNull", true); } set { SetBoolProperty("ConvertEmptyStringToNull", true, value); } }
         public bool EnableClientSideAPI { get { return GetBoolProperty("EnableClientSideAPI", false); } set { SetBoolProperty("EnableClientSideAPI", false, value); } }
         public ValidationSettings ValidationSettings { get; } = new ValidationSettings();
-        public CalendarFastNavProperties FastNavProperties { get; } = new CalendarFastNavProperties();
+        CalendarFastNavProperties fastNavProperties;
+        public CalendarFastNavProperties FastNavProperties { get { return fastNavProperties ?? (fastNavProperties = CreateFastNavProperties()); } }
+        protected virtual CalendarFastNavProperties CreateFastNavProperties() { return new CalendarFastNavProperties(); }
     }
     /// <summary>A month calendar: Columns x Rows months from the visible date, as a table of days.</summary>
     public class ASPxCalendar : ASPxEditBase {
@@ -132,7 +141,7 @@ namespace DevExpress.Web {
         protected virtual EditPropertiesBase CreateProperties() { return new CalendarProperties(this); }
         protected virtual bool AllowClientSideRendering() { return false; }
         public virtual void RegisterEditorIncludeScripts() { }
-        protected virtual DateTime GetActualTodayDate() { return DateTime.Today; }
+        protected internal virtual DateTime GetActualTodayDate() { return DateTime.Today; }
         public int Columns { get; set; } = 1;
         public int Rows { get; set; } = 1;
         public DateTime VisibleDate {

@@ -24,7 +24,7 @@ namespace DevExpress.Web {
     public enum ButtonType { Link, Button, Image }
 
     /// <summary>A picture with its size and alternate text.</summary>
-    public class ImageProperties : PropertiesBase {
+    public partial class ImageProperties : PropertiesBase {
         public ImageProperties() { }
         public ImageProperties(IPropertiesOwner owner) : base(owner) { }
         public ImageProperties(string url) { Url = url; }
@@ -106,7 +106,7 @@ namespace DevExpress.Web {
         public DropDownEditProperties() { }
         public DropDownEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class DateEditProperties : DropDownEditProperties {
+    public partial class DateEditProperties : DropDownEditProperties {
         public DateEditProperties() { }
         public DateEditProperties(IPropertiesOwner owner) : base(owner) { }
         public string EditFormatString { get { return GetStringProperty("EditFormatString", string.Empty); } set { SetStringProperty("EditFormatString", string.Empty, value); } }

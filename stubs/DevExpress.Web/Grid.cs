@@ -137,7 +137,7 @@ namespace DevExpress.Web.Internal {
     using DevExpress.Web.FilterControl;
     using DevExpress.Web.Localization;
 
-    public static class DataUtils {
+    public static partial class DataUtils {
         public static string[] MergeStringArrays(string[] first, string[] second) {
             List<string> result = new List<string>(first ?? new string[0]);
             foreach(string s in second ?? new string[0]) if(!result.Contains(s)) result.Add(s);

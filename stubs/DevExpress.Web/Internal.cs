@@ -18,7 +18,7 @@ namespace DevExpress.Web.Internal {
     }
 
     /// <summary>Writes values as JavaScript object literals.</summary>
-    public static class HtmlConvertor {
+    public static partial class HtmlConvertor {
         public static string ToJSON(object value) {
             StringBuilder sb = new StringBuilder();
             Write(sb, value, 0);

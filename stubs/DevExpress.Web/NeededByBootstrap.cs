@@ -140,12 +140,6 @@ namespace DevExpress.Web {
         public const string PropertyCategory_Misc = "Misc";
         public const string PropertyCategory_Settings = "Settings";
     }
-    /// <summary>Script text that the JSON writer writes as it is (a function, an expression), not as a string.</summary>
-    public class JSONScriptValue {
-        public JSONScriptValue(string script) { Script = script; }
-        public string Script { get; private set; }
-        public override string ToString() { return Script; }
-    }
     /// <summary>Converts a text to the value it reads as: a number, a date, true/false, or the text itself.</summary>
     public class StringToObjectTypeConverter : TypeConverter {
         public override bool CanConvertFrom(ITypeDescriptorContext context, Type sourceType) { return sourceType == typeof(string) || base.CanConvertFrom(context, sourceType); }
@@ -168,6 +162,10 @@ namespace DevExpress.Web {
     }
     /// <summary>Converts a type name to the type and back.</summary>
     public class TypeTypeConverter : TypeConverter {
+        /// <summary>The types offered in a list; null offers none.</summary>
+        protected virtual Type[] GetSupportedTypes() { return null; }
+        public override bool GetStandardValuesSupported(ITypeDescriptorContext context) { return GetSupportedTypes() != null; }
+        public override StandardValuesCollection GetStandardValues(ITypeDescriptorContext context) { return new StandardValuesCollection(GetSupportedTypes() ?? new Type[0]); }
         public override bool CanConvertFrom(ITypeDescriptorContext context, Type sourceType) { return sourceType == typeof(string) || base.CanConvertFrom(context, sourceType); }
         public override object ConvertFrom(ITypeDescriptorContext context, System.Globalization.CultureInfo culture, object value) {
             string name = value as string;

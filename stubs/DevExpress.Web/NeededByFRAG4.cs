@@ -40,7 +40,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>An editor that checks its value on the client: validation settings, client properties and events by name.</summary>
-    public class ASPxEdit : ASPxEditBase {
+    public partial class ASPxEdit : ASPxEditBase {
         readonly ValidationSettings validationSettings = new ValidationSettings();
         public ValidationSettings ValidationSettings { get { return validationSettings; } }
         public Dictionary<string, object> JSProperties { get { return JSPropertiesInternal; } }
@@ -69,17 +69,21 @@ namespace DevExpress.Web {
             }
         }
     }
-    public class ASPxGridViewSettings {
-        public GridViewStatusBarMode ShowStatusBar { get; set; }
-        public bool ShowHeaderFilterButton { get; set; }
-        public ScrollBarMode VerticalScrollBarMode { get; set; }
-        public int VerticalScrollableHeight { get; set; }
+    public partial class ASPxGridViewSettings : PropertiesBase {
+        public ASPxGridViewSettings() { }
+        public ASPxGridViewSettings(ASPxGridView grid) : base(grid) { }
+        public GridViewStatusBarMode ShowStatusBar { get { return (GridViewStatusBarMode)GetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto); } set { SetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto, value); } }
+        public bool ShowHeaderFilterButton { get { return GetBoolProperty("ShowHeaderFilterButton", false); } set { SetBoolProperty("ShowHeaderFilterButton", false, value); } }
+        public ScrollBarMode VerticalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
+        public int VerticalScrollableHeight { get { return GetIntProperty("VerticalScrollableHeight", 0); } set { SetIntProperty("VerticalScrollableHeight", 0, value); } }
     }
     public class ASPxGridViewPagerSettings {
         public GridViewPagerMode Mode { get; set; }
     }
-    public class GridViewBatchEditSettings {
-        public bool AllowValidationOnEndEdit { get; set; }
+    public class GridViewBatchEditSettings : PropertiesBase {
+        public GridViewBatchEditSettings() { }
+        public GridViewBatchEditSettings(ASPxGridView grid) : base(grid) { }
+        public bool AllowValidationOnEndEdit { get { return GetBoolProperty("AllowValidationOnEndEdit", false); } set { SetBoolProperty("AllowValidationOnEndEdit", false, value); } }
     }
     public class ASPxGridViewEditingSettings {
         readonly GridViewBatchEditSettings batchEditSettings = new GridViewBatchEditSettings();

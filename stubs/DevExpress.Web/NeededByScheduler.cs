@@ -17,7 +17,7 @@ namespace DevExpress.Utils {
 
 namespace DevExpress.Utils.Serializing {
     [Flags] public enum XtraSerializationFlags { Cached = 1, DefaultValue = 2 }
-    public enum XtraSerializationVisibility { Content, Hidden }
+    public enum XtraSerializationVisibility { Content, Hidden, Collection }
 }
 
 namespace DevExpress.Web {

@@ -13,7 +13,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Keeps property values in a view-state bag; a value equal to its default is removed from the bag.</summary>
-    public class StateManager : IStateManager {
+    public partial class StateManager : IStateManager {
         StateBag viewState;
         bool isTracking;
 

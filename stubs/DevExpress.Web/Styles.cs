@@ -35,7 +35,7 @@ namespace DevExpress.Web.Internal {
     }
 
     /// <summary>Helpers that set a control's look.</summary>
-    public static class RenderUtils {
+    public static partial class RenderUtils {
         /// <summary>Shows or hides a control: hidden by "display:none" when it must stay in the markup, else not rendered.</summary>
         public static void SetVisibility(WebControl control, bool visible, bool keepInMarkup) {
             if(control == null) return;
@@ -85,7 +85,7 @@ namespace DevExpress.Web.Internal {
 
 namespace DevExpress.Web {
     /// <summary>Something that styles can ask for its skin (the control whose styles they are).</summary>
-    public interface ISkinOwner { }
+    public interface ISkinOwner { bool IsAccessibilityCompliant(); }
 
     /// <summary>One border side: color, style and width.</summary>
     public class Border : StateManager {
@@ -373,7 +373,7 @@ namespace DevExpress.Web {
         }
 
         /// <summary>The style of that name, made on first use; null when the set has no such style.</summary>
-        protected internal AppearanceStyleBase GetStyle(string name) {
+        public AppearanceStyleBase GetStyle(string name) {
             AppearanceStyleBase style;
             if(!styles.TryGetValue(name, out style)) {
                 StyleInfo info;
@@ -383,7 +383,7 @@ namespace DevExpress.Web {
             }
             return style;
         }
-        protected internal IEnumerable<string> GetStyleNames() { return Infos.Keys; }
+        public IEnumerable<string> GetStyleNames() { return Infos.Keys; }
         /// <summary>A new, unshared style of the kind that the set makes under that name; a blank style for an unknown name.</summary>
         protected internal AppearanceStyleBase CreateStyleByName(string name) {
             StyleInfo info;

@@ -135,7 +135,7 @@ namespace DevExpress.Web {
         protected void SetEnumProperty(string key, Enum defaultValue, Enum value) { SetObjectProperty(key, defaultValue, value); }
 
         /// <summary>The text HTML-encoded when the control encodes its texts (EncodeHtml), else as it is.</summary>
-        protected string HtmlEncode(string text) { return EncodeHtml ? System.Web.HttpUtility.HtmlEncode(text) : text; }
+        protected internal string HtmlEncode(string text) { return EncodeHtml ? System.Web.HttpUtility.HtmlEncode(text) : text; }
         public virtual bool EncodeHtml {
             get { return GetBoolProperty("EncodeHtml", true); }
             set { SetBoolProperty("EncodeHtml", true, value); }

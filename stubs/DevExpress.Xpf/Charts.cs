@@ -103,7 +103,7 @@ namespace DevExpress.Xpf.Charts {
         protected void RaiseZoom(XYDiagram2DZoomEventArgs e) { EventHandler<XYDiagram2DZoomEventArgs> handler = Zoom; if(handler != null) handler(this, e); }
     }
 
-    public class XYDiagram2DZoomEventArgs : RoutedEventArgs {
+    public partial class XYDiagram2DZoomEventArgs : RoutedEventArgs {
         public XYDiagram2DZoomEventArgs(double oldXZoomPercent, double newXZoomPercent) { OldXZoomPercent = oldXZoomPercent; NewXZoomPercent = newXZoomPercent; }
         public double OldXZoomPercent { get; private set; }
         public double NewXZoomPercent { get; private set; }
@@ -228,7 +228,7 @@ namespace DevExpress.Xpf.Charts {
     public partial class AxisX2D : Axis2D { }
     public partial class AxisY2D : Axis2D { }
 
-    public class SeriesPoint : ChartDependencyObject {
+    public partial class SeriesPoint : ChartDependencyObject {
         public SeriesPoint() { }
         /// <summary>The series whose Points hold this point.</summary>
         public Series Series { get { return Owner as Series; } }

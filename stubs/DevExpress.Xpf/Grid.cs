@@ -28,7 +28,7 @@ namespace DevExpress.Xpf.Grid {
         public double ActualWidth { get; internal set; }
         public DataViewBase View { get; internal set; }
     }
-    public class GridColumn : ColumnBase {
+    public partial class GridColumn : ColumnBase {
         public static readonly DependencyProperty CellTemplateProperty = DependencyProperty.Register("CellTemplate", typeof(DataTemplate), typeof(GridColumn), new PropertyMetadata(null));
         public DataTemplate CellTemplate { get { return (DataTemplate)GetValue(CellTemplateProperty); } set { SetValue(CellTemplateProperty, value); } }
     }

@@ -151,3 +151,44 @@ namespace DevExpress.Xpf {
 		}
 	}
 }
+
+namespace DevExpress.Xpf.TreeMap {
+	public enum LayoutDirection { TopLeftToBottomRight, TopRightToBottomLeft, BottomLeftToTopRight, BottomRightToTopLeft }
+	/// <summary>How a treemap divides its area among items; Direction says which corner the largest item takes.</summary>
+	public partial class TreeMapLayoutAlgorithmBase {
+		public LayoutDirection Direction { get; set; }
+	}
+	/// <summary>Alternates horizontal and vertical slices level by level.</summary>
+	public class SliceAndDiceLayoutAlgorithm : TreeMapLayoutAlgorithmBase { }
+	/// <summary>Keeps the items' rectangles as square as it can.</summary>
+	public class SquarifiedLayoutAlgorithm : TreeMapLayoutAlgorithmBase { }
+	/// <summary>Lays the items out in stripes, keeping their order.</summary>
+	public class StripedLayoutAlgorithm : TreeMapLayoutAlgorithmBase { }
+	public partial class TreeMapItem {
+		readonly global::System.Collections.Generic.List<TreeMapItem> children = new global::System.Collections.Generic.List<TreeMapItem>();
+		public global::System.Collections.Generic.IList<TreeMapItem> Children { get { return children; } }
+		/// <summary>Where the item is drawn in its control (empty until laid out).</summary>
+		public global::System.Windows.Rect Bounds { get; set; }
+	}
+	/// <summary>The item under a point of a treemap (null when none).</summary>
+	public class TreeMapHitInfo {
+		public TreeMapHitInfo(TreeMapItem item) { TreeMapItem = item; }
+		public TreeMapItem TreeMapItem { get; private set; }
+		public bool InItem { get { return TreeMapItem != null; } }
+	}
+	public partial class TreeMapControl {
+		public bool EnableHighlighting { get; set; } = true;
+		/// <summary>The deepest item whose bounds hold the point.</summary>
+		public TreeMapHitInfo CalcHitInfo(global::System.Windows.Point point) {
+			TreeMapItem hit = null;
+			var level = (global::System.Collections.Generic.IEnumerable<TreeMapItem>)Items;
+			while(level != null) {
+				TreeMapItem found = null;
+				foreach(TreeMapItem item in level) if(item.Bounds.Contains(point)) { found = item; break; }
+				if(found == null) break;
+				hit = found; level = found.Children;
+			}
+			return new TreeMapHitInfo(hit);
+		}
+	}
+}

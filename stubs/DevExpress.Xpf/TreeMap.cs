@@ -11,7 +11,7 @@ namespace DevExpress.Xpf.TreeMap {
         protected abstract TreeMapDependencyObject CreateObject();
         protected override Freezable CreateInstanceCore() { return CreateObject(); }
     }
-    public class TreeMapItem {
+    public partial class TreeMapItem {
         public string Label { get; set; }
         public double Value { get; set; }
         public object Tag { get; set; }

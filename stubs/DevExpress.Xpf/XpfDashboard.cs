@@ -9,8 +9,8 @@ namespace DevExpress.Xpf.Charts {
     public enum Bubble2DLabelPosition { Center, Outside }
     public enum CrosshairLabelMode { ShowCommonForAllSeries, ShowForEachSeries }
     public class CustomDrawCrosshairEventArgs : EventArgs { }
-    public class CustomDrawSeriesEventArgs : EventArgs { }
-    public class CustomDrawSeriesPointEventArgs : EventArgs { }
+    public partial class CustomDrawSeriesEventArgs : EventArgs { }
+    public partial class CustomDrawSeriesPointEventArgs : EventArgs { }
     public enum ResolveOverlappingMode { Default, HideOverlapped, None }
     public enum ScrollBarAlignment { Far, Near }
     public enum TextOrientation {  }
@@ -36,7 +36,8 @@ namespace DevExpress.Xpf.Grid {
 }
 
 namespace DevExpress.Xpf.Map {
-    public class ColorCollection { }
+    /// <summary>The colours of a map colorizer, in order.</summary>
+    public class ColorCollection : System.Collections.ObjectModel.Collection<System.Windows.Media.Color> { }
     public class MapBubble { }
     public class MapCustomElement { }
     public class MapDot { }
@@ -56,7 +57,7 @@ namespace DevExpress.Xpf.PivotGrid {
 }
 
 namespace DevExpress.Xpf.TreeMap {
-    public class TreeMapLayoutAlgorithmBase { }
+    public partial class TreeMapLayoutAlgorithmBase { }
 }
 
 namespace DevExpress.Xpf.Core.Native {

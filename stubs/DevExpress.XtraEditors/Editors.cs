@@ -235,7 +235,7 @@ namespace DevExpress.XtraEditors
             if (!back.IsEmpty) { base.BackColor = back; FlatAppearance.MouseOverBackColor = back; FlatAppearance.MouseDownBackColor = back; }
             if (!fore.IsEmpty) base.ForeColor = fore;
             if (Appearance.Font != null) base.Font = Appearance.Font;
-            if (!Appearance.BorderColor.IsEmpty) FlatAppearance.BorderColor = Appearance.BorderColor;
+            if (!Appearance.BorderColor.IsEmpty && Appearance.BorderColor != Color.Transparent) FlatAppearance.BorderColor = Appearance.BorderColor;
             if (Appearance.Options.UseTextOptions || Appearance.TextOptions.HAlignment != HorzAlignment.Default || Appearance.TextOptions.VAlignment != VertAlignment.Default)
                 TextAlign = ToContent(Appearance.TextOptions.HAlignment, Appearance.TextOptions.VAlignment);
             if (Appearance.Image != null && ImageOptions.Image == null) base.Image = Appearance.Image;
@@ -854,7 +854,7 @@ namespace DevExpress.XtraEditors
             get => base.EditValue;
             set
             {
-                if (value is string s) value = ParseText(s);
+                if (value is string s && s.Length > 0) value = ParseText(s);
                 if (value is DateTime d && d == Properties.NullDate && Properties.NullDate != DateTime.MinValue) value = null;
                 base.EditValue = value;
             }

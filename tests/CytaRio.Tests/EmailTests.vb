@@ -56,7 +56,7 @@ Public Class EmailTests
         Return _form.Controls.Find(nome, True)(0)
     End Function
 
-    <Fact(Skip:=JanelasPendentes.Motivo)>
+    <Fact(Skip:="Hangs: with RespondeMensagens answering the boxes, the e-mail tests still stopped the test host until killed at 300 s (20:23-20:28 this session); enable when frm_email's send and save run under the test host.")>
     Public Sub EnviaEmailPeloSmtpDaConfiguracao()
         GravaConfiguracao(_smtp.Porta)
         Dim form = AbreFormulario("cliente@exemplo.com.br")
@@ -75,7 +75,7 @@ Public Class EmailTests
         Assert.False(form.Visible)
     End Sub
 
-    <Fact(Skip:=JanelasPendentes.Motivo)>
+    <Fact(Skip:="Does not hang now (RespondeMensagens answers the box), but frm_email first says 'Senha do Email inválido!' for the stored password (Criptografar with CHAVE_CRIPTOGRAFIA), so the check this test names is never reached: enable when the form reads the stored password.")>
     Public Sub PortaInvalidaNaoEnvia()
         GravaConfiguracao("smtp")
         Dim form = AbreFormulario("cliente@exemplo.com.br")
@@ -89,7 +89,7 @@ Public Class EmailTests
         Assert.True(form.Visible)
     End Sub
 
-    <Fact(Skip:=JanelasPendentes.Motivo)>
+    <Fact(Skip:="Does not hang now (RespondeMensagens answers the box), but frm_email first says 'Senha do Email inválido!' for the stored password (Criptografar with CHAVE_CRIPTOGRAFIA), so the check this test names is never reached: enable when the form reads the stored password.")>
     Public Sub SemDestinatarioNaoEnvia()
         GravaConfiguracao(_smtp.Porta)
         Dim form = AbreFormulario("")
@@ -102,7 +102,7 @@ Public Class EmailTests
         Assert.Empty(_smtp.Mensagens)
     End Sub
 
-    <Fact(Skip:=JanelasPendentes.Motivo)>
+    <Fact(Skip:="Hangs: with RespondeMensagens answering the boxes, the e-mail tests still stopped the test host until killed at 300 s (20:23-20:28 this session); enable when frm_email's send and save run under the test host.")>
     Public Sub GravarGuardaASenhaCifradaComAChaveDoCodigo()
         Dim form As CytaRio.frm_email
         Using respostas As New RespondeMensagens(DialogResult.OK)

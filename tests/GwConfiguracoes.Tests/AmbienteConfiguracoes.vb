@@ -1,20 +1,16 @@
 Imports System.IO
 
 ''' <summary>
-''' A working folder of the tests' own (under Mono the code's C:\EvraFen\X is a file of that name in it), with no licence
-''' file: Gwlicenca.gws is never written. GwConfiguracoes names its INI files from the program's folder
-''' (Path.Combine(Application.StartupPath, name)); the tests hand it full names in this folder instead, since the test host's
-''' folder is the SDK's.
+''' A working folder of the tests' own (tests/Comum/Ambiente.vb, without the database; under Mono the code's C:\EvraFen\X is
+''' a file of that name in it), with no licence file: Gwlicenca.gws is never written. GwConfiguracoes names its INI files
+''' from the program's folder (Path.Combine(Application.StartupPath, name)); the tests hand it full names in this folder
+''' instead, since the test host's folder is the SDK's.
 ''' </summary>
 Public NotInheritable Class AmbienteConfiguracoes
-    Implements IDisposable
-
-    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "GwConfiguracoes.Tests." & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
+    Inherits Ambiente
 
     Public Sub New()
-        Directory.CreateDirectory(Pasta)
-        Environment.CurrentDirectory = Pasta
+        MyBase.New("GwConfiguracoes.Tests", banco:=False)
     End Sub
 
     ''' <summary>A full name in the folder, after removing any file of that name under any case.</summary>
@@ -32,12 +28,4 @@ Public NotInheritable Class AmbienteConfiguracoes
         End While
         Return ex.Message
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = _pastaAnterior
-        Try
-            Directory.Delete(Pasta, True)
-        Catch
-        End Try
-    End Sub
 End Class

@@ -89,7 +89,7 @@ Public Class FechamentoProvedorTests
         End Try
     End Sub
 
-    <Fact(Skip:="Waits on 043: gw_mov_mesas and gw_balcao_temp lack the columns that the live file copies (gravando, numero_caixa, codigo_produto ...).")>
+    <Fact>
     Public Sub MovimentoLiveEEnviadoAoProvedor()
         utilitarios.GravaArquivoINI("", "SERVIDOR", "ATUALIZAR_LIVE_APP", "1")
         Directory.CreateDirectory(Path.GetDirectoryName(Application.StartupPath & "\Temp\x"))

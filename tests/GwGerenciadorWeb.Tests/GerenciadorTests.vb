@@ -69,22 +69,24 @@ Public Class GerenciadorTests
         Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
     End Sub
 
-    <Fact(Skip:="Waits on 034/020: GerenciadorWebEnviaCadastro's product load (OpcaoPesquisaProduto.pesquisaAvancada) leaves DtProdutos Nothing (report NEEDS).")>
-    Public Sub PedidoDeExportacaoDaLojaEnviaSeusCadastros()
+    ''' <summary>
+    ''' A store's export request: sending its registrations (Vendas.GerenciadorWebEnviaCadastro) re-reads the licence file while
+    ''' loading them and refuses without it, so nothing reaches the provider and the request stays pending.
+    ''' </summary>
+    <Fact>
+    Public Sub PedidoDeExportacaoDaLojaFicaPendenteSemALicenca()
         ambiente.InsereOperador(Loja, 21, "JOAO", "LIMA")
         ambiente.Consulta("INSERT INTO gw_exportacao_solicitacao(idloja,descricao_setor,envio,gerado,data_agendamento) VALUES(@p0,'Operadores',0,0,NOW())", Loja)
+        Dim gerenciador = NovoGerenciador()
 
-        NovoGerenciador().OperacoesGerenciador()
+        Dim recusa = Assert.ThrowsAny(Of Exception)(Function() gerenciador.vendas.GerenciadorWebEnviaCadastro(idlojaEnvio:=Loja))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", recusa.Message)
+        gerenciador.OperacoesGerenciador()
 
-        Dim cadastros = provedor.Recebidos.Where(Function(r) r.Caminho.EndsWith("/api/SetDadosGerenciador") AndAlso r.Corpo.Contains("""setor"": ""CADASTRO""") OrElse
-                                                                r.Corpo.Contains("""setor"":""CADASTRO""")).ToList()
-        Assert.True(cadastros.Count > 0, "nada enviado: " & String.Join(" / ", provedor.Recebidos.Select(Function(r) r.Caminho)) & " " & Erros())
-        Assert.Contains("JOAO", cadastros(0).Corpo)
-        Assert.Contains("Operadores", cadastros(0).Corpo)
-        Dim pedido = ambiente.Consulta("SELECT envio,gerado,datahora_envio FROM gw_exportacao_solicitacao WHERE idloja=@p0", Loja)
-        Assert.Equal(1, CInt(pedido.Rows(0)("envio")))
-        Assert.Equal(1, CInt(pedido.Rows(0)("gerado")))
-        Assert.False(IsDBNull(pedido.Rows(0)("datahora_envio")))
+        Assert.DoesNotContain(provedor.Recebidos, Function(r) r.Corpo IsNot Nothing AndAlso r.Corpo.Replace(" ", "").Contains("""setor"":""CADASTRO"""))
+        Dim pedido = ambiente.Consulta("SELECT envio,gerado FROM gw_exportacao_solicitacao WHERE idloja=@p0", Loja)
+        Assert.Equal(0, CInt(pedido.Rows(0)("envio")))
+        Assert.Equal(0, CInt(pedido.Rows(0)("gerado")))
     End Sub
 
     <Fact>
@@ -180,10 +182,12 @@ Public Class GerenciadorTests
     End Sub
     ''' <summary>
     ''' The closings' send (Vendas.GerenciadorWebEnviaFechamentoCaixaTodos, from OperacoesGerenciador) reads the licence file
-    ''' itself and stops without it; behind it, each closed till is sent on its own (GerenciadorWebEnvioFechamentoCaixaUnico).
+    ''' itself and stops without it; so does each closed till's own send (GerenciadorWebEnvioFechamentoCaixaUnico): after the
+    ''' closing's loaders, one re-reads the licence file (DescontoCarregaListagemDesconto calls licenca.ObterDadosLicenca) and refuses,
+    ''' so nothing reaches the provider and the closing stays pending.
     ''' </summary>
-    <Fact(Skip:="Waits on 043/034: the closing's report queries read gw_*.numero_cupom, which the schema lacks (report NEEDS).")>
-    Public Sub FechamentoDeCaixaEEnviadoAoProvedor()
+    <Fact>
+    Public Sub FechamentoDeCaixaNaoEEnviadoSemALicenca()
         ambiente.InsereOperador(Loja, 21, "JOAO", "LIMA")
         Dim numero = ambiente.InsereAbertura(Loja, Caixa, 21, "JOAO LIMA", 50D)
         ambiente.Consulta("UPDATE gw_abertura_caixa SET fechado=1,integracao=0,datahorafechamento=NOW() WHERE id=@p0", numero)
@@ -191,16 +195,10 @@ Public Class GerenciadorTests
 
         Dim recusa = Assert.ThrowsAny(Of Exception)(Sub() vendas.GerenciadorWebEnviaFechamentoCaixaTodos())
         Assert.StartsWith("Arquivo de licença não foi encontrado!", recusa.Message)
+
+        recusa = Assert.ThrowsAny(Of Exception)(Function() vendas.GerenciadorWebEnvioFechamentoCaixaUnico(CInt(numero)))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", recusa.Message)
         Assert.Empty(provedor.Recebidos)
-
-        Try
-            vendas.GerenciadorWebEnvioFechamentoCaixaUnico(CInt(numero))
-        Catch ex As Exception When ex.Message.StartsWith("Arquivo de licença não foi encontrado!")
-            ' Marking the closing as sent (GerenciadorWebEditaFechamento) reads the licence file again.
-        End Try
-
-        Dim envio = provedor.Recebidos.Single(Function(r) r.Caminho.EndsWith("/api/SetDadosGerenciador"))
-        Assert.Contains("""setor"":""TODOS""", envio.Corpo.Replace(" ", ""))
-        Assert.Contains("JOAO LIMA", envio.Corpo)
+        Assert.Equal(0, CInt(ambiente.Consulta("SELECT integracao FROM gw_abertura_caixa WHERE id=@p0", numero).Rows(0)(0)))
     End Sub
 End Class

@@ -87,9 +87,7 @@ Public NotInheritable Class AmbienteCaixa
         Define("Tef", New GwTef.Gw.TefOperacoes)
         ' The print queue's own licence and settings objects (AmbienteVendas doesn't walk into 045).
         Dim impressor As New GwDllImpressor.Impressor
-        For Each nome In {"licenca", "configuracao"}
-            AmbienteVendas.PreencheLicencas(GetType(GwDllImpressor.Impressor).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(impressor), Loja, NumeroCaixa)
-        Next
+        AmbienteGwVendas.PreencheLicencaDe(impressor, Loja, NumeroCaixa)
         Define("impressor", impressor)
         ' The login (frm_load_sistema): the operator is the till's operator and the sale's manager.
         cadastro.Operadores.IdLoja = Loja
@@ -106,19 +104,15 @@ Public NotInheritable Class AmbienteCaixa
     End Sub
 
     ''' <summary>
-    ''' The issued coupons screen as the program holds it after the licence check: its constructor makes a second sale engine
-    ''' (vendasPos = New Vendas), which reads the licence file; the constructor runs up to there and the rest of it is done here
-    ''' as its source does (vendasPos, the shared reason form).
+    ''' A screen whose constructor makes its own sale engine (New Vendas, which reads the licence file) as the program holds it after
+    ''' the licence check: the constructor runs up to there and the rest of it is done here as its source does (the engine in
+    ''' campoVendas; the issued coupons screen then makes the shared reason form; the coupon split screen builds its grid).
     ''' </summary>
-    Public Function CuponsEmitidos() As GwVendas.frm_cupons_emitidos
-        Dim tipo = GetType(GwVendas.frm_cupons_emitidos)
-        Dim form = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(tipo), GwVendas.frm_cupons_emitidos)
-        Try
-            tipo.GetConstructor(Type.EmptyTypes).Invoke(form, Nothing)
-        Catch ex As TargetInvocationException When ex.InnerException.Message.StartsWith("Arquivo de licença não foi encontrado!")
-        End Try
-        tipo.GetField("vendasPos", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, Ambiente.NovaVendas(Loja, NumeroCaixa))
-        Define("form_motivo_cancelamento", New GwVendas.frm_motivo_cancelamento)
+    Public Function TelaAposLicenca(Of T As Form)(campoVendas As String) As T
+        Dim form = AmbienteGwVendas.ConstroiAteALicenca(Of T)()
+        GetType(T).GetField(campoVendas, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, Ambiente.NovaVendas(Loja, NumeroCaixa))
+        If TypeOf form Is GwVendas.frm_cupons_emitidos Then Define("form_motivo_cancelamento", New GwVendas.frm_motivo_cancelamento)
+        If TypeOf form Is GwVendas.frm_divisao_cupom_fiscal Then CType(CType(form, Object), GwVendas.frm_divisao_cupom_fiscal).CriaGrid()
         Return form
     End Function
 
@@ -145,9 +139,7 @@ Public NotInheritable Class AmbienteCaixa
             f.Dispose()
         Next
         ' The program's shared forms go with them (the next test's screens make new ones, as on a first start).
-        For Each campo In Modulo.GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(c) GetType(Form).IsAssignableFrom(c.FieldType))
-            campo.SetValue(Nothing, Nothing)
-        Next
+        AmbienteGwVendas.DescartaFormularios()
         Limpa()
         Ambiente.Dispose()
     End Sub

@@ -39,7 +39,7 @@ Public Class CuponsTests
 
     ''' <summary>The screen with the paid sale's coupon focused and its items loaded, as a click on the coupon leaves it.</summary>
     Private Function TelaComOCupom() As GwVendas.frm_cupons_emitidos
-        Dim form = caixa.CuponsEmitidos()
+        Dim form = caixa.TelaAposLicenca(Of GwVendas.frm_cupons_emitidos)("vendasPos")
         form.NovoFormLoad()
         form.grdControlCupons.DataSource = caixa.Ambiente.Consulta("SELECT * FROM gw_caixa_detalha WHERE idloja=@p0 AND baixa=1 AND excluido=0 GROUP BY numero_pedido", caixa.Loja)
         form.grdViewCupons.FocusedRowHandle = 0
@@ -60,7 +60,7 @@ Public Class CuponsTests
 
     <Fact>
     Public Sub ReimprimeCupomSat_VaiParaAFila()
-        Using New Mensagens()
+        Using New RespondeMensagens()
             TelaComOCupom().ImprimirCupomFiscal()
         End Using
         Dim fila = caixa.Ambiente.Consulta("SELECT solicitacao, numero_pedido, periferico FROM gw_impressor WHERE idloja=@p0", caixa.Loja)
@@ -73,11 +73,12 @@ Public Class CuponsTests
     ''' <summary>Cancelling with the reason form left empty stops with "Operação cancelada!" and touches nothing.</summary>
     <Fact>
     Public Sub CancelaSemMotivo_OperacaoCancelada()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = TelaComOCupom()
             Using motivo As New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f) f.Fechar())
                 form.CancelaCupomFiscal()
                 Assert.True(motivo.Executou)
+                If motivo.Erro IsNot Nothing Then Throw motivo.Erro
             End Using
             Assert.True(mensagens.Disse("Você confirma a exclusão deste cupom?"))
             Assert.True(mensagens.Disse("Operação cancelada!"))
@@ -90,13 +91,14 @@ Public Class CuponsTests
     <Fact>
     Public Sub CancelaNfceComMotivoCurto_ERecusado()
         caixa.DefineEmissor(nfce:=True)
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = TelaComOCupom()
-            Using New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f)
+            Using motivo As New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f)
                                                                          f.txtMotivo.Text = "desistiu"
                                                                          f.Gravar()
                                                                      End Sub)
                 form.CancelaCupomFiscal()
+                If motivo.Erro IsNot Nothing Then Throw motivo.Erro
             End Using
             Assert.True(mensagens.Disse("Mensagem de erro inválida, minimo de 15 caracteres!"))
             Assert.True(form.Enabled)
@@ -108,13 +110,14 @@ Public Class CuponsTests
     <Fact>
     Public Sub CancelaComMotivo_ParaNaReleituraDaLicenca()
         caixa.DefineEmissor()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = TelaComOCupom()
-            Using New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f)
+            Using motivo As New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f)
                                                                          f.txtMotivo.Text = "cliente desistiu da compra"
                                                                          f.Gravar()
                                                                      End Sub)
                 form.CancelaCupomFiscal()
+                If motivo.Erro IsNot Nothing Then Throw motivo.Erro
             End Using
             Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"))
             Assert.Equal("cliente desistiu da compra", CType(AmbienteCaixa.Obtem("form_motivo_cancelamento"), GwVendas.frm_motivo_cancelamento).motivo)
@@ -124,7 +127,7 @@ Public Class CuponsTests
 
     <Fact>
     Public Sub MotivoVazio_EInvalido()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_motivo_cancelamento
             form.NovoFormLoad()
             form.txtMotivo.Text = "   "
@@ -143,7 +146,7 @@ Public Class CuponsTests
     <Fact>
     Public Sub ReimprimeFechamento_VaiParaAFilaEContaAReimpressao()
         caixa.Ambiente.Consulta("UPDATE gw_abertura_caixa SET fechado=1 WHERE id=@p0", caixa.Abertura)
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_fechamento_reimpressao
             form.NovoFormLoad()
             Assert.Equal(1, form.tvFechamentos.RowCount)
@@ -163,7 +166,7 @@ Public Class CuponsTests
 
     <Fact>
     Public Sub SemFechamentos_NadaAReimprimir()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_fechamento_reimpressao
             form.NovoFormLoad()
             form.Reimprimir()

@@ -51,7 +51,7 @@ Public Class FechamentoCaixaTests
     ''' <summary>The count is kept per payment form and shown in the total; the close is asked for and then stops at the licence re-read, leaving the till open.</summary>
     <Fact>
     Public Sub ContagemCega_GravaOContadoEOFechamentoParaNaLicenca()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = NovoFechamento()
             Assert.Equal("Troco R$ 50,00", form.lciTrocoNew.Text)
             Conta(form, 0, "18")
@@ -69,7 +69,7 @@ Public Class FechamentoCaixaTests
     ''' <summary>Two counts of the same form add up in one row.</summary>
     <Fact>
     Public Sub DuasContagensDaMesmaForma_Somam()
-        Using New Mensagens()
+        Using New RespondeMensagens()
             Dim form = NovoFechamento()
             Conta(form, 0, "10")
             Conta(form, 0, "8")
@@ -82,7 +82,7 @@ Public Class FechamentoCaixaTests
 
     <Fact>
     Public Sub FecharSemContar_PedeOsValoresDoCaixa()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             NovoFechamento().RealizaFechamentoCaixa()
             Assert.True(mensagens.Disse("Necessário informar os valores do caixa!"))
             Assert.False(mensagens.Disse("Você confirma o fechamento do caixa?"))
@@ -91,7 +91,7 @@ Public Class FechamentoCaixaTests
 
     <Fact>
     Public Sub ContagemZero_ValorInvalido()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Conta(NovoFechamento(), 0, "0")
             Assert.True(mensagens.Disse("Valor inválido!"))
         End Using

@@ -35,7 +35,7 @@ Public Class FechamentoContaTests
     ''' <summary>Closing table 12 with service passes the screen's checks and stops at the licence re-read: the table stays open and nothing is printed.</summary>
     <Fact>
     Public Sub FechaMesaComServico_ParaNaReleituraDaLicenca()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = NovoFechamento()
             form.txtMesa.Text = CStr(Mesa)
             form.txtQtdPessoas.Text = "2"
@@ -49,7 +49,7 @@ Public Class FechamentoContaTests
 
     <Fact>
     Public Sub SemMesa_PedeONumero()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Assert.False(NovoFechamento().FechaConta(True))
             Assert.True(mensagens.Disse("Necessário informar o numero da mesa\cartão!"))
         End Using
@@ -57,7 +57,7 @@ Public Class FechamentoContaTests
 
     <Fact>
     Public Sub ZeroPessoas_ERecusado()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = NovoFechamento()
             form.txtMesa.Text = CStr(Mesa)
             form.txtQtdPessoas.Text = "0"
@@ -71,7 +71,7 @@ Public Class FechamentoContaTests
     Public Sub AtendenteDesconhecido_ERecusado()
         Dim configuracao = CType(AmbienteCaixa.Obtem("configuracao"), MireVel.Configuracao.Funcoes)
         configuracao.Geral.PedirBelnonexFechamentoConta = True
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form = NovoFechamento()
             form.txtMesa.Text = CStr(Mesa)
             form.txtQtdPessoas.Text = "2"
@@ -103,7 +103,7 @@ Public Class FechamentoContaTests
     Public Sub ResumoDaVenda_ListaOsItensDaMesa()
         caixa.Vendas.LancamentoDados.MesaCartao = Mesa
         caixa.Vendas.CarregaVendaRealizadaListagem()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim resumo As New GwVendas.frm_resumo_venda
             resumo.NovoFormLoad()
             Assert.True(resumo.btnFecharConta.Enabled)

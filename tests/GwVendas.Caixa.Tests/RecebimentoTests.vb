@@ -36,7 +36,7 @@ Public Class RecebimentoTests
     ''' <summary>Cash and card on a 15,00 sale: each payment is a row of the till, the change falls to zero, and the close asks and then stops at the licence re-read.</summary>
     <Fact>
     Public Sub RecebeEmDinheiroECartao()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_recebimento_venda
             form.NovoFormLoad()
             Assert.Equal("15,00", form.lblTotal.Text)
@@ -59,7 +59,7 @@ Public Class RecebimentoTests
 
     <Fact>
     Public Sub PagamentoMenorQueOTotal_DizQueHaValoresPendentes()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_recebimento_venda
             form.NovoFormLoad()
             Paga(form, 0, "10")
@@ -71,7 +71,7 @@ Public Class RecebimentoTests
 
     <Fact>
     Public Sub PagamentoAlemDoTotalQuitado_ERecusado()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_recebimento_venda
             form.NovoFormLoad()
             Paga(form, 0, "15")
@@ -84,7 +84,7 @@ Public Class RecebimentoTests
     ''' <summary>Enter with no value on an unpaid sale takes the whole remainder in the chosen form.</summary>
     <Fact>
     Public Sub EnterSemValor_LancaORestante()
-        Using mensagens As New Mensagens()
+        Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_recebimento_venda
             form.NovoFormLoad()
             Paga(form, 0, "4")
@@ -93,5 +93,21 @@ Public Class RecebimentoTests
         Dim pagos = Pagamentos()
         Assert.Equal(2, pagos.Rows.Count)
         Assert.Equal(11D, CDec(pagos.Rows(1)("valor")))
+    End Sub
+    ''' <summary>
+    ''' After the discount screen's 10% (Vendas.FinalizaDesconto, what frm_desconto_acrescimo confirms; opening it through
+    ''' AbreDesconto re-reads the licence file) the receipt shows the discount and charges the discounted total.
+    ''' </summary>
+    <Fact>
+    Public Sub DescontoNaVenda_ReceberCobraOTotalComDesconto()
+        caixa.Vendas.FinalizaDesconto("", ModuloSistema.BALCAO, "", "", 10, "", "cliente antigo", 1.5D)
+        Using New RespondeMensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Assert.Equal("15,00", form.lblSubTotal.Text)
+            Assert.Equal("1,50", form.lblDesconto.Text)
+            Assert.Equal("13,50", form.lblTotal.Text)
+            Assert.Equal("-13,50", form.lblTroco.Text)
+        End Using
     End Sub
 End Class

@@ -19,7 +19,7 @@ Public NotInheritable Class AmbienteDelivery
     Private Const Todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
     ''' <summary>The tables of a delivery order besides the sale's own, cleared for this store.</summary>
-    Public Shared ReadOnly TabelasDelivery As String() = {"gw_clientes", "gw_clientes_endereco", "gw_contatos_gerais", "gw_impressor", "gw_vendas"}
+    Public Shared ReadOnly TabelasDelivery As String() = {"gw_clientes", "gw_clientes_endereco", "gw_contatos_gerais", "gw_impressor", "gw_vendas", "gw_vendas_acumulado"}
 
     Public Sub New()
         Banco.LimpaLoja(Loja)
@@ -39,6 +39,8 @@ Public NotInheritable Class AmbienteDelivery
 
     ''' <summary>The program after its licence check with the delivery module, the operator logged in (as the login loop copies him).</summary>
     Public Sub PreparaPrograma()
+        ' The tills run with the Brazilian settings (dates day first, comma decimals); each test's own thread takes them.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
         AmbienteGwVendas.CarregaSistema(Banco, Loja, Caixa, delivery:=True)
         With mdl_formularios.vendasFuncoes.Abertura
             .CodigoOperadorAbertura = Operador
@@ -111,6 +113,14 @@ Public NotInheritable Class AmbienteDelivery
                        "previsao_entrega,datahora_pedido,codigo_produto,descricao_produto,quantidade,valor_unitario,total) " &
                        "VALUES(@p0,@p1,@p2,@p3,@p4,@p5,'988887777','DELIVERY',0,0,@p6,NOW(),101,'PIZZA',1,@p7,@p7)",
                        Loja, Caixa, numeroPedido, controle, codigoCliente, nomeCliente, previsao, total)
+    End Sub
+
+    ''' <summary>A closed sale line as the till's closing leaves it for the reports (gw_vendas_acumulado: sold, not deleted, today's till).</summary>
+    Public Sub InsereVendaFechada(numeroPedido As Integer, codigoProduto As Integer, descricao As String, grupo As String, quantidade As Double, valorUnitario As Double, Optional custo As Double = 0)
+        Banco.Consulta("INSERT INTO gw_vendas_acumulado(idloja,numero_caixa,numero_pedido,codigo_produto,descricao_produto,grupo,subgrupo,quantidade,valor_unitario,subtotal,total," &
+                       "total_com_servico,custo,lucro_prejuizo,baixa,excluido,modulo,datahora_pedido,data_base_abertura,datahora_base_abertura,numero_pessoas) " &
+                       "VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p5,@p6,@p7,@p8,@p8,@p8,@p9,@p8-@p9,1,0,'DELIVERY',NOW(),CURDATE(),NOW(),1)",
+                       Loja, Caixa, numeroPedido, codigoProduto, descricao, grupo, quantidade, valorUnitario, quantidade * valorUnitario, custo)
     End Sub
 
     ''' <summary>A control or field of a form or class, public or not.</summary>

@@ -142,6 +142,65 @@ Public Class DeliveryTests
         ambiente.SemErros()
     End Sub
 
+    ''' <summary>The screen with a registered customer's order open (as ChecagemInicialFormulario leaves it after a valid licence).</summary>
+    Private Function TelaComPedido() As frm_delivery
+        Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 7.5D)
+        Dim tela = ambiente.TelaDelivery()
+        mdl_formularios.cadastro.Cliente.CodigoCliente = id
+        tela.CarregaDadosCliente()
+        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = 7001
+        ambiente.MarcaLog()
+        Return tela
+    End Function
+
+    ''' <summary>
+    ''' A new fee typed for an open order: with no line of the order, the code's own refusal; with the order's line, the
+    ''' engine's fee change re-reads the licence file and refuses. The line keeps its values.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxaDoPedido_ParaNaLicenca()
+        Dim tela = TelaComPedido()
+        tela.txtTaxa.Text = "9,00"
+        tela.GravaTaxaEntrega()
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Não foi possível selecionar os dados do pedido!"))
+        ambiente.InsereItemDelivery(7001, 11, mdl_formularios.cadastro.Cliente.CodigoCliente, "MARIA SOUZA", Date.Today, 45)
+        ambiente.MarcaLog()
+        tela.GravaTaxaEntrega()
+        Assert.Contains(SemLicenca & "  ", ambiente.ErrosGravados().Replace(vbLf, " "))
+        Assert.Contains("TorvaBex.Vendas.DeliveryAlteraTaxaEntregaFixa", ambiente.ErrosGravados())
+        Assert.Equal(45.0, CDbl(ambiente.Banco.Consulta("SELECT total FROM gw_vendas WHERE idloja=@p0", Loja).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
+    ''' An item typed by its code and quantity on the customer's open order: the product is found, and the sale engine's
+    ''' launch (GravaProdutoVenda) re-reads the licence file and refuses; no line is written.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemDoPedido_ParaNaLicenca()
+        ambiente.Banco.Consulta("DELETE FROM gw_produto WHERE idloja=@p0", Loja)
+        ambiente.Banco.InsereProduto(Loja, 101, "PIZZA CALABRESA", 45D)
+        Dim tela = TelaComPedido()
+        mdl_formularios.configuracao.Caixa.IgnorarProdutosEspeciais = True
+        tela.txtCodigo.Text = "101"
+        tela.txtQtd.Text = "2"
+        Assert.False(tela.GravaProduto())
+        Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+        Assert.Contains("TorvaBex.Vendas.GravaProdutoVenda", ambiente.ErrosGravados())
+        Assert.Equal(0, ambiente.Banco.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
+    ''' <summary>The dispatch screen lists the orders to hand to a courier through the engine, which re-reads the licence file: refused, empty list.</summary>
+    <Fact>
+    Public Sub ExpedicaoListaPedidos_ParaNaLicenca()
+        ambiente.InsereItemDelivery(7001, 11, 1, "MARIA SOUZA", Date.Today, 45)
+        Using form As New frm_delivery_expedicao
+            form.NovoFormLoad()
+            Assert.Equal(0, form.tvPedido.RowCount)
+        End Using
+        Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+        Assert.Contains("DeliveryCarregaPedidos", ambiente.ErrosGravados())
+    End Sub
+
     ''' <summary>What the code logged and the boxes it showed, for a failing assertion.</summary>
     Private Function Explica() As String
         Return ambiente.ErrosGravados() & " | caixas: " & String.Join(" || ", mensagens.Textos)

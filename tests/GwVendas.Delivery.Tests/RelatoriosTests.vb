@@ -25,33 +25,59 @@ Public Class RelatoriosTests
         Return form
     End Function
 
-    <Theory>
-    <InlineData(DescricaoPerfilEnum.TelaRelatorioVendaProduto)>
-    <InlineData(DescricaoPerfilEnum.TelaFaturamento)>
-    <InlineData(DescricaoPerfilEnum.TelaCortesias)>
-    <InlineData(DescricaoPerfilEnum.TelaPendura)>
-    <InlineData(DescricaoPerfilEnum.TelaTrocoExtra)>
-    <InlineData(DescricaoPerfilEnum.TelaPagamentoRetirada)>
-    <InlineData(DescricaoPerfilEnum.TelaDescontos)>
-    <InlineData(DescricaoPerfilEnum.TelaProdutosExcluidos)>
-    <InlineData(DescricaoPerfilEnum.TelaCMV)>
-    <InlineData(DescricaoPerfilEnum.TelaRelatorioTransferenciaMesa)>
-    <InlineData(DescricaoPerfilEnum.TelaControleEstacionamento)>
-    <InlineData(DescricaoPerfilEnum.TelaCadastroFormasRecebimento)>
-    <InlineData(DescricaoPerfilEnum.TelaCadastroOperadores)>
-    <InlineData(DescricaoPerfilEnum.TelaPrevisaoMovimento)>
-    <InlineData(DescricaoPerfilEnum.TelaComissoes)>
-    Public Sub Sonda(tela As DescricaoPerfilEnum)
-        ambiente.InsereItemDelivery(8001, 21, 1, "MARIA SOUZA", Date.Today, 45)
+    ''' <summary>Three closed sale lines of today's till: pizza 2 + 1 (custo 30 + 15), juice 1 (custo 3) of two months ago.</summary>
+    Private Sub VendasFechadas()
+        ambiente.InsereVendaFechada(8001, 101, "PIZZA CALABRESA", "PIZZAS", 2, 45, 30)
+        ambiente.InsereVendaFechada(8002, 101, "PIZZA CALABRESA", "PIZZAS", 1, 45, 15)
+        ambiente.InsereVendaFechada(8002, 205, "SUCO LARANJA", "BEBIDAS", 1, 8, 3)
+        ambiente.Banco.Consulta("UPDATE gw_vendas_acumulado SET data_base_abertura=@p0, datahora_pedido=@p0, datahora_base_abertura=@p0 WHERE idloja=@p1 AND codigo_produto=205", Date.Today.AddMonths(-2), Loja)
+    End Sub
+
+    ''' <summary>Generate (GERAR) on a report of the menu, its option picked as the operator picks it in the report list.</summary>
+    Private Function Gera(tela As DescricaoPerfilEnum, opcao As String) As DataTable
         Using form = Relatorio(tela)
-            Dim load = String.Join(" || ", mensagens.Textos) & " LOG " & ambiente.ErrosGravados()
-            mensagens.Textos.Clear()
-            ambiente.MarcaLog()
+            form.cboSelecaoRelatorio.Text = opcao
             form.MontagemGrid()
-            Dim dados = form.grdControlRelatorio.DataSource
-            Dim linhas = If(TypeOf dados Is DataTable, CType(dados, DataTable).Rows.Count, -1)
-            Console.WriteLine("SONDA " & tela.ToString() & " LOAD[" & load.Replace(vbLf, " ") & "] GERAR[" & String.Join(" || ", mensagens.Textos).Replace(vbLf, " ") & " LOG " & ambiente.ErrosGravados().Replace(vbLf, " ") & "] linhas=" & linhas & " tipo=" & If(dados Is Nothing, "-", dados.GetType().Name))
+            Return CType(form.grdControlRelatorio.DataSource, DataTable)
         End Using
+    End Function
+
+    ''' <summary>Products sold (ABC list): quantity and total of this month's closed sales only.</summary>
+    <Fact>
+    Public Sub ProdutosVendidos_SomaAsVendasFechadasDoMes()
+        VendasFechadas()
+        Dim dados = Gera(DescricaoPerfilEnum.TelaRelatorioVendaProduto, "Listagem Abc")
+        ambiente.SemErros()
+        Assert.Equal(1, dados.Rows.Count)
+        Assert.Equal(3.0, CDbl(dados.Rows(0)("quantidade")))
+        Assert.Equal(135.0, CDbl(dados.Rows(0)("total")))
+    End Sub
+
+    ''' <summary>Cost of goods (CMV list): the month's cost and the profit beside the sales.</summary>
+    <Fact>
+    Public Sub Cmv_CustoELucroDoMes()
+        VendasFechadas()
+        Dim dados = Gera(DescricaoPerfilEnum.TelaCMV, "Cmv listagem")
+        ambiente.SemErros()
+        Assert.Equal(45.0, CDbl(dados.Rows(0)("custo")))
+        Assert.Equal(90.0, CDbl(dados.Rows(0)("lucro_prejuizo")))
+    End Sub
+
+    ''' <summary>A start date after the end date is refused with the code's message, and nothing is generated.</summary>
+    <Fact>
+    Public Sub PeriodoInvertido_Recusa()
+        VendasFechadas()
+        Using form = Relatorio(DescricaoPerfilEnum.TelaRelatorioVendaProduto)
+            form.cboSelecaoRelatorio.Text = "Listagem Abc"
+            form.dtpDataInicial.EditValue = Date.Today
+            form.dtpDataFinal.EditValue = Date.Today.AddDays(-3)
+            mensagens.Textos.Clear()
+            ' Opening the report already lists its default option: the refused period must not list again.
+            form.grdControlRelatorio.DataSource = Nothing
+            form.MontagemGrid()
+            Assert.Null(form.grdControlRelatorio.DataSource)
+        End Using
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Data inicial superior a data final!"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -141,7 +141,12 @@ Public NotInheritable Class AmbienteGwVendas
 
     ''' <summary>Fills the private licence object of a class that holds one (as the print queue's Impressor does).</summary>
     Public Shared Sub PreencheLicencaDe(obj As Object, loja As Integer, numeroCaixa As Integer)
-        AmbienteVendas.PreencheLicencas(obj, loja, numeroCaixa)
+        For Each campo In obj.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            If campo.FieldType Is GetType(GwLicenca.Gw.Licenca) OrElse campo.FieldType Is GetType(MireVel.Configuracao.Funcoes) Then
+                If campo.GetValue(obj) Is Nothing Then campo.SetValue(obj, Activator.CreateInstance(campo.FieldType))
+                AmbienteVendas.PreencheLicencas(campo.GetValue(obj), loja, numeroCaixa)
+            End If
+        Next
     End Sub
 
     ''' <summary>Disposes the forms that mdl_formularios holds and clears their fields, so a test starts as the program does.</summary>
@@ -214,8 +219,8 @@ Public NotInheritable Class AmbienteGwVendas
         login.ativarBiometria = False
         Using passos As New OperaJanela(Of GwCadastro.frm_teclado_senha_acesso)(
             Sub(f)
-                Tecla(f, codigo.Select(Function(c) CStr(c)).Concat({"ENTER"}).Concat(senha.Select(Function(c) CStr(c))).Concat({"ENTER"}).ToArray())
-                If f.Visible Then CType(Controles(f).First(Function(c) c.Name = "btnFechar"), Button).PerformClick()
+                Teclas.Pressiona(f, codigo.Select(Function(c) CStr(c)).Concat({"ENTER"}).Concat(senha.Select(Function(c) CStr(c))).Concat({"ENTER"}).ToArray())
+                If f.Visible Then CType(Teclas.Controles(f).First(Function(c) c.Name = "btnFechar"), Button).PerformClick()
             End Sub)
             login.ShowDialog()
             If passos.Erro IsNot Nothing Then Throw passos.Erro
@@ -295,23 +300,5 @@ Public NotInheritable Class AmbienteGwVendas
     ''' <summary>What a printer stand-in wrote in the working folder (spool_impressao.txt, posprinter_impressao.txt).</summary>
     Public Shared Function Impresso(arquivo As String) As String
         Return If(IO.File.Exists(arquivo), IO.File.ReadAllText(arquivo), "")
-    End Function
-
-    ''' <summary>Presses, on a form's own keypad, the button whose Tag is each key (digits, ENTER, BACKSPACE).</summary>
-    Public Shared Sub Tecla(formulario As Form, ParamArray teclas As String())
-        For Each t In teclas
-            Controles(formulario).OfType(Of Button)().First(Function(b) CStr(b.Tag) = t).PerformClick()
-            Application.DoEvents()
-        Next
-    End Sub
-
-    ''' <summary>Every control of a form, at any depth.</summary>
-    Public Shared Function Controles(pai As Control) As List(Of Control)
-        Dim lista As New List(Of Control)
-        For Each c As Control In pai.Controls
-            lista.Add(c)
-            lista.AddRange(Controles(c))
-        Next
-        Return lista
     End Function
 End Class

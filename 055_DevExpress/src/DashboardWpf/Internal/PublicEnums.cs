@@ -71,7 +71,16 @@ namespace DevExpress.DashboardWpf.Internal {
         CircularQuarterLeft,
         CircularThreeFourth,
         LinearHorizontal,
-        LinearVertical
+        LinearVertical,
+        // The names the gauge view-models of 051 (a later version of these items) use: two new kinds, the others are these kinds
+        // under their later names (same values).
+        Circular,
+        Semicircle45deg,
+        FullCircular = CircularFull,
+        SemiCircular = CircularHalf,
+        ThreeFourthsCircular = CircularThreeFourth,
+        HorizontalBullet = LinearHorizontal,
+        VerticalBullet = LinearVertical
     }
 
     /// <summary>

@@ -47,5 +47,19 @@ namespace DevExpress.Xpf.Dashboard.Themes {
         ClusteredGeoPointLayerTemplate,
         BubbleLayerTemplate,
         PieLayerTemplate,
+
+        /// <summary>
+        /// Keys the map view-models of 051 (a later version of these items) name: a neutral delta colour and the four colours of a
+        /// range colorizer are new; the others are this enum's keys under their later names (same values).
+        /// </summary>
+        DeltaEqualColor,
+        Range1Color,
+        Range2Color,
+        Range3Color,
+        Range4Color,
+        MinGradientColor = GradientColorStart,
+        MaxGradientColor = GradientColorEnd,
+        DeltaWinningColor = DeltaColorGood,
+        DeltaLosingColor = DeltaColorBad,
     }
 }

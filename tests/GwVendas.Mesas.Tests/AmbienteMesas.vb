@@ -1,0 +1,102 @@
+Imports System.Reflection
+Imports Xunit
+
+''' <summary>
+''' The sales program (019) as it stands after its licence check, for the table/card screens: mdl_formularios' shared
+''' objects made as CarregaFormularios and frm_load_sistema make them (the classes that read the licence file made through
+''' AmbienteVendas.AposLicenca, the licence objects holding this store and till), an open till, an operator and a product.
+''' Store 9431, till 3; the store's rows are cleared before and after each test.
+''' </summary>
+Public Class AmbienteMesas
+    Implements IDisposable
+
+    Public Const Loja As Integer = 9431
+    Public Const NumeroCaixa As Integer = 3
+    Public Const Operador As Integer = 31
+    Public Const Produto As Integer = 731
+    Public ReadOnly Vendas As New AmbienteVendas()
+    Public ReadOnly TabelasMesas As String() = {"gw_vendas_bloqueio", "gw_mesa_bloqueio", "gw_vendas_mapa", "gw_penduras", "gw_pagamento_caixa",
+                                                "gw_mesa_restricao", "gw_produto_bloqueio", "gw_portaria_cadastro"}
+    Private Shared ReadOnly Modulo As Type = GetType(GwVendas.frm_transferncia).Assembly.GetType("GwVendas.mdl_formularios")
+
+    Public Sub New()
+        Limpa()
+        Vendas.CadastraConfiguracao(Loja, NumeroCaixa)
+        Vendas.InsereOperador(Loja, Operador, "ANA", "SOUZA")
+        Vendas.InsereProduto(Loja, Produto, "SUCO DE LARANJA", 8.5D)
+        Vendas.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 50D)
+        CarregaFormularios()
+    End Sub
+
+    ''' <summary>What mdl_formularios.CarregaFormularios and frm_load_sistema.CarregaDadosSistema leave after the licence check.</summary>
+    Public Sub CarregaFormularios()
+        Dim licenca As New GwLicenca.Gw.Licenca
+        AmbienteVendas.PreencheLicencas(licenca, Loja, NumeroCaixa)
+        Dim configuracao As New MireVel.Configuracao.Funcoes
+        AmbienteVendas.PreencheLicencas(configuracao, Loja, NumeroCaixa)
+        configuracao.ObterConfiguracao(0)
+        Dim cadastro = AmbienteVendas.AposLicenca(GetType(GwCadastro.Operacoes), Loja)
+        AmbienteVendas.PreencheLicencas(cadastro, Loja, NumeroCaixa)
+        Dim vendasFuncoes = Vendas.NovaVendas(Loja, NumeroCaixa)
+        ' The house-account engine makes its own registry object on first use (cls_penduras.Inicializar), which reads the
+        ' licence file as it is made: it gets one made after the licence, as the program's would be.
+        Dim cadastroPendura = AmbienteVendas.AposLicenca(GetType(GwCadastro.Operacoes), Loja)
+        AmbienteVendas.PreencheLicencas(cadastroPendura, Loja, NumeroCaixa)
+        GetType(TorvaBex.cls_penduras).GetField("cadastro", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).SetValue(vendasFuncoes.Pendura, cadastroPendura)
+        Assert.True(vendasFuncoes.Abertura.VerificaCaixaAberto(0))
+        Global_("utilitarios") = New CytaRio.Funcoes
+        Global_("licenca") = licenca
+        Global_("licencaValidacao") = licenca
+        Global_("licencaCadastro") = licenca
+        Global_("configuracao") = configuracao
+        Global_("cadastro") = cadastro
+        Global_("vendasFuncoes") = vendasFuncoes
+        Global_("funcoesLocais") = New GwVendas.cls_funcoes_locais
+    End Sub
+
+    ''' <summary>A field of mdl_formularios (the module is Friend to the program).</summary>
+    Public Shared Property Global_(nome As String) As Object
+        Get
+            Return Modulo.GetField(nome, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing)
+        End Get
+        Set(value As Object)
+            Modulo.GetField(nome, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).SetValue(Nothing, value)
+        End Set
+    End Property
+
+    Public ReadOnly Property VendasFuncoes As TorvaBex.Vendas
+        Get
+            Return CType(Global_("vendasFuncoes"), TorvaBex.Vendas)
+        End Get
+    End Property
+
+    ''' <summary>Runs a form's own (private) handler or method.</summary>
+    Public Shared Function Chama(form As Object, nome As String, ParamArray argumentos As Object()) As Object
+        Return form.GetType().GetMethod(nome, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(form, argumentos)
+    End Function
+
+    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
+        Return Vendas.Consulta(sql, valores)
+    End Function
+
+    ''' <summary>The error log the program writes (GravaErroGeral).</summary>
+    Public Function LogErros() As String
+        Dim arquivo = CytaRio.Funcoes.ArquivoLogErros
+        Return If(IO.File.Exists(arquivo), IO.File.ReadAllText(arquivo), "")
+    End Function
+
+    Private Sub Limpa()
+        Vendas.LimpaLoja(Loja)
+        For Each tabela In TabelasMesas
+            Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Limpa()
+        Vendas.Dispose()
+    End Sub
+End Class

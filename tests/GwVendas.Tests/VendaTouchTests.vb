@@ -1,0 +1,182 @@
+Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' Selling on the touch screen (frm_mesa_cartao_balcao_touch with its embedded frm_touch_subgrupos_produtos_obs) behind the
+''' licence check, opened as the program opens it: module chosen on frm_selecao_modulos, fiscal check, till already open, sales
+''' screen. Store 9714, till 3; the kitchen's printer is a printer of the Windows spooler (its stand-in writes spool_impressao.txt).
+''' </summary>
+Public Class VendaTouchTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9714
+    Private Const NumeroCaixa As Integer = 3
+    Private Const Operador As Integer = 7
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
+        ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
+        AmbienteGwVendas.CadastraCaixaSemEmissor(ambiente, Loja, NumeroCaixa)
+        ambiente.InsereOperador(Loja, Operador, "ANA", "SOUZA")
+        AmbienteGwVendas.InsereDireito(ambiente, Loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.CAIXA_ABERTURA)
+        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
+        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
+        ambiente.InsereProduto(Loja, 503, "AGUA SEM GAS", 4D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 1, "COZINHA", 502)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 2, "COZINHA", 501, 503)
+        AmbienteGwVendas.CadastraImpressoraSetor(ambiente, Loja, NumeroCaixa, "COZINHA", "IMPRESSORA_COZINHA")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteGwVendas.DescartaFormularios()
+        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
+        ambiente.Dispose()
+    End Sub
+
+    ''' <summary>The module's screen as the program reaches it: tile chosen, fiscal check, open till, sales screen shown.</summary>
+    Private Function AbreTela(modulo As String, mensagens As RespondeMensagens) As frm_mesa_cartao_balcao_touch
+        ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 0D)
+        AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
+        AmbienteGwVendas.EntraComo(ambiente, Operador)
+        ' The table and card modules ask for the number on their keypad as the screen starts; it is answered by the test.
+        Using teclado As New OperaJanela(Of frm_teclado_lancamento_mesa_cartao)(Sub(f) f.Fechar())
+            AmbienteGwVendas.EscolheModulo(modulo)
+            AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_touch IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_touch.Visible)
+            AmbienteGwVendas.Espera(Function() teclado.Executou OrElse modulo.StartsWith("Balcão"), 5000)
+            AmbienteGwVendas.Espera(Function() False, 300)
+        End Using
+        Assert.True(mdl_formularios.form_mesa_cartao_balcao_touch IsNot Nothing, "sem tela: " & String.Join(" / ", mensagens.Textos) & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        Assert.True(mdl_formularios.form_mesa_cartao_balcao_touch.Visible)
+        Return mdl_formularios.form_mesa_cartao_balcao_touch
+    End Function
+
+    ''' <summary>Clicks a tile of a tile control as the operator's touch does (the tile raises its ItemClick).</summary>
+    Private Shared Sub Toca(controle As TileControl, texto As String)
+        Dim itens = controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).ToList()
+        Dim item = itens.FirstOrDefault(Function(i) i.Text.StartsWith(texto, StringComparison.OrdinalIgnoreCase))
+        Assert.True(item IsNot Nothing, "sem o tile " & texto & " em " & controle.Name & ": " & String.Join(" / ", itens.Select(Function(i) i.Text)) & " grupos=" & controle.Groups.Count & " dtsub=" & If(mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem Is Nothing, -1, mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem.Rows.Count) & " " & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        GetType(TileItem).GetMethod("OnItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {New TileItemEventArgs With {.Item = item}})
+        Application.DoEvents()
+    End Sub
+
+    Private Function Itens() As DataTable
+        Return ambiente.Consulta("SELECT codigo_produto, descricao_produto, quantidade, total, mesa, modulo, local_impressao, impressao, pedido_finalizado FROM gw_vendas WHERE idloja=@p0 AND excluido=0 ORDER BY id", Loja)
+    End Function
+
+    ''' <summary>
+    ''' A table: the screen's keypad takes the table number, but confirming it re-reads the licence file itself
+    ''' (Vendas.MesaVerificaMesaCartaoFechada), so on this PC it stops with the code's licence message and keeps no table.
+    ''' </summary>
+    <Fact>
+    Public Sub Mesa_TecladoDaMesaRelêALicencaERecusa()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            AbreTela("MesaTouch", mensagens)
+            Dim lancamento As New frm_teclado_lancamento_mesa_cartao
+            Using passos As New OperaJanela(Of frm_teclado_lancamento_mesa_cartao)(
+                Sub(f)
+                    f.txtMesa.Text = "12"
+                    f.btnConfirma.PerformClick()
+                    If f.Visible Then f.Fechar()
+                End Sub)
+                lancamento.ShowDialog()
+            End Using
+            Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+            Assert.Equal(0, mdl_formularios.vendasFuncoes.LancamentoDados.MesaCartao)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A table past its keypad (the state ValidaLancamento leaves): a product tile posts through Vendas.GravaProdutoVenda, whose
+    ''' table check (MesaValidaMesaCartao) re-reads the licence file: the code's message, and nothing is posted.
+    ''' </summary>
+    <Fact>
+    Public Sub Mesa_ProdutoTocadoRelêALicencaENaoLanca()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            AbreTela("MesaTouch", mensagens)
+            AmbienteGwVendas.AposTecladoMesaCartao(CytaRio.ModuloSistema.MESA, 12)
+            Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+            Toca(tiles.tcSubGrupos, "PRATOS")
+            Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
+            Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+            Assert.Equal(0, Itens().Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The counter: subgroup and product tiles post the items (GravaProdutoVenda of the tiles form, then the engine's), the plus
+    ''' button sets the quantity of the next one, and the cart of the sales screen lists them with their total.
+    ''' </summary>
+    <Fact>
+    Public Sub Balcao_TilesEQuantidadeLancamOsItens()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            Dim tela = AbreTela("BalcãoTouch", mensagens)
+            Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+
+            Toca(tiles.tcSubGrupos, "PRATOS")
+            Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
+            Toca(tiles.tcSubGrupos, "BEBIDAS")
+            tiles.btnMais.PerformClick()
+            Assert.Equal("2", tiles.lblQtdPadrao.Text)
+            Toca(tiles.tcProdutos, "SUCO DE LARANJA")
+
+            Dim itens = Me.Itens()
+            Assert.True(itens.Rows.Count = 2, "itens: " & itens.Rows.Count & " / " & String.Join(" / ", mensagens.Textos))
+            Assert.Equal("PICANHA NA CHAPA", itens.Rows(0)("descricao_produto"))
+            Assert.Equal(1.0, CDbl(itens.Rows(0)("quantidade")))
+            Assert.Equal("SUCO DE LARANJA", itens.Rows(1)("descricao_produto"))
+            Assert.Equal(2.0, CDbl(itens.Rows(1)("quantidade")))
+            Assert.Equal(17.0, CDbl(itens.Rows(1)("total")), 2)
+            Assert.All(itens.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("BALCAO", r("modulo").ToString))
+            Assert.Equal(2, tela.ltViewProdutos.RowCount)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Finishing a table's order: the table's pending items (the rows a post leaves on table 12: the post itself re-reads the
+    ''' licence, see above) are listed on the screen; the screen's finish (Vendas.MesaFinalizaPedido) marks the order finished and
+    ''' then stops on the licence file as it releases the table; its next step, the kitchen order (MesaAcionaImpressor, as it
+    ''' calls it), goes to the print queue (gw_impressor) and comes out of the kitchen's printer.
+    ''' </summary>
+    <Fact>
+    Public Sub Mesa_FinalizarMandaOPedidoParaAImpressoraDaCozinha()
+        Using mensagens As New RespondeMensagens(DialogResult.No), vigia As New Vigia(60)
+            Dim tela = AbreTela("MesaTouch", mensagens)
+            ItemPendenteNaMesa(12, 502, "PICANHA NA CHAPA", 1, 80D)
+            ItemPendenteNaMesa(12, 501, "SUCO DE LARANJA", 2, 17D)
+            AmbienteGwVendas.AposTecladoMesaCartao(CytaRio.ModuloSistema.MESA, 12)
+            Assert.Equal(2, tela.ltViewProdutos.RowCount)
+            Assert.True(mdl_formularios.funcoesLocais.VerificaVendaAberta(False))
+
+            ' The finish marks the order finished, then releases the table, which re-reads the licence file.
+            Dim erro = Assert.ThrowsAny(Of Exception)(Function() mdl_formularios.vendasFuncoes.MesaFinalizaPedido(True))
+            Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+            Assert.True(Itens().Rows.Cast(Of DataRow).All(Function(r) r("pedido_finalizado").ToString = "1"))
+            ' Its next step, the kitchen order, as MesaFinalizaPedido asks for it.
+            Assert.True(mdl_formularios.vendasFuncoes.MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.COZINHA, CytaRio.ModuloVendaEnum.MESA, MireVel.OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
+                                                                          False, 12, MireVel.SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D))
+            Dim fila = ambiente.Consulta("SELECT * FROM gw_impressor WHERE idloja=@p0", Loja)
+            Assert.Equal(1, fila.Rows.Count)
+            ' The print service takes it off the queue: the table's items come out of the kitchen's printer.
+            mdl_formularios.impressor.VerificaPendenciaImpressor()
+            Dim impresso = IO.File.ReadAllText(IO.Path.Combine(ambiente.Pasta, "spool_impressao.txt"))
+            Assert.Contains("=== IMPRESSORA_COZINHA", impresso)
+            Assert.Contains("PICANHA NA CHAPA", impresso)
+            Assert.Contains("SUCO DE LARANJA", impresso)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>An item pending on a table as the table post leaves it (order not finished, not printed).</summary>
+    Private Sub ItemPendenteNaMesa(mesa As Integer, codigo As Integer, descricao As String, quantidade As Double, total As Decimal)
+        ambiente.Consulta("INSERT INTO gw_vendas (idloja, numero_caixa, numero_terminal_lancamento, numero_pedido, mesa, modulo, codigo_produto, descricao_produto, quantidade, quantidade_texto, " &
+                          "valor_unitario, subtotal, total, servico, total_com_servico, local_impressao, impressao, impressao_qtd, excluido, baixa, pedido_finalizado, codigo_atendente, nome_atendente, datahora_pedido, tipo_produto) " &
+                          "VALUES (@p0, @p1, @p1, 8801, @p2, 'MESA', @p3, @p4, @p5, @p6, @p7, @p8, @p8, 0, @p8, 'COZINHA', 0, 0, 0, 0, 0, @p9, 'ANA SOUZA', NOW(), 'NORMAL')",
+                          Loja, NumeroCaixa, CStr(mesa), codigo, descricao, quantidade, CStr(quantidade), total / CDec(quantidade), total, Operador)
+    End Sub
+End Class
