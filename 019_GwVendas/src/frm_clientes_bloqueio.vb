@@ -237,7 +237,7 @@ Public Class frm_clientes_bloqueio
 
     Public Sub CarregaListagemCliente()
         Try
-            grdControlClientes.DataSource = cadastro.Cliente.PesquisaCliente(GwCadastro.OpcaoPesquisaCliente.Todos, "")
+            grdControlClientes.DataSource = cadastro.Cliente.PesquisaCliente(GwCadastro.OpcaoPesquisaCliente.BLOQUEADOS, "")
 
             grdViewClientes.BestFitColumns()
 
@@ -278,7 +278,7 @@ Public Class frm_clientes_bloqueio
             If IsNumeric(gwTxtCodigo.txt.Text) Then
                 cadastro.Cliente.CodigoCliente = CInt(gwTxtCodigo.txt.Text)
 
-                If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.ID) Then
+                If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) Then
 
                     lblNome.Text = cadastro.Cliente.NomeCompleto
                     lblTelefone.Text = cadastro.Cliente.TelefoneAtivo

@@ -101,7 +101,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Produtos.DadosGerais.DescricaoProduto = txtBtnPesquisa.Text
 
-                If cadastro.Produtos.CarregaCadastroProdutosVendas(GwCadastro.OpcaoPesquisaProduto.PESQUISA_PARCIAL, txtBtnPesquisa.Text, False, False, False, True, GwEnum.Enuns.OrdenacaoCadastrosGerais.DESCRICAO_PRODUTO, False, False) Then
+                If cadastro.Produtos.CarregaCadastroProdutosVendas(GwCadastro.OpcaoPesquisaProduto.DESCRICAO, txtBtnPesquisa.Text, False, False, False, True, GwEnum.Enuns.OrdenacaoCadastrosGerais.DESCRICAO_PRODUTO, False, False) Then
                     dtProdutos = cadastro.Produtos.DtProdutos
                     If dtProdutos.Rows.Count > 0 Then
                         tcProdutos.ItemSize = 60

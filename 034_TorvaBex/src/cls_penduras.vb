@@ -770,10 +770,10 @@ Public Class cls_penduras
             dataInicial = dataInicial.Date & " 00:00:00"
             dataFinal = dataFinal.Date & " 23:59:59"
 
-            ' Only PENDURA returns rows. Any other option returns the empty table.
+            ' The statement is read by the customer's code (the callers pass CODIGO); any other option returns the empty table.
             Select Case opcao
 
-                Case GwCadastro.OpcaoPesquisaCliente.PENDURA
+                Case GwCadastro.OpcaoPesquisaCliente.PENDURA, GwCadastro.OpcaoPesquisaCliente.CODIGO
                     cadastro.Cliente.CodigoCliente = codigoClienteConsulta
                     If Me.cadastro.Cliente.CarregaVariavelClienteAsyncrona(GwCadastro.OpcaoPesquisaCliente.CODIGO).GetAwaiter.GetResult <> True Then
                         Throw New Exception("Cliente não econtrado no cadastro!")

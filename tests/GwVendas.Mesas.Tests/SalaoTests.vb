@@ -1,0 +1,127 @@
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' House-account statement (frm_pendura_extrato), the club search (frm_controle_clube) and the customer block
+''' (frm_clientes_bloqueio), driven through the forms' own methods after the licence check (AmbienteMesas). The statement
+''' runs to its printed lines; the unblock re-reads the licence file and stops with the code's own message.
+''' </summary>
+Public Class SalaoTests
+    Implements IDisposable
+
+    Private ReadOnly ambiente As New AmbienteMesas()
+    Private ReadOnly cliente As Integer
+
+    Public Sub New()
+        cliente = CInt(ambiente.Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,data_ultimo_pedido,datahora_ultimo_pedido,data_aniversarionew,tipo_cliente,excluido,desativado,saldo,valortaxa,plano1despesa,plano2despesa,plano3despesa,plano4despesa,dia_vencimento_revenda) " &
+                                         "VALUES('CARLA','DIAS','CARLA DIAS',@p1,@p0,NOW(),CURDATE(),CURDATE(),NOW(),'1985-03-02','FISICA',0,0,0,'0','0','0','0','0','0'); SELECT LAST_INSERT_ID()", AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa).Rows(0)(0))
+        ambiente.Consulta("UPDATE gw_clientes SET codigo_cliente=id WHERE id=@p0", cliente)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ambiente.Consulta("DELETE FROM gw_penduras WHERE idloja=@p0", AmbienteMesas.Loja)
+        ambiente.Consulta("DELETE FROM gw_clientes WHERE id=@p0", cliente)
+        ambiente.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Extrato_ImprimeAContaDoCliente()
+        Dim cadastro = CType(AmbienteMesas.Global_("cadastro"), GwCadastro.Operacoes)
+        cadastro.Cliente.CodigoCliente = cliente
+        Using debito As New frm_pendura_debito_acerto()
+            debito.operacao = OperacaoPedura.DEBITO
+            Teclas.Campo(Of GwTextComLinha)(debito, "txtValorNew").txt.Text = "25,00"
+            Teclas.Campo(Of GwTextComLinha)(debito, "txtMotivoNew").txt.Text = "consumo no bar"
+            Using New RespondeMensagens()
+                debito.GravaHistorico()
+                Application.DoEvents()
+            End Using
+        End Using
+        cadastro.Cliente.CodigoCliente = cliente
+        Using tela As New frm_pendura_extrato()
+            tela.NovoFormLoad()
+            Dim mensagens As New RespondeMensagens()
+            Using mensagens
+                tela.ImprimeExtrato()
+                Application.DoEvents()
+            End Using
+            Dim linhas = ambiente.VendasFuncoes.Impressao.Conteudo.Select(Function(l) l.Documento).ToList()
+            Assert.True(tela.Enabled)
+            Assert.Contains(linhas, Function(l) l.Contains("Saldo Final") AndAlso l.Contains("25,00"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExtratoSemCliente_Recusa()
+        Dim cadastro = CType(AmbienteMesas.Global_("cadastro"), GwCadastro.Operacoes)
+        cadastro.Cliente.CodigoCliente = 0
+        Using tela As New frm_pendura_extrato()
+            tela.NovoFormLoad()
+            Using mensagens As New RespondeMensagens()
+                tela.ImprimeExtrato()
+                Assert.True(mensagens.Disse("Necessário selecionar o cliente!"), mensagens.ToString())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Clube_SemIdentificacao_Recusa()
+        Using tela As New frm_controle_clube()
+            Using mensagens As New RespondeMensagens()
+                AmbienteMesas.Chama(tela, "ProcuraCliente")
+                Assert.True(mensagens.Disse("Necessário informar a indentificação!"), mensagens.ToString())
+            End Using
+            Assert.True(tela.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClienteBloqueado_ListaEDesbloqueioParaNaLicenca()
+        ambiente.Consulta("UPDATE gw_clientes SET desativado=1, motivo_desativacao='DEVEDOR' WHERE id=@p0", cliente)
+        Using tela As New frm_clientes_bloqueio()
+            Dim mensagens As New RespondeMensagens()
+            Using mensagens
+                tela.NovoFormLoad()
+                Dim lista = CType(Teclas.Campo(Of DevExpress.XtraGrid.GridControl)(tela, "grdControlClientes").DataSource, DataTable)
+                Assert.Contains(lista.Rows.Cast(Of DataRow)(), Function(r) CInt(r("id")) = cliente)
+                Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtCodigo").txt.Text = CStr(cliente)
+                tela.BloquearDesbloquearCliente(False)
+                Application.DoEvents()
+            End Using
+            ' The unblock itself (GwCadastro cls_clientes.BloquearDesbloquearCliente) reads the licence file again.
+            Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+            Assert.True(tela.Enabled)
+            Assert.True(CBool(ambiente.Consulta("SELECT desativado FROM gw_clientes WHERE id=@p0", cliente).Rows(0)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DesbloquearClienteLivre_Recusa()
+        Using tela As New frm_clientes_bloqueio()
+            Using mensagens As New RespondeMensagens()
+                Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtCodigo").txt.Text = CStr(cliente)
+                tela.BloquearDesbloquearCliente(False)
+                Assert.True(mensagens.Disse("Este cliente não está bloqueado, operação cancelada!"), mensagens.ToString())
+            End Using
+        End Using
+    End Sub
+    <Fact>
+    Public Sub DivisaoComissao_ParaNaLicenca()
+        ' The commission-split screen makes its own TorvaBex.Vendas and licence object as it is made: both read the file.
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub()
+                                                       Using tela As New frm_divisao_comissao()
+                                                       End Using
+                                                   End Sub)
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+    End Sub
+
+    <Fact>
+    Public Sub MapaSalao_ParaNaLicenca()
+        ' The floor map makes its own two TorvaBex.Vendas as it is made: they read the licence file.
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub()
+                                                       Using tela As New frm_mapa_salao()
+                                                       End Using
+                                                   End Sub)
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+    End Sub
+End Class
