@@ -122,6 +122,11 @@ Public Class frm_update
     ''' Only btnFechar uses the default and asks first. Every other caller exits at once.
     ''' </summary>
     Sub FinalizaSistema(Optional realizarPergunta As Boolean = True)
+        ' The update thread ends the program too: Application.Exit runs on the form's thread, where Mono ends its loop.
+        If InvokeRequired Then
+            Invoke(Sub() FinalizaSistema(realizarPergunta))
+            Exit Sub
+        End If
         If realizarPergunta Then
             If MessageBox.Show("Você deseja finalizar o sistema?", "Gw", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
         End If
