@@ -122,7 +122,7 @@ Public Class frm_update
     ''' Only btnFechar uses the default and asks first. Every other caller exits at once.
     ''' </summary>
     Sub FinalizaSistema(Optional realizarPergunta As Boolean = True)
-        ' The update thread ends the program too: Application.Exit runs on the form's thread, where Mono ends its loop.
+        ' The update thread ends the program too: Application.Exit runs on the form's thread.
         If InvokeRequired Then
             Invoke(Sub() FinalizaSistema(realizarPergunta))
             Exit Sub
@@ -131,6 +131,8 @@ Public Class frm_update
             If MessageBox.Show("Você deseja finalizar o sistema?", "Gw", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
         End If
         Application.Exit()
+        ' Under Mono the quit message that Application.Exit posts to the closed form is at times lost and the loop runs on.
+        Environment.Exit(0)
     End Sub
 
     Sub AbreArquivoManual()

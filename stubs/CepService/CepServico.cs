@@ -2,15 +2,12 @@
 // from its own table of addresses; an unknown CEP gives {"erro": true}, a malformed one HTTP 400.
 using System;
 using System.Collections.Generic;
-using System.IO;
-using System.Net;
-using System.Net.Sockets;
-using System.Text;
 using System.Threading;
+using ServidorLocal;
 
 namespace CepService
 {
-    public sealed class CepServico : IDisposable
+    public sealed class CepServico : ServidorHttpLocal
     {
         // cep, logradouro, complemento, bairro, localidade, uf, ibge
         private static readonly string[][] Tabela =
@@ -21,19 +18,9 @@ namespace CepService
             new[] { "70040010", "Esplanada dos Ministérios", "", "Zona Cívico-Administrativa", "Brasília", "DF", "5300108" },
         };
 
-        private readonly TcpListener _ouvinte;
-        private volatile bool _parar;
         private int _consultas;
 
-        public CepServico(int porta = 0)
-        {
-            _ouvinte = new TcpListener(IPAddress.Loopback, porta);
-            _ouvinte.Start();
-            Porta = ((IPEndPoint)_ouvinte.LocalEndpoint).Port;
-            new Thread(Aceitar) { IsBackground = true, Name = "CepServico" }.Start();
-        }
-
-        public int Porta { get; }
+        public CepServico(int porta = 0) : base(porta) { }
 
         /// <summary>The base address that the code's CEP setting takes: http://127.0.0.1:porta/ws/</summary>
         public string Url => "http://127.0.0.1:" + Porta + "/ws/";
@@ -41,47 +28,16 @@ namespace CepService
         /// <summary>How many look-ups have been answered.</summary>
         public int Consultas => _consultas;
 
-        private void Aceitar()
+        protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            while (!_parar)
-            {
-                TcpClient cliente;
-                try { cliente = _ouvinte.AcceptTcpClient(); }
-                catch (Exception) { if (_parar) return; continue; }
-                new Thread(() => Atender(cliente)) { IsBackground = true }.Start();
-            }
+            int status;
+            string corpo;
+            if (pedido.Metodo != "GET") { status = 405; corpo = "{\"erro\": true}"; }
+            else corpo = Responder(pedido.Caminho, out status);
+            Interlocked.Increment(ref _consultas);
+            return new RespostaHttp(status, "application/json; charset=utf-8", corpo);
         }
 
-        private void Atender(TcpClient cliente)
-        {
-            using (cliente)
-            using (var rede = cliente.GetStream())
-            {
-                try
-                {
-                    var leitor = new StreamReader(rede, Encoding.ASCII, false);
-                    string pedido = leitor.ReadLine();
-                    string linha;
-                    while (!string.IsNullOrEmpty(linha = leitor.ReadLine())) { }
-                    if (pedido == null) return;
-                    string[] partes = pedido.Split(' ');
-                    int status;
-                    string corpo;
-                    if (partes.Length < 2 || partes[0] != "GET") { status = 405; corpo = "{\"erro\": true}"; }
-                    else corpo = Responder(partes[1], out status);
-                    Interlocked.Increment(ref _consultas);
-                    byte[] dados = Encoding.UTF8.GetBytes(corpo);
-                    string cabecalho = "HTTP/1.1 " + status + (status == 200 ? " OK" : status == 400 ? " Bad Request" : status == 404 ? " Not Found" : " Method Not Allowed") + "\r\n" +
-                                       "Content-Type: application/json; charset=utf-8\r\nContent-Length: " + dados.Length + "\r\nConnection: close\r\n\r\n";
-                    byte[] c = Encoding.ASCII.GetBytes(cabecalho);
-                    rede.Write(c, 0, c.Length);
-                    rede.Write(dados, 0, dados.Length);
-                }
-                catch (IOException) { }
-            }
-        }
-
-        /// <summary>The answer for a path /ws/&lt;cep&gt;/json/.</summary>
         private static string Responder(string caminho, out int status)
         {
             string[] p = caminho.Trim('/').Split('/');
@@ -104,12 +60,6 @@ namespace CepService
 
         private static string Par(string nome, string valor) =>
             "\"" + nome + "\": \"" + valor.Replace("\\", "\\\\").Replace("\"", "\\\"") + "\"";
-
-        public void Dispose()
-        {
-            _parar = true;
-            _ouvinte.Stop();
-        }
     }
 
     public static class Programa

@@ -6,12 +6,11 @@ using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Linq;
-using System.Net;
-using System.Net.Sockets;
 using System.Text;
 using System.Threading;
 using Newtonsoft.Json;
 using Newtonsoft.Json.Linq;
+using ServidorLocal;
 
 namespace Marketplaces
 {
@@ -24,10 +23,8 @@ namespace Marketplaces
         public override string ToString() => Metodo + " " + Caminho;
     }
 
-    public sealed class MarketplacesServico : IDisposable
+    public sealed class MarketplacesServico : ServidorHttpLocal
     {
-        private readonly TcpListener _ouvinte;
-        private volatile bool _parar;
         private readonly object _trava = new object();
         private readonly string _clientId, _clientSecret;
         private readonly HashSet<string> _tokens = new HashSet<string>();
@@ -43,17 +40,11 @@ namespace Marketplaces
         private readonly Dictionary<string, string> _statusProdutos = new Dictionary<string, string>();
         private readonly List<Chamada> _chamadas = new List<Chamada>();
 
-        public MarketplacesServico(string clientId, string clientSecret, int porta = 0)
+        public MarketplacesServico(string clientId, string clientSecret, int porta = 0) : base(porta)
         {
             _clientId = clientId;
             _clientSecret = clientSecret;
-            _ouvinte = new TcpListener(IPAddress.Loopback, porta);
-            _ouvinte.Start();
-            Porta = ((IPEndPoint)_ouvinte.LocalEndpoint).Port;
-            new Thread(Aceitar) { IsBackground = true, Name = "MarketplacesServico" }.Start();
         }
-
-        public int Porta { get; }
 
         /// <summary>The base address the code's IFOOD_MERCHANT / IFOOD_POS settings take.</summary>
         public string Url => "http://127.0.0.1:" + Porta;
@@ -125,77 +116,13 @@ namespace Marketplaces
             _statusPedidos[orderId] = fullCode;
         }
 
-        private void Aceitar()
+        protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            while (!_parar)
-            {
-                TcpClient cliente;
-                try { cliente = _ouvinte.AcceptTcpClient(); }
-                catch (Exception) { if (_parar) return; continue; }
-                new Thread(() => Atender(cliente)) { IsBackground = true }.Start();
-            }
+            int status;
+            string resposta;
+            lock (_trava) resposta = Responder(pedido.Metodo, pedido.Rota, pedido.Consulta, pedido.Cabecalhos, pedido.Corpo, out status);
+            return new RespostaHttp(status, string.IsNullOrEmpty(resposta) ? null : "application/json; charset=utf-8", resposta);
         }
-
-        private void Atender(TcpClient cliente)
-        {
-            using (cliente)
-            using (var rede = cliente.GetStream())
-            {
-                try
-                {
-                    string linha = LerLinha(rede);
-                    if (string.IsNullOrEmpty(linha)) return;
-                    var cabecalhos = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
-                    string h;
-                    while (!string.IsNullOrEmpty(h = LerLinha(rede)))
-                    {
-                        int p = h.IndexOf(':');
-                        if (p > 0) cabecalhos[h.Substring(0, p).Trim()] = h.Substring(p + 1).Trim();
-                    }
-                    byte[] dadosCorpo = new byte[cabecalhos.TryGetValue("Content-Length", out var cl) ? int.Parse(cl) : 0];
-                    int lidos = 0;
-                    while (lidos < dadosCorpo.Length)
-                    {
-                        int n = rede.Read(dadosCorpo, lidos, dadosCorpo.Length - lidos);
-                        if (n <= 0) break;
-                        lidos += n;
-                    }
-                    string[] partes = linha.Split(' ');
-                    string alvo = partes.Length > 1 ? partes[1] : "/";
-                    int q = alvo.IndexOf('?');
-                    string caminho = Uri.UnescapeDataString(q >= 0 ? alvo.Substring(0, q) : alvo);
-                    string consulta = q >= 0 ? alvo.Substring(q + 1) : "";
-                    string corpo = Encoding.UTF8.GetString(dadosCorpo);
-                    int status;
-                    string resposta;
-                    lock (_trava) resposta = Responder(partes[0], caminho, consulta, cabecalhos, corpo, out status);
-                    byte[] dados = Encoding.UTF8.GetBytes(resposta ?? "");
-                    string cab = "HTTP/1.1 " + status + " " + Razao(status) + "\r\n" +
-                                 (dados.Length > 0 ? "Content-Type: application/json; charset=utf-8\r\n" : "") +
-                                 "Content-Length: " + dados.Length + "\r\nConnection: close\r\n\r\n";
-                    byte[] c = Encoding.ASCII.GetBytes(cab);
-                    rede.Write(c, 0, c.Length);
-                    rede.Write(dados, 0, dados.Length);
-                }
-                catch (IOException) { }
-            }
-        }
-
-        private static string LerLinha(Stream s)
-        {
-            var sb = new StringBuilder();
-            int b;
-            while ((b = s.ReadByte()) >= 0)
-            {
-                if (b == '\n') break;
-                if (b != '\r') sb.Append((char)b);
-            }
-            return sb.ToString();
-        }
-
-        private static string Razao(int status) =>
-            status == 200 ? "OK" : status == 202 ? "Accepted" : status == 204 ? "No Content" : status == 400 ? "Bad Request" :
-            status == 401 ? "Unauthorized" : status == 404 ? "Not Found" : "Method Not Allowed";
 
         private static string Erro(string codigo, string mensagem) =>
             JsonConvert.SerializeObject(new { error = new { code = codigo, message = mensagem } });
@@ -378,12 +305,6 @@ namespace Marketplaces
             if (DateTime.TryParse(s, cultura, estilo, out var d)) return d;
             if ((s.EndsWith("z") || s.EndsWith("Z")) && DateTime.TryParse(s.Substring(0, s.Length - 1), cultura, estilo, out d)) return d;
             return null;
-        }
-
-        public void Dispose()
-        {
-            _parar = true;
-            _ouvinte.Stop();
         }
     }
 

@@ -6,11 +6,10 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
-using System.Net;
-using System.Net.Sockets;
 using System.Text;
 using System.Text.RegularExpressions;
 using System.Threading;
+using ServidorLocal;
 
 namespace ProvedorServidor
 {
@@ -27,12 +26,10 @@ namespace ProvedorServidor
         public byte[] Arquivo { get; internal set; }
     }
 
-    public sealed class ServidorProvedor : IDisposable
+    public sealed class ServidorProvedor : ServidorHttpLocal
     {
         public const string MensagemRecusaLicenca = "Licença não autorizada: o servidor de licenças recusou o pedido.";
 
-        private readonly TcpListener _ouvinte;
-        private volatile bool _parar;
         private readonly object _trava = new object();
         private readonly List<Recebido> _recebidos = new List<Recebido>();
         private readonly Dictionary<long, string> _cadastros = new Dictionary<long, string>();
@@ -41,17 +38,11 @@ namespace ProvedorServidor
         private readonly string _pasta;
 
         /// <summary>porta 0 takes a free port; pasta, when given, also receives each upload as a file.</summary>
-        public ServidorProvedor(int porta = 0, string pasta = null)
+        public ServidorProvedor(int porta = 0, string pasta = null) : base(porta)
         {
             _pasta = pasta;
             if (_pasta != null) Directory.CreateDirectory(_pasta);
-            _ouvinte = new TcpListener(IPAddress.Loopback, porta);
-            _ouvinte.Start();
-            Porta = ((IPEndPoint)_ouvinte.LocalEndpoint).Port;
-            new Thread(Aceitar) { IsBackground = true, Name = "ServidorProvedor" }.Start();
         }
-
-        public int Porta { get; }
 
         /// <summary>The address that the code's provider setting ([URLS] PROVEDOR of Gwconfig.ini) takes.</summary>
         public string Url => "http://127.0.0.1:" + Porta;
@@ -78,79 +69,10 @@ namespace ProvedorServidor
             }
         }
 
-        private void Aceitar()
+        protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            while (!_parar)
-            {
-                TcpClient cliente;
-                try { cliente = _ouvinte.AcceptTcpClient(); }
-                catch (Exception) { if (_parar) return; continue; }
-                new Thread(() => Atender(cliente)) { IsBackground = true }.Start();
-            }
-        }
-
-        private void Atender(TcpClient cliente)
-        {
-            using (cliente)
-            using (var rede = cliente.GetStream())
-            {
-                try
-                {
-                    string pedido = LerLinha(rede);
-                    if (pedido == null) return;
-                    int tamanho = 0;
-                    bool continuar = false;
-                    string linha;
-                    while (!string.IsNullOrEmpty(linha = LerLinha(rede)))
-                    {
-                        int dp = linha.IndexOf(':');
-                        if (dp <= 0) continue;
-                        string nome = linha.Substring(0, dp).Trim(), valor = linha.Substring(dp + 1).Trim();
-                        if (nome.Equals("Content-Length", StringComparison.OrdinalIgnoreCase)) int.TryParse(valor, out tamanho);
-                        if (nome.Equals("Expect", StringComparison.OrdinalIgnoreCase) && valor.StartsWith("100")) continuar = true;
-                    }
-                    if (continuar)
-                    {
-                        byte[] c100 = Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue\r\n\r\n");
-                        rede.Write(c100, 0, c100.Length);
-                    }
-                    var corpo = new byte[tamanho];
-                    int lidos = 0;
-                    while (lidos < tamanho)
-                    {
-                        int n = rede.Read(corpo, lidos, tamanho - lidos);
-                        if (n <= 0) break;
-                        lidos += n;
-                    }
-                    if (lidos < tamanho) Array.Resize(ref corpo, lidos);
-                    string[] partes = pedido.Split(' ');
-                    string metodo = partes.Length > 0 ? partes[0] : "";
-                    string caminho = partes.Length > 1 ? Uri.UnescapeDataString(partes[1]) : "";
-
-                    int status;
-                    string tipo;
-                    string resposta = Responder(metodo, caminho, corpo, out status, out tipo);
-                    byte[] dados = Encoding.UTF8.GetBytes(resposta);
-                    string cabecalho = "HTTP/1.1 " + status + " " + (status == 200 ? "OK" : status == 403 ? "Forbidden" : "Not Found") + "\r\n" +
-                                       "Content-Type: " + tipo + "; charset=utf-8\r\nContent-Length: " + dados.Length + "\r\nConnection: close\r\n\r\n";
-                    byte[] c = Encoding.ASCII.GetBytes(cabecalho);
-                    rede.Write(c, 0, c.Length);
-                    rede.Write(dados, 0, dados.Length);
-                }
-                catch (IOException) { }
-            }
-        }
-
-        private static string LerLinha(Stream rede)
-        {
-            var sb = new StringBuilder();
-            int b;
-            while ((b = rede.ReadByte()) >= 0)
-            {
-                if (b == '\n') return sb.ToString().TrimEnd('\r');
-                sb.Append((char)b);
-            }
-            return sb.Length > 0 ? sb.ToString() : null;
+            string resposta = Responder(pedido.Metodo, pedido.Caminho, pedido.Dados, out int status, out string tipo);
+            return new RespostaHttp(status, tipo + "; charset=utf-8", resposta);
         }
 
         /// <summary>The store id that a JSON body ("idloja": n) or a query string (idloja=n) names; 0 when none.</summary>
@@ -242,12 +164,6 @@ namespace ProvedorServidor
             recebido.NomeArquivo = nome.Substring(Math.Max(nome.LastIndexOf('/'), nome.LastIndexOf('\\')) + 1);
             recebido.Arquivo = new byte[fim - inicio];
             Array.Copy(recebido.Dados, inicio, recebido.Arquivo, 0, fim - inicio);
-        }
-
-        public void Dispose()
-        {
-            _parar = true;
-            _ouvinte.Stop();
         }
     }
 

@@ -4,28 +4,16 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
-using System.Net;
-using System.Net.Sockets;
-using System.Text;
 using System.Threading;
+using ServidorLocal;
 
 namespace UpdateServidor
 {
-    public sealed class ServidorUpdate : IDisposable
+    public sealed class ServidorUpdate : ServidorHttpLocal
     {
-        private readonly TcpListener _ouvinte;
-        private volatile bool _parar;
         private readonly List<string> _pedidos = new List<string>();
 
-        public ServidorUpdate(int porta = 0)
-        {
-            _ouvinte = new TcpListener(IPAddress.Loopback, porta);
-            _ouvinte.Start();
-            Porta = ((IPEndPoint)_ouvinte.LocalEndpoint).Port;
-            new Thread(Aceitar) { IsBackground = true, Name = "ServidorUpdate" }.Start();
-        }
-
-        public int Porta { get; }
+        public ServidorUpdate(int porta = 0) : base(porta) { }
 
         /// <summary>The address that GwUpdate's provider setting ([URLS] UPDATE of Gwconfig.ini) takes.</summary>
         public string Url => "http://127.0.0.1:" + Porta + "/download";
@@ -36,63 +24,14 @@ namespace UpdateServidor
         /// <summary>The requests answered so far: "METHOD path".</summary>
         public IList<string> Pedidos { get { lock (_pedidos) return _pedidos.ToArray(); } }
 
-        private void Aceitar()
+        protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            while (!_parar)
-            {
-                TcpClient cliente;
-                try { cliente = _ouvinte.AcceptTcpClient(); }
-                catch (Exception) { if (_parar) return; continue; }
-                new Thread(() => Atender(cliente)) { IsBackground = true }.Start();
-            }
-        }
-
-        private void Atender(TcpClient cliente)
-        {
-            using (cliente)
-            using (var rede = cliente.GetStream())
-            {
-                try
-                {
-                    string pedido = LerLinha(rede);
-                    if (pedido == null) return;
-                    while (!string.IsNullOrEmpty(LerLinha(rede))) { }
-                    string[] partes = pedido.Split(' ');
-                    string metodo = partes.Length > 0 ? partes[0] : "";
-                    string caminho = partes.Length > 1 ? Uri.UnescapeDataString(partes[1]) : "";
-                    lock (_pedidos) _pedidos.Add(metodo + " " + caminho);
-
-                    string zip = ArquivoZip;
-                    bool serve = metodo == "GET" && caminho.IndexOf("GwUpdate.zip", StringComparison.OrdinalIgnoreCase) >= 0 &&
-                                 !string.IsNullOrEmpty(zip) && File.Exists(zip);
-                    byte[] dados = serve ? File.ReadAllBytes(zip) : Encoding.UTF8.GetBytes("Arquivo não encontrado");
-                    string cabecalho = (serve ? "HTTP/1.1 200 OK\r\nContent-Type: application/zip" : "HTTP/1.1 404 Not Found\r\nContent-Type: text/plain; charset=utf-8") +
-                                       "\r\nContent-Length: " + dados.Length + "\r\nConnection: close\r\n\r\n";
-                    byte[] c = Encoding.ASCII.GetBytes(cabecalho);
-                    rede.Write(c, 0, c.Length);
-                    rede.Write(dados, 0, dados.Length);
-                }
-                catch (IOException) { }
-            }
-        }
-
-        /// <summary>One line of the request head (ASCII, up to CRLF); null at the end of the stream.</summary>
-        private static string LerLinha(Stream rede)
-        {
-            var sb = new StringBuilder();
-            int b;
-            while ((b = rede.ReadByte()) >= 0)
-            {
-                if (b == '\n') return sb.ToString().TrimEnd('\r');
-                sb.Append((char)b);
-            }
-            return sb.Length > 0 ? sb.ToString() : null;
-        }
-
-        public void Dispose()
-        {
-            _parar = true;
-            _ouvinte.Stop();
+            lock (_pedidos) _pedidos.Add(pedido.Metodo + " " + pedido.Caminho);
+            string zip = ArquivoZip;
+            if (pedido.Metodo == "GET" && pedido.Caminho.IndexOf("GwUpdate.zip", StringComparison.OrdinalIgnoreCase) >= 0 &&
+                !string.IsNullOrEmpty(zip) && File.Exists(zip))
+                return new RespostaHttp(200, "application/zip", File.ReadAllBytes(zip));
+            return new RespostaHttp(404, "text/plain; charset=utf-8", "Arquivo não encontrado");
         }
     }
 
