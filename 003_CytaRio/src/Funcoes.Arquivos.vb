@@ -185,12 +185,12 @@ Partial Public Class Funcoes
         Return UpLoadArquivo(CaminhoCompletoServidorWamp & pasta.Replace("\", "/"), arquivo)
     End Function
 
-    ''' <summary>Sends a file by HTTP PUT to destino (a folder address ending in '/' gets the file's name).</summary>
+    ''' <summary>Sends a file by HTTP PUT to destino (a folder address ending in '/' gets the file's name, after its last '\' or '/').</summary>
     Public Function UpLoadArquivo(destino As String, arquivo As String) As Boolean
         Try
             If Not File.Exists(arquivo) Then Return False
             Dim url As String = destino.Replace("\", "/")
-            If url.EndsWith("/") Then url &= Path.GetFileName(arquivo)
+            If url.EndsWith("/") Then url &= Path.GetFileName(arquivo.Replace("\", "/"))
             Using cliente As New WebClient()
                 cliente.UploadFile(url, "PUT", arquivo)
             End Using

@@ -141,13 +141,13 @@ Partial Public Class Funcoes
         Return DateTime.SpecifyKind(utc.AddHours(-3), DateTimeKind.Unspecified)
     End Function
 
-    ''' <summary>The time from dataInicial to dataFinal as the option asks (days, hours, minutes, "HH:mm").</summary>
+    ''' <summary>The time from dataInicial to dataFinal (none, or an empty date: now) as the option asks (days, hours, minutes, "HH:mm").</summary>
     Public Function CalculaDiferencaDatas(opcao As OpcaoRetornoCalculoDataEnum, dataInicial As Object, Optional absoluto As Boolean = True, Optional dataFinal As Object = Nothing) As String
-        Dim fim As Date = If(dataFinal Is Nothing, Date.Now, ComoData(dataFinal))
+        Dim fim As Date = If(dataFinal Is Nothing OrElse (TypeOf dataFinal Is Date AndAlso CDate(dataFinal) = Date.MinValue), Date.Now, ComoData(dataFinal))
         Dim dif As TimeSpan = fim - ComoData(dataInicial)
         If absoluto AndAlso dif.Ticks < 0 Then dif = dif.Negate()
         Select Case opcao.ToString().ToUpperInvariant()
-            Case "DIAS", "DIA"
+            Case "DIAS", "DIA", "SOMENTE_DIAS"
                 Return CInt(Math.Truncate(dif.TotalDays)).ToString()
             Case "HORAS", "HORA"
                 Return CInt(Math.Truncate(dif.TotalHours)).ToString()

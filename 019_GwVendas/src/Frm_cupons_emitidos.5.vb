@@ -18,24 +18,24 @@ Partial Public Class frm_cupons_emitidos
             ' Any module other than these five leaves Sat.Modulo at its previous value, which is
             ' also passed to CarregaDadosFiscalCupom after a successful cancel.
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case Is = ModuloSistema.Caixa
-                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.Caixa
+                Case Is = ModuloSistema.BALCAO
+                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.BALCAO
 
                 Case Is = ModuloSistema.Belnonex
                     vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.Belnonex
 
-                Case Is = ModuloSistema.Salao
-                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.Salao
+                Case Is = ModuloSistema.MESA
+                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.MESA
 
-                Case Is = ModuloSistema.Bar
-                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.Bar
+                Case Is = ModuloSistema.CARTAO
+                    vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.CARTAO
 
                 Case Is = ModuloSistema.Delivery
                     vendasFuncoes.fiscal.Sat.Modulo = ModuloVenda.Delivery
 
             End Select
             ' This flag picks the channel: the SAT device directly, or the fiscal manager server
-            ' with an FC request. The error message below is read from the same channel.
+            ' with a SAT cancellation request. The error message below is read from the same channel.
             If configuracao.Caixa.NaoUsarGerenciadorSat Then
 
                 vendasFuncoes.fiscal.Sat.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
@@ -47,7 +47,7 @@ Partial Public Class frm_cupons_emitidos
                 vendasFuncoes.fiscal.GerenciadorSat.NumeroPedido = CInt(drLinha("numero_pedido").ToString)
                 vendasFuncoes.fiscal.GerenciadorSat.CodigoOperador = vendasFuncoes.Abertura.CodigoOperadorAbertura
                 vendasFuncoes.fiscal.GerenciadorSat.NomeOperador = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
-                vRet = vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.FC)
+                vRet = vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_CANCELAMENTO_CUPOM)
 
             End If
 

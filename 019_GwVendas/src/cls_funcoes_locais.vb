@@ -1291,9 +1291,8 @@ Public Class cls_funcoes_locais
         Try
             form_pizza_lancamento_touch = New frm_pizza_lancamento_touch
             form_pizza_montagem_touch = New frm_pizza_montagem_touch
-            ' This replaces the shared configuration object with a new instance before the pizza
-            ' forms use it.
-            configuracao = New MireVel.Configuracao.Funcoes
+            ' The settings are reloaded before the pizza forms read them (the price rule among them).
+            configuracao.ObterConfiguracao(0)
             If zerarCodigoProduto Then vendasFuncoes.LancamentoDados.CodigoProduto = 0
             form_pizza_lancamento_touch.idLancamentoEdicao = idLancamentoEdicao
             form_pizza_lancamento_touch.codigoProdutoPrincipal = codigoProdutoSelecionado

@@ -94,7 +94,7 @@ Pular:
 
             If vendasFuncoes.Abertura.VerificaCaixaAberto(0) Then
 
-                ' Any TempoCaixaAberto of 1 or more counts as open too long. The register must
+                ' A till open a whole day (24 hours) or more counts as open too long. The register must
                 ' then be closed before sales can start.
                 If Not vendasFuncoes.Abertura.TempoCaixaAberto < 1 Then
                     Me.Hide()
@@ -164,7 +164,7 @@ Pular:
                     lblStatus.Text = "  Verificando Gerenciador e Serviço NFCe..."
                     Application.DoEvents()
 
-                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.STATUS_SERVICO_NFCE) Then
+                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_SERVICO_ATIVO) Then
                         prbBarra.EditValue = 2
                         Application.DoEvents()
                         MsgBox("O Gerenciador de Cupom fiscal esta fechado ou não respondendo, verifique se o sistema esta fechado!" & vbNewLine & vendasFuncoes.fiscal.GerenciadorSat.Resposta.MensangemGerenciador, MsgBoxStyle.Critical, "Cydarel")
@@ -221,7 +221,7 @@ Pular:
                     lblStatus.Text = "  Verificando Gerenciador e Modem Sat Ativo..."
                     Application.DoEvents()
 
-                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.STATUS_CONEXAO_MODEM_SAT) Then
+                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_STATUS_OPERACIONAL) Then
                         prbBarra.EditValue = 2
                         Application.DoEvents()
                         MsgBox("O Gerenciador de Cupom fiscal esta fechado ou não respondendo, verifique se o sistema esta fechado!" & vbNewLine & vendasFuncoes.fiscal.GerenciadorSat.Resposta.MensangemGerenciador, MsgBoxStyle.Critical, "Cydarel")

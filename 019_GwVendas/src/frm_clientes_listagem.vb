@@ -97,7 +97,7 @@ Public Class frm_clientes_listagem
                 If dtDadosListagem.Rows.Count > 0 Then
                     cadastro.Cliente.CodigoCliente = CInt(dtDadosListagem.Rows(0).Item("id"))
 
-                    If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.opCodigo) Then
+                    If cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO) Then
                         form_cadastro_cliente.txtCep.Text = cadastro.Cliente.EnderecoAtivoCep
                         form_cadastro_cliente.txtEndereco.Text = cadastro.Cliente.EnderecoAtivoEndereco
                         form_cadastro_cliente.txtNumero.Text = cadastro.Cliente.EnderecoAtivoNumero
@@ -123,7 +123,7 @@ Public Class frm_clientes_listagem
 
                 ' This replaces the DataTable, so it must be rebound below or the grid keeps
                 ' showing the old rows.
-                dtDadosListagem = cadastro.Cliente.PesquisaCliente(GwCadastro.OpcaoPesquisaCliente.opCpfCnpj, form_delivery.txtTelefone.Text)
+                dtDadosListagem = cadastro.Cliente.PesquisaCliente(GwCadastro.OpcaoPesquisaCliente.TELEFONE, form_delivery.txtTelefone.Text)
 
                 CarregaListagemClientes()
             End If

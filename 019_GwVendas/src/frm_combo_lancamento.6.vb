@@ -119,7 +119,7 @@ Partial Public Class frm_combo_lancamento
                         retornoCombo.Item(0).Quantidade = vendasFuncoes.LancamentoDados.ListagemLancamento.Item(i).Quantidade
                         retornoCombo.Item(0).ObservacaoPedido = vendasFuncoes.LancamentoDados.ListagemLancamento.Item(i).Observacao
                         retornoCombo.Item(0).PrecoVenda = vendasFuncoes.LancamentoDados.ListagemLancamento.Item(i).PrecoVenda
-                        retornoCombo.Item(0).TipoProduto = TipoProdutoVenda.OPCAO_PRODUTO_ESPECIAL
+                        retornoCombo.Item(0).TipoProduto = TipoProdutoVenda.COMBO
                         '-------------------------------------------------------------------------
                     Case "MONTAGEM"
                         retornoCombo.Item(0).MontagemProduto.Add(vendasFuncoes.LancamentoDados.ListagemLancamento.Item(i))
@@ -308,7 +308,7 @@ Partial Public Class frm_combo_lancamento
             '---------------------CARREGANDO DADOS DO COMBO--------------------------------------
             '-------------------------------------------------------------------------------------
 
-            vendasFuncoes.TratamentoProdutosEdicao(TipoProdutoVenda.OPCAO_PRODUTO_ESPECIAL)
+            vendasFuncoes.TratamentoProdutosEdicao(TipoProdutoVenda.COMBO)
 
             ' Only when an existing entry is being edited is that entry cancelled, after the
             ' edited products have been treated.
@@ -511,7 +511,7 @@ Partial Public Class frm_combo_lancamento
                     Me.pagObrigatorio.Controls.Clear()
                     Me.navFrame.SelectedPage = Me.pagObrigatorio
                     form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
-                    form_pizza_obrigatorio_touch.opcaoProduto = OpcaoProdutosEspeciais.MONTAR_COMBO
+                    form_pizza_obrigatorio_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
                     form_pizza_obrigatorio_touch.TopLevel = False
                     form_pizza_obrigatorio_touch.Dock = DockStyle.Fill
                     Me.pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
@@ -530,7 +530,7 @@ Partial Public Class frm_combo_lancamento
                     ' reused across visits.
                     If IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
                     form_pizza_adicionais_touch.Dock = DockStyle.Fill
-                    form_pizza_adicionais_touch.opcaoProduto = OpcaoProdutosEspeciais.MONTAR_COMBO
+                    form_pizza_adicionais_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
 
                     form_pizza_adicionais_touch.formularioSetor = FormularioObsEnum.COMBO_MONTAGEM
                     Me.pagAdicionais.Controls.Add(form_pizza_adicionais_touch)

@@ -71,7 +71,7 @@ Public Class frm_controle_repique
 
     Public Sub CarregaListageRepique()
         Try
-            grdControlRepique.DataSource = vendasFuncoes.RepiqueCarregaListagem(GwEnum.Enuns.FiltroRepique.TOTAL, 0)
+            grdControlRepique.DataSource = vendasFuncoes.RepiqueCarregaListagem(GwEnum.Enuns.FiltroRepique.Caixa_Especifico, 0)
             ' The total comes from Recebimento.Repique, not from adding up the grid rows. Example:
             ' 12.5 is shown as "R$ 12,50" followed by two spaces, which keep it off the
             ' right-aligned edge.
@@ -159,8 +159,8 @@ Public Class frm_controle_repique
             vendasFuncoes.GravaRepique(CInt(txtCodigoNew.txt.Text),
                                        lblNome.Text,
                                        CDbl(txtValorNew.txt.Text),
-                                       TorvaBex.OpcaoRepique.Manual,
-                                       TorvaBex.ModoRepique.Normal)
+                                       TorvaBex.OpcaoRepique.DINHEIRO,
+                                       TorvaBex.ModoRepique.MANUAL)
             Enabled = True
 
             funcoesLocais.FocaFormulario(Me)

@@ -106,10 +106,10 @@ Partial Public Class frm_cupons_emitidos
                 If IsNothing(vendasPos) Then vendasPos = New TorvaBex.Vendas
                 vendasPos.Abertura.VerificaCaixaAberto(numeroCaixa)
                 ' For deleted receipts, the source is chosen by isPosPdv rather than by the
-                ' register number, and both sources use the CUPOM filter.
-                grdControlCuponsExcluidos.DataSource = vendasPos.CarregaCuponsEmitidosListagem(True, numeroCaixa, GwEnum.Enuns.FiltroCupom.CUPOM)
+                ' register number, and both sources list the current opening's coupons.
+                grdControlCuponsExcluidos.DataSource = vendasPos.CarregaCuponsEmitidosListagem(True, numeroCaixa, GwEnum.Enuns.FiltroCupom.somenteCupomDaMovimentacao)
             Else
-                grdControlCuponsExcluidos.DataSource = vendasFuncoes.CarregaCuponsEmitidosListagem(True, numeroCaixa, GwEnum.Enuns.FiltroCupom.CUPOM)
+                grdControlCuponsExcluidos.DataSource = vendasFuncoes.CarregaCuponsEmitidosListagem(True, numeroCaixa, GwEnum.Enuns.FiltroCupom.somenteCupomDaMovimentacao)
             End If
 
 
@@ -130,16 +130,16 @@ Partial Public Class frm_cupons_emitidos
         Try
             ' Above 9990 and in POS mode, the list comes from vendasPos. In POS mode at or below
             ' 9990, the grid is left empty. Outside POS mode, every number goes to vendasFuncoes
-            ' with the CUPOM_SAT filter.
+            ' for the current opening's coupons.
             If isPosPdv And numeroCaixa > 9990 Then
                 If IsNothing(vendasPos) Then vendasPos = New TorvaBex.Vendas
 
                 ' VerificaCaixaAberto is called with the same register before each vendasPos query
                 ' in this form.
                 vendasPos.Abertura.VerificaCaixaAberto(numeroCaixa)
-                grdControlCupons.DataSource = vendasPos.CarregaCuponsEmitidosListagem(False, numeroCaixa, GwEnum.Enuns.FiltroCupom.CUPOM)
+                grdControlCupons.DataSource = vendasPos.CarregaCuponsEmitidosListagem(False, numeroCaixa, GwEnum.Enuns.FiltroCupom.somenteCupomDaMovimentacao)
             ElseIf Not isPosPdv Then
-                grdControlCupons.DataSource = vendasFuncoes.CarregaCuponsEmitidosListagem(False, numeroCaixa, GwEnum.Enuns.FiltroCupom.CUPOM_SAT)
+                grdControlCupons.DataSource = vendasFuncoes.CarregaCuponsEmitidosListagem(False, numeroCaixa, GwEnum.Enuns.FiltroCupom.somenteCupomDaMovimentacao)
             Else
                 grdControlCupons.DataSource = Nothing
             End If

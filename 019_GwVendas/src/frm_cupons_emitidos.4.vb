@@ -503,14 +503,14 @@ Partial Public Class frm_cupons_emitidos
                 vendasFuncoes.fiscal.GerenciadorSat.CodigoOperador = vendasFuncoes.Abertura.CodigoOperadorAbertura
                 vendasFuncoes.fiscal.GerenciadorSat.NomeOperador = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
                 vendasFuncoes.fiscal.GerenciadorSat.Motivo = form_motivo_cancelamento.motivo
-                statusCancelamentoGerenciador = vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.CancelaCupomFiscal)
+                statusCancelamentoGerenciador = vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_CANCELAMENTO_CUPOM)
 
             End If
 
             If statusCancelamentoGerenciador = True Then
                 ' On success the cancelled receipt number and cancellation date are copied into
                 ' the SAT data so the cancellation slip can show them.
-                vendasFuncoes.fiscal.CarregaDadosFiscalCupom(licenca.Cliente(0).DadosFiscais.IdLoja, drLinha("mesa_agrupamento_numero_pedido").ToString, GwFiscal.StatusOperacao.Autorizada, GwFiscal.ModuloVenda.Balcao, 0)
+                vendasFuncoes.fiscal.CarregaDadosFiscalCupom(licenca.Cliente(0).DadosFiscais.IdLoja, drLinha("mesa_agrupamento_numero_pedido").ToString, GwFiscal.StatusOperacao.CANCELADO, GwFiscal.ModuloVenda.Balcao, 0)
                 vendasFuncoes.fiscal.Sat.DadosCupomFiscal.NumeroCupom = vendasFuncoes.fiscal.DadosCupomFiscal.NumeroCupomCancelado
                 vendasFuncoes.fiscal.Sat.DadosCupomFiscal.DataHoraEmissor = vendasFuncoes.fiscal.DadosCupomFiscal.DataCancelamento
 

@@ -257,7 +257,7 @@ Partial Public Class frm_delivery
                     End If
 
                 Case ModuloSistema.BALCAO
-                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.TABELA_PRODUTO_VENDA_VDP_ID, False, False, True, False, False, False, OpcaoAgrupamentoProdutosVendidos.APV_AGRUPAR_NAO, False, False, True, OpcaoSmsProdutoVendidos.LISTAGEM, "", False, OpcaoTabelaProdutosVendidosEnum.TABELA_PADRAO, "", True, False, 0L, True, True)
+                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.TABELA_PRODUTO_VENDA_VDP_ID, False, False, True, False, False, False, OpcaoAgrupamentoProdutosVendidos.APV_AGRUPAR_NAO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
 
                     ' Total is read after the listing call above. When it is 0 or less and the
                     ' grid is empty, the screen switches to delivery and waits for a phone number.

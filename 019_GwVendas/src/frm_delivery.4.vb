@@ -238,7 +238,7 @@ Partial Public Class frm_delivery
             Dim tabelaItensEspeciaisHistorico As New DataTable
 
             'Carrega os ingredientes e outros itens da pizza/combo/hambuguer
-            tabelaItensEspeciaisHistorico = vendasFuncoes.CarregaItensMontagem(idEspecial, setorMontagem, OpcaoTabelaProdutosVendidosEnum.PESQUISA_HISTORICO)
+            tabelaItensEspeciaisHistorico = vendasFuncoes.CarregaItensMontagem(idEspecial, setorMontagem, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS_ACUMULADO)
 
             Select Case tipoProduto
                 Case TipoProdutoVenda.Pizza

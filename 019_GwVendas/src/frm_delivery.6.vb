@@ -54,7 +54,7 @@ Partial Public Class frm_delivery
                         End If
                 End Select
                 'Carrega os itens de acordo com as informações do pedido
-                DtTemp = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.NumeroItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.NaoAgrupar, False, False, True, OpcaoSmsProdutoVendidos.NaoSelecionado, "", False, OpcaoTabelaProdutosVendidosEnum.Automatico, "", True, somenteItensAindaNaoFinalizados, 0, True, True)
+                DtTemp = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.NumeroItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.NaoAgrupar, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, somenteItensAindaNaoFinalizados, 0, True, True)
                 'Dataset Grid
                 grdControlProdutos.DataSource = DtTemp
                 'Ajusta colunas da Grid
@@ -128,7 +128,7 @@ Partial Public Class frm_delivery
                 'Verifica a exclusão do serviço pode ter sido PROPOSITAL ou PODER ser uma Taxa PREMIUM
                 cadastro.Cliente.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
                 cadastro.Cliente.CodigoCliente = vendasFuncoes.LancamentoDados.CodigoCliente
-                If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CodigoCliente) Then
+                If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) Then
                     servicoModulo = cadastro.Cliente.ValorTaxaEntrega
                     If servicoModulo > 0 Then
                         'Atualiza Taxa automaticamente após exclusão do item com taxa indevido

@@ -167,7 +167,7 @@ Public Class frm_delivery_detalhe_calendario
             ' The same date is passed as both start and end, so the range covers that single day
             ' of expected delivery.
             grdControlPedidos.DataSource = vendasFuncoes.DeliveryPedidosCalendario(
-                Enuns.CalendarioDelivery.dataPrevisaoEntrega,
+                Enuns.CalendarioDelivery.TODOS,
                 dataPrevisao, dataPrevisao)
             grdViewPedidos.BestFitColumns()
         Catch ex As Exception
@@ -202,8 +202,8 @@ Public Class frm_delivery_detalhe_calendario
                         TorvaBex.opcaoAgrupamentoProdutosVendidos.todoPedido_numero_pedido,
                         False, False,
                         True,
-                        TorvaBex.OpcaoSmsProdutoVendidos.naoPerguntar, "",
-                        False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.prechecagem,
+                        TorvaBex.OpcaoSmsProdutoVendidos.TODOS, "",
+                        False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS,
                         "", True, False,
                         0L, True, True)
 

@@ -152,7 +152,7 @@ Partial Public Class frm_delivery_finaliza_pedido
 
             Dim dt As New DataTable
 
-            dt = mdl_formularios.vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nome, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0, True, True)
+            dt = mdl_formularios.vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nome, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
 
             If dt.Rows.Count > 0 Then
 
@@ -179,7 +179,7 @@ Partial Public Class frm_delivery_finaliza_pedido
             ' IdLoja must be set before loading, so only the current store's payment methods are
             ' listed.
             mdl_formularios.cadastro.FormasRecebimento.IdLoja = mdl_formularios.licenca.Cliente(0).DadosFiscais.IdLoja
-            grdControlPagamentos.DataSource = mdl_formularios.cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.Todas)
+            grdControlPagamentos.DataSource = mdl_formularios.cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.TODOS)
 
         Catch ex As Exception
             mdl_formularios.funcoesLocais.GravaErroGeral(ex, True)
@@ -449,7 +449,7 @@ Partial Public Class frm_delivery_finaliza_pedido
 
             ' The returned table is discarded. The call runs with the same arguments as
             ' CarregaDadosPedido, so the totals checked below are current.
-            Call mdl_formularios.vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nome, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0, True, True)
+            Call mdl_formularios.vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nome, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
 
             ' No further payment is accepted once the recorded amount covers the total with fee.
             If mdl_formularios.vendasFuncoes.Recebimento.TotalRecebimento >= mdl_formularios.vendasFuncoes.LancamentoDados.TotalComServico Then

@@ -276,7 +276,7 @@ Partial Public Class frm_delivery_pedido_realizados
             ssDataCalendario.Resources.Clear()
             ssDataCalendario.Appointments.Clear()
 
-            dtPedidos = vendasFuncoes.DeliveryPedidosCalendario(Enuns.CalendarioDelivery.Previsao, dataInicialCalendario, dataFinalCalendario)
+            dtPedidos = vendasFuncoes.DeliveryPedidosCalendario(Enuns.CalendarioDelivery.POR_DIA, dataInicialCalendario, dataFinalCalendario)
 
             For i As Integer = 0 To dtPedidos.Rows.Count - 1
                 ' Each row becomes one all-day appointment whose start and end are both the

@@ -152,7 +152,7 @@ Partial Public Class frm_delivery_pedido_realizados
             vendasConsulta.LancamentoDados.CodigoCliente = dataRowDetalhes("codigo_cliente").ToString
 
             ' A "1" in baixa selects the settled-order query for both items and payments.
-            grdControlProdutos.DataSource = vendasConsulta.CarregaVendaRealizadaListagem(CBool(IIf(dataRowDetalhes("baixa").ToString = "1", True, False)), False, OrdenacaoProdutosVendidos.DadosVendaRec, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Codigo, False, False, True, OpcaoSmsProdutoVendidos.Ativo, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
+            grdControlProdutos.DataSource = vendasConsulta.CarregaVendaRealizadaListagem(CBool(IIf(dataRowDetalhes("baixa").ToString = "1", True, False)), False, OrdenacaoProdutosVendidos.DadosVendaRec, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Codigo, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
             grdViewProdutos.BestFitColumns()
 
             grdControlPagamentos.DataSource = vendasConsulta.CarregaPagamentosLancados(ModuloSistema.Delivery, OrdenacaoProdutosVendidos.DadosVendaRec, False, CBool(IIf(dataRowDetalhes("baixa").ToString = "1", True, False)), False, False, "", True, 0L, GwEnum.Enuns.AgrupamentoRecebimento.Nenhum, "")

@@ -23,12 +23,14 @@ Public Class frm_favoritos_cardapio
     Private codigoProdutoSelecionado As Double = 0
     ''' <summary>
     ''' Subgroups must load before products, because CarregaProdutosTile queries by the subgroup
-    ''' that CarregaSubGruposCadastrados picks. Any exception is logged and the remaining steps are
-    ''' skipped.
+    ''' that CarregaSubGruposCadastrados picks. Both read the store's product and subgroup lists
+    ''' (cadastro.Produtos), loaded here as the touch products panel loads them. Any exception is
+    ''' logged and the remaining steps are skipped.
     ''' </summary>
     Public Sub NovoFormLoad()
         Try
             CarregaTeclado()
+            funcoesLocais.CarregaCadastrosPadroes()
             CarregaSubGruposCadastrados()
             CarregaProdutosTile()
             CarregaFavoritosCadastradosAgrupados()

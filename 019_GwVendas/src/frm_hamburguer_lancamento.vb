@@ -189,7 +189,7 @@ Public Class frm_hamburguer_lancamento
             ' A Form must not be top-level to be added to another control's Controls collection.
             ' WinForms throws otherwise.
             form_pizza_obrigatorio_touch.TopLevel = False
-            form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.MONTAGEM
+            form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
             pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
             form_pizza_obrigatorio_touch.Show()
 
@@ -197,7 +197,7 @@ Public Class frm_hamburguer_lancamento
             form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
             form_pizza_adicionais_touch.TopLevel = False
             form_pizza_adicionais_touch.formularioSetor = FormularioObsEnum.HAMBURGUER_MONTAGEM
-            form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.MONTAGEM
+            form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
             pagAdicionais.Controls.Add(form_pizza_adicionais_touch)
             form_pizza_adicionais_touch.Show()
 
@@ -846,7 +846,7 @@ Public Class frm_hamburguer_lancamento
                 End If
             End If
 
-            Call vendasFuncoes.TratamentoProdutosEdicao(TorvaBex.TipoProdutoVenda.ProdutoEspeciais)
+            Call vendasFuncoes.TratamentoProdutosEdicao(TorvaBex.TipoProdutoVenda.HAMBURGUER)
 
             ' The launch being edited is cancelled only after the new items have been handed over
             ' above.
@@ -1245,7 +1245,7 @@ Public Class frm_hamburguer_lancamento
                     navFrame.SelectedPage = pagObrigatorio
 
                     form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
-                    form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.MONTAGEM
+                    form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                     form_pizza_obrigatorio_touch.TopLevel = False
                     form_pizza_obrigatorio_touch.Dock = DockStyle.Fill
                     pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
@@ -1259,7 +1259,7 @@ Public Class frm_hamburguer_lancamento
                     form_pizza_adicionais_touch.TopLevel = False
                     form_pizza_adicionais_touch.Dock = DockStyle.Fill
                     form_pizza_adicionais_touch.formularioSetor = FormularioObsEnum.HAMBURGUER_MONTAGEM
-                    form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.MONTAGEM
+                    form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                     pagAdicionais.Controls.Add(form_pizza_adicionais_touch)
                     form_pizza_adicionais_touch.Show()
                     navFrame.SelectedPage = pagAdicionais

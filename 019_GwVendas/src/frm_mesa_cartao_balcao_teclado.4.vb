@@ -94,7 +94,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 Case ModuloSistema.NaoInformado
 
 
-                Case ModuloSistema.CartaoComanda
+                Case ModuloSistema.BALCAO
                     CarregaListagemProdutosVendidos(False)
                     If grdViewProdutos.RowCount > 0 Then
                         ' The default button is No, so a stray Enter keeps the open order and
@@ -170,14 +170,14 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             ' Listing modes not named here keep their current field state. Only the page switch
             ' below applies to them.
             Select Case vendasFuncoes.Abertura.ModuloSelecaoListagem
-                Case ModuloCaixaSelecionado.Cartao_Comanda
+                Case ModuloCaixaSelecionado.BALCAO_TECLADO
                     ' The argument order is table, position, deliver-to-table, attendant, product,
-                    ' quantity, notes. Card/comanda mode starts at the product code; counter and
-                    ' card modes start at the table number only.
+                    ' quantity, notes. The counter starts at the product code; table and card
+                    ' modes start at the table number only.
                     DesabilitarCamposLancamento(False, False, False, False, True, True, True)
                     lciBtnFecharConta.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                     txtCodigoProduto.Focus()
-                Case ModuloCaixaSelecionado.Balcao, ModuloCaixaSelecionado.Cartao
+                Case ModuloCaixaSelecionado.MESA_TECLADO, ModuloCaixaSelecionado.CARTAO_TECLADO
                     DesabilitarCamposLancamento(True, False, False, False, False, False, False)
                     lciBtnFecharConta.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
@@ -215,19 +215,19 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             ' The attendant is reset to the opening operator each time the list is loaded.
             vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
             vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
-            ' The grid is emptied first, so counter and ficha sales, and table or card sales
-            ' without a number, show no rows.
+            ' The grid is emptied first, so a counter sale without an order number, and table or
+            ' card sales without a number, show no rows.
             grdControlProdutos.DataSource = Nothing
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.Balcao
+                Case ModuloSistema.NaoInformado
                 Case ModuloSistema.Mesa, ModuloSistema.Cartao
                     If vendasFuncoes.LancamentoDados.MesaCartao > 0 Then
-                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.OrdenarCodigo, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
+                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_ASC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
                     End If
                 Case ModuloSistema.Ficha
-                Case ModuloSistema.CartaoComanda
+                Case ModuloSistema.BALCAO
                     If vendasFuncoes.LancamentoDados.NumeroPedido > 0 Then
-                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.OrdenarCodigo, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
+                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_ASC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
                         If grdViewProdutos.RowCount >= 0 Then
                             lblTotalContador.Text = "    Itens(" & grdViewProdutos.RowCount & ")"
                         End If
@@ -357,9 +357,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
     Sub ValidaTextoProcuraProdutos()
         Try
-            ' In card/comanda mode an empty code only clears the fields. In other modes an empty
+            ' On the counter an empty code only clears the fields. In other modes an empty
             ' code is looked up as 0 below.
-            If Trim(txtCodigoProduto.Text) = "" And vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.CartaoComanda Then
+            If Trim(txtCodigoProduto.Text) = "" And vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO Then
                 LimpaCamposLancamentoProduto(False)
                 Exit Sub
             End If

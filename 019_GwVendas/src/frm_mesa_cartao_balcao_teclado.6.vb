@@ -380,7 +380,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             ' a product lookup. IsNumeric of an empty field is False, so Enter on an empty code
             ' field also goes to payment.
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.MODULO_BALCAO
+                Case ModuloSistema.BALCAO
 
                     If Not IsNumeric(txtCodigoProduto.Text) Then
                         RealizaRecebimento()
@@ -394,7 +394,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 ' pending items, Yes finalizes and prints. No finalizes without printing and
                 ' records status 2 with the operator's name. Cancel keeps the order open on the
                 ' code field.
-                Case ModuloSistema.MODULO_MESA, ModuloSistema.MODULO_CARTAO
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
 
                     '» Nas linhas abaixo deverão ser inseridos todos os códigos também contidos na(o), "ValidaCodigoBarrasTecladoEnum".
                     If Not IsNumeric(txtCodigoProduto.Text) Then
@@ -454,7 +454,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                         End If
                     End If
                 ' Delivery goes straight on to the quantity step.
-                Case ModuloSistema.MODULO_DELIVERY
+                Case ModuloSistema.DELIVERY
                     'so continua o codigo
             End Select
 

@@ -50,13 +50,13 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 Return False
             End If
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case CytaRio.ModuloSistema.MESA_CARTAO
+                Case CytaRio.ModuloSistema.BALCAO
                     ' The map form is created on first use so its Visible flag can be read even if
                     ' it was never opened.
                     If (IsNothing(form_mesa_cartao_botao_mapa)) Then
                         form_mesa_cartao_botao_mapa = New frm_mesa_cartao_botao_mapa
                     End If
-                    ' Under MESA_CARTAO the attendant is always the operator who opened the till.
+                    ' On the counter the attendant is always the operator who opened the till.
                     vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
                     vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
                     If (form_mesa_cartao_botao_mapa.Visible = True) Then
@@ -66,7 +66,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 ' they already are in LancamentoDados.
                 Case CytaRio.ModuloSistema.BALCAO_ENTREGA
                 Case CytaRio.ModuloSistema.DELIVERY
-                Case CytaRio.ModuloSistema.TESTE_KDS, CytaRio.ModuloSistema.SALAO
+                Case CytaRio.ModuloSistema.MESA, CytaRio.ModuloSistema.CARTAO
                     ' The table or card is not read from txtMesa here; it must already be in
                     ' LancamentoDados.
                     If (vendasFuncoes.LancamentoDados.MesaCartao <= 0) Then

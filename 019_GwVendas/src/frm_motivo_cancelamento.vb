@@ -187,7 +187,7 @@ Public Class frm_motivo_cancelamento
                     cadastro.Operadores.CodigoOperador = vendasFuncoes.Abertura.CodigoOperadorAbertura
                     cadastro.Operadores.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
                     cadastro.Operadores.SetorPermissao = DescricaoPerfilEnum.AutorizacoesCaixaInativo
-                    cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CodigoOperador)
+                    cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO)
 
                     If cadastro.Operadores.VerificaPerfil(False) = True Then
                         If cadastro.Operadores.PerfilVisualizar = False Then

@@ -80,7 +80,7 @@ Public Class frm_pagamento_retirada
 
             'Carrega 
             cadastro.FormasRecebimento.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
-            tableRec = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.FormasPagamento)
+            tableRec = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.PAGAMENTO_RETIRADA)
             For i = 0 To tableRec.Rows.Count - 1
                 ' Each item is stored as "descricao|id". GravaPagamentoRetirada splits the text on
                 ' "|" and reads element 1 as the id, so both places must keep this format.
@@ -195,7 +195,7 @@ Public Class frm_pagamento_retirada
                 cadastro.FormasRecebimento.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
                 cadastro.FormasRecebimento.IdFormaRecebimento = tableAux(1)
 
-                If Not cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.UmRegistro) Then
+                If Not cadastro.FormasRecebimento.CarregaVariaveisFormaRecebimento(OpcaoConsultaFormaRecebimentoEnum.ID) Then
                     MsgBox("Não foi possível selecionar os dados da forma de pagamento!", MsgBoxStyle.Critical, "Cydarel")
                     cboFormaPagamento.Focus()
                     Exit Sub

@@ -89,9 +89,9 @@ Public Class frm_pesquisa_cliente
             ' text editor is disabled, so only those items can be picked; any other text leaves
             ' OpcaoPesquisa at its default value.
             Select Case cboOpcao.cbo.Text
-                Case "Nome" : OpcaoPesquisa = OpcaoPesquisaCliente.RAZAO_SOCIAL
+                Case "Nome" : OpcaoPesquisa = OpcaoPesquisaCliente.NOME
                 Case "Cpf/Cnpj" : OpcaoPesquisa = OpcaoPesquisaCliente.CPF_CNPJ
-                Case "Identificação" : OpcaoPesquisa = OpcaoPesquisaCliente.APELIDO
+                Case "Identificação" : OpcaoPesquisa = OpcaoPesquisaCliente.IDENTIFICACAO
                 Case "Telefone" : OpcaoPesquisa = OpcaoPesquisaCliente.TELEFONE
             End Select
 

@@ -237,14 +237,14 @@ Public Class frm_pizza_lancamento_touch
 			If IsNothing(form_pizza_obrigatorio_touch) Then form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
 			form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
 			form_pizza_obrigatorio_touch.TopLevel = False
-			form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.Montagem
+			form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.PIZZA
 			pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
 			form_pizza_obrigatorio_touch.Show()
 
 			If IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
 			form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
 			form_pizza_adicionais_touch.TopLevel = False
-			form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.Montagem
+			form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.PIZZA
 			pagAdicionais.Controls.Add(form_pizza_adicionais_touch)
 			form_pizza_adicionais_touch.Show()
 			navFrame.SelectedPage = pagMontagem
@@ -1263,7 +1263,7 @@ Public Class frm_pizza_lancamento_touch
 					pagObrigatorio.Controls.Clear()
 					If IsNothing(form_pizza_obrigatorio_touch) Then form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
 					form_pizza_obrigatorio_touch.Dock = DockStyle.Fill
-					form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.Montagem
+					form_pizza_obrigatorio_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.PIZZA
 					pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
 					form_pizza_obrigatorio_touch.Show()
 					navFrame.SelectedPage = pagObrigatorio
@@ -1275,7 +1275,7 @@ Public Class frm_pizza_lancamento_touch
 					pagAdicionais.Controls.Clear()
 					If IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
 					form_pizza_adicionais_touch.Dock = DockStyle.Fill
-					form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.Montagem
+					form_pizza_adicionais_touch.opcaoProduto = GwCadastro.OpcaoProdutosEspeciais.PIZZA
 					pagAdicionais.Controls.Add(form_pizza_adicionais_touch)
 					form_pizza_adicionais_touch.Show()
 					navFrame.SelectedPage = pagAdicionais

@@ -73,7 +73,7 @@ Public Class frm_pizza_obrigatorio_touch
                         End If
                         Exit Select
 
-                    Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGER
+                    Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                         Exit Select
 
                     Case GwCadastro.OpcaoProdutosEspeciais.PIZZA
@@ -191,7 +191,7 @@ Public Class frm_pizza_obrigatorio_touch
 
                             Exit Select
 
-                        Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGER
+                        Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                             For index As Integer = 0 To vendasFuncoes.LancamentoDados.ListagemLancamento.Count - 1
                                 If vendasFuncoes.LancamentoDados.ListagemLancamento.Item(index).Titulo = row.Item("titulo").ToString Then
                                     classe = vendasFuncoes.LancamentoDados.ListagemLancamento.Item(index)
@@ -231,7 +231,7 @@ Public Class frm_pizza_obrigatorio_touch
                             form_combo_Lancamento_touch.GravaItemLancamentoCombo("OBRIGATORIO", row.Item("titulo").ToString, 0)
                             Exit Select
 
-                        Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGER
+                        Case GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER
                             If IsNothing(form_hamburguer_lancamento) Then
                                 form_hamburguer_lancamento = New frm_hamburguer_lancamento
                             End If

@@ -310,7 +310,7 @@ Partial Public Class frm_portaria_validacao
                 form_cadastro_cliente.adicaoClientePortaria = True
                 ' When loading returns False the dialog is not opened and no message is shown. The
                 ' operator just returns to this form.
-                If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CodigoCliente) = True Then
+                If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CODIGO) = True Then
                     form_cadastro_cliente.txtCep.Text = cadastro.Cliente.EnderecoAtivoCep
                     form_cadastro_cliente.txtEndereco.Text = cadastro.Cliente.EnderecoAtivoEndereco
                     form_cadastro_cliente.txtNumero.Text = cadastro.Cliente.EnderecoAtivoNumero

@@ -93,7 +93,7 @@ Partial Class frm_relatorio_base
                     ' Item 4 is hidden by default and is shown only for payment methods.
                     tcMenu.Groups(0).Items(4).Visible = True
 
-                Case GwOffice.EnumGw.DescricaoPerfilEnum.Cupons
+                Case GwOffice.EnumGw.DescricaoPerfilEnum.TelaPrevisaoMovimento
                     lciNaoImprimirGrafico.Visibility = Utils.LayoutVisibility.Never
                     nbcFiltro.OptionsNavPane.NavPaneState = DevExpress.XtraNavBar.NavPaneState.Expanded
                     nbcFiltro.Enabled = True

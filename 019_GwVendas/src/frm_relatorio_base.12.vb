@@ -126,13 +126,13 @@ Partial Public Class frm_relatorio_base
             ' match here simply runs nothing.
             Select Case relatorioSelecionado
 
-                Case EnumGw.DescricaoPerfilEnum.ChamadaRemota
+                Case EnumGw.DescricaoPerfilEnum.TelaPrevisaoMovimento
                     GeraResumoMovimento()
 
-                Case EnumGw.DescricaoPerfilEnum.Cupons
+                Case EnumGw.DescricaoPerfilEnum.TelaCuponsVinculados
                     CuponsRelatorio()
 
-                Case EnumGw.DescricaoPerfilEnum.Faturamento
+                Case EnumGw.DescricaoPerfilEnum.TelaFaturamento
                     FaturamentoRelatorio()
 
             End Select
@@ -162,11 +162,11 @@ Partial Public Class frm_relatorio_base
 
                 Case "Retiradas Listagem"
                     ' Withdrawals and payments share one listing routine. The option argument
-                    ' selects the kind, and "Pagamentos Listagem" maps to Recebimento.
+                    ' selects the kind, and "Pagamentos Listagem" maps to PAGAMENTO.
                     PagamentoRetiradaListagem(TorvaBex.PagamentoRetiradaOpcao.Retirada)
 
                 Case "Pagamentos Listagem"
-                    PagamentoRetiradaListagem(TorvaBex.PagamentoRetiradaOpcao.Recebimento)
+                    PagamentoRetiradaListagem(TorvaBex.PagamentoRetiradaOpcao.PAGAMENTO)
 
                     'DESCONTOS
                 Case "Descontos Por Grupo e SubGrupo Agrupado"

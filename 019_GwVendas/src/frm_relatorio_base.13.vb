@@ -31,25 +31,25 @@ Partial Public Class frm_relatorio_base
       ' default value, and that value is passed to the products query.
       Select Case cboStatus.Text
         Case "BAIXA REALIZADA"
-          tipo = OpcaoConsultaRelatorioVendas.Baixada
+          tipo = OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA
         Case "VENDA PENDENTE"
-          tipo = OpcaoConsultaRelatorioVendas.VendaPendente
+          tipo = OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA_PENDENTE
         Case "TODAS"
-          tipo = OpcaoConsultaRelatorioVendas.Todas
+          tipo = OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA_TODAS
       End Select
 
       ' Receipts are always loaded as settled, whatever the status. With "VENDA PENDENTE" the
       ' receipts section is an empty table.
       If cboStatus.Text = "BAIXA REALIZADA" Or cboStatus.Text = "TODAS" Then
-        DtbRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.Baixada, OpcaoAgrupamentoReccebimentosEnum.RecebimentosGeral, False, False)
+        DtbRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False, False)
       Else
         DtbRecebimentos = New DataTable
       End If
 
-      ' A register filter reloads the receipts grouped per client, replacing the table chosen
+      ' A register filter reloads the receipts per order and payment form, replacing the table chosen
       ' above for every status.
       If cboSelecaoRelatorio.Text <> "TODOS" Then
-        DtbRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.Baixada, OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorCliente, False, False)
+        DtbRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, OpcaoAgrupamentoReccebimentosEnum.NUMERO_PEDIDO_DESCRICAO_FORMA, False, False)
         Dim arrResultadoRecebimentos() As System.Data.DataRow
         If DtbRecebimentos.Rows.Count > 0 Then
           ' IsNumeric guards the Select filter, which is built by string concatenation. If the
@@ -98,7 +98,7 @@ Partial Public Class frm_relatorio_base
       Next
 
 
-      DtbProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(tipo, opcaoAgrupamentoProdutosVendidos.ApenasVendas, False, False, False, True, "", 0L, "")
+      DtbProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(tipo, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_NUMERO_PEDIDO, False, False, False, True, "", 0L, "")
 
       If cboSelecaoRelatorio.Text <> "TODOS" Then
         If IsNumeric(cboSelecaoRelatorio.Text) = True Then
@@ -188,13 +188,13 @@ Partial Public Class frm_relatorio_base
           grdViewRelatorio.Columns("emissor_cancelado_cupom").Visible = True
       End Select
 
-      ' With the time option checked, the query filters by time of day. Otherwise it covers all
-      ' settled sales of the month.
+      ' With the time option checked, the query filters by time of day. Otherwise it covers the
+      ' settled sales of the chosen days.
       If chkHabilitaHora.Checked = True Then
-        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentosParaRelatorioCupons(OpcaoConsultaRelatorioVendas.BaixadasPorHorario, OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorCupom,
+        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentosParaRelatorioCupons(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, OpcaoAgrupamentoReccebimentosEnum.NUMERO_PEDIDO,
                                                                                                        mostraCancelados)
       Else
-        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentosParaRelatorioCupons(OpcaoConsultaRelatorioVendas.TodasBaixadasMes, OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorCupom,
+        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentosParaRelatorioCupons(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, OpcaoAgrupamentoReccebimentosEnum.NUMERO_PEDIDO,
                                                                                                                        mostraCancelados)
       End If
 
@@ -228,24 +228,24 @@ Partial Public Class frm_relatorio_base
       ' the key column and a bar chart.
       Select Case cboSelecaoRelatorio.Text
         Case "Faturamento Por Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosGeral
+          agrup = OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO
           nomeColuna = "descricao"
         Case "Faturamento Por Período Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorPeriodo
+          agrup = OpcaoAgrupamentoReccebimentosEnum.PERIODO_LISTAGEM
 
           grdViewRelatorio.Columns("periodo").GroupIndex = 0
           nomeColuna = "periodo"
           ordenado = True
           exibirGrupo = True
         Case "Faturamento Por Período Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorPeriodoAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.PERIODO_AGRUPADO
 
           grdViewRelatorio.Columns("periodo").Visible = True
           nomeColuna = "periodo"
           ordenado = False
           esconderDescricao = True
         Case "Faturamento Por Nº Caixa Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorCaixa
+          agrup = OpcaoAgrupamentoReccebimentosEnum.CAIXA_LISTAGEM
 
           grdViewRelatorio.Columns("numero_caixa").GroupIndex = 0
           nomeColuna = "numero_caixa"
@@ -253,14 +253,14 @@ Partial Public Class frm_relatorio_base
           tipoVariavel = TipoVariavelEnum.INTEIRO64
           exibirGrupo = True
         Case "Faturamento Por Nº Caixa Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorCaixaAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.CAIXA_AGRUPADO
 
           grdViewRelatorio.Columns("numero_caixa").Visible = True
           nomeColuna = "numero_caixa"
           ordenado = False
           esconderDescricao = True
         Case "Faturamento Por Fechamento Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorFechamento
+          agrup = OpcaoAgrupamentoReccebimentosEnum.FECHAMENTO_LISTAGEM
 
           grdViewRelatorio.Columns("numero_fechamento").GroupIndex = 0
           nomeColuna = "numero_fechamento"
@@ -268,14 +268,14 @@ Partial Public Class frm_relatorio_base
           tipoVariavel = TipoVariavelEnum.INTEIRO64
           exibirGrupo = True
         Case "Faturamento Por Fechamento Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorFechamentoAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.FECHAMENTO_AGRUPADO
 
           grdViewRelatorio.Columns("numero_fechamento").Visible = True
           nomeColuna = "numero_fechamento"
           ordenado = False
           esconderDescricao = True
         Case "Faturamento Por Dia Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorDia
+          agrup = OpcaoAgrupamentoReccebimentosEnum.DIA_LISTAGEM
 
           grdViewRelatorio.Columns("data_base").GroupIndex = 0
           nomeColuna = "data_base"
@@ -284,7 +284,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           exibirGrupo = True
         Case "Faturamento Por Dia Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorDiaAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.DIA_AGRUPADO
 
           grdViewRelatorio.Columns("data_base").Visible = True
           nomeColuna = "data_base"
@@ -292,7 +292,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           esconderDescricao = True
         Case "Faturamento Por Mês Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorMes
+          agrup = OpcaoAgrupamentoReccebimentosEnum.MES_LISTAGEM
 
           grdViewRelatorio.Columns("mesSistema").GroupIndex = 0
           nomeColuna = "mesSistema"
@@ -301,7 +301,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           exibirGrupo = True
         Case "Faturamento Por Mês Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorMesAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.MES_AGRUPADO
 
           grdViewRelatorio.Columns("mesSistema").Visible = True
           nomeColuna = "mesSistema"
@@ -309,7 +309,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           esconderDescricao = True
         Case "Faturamento Por Ano Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorAno
+          agrup = OpcaoAgrupamentoReccebimentosEnum.ANO_LISTAGEM
 
           grdViewRelatorio.Columns("anoSistema").GroupIndex = 0
           nomeColuna = "anoSistema"
@@ -318,7 +318,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           exibirGrupo = True
         Case "Faturamento Por Ano Agruapado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorAnoAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.ANO_AGRUPADO
 
           grdViewRelatorio.Columns("anoSistema").Visible = True
           nomeColuna = "anoSistema"
@@ -326,7 +326,7 @@ Partial Public Class frm_relatorio_base
           tipoGrafico = DevExpress.XtraCharts.ViewType.Area
           esconderDescricao = True
         Case "Faturamento Por Módulo Listagem"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorModulo
+          agrup = OpcaoAgrupamentoReccebimentosEnum.MODULO_LISTAGEM
 
           grdViewRelatorio.Columns("modulo").GroupIndex = 0
           nomeColuna = "modulo"
@@ -334,7 +334,7 @@ Partial Public Class frm_relatorio_base
           tipoVariavel = TipoVariavelEnum.TEXTO
           exibirGrupo = True
         Case "Faturamento Por Módulo Agrupado"
-          agrup = OpcaoAgrupamentoReccebimentosEnum.RecebimentosPorModuloAgrupado
+          agrup = OpcaoAgrupamentoReccebimentosEnum.MODULO_AGRUPADO
 
           grdViewRelatorio.Columns("modulo").Visible = True
           nomeColuna = "modulo"
@@ -360,9 +360,9 @@ Partial Public Class frm_relatorio_base
       Next
 
       If chkHabilitaHora.Checked = True Then
-        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.BaixadasPorHorario, agrup, False, True)
+        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, agrup, False, True)
       Else
-        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.TodasBaixadasMes, agrup, False, True)
+        grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, agrup, False, True)
       End If
 
       ' Set after the query so the panel matches the option, whichever case ran.

@@ -22,28 +22,28 @@ Partial Public Class frm_relatorio_base
 
             Select Case cboSelecaoRelatorio.Text
                 Case "Data Listagem", "Dia Listagem"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvdata
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.DATA_SISTEMA_LISTAGEM
                     campoGrafico = "data_base_abertura"
                     ordenar = True
                     eixoX = "data_base_abertura"
                     campoYTipoVariavel = TipoVariavelEnum.DATA
 
                 Case "Data Agrupado", "Dia Agrupado"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvdatao
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.DATA_SISTEMA_AGRUPADO
                     campoGrafico = "data_base_abertura"
                     ordenar = False
                     eixoX = "data_base_abertura"
                     campoYTipoVariavel = TipoVariavelEnum.DATA
 
                 Case "Mês Listagem"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvmes
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.MES_LISTAGEM
                     campoGrafico = "mesSistema"
                     ordenar = True
                     eixoX = "mesSistema"
                     campoYTipoVariavel = TipoVariavelEnum.INTEIRA
 
                 Case "Mês Agrupado"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvmeso
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.MES_AGRUPADO
                     campoGrafico = "mesSistema"
                     ordenar = False
                     eixoX = "mesSistema"
@@ -51,14 +51,14 @@ Partial Public Class frm_relatorio_base
 
 
                 Case "Ano Listagem"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvano
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.ANO_LISTAGEM
                     campoYTipoVariavel = TipoVariavelEnum.INTEIRA
                     campoGrafico = "anoSistema"
                     ordenar = True
                     eixoX = "anoSistema"
 
                 Case "Ano Agrupado"
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvano0
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.ANO_AGRUPADO
                     campoYTipoVariavel = TipoVariavelEnum.INTEIRA
                     campoGrafico = "anoSistema"
                     ordenar = False
@@ -66,12 +66,12 @@ Partial Public Class frm_relatorio_base
 
             End Select
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            ' The checkbox alone picks the query option: apcroPorData when checked, apcroDia
+            ' The checkbox alone picks the query option: DATA_PEDIDO when checked, DATA_SISTEMA
             ' otherwise. The other arguments are fixed.
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, opcao, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcao, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, opcao, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcao, False, False, True, True, "", 0L, "")
             End If
 
             ' Column layout is applied after the data source is set. If a named column does not
@@ -121,9 +121,9 @@ Partial Public Class frm_relatorio_base
             ' covers the groups built from the loaded rows.
             grdViewRelatorio.Columns.Item("nomeClienteCodigo").GroupIndex = 0
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Cortesias.CarregaCortesias(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apocortesia, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Cortesias.CarregaCortesias(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.CODIGO_CLIENTE_AGRUPADO, False)
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Cortesias.CarregaCortesias(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apocortesia, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Cortesias.CarregaCortesias(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.CODIGO_CLIENTE_AGRUPADO, False)
             End If
             grdViewRelatorio.OptionsView.ShowGroupPanel = True
             grdViewRelatorio.ExpandAllGroups()
@@ -148,19 +148,19 @@ Partial Public Class frm_relatorio_base
                 ' This uses the same grouping value as CortesiasRealizadas. Unmatched text leaves
                 ' opcao at its enum default.
                 Case "Penduras Realizadas"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apocortesia
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.CODIGO_CLIENTE_AGRUPADO
                 Case "Penduras Saldo Devedor"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apostpendentes
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_SALDO_DEVEDOR
                 Case "Penduras com Crédito"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apossdcredito
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_SALDO_CREDITO
                 Case "Extrato por Cliente"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.aporesumo
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_EXTRATO
                 Case "Acertos de Saldo"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apoacerto
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_ACERTO
                 Case "Débitos Manuais"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apoDebitoManual
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_DEBITOS
                 Case "Crédito Realizados"
-                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.apocredito
+                    opcao = TorvaBex.OpcaoAgrupamentoReccebimentosEnum.PENDURA_CREDITOS
             End Select
 
             ' This tests only that the list has entries, not that one is checked; a blank
@@ -185,9 +185,9 @@ Partial Public Class frm_relatorio_base
 
             grdViewRelatorio.Columns.Item("nomeClienteCodigo").GroupIndex = 0
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Penduras.CarregaPenduras(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, opcao, False, True, True)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Penduras.CarregaPenduras(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcao, False, True, True)
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Penduras.CarregaPenduras(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, opcao, False, True, True)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Penduras.CarregaPenduras(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcao, False, True, True)
             End If
             grdViewRelatorio.OptionsView.ShowGroupPanel = True
             grdViewRelatorio.ExpandAllGroups()
@@ -213,34 +213,34 @@ Partial Public Class frm_relatorio_base
                 Case "Couvert por Dia"
                     grdViewRelatorio.Columns("diaPedido").Visible = True
                     grdViewRelatorio.Columns.Item("diaPedido").GroupIndex = 0
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvdia
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.DIA_AGRUPADO
                 Case "Couvert por Mês"
                     grdViewRelatorio.Columns("mesPedido").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvmeso
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.MES_AGRUPADO
                 Case "Couvert por Ano"
                     grdViewRelatorio.Columns("anoPedido").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvano0
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.ANO_AGRUPADO
                 Case "Couvert por Hora"
                     pivo = "horaCompleta"
                     grdViewRelatorio.Columns("horaCompleta").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvhora
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_AGRUPAMENTO
                 Case "Couvert por Data"
                     pivo = "dataPedido"
                     grdViewRelatorio.Columns("datahora_pedido").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvdata0
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.DATA_PEDIDO_AGRUPADO
                 Case "Couvert por Período"
                     grdViewRelatorio.Columns("periodo").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvperiodo
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.PERIODO_AGRUPAMENTO
                     pivo = "periodo"
                 Case "Couvert por Módulo"
                     grdViewRelatorio.Columns("modulo").Visible = True
-                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.apvModulo
+                    opcao = TorvaBex.opcaoAgrupamentoProdutosVendidos.MODULO_AGRUPAMENTO
                     pivo = "modulo"
             End Select
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, opcao, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcao, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, opcao, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcao, False, False, True, True, "", 0L, "")
             End If
             grdViewRelatorio.ExpandAllGroups()
             ' For Dia, Mês and Ano pivo stays empty, so MontaGrafico gets empty field names. The
@@ -257,9 +257,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = False
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Troco.CarregaTrocoExtra(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.ratroco, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Troco.CarregaTrocoExtra(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False)
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Troco.CarregaTrocoExtra(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.ratroco, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.Troco.CarregaTrocoExtra(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False)
             End If
             ' No grouping or chart here; rows are ordered by "valor", largest first.
             grdViewRelatorio.Columns.Item("valor").SortOrder = DevExpress.Data.ColumnSortOrder.Descending
@@ -273,20 +273,20 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = False
 
             Dim opcao As TorvaBex.OpcaoAgrupamentoPagamentoRetiradaEnum
-            ' Any value other than Retirada maps to suprimento. Both the original option and the
+            ' Any value other than Retirada maps to PAGAMENTO_LISTAGEM. Both the original option and the
             ' derived grouping go to the query.
             If pagamento = TorvaBex.PagamentoRetiradaOpcao.Retirada Then
-                opcao = TorvaBex.OpcaoAgrupamentoPagamentoRetiradaEnum.sangria
+                opcao = TorvaBex.OpcaoAgrupamentoPagamentoRetiradaEnum.RETIRADA_LISTAGEM
             Else
-                opcao = TorvaBex.OpcaoAgrupamentoPagamentoRetiradaEnum.suprimento
+                opcao = TorvaBex.OpcaoAgrupamentoPagamentoRetiradaEnum.PAGAMENTO_LISTAGEM
             End If
 
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(pagamento, TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, opcao, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(pagamento, TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcao, False)
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(pagamento, TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, opcao, False)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(pagamento, TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcao, False)
             End If
             grdViewRelatorio.Columns.Item("valor").SortOrder = DevExpress.Data.ColumnSortOrder.Descending
         Catch ex As Exception
@@ -306,9 +306,9 @@ Partial Public Class frm_relatorio_base
             vendasFuncoes.Relatorios.VendasProdutos.IdLoja = CStr(licenca.Cliente(0).DadosFiscais.IdLoja)
             grdViewRelatorio.Columns.Item("grupo").GroupIndex = 0
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, TorvaBex.opcaoAgrupamentoProdutosVendidos.apvgrupodesconto, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_GRUPO_DESCONTO_AGRUPADO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, TorvaBex.opcaoAgrupamentoProdutosVendidos.apvgrupodesconto, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_GRUPO_DESCONTO_AGRUPADO, False, False, True, True, "", 0L, "")
             End If
             grdViewRelatorio.ExpandAllGroups()
             For cont As Integer = 0 To grdViewRelatorio.Columns.Count - 1
@@ -349,9 +349,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns.Item("desconto_grupo").GroupIndex = 0
             grdViewRelatorio.Columns.Item("subgrupo").Visible = False
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroPorData, TorvaBex.opcaoAgrupamentoProdutosVendidos.apvprodutodesconto, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_GRUPO_DESCONTO_LISTAGEM, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.apcroDia, TorvaBex.opcaoAgrupamentoProdutosVendidos.apvprodutodesconto, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_GRUPO_DESCONTO_LISTAGEM, False, False, True, True, "", 0L, "")
             End If
             grdViewRelatorio.ExpandAllGroups()
 

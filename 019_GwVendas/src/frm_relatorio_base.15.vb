@@ -27,9 +27,9 @@ Partial Public Class frm_relatorio_base
             If chkHabilitaHora.Checked Then
                 ' Grouping is set before the data source is assigned, so groups are built as soon
                 ' as the rows load.
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupo, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_GRUPO_SUBGRUPO_AGRUPADO, False, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupo, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_GRUPO_SUBGRUPO_AGRUPADO, False, False, True, True, "", 0, "")
 
             End If
             ' Must run after DataSource is assigned, since there are no groups to expand before
@@ -103,9 +103,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").GroupIndex = 1
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupoPorProduto, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_CODIGO_PRODUTO, False, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupoPorProduto, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_CODIGO_PRODUTO, False, False, True, True, "", 0, "")
             End If
             grdViewRelatorio.ExpandAllGroups()
 
@@ -152,9 +152,9 @@ Partial Public Class frm_relatorio_base
 
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupoPorProduto, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_CODIGO_PRODUTO, False, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontoGrupoSubGrupoPorProduto, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_AGRUPADO_CODIGO_PRODUTO, False, False, True, True, "", 0, "")
 
             End If
 
@@ -189,9 +189,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("grupo").Visible = False
             grdViewRelatorio.Columns("subgrupo").Visible = False
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontosDadosGerais, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_LISTAGEM, False, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DescontosDadosGerais, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.DESCONTOS_LISTAGEM, False, False, True, True, "", 0, "")
 
             End If
 
@@ -223,9 +223,9 @@ Partial Public Class frm_relatorio_base
             If chkHabilitaHora.Checked Then
                 ' The third argument is True for every removed or abandoned report and False for
                 ' every discount report.
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
 
             End If
             grdViewRelatorio.ExpandAllGroups()
@@ -268,9 +268,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("grupo").GroupIndex = 0
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupoPorGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_GRUPO_SUBGRUPO_AGRUPADO_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupoPorGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_GRUPO_SUBGRUPO_AGRUPADO_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
 
             End If
 
@@ -328,9 +328,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("grupo").Visible = False
             grdViewRelatorio.Columns("subgrupo").Visible = False
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
 
             End If
 
@@ -367,9 +367,9 @@ TipoVariavelEnum.TEXTO)
             grdViewRelatorio.Columns("grupo").Visible = False
             grdViewRelatorio.Columns("subgrupo").Visible = False
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupoPorProduto, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.DesistenciaGrupoSubGrupoPorProduto, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_DESISTENCIA, True, False, True, True, "", 0, "")
             End If
 
             grdViewRelatorio.Columns("total").SortOrder = ColumnSortOrder.Descending
@@ -393,9 +393,9 @@ TipoVariavelEnum.TEXTO)
             vendasFuncoes.Relatorios.VendasProdutos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorPeriodo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_PERIODO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorPeriodo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_PERIODO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
 
             End If
 
@@ -445,9 +445,9 @@ TipoVariavelEnum.TEXTO)
 
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
 
             End If
 
@@ -490,9 +490,9 @@ TipoVariavelEnum.TEXTO)
             grdViewRelatorio.Columns("modulo").GroupIndex = 0
 
             If chkHabilitaHora.Checked Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataEspecifica, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_PEDIDO, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DataHoje, TorvaBex.opcaoAgrupamentoProdutosVendidos.ExcluidosPeriodoPorModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.DATA_SISTEMA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
 
             End If
 

@@ -33,10 +33,10 @@ Partial Public Class frm_relatorio_base
             ' A checked box queries by hour of day (HoraDia). Otherwise the query runs day by day
             ' (DiaDia).
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_MODULO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosModulo, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_MODULO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             End If
 
             For i = 0 To grdViewRelatorio.Columns.Count - 1
@@ -80,10 +80,10 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("grupo").GroupIndex = 0
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubgrupoSemAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_GRUPO_SUBGRUPO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubgrupoSemAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_GRUPO_SUBGRUPO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             End If
             Dim col As GridColumn
 
@@ -134,10 +134,10 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").GroupIndex = 1
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubGrupoComoAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubGrupoComoAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             End If
 
             grdViewRelatorio.ExpandAllGroups()
@@ -167,10 +167,10 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").Visible = False
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosSemAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosSemAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_LISTAGEM_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             End If
 
             grdViewRelatorio.Columns("total").SortOrder = ColumnSortOrder.Descending
@@ -197,10 +197,10 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").Visible = False
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubGrupoComoAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosExcluidosGrupoSubGrupoComoAgrupador, True, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPADO_SOMENTE_EXCLUSAO_MANUAL, True, False, True, True, "", 0, "")
             End If
 
             grdViewRelatorio.Columns("total").SortOrder = ColumnSortOrder.Descending
@@ -231,10 +231,10 @@ Partial Public Class frm_relatorio_base
 
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorFornecedor)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.FORNECEDOR_LISTAGEM)
 
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorFornecedor)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.FORNECEDOR_LISTAGEM)
 
             End If
 
@@ -264,10 +264,10 @@ Partial Public Class frm_relatorio_base
 
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorProduto)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_VENDA_LISTAGEM)
 
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorProduto)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_VENDA_LISTAGEM)
 
             End If
 
@@ -293,10 +293,10 @@ Partial Public Class frm_relatorio_base
 
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorGrupoESubgrupo)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_INSUMO_AGRUPADO)
 
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorGrupoESubgrupo)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_INSUMO_AGRUPADO)
 
             End If
 
@@ -323,10 +323,10 @@ Partial Public Class frm_relatorio_base
             If chkHabilitaHora.Checked = True Then
                 ' This uses the same group and subgroup query as the grouped insumos report, but
                 ' with those columns hidden, so the list is flat and sorted by "total".
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorGrupoESubgrupo)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_INSUMO_AGRUPADO)
 
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.AgrupadoPorGrupoESubgrupo)
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.InsumosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, OpcaoInsumosVendidosAgrupadoEnum.CODIGO_PRODUTO_INSUMO_AGRUPADO)
 
             End If
             grdViewRelatorio.Columns("total").SortOrder = ColumnSortOrder.Descending
@@ -348,10 +348,10 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").GroupIndex = 1
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosCmv, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosCmv, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
             ' Cost, profit or loss, and CMV percentage are shown only in the CMV reports.
@@ -387,10 +387,10 @@ Partial Public Class frm_relatorio_base
 
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosCmv, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosCmv, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
         Catch ex As Exception
@@ -406,10 +406,10 @@ Partial Public Class frm_relatorio_base
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             If chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosFracionado, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.HoraDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_VENDA_AGRUPADO_FRACIONADO, False, False, True, True, "", 0, "")
             Else
 
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.ProdutosVendidosFracionado, False, False, True, True, "", 0, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DiaDia, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_VENDA_AGRUPADO_FRACIONADO, False, False, True, True, "", 0, "")
             End If
 
             grdViewRelatorio.Columns("grupo").Visible = False

@@ -49,9 +49,9 @@ Partial Public Class frm_relatorio_base
             ' sale.
             If (chkHabilitaHora.Checked = True) Then
                 ' The last five arguments are the same in every report method on this form.
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.clientePedido, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.CLIENTE_AGRUPADO, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.clientePedido, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.CLIENTE_AGRUPADO, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
             End If
 
             ' This runs after DataSource is assigned, because the column set comes from the new
@@ -89,9 +89,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If chkHabilitaHora.Checked = True Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.clientePedidoListagem, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.CLIENTE_LISTAGEM, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.clientePedidoListagem, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.CLIENTE_LISTAGEM, False, chkSomenteVendaComClienteVinculado.Checked, True, True, "", 0, "")
             End If
 
             ' Only grupo and subgrupo are hidden here. All other column visibility stays as the
@@ -131,9 +131,9 @@ Partial Public Class frm_relatorio_base
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             If (chkHabilitaHora.Checked = True) Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.vendedorPedido, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.ATENDENTE_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.vendedorPedido, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.ATENDENTE_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
             For j As Integer = 0 To Me.grdViewRelatorio.Columns.Count - 1
@@ -162,9 +162,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If chkHabilitaHora.Checked = True Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.vendedorPedidoListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.ATENDENTE_LISTAGEM, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.vendedorPedidoListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.ATENDENTE_LISTAGEM, False, False, True, True, "", 0, "")
             End If
 
             Me.grdViewRelatorio.Columns("grupo").Visible = False
@@ -193,9 +193,9 @@ Partial Public Class frm_relatorio_base
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             If (chkHabilitaHora.Checked = True) Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.periodo, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.PERIODO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.periodo, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.PERIODO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
             For j As Integer = 0 To Me.grdViewRelatorio.Columns.Count - 1
@@ -223,9 +223,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If chkHabilitaHora.Checked = True Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.periodoListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.PERIODO_LISTAGEM, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.periodoListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.PERIODO_LISTAGEM, False, False, True, True, "", 0, "")
             End If
 
             Me.grdViewRelatorio.Columns("grupo").Visible = False
@@ -254,9 +254,9 @@ Partial Public Class frm_relatorio_base
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             If (chkHabilitaHora.Checked = True) Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.modulo, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.MODULO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.modulo, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.MODULO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
             For j As Integer = 0 To Me.grdViewRelatorio.Columns.Count - 1
@@ -284,9 +284,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If chkHabilitaHora.Checked = True Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.moduloListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.MODULO_LISTAGEM, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.moduloListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.MODULO_LISTAGEM, False, False, True, True, "", 0, "")
             End If
 
             Me.grdViewRelatorio.Columns("grupo").Visible = False
@@ -316,9 +316,9 @@ Partial Public Class frm_relatorio_base
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             If (chkHabilitaHora.Checked = True) Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.hora, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.hora, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_AGRUPAMENTO, False, False, True, True, "", 0, "")
             End If
 
             For j As Integer = 0 To Me.grdViewRelatorio.Columns.Count - 1
@@ -358,9 +358,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             Me.lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If chkHabilitaHora.Checked = True Then
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasComHora, opcaoAgrupamentoProdutosVendidos.horaListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_PEDIDO, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_LISTAGEM, False, False, True, True, "", 0, "")
             Else
-                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TodasAsVendasSemHora, opcaoAgrupamentoProdutosVendidos.horaListagem, False, False, True, True, "", 0, "")
+                Me.grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.DATA_SISTEMA, opcaoAgrupamentoProdutosVendidos.HORA_PEDIDO_LISTAGEM, False, False, True, True, "", 0, "")
             End If
 
             Me.grdViewRelatorio.Columns("grupo").Visible = False

@@ -27,9 +27,9 @@ Partial Public Class frm_relatorio_base
             ' Only the query option depends on the checkbox. All other arguments are the same in
             ' both branches.
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.subgrupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.subgrupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.SUBGRPO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
             ' Captions are matched exactly and are case-sensitive, while the lookups below use
             ' lower-case field names. The loop only hides columns and never makes one visible
@@ -89,9 +89,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
 
             ' Grouping puts subgroup at SortInfo(0), so the group sort below orders subgroups by
@@ -118,9 +118,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = False
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.grupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.GRUPO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.grupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.GRUPO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
 
             For i = 0 To grdViewRelatorio.Columns.Count - 1
@@ -166,9 +166,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
 
             ' Grouping puts group at SortInfo(0) for the summary sort below.
@@ -194,9 +194,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = False
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.gruposEsubgrupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.GRUPO_SUBGRUPO_AGRUPADO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.gruposEsubgrupos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.GRUPO_SUBGRUPO_AGRUPADO, False, False, True, True, "", 0L, "")
             End If
 
             ' Set before the SortInfo read below, so SortInfo(0) is grupo rather than total.
@@ -241,9 +241,9 @@ Partial Public Class frm_relatorio_base
             modoPaisagem = True
             lciGrafico.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
 
             grdViewRelatorio.Columns("grupo").GroupIndex = 0
@@ -276,9 +276,9 @@ Partial Public Class frm_relatorio_base
             grdViewRelatorio.Columns("subgrupo").Visible = False
 
             If Me.chkHabilitaHora.Checked = True Then
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.APARTIRDEHORARIO, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             Else
-                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.produtosVendidos, False, False, True, True, "", 0L, "")
+                grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.TODOSOSDIAS, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, True, "", 0L, "")
             End If
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)

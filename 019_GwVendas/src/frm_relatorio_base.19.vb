@@ -31,7 +31,7 @@ Partial Public Class frm_relatorio_base
             Select Case cboSelecaoRelatorio.Text
 
                 Case "Calculo Parcial Listagem"
-                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.CalculoParcial.CarregaRelatorioCalculoParcial(OpcaoPesquisaCalculoParcial.Geral)
+                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.CalculoParcial.CarregaRelatorioCalculoParcial(cls_relatorios_calculo_parcial.OpcaoPesquisaCalculoParcial.Todos)
             End Select
         Catch ex As Exception
             ' Errors go to GravaErroGeral; the grid keeps whatever DataSource was set before the
@@ -61,10 +61,10 @@ Partial Public Class frm_relatorio_base
             Select Case cboSelecaoRelatorio.Text
 
                 Case "Mapa Salão Listagem"
-                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.MapaSalaoConfiguracao.CarregaRelatorioMapaConfig(OpcaoPesquisaMapaSalaoConfig.Ativos)
+                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.MapaSalaoConfiguracao.CarregaRelatorioMapaConfig(OpcaoPesquisaMapaSalaoConfig.MAPA_LISTAGEM)
 
                 Case "Mapa Salão Excluídos Listagem"
-                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.MapaSalaoConfiguracao.CarregaRelatorioMapaConfig(OpcaoPesquisaMapaSalaoConfig.Inativo)
+                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.MapaSalaoConfiguracao.CarregaRelatorioMapaConfig(OpcaoPesquisaMapaSalaoConfig.MAPA_EXCLUIDOS_LISTAGEM)
 
             End Select
         Catch ex As Exception

@@ -279,19 +279,19 @@ Partial Public Class frm_relatorio_base
                 Case 81
                     Select Case cboStatus.Text
                         Case "BAIXA REALIZADA"
-                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.VendaBaixada
+                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA
                         Case "VENDA PENDENTE"
-                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.VendaPendente
+                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA_PENDENTE
                         Case "TODAS"
-                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.Todos
+                            OpcaoConsulta = TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA_TODAS
                     End Select
-                    Dim Produtos As DataTable = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsulta, TorvaBex.opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, False, True, "", 0, "")
+                    Dim Produtos As DataTable = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsulta, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, False, True, "", 0, "")
                     Dim RecebimentoCaixa As DataTable
                     ' Receipts are loaded only when settled sales are included, and always with
-                    ' the VendaBaixada option, even for "TODAS". With only pending sales selected,
+                    ' the RESUMO_GERAL_CAIXA option, even for "TODAS". With only pending sales selected,
                     ' an empty table is printed instead.
                     If cboStatus.Text = "BAIXA REALIZADA" Or cboStatus.Text = "TODAS" Then
-                        RecebimentoCaixa = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(TorvaBex.OpcaoConsultaRelatorioVendas.VendaBaixada, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.Desagrupado, False, False)
+                        RecebimentoCaixa = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, TorvaBex.OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False, False)
                     Else
                         RecebimentoCaixa = New DataTable
                     End If

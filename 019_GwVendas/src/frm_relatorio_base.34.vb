@@ -138,15 +138,15 @@ Partial Public Class frm_relatorio_base
             ' set on both query objects first, then sales are grouped by customer account and tips
             ' are listed separately.
             If codigoOperador = 0 Then
-                dtProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, opcaoAgrupamentoProdutosVendidos.PorAtendenteServico, False, False, False, True, "", 0, "")
-                dtRepiques = vendasFuncoes.Relatorios.Repique.CarregaRepiques(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, OpcaoAgrupamentoRepique.porAtendente, False, False)
-                dtTaxasEntrega = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, opcaoAgrupamentoProdutosVendidos.PorPedidoComissaoDelivery, False, False, False, True, "", 0, "")
+                dtProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, opcaoAgrupamentoProdutosVendidos.COMISSAO_ATENDENTE_VENDAS, False, False, False, True, "", 0, "")
+                dtRepiques = vendasFuncoes.Relatorios.Repique.CarregaRepiques(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, OpcaoAgrupamentoRepique.CODIGO_ATENDENTE, False, False)
+                dtTaxasEntrega = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, opcaoAgrupamentoProdutosVendidos.DELIVERY_TAXAS_CODIGO_ENTREGADOR, False, False, False, True, "", 0, "")
             Else
                 vendasFuncoes.Relatorios.VendasProdutos.CodigoAtendente = codigoOperador
                 vendasFuncoes.Relatorios.Repique.CodigoAtendente = codigoOperador
-                dtProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, opcaoAgrupamentoProdutosVendidos.PorAtendeteClienteConta, False, False, False, True, "", 0, "")
-                dtTaxasEntrega = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, opcaoAgrupamentoProdutosVendidos.PorClienteConta, False, False, False, True, "", 0, "")
-                dtRepiques = vendasFuncoes.Relatorios.Repique.CarregaRepiques(OpcaoConsultaRelatorioVendas.terminal_caixaeberto, OpcaoAgrupamentoRepique.Separadamente, False, False)
+                dtProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, opcaoAgrupamentoProdutosVendidos.COMISSAO_ATENDENTE_VENDAS_INDIVIDUAL, False, False, False, True, "", 0, "")
+                dtTaxasEntrega = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, opcaoAgrupamentoProdutosVendidos.DELIVERY_TAXAS_CODIGO_ENTREGADOR_INDIVIDUAL, False, False, False, True, "", 0, "")
+                dtRepiques = vendasFuncoes.Relatorios.Repique.CarregaRepiques(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, OpcaoAgrupamentoRepique.CODIGO_ATENDENTE_INDIVIDUAL, False, False)
 
             End If
 

@@ -157,7 +157,7 @@ Partial Public Class frm_relatorio_base
                 vendasFuncoes.LancamentoDados.NumeroPedido = linhaRelatorio("numero_pedido")
                 vendasFuncoes.LancamentoDados.MesaCartao = linhaRelatorio("mesa_cartao")
 
-                tbRealizadas = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SmsCadastroCliente, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.Listagem, False, False, True, OpcaoSmsProdutoVendidos.ComboItem, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0, True, True)
+                tbRealizadas = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.ID_DESC, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                 If tbRealizadas.Rows.Count <= 0 Then
                     MessageBox.Show("Ticket não encontrado ou não recebido!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub

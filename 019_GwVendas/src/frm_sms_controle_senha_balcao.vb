@@ -126,7 +126,7 @@ Public Class frm_sms_controle_senha_balcao
                     ' CarregaVendaRealizadaListagem takes its order filter from the shared
                     ' vendasFuncoes.LancamentoDados rather than from its arguments.
                     vendasFuncoes.LancamentoDados.NumeroPedido = dr("numero_pedido").ToString
-                    grdControlProdutosEntregues.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, False, False, True, False, True, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, False, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
+                    grdControlProdutosEntregues.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, False, False, True, False, True, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, False, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                     grdViewProdutosEntregues.BestFitColumns()
                 End If
             End If
@@ -140,11 +140,11 @@ Public Class frm_sms_controle_senha_balcao
         End Try
     End Sub
     ''' <summary>
-    ''' Same query as the pending list except OpcaoSmsProdutoVendidos.COM_SALDO instead of A_ENVIAR.
+    ''' Same query as the pending list except OpcaoSmsProdutoVendidos.ENVIADO instead of A_ENVIAR.
     ''' </summary>
     Sub CarregaPedidosEntregues()
         Try
-            grdControlPedidosEntregues.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SENHA, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.DIA_VENDA_INVERTIDO, True, False, False, OpcaoSmsProdutoVendidos.COM_SALDO, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
+            grdControlPedidosEntregues.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SENHA, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, True, False, False, OpcaoSmsProdutoVendidos.ENVIADO, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
             grdViewPedidosEntregues.BestFitColumns()
             ' Newest sends come first. This needs the "sms_enviado_data" column created in
             ' CriaGrid. A missing column fails here and is only logged.
@@ -210,7 +210,7 @@ Public Class frm_sms_controle_senha_balcao
     Sub CarregaListagemPedidosPendentes()
         Try
             vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.SMS
-            grdControlPedidoPendente.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SENHA, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.DIA_VENDA_INVERTIDO, True, False, False, OpcaoSmsProdutoVendidos.A_ENVIAR, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
+            grdControlPedidoPendente.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.SENHA, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, True, False, False, OpcaoSmsProdutoVendidos.PENDENTE, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
             grdViewPedidoPendente.BestFitColumns()
             vendasFuncoes.LancamentoDados.NumeroMesa = 0
             vendasFuncoes.LancamentoDados.NumeroPedido = 0
@@ -234,7 +234,7 @@ Public Class frm_sms_controle_senha_balcao
                     lblTelefone.Text = dr("telefone").ToString
                     lblNome.Text = dr("nome_completo_cliente").ToString
                     vendasFuncoes.LancamentoDados.NumeroPedido = dr("numero_pedido").ToString
-                    grdControlProdutosPendentes.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, False, False, False, True, True, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, False, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
+                    grdControlProdutosPendentes.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, False, False, False, True, True, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, False, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
                     vendasFuncoes.LancamentoDados.NumeroPedido = 0
                     grdViewProdutosPendentes.BestFitColumns()
                     vendasFuncoes.LancamentoDados.NumeroMesa = 0
@@ -412,7 +412,7 @@ Public Class frm_sms_controle_senha_balcao
             End If
             ' The listing below is filtered by this shared SenhaPedido value.
             vendasFuncoes.LancamentoDados.SenhaPedido = CInt(txtSenhaNew.txt.Text)
-            dt = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, True, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.PADRAO, "", True, False, 0, True, True)
+            dt = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, OrdenacaoProdutosVendidos.COD_PRODUTO, True, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.NUMERO_PEDIDO, False, True, False, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
             If (dt.Rows.Count > 0) Then
                 lblNome.Text = CStr(dt.Rows(0)("nome_completo_cliente"))
                 lblTelefone.Text = CStr(dt.Rows(0)("telefone"))

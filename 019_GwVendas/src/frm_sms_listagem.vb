@@ -18,7 +18,7 @@ Public Class frm_sms_listagem
 
     Public Sub CarregaListagemSms()
         Try
-            grdControlSms.DataSource = configuracao.CarregaListagemSms(MireVel.OpcaoListagemSmsEnum.Cliente,
+            grdControlSms.DataSource = configuracao.CarregaListagemSms(MireVel.OpcaoListagemSmsEnum.TODOS,
                                                                        CInt(licenca.Cliente(0).DadosFiscais.IdLoja))
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
@@ -65,9 +65,9 @@ Public Class frm_sms_listagem
             ' IIf evaluates both branches. The server time is used only when ObterDataHoraServidor
             ' returns True, otherwise the local clock.
             SmsMensagem += "" & "Data: " & IIf(utilitarios.ObterDataHoraServidor(False), utilitarios.DataHoraServidor, Date.Now) & vbCr & vbLf
-            dtbLocalProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.PreVendas, TorvaBex.opcaoAgrupamentoProdutosVendidos.OrdemAlfabetica, False, False, False, True, "", 0, "")
-            dtbLocalRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(TorvaBex.OpcaoConsultaRelatorioVendas.PreVendas,
-                                                                              TorvaBex.OpcaoAgrupamentoReccebimentosEnum.OrdemAlfabetica, False, False)
+            dtbLocalProdutos = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, TorvaBex.opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_AGRUPAMENTO, False, False, False, True, "", 0, "")
+            dtbLocalRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(TorvaBex.OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA,
+                                                                              TorvaBex.OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False, False)
             ' CDec on a null "total" cell throws, which ends in the catch before any sms is sent.
             For i As Integer = 0 To dtbLocalProdutos.Rows.Count - 1
                 ValorTotal += CDec(dtbLocalProdutos.Rows(i).Item("total"))

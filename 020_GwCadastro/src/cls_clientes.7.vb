@@ -107,8 +107,9 @@ Partial Public Class cls_clientes
                 End Select
                 _qtdPedidos = tabela.Rows(0).Item("qtd_pedidos")
                 _ultimo_numero_pedido = tabela.Rows(0).Item("numero_pedido")
-                _datahora_ultimo_pedido = tabela.Rows(0).Item("datahora_ultimo_pedido")
-                _data_ultimo_pedido = tabela.Rows(0).Item("data_ultimo_pedido")
+                ' A customer who has not ordered yet has no last-order dates (NULL): they read as no date.
+                _datahora_ultimo_pedido = If(IsDBNull(tabela.Rows(0).Item("datahora_ultimo_pedido")), Nothing, tabela.Rows(0).Item("datahora_ultimo_pedido"))
+                _data_ultimo_pedido = If(IsDBNull(tabela.Rows(0).Item("data_ultimo_pedido")), Nothing, tabela.Rows(0).Item("data_ultimo_pedido"))
                 _codigoVendedor = tabela.Rows(0).Item("codigo_vendedor")
                 _nomeVendedor = tabela.Rows(0).Item("nome_vendedor")
                 _numeroIdentificacao = tabela.Rows(0).Item("numero_matricula")

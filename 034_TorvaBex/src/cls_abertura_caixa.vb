@@ -56,7 +56,7 @@ Public Class cls_abertura_caixa
     End Property
 
     ''' <summary>
-    ''' Hours the current opening has been open. VerificaCaixaAberto fills it.
+    ''' Whole days the current opening has been open. VerificaCaixaAberto fills it.
     ''' </summary>
     Public Property TempoCaixaAberto As Integer
         Get
@@ -883,8 +883,8 @@ Public Class cls_abertura_caixa
                 _nomeGerente = dtVerificao.Rows(0)("nome_gerente")
                 _nomeCompletoGerente = dtVerificao.Rows(0)("nome_gerente")
                 _sequenciaCaixa = dtVerificao.Rows(0)("sequencia_cx")
-                ' Whole hours between the opening time and now.
-                _tempoCaixaAberto = utilitarios.CalculaDiferencaDatas(OpcaoRetornoCalculoDataEnum.Hora, _dataHoraAbertura, False, Date.MinValue)
+                ' Whole days between the opening time and now.
+                _tempoCaixaAberto = utilitarios.CalculaDiferencaDatas(OpcaoRetornoCalculoDataEnum.SOMENTE_DIAS, _dataHoraAbertura, False, Date.MinValue)
 
                 Return True
 

@@ -162,7 +162,7 @@ Public Class cls_relatorios_cartoes_agrupados
 
                     If _numeroFechamento <= 0 Then Throw New Exception("Número de fechamento não informado!")
 
-                    condicao = " AND numero_fechamento='" & _numeroFechamento & "'"
+                    condicao = " AND numero_fechamento='" & _numeroFechamento & "' GROUP BY numero"
                 Case OpcaoPesquisaCartoesAgrupados.TODOS
 
                     ' Returns straight away, skipping the pre-search and the per-number loop.

@@ -486,6 +486,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "numero_fechamento", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "numero_pedido", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "numero_pedido_base", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "numero_pessoas", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "periodo", TipoCampoTabela.VARCHAR, 100)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "plano1", TipoCampoTabela.texto)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "plano2", TipoCampoTabela.texto)
@@ -519,6 +520,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "todos", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "total_com_servico", TipoCampoTabela.Decimal)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "total_venda", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "troco_diferenca", TipoCampoTabela.Decimal)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "valor", TipoCampoTabela.Decimal)
         superQuery += utilitarios.CriaQueryProcedure("gw_caixa_detalha_acumulado", "valor_bruto", TipoCampoTabela.Decimal)
 

@@ -1,4 +1,5 @@
 using DevExpress.DashboardCommon;
+using DevExpress.DashboardCommon.Localization;
 using DevExpress.Mvvm;
 using DevExpress.Mvvm.POCO;
 

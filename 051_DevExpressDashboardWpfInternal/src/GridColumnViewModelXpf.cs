@@ -85,7 +85,7 @@ namespace DevExpress.DashboardWpf.Internal {
 					IsGood = deltaValue.IsGood
 				};
 			}
-			return new DeltaValueInfo() { IndicatorType = DevExpress.DashboardWpf.IndicatorType.None}; 
+			return new DeltaValueInfo() { IndicatorType = IndicatorType.None}; 
 		}
 		public SparklineStyleSettings CreateSparklineEditSettings() {
 			return SparklineInfo.CreateStyleSettings(ColumnViewModel.SparklineOptions);

@@ -31,7 +31,7 @@ namespace DevExpress.DashboardWpf.Internal {
     using DevExpress.DashboardCommon.Viewer;
     using DevExpress.DashboardCommon.ViewModel;
     using DevExpress.DashboardCommon.Service;
-    public class MapItemViewModelXpf : BaseDashboardItemViewModelXpf, IMapResourceSearcher {
+    public partial class MapItemViewModelXpf : BaseDashboardItemViewModelXpf, IMapResourceSearcher {
         #region static
         const int BubbleWeightRangeStopCount = 4;
         const int CenterPointAvailableOffset = 5;

@@ -1,3 +1,5 @@
+using System.Web.UI;
+using System.Web.UI.WebControls;
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.ComponentModel;

@@ -25,7 +25,7 @@ namespace DevExpress.Web.Bootstrap {
 		protected override System.Web.UI.HtmlTextWriterTag TagKey { get { return System.Web.UI.HtmlTextWriterTag.Div; } }
 		protected override void PrepareControlHierarchy() {
 			BootstrapRenderUtils.SetRenderElement(this,
-				IsPrepend ? BootstrapRenderElement.InputGroupButtonPrepend : BootstrapRenderElement.InputGroupButtonAppend);
+				IsPrepend ? BootstrapRenderElement.InputGroupPrependButton : BootstrapRenderElement.InputGroupAppendButton);
 			if(IsAddon)
 				BootstrapRenderUtils.SetRenderElement(this, BootstrapRenderElement.InputGroupAddon);
 			// Hidden buttons are still rendered so client script can show them; visibility follows

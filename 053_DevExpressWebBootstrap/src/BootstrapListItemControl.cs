@@ -177,7 +177,7 @@ namespace DevExpress.Web.Bootstrap {
 			}
 		}
 		protected virtual BootstrapRenderElement[] GetLinkControlRenderElements() {
-			return new[] { IsDropDownMenuItem ? BootstrapRenderElement.DropdownItem : BootstrapRenderElement.Link };
+			return new[] { IsDropDownMenuItem ? BootstrapRenderElement.DropDownItem : BootstrapRenderElement.Link };
 		}
 		protected virtual void PrepareImageControl() {
 			BootstrapRenderUtils.PrepareIconControl(ImageControl, IconCssClass, IsAccessible, DesignMode);

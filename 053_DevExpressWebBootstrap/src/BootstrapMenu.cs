@@ -1,7 +1,7 @@
+using System.Web.UI.WebControls;
 namespace DevExpress.Web.Bootstrap {
     using System.ComponentModel;
     using System.Web.UI;
-    using System.Web.UI.WebControls;
     using DevExpress.Utils.Menu;
     using DevExpress.Web;
     using DevExpress.Web.Internal;

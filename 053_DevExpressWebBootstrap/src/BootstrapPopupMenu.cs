@@ -1,3 +1,4 @@
+using System.Web.UI.WebControls;
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.Collections.Generic;
@@ -5,7 +6,6 @@ namespace DevExpress.Web.Bootstrap {
 	using System.ComponentModel.Design;
 	using System.Collections;
 	using System.Web.UI;
-	using System.Web.UI.WebControls;
 	using System.Web.UI.HtmlControls;
 	using System.Drawing.Design;
 	using System.Drawing;

@@ -10,6 +10,7 @@ using DevExpress.Utils;
 using DevExpress.Web.Bootstrap;
 using System.Web;
 using DevExpress.Web.Bootstrap.Internal;
+using DevExpress.Web.Internal;
 using System.Web.Routing;
 using DevExpress.Utils.Serializing;
 

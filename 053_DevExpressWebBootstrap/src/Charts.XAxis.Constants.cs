@@ -6,6 +6,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Design;
 using DevExpress.Web.Bootstrap.Internal;
+using DevExpress.Web.Internal;
 
 namespace DevExpress.Web.Bootstrap {
 	/// <summary>

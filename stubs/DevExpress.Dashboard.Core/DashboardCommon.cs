@@ -13,20 +13,12 @@ namespace DevExpress.DashboardCommon {
     public class BeforeExportDocumentEventArgs : EventArgs { }
     public delegate void BeforeExportDocumentEventHandler(object sender, BeforeExportDocumentEventArgs e);
     public partial class BeforeLoadCustomAssemblyEventArgs : EventArgs { }
-    public class BubbleColorListLegend { }
-    public class BubbleColorScaleLegend { }
-    public class BubbleLayerViewModelXpf { }
-    public class BubbleMapMultiDimensionalDataSource { }
-    public class BubbleSizeLegend { }
     public partial class CardContentArranger { }
     public enum CardRowElementType { AbsoluteVariation, PercentVariation, Sparkline, Subtitle, Title, Value, Variation }
     public enum CardVerticalAlignment { Center, Top }
     public partial class ChartPointLabelStrings { }
-    public class ChoroplethMapViewerDataController { }
-    public class ClusteredGeoPointLayerViewModelXpf { }
-    public class CollapsedStateLevelList { }
-    public class ConditionModel { }
-    public class ConditionalFormattingModel { }
+    public partial class ConditionModel { }
+    public partial class ConditionalFormattingModel { }
     public class CustomExportEventArgs : EventArgs { }
     public delegate void CustomExportEventHandler(object sender, CustomExportEventArgs e);
     public partial class CustomFilterExpressionEventArgs : EventArgs { }
@@ -38,21 +30,15 @@ namespace DevExpress.DashboardCommon {
     public class CustomizeExportDocumentEventArgs : EventArgs { }
     public delegate void CustomizeExportDocumentEventHandler(object sender, CustomizeExportDocumentEventArgs e);
     public class CustomizeFieldListEventArgs : EventArgs { }
-    public class CustomizeMapItemEventArgs : EventArgs { }
-    public class DashboardColorListLegend { }
-    public class DashboardColorScaleLegend { }
     public delegate void DashboardConfigureDataConnectionEventHandler(object sender, DashboardConfigureDataConnectionEventArgs e);
     public delegate void DashboardCustomAssemblyLoadingEventHandler(object sender, DashboardCustomAssemblyLoadingEventArgs e);
     public delegate void DashboardCustomFilterExpressionEventHandler(object sender, DashboardCustomFilterExpressionEventArgs e);
     public partial class DashboardDataRow { }
-    public class DashboardDateTimePeriod { }
+    public partial class DashboardDateTimePeriod { }
     public enum DashboardExportFormat { Excel, Image, PDF, Pdf, Xls }
-    public enum DashboardExportImageFormat {  }
     public enum DashboardExportMode { EntireDashboard, SingleItem }
     public enum DashboardItemMasterFilterMode { Multiple, None, Off, Single }
     public enum DashboardLayoutGroupOrientation { Horizontal, Vertical }
-    public class DashboardMapBubble { }
-    public class DashboardMapPieSegment { }
     public partial class DashboardParameter { }
     public partial class DashboardTreemapNode { }
     public abstract partial class DashboardTreemapNodeGenerator {
@@ -60,11 +46,8 @@ namespace DevExpress.DashboardCommon {
         protected abstract DashboardTreemapNode CreateNode(DevExpress.DashboardCommon.ViewerData.AxisPoint point, object value, IList<DashboardTreemapNode> children, string label, string toolTip);
     }
     public class DashboardUnderlyingDataSet { }
-    public class DashboardsLayerViewModelXpf { }
-    public class DataBarFormat { }
     public partial class DataDashboardItem : DashboardItem { }
     public enum DataFieldArea { ColumnArea, RowArea }
-    public class DataFilter { }
     public partial class DataLoadingErrorEventArgs : EventArgs { }
     public delegate void DataLoadingErrorEventHandler(object sender, DataLoadingErrorEventArgs e);
     public delegate void DataLoadingEventHandler(object sender, DataLoadingEventArgs e);
@@ -73,15 +56,11 @@ namespace DevExpress.DashboardCommon {
     public partial class Dimension { }
     public delegate void DrillActionEventHandler(object sender, DrillActionEventArgs e);
     public partial class DynamicListLookUpSettings { }
-    public class ExpandingModel { }
+    public partial class ExpandingModel { }
     public enum FieldColumnTotalsLocation { Far, Near }
     public enum FieldRowTotalsLocation { Far, Near, Tree }
-    public enum FieldValueType { GrandTotal, Total }
     public partial class FilterElementDashboardItem : DataDashboardItem { }
     public enum GaugeViewType { Circular, FullCircular, HorizontalBullet, SemiCircular, Semicircle45deg, ThreeFourthsCircular, VerticalBullet }
-    public class GeoPointLayerViewModelXpf { }
-    public partial class GridMultiDimensionalDataSource { }
-    public interface IBarInfoProvider { }
     public interface ICustomPaletteProvider {
         void RequestCustomPalette(string dashboardId, CustomPaletteEventArgs eventArgs);
     }
@@ -129,7 +108,7 @@ namespace DevExpress.DashboardCommon {
         IObjectDataSourceCustomFillService CustomObjectDataSourceFillService { get; }
         DevExpress.DataAccess.Sql.IDBSchemaProviderEx DbSchemaProviderEx { get; }
     }
-    public interface IRangeFilterFormatter { }
+    public partial interface IRangeFilterFormatter { }
     public interface IServiceCustomParametersProvider {
         List<DevExpress.Data.IParameter> CustomizeParameters(string dashboardId, List<DevExpress.Data.IParameter> parameters);
     }
@@ -148,35 +127,12 @@ namespace DevExpress.DashboardCommon {
     public enum ImageVerticalAlignment { Bottom, Center, Top }
     public enum IndicatorType { DownArrow, None, UpArrow, Warning }
     public enum LegendAlignment { BottomCenter, BottomLeft, BottomRight, TopCenter, TopLeft, TopRight }
-    public class MapClusterizationRequestInfo { }
-    public class MapLayerViewModelXpf { }
     public enum MapLegendPosition { BottomCenter, BottomLeft, BottomRight, TopCenter, TopRight }
-    public class MapLegendViewModelXpf { }
-    public class MapShapeDot { }
-    public class MapShapeItem { }
-    [AttributeUsage(AttributeTargets.All, AllowMultiple = true)]
-    public class MapShapeItemAttribute : Attribute { }
-    public class MapShapePath { }
     public delegate void MasterFilterClearedEventHandler(object sender, MasterFilterClearedEventArgs e);
     public delegate void MasterFilterSetEventHandler(object sender, MasterFilterSetEventArgs e);
     public partial class ParameterLookUpSettings { }
-    public class PieColorListLegend { }
-    public class PieColorScale { }
-    public class PieItem { }
-    public class PieLabelControllerBase { }
-    public class PieLayerViewModelXpf { }
-    public partial class PiePointItem { }
-    public class PieSeriesItem { }
-    public class PieSizeLegend { }
     public enum PieValueType { All, ArgumentsAndPercent, ArgumentsAndValues, NoValue, PercentOfTotal, PointArguments, Value, ValueAndPercent }
-    public class PivotAreaExpandCollapseState { }
-    public enum PivotDashboardItemArea { ColumnItems, DataItems, RowItems }
-    public class PivotFieldViewModelXpf { }
-    public class PivotFormatConditionInfo { }
-    public class PivotFormatRuleModel { }
-    public class PivotGridThinClientDataSource { }
-    public class PivotTableData { }
-    public enum PointLabelOrientation { RotateLeft, RotateRight }
+    public enum PointLabelOrientation { Default, RotateLeft, RotateRight }
     public enum PointLabelOverlappingMode { Hide, None }
     public partial class RangeFilterDashboardItem : DataDashboardItem { }
     public partial class ReadOnlyTypedList { }
@@ -192,7 +148,7 @@ namespace DevExpress.DashboardCommon.Localization {
 }
 
 namespace DevExpress.DashboardCommon.Viewer {
-    public interface ISeries { }
+    public partial interface ISeries { }
     public partial class CardLayoutData { }
     public partial class ChartMultiDimensionalDataSourceBase { }
     public partial class GaugeModel { }
@@ -211,9 +167,9 @@ namespace DevExpress.DashboardCommon.Viewer {
 }
 
 namespace DevExpress.DashboardCommon.Data {
-    public class NormalizedRangeInfo { }
-    public interface IRangeClientScale { }
-    public class RangeControlClientData { }
+    public partial class NormalizedRangeInfo { }
+    public partial interface IRangeClientScale { }
+    public partial class RangeControlClientData { }
 }
 
 namespace DevExpress.DashboardCommon.ViewModel {

@@ -66,7 +66,7 @@ namespace DevExpress.DashboardCommon.ViewerData {
         public MeasureDescriptorCollection() { }
         public MeasureDescriptorCollection(IEnumerable<MeasureDescriptor> measures) : base(measures) { }
     }
-    public class MeasureDescriptor {
+    public partial class MeasureDescriptor {
         public MeasureDescriptor(string id, string name) { ID = id; Name = name; InternalDescriptor = new DescriptorInternal(); }
         public string ID { get; private set; }
         public string Name { get; private set; }
@@ -95,16 +95,16 @@ namespace DevExpress.DashboardCommon.ViewerData {
             PercentVariation = new MeasureValue(percent, percent.HasValue ? percent.Value.ToString("P2", CultureInfo.CurrentCulture) : string.Empty);
             decimal? ofTarget = target == 0 ? (decimal?)null : actual / target;
             PercentOfTarget = new MeasureValue(ofTarget, ofTarget.HasValue ? ofTarget.Value.ToString("P2", CultureInfo.CurrentCulture) : string.Empty);
-            IsGood = new MeasureValue(difference >= 0, (difference >= 0).ToString());
-            IndicatorType = new MeasureValue(difference > 0 ? DevExpress.DashboardCommon.IndicatorType.UpArrow : difference < 0 ? DevExpress.DashboardCommon.IndicatorType.DownArrow : DevExpress.DashboardCommon.IndicatorType.None, null);
+            IsGood = difference >= 0;
+            IndicatorType = difference > 0 ? DevExpress.DashboardCommon.IndicatorType.UpArrow : difference < 0 ? DevExpress.DashboardCommon.IndicatorType.DownArrow : DevExpress.DashboardCommon.IndicatorType.None;
         }
         static decimal ToDecimal(MeasureValue value) { return value == null || value.Value == null ? 0m : Convert.ToDecimal(value.Value, CultureInfo.InvariantCulture); }
         public MeasureValue ActualValue { get; private set; }
         public MeasureValue AbsoluteVariation { get; private set; }
         public MeasureValue PercentVariation { get; private set; }
         public MeasureValue PercentOfTarget { get; private set; }
-        public MeasureValue IsGood { get; private set; }
-        public MeasureValue IndicatorType { get; private set; }
+        public bool IsGood { get; private set; }
+        public DevExpress.DashboardCommon.IndicatorType IndicatorType { get; private set; }
     }
     /// <summary>An axis of the data: its dimensions, in level order, and the tree of points under its root.</summary>
     public partial class DataAxis {
@@ -472,7 +472,7 @@ namespace DevExpress.DashboardCommon.Native.DashboardRestfulService {
         public DashboardItem DashboardItem { get; private set; }
     }
     /// <summary>The state the viewer asks data for: the item's own state, its masters' states and what to update.</summary>
-    public class XpfItemState {
+    public partial class XpfItemState {
         public XpfItemState(string itemName, DashboardItemState itemState, IList<DashboardItemState> masterItemStates, XpfItemDataUpdateType updateType) {
             ItemName = itemName; ItemState = itemState; MasterItemStates = masterItemStates ?? new List<DashboardItemState>(); UpdateType = updateType;
         }

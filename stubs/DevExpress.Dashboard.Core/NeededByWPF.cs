@@ -127,14 +127,9 @@ namespace DevExpress.DashboardCommon {
 
 namespace DevExpress.DashboardCommon.Viewer {
     /// <summary>Rows of a chart item's data with the properties (columns) to read from each row.</summary>
-    public partial class ChartMultiDimensionalDataSourceBase {
-        readonly List<object> rows = new List<object>();
-        public ChartMultiDimensionalDataSourceBase() : this(new PropertyDescriptorCollection(null)) { }
-        public ChartMultiDimensionalDataSourceBase(PropertyDescriptorCollection properties) { Properties = properties; }
-        public PropertyDescriptorCollection Properties { get; private set; }
-        public int Count { get { return rows.Count; } }
-        public object this[int index] { get { return rows[index]; } }
-        public void AddRow(object row) { rows.Add(row); }
+    public partial class ChartMultiDimensionalDataSourceBase : ReadOnlyTypedList {
+        public ChartMultiDimensionalDataSourceBase() { }
+        public ChartMultiDimensionalDataSourceBase(PropertyDescriptorCollection properties) : base(properties) { }
     }
     public partial class CardLayoutData {
         public string MeasureID { get; set; }
@@ -142,15 +137,6 @@ namespace DevExpress.DashboardCommon.Viewer {
     /// <summary>Shows an axis point as the filter elements caption it: its display text.</summary>
     public static class FilterElementDisplayTextPropertyDescriptor {
         public static string GetDisplayText(AxisPoint axisPoint) { return axisPoint == null ? string.Empty : axisPoint.DisplayText; }
-    }
-}
-
-namespace DevExpress.DashboardCommon {
-    public partial class PiePointItem {
-        public PiePointItem() { }
-        public PiePointItem(object argument) { Argument = argument; }
-        /// <summary>The data row the point stands for.</summary>
-        public object Argument { get; set; }
     }
 }
 
@@ -206,14 +192,14 @@ namespace DevExpress.DashboardCommon.ViewModel {
         public KpiElementDataItemType DataItemType { get; set; }
         public CardLayoutModel Layout { get; set; }
     }
-    public class CardLayoutModel { }
+    public partial class CardLayoutModel { }
     public partial class CardDashboardItemViewModel {
         public CardDashboardItemViewModel() { Cards = new List<KpiElementViewModel>(); }
         public IList<KpiElementViewModel> Cards { get; private set; }
     }
-    public class ConditionModelBase { }
-    public class BarConditionModel : ConditionModelBase { }
-    public abstract class FormatRuleModelBase {
+    public class ConditionModelBase : DevExpress.DashboardCommon.ConditionModel { }
+    public partial class BarConditionModel : ConditionModelBase { }
+    public abstract partial class FormatRuleModelBase {
         public ConditionModelBase ConditionModel { get; set; }
     }
     public partial class GridFormatRuleModel : FormatRuleModelBase { }
@@ -308,13 +294,13 @@ namespace DevExpress.DashboardCommon.Native {
     public partial class NumericFormatter {
         readonly System.Globalization.CultureInfo culture;
         readonly int decimals;
-        NumericFormatter(System.Globalization.CultureInfo culture, int decimals) { this.culture = culture; this.decimals = decimals; }
+        NumericFormatter(System.Globalization.CultureInfo culture, int decimals) : base(null) { this.culture = culture; this.decimals = decimals; }
         public static NumericFormatter CreateInstance(System.Globalization.CultureInfo culture, double min, double max) {
             double span = Math.Abs(max - min);
             int decimals = span <= 0 || span >= 10 ? 0 : Math.Min(6, (int)Math.Ceiling(-Math.Log10(span)) + 1);
             return new NumericFormatter(culture, decimals);
         }
-        public string Format(object value) {
+        public override string Format(object value) {
             if(format != null && value is IConvertible && !(value is string))
                 return format.Format(Convert.ToDecimal(value, culture));
             return value is IConvertible ? Convert.ToDouble(value, culture).ToString("N" + decimals, culture) : Convert.ToString(value, culture);
@@ -565,7 +551,7 @@ namespace DevExpress.DashboardCommon.Native {
         public object EndValue { get; set; }
     }
     /// <summary>The scale of a range filter: the smallest and largest argument values of its data.</summary>
-    public static class RangeFilterDataHelper {
+    public static partial class RangeFilterDataHelper {
         public static RangeClientScaleData CreateScaleData(MultiDimensionalData data) {
             var values = data == null ? new List<object>() : data.Axes.Values.SelectMany(a => a.RootPoint.GetAxisPoints()).Where(p => p.Dimension != null && p.Value != null).Select(p => p.Value).ToList();
             var comparable = values.OfType<IComparable>().ToList();
@@ -598,7 +584,7 @@ namespace DevExpress.DashboardCommon.Viewer {
                 foreach(KpiElementViewModel card in viewModel.Cards) {
                     if(card.Layout == null && warning != null) warning(card.ID);
                     points.Add(point);
-                    layouts.Add(new CardLayoutData { MeasureID = card.ID });
+                    layouts.Add(CardLayoutData.Create(data, point, card));
                 }
             return Tuple.Create<IList<AxisPoint>, IList<CardLayoutData>>(points, layouts);
         }
@@ -613,7 +599,9 @@ namespace DevExpress.DashboardExport {
             switch(format) {
                 case DevExpress.DashboardCommon.DashboardExportFormat.PDF:
                 case DevExpress.DashboardCommon.DashboardExportFormat.Pdf: return "PDF Files (*.pdf)|*.pdf";
-                case DevExpress.DashboardCommon.DashboardExportFormat.Image: return "PNG Files (*.png)|*.png";
+                case DevExpress.DashboardCommon.DashboardExportFormat.Image:
+                    var image = imageOptions != null ? imageOptions.Format : DevExpress.DashboardCommon.DashboardExportImageFormat.Png;
+                    return image == DevExpress.DashboardCommon.DashboardExportImageFormat.Gif ? "GIF Files (*.gif)|*.gif" : image == DevExpress.DashboardCommon.DashboardExportImageFormat.Jpg ? "JPEG Files (*.jpg)|*.jpg" : "PNG Files (*.png)|*.png";
                 default:
                     var excel = excelOptions != null ? excelOptions.Format : DevExpress.DashboardCommon.ExcelFormat.Xlsx;
                     return excel == DevExpress.DashboardCommon.ExcelFormat.Csv ? "CSV Files (*.csv)|*.csv" : excel == DevExpress.DashboardCommon.ExcelFormat.Xls ? "Excel 97-2003 Files (*.xls)|*.xls" : "Excel Files (*.xlsx)|*.xlsx";
@@ -905,11 +893,11 @@ namespace DevExpress.DashboardCommon.Viewer {
         public ChartViewerDataController(ChartDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
             : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
     }
-    public class ScatterChartViewerDataController : AxesChartViewerDataController {
+    public partial class ScatterChartViewerDataController : AxesChartViewerDataController {
         public ScatterChartViewerDataController(ScatterChartDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
             : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
     }
-    public class PieViewerDataControllerBase : ChartViewerDataControllerBase {
+    public partial class PieViewerDataControllerBase : ChartViewerDataControllerBase {
         public PieViewerDataControllerBase(PieDashboardItemViewModel viewModel, MultiDimensionalData data, ChartSeriesConfiguratorCache configuratorCache, IDictionary<string, IList> drillDownState, bool isDesignMode)
             : base(viewModel, data, configuratorCache, drillDownState, isDesignMode) { }
         public PieDashboardItemViewModel PieViewModel { get { return (PieDashboardItemViewModel)ItemViewModel; } }
@@ -945,12 +933,15 @@ namespace DevExpress.DashboardCommon {
     public partial class ReadOnlyTypedList {
         readonly List<object> rows = new List<object>();
         public ReadOnlyTypedList() : this(new PropertyDescriptorCollection(null)) { }
-        public ReadOnlyTypedList(PropertyDescriptorCollection properties) { Properties = properties; }
-        public PropertyDescriptorCollection Properties { get; private set; }
+        public ReadOnlyTypedList(PropertyDescriptorCollection properties) { Properties = new TypedListProperties(properties); }
+        public TypedListProperties Properties { get; private set; }
         public int Count { get { return rows.Count; } }
         public object this[int index] { get { return rows[index]; } }
         public void AddRow(object row) { rows.Add(row); }
     }
+}
+
+namespace DevExpress.DashboardCommon.Viewer {
     /// <summary>A grid item's rows; bar columns scale their values between the column's minimum and maximum.</summary>
     public partial class GridMultiDimensionalDataSource : ReadOnlyTypedList {
         public const string DeltaDescriptorPostFix = "_Delta";
@@ -1147,21 +1138,6 @@ namespace DevExpress.DashboardCommon.ViewModel {
     public partial class RangeFilterArgumentViewModel {
         public ChartArgumentType Type { get; set; }
         public ValueFormatViewModel AxisXLabelFormat { get; set; }
-    }
-}
-
-namespace DevExpress.DashboardCommon.Viewer {
-    public partial class RangeFilterViewerDataController {
-        /// <summary>The unit the argument's numbers are best shown in: by the largest absolute argument value.</summary>
-        public DataItemNumericUnit GetArgumentDataItemNumericUnit() {
-            decimal max = 0;
-            if(Data != null)
-                foreach(AxisPoint point in Data.Axes.Values.SelectMany(a => a.RootPoint.GetAxisPoints()))
-                    if(point.Dimension != null && point.Value is IConvertible && !(point.Value is string) && !(point.Value is DateTime)) {
-                        try { max = Math.Max(max, Math.Abs(Convert.ToDecimal(point.Value, System.Globalization.CultureInfo.InvariantCulture))); } catch(OverflowException) { }
-                    }
-            return max >= 1000000000m ? DataItemNumericUnit.Billions : max >= 1000000m ? DataItemNumericUnit.Millions : max >= 1000m ? DataItemNumericUnit.Thousands : DataItemNumericUnit.Ones;
-        }
     }
 }
 

@@ -29,7 +29,7 @@ namespace DevExpress.Web.ASPxScheduler {
             innerControl.AddService(typeof(IAppointmentSelectionService), new AppointmentSelectionService(this));
             innerControl.AddService(typeof(ISelectionService), new SelectionService(this));
             Selection = new ASPxSchedulerSelection();
-            OptionsForms = new ASPxSchedulerOptionsForms();
+            OptionsForms = new ASPxSchedulerOptionsForms(this);
             OptionsBehavior = new ASPxSchedulerOptionsBehavior();
             OptionsAdaptivity = new ASPxSchedulerOptionsAdaptivity();
             ResourceColorSchemas = new SchedulerColorSchemaCollection();
@@ -229,11 +229,18 @@ namespace DevExpress.Web.ASPxScheduler {
     }
     /// <summary>Where the forms show and how the dialogs are laid out.</summary>
     public class ASPxSchedulerOptionsForms {
+        ASPxSchedulerDialogLayoutSettings dialogLayoutSettings;
+        public ASPxSchedulerOptionsForms() { }
+        public ASPxSchedulerOptionsForms(ASPxScheduler scheduler) { Scheduler = scheduler; }
+        /// <summary>The scheduler the options belong to (null for options made on their own).</summary>
+        protected ASPxScheduler Scheduler { get; private set; }
         public SchedulerFormVisibility AppointmentFormVisibility { get; set; } = SchedulerFormVisibility.PopupWindow;
         public SchedulerFormVisibility GotoDateFormVisibility { get; set; } = SchedulerFormVisibility.PopupWindow;
         public SchedulerFormVisibility RecurrentAppointmentEditFormVisibility { get; set; } = SchedulerFormVisibility.PopupWindow;
         public SchedulerFormVisibility RecurrentAppointmentDeleteFormVisibility { get; set; } = SchedulerFormVisibility.PopupWindow;
-        public ASPxSchedulerDialogLayoutSettings DialogLayoutSettings { get; } = new ASPxSchedulerDialogLayoutSettings();
+        /// <summary>The dialogs' layout settings (made by CreateDialogLayoutSettings on first use).</summary>
+        public ASPxSchedulerDialogLayoutSettings DialogLayoutSettings { get { return dialogLayoutSettings ?? (dialogLayoutSettings = CreateDialogLayoutSettings()); } }
+        protected virtual ASPxSchedulerDialogLayoutSettings CreateDialogLayoutSettings() { return new ASPxSchedulerDialogLayoutSettings(); }
     }
     public class ASPxSchedulerOptionsBehavior {
         public RemindersFormDefaultAction RemindersFormDefaultAction { get; set; } = RemindersFormDefaultAction.DismissAll;
@@ -567,7 +574,9 @@ namespace DevExpress.Web.ASPxScheduler {
 }
 
 namespace DevExpress.Web.ASPxScheduler.Internal {
-    public enum SchedulerFormType { None, Appointment, AppointmentInplace, GotoDate, RecurrentAppointmentEdit, RecurrentAppointmentDelete, Reminder, Custom }
+    /// <summary>The scheduler's forms (053 names the recurrent-appointment and reminder forms Recurring*/Reminders: the same forms).</summary>
+    public enum SchedulerFormType { None, Appointment, AppointmentInplace, GotoDate, RecurrentAppointmentEdit, RecurrentAppointmentDelete, Reminder, Custom,
+        RecurringAppointmentEdit = RecurrentAppointmentEdit, RecurringAppointmentDelete = RecurrentAppointmentDelete, Reminders = Reminder }
     /// <summary>The reminders of a storage that came due (shown in the reminders form) and those the client chose to ignore.</summary>
     public class ReminderState {
         readonly ASPxSchedulerStorage storage;

@@ -66,7 +66,7 @@ namespace DevExpress.XtraScheduler.Native {
         public virtual string[] GetRequiredMappingNames() { return new[] { "Start", "End" }; }
         protected internal virtual Web.ASPxScheduler.MappingsTokenInfos GetMappingsTokenInfos() { return new AppointmentMappingsTokenInfos(); }
     }
-    public interface IAppointmentEditDialogViewModel : Web.ASPxScheduler.IDialogViewModelBase {
+    public interface IAppointmentEditDialogViewModel : Web.IDialogViewModelBase {
         void Validate();
         bool IsValid { get; set; }
         void Save(Web.ASPxScheduler.Internal.AppointmentFormController controller);

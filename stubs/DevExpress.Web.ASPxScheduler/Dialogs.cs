@@ -9,17 +9,9 @@ using System.Linq.Expressions;
 using System.Web.UI;
 using System.Web.UI.WebControls;
 using System.Web.UI.HtmlControls;
+using DevExpress.Web.Internal.LayoutBuilder;
 
 namespace DevExpress.Web.ASPxScheduler {
-    public interface IDialogCallbackPanel { }
-    public interface IDialogFormLayout { }
-    public interface IDialogLayoutSettings {
-        int ColCount { get; }
-        IEnumerable<DialogLayoutElement> GetLayoutElements();
-    }
-    public interface ILayoutBuilderControlProvider {
-        Control CreateControl(DialogLayoutElement element, object model);
-    }
     /// <summary>An element of a dialog's layout: its name, the columns it spans, its place in the one-column layout, width and caption.</summary>
     public abstract class DialogLayoutElement {
         public string Name { get; set; }
@@ -137,6 +129,15 @@ namespace DevExpress.Web.ASPxScheduler {
         }
         protected virtual void PopulateDefaultLayoutElements(TCollection result) { }
         public override IEnumerable<DialogLayoutElement> GetLayoutElements() { return LayoutElements; }
+        IDialogViewModelBase IDialogLayoutSettings.ViewModel { get { return ViewModel as IDialogViewModelBase; } }
+        void IDialogLayoutSettings.Validate() { }
+        /// <summary>The conditions between the elements: the view model's (see DialogViewModelBase.SetDialogElementStateConditions).</summary>
+        List<DialogElementCondition> IDialogLayoutSettings.GetDependencies() {
+            DialogViewModelBase model = ViewModel as DialogViewModelBase;
+            if(model == null) return new List<DialogElementCondition>();
+            model.EnsureConditionsCreated();
+            return model.ConditionCollection;
+        }
         /// <summary>The layout of a nested part (e.g. the recurrence part of the appointment dialog).</summary>
         public DialogLayoutSettings GetNestedLayoutSettings(Type type) { return GetLayoutSettings(type); }
         public override void Assign(PropertiesBase source) {
@@ -146,11 +147,6 @@ namespace DevExpress.Web.ASPxScheduler {
             layoutElements = null;
             if(settings.layoutElements != null) { layoutElements = new TCollection(); layoutElements.AddRange(settings.layoutElements); }
         }
-    }
-    public class DialogControl : WebControl {
-        public DialogControl() : base(HtmlTextWriterTag.Div) { }
-        public char IdSeparator { get { return '_'; } }
-        public char ClientIDSeparator { get { return '_'; } }
     }
     /// <summary>A dialog: a callback panel around a form layout that shows the layout's elements with the model's values.</summary>
     public class DialogControl<T> : DialogControl, Dialogs.IViewModelOwner<T> where T : class {
@@ -175,28 +171,38 @@ namespace DevExpress.Web.ASPxScheduler {
             Control panel = (Control)CallbackPanel, layout = (Control)DialogLayout;
             Controls.Add(panel);
             panel.Controls.Add(layout);
-            IDialogLayoutSettings settings = GetLayoutSettings();
+            DialogLayoutSettings settings = GetLayoutSettings() as DialogLayoutSettings;
             if(settings == null) return;
-            ILayoutBuilderControlProvider provider = CreateLayoutBuilderControlProvider();
+            // The scheduler's elements are made by the plain provider unless the host's provider is one.
+            ASPxLayoutBuilderControlProvider provider = CreateLayoutBuilderControlProvider() as ASPxLayoutBuilderControlProvider ?? new ASPxLayoutBuilderControlProvider(this);
             object viewModel = GetViewModel();
             foreach(DialogLayoutElement element in settings.GetLayoutElements()) {
                 Control control = provider.CreateControl(element, viewModel);
                 if(control != null) layout.Controls.Add(control);
             }
         }
-        protected virtual void PrepareControlHierarchy() { }
-        protected override void OnPreRender(EventArgs e) { base.OnPreRender(e); EnsureChildControls(); PrepareControlHierarchy(); }
+        /// <summary>The css class of the panel that holds the dialog (none here).</summary>
+        protected virtual string DialogContainerCssClass { get { return null; } }
+        /// <summary>Registers the dialog's style sheets with the page (none here).</summary>
+        public virtual void RegisterStyleSheets() { }
+        protected virtual void PrepareControlHierarchy() {
+            WebControl container = CallbackPanel as WebControl;
+            if(container != null && !string.IsNullOrEmpty(DialogContainerCssClass)) container.CssClass = DialogContainerCssClass;
+        }
+        protected override void OnPreRender(EventArgs e) { base.OnPreRender(e); EnsureChildControls(); RegisterStyleSheets(); PrepareControlHierarchy(); }
     }
     public class DialogFieldGroupBase { }
 }
 
 namespace DevExpress.Web {
     using DevExpress.Web.ASPxScheduler;
+    using DevExpress.Web.Internal.LayoutBuilder;
     /// <summary>Makes the controls of a dialog's elements: a row with the caption and the value for a field, a fieldset for a group,
     /// a button for a button, and the host's control for a container.</summary>
-    public class ASPxLayoutBuilderControlProvider : ILayoutBuilderControlProvider {
+    public class ASPxLayoutBuilderControlProvider : LayoutBuilderControlProvider, ILayoutBuilderControlProvider {
         public ASPxLayoutBuilderControlProvider(DialogControl dialogControl) { DialogControl = dialogControl; }
         public DialogControl DialogControl { get; private set; }
+        DialogControl ILayoutBuilderControlProvider.GetDialogControl() { return DialogControl; }
         public Control CreateControl(DialogLayoutElement element, object model) {
             DialogField field = element as DialogField;
             if(field != null) {

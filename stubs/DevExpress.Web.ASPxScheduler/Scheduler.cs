@@ -7,6 +7,7 @@ using System.Linq;
 using System.ComponentModel;
 using System.Web.UI;
 using System.Web.UI.WebControls;
+using DevExpress.Web.Internal.LayoutBuilder;
 
 namespace DevExpress.Web.ASPxScheduler {
     /// <summary>The date navigator: a calendar of months that shows (bold) the days with appointments of a scheduler's storage.</summary>
@@ -153,7 +154,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public class AppointmentImageProvider { }
     public enum AppointmentImageType { }
     public class AppointmentInnerBordersStyle : AppearanceStyle { }
-    public enum AppointmentSelectionAppearanceMode { Auto }
+    public enum AppointmentSelectionAppearanceMode { Auto, OuterBorder }
     public class AppointmentStatusControl : WebControl {
         public AppointmentStatusControl() : base(HtmlTextWriterTag.Div) { }
     }
@@ -250,7 +251,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public class DayViewStylesHelper : StylesHelper {
         public DayViewStylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) : base(view, viewInfo, controlStyles) { }
     }
-    public enum DialogFieldEditorType { CalendarPopup, CheckColumEditor, ComboBox, ComboBoxEdit, Hidden, RadioButtonList }
+    public enum DialogFieldEditorType { CalendarPopup, CheckColumEditor, ComboBox, ComboBoxEdit, Hidden, RadioButtonList, TextBox }
     /// <summary>Where a form's default inputs are found: directly in its template container, by id.</summary>
     public class FormCallbackCommandHelper {
         public FormCallbackCommandHelper(string formPath) { FormPath = formPath; }
@@ -267,12 +268,6 @@ namespace DevExpress.Web.ASPxScheduler {
         public virtual string GetVerticalWeekCellHeaderCaption(IHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("dddd, d MMMM", Format); }
         public virtual string GetTimeScaleHeaderCaption(ITimeScaleHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("t", Format); }
         public virtual string GetDayOfWeekAbbreviatedHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return Format.GetAbbreviatedDayName(header.DayOfWeek); }
-    }
-    /// <summary>The images of an appointment's clock: a face, and hands pointing at the hour (12 steps) and minute (5-minute steps).</summary>
-    public class HorizontalAppointmentContentLayoutCalculator {
-        public ImageProperties GetClockFaceImage(DateTime time) { return new ImageProperties(time.Hour < 12 ? "ClockFaceAM.png" : "ClockFacePM.png"); }
-        public ImageProperties GetHourArrowImage(DateTime time) { return new ImageProperties("HourArrow" + (time.Hour % 12) + ".png"); }
-        public ImageProperties GetMinuteArrowImage(DateTime time) { return new ImageProperties("MinuteArrow" + (time.Minute / 5 * 5) + ".png"); }
     }
     public class HorizontalResourceHeaderStyle { }
     public interface IASPxDateNavigatorControllerOwner {
@@ -344,7 +339,6 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface IDialogMetadata {
         string HeaderText { get; }
     }
-    public interface IDialogViewModelBase { }
     public interface IGotoDateDialogViewModel : IDialogViewModelBase {
         DateTime Date { get; set; }
         int ViewType { get; set; }
@@ -391,7 +385,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface ISchedulerRenderService {
         object GetAppointmentImageRenderResult(Drawing.AppointmentImageItem appointmentImageItem);
         AppointmentImageInfoCollection CreateAppointmentImageCollection(AppointmentImageProvider appointmentImageProvider);
-        WebControl CreateClockImageItem(HorizontalAppointmentContentLayoutCalculator aptCalculator, DateTime time);
+        WebControl CreateClockImageItem(Drawing.HorizontalAppointmentContentLayoutCalculator aptCalculator, DateTime time);
         string GetViewScrollCssClassName();
         void AddResourceStyles(List<object> clientProperties, XtraScheduler.Resource resource, Rendering.ISchedulerWebViewInfoBase view);
         MenuItem CreateMenuItem();
@@ -452,7 +446,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public class MasterControlDefaultImplementation { }
     public class MergingContainerBase { }
     public class MoreButtonStyle { }
-    public enum ResourceColorFillArea { TimeCells }
+    public enum ResourceColorFillArea { TimeCells, Cell, Header, All }
     public class ResourceHeaderContentLayoutCalculatorBase { }
     public class ResourceHeaderContentLayoutResult { }
     public class ResourceHeaderTemplateContainer { }
@@ -503,7 +497,7 @@ namespace DevExpress.Web.ASPxScheduler {
         }
         public void SetOnDataBoundRaised() { DataBoundRaised = true; }
     }
-    public enum SchedulerFormVisibility { FillControlArea, PopupWindow }
+    public enum SchedulerFormVisibility { FillControlArea, PopupWindow, None }
     public class SchedulerTable { }
     public enum ScrollBarMode { Auto }
     public class SelectionBarTemplateContainer { }
@@ -686,7 +680,7 @@ namespace DevExpress.Web.ASPxScheduler.Rendering {
 }
 
 namespace DevExpress.Web.ASPxScheduler.Localization {
-    public enum ASPxSchedulerStringId { Agenda_NoAppointmentsToDisplay, Caption_Day, Caption_Days, Caption_DeleteRecurrentApt, Caption_EndDate, Caption_Every, Caption_EveryWeekday, Caption_GotoDate, Caption_Months, Caption_Occurrences, Caption_Of, Caption_OfEvery, Caption_OpenRecurrentApt, Caption_RecurEvery, Caption_RecurrenceRange_EndBy, Caption_RecurrenceRange_NoEndDate, Caption_RecurrenceRange_OccurrenceCount, Caption_RecurrenceType_Daily, Caption_RecurrenceType_Monthly, Caption_RecurrenceType_Weekly, Caption_RecurrenceType_Yearly, Caption_ShowMore, Caption_The, Caption_WeeksOn, Form_ButtonCancel, Form_ButtonDelete, Form_ButtonDismiss, Form_ButtonDismissAll, Form_ButtonOk, Form_ButtonOpenItem, Form_ButtonSnooze, Form_ConfirmDelete, Form_ConfirmEdit, Form_Date, Form_Occurrence, Form_Recurrence, Form_Series, Form_ShowIn, Form_SnoozeInfo, Resources_ShowFilterWindow }
+    public enum ASPxSchedulerStringId { Agenda_NoAppointmentsToDisplay, Caption_Day, Caption_Days, Caption_DeleteRecurrentApt, Caption_EndDate, Caption_Every, Caption_EveryWeekday, Caption_GotoDate, Caption_Months, Caption_Occurrences, Caption_Of, Caption_OfEvery, Caption_OpenRecurrentApt, Caption_RecurEvery, Caption_RecurrenceRange_EndBy, Caption_RecurrenceRange_NoEndDate, Caption_RecurrenceRange_OccurrenceCount, Caption_RecurrenceType_Daily, Caption_RecurrenceType_Monthly, Caption_RecurrenceType_Weekly, Caption_RecurrenceType_Yearly, Caption_ShowMore, Caption_The, Caption_WeeksOn, Form_ButtonCancel, Form_ButtonDelete, Form_ButtonDismiss, Form_ButtonDismissAll, Form_ButtonOk, Form_ButtonOpenItem, Form_ButtonSnooze, Form_ConfirmDelete, Form_ConfirmEdit, Form_Date, Form_Occurrence, Form_Recurrence, Form_Series, Form_ShowIn, Form_SnoozeInfo, Resources_ShowFilterWindow, AppointmentToolTip_LoadingMsg, AptDialogButonCancel, AptDialogButonDelete, AptDialogButonOk, EditFormMonthlyOptionDateOfEachMonthLabel, EditFormMonthlyOptionWeekdayOfEachMonthLabel, EditFormRecurrencePatternEveryLabel, EditFormRecurrencePatternEveryWeekdayLabel, EditFormRecurrenceRangeEndAfterLabel, EditFormRecurrenceRangeEndByLabel, EditFormRecurrenceRangeGroupBoxText, EditFormRecurrenceRangeNoEndDateLabel, FlyoutPopup_DeleteButtonText, FlyoutPopup_EditButtonText, InplaceEditor_CancelButton, InplaceEditor_EditFormButton, InplaceEditor_SaveButton, MessageBoxNoButtonText, MessageBoxYesButtonText, NoViewsDefinedMessage, ReminderFormButtonDismiss, ReminderFormButtonDismissAll, ReminderFormButtonOpenItem, ReminderFormButtonSnooze, ShowDetailInformationLink, Today }
     /// <summary>The scheduler's texts: the id's words after its group prefix, split at capitals.</summary>
     public static class ASPxSchedulerLocalizer {
         /// <summary>The months of the year by name, with their numbers (1 to 12) as values.</summary>
@@ -713,7 +707,9 @@ namespace DevExpress.Web.ASPxScheduler.Dialogs {
         protected Enum CaptionStringIdBase { get; set; }
         protected Enum HelpTextStringIdBase { get; set; }
         protected virtual string GetLocalizedString(Enum value) { return value != null ? value.ToString() : null; }
-        public string Caption { get { return CaptionStringIdBase != null ? GetLocalizedString(CaptionStringIdBase) : null; } }
+        string caption;
+        /// <summary>The caption: the one given, else the text of the caption's string id.</summary>
+        public string Caption { get { return caption ?? (CaptionStringIdBase != null ? GetLocalizedString(CaptionStringIdBase) : null); } set { caption = value; } }
         public string HelpText { get { return HelpTextStringIdBase != null ? GetLocalizedString(HelpTextStringIdBase) : null; } }
     }
 }

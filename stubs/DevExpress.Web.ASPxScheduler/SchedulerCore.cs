@@ -7,6 +7,7 @@ using System.Globalization;
 using System.Linq;
 using System.Web.UI;
 using System.Web.UI.WebControls;
+using DevExpress.Web.Internal.LayoutBuilder;
 using DevExpress.Web.ASPxScheduler.Drawing;
 using DevExpress.Web.ASPxScheduler.Internal;
 using DevExpress.Web.Internal;
@@ -166,12 +167,38 @@ namespace DevExpress.Web.ASPxScheduler.Drawing {
                 if(image != null) Controls.Add(new ASPxImage { ImageUrl = image.Url, AlternateText = image.AlternateText });
         }
     }
+    /// <summary>The images of an appointment's clock: a face (AM or PM), and hands pointing at the hour (12 steps) and minute
+    /// (5-minute steps); whether the time is at night.</summary>
+    public class HorizontalAppointmentContentLayoutCalculator {
+        /// <summary>Night is from 18:00 to 6:00 (the clock face is the dark one).</summary>
+        public bool IsNightTime(DateTime time) { return time.Hour < 6 || time.Hour >= 18; }
+        /// <summary>The hour hand's step: 0-11, the hour on a 12-hour face.</summary>
+        public int CalculateHourArrowImageIntex(DateTime time) { return time.Hour % 12; }
+        /// <summary>The minute hand's step: 0-11, one per five minutes.</summary>
+        public int CalculateMinuteArrowImageIntex(DateTime time) { return time.Minute / 5; }
+        public ImageProperties GetClockFaceImage(DateTime time) { return new ImageProperties(time.Hour < 12 ? "ClockFaceAM.png" : "ClockFacePM.png"); }
+        public ImageProperties GetHourArrowImage(DateTime time) { return new ImageProperties("HourArrow" + CalculateHourArrowImageIntex(time) + ".png"); }
+        public ImageProperties GetMinuteArrowImage(DateTime time) { return new ImageProperties("MinuteArrow" + (CalculateMinuteArrowImageIntex(time) * 5) + ".png"); }
+    }
     public class ASPxDialogCallbackPanel : WebControl, IDialogCallbackPanel {
         public ASPxDialogCallbackPanel() : base(HtmlTextWriterTag.Div) { }
+        /// <summary>The panel's content rendered to html (what a callback sends back).</summary>
+        public string GetCallbackResultHtml() {
+            using(System.IO.StringWriter text = new System.IO.StringWriter(CultureInfo.InvariantCulture))
+            using(HtmlTextWriter writer = new HtmlTextWriter(text)) {
+                RenderContents(writer);
+                return text.ToString();
+            }
+        }
     }
     public class ASPxDialogFormLayout : WebControl, IDialogFormLayout, Dialogs.IClientObjectOwner {
+        DialogLayoutManager layoutManager;
         public ASPxDialogFormLayout() : base(HtmlTextWriterTag.Div) { }
         public Dictionary<string, object> JSProperties { get; } = new Dictionary<string, object>();
+        /// <summary>The layout's state keeper; its client state is the layout's client properties.</summary>
+        public DialogLayoutManager GetDialogLayoutManager() {
+            return layoutManager ?? (layoutManager = new DialogLayoutManager(this, () => new Hashtable(JSProperties), name => { object value; return JSProperties.TryGetValue(name, out value) ? Convert.ToString(value, CultureInfo.InvariantCulture) : null; }, () => Page == null ? null : Page.Request.Form));
+        }
     }
     public class ASPxSchedulerMenuItem : MenuItem { }
     /// <summary>The scheduler's popup menu (its items are the commands).</summary>
@@ -452,7 +479,7 @@ namespace DevExpress.XtraScheduler {
     }
     public class WebWeekBase : IWebCellContainer { }
     public delegate void DayCellPreparedEventHanlder(object sender, EventArgs e);
-    public enum ASPxperienceStringId { Loading }
+    public enum ASPxperienceStringId { Loading, PagerDefaultAllButtonText, PagerDefaultPreviousPageText, PagerDefaultNextPageText, PagerDefaultFirstPageText, PagerDefaultLastPageText }
     public enum RemindersFormDefaultAction { Custom, DismissAll, SnoozeAll }
     public enum SchedulerControlChangeType { Other }
     public interface IAppointmentSelectionService {
@@ -468,7 +495,17 @@ namespace DevExpress.XtraScheduler {
         void SetSelection(TimeInterval interval, Resource resource);
     }
     public static class ASPxperienceLocalizer {
-        public static string GetString(ASPxperienceStringId id) { return id == ASPxperienceStringId.Loading ? "Loading…" : id.ToString(); }
+        public static string GetString(ASPxperienceStringId id) {
+            switch(id) {
+                case ASPxperienceStringId.Loading: return "Loading…";
+                case ASPxperienceStringId.PagerDefaultAllButtonText: return "All";
+                case ASPxperienceStringId.PagerDefaultPreviousPageText: return "Prev";
+                case ASPxperienceStringId.PagerDefaultNextPageText: return "Next";
+                case ASPxperienceStringId.PagerDefaultFirstPageText: return "First";
+                case ASPxperienceStringId.PagerDefaultLastPageText: return "Last";
+                default: return id.ToString();
+            }
+        }
     }
     /// <summary>The recurrence patterns of a set of appointments (an occurrence stands for its pattern), each once.</summary>
     public static class DistinctRecurrencePatternsProvider {

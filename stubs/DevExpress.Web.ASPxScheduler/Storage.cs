@@ -122,6 +122,11 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
             Initialize(control.Storage, apt);
         }
         public ASPxScheduler Control { get; private set; }
+        /// <summary>The edited appointment's subject, times and resources (of its edited copy).</summary>
+        public string Subject { get { return EditedAppointmentCopy == null ? null : EditedAppointmentCopy.Subject; } set { if(EditedAppointmentCopy != null) EditedAppointmentCopy.Subject = value; } }
+        public DateTime Start { get { return EditedAppointmentCopy == null ? DateTime.MinValue : EditedAppointmentCopy.Start; } set { if(EditedAppointmentCopy != null) EditedAppointmentCopy.Start = value; } }
+        public DateTime End { get { return EditedAppointmentCopy == null ? DateTime.MinValue : EditedAppointmentCopy.End; } set { if(EditedAppointmentCopy != null) EditedAppointmentCopy.End = value; } }
+        public System.Collections.Generic.IEnumerable<object> ResourceIds { get { return EditedAppointmentCopy == null ? Enumerable.Empty<object>() : EditedAppointmentCopy.ResourceIds; } }
         protected override TimeZoneHelper SchedulerTimeZoneHelper { get { return Control.TimeZoneHelper; } }
         protected override bool ResourceSharingEnabled { get { return Control.Storage.ResourceSharing; } }
     }

@@ -24,7 +24,7 @@ namespace DevExpress.DashboardCommon {
 
     /// <summary>The options of one export format.</summary>
     public interface IDashboardExportOptions { }
-    public class DashboardPdfExportOptions : IDashboardExportOptions {
+    public partial class DashboardPdfExportOptions : IDashboardExportOptions {
         public DashboardFontInfo FontInfo { get; } = new DashboardFontInfo();
         public bool GridFitToPageWidth { get; set; } = true;
         public bool GridPrintHeadersOnEveryPage { get; set; } = true;
@@ -39,7 +39,7 @@ namespace DevExpress.DashboardCommon {
         public RangeFilterExportSizeMode RangeFilterSizeMode { get; set; } = RangeFilterExportSizeMode.Stretch;
         public bool RangeFilterAutomaticPageLayout { get; set; } = true;
     }
-    public class DashboardImageExportOptions : IDashboardExportOptions {
+    public partial class DashboardImageExportOptions : IDashboardExportOptions {
         public DashboardFontInfo FontInfo { get; } = new DashboardFontInfo();
     }
     public partial class DashboardExcelExportOptions : IDashboardExportOptions { }

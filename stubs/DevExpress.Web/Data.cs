@@ -114,7 +114,7 @@ namespace DevExpress.Web {
         public CalendarClientSideEvents(IPropertiesOwner owner) : base(owner) { }
     }
     /// <summary>The settings of a calendar: its buttons, texts, css and client behaviour.</summary>
-    public class CalendarProperties : EditPropertiesBase {
+    public partial class CalendarProperties : EditPropertiesBase {
         public CalendarProperties() { }
         public CalendarProperties(IPropertiesOwner owner) : base(owner) { }
         public virtual bool ShowClearButton { get { return GetBoolProperty("ShowClearButton", true); } set { SetBoolProperty("ShowClearButton", true, value); } }
@@ -131,7 +131,7 @@ namespace DevExpress.Web {
         protected virtual CalendarFastNavProperties CreateFastNavProperties() { return new CalendarFastNavProperties(); }
     }
     /// <summary>A month calendar: Columns x Rows months from the visible date, as a table of days.</summary>
-    public class ASPxCalendar : ASPxEditBase {
+    public partial class ASPxCalendar : ASPxEditBase {
         DateTime visibleDate = DateTime.Today;
         protected EventHandler DayCellPreparedEventHanlder;
         public event EventHandler DayCellPrepared { add { DayCellPreparedEventHanlder += value; } remove { DayCellPreparedEventHanlder -= value; } }
@@ -175,7 +175,7 @@ namespace DevExpress.Web {
             }
         }
     }
-    public class ASPxDateEdit : ASPxEditBase {
+    public partial class ASPxDateEdit : ASPxEditBase {
         public DateTime Date { get { return Value is DateTime ? (DateTime)Value : DateTime.MinValue; } set { Value = value; } }
         public CalendarProperties CalendarProperties { get; } = new CalendarProperties();
     }

@@ -9,7 +9,7 @@ using DevExpress.Utils;
 using DevExpress.Web.Internal;
 
 namespace DevExpress.Web {
-    public enum EditorInplaceMode { StandAlone, Inplace, EditForm }
+    public enum EditorInplaceMode { StandAlone, Inplace, EditForm, Inline }
     public enum AutoBoolean { Auto, True, False }
     public enum PopupHorizontalAlign { NotSet, LeftSides, RightSides, Center, OutsideLeft, OutsideRight, WindowCenter }
     public enum PopupVerticalAlign { NotSet, TopSides, BottomSides, Middle, Above, Below, WindowCenter }
@@ -55,7 +55,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>The settings of an editor that a column or form creates; CreateEdit makes the editor control.</summary>
-    public class EditPropertiesBase : PropertiesBase {
+    public partial class EditPropertiesBase : PropertiesBase {
         public EditPropertiesBase() { }
         public EditPropertiesBase(IPropertiesOwner owner) : base(owner) { }
         public string DisplayFormatString { get { return GetStringProperty("DisplayFormatString", string.Empty); } set { SetStringProperty("DisplayFormatString", string.Empty, value ?? string.Empty); } }
@@ -92,17 +92,17 @@ namespace DevExpress.Web {
         public TextBoxProperties() { }
         public TextBoxProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class MemoProperties : TextEditProperties {
+    public partial class MemoProperties : TextEditProperties {
         public MemoProperties() { }
         public MemoProperties(IPropertiesOwner owner) : base(owner) { }
         public int Rows { get { return GetIntProperty("Rows", 0); } set { SetIntProperty("Rows", 0, value); } }
         protected override ASPxEditBase CreateEditInstance() { return new ASPxTextBoxEdit { TextMode = TextBoxMode.MultiLine }; }
     }
-    public class ButtonEditProperties : TextBoxProperties {
+    public partial class ButtonEditProperties : TextBoxProperties {
         public ButtonEditProperties() { }
         public ButtonEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class DropDownEditProperties : ButtonEditProperties {
+    public partial class DropDownEditProperties : ButtonEditProperties {
         public DropDownEditProperties() { }
         public DropDownEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
@@ -115,13 +115,13 @@ namespace DevExpress.Web {
             return base.GetDisplayText(value);
         }
     }
-    public class ComboBoxProperties : DropDownEditProperties {
+    public partial class ComboBoxProperties : DropDownEditProperties {
         public ComboBoxProperties() { }
         public ComboBoxProperties(IPropertiesOwner owner) : base(owner) { }
         public string TextField { get { return GetStringProperty("TextField", string.Empty); } set { SetStringProperty("TextField", string.Empty, value); } }
         public string ValueField { get { return GetStringProperty("ValueField", string.Empty); } set { SetStringProperty("ValueField", string.Empty, value); } }
     }
-    public class TokenBoxProperties : TextBoxProperties {
+    public partial class TokenBoxProperties : TextBoxProperties {
         public TokenBoxProperties() { }
         public TokenBoxProperties(IPropertiesOwner owner) : base(owner) { }
     }
@@ -129,17 +129,17 @@ namespace DevExpress.Web {
         public ColorEditProperties() { }
         public ColorEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class SpinEditProperties : ButtonEditProperties {
+    public partial class SpinEditProperties : ButtonEditProperties {
         public SpinEditProperties() { }
         public SpinEditProperties(IPropertiesOwner owner) : base(owner) { }
         public decimal MinValue { get { return GetDecimalProperty("MinValue", 0m); } set { SetDecimalProperty("MinValue", 0m, value); } }
         public decimal MaxValue { get { return GetDecimalProperty("MaxValue", 0m); } set { SetDecimalProperty("MaxValue", 0m, value); } }
     }
-    public class TimeEditProperties : ButtonEditProperties {
+    public partial class TimeEditProperties : ButtonEditProperties {
         public TimeEditProperties() { }
         public TimeEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class CheckBoxProperties : EditPropertiesBase {
+    public partial class CheckBoxProperties : EditPropertiesBase {
         public CheckBoxProperties() { }
         public CheckBoxProperties(IPropertiesOwner owner) : base(owner) { }
         protected override ASPxEditBase CreateEditInstance() { return new ASPxCheckBoxEdit(); }
@@ -157,11 +157,11 @@ namespace DevExpress.Web {
         public ImageEditProperties() { }
         public ImageEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class BinaryImageEditProperties : ImageEditPropertiesBase {
+    public partial class BinaryImageEditProperties : ImageEditPropertiesBase {
         public BinaryImageEditProperties() { }
         public BinaryImageEditProperties(IPropertiesOwner owner) : base(owner) { }
     }
-    public class ProgressBarProperties : EditPropertiesBase {
+    public partial class ProgressBarProperties : EditPropertiesBase {
         public ProgressBarProperties() { }
         public ProgressBarProperties(IPropertiesOwner owner) : base(owner) { }
         public decimal Minimum { get { return GetDecimalProperty("Minimum", 0m); } set { SetDecimalProperty("Minimum", 0m, value); } }
@@ -169,8 +169,11 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Base of the editor controls: a value shown through its properties.</summary>
-    public class ASPxEditBase : ASPxWebControl {
-        public EditPropertiesBase Properties { get; set; }
+    public partial class ASPxEditBase : ASPxWebControl {
+        EditPropertiesBase properties;
+        /// <summary>The editor's settings: the ones set, else those CreateProperties makes (none for the plain editor).</summary>
+        public EditPropertiesBase Properties { get { return properties ?? (properties = CreateProperties()); } set { properties = value; } }
+        protected virtual EditPropertiesBase CreateProperties() { return null; }
         public virtual object Value {
             get { return GetObjectProperty("Value", null); }
             set { SetObjectProperty("Value", null, value); }

@@ -607,7 +607,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Size, position and behaviour of one popup window of a grid.</summary>
-    public class GridPopupSettingsBase : PropertiesBase {
+    public partial class GridPopupSettingsBase : PropertiesBase {
         public GridPopupSettingsBase(IPropertiesOwner owner) : base(owner) { }
         public Unit Width { get { return GetUnitProperty("Width", Unit.Empty); } set { SetUnitProperty("Width", Unit.Empty, value); } }
         public Unit Height { get { return GetUnitProperty("Height", Unit.Empty); } set { SetUnitProperty("Height", Unit.Empty, value); } }
@@ -625,7 +625,7 @@ namespace DevExpress.Web {
     public class GridCustomizationWindowPopupSettings : GridPopupSettingsBase { public GridCustomizationWindowPopupSettings(IPropertiesOwner owner) : base(owner) { } }
     public class GridFilterControlPopupSettings : GridPopupSettingsBase { public GridFilterControlPopupSettings(IPropertiesOwner owner) : base(owner) { } }
     public class GridHeaderFilterPopupSettings : GridPopupSettingsBase { public GridHeaderFilterPopupSettings(IPropertiesOwner owner) : base(owner) { } }
-    public class GridEditFormPopupSettings : GridPopupSettingsBase { public GridEditFormPopupSettings(IPropertiesOwner owner) : base(owner) { } }
+    public partial class GridEditFormPopupSettings : GridPopupSettingsBase { public GridEditFormPopupSettings(IPropertiesOwner owner) : base(owner) { } }
 
     /// <summary>The panel shown while a callback runs.</summary>
     public class SettingsLoadingPanel : PropertiesBase {
@@ -639,7 +639,7 @@ namespace DevExpress.Web {
     public enum ImagePosition { Left, Top, Right, Bottom }
 
     /// <summary>Pager settings: visibility, position, numeric buttons.</summary>
-    public class PagerSettingsEx : PropertiesBase {
+    public partial class PagerSettingsEx : PropertiesBase {
         public PagerSettingsEx(IPropertiesOwner owner) : base(owner) { }
         public bool Visible { get { return GetBoolProperty("Visible", true); } set { SetBoolProperty("Visible", true, value); } }
         public virtual PagerPosition Position { get { return (PagerPosition)GetEnumProperty("Position", PagerPosition.Bottom); } set { SetEnumProperty("Position", PagerPosition.Bottom, value); Changed(); } }

@@ -178,7 +178,7 @@ namespace DevExpress.Web {
     }
     /// <summary>A list of dates (e.g. holidays), written as comma-separated invariant dates.</summary>
     [TypeConverter(typeof(DateTimeCollectionConverter))]
-    public class DateTimeCollection : List<DateTime> {
+    public partial class DateTimeCollection : List<DateTime> {
         public override string ToString() { return string.Join(",", ConvertAll(d => d.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture))); }
     }
     public class DateTimeCollectionConverter : TypeConverter {

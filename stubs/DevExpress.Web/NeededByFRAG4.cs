@@ -17,7 +17,7 @@ namespace DevExpress.Web {
     /// <summary>How an editor shows a failed check: the error's display mode, its position and whether space is kept for it.</summary>
     public partial class ValidationSettings {
         public ValidationSettings() { ErrorDisplayMode = ErrorDisplayMode.ImageWithText; ErrorTextPosition = ErrorTextPosition.Right; Display = Display.Static; }
-        public ErrorDisplayMode ErrorDisplayMode { get; set; }
+        public virtual ErrorDisplayMode ErrorDisplayMode { get; set; }
         public ErrorTextPosition ErrorTextPosition { get; set; }
         public Display Display { get; set; }
     }
@@ -51,14 +51,14 @@ namespace DevExpress.Web {
     /// <summary>A column of a grid view.</summary>
     public class GridViewColumn : WebColumnBase { }
     /// <summary>A column bound to a data field; its edit template (when set) makes the cell's editor.</summary>
-    public class GridViewDataColumn : GridViewColumn {
+    public partial class GridViewDataColumn : GridViewColumn {
         public GridViewDataColumn() { }
         public GridViewDataColumn(string fieldName) { FieldName = fieldName; }
         public string FieldName { get { return GetStringProperty("FieldName", string.Empty); } set { SetStringProperty("FieldName", string.Empty, value); } }
         public ITemplate EditItemTemplate { get; set; }
     }
     /// <summary>The column of the row commands (edit, delete ...).</summary>
-    public class GridViewCommandColumn : GridViewColumn { }
+    public partial class GridViewCommandColumn : GridViewColumn { }
     /// <summary>The columns of a grid view, also found by field name or name.</summary>
     public class GridViewColumnCollection : Collection<GridViewColumn> {
         public GridViewColumnCollection(IWebControlObject owner) : base(owner) { }
@@ -77,7 +77,7 @@ namespace DevExpress.Web {
         public ScrollBarMode VerticalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
         public int VerticalScrollableHeight { get { return GetIntProperty("VerticalScrollableHeight", 0); } set { SetIntProperty("VerticalScrollableHeight", 0, value); } }
     }
-    public class ASPxGridViewPagerSettings {
+    public partial class ASPxGridViewPagerSettings {
         public GridViewPagerMode Mode { get; set; }
     }
     public class GridViewBatchEditSettings : PropertiesBase {
@@ -85,12 +85,12 @@ namespace DevExpress.Web {
         public GridViewBatchEditSettings(ASPxGridView grid) : base(grid) { }
         public bool AllowValidationOnEndEdit { get { return GetBoolProperty("AllowValidationOnEndEdit", false); } set { SetBoolProperty("AllowValidationOnEndEdit", false, value); } }
     }
-    public class ASPxGridViewEditingSettings {
+    public partial class ASPxGridViewEditingSettings {
         readonly GridViewBatchEditSettings batchEditSettings = new GridViewBatchEditSettings();
         public GridViewBatchEditSettings BatchEditSettings { get { return batchEditSettings; } }
     }
     /// <summary>A grid of rows and columns with its settings, client properties and client events.</summary>
-    public partial class ASPxGridView : ASPxWebControl {
+    public partial class ASPxGridView : ASPxGridBase {
         readonly GridViewColumnCollection columns;
         readonly ASPxGridViewSettings settings = new ASPxGridViewSettings();
         readonly ASPxGridViewPagerSettings settingsPager = new ASPxGridViewPagerSettings();

@@ -23,23 +23,14 @@ namespace DevExpress.Utils.Serializing {
 namespace DevExpress.Web {
     /// <summary>How an editor checks its value: the settings object that an edit-properties class exposes.</summary>
     public partial class ValidationSettings { }
-    /// <summary>An item of a list editor: its text and value.</summary>
-    public class ListEditItem {
-        public ListEditItem() { }
-        public ListEditItem(string text, object value) { Text = text; Value = value; }
-        public string Text { get; set; }
-        public object Value { get; set; }
-    }
-    public class ListEditItemCollection : List<ListEditItem> {
-        public ListEditItem Add(string text, object value) { ListEditItem item = new ListEditItem(text, value); Add(item); return item; }
-    }
+    // ListEditItem and ListEditItemCollection: see ListEdit.WEB6.cs (collection items, as fragment 053's list editors derive from them).
     /// <summary>An editor that picks from a list of items; Value is the selected item's value.</summary>
     public class ASPxListEdit : ASPxEditBase {
         public ListEditItemCollection Items { get; } = new ListEditItemCollection();
         public ListEditItem SelectedItem { get { return Items.Find(i => Equals(i.Value, Value)); } }
     }
-    public class ASPxComboBox : ASPxListEdit { }
-    public class ASPxRadioButtonList : ASPxListEdit { }
+    public partial class ASPxComboBox : ASPxListEdit { }
+    public partial class ASPxRadioButtonList : ASPxListEdit { }
     public class ASPxCheckBoxList : ASPxListEdit {
         /// <summary>How many items a row shows (0: all in one row).</summary>
         public int RepeatColumns { get; set; }
@@ -57,7 +48,7 @@ namespace DevExpress.Web {
             base.Render(writer);
         }
     }
-    public class ASPxListBox : ASPxListEdit {
+    public partial class ASPxListBox : ASPxListEdit {
         public ASPxWebControl ParentSkinOwner { get; set; }
     }
     public enum AnimationType { None, Fade, Slide, Auto }
@@ -73,7 +64,7 @@ namespace DevExpress.Web {
         public PopupAdaptiveHorizontalAlign HorizontalAlign { get; set; }
     }
     /// <summary>A popup window: a header, the content, a footer; shown modal or not, where its alignment says.</summary>
-    public partial class ASPxPopupControl : ASPxWebControl {
+    public partial class ASPxPopupControl : ASPxPopupControlBase {
         protected virtual bool HideBodyScrollWhenModal() { return Modal; }
         protected virtual bool LoadWindowsState(string state) { return !string.IsNullOrEmpty(state); }
         protected virtual bool IsDefaultAppearanceEnabled() { return true; }
@@ -116,19 +107,11 @@ namespace DevExpress.Web {
             base.RenderContents(writer);
         }
     }
-    public class ASPxPopupMenu : ASPxWebControl { }
-    /// <summary>An item of a menu: its name, text and image.</summary>
-    public class MenuItem {
-        public MenuItem() { }
-        public MenuItem(string text, string name) { Text = text; Name = name; }
-        public string Name { get; set; }
-        public string Text { get; set; }
-        public ImageProperties Image { get; } = new ImageProperties();
-    }
+    // ASPxPopupMenu and MenuItem are in Menu.WEB5.cs (the menu stand-in).
 }
 
 namespace DevExpress.Web.Internal {
-    public static class ColorUtils {
+    public static partial class ColorUtils {
         public static string ToHexColor(System.Drawing.Color color) {
             return color.IsEmpty ? null : string.Format("#{0:X2}{1:X2}{2:X2}", color.R, color.G, color.B);
         }

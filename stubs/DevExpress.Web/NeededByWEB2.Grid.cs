@@ -52,10 +52,10 @@ namespace DevExpress.Web {
             if(settings != null) image.Assign(settings.Image);
         }
     }
-    public class GridViewCommandButtonSettings : GridCommandButtonSettingsBase {
+    public class GridViewCommandButtonSettings : GridCommandButtonSettings {
         public GridViewCommandButtonSettings(ASPxGridView grid) : base(grid) { }
     }
-    public class GridViewAdaptiveCommandButtonSettings : GridCommandButtonSettingsBase {
+    public class GridViewAdaptiveCommandButtonSettings : GridCommandButtonSettings {
         public GridViewAdaptiveCommandButtonSettings(ASPxGridView grid) : base(grid) { }
     }
     public class GridViewCustomizationDialogCommandButtonSettings : GridCommandButtonSettingsBase {
@@ -63,7 +63,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>How a grid's edit-form popup adapts to a narrow window.</summary>
-    public class GridEditFormPopupControlAdaptivitySettings : PropertiesBase {
+    public class GridEditFormPopupControlAdaptivitySettings : GridPopupControlAdaptivitySettings {
         public GridEditFormPopupControlAdaptivitySettings(IPropertiesOwner owner) : base(owner) { }
         /// <summary>The mode a new settings object has (a derived class sets its own).</summary>
         protected PopupControlAdaptivityMode DefaultMode { get; set; }
@@ -170,11 +170,5 @@ namespace DevExpress.Web {
         public System.Web.UI.ITemplate Header { get; set; }
         public System.Web.UI.ITemplate StatusBar { get; set; }
         public System.Web.UI.ITemplate EmptyDataRow { get; set; }
-    }
-    /// <summary>The settings of a page control that its owner shares with its parts.</summary>
-    public class PageControlProperties : PropertiesBase {
-        public PageControlProperties(IPropertiesOwner owner) : base(owner) { }
-        public bool EnableTabScrolling { get { return GetBoolProperty("EnableTabScrolling", false); } set { SetBoolProperty("EnableTabScrolling", false, value); } }
-        public int ActiveTabIndex { get { return GetIntProperty("ActiveTabIndex", 0); } set { SetIntProperty("ActiveTabIndex", 0, value); } }
     }
 }

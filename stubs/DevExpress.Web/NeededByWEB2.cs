@@ -74,7 +74,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>A list of plain values (numbers, texts) that tells when it changes; empty values are not taken.</summary>
-    public class CustomCollection<T> : IList<T>, IList {
+    public partial class CustomCollection<T> : IList<T>, IList {
         readonly List<T> items = new List<T>();
         protected virtual bool IsNullOrEmpty(T value) { return value == null; }
         protected virtual void Changed() { }

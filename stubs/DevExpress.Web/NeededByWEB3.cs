@@ -74,9 +74,9 @@ namespace DevExpress.XtraScheduler.UI { public static class SchedulerUINamespace
 
 namespace DevExpress.Web.Internal.LayoutBuilder {
     /// <summary>An element of a dialog's layout.</summary>
-    public interface IDialogLayoutElement { }
+    public partial interface IDialogLayoutElement { }
     /// <summary>A dialog's collection of layout elements, read as a sequence.</summary>
-    public interface IDialogCollection<T> {
+    public partial interface IDialogCollection<T> {
         IEnumerable<T> ToIEnumerable();
     }
     /// <summary>A dialog part that lays its elements out in a grid of ColCount columns.</summary>

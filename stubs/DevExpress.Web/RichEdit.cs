@@ -47,7 +47,7 @@ namespace DevExpress.Web {
 }
 
 namespace DevExpress.Web.Internal {
-    public static class CommonUtils {
+    public static partial class CommonUtils {
         public static void CheckNegativeValue(int value, string name) {
             if(value < 0) throw new ArgumentOutOfRangeException(name, "The value of '" + name + "' cannot be negative.");
         }

@@ -143,7 +143,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>One item of a view-state managed collection.</summary>
-    public class CollectionItem : StateManager, IPropertiesOwner {
+    public partial class CollectionItem : StateManager, IPropertiesOwner {
         public Collection Collection { get; internal set; }
         public int Index { get { return Collection != null ? Collection.IndexOf(this) : -1; } }
         public virtual void Assign(CollectionItem source) {
@@ -161,7 +161,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>An ordered list of collection items whose view state is saved with the owner.</summary>
-    public class Collection : StateManager, IList, IAssignableCollection {
+    public partial class Collection : StateManager, IList, IAssignableCollection {
         readonly List<CollectionItem> items = new List<CollectionItem>();
         public Collection() { }
         public Collection(IWebControlObject owner) { Owner = owner; }

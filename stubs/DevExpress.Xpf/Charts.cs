@@ -113,7 +113,7 @@ namespace DevExpress.Xpf.Charts {
         public StackedBarTotalLabel StackedBarTotalLabel { get; set; }
     }
     public partial class StackedBarTotalLabel : ChartElement { }
-    public class CrosshairOptions : ChartDependencyObject {
+    public partial class CrosshairOptions : ChartDependencyObject {
         public bool ShowArgumentLine { get; set; } = true;
         public bool ShowValueLine { get; set; }
     }
@@ -154,7 +154,7 @@ namespace DevExpress.Xpf.Charts {
     public class ManualNumericScaleOptions : NumericScaleOptionsBase { }
     public class ContinuousNumericScaleOptions : NumericScaleOptionsBase { }
     public class ContinuousDateTimeScaleOptions : DateTimeScaleOptionsBase { }
-    public class ManualDateTimeScaleOptions : DateTimeScaleOptionsBase {
+    public partial class ManualDateTimeScaleOptions : DateTimeScaleOptionsBase {
         public DateTimeMeasureUnit MeasureUnit { get; set; } = DateTimeMeasureUnit.Day;
     }
 

@@ -33,7 +33,7 @@ namespace DevExpress.Xpf.Grid {
         public DataTemplate CellTemplate { get { return (DataTemplate)GetValue(CellTemplateProperty); } set { SetValue(CellTemplateProperty, value); } }
     }
 
-    public class GridColumnCollection : ObservableCollection<GridColumn> { }
+    public partial class GridColumnCollection : ObservableCollection<GridColumn> { }
 
     /// <summary>What a cell template binds to: the column and the cell's value.</summary>
     public class GridColumnData : DependencyObject {
@@ -48,7 +48,7 @@ namespace DevExpress.Xpf.Grid {
     }
 
     public enum CustomSummaryProcess { Start, Calculate, Finalize }
-    public class CustomSummaryEventArgs : EventArgs {
+    public partial class CustomSummaryEventArgs : EventArgs {
         public CustomSummaryEventArgs(CustomSummaryProcess process, object fieldValue, int rowHandle) { SummaryProcess = process; FieldValue = fieldValue; RowHandle = rowHandle; }
         public CustomSummaryProcess SummaryProcess { get; private set; }
         public object FieldValue { get; private set; }

@@ -4,7 +4,9 @@ using System.Windows;
 using System.Windows.Controls;
 
 namespace DevExpress.Xpf.Map {
-    public class GeoPoint {
+    /// <summary>A point on a map, in whatever coordinates the map uses.</summary>
+    public abstract class CoordPoint { }
+    public class GeoPoint : CoordPoint {
         public GeoPoint() { }
         public GeoPoint(double latitude, double longitude) { Latitude = latitude; Longitude = longitude; }
         public double Latitude { get; set; }

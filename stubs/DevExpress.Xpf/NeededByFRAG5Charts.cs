@@ -409,8 +409,6 @@ namespace DevExpress.Xpf.Charts {
 	}
 	public delegate void CustomizeSeriesEventHandler(object sender, global::System.EventArgs e);
 	public delegate void CustomizeTotalLabelEventHandler(object sender, global::System.EventArgs e);
-	public partial class DataFilterCondition {
-	}
 	public partial class DateTimeMeasurementUnit {
 	}
 	public partial class DateTimeOptions {
@@ -661,8 +659,6 @@ namespace DevExpress.Xpf.Charts {
 	public partial class PentagonMarker2DModelControl : global::DevExpress.Xpf.Charts.PredefinedMarker2DModelControl {
 	}
 	public partial class PercentOptions {
-	}
-	public partial class PieLabelPosition {
 	}
 	public partial class PieSeries2DItemsControl : global::DevExpress.Xpf.Charts.Diagram2DItemsControl {
 		public static readonly global::System.Windows.DependencyProperty PointsContainerProperty = global::System.Windows.DependencyProperty.Register("PointsContainer", typeof(object), typeof(PieSeries2DItemsControl));

@@ -655,8 +655,6 @@ namespace DevExpress.Xpf.Editors.Settings {
 	}
 	public partial class ComboBoxEditSettings : global::DevExpress.Xpf.Editors.Settings.LookUpEditSettingsBase {
 	}
-	public partial class EditSettingsHorizontalAlignment {
-	}
 	public partial class FontEditSettings : global::DevExpress.Xpf.Editors.Settings.ComboBoxEditSettings {
 		public static readonly global::System.Windows.DependencyProperty AllowConfirmFontUseDialogProperty = global::System.Windows.DependencyProperty.Register("AllowConfirmFontUseDialog", typeof(bool), typeof(FontEditSettings));
 	}

@@ -24,8 +24,6 @@ namespace DevExpress.Xpf.Map {
 	}
 	public partial class DiamondMarkerModelControl : global::DevExpress.Xpf.Map.MarkerBubbleControlBase {
 	}
-	public partial class ElementSelectionMode {
-	}
 	public partial class HexagonMarkerModelControl : global::DevExpress.Xpf.Map.MarkerBubbleControlBase {
 	}
 	public partial class HighlightedItemRenderControl : global::System.Windows.Controls.Control {
@@ -231,8 +229,6 @@ namespace DevExpress.Xpf.Map {
 		public static readonly global::System.Windows.DependencyProperty TypeProperty = global::System.Windows.DependencyProperty.Register("Type", typeof(global::DevExpress.Xpf.Map.SizeLegendType), typeof(SizeLegend));
 	}
 	public partial class SizeLegendItemCollection {
-	}
-	public partial class SizeLegendType {
 	}
 	public partial class SquareMarkerModelControl : global::DevExpress.Xpf.Map.MarkerBubbleControlBase {
 	}

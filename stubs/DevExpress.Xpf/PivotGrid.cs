@@ -5,13 +5,13 @@ using System.Windows;
 using DevExpress.Mvvm.UI;
 
 namespace DevExpress.Xpf.PivotGrid {
-    public class CellInfo {
+    public partial class CellInfo {
         public CellInfo(int columnIndex, int rowIndex, object value) { ColumnIndex = columnIndex; RowIndex = rowIndex; Value = value; }
         public int ColumnIndex { get; private set; }
         public int RowIndex { get; private set; }
         public object Value { get; private set; }
     }
-    public class FieldValueInfo {
+    public partial class FieldValueInfo {
         public FieldValueInfo(string fieldName, object value, bool isColumn) { FieldName = fieldName; Value = value; IsColumn = isColumn; }
         public string FieldName { get; private set; }
         public object Value { get; private set; }

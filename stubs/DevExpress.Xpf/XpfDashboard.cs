@@ -5,15 +5,15 @@ using System.ComponentModel;
 
 namespace DevExpress.Xpf.Charts {
     public enum AxisAlignment { Far, Near }
-    public enum Bar2DLabelPosition {  }
+    public enum Bar2DLabelPosition { Center, Outside }
     public enum Bubble2DLabelPosition { Center, Outside }
     public enum CrosshairLabelMode { ShowCommonForAllSeries, ShowForEachSeries }
-    public class CustomDrawCrosshairEventArgs : EventArgs { }
+    public partial class CustomDrawCrosshairEventArgs : EventArgs { }
     public partial class CustomDrawSeriesEventArgs : EventArgs { }
     public partial class CustomDrawSeriesPointEventArgs : EventArgs { }
     public enum ResolveOverlappingMode { Default, HideOverlapped, None }
     public enum ScrollBarAlignment { Far, Near }
-    public enum TextOrientation {  }
+    public enum TextOrientation { Horizontal, TopToBottom, BottomToTop }
 }
 
 namespace DevExpress.Xpf.Core {
@@ -23,14 +23,14 @@ namespace DevExpress.Xpf.Core {
 }
 
 namespace DevExpress.Xpf.Editors {
-    public class HyperlinkEditRequestNavigationEventArgs : EventArgs { }
+    public partial class HyperlinkEditRequestNavigationEventArgs : EventArgs { }
 }
 
 namespace DevExpress.Xpf.Editors.RangeControl {
 }
 
 namespace DevExpress.Xpf.Grid {
-    public class CustomColumnDisplayTextEventArgs : EventArgs { }
+    public partial class CustomColumnDisplayTextEventArgs : EventArgs { }
     public enum GridViewNavigationStyle { None, Row }
     public enum MultiSelectMode { MultipleRow, None, Row }
 }
@@ -38,22 +38,11 @@ namespace DevExpress.Xpf.Grid {
 namespace DevExpress.Xpf.Map {
     /// <summary>The colours of a map colorizer, in order.</summary>
     public class ColorCollection : System.Collections.ObjectModel.Collection<System.Windows.Media.Color> { }
-    public class MapBubble { }
-    public class MapCustomElement { }
-    public class MapDot { }
-    public class MapHitInfo { }
-    public class MapItem { }
-    [AttributeUsage(AttributeTargets.All, AllowMultiple = true)]
-    public class MapItemAttribute : Attribute { }
-    public class MapPath { }
-    public class MapPie { }
-    public class ViewportChangedEventArgs : EventArgs { }
 }
 
 namespace DevExpress.Xpf.PivotGrid {
-    public class ChangeValueExpandStateRequestedEventArgs : EventArgs { }
-    public class PivotCellDisplayTextEventArgs : EventArgs { }
-    public class PivotFieldDisplayTextEventArgs : EventArgs { }
+    public partial class PivotCellDisplayTextEventArgs : EventArgs { }
+    public partial class PivotFieldDisplayTextEventArgs : EventArgs { }
 }
 
 namespace DevExpress.Xpf.TreeMap {
@@ -68,8 +57,8 @@ namespace DevExpress.Xpf.PivotGrid {
     public enum FormatConditionIcon { None }
 }
 namespace DevExpress.Xpf.Core.ConditionalFormatting {
-    public class Format { }
+    public partial class Format { }
 }
 namespace DevExpress.Xpf.Editors.Internal {
-    public static class WindowsFormsHelper { }
+    public static partial class WindowsFormsHelper { }
 }

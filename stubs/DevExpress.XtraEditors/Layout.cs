@@ -553,7 +553,7 @@ namespace DevExpress.XtraLayout
             else if (c is BaseEdit && !(c is MemoEdit) && !(c is RadioGroup) && !(c is PictureEdit) && c.Height > 0)
                 target = new Rectangle(inner.X, inner.Y, inner.Width, Math.Min(inner.Height, Math.Max(c.Height, 20)));
             c.Bounds = target;
-            c.Enabled = li.Enabled && c.Enabled;
+            if (!li.Enabled) c.Enabled = false;
             if (!li.ContentVisible) return;
             c.Visible = true;
             shown.Add(c);

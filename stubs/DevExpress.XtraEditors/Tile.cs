@@ -291,7 +291,7 @@ namespace DevExpress.XtraEditors
         private int indentGroups = 56;
         public Padding ItemPadding { get; set; } = new Padding(8);
         public int MaxId { get; set; }
-        public int RowCount { get; set; }
+        public int RowCount { get; set; } = 5;
         public int ColumnCount { get; set; }
         public bool ShowText { get; set; }
         public bool ShowGroupText { get; set; }

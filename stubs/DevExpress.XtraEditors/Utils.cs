@@ -567,22 +567,6 @@ namespace DevExpress.Data
     }
     public delegate void SelectionChangedEventHandler(object sender, SelectionChangedEventArgs e);
 
-    public partial class CustomSummaryEventArgs : EventArgs
-    {
-        public object Item { get; set; }
-        public object FieldValue { get; set; }
-        public object TotalValue { get; set; }
-        public bool TotalValueReady { get; set; }
-        public CustomSummaryProcess SummaryProcess { get; set; }
-        public int RowHandle { get; set; }
-        public bool IsTotalSummary { get; set; }
-        public bool IsGroupSummary { get; set; }
-        public int GroupRowHandle { get; set; }
-        public object GetValue(string fieldName) { return null; }
-    }
-    public enum CustomSummaryProcess { Start, Calculate, Finalize }
-    public delegate void CustomSummaryEventHandler(object sender, CustomSummaryEventArgs e);
-
     /// <summary>Rows fetched page by page through the form's handlers: AcquireInnerList gives the list, MoreRows each page.</summary>
     public partial class VirtualServerModeSource : Component, IListSource, ISupportInitialize
     {

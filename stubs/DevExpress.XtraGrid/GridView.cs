@@ -227,18 +227,26 @@ namespace DevExpress.XtraGrid.Views.Grid
         public AppearanceObject CustomizationFormHint { get; } = new AppearanceObject();
     }
 
+    /// <summary>The print appearances: each starts with the default font, which the printed report sizes its fonts from.</summary>
     public partial class GridViewPrintAppearances
     {
-        public AppearanceObject EvenRow { get; } = new AppearanceObject();
-        public AppearanceObject OddRow { get; } = new AppearanceObject();
-        public AppearanceObject FooterPanel { get; } = new AppearanceObject();
-        public AppearanceObject GroupFooter { get; } = new AppearanceObject();
-        public AppearanceObject GroupRow { get; } = new AppearanceObject();
-        public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
-        public AppearanceObject Lines { get; } = new AppearanceObject();
-        public AppearanceObject Preview { get; } = new AppearanceObject();
-        public AppearanceObject Row { get; } = new AppearanceObject();
-        public AppearanceObject FilterPanel { get; } = new AppearanceObject();
+        private static AppearanceObject Padrao()
+        {
+            var a = new AppearanceObject { Font = Control.DefaultFont };
+            a.Options.UseFont = false;
+            return a;
+        }
+
+        public AppearanceObject EvenRow { get; } = Padrao();
+        public AppearanceObject OddRow { get; } = Padrao();
+        public AppearanceObject FooterPanel { get; } = Padrao();
+        public AppearanceObject GroupFooter { get; } = Padrao();
+        public AppearanceObject GroupRow { get; } = Padrao();
+        public AppearanceObject HeaderPanel { get; } = Padrao();
+        public AppearanceObject Lines { get; } = Padrao();
+        public AppearanceObject Preview { get; } = Padrao();
+        public AppearanceObject Row { get; } = Padrao();
+        public AppearanceObject FilterPanel { get; } = Padrao();
     }
 
     /// <summary>A table of rows and columns with optional grouping, footer summaries, check-box selection and in-place editors.</summary>

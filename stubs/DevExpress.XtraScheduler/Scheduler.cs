@@ -179,7 +179,7 @@ namespace DevExpress.XtraScheduler
                 g.DrawRectangle(Pens.LightGray, cell);
                 TextRenderer.DrawText(g, day.Day.ToString(), Font, new Point(cell.Left + 2, cell.Top + 2), inMonth ? ForeColor : Color.Gray);
                 int y = cell.Top + Font.Height + 4;
-                foreach (var a in apts.Where(a => a.Start.Date <= day && (a.End.Date >= day || a.End <= a.Start) && (a.Start.Date == day || a.AllDay || a.End.Date >= day)))
+                foreach (var a in apts.Where(a => a.Start.Date <= day && (a.End.Date >= day || (a.End <= a.Start && a.Start.Date == day)) && (a.Start.Date == day || a.AllDay || a.End.Date >= day)))
                 {
                     if (y + aptFont.Height > cell.Bottom) break;
                     var r = new Rectangle(cell.Left + 2, y, cell.Width - 4, aptFont.Height + 2);

@@ -58,6 +58,21 @@ Public Class CuponsTests
         Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
     End Sub
 
+    ''' <summary>
+    ''' The screen's load lists the till's coupons of the current opening (CarregaCuponsEmitidosListagem, filter
+    ''' somenteCupomDaMovimentacao), which re-reads the licence file: the code's own message, and the list stays empty.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaDeCupons_ParaNaReleituraDaLicenca()
+        Using mensagens As New RespondeMensagens()
+            Dim form = caixa.TelaAposLicenca(Of GwVendas.frm_cupons_emitidos)("vendasPos")
+            form.NovoFormLoad()
+            Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString)
+            Assert.Equal(0, form.grdViewCupons.RowCount)
+            Assert.Contains(CStr(caixa.NumeroCaixa), form.GwComboComLinha1.cbo.Properties.Items.Cast(Of Object).Select(Function(i) CStr(i)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ReimprimeCupomSat_VaiParaAFila()
         Using New RespondeMensagens()
@@ -123,6 +138,40 @@ Public Class CuponsTests
             Assert.Equal("cliente desistiu da compra", CType(AmbienteCaixa.Obtem("form_motivo_cancelamento"), GwVendas.frm_motivo_cancelamento).motivo)
         End Using
         Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_caixa_detalha WHERE idloja=@p0 AND excluido=1", caixa.Loja).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
+    ''' With the SAT, the fiscal cancellation (through the fiscal manager) stops at its licence re-read; the code asks whether to
+    ''' cancel the sale anyway, and declining leaves the sale, its payment and the print queue as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub CancelaSatRecusado_NaoCancelaSemConfirmar()
+        Dim sim As New RespondeMensagens(DialogResult.Yes)
+        Dim nao As RespondeMensagens = Nothing
+        Dim form = TelaComOCupom()
+        sim.Textos.Clear()
+        Try
+            Using motivo As New OperaJanela(Of GwVendas.frm_motivo_cancelamento)(Sub(f)
+                                                                         f.txtMotivo.Text = "cliente desistiu da compra"
+                                                                         ' From here on the operator declines.
+                                                                         sim.Dispose()
+                                                                         nao = New RespondeMensagens(DialogResult.No)
+                                                                         f.Gravar()
+                                                                     End Sub)
+                form.CancelaCupomFiscal()
+                If motivo.Erro IsNot Nothing Then Throw motivo.Erro
+            End Using
+            Assert.True(sim.Disse("Você confirma a exclusão deste cupom?"), sim.ToString)
+            Assert.True(nao.Disse("Arquivo de licença não foi encontrado!"), nao.ToString)
+            Assert.True(nao.Disse("Não foi possível excluir o cupom fiscal, você deseja cancelar o cupom mesmo assim?"), nao.ToString)
+            Assert.True(form.Enabled)
+        Finally
+            sim.Dispose()
+            If nao IsNot Nothing Then nao.Dispose()
+        End Try
+        Assert.Equal(0, ItensExcluidos())
+        Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_caixa_detalha WHERE idloja=@p0 AND excluido=1", caixa.Loja).Rows(0)(0)))
+        Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_impressor WHERE idloja=@p0", caixa.Loja).Rows(0)(0)))
     End Sub
 
     <Fact>

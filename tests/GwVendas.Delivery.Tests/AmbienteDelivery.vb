@@ -12,14 +12,15 @@ Imports Xunit
 Public NotInheritable Class AmbienteDelivery
     Implements IDisposable
 
-    Public Const Loja As Integer = 9404
+    Public Const Loja As Integer = 9760
     Public Const Caixa As Integer = 1
     Public Const Operador As Integer = 940
     Public ReadOnly Banco As New AmbienteVendas
     Private Const Todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
     ''' <summary>The tables of a delivery order besides the sale's own, cleared for this store.</summary>
-    Public Shared ReadOnly TabelasDelivery As String() = {"gw_clientes", "gw_clientes_endereco", "gw_contatos_gerais", "gw_impressor", "gw_vendas", "gw_vendas_acumulado"}
+    Public Shared ReadOnly TabelasDelivery As String() = {"gw_clientes", "gw_clientes_endereco", "gw_contatos_gerais", "gw_impressor", "gw_vendas", "gw_vendas_acumulado",
+                                                           "gw_caixa_detalha", "gw_formas_recebimento", "gw_config_delivery_area"}
 
     Public Sub New()
         Banco.LimpaLoja(Loja)
@@ -52,11 +53,13 @@ Public NotInheritable Class AmbienteDelivery
     End Sub
 
     ''' <summary>A customer as frm_cadastro_cliente.GravaCliente leaves it (that save re-reads the licence file first).</summary>
-    Public Function InsereCliente(ddd As String, telefone As String, nome As String, sobrenome As String, taxa As Decimal) As Integer
+    ''' <param name="jaPediu">False: a customer who never ordered (no last-order dates, as the save leaves a new one).</param>
+    Public Function InsereCliente(ddd As String, telefone As String, nome As String, sobrenome As String, taxa As Decimal, Optional jaPediu As Boolean = True) As Integer
         Dim id = CInt(Banco.Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,data_aniversario,data_aniversarionew,dddfixo,telefone,valortaxa,tipo_cliente," &
                                      "excluido,desativado,titulo,sexo,onde_conheceu,data_ultimo_pedido,datahora_ultimo_pedido,endereco,numero,bairro,cidade,uf,estado) " &
-                                     "VALUES(@p0,@p1,@p2,@p3,@p4,NOW(),NOW(),'1990-05-17','1990-05-17',@p5,@p6,@p7,'FISICA',0,0,'FEMININO','Não Informado','Não Informado',CURDATE(),NOW(),'RUA DAS FLORES','10','CENTRO','NITEROI','RJ','RIO DE JANEIRO'); SELECT LAST_INSERT_ID() AS id",
-                                     nome, sobrenome, nome & " " & sobrenome, Caixa, Loja, ddd, telefone, taxa).Rows(0)(0))
+                                     "VALUES(@p0,@p1,@p2,@p3,@p4,NOW(),NOW(),'1990-05-17','1990-05-17',@p5,@p6,@p7,'FISICA',0,0,'FEMININO','Não Informado','Não Informado',@p8,@p9,'RUA DAS FLORES','10','CENTRO','NITEROI','RJ','RIO DE JANEIRO'); SELECT LAST_INSERT_ID() AS id",
+                                     nome, sobrenome, nome & " " & sobrenome, Caixa, Loja, ddd, telefone, taxa,
+                                     If(jaPediu, CObj(Date.Today), DBNull.Value), If(jaPediu, CObj(Date.Now), DBNull.Value)).Rows(0)(0))
         Banco.Consulta("INSERT INTO gw_clientes_endereco(codigo_cliente,idloja,endereco,numero,complemento,bairro,cidade,uf,ativo,valor_taxa,excluido) " &
                        "VALUES(@p0,@p1,'RUA DAS FLORES','10','','CENTRO','NITEROI','RJ',1,@p2,0)", id, Loja, taxa)
         Banco.Consulta("INSERT INTO gw_contatos_gerais(numero_caixa,idloja,codigo_setor,descricao_setor,ddd,telefone) VALUES(@p0,@p1,@p2,'CLIENTES',@p3,@p4)",
@@ -105,14 +108,29 @@ Public NotInheritable Class AmbienteDelivery
     ''' </summary>
     Public Sub LicencaDoCliente()
         AmbienteVendas.PreencheLicencas(mdl_formularios.cadastro, Loja, Caixa)
+        AmbienteVendas.PreencheLicencas(mdl_formularios.vendasFuncoes, Loja, Caixa)
     End Sub
 
     ''' <summary>An item of a delivery order as the delivery screen records it (gw_vendas), to be delivered at previsao.</summary>
     Public Sub InsereItemDelivery(numeroPedido As Integer, controle As Integer, codigoCliente As Integer, nomeCliente As String, previsao As Date, total As Double)
         Banco.Consulta("INSERT INTO gw_vendas(idloja,numero_caixa,numero_pedido,numero_controle_delivery,codigo_cliente,nome_cliente,telefone,modulo,baixa,excluido," &
-                       "previsao_entrega,datahora_pedido,codigo_produto,descricao_produto,quantidade,valor_unitario,total) " &
-                       "VALUES(@p0,@p1,@p2,@p3,@p4,@p5,'988887777','DELIVERY',0,0,@p6,NOW(),101,'PIZZA',1,@p7,@p7)",
+                       "previsao_entrega,datahora_pedido,codigo_produto,descricao_produto,quantidade,valor_unitario,subtotal,total,total_com_servico) " &
+                       "VALUES(@p0,@p1,@p2,@p3,@p4,@p5,'988887777','DELIVERY',0,0,@p6,NOW(),101,'PIZZA',1,@p7,@p7,@p7,@p7)",
                        Loja, Caixa, numeroPedido, controle, codigoCliente, nomeCliente, previsao, total)
+    End Sub
+
+    ''' <summary>
+    ''' A finished delivery order of one item as the finish step leaves it (gw_vendas: finalised, its control number, the
+    ''' customer's name and address, the delivery forecast), for the orders list, dispatch, labels and write-off.
+    ''' </summary>
+    Public Sub InserePedidoFinalizado(numeroPedido As Integer, controle As Integer, codigoCliente As Integer, nomeCliente As String, previsao As Date, total As Double,
+                                      Optional expedido As Boolean = False, Optional finalizado As Boolean = True)
+        Banco.Consulta("INSERT INTO gw_vendas(idloja,numero_caixa,numero_pedido,numero_controle_delivery,codigo_cliente,nome_cliente,nome_completo_cliente,ddd,telefone,modulo,setor_lancamento,baixa,excluido," &
+                       "pedido_finalizado,delivery_expedido,previsao_entrega,datahora_pedido,data_base_abertura,codigo_produto,descricao_produto,quantidade,quantidade_texto,valor_unitario,subtotal,total,total_com_servico," &
+                       "endereco,endereco_numero,complemento_endereco,bairro,cidade,uf,cep) " &
+                       "VALUES(@p0,@p1,@p2,@p3,@p4,@p5,@p5,'21','988887777','DELIVERY','DELIVERY',0,0,@p8,@p7,@p6,NOW(),CURDATE(),101,'PIZZA CALABRESA',1,'1',@p9,@p9,@p9,@p9," &
+                       "'RUA DAS FLORES','10','APTO 201','CENTRO','NITEROI','RJ','24020000')",
+                       Loja, Caixa, numeroPedido, controle, codigoCliente, nomeCliente, previsao, If(expedido, 1, 0), If(finalizado, 1, 0), total)
     End Sub
 
     ''' <summary>A closed sale line as the till's closing leaves it for the reports (gw_vendas_acumulado: sold, not deleted, today's till).</summary>

@@ -3,9 +3,10 @@ Imports GwVendas
 Imports GwVendas.Delivery.Tests.AmbienteDelivery
 
 ''' <summary>
-''' Delivery: the customer look-up and registration, items, fee, finish, dispatch, the list and calendar of orders. The
-''' delivery engine (TorvaBex.Vendas Delivery*) and the customer save (cls_clientes.GravaCliente) read the licence file on
-''' every call: those steps are tested to stop with the code's own licence message, writing nothing.
+''' Delivery screen: the customer look-up (phone, search screen, service-area map) and registration, the open order's fee
+''' and items, the day calendar, the dispatch list. Engine steps that re-read the licence file on every call (the phone
+''' step's pending-order count, the customer save, the lists) or through an object made during the call (the item launch)
+''' are tested to stop with the code's own licence message, writing nothing.
 ''' </summary>
 Public Class DeliveryTests
     Implements IClassFixture(Of AmbienteDelivery), IDisposable
@@ -50,6 +51,72 @@ Public Class DeliveryTests
         Assert.Equal("Rua Das Flores 10, Centro, Niteroi", tela.lblEndereco.Text)
         Assert.Equal("7,50", tela.txtTaxa.Text)
         Assert.Equal(id, mdl_formularios.vendasFuncoes.LancamentoDados.CodigoCliente)
+    End Sub
+
+    ''' <summary>
+    ''' A customer who has never ordered (no last-order dates, as a new registration leaves him) is loaded all the same: his
+    ''' record reads the missing dates as no date, and the screen shows him.
+    ''' </summary>
+    <Fact>
+    Public Sub ClienteQueNuncaPediu_ECarregado()
+        Dim id = ambiente.InsereCliente("21", "977776666", "JOANA", "PRADO", 6D, jaPediu:=False)
+        Dim tela = ambiente.TelaDelivery()
+        mdl_formularios.cadastro.Cliente.CodigoCliente = id
+        Assert.True(tela.CarregaDadosCliente(), Explica())
+        ambiente.SemErros()
+        Assert.Equal("Joana Prado", tela.lblNome.Text)
+        Assert.Equal(Date.MinValue, mdl_formularios.cadastro.Cliente.Data_ultimo_pedido)
+    End Sub
+
+    ''' <summary>
+    ''' A phone shared by two customers: the delivery screen lists both (frm_clientes_listagem) and the operator picks the
+    ''' second; the delivery screen takes him, and its order step then re-reads the licence file and refuses (the screen
+    ''' starts a new sale).
+    ''' </summary>
+    <Fact>
+    Public Sub TelefoneDeDoisClientes_ListaEEscolheUm()
+        ambiente.InsereCliente("21", "955554444", "PEDRO", "ALVES", 5D)
+        Dim segundo = ambiente.InsereCliente("21", "955554444", "LUCIA", "ALVES", 5D)
+        Dim tela = ambiente.TelaDelivery()
+        tela.txtTelefone.Text = "955554444"
+        Dim listados = 0
+        Using janela As New OperaJanela(Of frm_clientes_listagem)(Sub(f)
+                                                                      listados = f.tvClientes.RowCount
+                                                                      For i = 0 To f.tvClientes.RowCount - 1
+                                                                          If CInt(f.tvClientes.GetRowCellValue(i, "id")) = segundo Then f.tvClientes.FocusedRowHandle = i
+                                                                      Next
+                                                                      f.SelecionaCliente()
+                                                                  End Sub)
+            Assert.False(tela.ChecagemInicialFormulario())
+            Assert.True(janela.Executou)
+        End Using
+        Assert.Equal(2, listados)
+        Assert.Equal(segundo, mdl_formularios.form_clientes_listagem.codigoCliente)
+        Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+        Assert.Contains("DeliveryVerificaQuantosPedidosTemPendente", ambiente.ErrosGravados())
+    End Sub
+
+    ''' <summary>The customer search screen (frm_pesquisa_cliente): by name and by phone it lists the matching customers; confirming one makes him the active customer.</summary>
+    <Fact>
+    Public Sub PesquisaDeCliente_PorNomeEPorTelefone()
+        ambiente.InsereCliente("21", "944443333", "VIRGILIO", "TESTEVI", 5D)
+        Dim id = ambiente.InsereCliente("21", "933332222", "OTACILIA", "TESTEVI", 5D)
+        Using form As New frm_pesquisa_cliente
+            form.NovoFormLoad()
+            form.cboOpcao.cbo.Text = "Nome"
+            form.txtCriterio.txt.Text = "TESTEVI"
+            form.PesquisaCliente()
+            Assert.Equal(2, form.tvResultado.RowCount)
+            Assert.Equal("   Pesquisa de Cliente (2)", form.tituloForm.lblTituloBrancoSuperior.Text)
+            form.cboOpcao.cbo.Text = "Telefone"
+            form.txtCriterio.txt.Text = "933332222"
+            form.PesquisaCliente()
+            Assert.Equal(1, form.tvResultado.RowCount)
+            form.tvResultado.FocusedRowHandle = 0
+            form.ConfirmaCliente()
+        End Using
+        Assert.Equal(id, mdl_formularios.cadastro.Cliente.CodigoCliente)
+        ambiente.SemErros()
     End Sub
 
     ''' <summary>A phone too short: the code's own message, and no customer search.</summary>
@@ -118,6 +185,56 @@ Public Class DeliveryTests
         ambiente.SemErros()
     End Sub
 
+    ''' <summary>
+    ''' The service-area map of the registration screen: the store (at the licence's coordinates) serves one area; the
+    ''' screen, shown, draws it on its map. A customer whose address the look-up placed outside it gets the code's own
+    ''' "out of the service area" question (answered No: nothing saved); one placed inside goes on to the save, which
+    ''' re-reads the licence file and refuses.
+    ''' </summary>
+    <Fact>
+    Public Sub MapaDeAtendimento_ForaDaAreaPerguntaDentroSegueParaOCadastro()
+        ambiente.Banco.Consulta("DELETE FROM gw_config_delivery_area WHERE idloja=@p0", Loja)
+        ambiente.Banco.Consulta("INSERT INTO gw_config_delivery_area(idloja,area,valor,excluido,manual) VALUES(@p0,'-22,90|-43,12@-22,90|-43,08@-22,94|-43,08@-22,94|-43,12',@p1,0,0)", Loja, 6D)
+        ambiente.Banco.Consulta("UPDATE mirevel SET delivery_nao_controlar_area=0 WHERE idloja=@p0", Loja)
+        mdl_formularios.configuracao.ObterConfiguracao(0)
+        With mdl_formularios.licenca.Cliente(0).Endereco
+            .Latitude = "-22,92"
+            .Longitude = "-43,10"
+        End With
+        mensagens.Dispose()
+        Using resposta As New RespondeMensagens(DialogResult.No)
+            Dim form As New frm_cadastro_cliente
+            mdl_formularios.form_cadastro_cliente = form
+            form.Show()
+            AmbienteGwVendas.Espera(Function() form.mcMapa.Layers.OfType(Of DevExpress.XtraMap.VectorItemsLayer).Any(), 8000)
+            Assert.True(form.mcMapa.Layers.OfType(Of DevExpress.XtraMap.VectorItemsLayer).Any(), Explica())
+            form.txtDdd.Text = "21"
+            form.txtTelefone.Text = "966665555"
+            form.txtNome.Text = "Joana Prado"
+            form.txtEndereco.Text = "Rua do Sol"
+            form.txtNumero.Text = "45"
+            form.txtBairro.Text = "Icarai"
+            form.txtCidade.Text = "Niteroi"
+            form.txtTaxa.Text = "6,00"
+            form.dtpAniversario.EditValue = New Date(1985, 3, 2)
+            form.lblLatitude.Text = "-22,80"
+            form.lblLongitude.Text = "-43,30"
+            ambiente.MarcaLog()
+            Assert.False(form.ValidaAreaAtendimento())
+            Assert.Contains(resposta.Textos, Function(t) t.Contains("Cliente fora da arêa de atendimento"))
+            ambiente.SemErros()
+            form.lblLatitude.Text = "-22,92"
+            form.lblLongitude.Text = "-43,10"
+            form.jaValidouEndereco = False
+            Assert.True(form.ValidaAreaAtendimento())
+            Assert.Single(resposta.Textos, Function(t) t.Contains("Cliente fora da arêa de atendimento"))
+            form.Dispose()
+        End Using
+        Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+        Assert.Contains("GwCadastro.cls_clientes.GravaCliente", ambiente.ErrosGravados())
+        Assert.Equal(0, ambiente.Banco.Consulta("SELECT id FROM gw_clientes WHERE idloja=@p0", Loja).Rows.Count)
+    End Sub
+
     ''' <summary>A CEP of other than eight digits is refused.</summary>
     <Fact>
     Public Sub CadastroComCepCurto_DaCepInvalido()
@@ -142,51 +259,64 @@ Public Class DeliveryTests
         ambiente.SemErros()
     End Sub
 
-    ''' <summary>The screen with a registered customer's order open (as ChecagemInicialFormulario leaves it after a valid licence).</summary>
+    ''' <summary>
+    ''' The screen with the customer's open order 7001 (one pizza, control 11) as the phone step leaves it for a customer with
+    ''' one pending order: the sale begun for delivery (NovaVenda), the customer loaded, the order's number taken
+    ''' (DeliveryObterNumeroPedidoPeloCodigoDoCliente) and the order loaded by the screen's own CarregaPedidoCliente. (The
+    ''' phone step itself stops earlier, on DeliveryVerificaQuantosPedidosTemPendente, which re-reads the licence file.)
+    ''' </summary>
     Private Function TelaComPedido() As frm_delivery
         Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 7.5D)
+        ambiente.InsereItemDelivery(7001, 11, id, "MARIA SOUZA", Date.Today.AddHours(20), 45)
         Dim tela = ambiente.TelaDelivery()
+        tela.txtTelefone.Text = "988887777"
         mdl_formularios.cadastro.Cliente.CodigoCliente = id
-        tela.CarregaDadosCliente()
-        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = 7001
+        Assert.True(tela.CarregaDadosCliente())
+        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = mdl_formularios.vendasFuncoes.DeliveryObterNumeroPedidoPeloCodigoDoCliente(False)
+        Assert.True(tela.CarregaPedidoCliente())
         ambiente.MarcaLog()
         Return tela
     End Function
 
+    Private Function Linhas() As DataTable
+        Return ambiente.Banco.Consulta("SELECT descricao_produto, quantidade, total, servico, total_com_servico, numero_controle_delivery FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001 AND excluido=0 ORDER BY id", Loja)
+    End Function
+
     ''' <summary>
-    ''' A new fee typed for an open order: with no line of the order, the code's own refusal; with the order's line, the
-    ''' engine's fee change re-reads the licence file and refuses. The line keeps its values.
+    ''' A new fee typed for the open order: the engine puts it on the order's first line (service and total with service).
+    ''' Its last step, keeping the fee on the customer's address, finds no address in the customer it reloads (the customer
+    ''' load fills no address list) and ends with the code's own message; the order keeps the new fee.
     ''' </summary>
     <Fact>
-    Public Sub TaxaDoPedido_ParaNaLicenca()
+    Public Sub TaxaDoPedido_GravaNoPedido()
         Dim tela = TelaComPedido()
+        Assert.Equal("11", tela.lblNumeroControle.Text)
         tela.txtTaxa.Text = "9,00"
         tela.GravaTaxaEntrega()
-        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Não foi possível selecionar os dados do pedido!"))
-        ambiente.InsereItemDelivery(7001, 11, mdl_formularios.cadastro.Cliente.CodigoCliente, "MARIA SOUZA", Date.Today, 45)
-        ambiente.MarcaLog()
-        tela.GravaTaxaEntrega()
-        Assert.Contains(SemLicenca & "  ", ambiente.ErrosGravados().Replace(vbLf, " "))
-        Assert.Contains("TorvaBex.Vendas.DeliveryAlteraTaxaEntregaFixa", ambiente.ErrosGravados())
-        Assert.Equal(45.0, CDbl(ambiente.Banco.Consulta("SELECT total FROM gw_vendas WHERE idloja=@p0", Loja).Rows(0)(0)))
+        Dim linha = Linhas().Rows(0)
+        Assert.Equal(45D, CDec(linha("total")))
+        Assert.Equal(9D, CDec(linha("servico")))
+        Assert.Equal(54D, CDec(linha("total_com_servico")))
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Endereço do cliente não localizado, não foi possível alterar a taxa de entrega!"))
     End Sub
 
     ''' <summary>
-    ''' An item typed by its code and quantity on the customer's open order: the product is found, and the sale engine's
-    ''' launch (GravaProdutoVenda) re-reads the licence file and refuses; no line is written.
+    ''' An item typed by its code and quantity on the customer's open order: the product is found and the launch begins;
+    ''' the engine's launch (GravaProduto) makes a new customer object and reloads the customer through it, and that object
+    ''' reads the licence file: the launch refuses with the code's own message and the order keeps its one line.
     ''' </summary>
     <Fact>
-    Public Sub ItemDoPedido_ParaNaLicenca()
+    Public Sub ItemDoPedido_ParaNaLicencaDoNovoCliente()
         ambiente.Banco.Consulta("DELETE FROM gw_produto WHERE idloja=@p0", Loja)
-        ambiente.Banco.InsereProduto(Loja, 101, "PIZZA CALABRESA", 45D)
+        ambiente.Banco.InsereProduto(Loja, 102, "GUARANA LATA", 6D)
         Dim tela = TelaComPedido()
         mdl_formularios.configuracao.Caixa.IgnorarProdutosEspeciais = True
-        tela.txtCodigo.Text = "101"
+        tela.txtCodigo.Text = "102"
         tela.txtQtd.Text = "2"
         Assert.False(tela.GravaProduto())
         Assert.Contains(SemLicenca, ambiente.ErrosGravados())
         Assert.Contains("TorvaBex.Vendas.GravaProdutoVenda", ambiente.ErrosGravados())
-        Assert.Equal(0, ambiente.Banco.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0", Loja).Rows.Count)
+        Assert.Equal({"PIZZA"}, Linhas().Rows.Cast(Of DataRow).Select(Function(r) r("descricao_produto").ToString).ToArray())
     End Sub
 
     ''' <summary>The dispatch screen lists the orders to hand to a courier through the engine, which re-reads the licence file: refused, empty list.</summary>

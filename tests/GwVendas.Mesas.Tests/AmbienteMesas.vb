@@ -5,18 +5,20 @@ Imports Xunit
 ''' The sales program (019) as it stands after its licence check, for the table/card screens: mdl_formularios' shared
 ''' objects made as CarregaFormularios and frm_load_sistema make them (the classes that read the licence file made through
 ''' AmbienteVendas.AposLicenca, the licence objects holding this store and till), an open till, an operator and a product.
-''' Store 9431, till 3; the store's rows are cleared before and after each test.
+''' Store 9770, till 3; the store's rows are cleared before and after each test.
 ''' </summary>
 Public Class AmbienteMesas
     Implements IDisposable
 
-    Public Const Loja As Integer = 9431
+    Public Const Loja As Integer = 9770
     Public Const NumeroCaixa As Integer = 3
     Public Const Operador As Integer = 31
     Public Const Produto As Integer = 731
     Public ReadOnly Vendas As New AmbienteVendas()
     Public ReadOnly TabelasMesas As String() = {"gw_vendas_bloqueio", "gw_mesa_bloqueio", "gw_vendas_mapa", "gw_penduras", "gw_pagamento_caixa",
-                                                "gw_mesa_restricao", "gw_produto_bloqueio", "gw_portaria_cadastro"}
+                                                "gw_mesa_restricao", "gw_produto_bloqueio", "gw_portaria_cadastro", "gw_portaria_produto",
+                                                "gw_android_aut", "gw_android_aut_excluidos", "gw_android_msg", "gw_sms_config",
+                                                "gw_auto_atendimento_senha", "gw_perfil_novo", "gw_vendas", "gw_caixa_detalha"}
     Private Shared ReadOnly Modulo As Type = GetType(GwVendas.frm_transferncia).Assembly.GetType("GwVendas.mdl_formularios")
 
     Public Sub New()

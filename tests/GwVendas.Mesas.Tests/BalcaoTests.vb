@@ -2,9 +2,9 @@ Imports GwVendas
 Imports Xunit
 
 ''' <summary>
-''' The counter's order-ready SMS (frm_sms_controle_senha_balcao) and parking tickets (frm_estacionamento): the SMS send
-''' checks the store's SMS balance first (GwFinanceiro.Financeiro.CarregaSaldoSms) and, with none, offers to buy credit and
-''' sends nothing; a parking ticket is checked (ticket or plate, e-mail) before it is priced.
+''' Parking tickets (frm_estacionamento): a ticket is checked (ticket or plate, e-mail) before it is priced; the pricing
+''' belongs to the outside parking system, whose stand-in (GwValetDLL.cls_valet) has none: the screen shows the code's own
+''' "could not process" message and lists nothing. (The counter's order-ready SMS is in ClubeSmsTests.)
 ''' </summary>
 Public Class BalcaoTests
     Implements IDisposable
@@ -13,17 +13,6 @@ Public Class BalcaoTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ambiente.Dispose()
-    End Sub
-
-    <Fact>
-    Public Sub SmsSemSaldo_OfereceCreditoENaoEnvia()
-        Using mensagens As New RespondeMensagens(DialogResult.No)
-            Using tela As New frm_sms_controle_senha_balcao()
-                AmbienteMesas.Chama(tela, "SmsEnviar")
-            End Using
-            Assert.Contains(mensagens.Textos, Function(t) t.Contains("Saldo insuficiente para envio"))
-            Assert.DoesNotContain(mensagens.Textos, Function(t) t.Contains("Operação concluída com sucesso!"))
-        End Using
     End Sub
 
     <Fact>
@@ -47,6 +36,21 @@ Public Class BalcaoTests
                 Teclas.Campo(Of Control)(tela, "txtEmail").Text = "cliente-sem-arroba"
                 Assert.False(tela.Validar())
                 Assert.Contains(mensagens.Textos, Function(t) t.Contains("Email inválido!"))
+            End Using
+        End Using
+    End Sub
+    <Fact>
+    Public Sub Estacionamento_CalculoSemSistemaDeEstacionamento_NaoLista()
+        Using mensagens As New RespondeMensagens()
+            Using tela As New frm_estacionamento()
+                mensagens.Textos.Clear()
+                Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
+                tela.CalcularTicket()
+                Application.DoEvents()
+                Assert.True(mensagens.Disse("Não foi possível processar o ticket!"), mensagens.ToString())
+                Assert.True(mensagens.Disse("O sistema do estacionamento não está configurado neste computador."), mensagens.ToString())
+                Assert.Empty(tela.tickets)
+                Assert.True(tela.Enabled)
             End Using
         End Using
     End Sub

@@ -2,10 +2,12 @@ Imports GwVendas
 Imports Xunit
 
 ''' <summary>
-''' Entrance cards (portaria): generating a range (frm_portaria_geracao) checks the range first; a dependant's card
-''' (frm_portaria_vincular_dependente) may not be the master's own; changing a card's consumption limit
-''' (frm_portaria_altera_limite) makes its own sale engine and reads the licence file as it opens, so on this PC the screen
-''' never opens; the engine call it makes after that (Vendas.PortariaAlteraLimite) is run directly.
+''' Entrance cards (portaria): generating a range (frm_portaria_geracao) checks the range first, then the operator's right
+''' (Portaria_Geracao_Cartao); past it, the engine's PortariaGerar reads the licence file again and, on this PC (no file),
+''' stops there with the code's own message and writes no card. Validating a card (frm_portaria_validacao) and linking a
+''' dependant (frm_portaria_vincular_dependente) go through engine calls that read the file too. Changing a card's
+''' consumption limit (frm_portaria_altera_limite) makes its own sale engine and reads the licence file as it opens, so on
+''' this PC the screen never opens; the engine call it makes after that (Vendas.PortariaAlteraLimite) is run directly.
 ''' </summary>
 Public Class PortariaTests
     Implements IDisposable
@@ -59,5 +61,77 @@ Public Class PortariaTests
             End Using
         End Using
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
+    End Sub
+    ''' <summary>The operator's profile right on a permission, as the profile screen saves it.</summary>
+    Private Sub Permite(direito As GwOffice.EnumGw.DescricaoPerfilEnum)
+        ambiente.Consulta("INSERT INTO gw_perfil_novo(idloja,nome_perfil,descricao_perfil,perfil_enum,visualizar,gravar,editar,excluir,registro_excluido) VALUES(@p0,'CAIXA',@p1,@p2,1,1,1,1,0)",
+                          AmbienteMesas.Loja, New CytaRio.Funcoes().GetDescricaoEnum(direito), CInt(direito))
+        ambiente.VendasFuncoes.Abertura.PerfilOperadorCaixa = "CAIXA"
+        CType(AmbienteMesas.Global_("cadastro"), GwCadastro.Operacoes).Operadores.CodigoOperador = AmbienteMesas.Operador
+    End Sub
+
+    <Fact>
+    Public Sub GerarCartoes_ComPermissao_ParaNaLicencaENaoGrava()
+        Permite(GwOffice.EnumGw.DescricaoPerfilEnum.Portaria_Geracao_Cartao)
+        Using tela As New frm_portaria_geracao()
+            Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtInicio").txt.Text = "500"
+            Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtFinal").txt.Text = "510"
+            Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtLimiteConsumo").txt.Text = "80"
+            Using mensagens As New RespondeMensagens(DialogResult.Yes)
+                tela.GeraCartao()
+                Application.DoEvents()
+                ' Past the permission check: no products, go on anyway (Yes), then the engine stops on the licence file.
+                Assert.True(mensagens.Disse("Não foi informado nenhum produto deseja continuar assim mesmo?"), mensagens.ToString())
+                Assert.False(mensagens.Disse("Nível de acesso insuficiente!"), mensagens.ToString())
+                Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString() & ambiente.LogErros())
+                Assert.False(mensagens.Disse("Operação concluída"), mensagens.ToString())
+            End Using
+            Assert.True(tela.Enabled)
+        End Using
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
+        ' The approving operator became the till's manager, as the permission check leaves it.
+        Assert.Equal(CLng(AmbienteMesas.Operador), CLng(ambiente.VendasFuncoes.Abertura.CodigoGerente))
+    End Sub
+
+    <Fact>
+    Public Sub ValidarCartao_ParaNaLicenca()
+        Using tela As New frm_portaria_validacao()
+            Teclas.Campo(Of Object)(tela, "gwTxtCartao").txt.Text = "501"
+            Teclas.Campo(Of Object)(tela, "gwTxtNome").txt.Text = "BETO"
+            Using mensagens As New RespondeMensagens()
+                Assert.False(tela.ValidaCartaoGerado())
+                Assert.True(mensagens.Disse("Erro na validação do cartão!"), mensagens.ToString())
+            End Using
+        End Using
+        ' The card look-up (PortariaConsultaCartaoGeradoOuValidado) read the licence file: its error is in the program's log.
+        Assert.Contains("Arquivo de licença não foi encontrado!", ambiente.LogErros())
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Linking a dependant is opened from the validation screen (VincularDependentes, on the typed card): the dependant
+    ''' screen makes its own sale engine as it loads, which reads the licence file; nothing is linked.
+    ''' </summary>
+    <Fact>
+    Public Sub VincularDependente_TelaLeALicencaAoAbrir()
+        ambiente.Consulta("INSERT INTO gw_portaria_cadastro(idloja,numero_cartao,limite,nome,validado,mesa_vinculacao) VALUES(@p0,502,0,'',1,0)", AmbienteMesas.Loja)
+        Dim abriu = False
+        Dim mensagens As New RespondeMensagens()
+        Using mensagens
+            Using tela As New frm_portaria_validacao()
+                Using janela As New OperaJanela(Of frm_portaria_vincular_dependente)(Sub(f)
+                                                                                         abriu = True
+                                                                                         f.Hide()
+                                                                                     End Sub)
+                    Teclas.Campo(Of Object)(tela, "gwTxtCartao").txt.Text = "501"
+                    Teclas.Campo(Of Object)(tela, "gwTxtMesa").txt.Text = "7"
+                    tela.VincularDependentes()
+                End Using
+            End Using
+        End Using
+        Assert.True(abriu)
+        Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+        Dim linha = ambiente.Consulta("SELECT cartao_master, mesa_vinculacao FROM gw_portaria_cadastro WHERE idloja=@p0 AND numero_cartao=502", AmbienteMesas.Loja).Rows(0)
+        Assert.Equal(0L, CLng(linha("cartao_master")))
     End Sub
 End Class

@@ -124,4 +124,51 @@ Public Class SalaoTests
                                                    End Sub)
         Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
     End Sub
+    ''' <summary>
+    ''' Blocking asks for the reason in the modal reason dialog (frm_motivo_cancelamento, typed and saved as the operator
+    ''' does), then for confirmation; the block itself (cls_clientes.BloquearDesbloquearCliente) reads the licence file again.
+    ''' </summary>
+    <Fact>
+    Public Sub BloquearCliente_MotivoNaJanelaEParaNaLicenca()
+        Dim motivoVisto = ""
+        Using tela As New frm_clientes_bloqueio()
+            Dim mensagens As New RespondeMensagens(DialogResult.Yes)
+            Using mensagens
+                Using janela As New OperaJanela(Of frm_motivo_cancelamento)(Sub(f)
+                                                                                Teclas.Campo(Of Control)(f, "txtMotivo").Text = "Cheque devolvido"
+                                                                                f.Gravar()
+                                                                            End Sub)
+                    Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtCodigo").txt.Text = CStr(cliente)
+                    tela.BloquearDesbloquearCliente(True)
+                    Application.DoEvents()
+                    Assert.True(janela.Executou, mensagens.ToString())
+                    Assert.Null(janela.Erro)
+                End Using
+            End Using
+            motivoVisto = CType(AmbienteMesas.Global_("form_motivo_cancelamento"), frm_motivo_cancelamento).motivo
+            ' After the confirmation, the block itself stops on the licence file.
+            Dim confirmou = mensagens.Textos.FindIndex(Function(t) t.Contains("Você confirma esta operação?"))
+            Assert.True(confirmou >= 0, mensagens.ToString())
+            Assert.Contains(mensagens.Textos.Skip(confirmou + 1), Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+            Assert.True(tela.Enabled)
+        End Using
+        Assert.Equal("Cheque devolvido", motivoVisto)
+        Assert.False(CBool(ambiente.Consulta("SELECT desativado FROM gw_clientes WHERE id=@p0", cliente).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub BloquearClienteSemMotivo_Recusa()
+        Using tela As New frm_clientes_bloqueio()
+            Dim mensagens As New RespondeMensagens(DialogResult.Yes)
+            Using mensagens
+                Using janela As New OperaJanela(Of frm_motivo_cancelamento)(Sub(f) f.Fechar())
+                    Teclas.Campo(Of GwTextComLinha)(tela, "gwTxtCodigo").txt.Text = CStr(cliente)
+                    tela.BloquearDesbloquearCliente(True)
+                    Assert.True(janela.Executou)
+                End Using
+            End Using
+            Assert.True(mensagens.Disse("Motivo inválido!"), mensagens.ToString())
+            Assert.False(mensagens.Disse("Você confirma esta operação?"), mensagens.ToString())
+        End Using
+    End Sub
 End Class

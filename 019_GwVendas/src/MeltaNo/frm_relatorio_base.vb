@@ -62,7 +62,7 @@ Partial Public Class frm_relatorio_base
             Dim opcaoComissoes As Boolean = False
             Dim opcaoTaxas As Boolean = False
             Dim opcaoPesquisaComanda As OpcaoConsultaRelatorioVendas
-            Dim opcaoAgrupamento As opcaoAgrupamentoProdutosVendidos = opcaoAgrupamentoProdutosVendidos.TaxasPorTodosAgrupamento
+            Dim opcaoAgrupamento As opcaoAgrupamentoProdutosVendidos = opcaoAgrupamentoProdutosVendidos.DELIVERY_TAXAS_CODIGO_ENTREGADOR_TODOS
 
             ' These defaults cover the whole day. The time editors are read only when
             ' chkHabilitaHora is checked. Each bound is sent as the date editor's text, a space
@@ -80,7 +80,7 @@ Partial Public Class frm_relatorio_base
             ' With no option picked in the combo, nothing is generated. The by-date commission
             ' report is exempt because it always builds all three sections from the current
             ' movement.
-            If String.IsNullOrEmpty(cboSelecaoRelatorio.Text) And mdl_formularios.relatorioSelecionado <> DescricaoPerfilEnum.VENDAS_COMISSAO_POR_DATA Then
+            If String.IsNullOrEmpty(cboSelecaoRelatorio.Text) And mdl_formularios.relatorioSelecionado <> DescricaoPerfilEnum.TelaComissaoImprimir Then
                 Exit Sub
             End If
 
@@ -92,9 +92,9 @@ Partial Public Class frm_relatorio_base
 
             ' The current-movement query takes no date range, so the DataInicial and DataFinal
             ' properties are not set on this path.
-            If mdl_formularios.relatorioSelecionado = DescricaoPerfilEnum.VENDAS_COMISSAO_POR_DATA Then
+            If mdl_formularios.relatorioSelecionado = DescricaoPerfilEnum.TelaComissaoImprimir Then
 
-                opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.PorMovimentoAtual
+                opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA
 
                 opcaoComissoes = True
                 opcaoRepiques = True
@@ -108,7 +108,7 @@ Partial Public Class frm_relatorio_base
                     Case ""
                         dtVenda.Rows.Clear()
                     Case "Todos"
-                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.PorPeriodo
+                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.DATA_SISTEMA
                         vendasFuncoes.Relatorios.Repique.DataInicial = dtpDataInicial.Text & " " & HoraInicio
                         vendasFuncoes.Relatorios.Repique.DataFinal = dtpDataFinal.Text & " " & HoraFim
 
@@ -121,7 +121,7 @@ Partial Public Class frm_relatorio_base
 
                     Case "Repique"
 
-                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.PorPeriodo
+                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.DATA_SISTEMA
                         vendasFuncoes.Relatorios.Repique.DataInicial = dtpDataInicial.Text & " " & HoraInicio
                         vendasFuncoes.Relatorios.Repique.DataFinal = dtpDataFinal.Text & " " & HoraFim
                         dtRepiques = vendasFuncoes.Relatorios.Repique.CarregaRepiques(opcaoPesquisaComanda, OpcaoAgrupamentoRepique.SEM_AGRUPAMENTO, False, False)
@@ -129,14 +129,14 @@ Partial Public Class frm_relatorio_base
                         opcaoRepiques = True
 
                     Case "Comissões"
-                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.PorPeriodo
+                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.DATA_SISTEMA
                         vendasFuncoes.Relatorios.VendasProdutos.DataInicial = dtpDataInicial.Text & " " & HoraInicio
                         vendasFuncoes.Relatorios.VendasProdutos.DataFinal = dtpDataFinal.Text & " " & HoraFim
 
                         opcaoComissoes = True
 
                     Case "Taxas"
-                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.PorPeriodo
+                        opcaoPesquisaComanda = OpcaoConsultaRelatorioVendas.DATA_SISTEMA
 
                         vendasFuncoes.Relatorios.VendasProdutos.DataInicial = dtpDataInicial.Text & " " & HoraInicio
                         vendasFuncoes.Relatorios.VendasProdutos.DataFinal = dtpDataFinal.Text & " " & HoraFim
@@ -151,7 +151,7 @@ Partial Public Class frm_relatorio_base
                 ' in "setor". The DataRelation joins on that text, so the Base row and the child
                 ' setor values must match exactly.
                 dtVenda.Rows.Add("Comissões")
-                dtComissoes = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(opcaoPesquisaComanda, opcaoAgrupamentoProdutosVendidos.ComissoesPorAtendente, False, False, opcaoPedido, True, "", 0, "")
+                dtComissoes = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(opcaoPesquisaComanda, opcaoAgrupamentoProdutosVendidos.COMISSAO_ATENDENTE_VENDAS, False, False, opcaoPedido, True, "", 0, "")
                 dtComissoes.Columns.Add("setor", GetType(String))
 
                 For i As Integer = 0 To dtComissoes.Rows.Count - 1
@@ -226,7 +226,7 @@ Partial Public Class frm_relatorio_base
                     dtComissoesSetor.TableName = "Comissões por Setor"
 
                     listaTables.AddRange(vendasFuncoes.Relatorios.VendasProdutos.ComissaoPorSetor(mdl_formularios.licenca.Cliente(0).DadosFiscais.IdLoja,
-                                                                                             OpcaoConsultaRelatorioVendas.PorMovimentoAtual,
+                                                                                             OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA,
                                                                                              Date.Now, Date.Now))
                 End If
             End If
@@ -255,9 +255,9 @@ Partial Public Class frm_relatorio_base
 
                 Select Case cboStatus.Text
                     Case "TODOS OS PEDIDOS"
-                        opcaoAgrupamento = opcaoAgrupamentoProdutosVendidos.TaxasPorTodosAgrupamento
+                        opcaoAgrupamento = opcaoAgrupamentoProdutosVendidos.DELIVERY_TAXAS_CODIGO_ENTREGADOR_TODOS
                     Case Else
-                        opcaoAgrupamento = opcaoAgrupamentoProdutosVendidos.TaxasPorAgrupamento
+                        opcaoAgrupamento = opcaoAgrupamentoProdutosVendidos.DELIVERY_TAXAS_CODIGO_ENTREGADOR
                 End Select
 
                 dtTaxas = vendasFuncoes.Relatorios.VendasProdutos.ProdutosVendidos(opcaoPesquisaComanda, opcaoAgrupamento, False, False, opcaoPedido, True, "", 0, "")
@@ -363,7 +363,9 @@ Partial Public Class frm_relatorio_base
 
                     If Not IsNumeric(txtCriterioPesquisa.Text) Then Exit Sub
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorFechamento, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    vendasFuncoes.Relatorios.CartoesAgrupados.NumeroFechamento = txtCriterioPesquisa.Text
+
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.NUMERO_FECHAMENTO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
 
                     nomeColuna = "numero"
                     isAgrupado = True
@@ -377,7 +379,7 @@ Partial Public Class frm_relatorio_base
 
                     vendasFuncoes.Relatorios.CartoesAgrupados.NumeroCartao = txtCriterioPesquisa.Text
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorNumeroCartao, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.NUMERO_CARTAO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
                     nomeColuna = "numero"
                     isAgrupado = True
 
@@ -403,7 +405,7 @@ Partial Public Class frm_relatorio_base
                     vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text & " " & HoraFim
                     vendasFuncoes.Relatorios.CartoesAgrupados.NumeroCartao = txtCriterioPesquisa.Text
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorDataAgrupadoCartao, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.DATA_AGRUPADO_E_NUMERO_CARTAO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
                     nomeColuna = "numero"
                     isAgrupado = True
 
@@ -415,12 +417,12 @@ Partial Public Class frm_relatorio_base
                         Exit Sub
                     End If
 
-                    ' Unlike the options that include a card, this one sends only the date text
-                    ' and ignores the hour editors even when chkHabilitaHora is checked.
-                    vendasFuncoes.Relatorios.CartoesAgrupados.DataInicio = dtpDataInicial.Text
-                    vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text
+                    ' Like the options that include a card, the period runs from the first day's
+                    ' hour to the last day's (the whole days when chkHabilitaHora is off).
+                    vendasFuncoes.Relatorios.CartoesAgrupados.DataInicio = dtpDataInicial.Text & " " & HoraInicio
+                    vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text & " " & HoraFim
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorDataAgrupado, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.DATA_AGRUPADO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
                     nomeColuna = "numero"
                     isAgrupado = True
 
@@ -445,7 +447,7 @@ Partial Public Class frm_relatorio_base
                     vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text & " " & HoraFim
                     vendasFuncoes.Relatorios.CartoesAgrupados.NumeroCartao = txtCriterioPesquisa.Text
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorDataDesagrupadoCartao, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.DATA_DESAGRUPADO_E_NUMERO_CARTAO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
                     nomeColuna = "numero"
                     isAgrupado = True
 
@@ -457,12 +459,11 @@ Partial Public Class frm_relatorio_base
                         Exit Sub
                     End If
 
-                    ' Like "Data Agrupado", this option sends only the date text and ignores the
-                    ' hour editors.
-                    vendasFuncoes.Relatorios.CartoesAgrupados.DataInicio = dtpDataInicial.Text
-                    vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text
+                    ' The same period as "Data Agrupado", on the ungrouping time.
+                    vendasFuncoes.Relatorios.CartoesAgrupados.DataInicio = dtpDataInicial.Text & " " & HoraInicio
+                    vendasFuncoes.Relatorios.CartoesAgrupados.DataFinal = dtpDataFinal.Text & " " & HoraFim
 
-                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(OpcaoPesquisaCartoesAgrupados.PorDataDesagrupado, OpcaoAgrupamentoCartoesAgrupados.SEM_AGRUPAMENTO)
+                    dtRelatorio = vendasFuncoes.Relatorios.CartoesAgrupados.CarregaCartoesAgrupados(TorvaBex.cls_relatorios_cartoes_agrupados.OpcaoPesquisaCartoesAgrupados.DATA_DESAGRUPADO, OpcaoAgrupamentoCartoesAgrupados.NAO_AGRUPAR)
                     nomeColuna = "numero"
                     isAgrupado = True
             End Select
@@ -508,7 +509,7 @@ Partial Public Class frm_relatorio_base
             vendasFuncoes.Relatorios.TransferenciaMesaCartao.DataFim = dtpDataFinal.EditValue & " " & HoraFim
 
             grdControlRelatorio.DataSource = Nothing
-            grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.TransferenciaMesaCartao.GerarTransferenciasRealizadas(OpcaoPesquisaTransferencias.RealizadasPorOperador, chkHabilitaHora.Checked)
+            grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.TransferenciaMesaCartao.GerarTransferenciasRealizadas(OpcaoPesquisaTransferencias.LISTAGEM_TRANSFERENCIA, chkHabilitaHora.Checked)
 
             ' Assumes the returned table has a "transferencias" column. Without it, the indexer
             ' returns no column and the exception is logged by the Catch.
@@ -545,10 +546,10 @@ Partial Public Class frm_relatorio_base
             Select Case cboSelecaoRelatorio.Text
 
                 Case "Listagem Desbloqueados"
-                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.BloqueioMesaCartao.CarregarHistoricoBloqueados(OpcaoPesquisaBloqueioCartao.TodosBloqueados)
+                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.BloqueioMesaCartao.CarregarHistoricoBloqueados(OpcaoPesquisaBloqueioCartao.LISTAGEM_DESBLOQUEADOS)
 
                 Case "Listagem Bloqueados"
-                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.BloqueioMesaCartao.CarregarHistoricoBloqueados(OpcaoPesquisaBloqueioCartao.TodosDesbloqueados)
+                    grdControlRelatorio.DataSource = vendasFuncoes.Relatorios.BloqueioMesaCartao.CarregarHistoricoBloqueados(OpcaoPesquisaBloqueioCartao.LISTAGEM_BLOQUEADOS)
 
             End Select
 

@@ -3,3 +3,4 @@
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("GwVendas.Caixa.Tests")>
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("GwVendas.Mesas.Tests")>
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("GwVendas.Delivery.Tests")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("GwVendas.Relatorios.Tests")>

@@ -1,7 +1,7 @@
+using System.Web.UI.WebControls;
 namespace DevExpress.Web.Bootstrap.Internal {
 	using System.ComponentModel;
 	using System.Web.UI;
-	using System.Web.UI.WebControls;
 	using DevExpress.Utils;
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;

@@ -88,6 +88,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
 			RenderElementCssClasses.Add(BootstrapRenderElement.InvalidFormControl, new BootstrapRenderCssClass("", "is-invalid"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.InvalidFeedback, new BootstrapRenderCssClass("", "invalid-feedback"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.HelpBlock, new BootstrapRenderCssClass("help-block", "form-text"));
+			RenderElementCssClasses.Add(BootstrapRenderElement.FormGroupError, new BootstrapRenderCssClass("help-block", "invalid-feedback"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.HiddenLabel, new BootstrapRenderCssClass("sr-only"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.Label, new BootstrapRenderCssClass("label", "badge"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.DropDownMenu, new BootstrapRenderCssClass("dropdown-menu"));
@@ -107,6 +108,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
 			RenderElementCssClasses.Add(BootstrapRenderElement.PanelBody, new BootstrapRenderCssClass("panel-body", "card-body"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.PanelFooter, new BootstrapRenderCssClass("panel-footer", "card-footer"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.PanelLink, new BootstrapRenderCssClass("", "card-link"));
+			RenderElementCssClasses.Add(BootstrapRenderElement.Link, new BootstrapRenderCssClass("", "nav-link"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.Modal, new BootstrapRenderCssClass("modal"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.ModalBackDrop, new BootstrapRenderCssClass("modal-backdrop"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.ModalBackDropIn, new BootstrapRenderCssClass("modal-backdrop in", "modal-backdrop show"));

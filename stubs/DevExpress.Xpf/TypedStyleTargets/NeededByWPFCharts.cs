@@ -1,13 +1,5 @@
 // Stand-in for the outside WPF controls library (Charts): the controls and types that 015's typed styles name, as plain WPF classes with the dependency-property and routed-event fields the styles read (written by a script from 015's build errors, reviewed; an assembly of its own that only 015 references, because some of these names, such as the diagram namespaces, would hide or clash with names the other WPF fragments use).
 namespace DevExpress.Xpf.Charts {
-	public partial class DataFilter : global::DevExpress.Xpf.Charts.ChartNonVisualElement {
-		public static readonly global::System.Windows.DependencyProperty ColumnNameProperty = global::System.Windows.DependencyProperty.Register("ColumnName", typeof(string), typeof(DataFilter));
-		public static readonly global::System.Windows.DependencyProperty ConditionProperty = global::System.Windows.DependencyProperty.Register("Condition", typeof(object), typeof(DataFilter));
-		public static readonly global::System.Windows.DependencyProperty DataTypeProperty = global::System.Windows.DependencyProperty.Register("DataType", typeof(global::System.Type), typeof(DataFilter));
-		public static readonly global::System.Windows.DependencyProperty ValueProperty = global::System.Windows.DependencyProperty.Register("Value", typeof(object), typeof(DataFilter));
-	}
-	public partial class DataFilterCollection {
-	}
 	public partial class SeriesPointCollection {
 	}
 }

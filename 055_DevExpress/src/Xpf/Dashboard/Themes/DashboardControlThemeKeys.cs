@@ -16,6 +16,7 @@ namespace DevExpress.Xpf.Dashboard.Themes {
         TitleFontWeight,
         SubTitleForeground,
         SubTitleFontSize,
-        SubTitleFontWeight
+        SubTitleFontWeight,
+        BarZeroLineBrush
     }
 }

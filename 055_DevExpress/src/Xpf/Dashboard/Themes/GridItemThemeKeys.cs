@@ -14,6 +14,12 @@ namespace DevExpress.Xpf.Dashboard.Themes {
         StartEndSparklineTemplate,
         DefaultDashboardColumnTemplate,
         HiddenColumnTemplate,
-        HyperlinkColumnTemplate
+        HyperlinkColumnTemplate,
+        DataTemplateHiddenColumn,
+        DataTemplateDeltaColumn,
+        DataTemplateSparklineColumn,
+        DataTemplateStartEndSparklineColumn,
+        DataTemplateHyperlinkColumn,
+        FormatConditionWhiteColor
     }
 }

@@ -5,6 +5,7 @@ namespace DevExpress.Xpf.Dashboard.Themes {
     public enum PivotItemThemeKeys {
         Template,
         ViewStyle,
-        DefaultBackgroundColor
+        DefaultBackgroundColor,
+        CellBackground
     }
 }

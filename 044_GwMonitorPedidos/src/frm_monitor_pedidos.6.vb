@@ -1,4 +1,0 @@
-Partial Public Class frm_monitor_pedidos
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

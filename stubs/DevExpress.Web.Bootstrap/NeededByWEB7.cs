@@ -1,0 +1,66 @@
+// Stand-in for the outside Bootstrap controls library's classes that 053's callers use but its fragment lacks (pager, text box, memo, button edit, check-box list, grid css classes), drafted from the compiler's errors and reviewed; compiled into 053.
+namespace DevExpress.Web.Bootstrap {
+	using System;
+	using System.Web.UI;
+	using System.Web.UI.WebControls;
+	using DevExpress.Web;
+	using DevExpress.Web.Internal;
+	public partial class BootstrapButtonEdit : ASPxButtonEdit { }
+	public partial class BootstrapCheckBoxList : ASPxCheckListBase { }
+	public partial class BootstrapDateEditControl { }
+	public partial class BootstrapDropDownButton { }
+	public partial class BootstrapGridViewBandColumnCssClasses { }
+	public partial class BootstrapGridViewBehaviorSettings : PropertiesBase { }
+	public partial class BootstrapGridViewCommandColumnCssClasses { }
+	public partial class BootstrapGridViewEditorCssClasses { }
+	public partial class BootstrapGridViewFormLayoutCssClasses { }
+	public partial class BootstrapGridViewPagerCssClasses { }
+	public partial class BootstrapGridViewTextSettings : PropertiesBase { }
+	public partial class BootstrapImageEditProperties : PropertiesBase { }
+	public partial class BootstrapMemo : ASPxMemo { }
+	public partial class BootstrapPager : ASPxPagerBase { }
+	public partial class BootstrapRadioButtonListProperties : PropertiesBase { }
+	public partial class BootstrapTextBox : ASPxTextBox { }
+	public partial class BootstrapTextBoxProperties : TextBoxProperties { }
+}
+namespace DevExpress.Web.Bootstrap.Internal {
+	using System;
+	using System.Web.UI;
+	using System.Web.UI.WebControls;
+	using DevExpress.Web;
+	using DevExpress.Web.Internal;
+	public partial class BSCalendarFastNav { }
+	public partial class BSCardViewCardControlBase : ASPxInternalWebControl { }
+	public partial class BSGridHeaderContentBase : ASPxInternalWebControl {
+		protected virtual bool ShowFilterButton { get; set; }
+		protected virtual bool IsFilterActive { get; set; }
+		protected virtual string SortingDataToggle { get; set; }
+		protected virtual string FilteringDataToggle { get; set; }
+		protected virtual bool IsTextCellHasControls { get; set; }
+		protected virtual bool NeedFixHeaderContentContainer { get; set; }
+	}
+	public partial class BSGridHeaderFilterPopup { }
+	public partial class BSGridPager { }
+	public partial class BSGridTableCell : ASPxInternalWebControl { }
+	public partial class BSGridViewTableRow { }
+}
+namespace DevExpress.Web.Bootstrap.Resources {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebBootstrapResourcesNamespace { }
+}
+namespace DevExpress.Web.Bootstrap.Client.Web {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebBootstrapClientWebNamespace { }
+}
+namespace DevExpress.Web.Bootstrap.Localization {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebBootstrapLocalizationNamespace { }
+}
+namespace DevExpress.Web.Bootstrap.Internal.LayoutBuilding {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebBootstrapInternalLayoutBuildingNamespace { }
+}
+namespace DevExpress.Web.Bootstrap.Rendering {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebBootstrapRenderingNamespace { }
+}

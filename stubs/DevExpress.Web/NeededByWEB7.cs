@@ -1,0 +1,380 @@
+// Stand-in for the outside web-controls library: types 053's Bootstrap callers use (grid, card view, editors, tree view, nav bar, pager, toolbar), drafted from the compiler's errors and reviewed.
+namespace DevExpress.Web {
+	using System;
+	using System.Web.UI;
+	using System.Web.UI.WebControls;
+	using DevExpress.Web;
+	using DevExpress.Web.Internal;
+	public partial class CustomFilterExpressionDisplayTextEventArgs : EventArgs { }
+	public partial class FilterControlColumnsCreatedEventArgs : EventArgs { }
+	public partial class FilterControlCriteriaValueEditorCreateEventArgs : EventArgs { }
+	public partial class FilterControlCriteriaValueEditorInitializeEventArgs : EventArgs { }
+	public partial class FilterControlCustomValueDisplayTextEventArgs : EventArgs { }
+	public partial class FilterControlOperationVisibilityEventArgs : EventArgs { }
+	public partial class FilterControlParseValueEventArgs : EventArgs { }
+	public partial class TokenBoxCustomTokensAddedEventArgs : EventArgs { }
+	public partial class ASPxGridViewAddSummaryItemViaContextMenuEventArgs : EventArgs { }
+	public partial class ASPxGridViewContextMenuItemClickEventArgs : EventArgs { }
+	public partial class ASPxGridViewContextMenuItemVisibilityEventArgs : EventArgs { }
+	public partial class ASPxGridViewFillContextMenuItemsEventArgs : EventArgs { }
+	public partial class ASPxButtonEdit : ASPxButtonEditBase { }
+	public partial class ASPxCardViewAdaptivitySettings : PropertiesBase { }
+	public partial class ASPxCardViewBeforeColumnSortingEventArgs : ASPxGridBeforeColumnGroupingSortingEventArgs { }
+	public partial class ASPxCardViewBeforeHeaderFilterFillItemsEventArgs : ASPxGridBeforeHeaderFilterFillItemsEventArgs { }
+	public partial class ASPxCardViewBehaviorSettings : ASPxGridBehaviorSettings { }
+	public partial class ASPxCardViewCardLayoutCreatedEventArgs : EventArgs { }
+	public delegate void ASPxCardViewCardLayoutCreatedEventHandler(object sender, ASPxCardViewCardLayoutCreatedEventArgs e);
+	public partial class ASPxCardViewColumnDataEventArgs : ASPxGridColumnDataEventArgs { }
+	public partial class ASPxCardViewColumnDisplayTextEventArgs : ASPxGridColumnDisplayTextEventArgs { }
+	public partial class ASPxCardViewCommandButtonEventArgs : ASPxGridCommandButtonEventArgs { public ASPxCardViewCommandButtonEventArgs(GridCommandButtonType p0, string p1, ImageProperties p2, ButtonControlStyles p3, int p4, bool p5, GridCommandButtonRenderMode p6) : base(p0, p1, p2, p3, p4, p5, p6) { } }
+	public partial class ASPxCardViewCommandButtonSettings : ASPxGridCommandButtonSettings { }
+	public partial class ASPxCardViewCustomCommandButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxCardViewCustomCommandButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
+	public partial class ASPxCardViewEditingSettings : ASPxGridEditingSettings { }
+	public partial class ASPxCardViewEditorEventArgs : EventArgs { }
+	public partial class ASPxCardViewFilterControlSettings : PropertiesBase { }
+	public partial class ASPxCardViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
+	public partial class ASPxCardViewPagerSettings : ASPxGridPagerSettings { public ASPxCardViewPagerSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxCardViewSettings : ASPxGridSettings { }
+	public partial class ASPxCardViewSummaryDisplayTextEventArgs : ASPxGridSummaryDisplayTextEventArgs { }
+	public partial class ASPxCardViewSummaryItem : ASPxSummaryItemBase { }
+	public partial class ASPxCardViewTextSettings : ASPxGridTextSettings { }
+	public partial class ASPxCheckBox : ASPxEdit {
+		protected virtual string GetStartupScript() { return default(string); }
+	}
+	public partial class ASPxCheckListBase : ASPxListEdit { }
+	public enum ASPxColumnCaptionLocation { Default }
+	public delegate void ASPxDataBatchUpdateEventHandler(object sender, DevExpress.Web.Data.ASPxDataBatchUpdateEventArgs e);
+	public partial class ASPxDropDownEdit : ASPxDropDownEditBase { }
+	public partial class ASPxDropDownEditBase : ASPxButtonEditBase { }
+	public partial class ASPxGridBeforeColumnGroupingSortingEventArgs : EventArgs { }
+	public partial class ASPxGridBeforeHeaderFilterFillItemsEventArgs : EventArgs { }
+	public partial class ASPxGridBehaviorSettings : PropertiesBase { }
+	public partial class ASPxGridColumnDataEventArgs : EventArgs { }
+	public partial class ASPxGridColumnDisplayTextEventArgs : EventArgs { }
+	public partial class ASPxGridCommandButtonSettings : PropertiesBase { }
+	public partial class ASPxGridCookiesSettings : PropertiesBase { }
+	public partial class ASPxGridDataSecuritySettings : PropertiesBase { }
+	public partial class ASPxGridEditingSettings : PropertiesBase { }
+	public partial class ASPxGridHeaderFilterEventArgs : EventArgs { }
+	public partial class ASPxGridPagerSettings : PagerSettingsEx { public ASPxGridPagerSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridPopupControlSettings : PropertiesBase { }
+	public partial class ASPxGridSettings : PropertiesBase { }
+	public partial class ASPxGridSummaryDisplayTextEventArgs : EventArgs { }
+	public partial class ASPxGridTextSettings : PropertiesBase { }
+	public partial class ASPxGridToolbarItemClickEventArgs : EventArgs { }
+	public partial class ASPxGridViewAdaptivitySettings : PropertiesBase { }
+	public delegate void ASPxGridViewAddSummaryItemViaContextMenuEventHandler(object sender, ASPxGridViewAddSummaryItemViaContextMenuEventArgs e);
+	public partial class ASPxGridViewAutoFilterEventArgs : EventArgs { }
+	public partial class ASPxGridViewBeforeColumnGroupingSortingEventArgs : ASPxGridBeforeColumnGroupingSortingEventArgs { }
+	public partial class ASPxGridViewBeforeHeaderFilterFillItemsEventArgs : ASPxGridBeforeHeaderFilterFillItemsEventArgs { }
+	public partial class ASPxGridViewColumnDataEventArgs : ASPxGridColumnDataEventArgs { }
+	public partial class ASPxGridViewColumnDisplayTextEventArgs : ASPxGridColumnDisplayTextEventArgs { }
+	public partial class ASPxGridViewCommandButtonEventArgs : ASPxGridCommandButtonEventArgs { public ASPxGridViewCommandButtonEventArgs(GridCommandButtonType p0, string p1, ImageProperties p2, ButtonControlStyles p3, int p4, bool p5, GridCommandButtonRenderMode p6) : base(p0, p1, p2, p3, p4, p5, p6) { } }
+	public delegate void ASPxGridViewContextMenuItemClickEventHandler(object sender, ASPxGridViewContextMenuItemClickEventArgs e);
+	public delegate void ASPxGridViewContextMenuItemVisibilityEventHandler(object sender, ASPxGridViewContextMenuItemVisibilityEventArgs e);
+	public partial class ASPxGridViewContextMenuSettings : PropertiesBase { }
+	public partial class ASPxGridViewCustomButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxGridViewCustomButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
+	public partial class ASPxGridViewCustomCellMergeEventArgs : EventArgs { }
+	public partial class ASPxGridViewEditorCreateEventArgs : EventArgs { }
+	public partial class ASPxGridViewEditorEventArgs : EventArgs { }
+	public delegate void ASPxGridViewFillContextMenuItemsEventHandler(object sender, ASPxGridViewFillContextMenuItemsEventArgs e);
+	public partial class ASPxGridViewFilterControlSettings : PropertiesBase { }
+	public partial class ASPxGridViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
+	public partial class ASPxGridViewTableCommandCellEventArgs : EventArgs { }
+	public partial class ASPxGridViewTableDataCellEventArgs : EventArgs { }
+	public partial class ASPxGridViewTableFooterCellEventArgs : EventArgs { }
+	public partial class ASPxGridViewTemplateReplacement { }
+	public partial class ASPxGridViewTextSettings : ASPxGridTextSettings { }
+	public partial class ASPxImage : ASPxWebControl { }
+	public partial class ASPxMemo : ASPxTextEdit { }
+	public partial class ASPxNavBar : ASPxDataWebControl { }
+	public partial class ASPxPagerBase : ASPxWebControl { }
+	public partial class ASPxProgressBar : ASPxEditBase { }
+	public partial class ASPxRadioButton : ASPxCheckBox {
+		protected virtual string GetStartupScript() { return default(string); }
+	}
+	public partial class ASPxSchedulerAppointmentDragToolTipControl { }
+	public partial class ASPxSchedulerAppointmentToolTipControl { }
+	public partial class ASPxSchedulerSelectionToolTtipControl { }
+	public partial class ASPxSpinEdit : ASPxSpinEditBase { }
+	public partial class ASPxSpinEditBase : ASPxButtonEditBase { }
+	public partial class ASPxSummaryItemBase : CollectionItem { }
+	public partial class ASPxTextBox : ASPxTextEdit { }
+	public partial class ASPxTimeEdit : ASPxSpinEditBase { }
+	public partial class ASPxTokenBox : ASPxComboBox { }
+	public partial class ASPxTreeView : ASPxDataWebControl { }
+	public partial class ASPxWebControlBase { }
+	public partial class AllButtonProperties : PagerButtonProperties { }
+	public partial class CalendarAdaptivitySettings : PropertiesBase { }
+	public partial class CalendarDayCell { }
+	public partial class CalendarFastNavStyle : AppearanceStyle { }
+	public partial class CalendarViewInfo { }
+	public partial class CalendarViewTable { }
+	public partial class CardViewBreakpointsLayoutSettings : PropertiesBase { }
+	public partial class CardViewColumnCollection : GridColumnCollection { }
+	public partial class CardViewColumnDateRangeCalendarSettings : PropertiesBase { }
+	public partial class CardViewColumnDateRangePickerSettings : PropertiesBase { }
+	public partial class CardViewColumnLayoutItem : ColumnLayoutItem {
+		public CardViewColumnLayoutItem() { }
+		protected internal CardViewColumnLayoutItem(IWebGridColumn column) : base(column) { }
+	}
+	public partial class CardViewCommandButtonSettings : PropertiesBase {
+		protected virtual GridCommandButtonRenderMode DefaultButtonRenderMode { get; set; }
+	}
+	public enum CardViewCommandButtonType { ApplySearchFilter, Cancel, ClearSearchFilter, Delete, Edit, New, Recover, Select, SelectCheckbox, Update }
+	public partial class CardViewCommandLayoutItem : CommandLayoutItem { }
+	public partial class CardViewCustomColumnSortEventArgs : GridCustomColumnSortEventArgs { }
+	public partial class CardViewDataColumnHeaderFilterSettings : PropertiesBase { }
+	public enum CardViewEndlessPagingMode {  }
+	public partial class CardViewExportAppearance { }
+	public partial class CardViewExportHelper { }
+	public partial class CardViewFormLayoutProperties : GridFormLayoutProperties { public CardViewFormLayoutProperties(IPropertiesOwner owner) : base(owner) { } }
+	public partial class CardViewHeaderStyle : AppearanceStyle { }
+	public partial class CardViewImages { }
+	public partial class CardViewLayoutGroup : LayoutGroup {
+		public CardViewLayoutGroup() { }
+		public CardViewLayoutGroup(string caption) : base(caption) { }
+		protected internal CardViewLayoutGroup(FormLayoutProperties owner) : base(owner) { }
+	}
+	public partial class CardViewLayoutItemCollection : LayoutItemCollection {
+		public CardViewLayoutItemCollection() { }
+		public CardViewLayoutItemCollection(IWebControlObject owner) : base(owner) { }
+	}
+	public partial class CardViewPopupControlStyles : StylesBase { public CardViewPopupControlStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class CardViewRenderHelper { }
+	public partial class CardViewStyleBase { }
+	public partial class CardViewStyles : StylesBase { public CardViewStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class CardViewTabbedLayoutGroup : TabbedLayoutGroup {
+		public CardViewTabbedLayoutGroup() { }
+		public CardViewTabbedLayoutGroup(string caption) : base(caption) { }
+	}
+	public partial class CardViewTableLayoutSettings : PropertiesBase { }
+	public partial class CardViewToolbarCommand { }
+	public partial class CardViewToolbarHelper { }
+	public partial class ColumnCommandButtonType { }
+	/// <summary>A layout item that shows one grid column: the column it was made for.</summary>
+	public partial class ColumnLayoutItem : LayoutItem {
+		public ColumnLayoutItem() { }
+		protected ColumnLayoutItem(IWebGridColumn column) { Column = column; }
+		public IWebGridColumn Column { get; private set; }
+	}
+	public partial class ComboBoxListBoxProperties : ListBoxProperties { }
+	public partial class CommandLayoutItem : LayoutItem { }
+	public partial class ContentPlaceholderLayoutItem : LayoutItem { }
+	public partial class CreateDisplayControlArgs { }
+	public enum CustomButtonsPosition {  }
+	public partial class CustomColumnSortEventArgs : EventArgs { }
+	public delegate void CustomFilterExpressionDisplayTextEventHandler(object sender, CustomFilterExpressionDisplayTextEventArgs e);
+	public partial class DataSecurityMode { }
+	public partial class DateEditCalendarProperties : PropertiesBase { }
+	public partial class DateEditTimeEditProperties : TimeEditProperties { public DateEditTimeEditProperties(IPropertiesOwner owner) : base(owner) { } }
+	public partial class DateEditTimeSectionCellStyle : AppearanceStyle { }
+	public partial class DateEditTimeSectionProperties : PropertiesBase { }
+	public partial class DayData { }
+	public partial class DropDownButton { }
+	public partial class DropDownStyle : AppearanceStyle { }
+	public partial class DropDownWindowStyle : AppearanceStyle { }
+	public partial class EditModeCommandLayoutItem : LayoutItem { }
+	public partial class EditorImages { }
+	public partial class EditorStyles : StylesBase { public EditorStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class EditorsFactory { }
+	public partial class ExtendedStyleBase { }
+	public partial class ExtractedCssStylesheetHelper { }
+	public delegate void FilterControlColumnsCreatedEventHandler(object sender, FilterControlColumnsCreatedEventArgs e);
+	public delegate void FilterControlCriteriaValueEditorCreateEventHandler(object sender, FilterControlCriteriaValueEditorCreateEventArgs e);
+	public delegate void FilterControlCriteriaValueEditorInitializeEventHandler(object sender, FilterControlCriteriaValueEditorInitializeEventArgs e);
+	public delegate void FilterControlCustomValueDisplayTextEventHandler(object sender, FilterControlCustomValueDisplayTextEventArgs e);
+	public partial class FilterControlImages { }
+	public delegate void FilterControlOperationVisibilityEventHandler(object sender, FilterControlOperationVisibilityEventArgs e);
+	public delegate void FilterControlParseValueEventHandler(object sender, FilterControlParseValueEventArgs e);
+	public partial class FilterControlStyles : StylesBase { public FilterControlStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class FilterValue { }
+	public partial class FirstButtonProperties : PagerButtonProperties { }
+	public partial class GridBatchEditSettings : PropertiesBase { }
+	public partial class GridColumnEditFormSettings : PropertiesBase { }
+	public partial class GridColumnEditFormSettingsBase { }
+	public partial class GridColumnHelper { }
+	public partial class GridCustomColumnSortEventArgs : CustomColumnSortEventArgs { }
+	public partial class GridExportHelper { }
+	public partial class GridFilterHelper { }
+	public partial class GridFormLayoutProperties : FormLayoutProperties { public GridFormLayoutProperties(IPropertiesOwner owner) : base(owner) { } }
+	public partial class GridHeaderFilterHelper { }
+	public partial class GridHeaderFilterValues { }
+	public enum GridHeaderLocation { Default }
+	public partial class GridHtmlSummaryPanel { }
+	public partial class GridRenderHelper { }
+	public enum GridSelectCheckBoxPosition {  }
+	public partial class GridToolbar : CollectionItem { }
+	public partial class GridToolbarCollection : Collection { }
+	public partial class GridToolbarItem : CollectionItem {
+		protected virtual MenuItemCollection CreateItemsCollection() { return default(MenuItemCollection); }
+	}
+	public enum GridToolbarItemAlign {  }
+	public partial class GridToolbarItemCollection : Collection { }
+	public partial class GridToolbarItemSettingsAccessor { }
+	public enum GridToolbarPosition { Bottom, Top }
+	public partial class GridViewBandColumn { }
+	public partial class GridViewCellStyle : AppearanceStyle { }
+	public partial class GridViewColumnFixedStyle : AppearanceStyle { }
+	public partial class GridViewColumnLayoutItem : ColumnLayoutItem {
+		public GridViewColumnLayoutItem() { }
+		protected internal GridViewColumnLayoutItem(IWebGridColumn column) : base(column) { }
+	}
+	public partial class GridViewCommandColumnCustomButton : CollectionItem { }
+	public partial class GridViewCommandColumnCustomButtonCollection : Collection { }
+	public partial class GridViewContextMenuStyles : StylesBase { public GridViewContextMenuStyles(ISkinOwner owner) : base(owner) { } }
+	public enum GridViewCustDialogPageType { Column, Filtering, Grouping, Sorting }
+	public partial class GridViewDataColumnHeaderFilterSettings : PropertiesBase { }
+	public partial class GridViewEditCellStyle : AppearanceStyle { }
+	public partial class GridViewEditFormCaptionStyle : AppearanceStyle { }
+	public partial class GridViewEditFormLayout { }
+	public partial class GridViewEditFormLayoutItem : LayoutItem { }
+	public partial class GridViewEditorImages { }
+	public partial class GridViewEditorStyles : StylesBase { public GridViewEditorStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class GridViewExportAppearance { }
+	public partial class GridViewFilterCellStyle : AppearanceStyle { }
+	public partial class GridViewFilterHelper { }
+	public partial class GridViewFooterStyle : AppearanceStyle { }
+	public partial class GridViewFormLayoutProperties : GridFormLayoutProperties { public GridViewFormLayoutProperties(IPropertiesOwner owner) : base(owner) { } }
+	public partial class GridViewGroupFooterStyle : AppearanceStyle { }
+	public partial class GridViewHeaderStyle : AppearanceStyle { }
+	public partial class GridViewImages { }
+	public partial class GridViewLayoutGroup : LayoutGroup {
+		public GridViewLayoutGroup() { }
+		public GridViewLayoutGroup(string caption) : base(caption) { }
+		protected internal GridViewLayoutGroup(FormLayoutProperties owner) : base(owner) { }
+	}
+	public partial class GridViewLayoutItemCollection : LayoutItemCollection {
+		public GridViewLayoutItemCollection() { }
+		public GridViewLayoutItemCollection(IWebControlObject owner) : base(owner) { }
+	}
+	public enum GridViewPagerBarPosition { Bottom, Top }
+	public partial class GridViewPagerStyles : StylesBase { public GridViewPagerStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class GridViewPopupControlStyles : StylesBase { public GridViewPopupControlStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class GridViewStyles : StylesBase { public GridViewStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class GridViewTabbedLayoutGroup : TabbedLayoutGroup {
+		public GridViewTabbedLayoutGroup() { }
+		public GridViewTabbedLayoutGroup(string caption) : base(caption) { }
+	}
+	public partial class GridViewTableCommandCellType { }
+	public partial class GridViewToolbarCommand { }
+	public partial class GridViewToolbarHelper { }
+	public enum GroupItemLinkMode {  }
+	public partial class HyperLinkDisplayControl : ASPxInternalWebControl { }
+	public interface ITreeViewVirtualNode { }
+	public interface IValueProvider { }
+	public partial class ImageDisplayControl : ASPxInternalWebControl { }
+	public partial class ImagePropertiesBase { }
+	public partial class InternalTableRow : TableRow { }
+	public partial class ItemBulletStyle : AppearanceStyle { }
+	public partial class LastButtonProperties : PagerButtonProperties { }
+	public partial class ListBoxItemRowPreparedEventArgs : EventArgs { }
+	public partial class ListBoxItemTextCellPreparedEventArgs : EventArgs { }
+	public partial class ListBoxItemsSerializingHelper { }
+	public partial class ListBoxProperties : EditPropertiesBase { }
+	public partial class LoadingDivStyle : AppearanceStyle { }
+	public partial class MaskHintStyle : AppearanceStyle { }
+	public partial class NavBarGroup : CollectionItem { }
+	public partial class NavBarGroupCancelEventArgs : NavBarGroupEventArgs { }
+	public partial class NavBarGroupCollection : Collection { }
+	public partial class NavBarGroupCommandEventArgs : NavBarGroupEventArgs { }
+	public partial class NavBarGroupContentStyle : AppearanceStyle { }
+	public partial class NavBarGroupDataFields { }
+	public partial class NavBarGroupEventArgs : EventArgs { }
+	public partial class NavBarGroupHeaderStyle : AppearanceStyle { }
+	public partial class NavBarItem : CollectionItem { }
+	public partial class NavBarItemCollection : Collection { }
+	public partial class NavBarItemCommandEventArgs : NavBarItemEventArgs { }
+	public partial class NavBarItemDataFields { }
+	public partial class NavBarItemEventArgs : EventArgs { }
+	public partial class NavBarItemStyle : AppearanceStyle { }
+	public partial class NavBarItems { }
+	public partial class NextButtonProperties : PagerButtonProperties { }
+	public partial class PagerButtonProperties : PropertiesBase { }
+	public partial class PagerStyles : StylesBase { public PagerStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class PrevButtonProperties : PagerButtonProperties { }
+	public partial class RadioButtonProperties : CheckBoxProperties { }
+	public partial class RealModeTreeViewDataMediator { }
+	public partial class SpinButtons { }
+	public enum ToggleSwitchDisplayMode {  }
+	public partial class TokenBoxClientSideEvents { }
+	public delegate void TokenBoxCustomTokensAddedEventHandler(object sender, TokenBoxCustomTokensAddedEventArgs e);
+	public partial class TokenCollection { }
+	public partial class TokenCollectionConverter { }
+	public partial class TreeViewDataMediator { }
+	public partial class TreeViewImages { }
+	public partial class TreeViewNode : CollectionItem {
+		protected internal virtual TreeViewNodeCollection NodesInternal { get; set; }
+		protected internal virtual int Depth { get; set; }
+		protected internal virtual string GetIndexPath() { return default(string); }
+		public virtual string Name { get; set; }
+		public virtual bool Expanded { get; set; }
+		protected internal virtual void SetCheckState(CheckState value) { }
+	}
+	public partial class TreeViewNodeCancelEventArgs : TreeViewNodeEventArgs { }
+	public partial class TreeViewNodeCheckBoxStyle : AppearanceStyle { }
+	public partial class TreeViewNodeCollection : Collection { }
+	public partial class TreeViewNodeCommandEventArgs : TreeViewNodeEventArgs { }
+	public partial class TreeViewNodeEventArgs : EventArgs { }
+	public delegate void TreeViewNodeEventHandler(object sender, TreeViewNodeEventArgs e);
+	public enum TreeViewNodeImagePosition {  }
+	public partial class TreeViewNodeStyle : AppearanceStyle { }
+	public partial class TreeViewNodeTextStyle : AppearanceStyle { }
+	public partial class TreeViewStyles : StylesBase { public TreeViewStyles(ISkinOwner owner) : base(owner) { } }
+	public partial class TreeViewVirtualModeCreateChildrenEventArgs : EventArgs { }
+	public partial class VirtualModeTreeViewDataMediator { }
+}
+namespace DevExpress.Web.Data {
+	using System;
+	using System.Web.UI;
+	using System.Web.UI.WebControls;
+	using DevExpress.Web;
+	using DevExpress.Web.Internal;
+	public partial class WebDataProxy { }
+}
+namespace DevExpress.Web.Internal {
+	using System;
+	using System.Web.UI;
+	using System.Web.UI.WebControls;
+	using DevExpress.Web;
+	using DevExpress.Web.Internal;
+	public partial class CheckEditDisplayControl : ASPxInternalWebControl { }
+	public partial class GridBatchEditHelper { }
+	public partial class GridColumnCollection { }
+	public partial class GridToolbarHelper { }
+	public partial class GridToolbarHelperBase { }
+	public partial class GridUniqueColumnInfo { }
+	public interface IWebGridDataColumn : IWebGridDataColumnBase { }
+	public partial class ItemsControl<T> {
+		protected virtual void ClearControlFields() { }
+		protected virtual Control CreateItemControl(int index, ListEditItem item) { return default(Control); }
+	}
+}
+namespace DevExpress.Web.Internal.InternalCheckBox {
+	// Marks the namespace that 053 imports.
+	internal static class InternalCheckBoxNamespace { }
+}
+namespace DevExpress.Web.ASPxEditors {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebASPxEditorsNamespace { }
+}
+namespace DevExpress.Utils.Editors {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressUtilsEditorsNamespace { }
+}
+namespace DevExpress.Data.Utils.ServerMode {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressDataUtilsServerModeNamespace { }
+}
+namespace DevExpress.Compression {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressCompressionNamespace { }
+}
+namespace DevExpress.Data.Browsing.Design {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressDataBrowsingDesignNamespace { }
+}
+namespace DevExpress.Web.Internal.Parsing {
+	// Marks the namespace that 053 imports.
+	internal static class DevExpressWebInternalParsingNamespace { }
+}

@@ -1,0 +1,196 @@
+// Stand-in for two outside web services of the sales program: the store's web server (the club member search
+// GwFuncoes/Gw/gw.php?acao=PROCURA CLIENTES CLUBE answered from the members put into it; files PUT under GwFuncoes/ kept and
+// served back by api/util/download/?arquivo=), and the provider's SMS gateway (api/sistema/EnviarSms), which keeps every
+// message it is sent instead of delivering it.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using Newtonsoft.Json;
+using Newtonsoft.Json.Linq;
+using ServidorLocal;
+
+namespace ServidorClubeSms
+{
+    /// <summary>A club member as the club's register holds it.</summary>
+    public sealed class Socio
+    {
+        public string Codigo { get; set; }
+        public string Nome { get; set; }
+        public string Titulo { get; set; }
+        public string Documento { get; set; }
+        public string Foto { get; set; } = "";
+    }
+
+    /// <summary>An SMS as the gateway received it (the JSON fields of CytaRio.cls_sms_envio).</summary>
+    public sealed class SmsRecebido
+    {
+        public int IdLoja { get; set; }
+        public string Ddd { get; set; }
+        public string Telefone { get; set; }
+        public string Mensagem { get; set; }
+        public string NomeOperador { get; set; }
+    }
+
+    public sealed class Servidor : ServidorHttpLocal
+    {
+        private readonly List<Socio> _socios = new List<Socio>();
+        private readonly List<SmsRecebido> _sms = new List<SmsRecebido>();
+        private readonly Dictionary<string, byte[]> _arquivos = new Dictionary<string, byte[]>(StringComparer.OrdinalIgnoreCase);
+
+        public Servidor(int porta = 0) : base(porta) { }
+
+        /// <summary>The provider base address that [URLS] PROVEDOR takes.</summary>
+        public string UrlProvedor => "http://127.0.0.1:" + Porta + "/office";
+
+        public void AdicionaSocio(Socio socio) { lock (_socios) _socios.Add(socio); }
+
+        public IList<SmsRecebido> Sms { get { lock (_sms) return _sms.ToList(); } }
+
+        /// <summary>A file kept by the web server, by its path under GwFuncoes/ (e.g. imagens/logo/1.jpg); null when none.</summary>
+        public byte[] Arquivo(string caminho) { lock (_arquivos) return _arquivos.TryGetValue(Normaliza(caminho), out byte[] d) ? d : null; }
+
+        protected override RespostaHttp Responder(PedidoHttp pedido)
+        {
+            if (pedido.Rota.EndsWith("/Gw/gw.php", StringComparison.OrdinalIgnoreCase))
+                return Json(200, ProcuraSocios(Parametro(pedido.Consulta, "acao"), Parametro(pedido.Consulta, "identificacaoCliente")));
+            if (pedido.Rota.EndsWith("/api/sistema/EnviarSms", StringComparison.OrdinalIgnoreCase))
+            {
+                if (pedido.Metodo != "POST") return Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")));
+                return Json(200, RecebeSms(pedido.Corpo));
+            }
+            if (pedido.Rota.EndsWith("/api/util/download/", StringComparison.OrdinalIgnoreCase) || pedido.Rota.EndsWith("/api/util/download", StringComparison.OrdinalIgnoreCase))
+            {
+                byte[] dados = Arquivo(Parametro(pedido.Consulta, "arquivo") ?? "");
+                return dados == null ? new RespostaHttp(404, "text/plain", "Arquivo não encontrado") : new RespostaHttp(200, "application/octet-stream", dados);
+            }
+            int raiz = pedido.Rota.IndexOf("/GwFuncoes/", StringComparison.OrdinalIgnoreCase);
+            if (pedido.Metodo == "PUT" && raiz >= 0)
+            {
+                string caminho = Normaliza(pedido.Rota.Substring(raiz + "/GwFuncoes/".Length));
+                if (caminho == "" || caminho.EndsWith("/")) return new RespostaHttp(400, "text/plain", "Arquivo sem nome");
+                lock (_arquivos) _arquivos[caminho] = ConteudoDoArquivo(pedido);
+                return new RespostaHttp(200, "text/plain", caminho);
+            }
+            if (pedido.Metodo == "GET" && raiz >= 0)
+            {
+                byte[] dados = Arquivo(pedido.Rota.Substring(raiz + "/GwFuncoes/".Length));
+                if (dados != null) return new RespostaHttp(200, "application/octet-stream", dados);
+            }
+            return Json(404, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Rota desconhecida: " + pedido.Rota)));
+        }
+
+        /// <summary>The file's bytes: the body, or the first part of a multipart/form-data body (as WebClient.UploadFile sends it).</summary>
+        private static byte[] ConteudoDoArquivo(PedidoHttp pedido)
+        {
+            pedido.Cabecalhos.TryGetValue("Content-Type", out string tipo);
+            int b = (tipo ?? "").IndexOf("boundary=", StringComparison.OrdinalIgnoreCase);
+            if (b < 0) return pedido.Dados;
+            byte[] fim = System.Text.Encoding.ASCII.GetBytes("\r\n--" + tipo.Substring(b + 9).Trim('"'));
+            int inicio = Procura(pedido.Dados, System.Text.Encoding.ASCII.GetBytes("\r\n\r\n"), 0);
+            if (inicio < 0) return pedido.Dados;
+            inicio += 4;
+            int final = Procura(pedido.Dados, fim, inicio);
+            if (final < 0) final = pedido.Dados.Length;
+            var dados = new byte[final - inicio];
+            Array.Copy(pedido.Dados, inicio, dados, 0, dados.Length);
+            return dados;
+        }
+
+        private static int Procura(byte[] dados, byte[] trecho, int desde)
+        {
+            for (int i = desde; i <= dados.Length - trecho.Length; i++)
+            {
+                int j = 0;
+                while (j < trecho.Length && dados[i + j] == trecho[j]) j++;
+                if (j == trecho.Length) return i;
+            }
+            return -1;
+        }
+
+        /// <summary>A path under GwFuncoes/ without repeated or leading slashes.</summary>
+        private static string Normaliza(string caminho) =>
+            string.Join("/", (caminho ?? "").Replace('\\', '/').Split(new[] { '/' }, StringSplitOptions.RemoveEmptyEntries));
+
+        private JToken ProcuraSocios(string acao, string identificacao)
+        {
+            if (acao != "PROCURA CLIENTES CLUBE") return Erro("Ação desconhecida: " + acao);
+            string procura = (identificacao ?? "").Trim();
+            if (procura == "") return Erro("Identificação não informada!");
+            List<Socio> achados;
+            lock (_socios)
+                achados = _socios.Where(s => s.Codigo == procura || s.Titulo == procura || s.Documento == procura ||
+                                             (s.Nome ?? "").IndexOf(procura, StringComparison.OrdinalIgnoreCase) >= 0).ToList();
+            if (achados.Count == 0) return Erro("Cliente não encontrado no clube!");
+            return new JArray(achados.Select(s => new JObject(new JProperty("retorno", "success"), new JProperty("nome", s.Nome),
+                new JProperty("titulo", s.Titulo), new JProperty("foto", s.Foto), new JProperty("codigo", s.Codigo))));
+        }
+
+        private JToken RecebeSms(string corpo)
+        {
+            SmsRecebido sms;
+            try { sms = JsonConvert.DeserializeObject<SmsRecebido>(corpo); }
+            catch (JsonException) { sms = null; }
+            if (sms == null) return new JObject(new JProperty("status", 0), new JProperty("msgerror", "Conteúdo inválido"));
+            string numero = new string((sms.Ddd ?? "").Concat(sms.Telefone ?? "").Where(char.IsDigit).ToArray());
+            if (numero.Length < 10 || numero.Length > 11)
+                return new JObject(new JProperty("status", 0), new JProperty("msgerror", "Telefone inválido: " + sms.Ddd + " " + sms.Telefone));
+            if (string.IsNullOrWhiteSpace(sms.Mensagem)) return new JObject(new JProperty("status", 0), new JProperty("msgerror", "Mensagem vazia"));
+            lock (_sms) _sms.Add(sms);
+            return new JObject(new JProperty("status", 1), new JProperty("retorno", "success"), new JProperty("msg", "Sms enviado para " + numero));
+        }
+
+        private static JArray Erro(string mensagem) =>
+            new JArray(new JObject(new JProperty("retorno", "error"), new JProperty("msgerror", mensagem)));
+
+        private static RespostaHttp Json(int status, JToken corpo) =>
+            new RespostaHttp(status, "application/json; charset=utf-8", corpo.ToString(Formatting.None));
+
+        /// <summary>One value of a query string, unescaped ('+' as a space).</summary>
+        private static string Parametro(string consulta, string nome)
+        {
+            foreach (var par in (consulta ?? "").Split('&'))
+            {
+                int igual = par.IndexOf('=');
+                string chave = Uri.UnescapeDataString((igual < 0 ? par : par.Substring(0, igual)).Replace('+', ' '));
+                if (string.Equals(chave, nome, StringComparison.OrdinalIgnoreCase))
+                    return igual < 0 ? "" : Uri.UnescapeDataString(par.Substring(igual + 1).Replace('+', ' '));
+            }
+            return null;
+        }
+    }
+}
+
+namespace ServidorClubeSms
+{
+    /// <summary>
+    /// mono ServidorClubeSms.exe [port=0] [code;name;title;document ...]: serves on 127.0.0.1 until its input ends, printing the
+    /// settings that point the program at it and each SMS it receives.
+    /// </summary>
+    public static class Programa
+    {
+        public static void Main(string[] args)
+        {
+            int porta = args.Length > 0 && int.TryParse(args[0], out int p) ? p : 0;
+            using (var servidor = new Servidor(porta))
+            {
+                foreach (var socio in args.Skip(1))
+                {
+                    string[] c = socio.Split(';');
+                    servidor.AdicionaSocio(new Socio { Codigo = c[0], Nome = c.Length > 1 ? c[1] : "", Titulo = c.Length > 2 ? c[2] : "", Documento = c.Length > 3 ? c[3] : "" });
+                }
+                Console.WriteLine("[SERVIDOR] PORTAWAMP=" + servidor.Porta);
+                Console.WriteLine("[URLS] PROVEDOR=" + servidor.UrlProvedor);
+                int vistos = 0;
+                var leitura = new System.Threading.Thread(() => { while (Console.In.ReadLine() != null) { } }) { IsBackground = true };
+                leitura.Start();
+                while (leitura.IsAlive)
+                {
+                    var sms = servidor.Sms;
+                    for (; vistos < sms.Count; vistos++)
+                        Console.WriteLine("SMS " + sms[vistos].Ddd + " " + sms[vistos].Telefone + ": " + sms[vistos].Mensagem.Replace("\r\n", " / "));
+                    leitura.Join(500);
+                }
+            }
+        }
+    }
+}

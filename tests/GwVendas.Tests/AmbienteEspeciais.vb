@@ -1,0 +1,115 @@
+Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' The counter sale screen reached as the program reaches it (module tile, fiscal check, open till), the products that the
+''' pizza, combo and burger forms read (gw_produto flags and groups, gw_produto_pizza_subgrupo, gw_combo, gw_produto_selecao_app,
+''' gw_produto_adicionais_ecommerce, as the product registration saves them) and a touch on a tile.
+''' </summary>
+Public NotInheritable Class AmbienteEspeciais
+
+    ''' <summary>The store's settings, till without fiscal emitter, operator 7 (ANA SOUZA) and an open till.</summary>
+    Public Shared Sub PreparaLoja(ambiente As AmbienteVendas, loja As Integer, numeroCaixa As Integer)
+        AmbienteGwVendas.LimpaLoja(ambiente, loja)
+        For Each tabela In {"gw_produto_pizza_subgrupo", "gw_combo", "gw_produto_selecao_app", "gw_produto_adicionais_ecommerce", "gw_estoque_unidade"}
+            ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", loja)
+        Next
+        ambiente.CadastraConfiguracao(loja, numeroCaixa)
+        AmbienteGwVendas.CadastraCaixaSemEmissor(ambiente, loja, numeroCaixa)
+        ambiente.InsereOperador(loja, 7, "ANA", "SOUZA")
+        AmbienteGwVendas.InsereDireito(ambiente, loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.CAIXA_ABERTURA)
+    End Sub
+
+    Public Shared Sub Limpa(ambiente As AmbienteVendas, loja As Integer)
+        AmbienteGwVendas.DescartaFormularios()
+        AmbienteGwVendas.LimpaLoja(ambiente, loja)
+        For Each tabela In {"gw_produto_pizza_subgrupo", "gw_combo", "gw_produto_selecao_app", "gw_produto_adicionais_ecommerce", "gw_estoque_unidade"}
+            ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", loja)
+        Next
+    End Sub
+
+    ''' <summary>A product's special flags and groups, as the product screen saves them.</summary>
+    Public Shared Sub Especial(ambiente As AmbienteVendas, loja As Integer, codigo As Integer, Optional pizza As Boolean = False, Optional combo As Boolean = False,
+                               Optional hamburguer As Boolean = False, Optional montagem As String = "", Optional obrigatorio As String = "", Optional adicional As String = "")
+        ambiente.Consulta("UPDATE gw_produto SET pizza=@p2, combo=@p3, montagem=@p4, montagem_titulo=@p5, grupo_obrigatorio=@p6, grupo_adicional=@p7 WHERE idloja=@p0 AND codigo=@p1",
+                          loja, codigo, If(pizza, "1", "0"), If(combo, "1", "0"), If(hamburguer, "1", "0"), montagem, obrigatorio, adicional)
+    End Sub
+
+    ''' <summary>Sold by fractions (the unit FR takes a fractional quantity): a pizza's flavours are parts of one pizza.</summary>
+    Public Shared Sub Fracionado(ambiente As AmbienteVendas, loja As Integer, ParamArray codigos As Integer())
+        If ambiente.Consulta("SELECT id FROM gw_estoque_unidade WHERE idloja=@p0 AND unidade='FR'", loja).Rows.Count = 0 Then
+            ambiente.Consulta("INSERT INTO gw_estoque_unidade(idloja, unidade, descricao, tipo_qtd, aceita_fracao, excluido, codigo_operador, numero_caixa, pendente_exportacao) VALUES(@p0, 'FR', 'FRACAO', '1', 1, 0, 7, 0, 0)", loja)
+        End If
+        For Each codigo In codigos
+            ambiente.Consulta("UPDATE gw_produto SET und_venda='FR' WHERE idloja=@p0 AND codigo=@p1", loja, codigo)
+        Next
+    End Sub
+
+    ''' <summary>A flavour of a pizza assembly group (its title and the most flavours a pizza of it takes).</summary>
+    Public Shared Sub SaborPizza(ambiente As AmbienteVendas, loja As Integer, titulo As String, codigo As Integer, ordem As Integer, qtdMaxima As Integer)
+        ambiente.Consulta("INSERT INTO gw_produto_pizza_subgrupo(idloja, titulo, codigo_produto, ordem_item, ordem_titulo, qtd_maxima, excluido, codigo_operador, pendente_exportacao) VALUES(@p0, @p1, @p2, @p3, 0, @p4, 0, 7, 0)",
+                          loja, titulo, codigo, ordem, qtdMaxima)
+    End Sub
+
+    ''' <summary>A required choice: the product codigo under title titulo of the required-items group grupo.</summary>
+    Public Shared Sub Obrigatorio(ambiente As AmbienteVendas, loja As Integer, grupo As String, titulo As String, codigo As Integer, ordem As Integer)
+        ambiente.Consulta("INSERT INTO gw_produto_selecao_app(idloja, grupo, titulo, codigo_sub, ordem_item, ordem_titulo, excluido, codigo_operador, pendente_exportacao) VALUES(@p0, @p1, @p2, @p3, @p4, 0, 0, 7, 0)",
+                          loja, grupo, titulo, CStr(codigo), ordem)
+    End Sub
+
+    ''' <summary>An add-on of the add-on group grupo (qtdMaxima: the most add-ons an item takes, 0 no limit).</summary>
+    Public Shared Sub Adicional(ambiente As AmbienteVendas, loja As Integer, grupo As String, codigo As Integer, ordem As Integer, Optional qtdMaxima As Integer = 0)
+        ambiente.Consulta("INSERT INTO gw_produto_adicionais_ecommerce(idloja, grupo, codigo_produto_adicional, ordem_app, ordem_titulo, qtd_maxima, excluido, codigo_operador, pendente_exportacao) VALUES(@p0, @p1, @p2, @p3, 0, @p4, 0, 7, 0)",
+                          loja, grupo, CStr(codigo), ordem, qtdMaxima)
+    End Sub
+
+    ''' <summary>An item of a combo category (titulo: the combo's assembly group; qtd: how many of the category the combo takes).</summary>
+    Public Shared Sub ItemCombo(ambiente As AmbienteVendas, loja As Integer, titulo As String, categoria As String, ordenacao As Integer, codigo As Integer, ordem As Integer, qtd As Decimal)
+        ambiente.Consulta("INSERT INTO gw_combo(idloja, titulo, nome_categoria, ordenacao, codigo_master, ordem_item, qtd, subgrupo, excluido, codigo_operador, numero_caixa, pendente_exportacao) VALUES(@p0, @p1, @p2, @p3, @p4, @p5, @p6, '', 0, 7, 0, 0)",
+                          loja, titulo, categoria, ordenacao, codigo, ordem, qtd)
+    End Sub
+
+    ''' <summary>The preset notes of a product (its note group, gw_cadobs rows of that title), as the notes screen saves them.</summary>
+    Public Shared Sub Observacoes(ambiente As AmbienteVendas, loja As Integer, grupo As String, codigo As Integer, ParamArray textos As String())
+        ambiente.Consulta("UPDATE gw_produto SET grupo_observacao=@p2, observacao='1' WHERE idloja=@p0 AND codigo=@p1", loja, codigo, grupo)
+        For i = 0 To textos.Length - 1
+            If ambiente.Consulta("SELECT id FROM gw_cadobs WHERE idloja=@p0 AND titulo=@p1 AND obs=@p2", loja, grupo, textos(i)).Rows.Count = 0 Then
+                ambiente.Consulta("INSERT INTO gw_cadobs(idloja, titulo, obs, ordem, excluido, codigo_operador, numero_caixa, pendente_exportacao) VALUES(@p0, @p1, @p2, @p3, 0, 7, 0, 0)", loja, grupo, textos(i), i + 1)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The counter touch screen as the program reaches it: logged in, counter tile, fiscal check, open till, screen shown.</summary>
+    Public Shared Function AbreBalcaoTouch(ambiente As AmbienteVendas, loja As Integer, numeroCaixa As Integer, mensagens As RespondeMensagens) As frm_mesa_cartao_balcao_touch
+        ambiente.InsereAbertura(loja, numeroCaixa, 7, "ANA SOUZA", 0D)
+        AmbienteGwVendas.CarregaSistema(ambiente, loja, numeroCaixa)
+        AmbienteGwVendas.EntraComo(ambiente, 7)
+        AmbienteGwVendas.EscolheModulo("BalcãoTouch")
+        AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_touch IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_touch.Visible)
+        AmbienteGwVendas.Espera(Function() False, 300)
+        Assert.True(mdl_formularios.form_mesa_cartao_balcao_touch IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_touch.Visible,
+                    "sem tela: " & mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        Return mdl_formularios.form_mesa_cartao_balcao_touch
+    End Function
+
+    ''' <summary>The texts of a tile control's tiles.</summary>
+    Public Shared Function Tiles(controle As TileControl) As List(Of String)
+        Return controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).Select(Function(i) i.Text).ToList()
+    End Function
+
+    ''' <summary>Touches the tile whose text starts with texto, as the operator's touch does (the tile raises its ItemClick).</summary>
+    Public Shared Sub Toca(controle As TileControl, texto As String)
+        Dim itens = controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).ToList()
+        Dim item = itens.FirstOrDefault(Function(i) i.Text.StartsWith(texto, StringComparison.OrdinalIgnoreCase))
+        Assert.True(item IsNot Nothing, "sem o tile " & texto & " em " & controle.Name & ": " & String.Join(" / ", itens.Select(Function(i) i.Text)) & " " & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        GetType(TileItem).GetMethod("OnItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {New TileItemEventArgs With {.Item = item}})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The store's sale rows (not deleted), in the order they were written.</summary>
+    Public Shared Function Itens(ambiente As AmbienteVendas, loja As Integer) As DataTable
+        Return ambiente.Consulta("SELECT id, codigo_produto, descricao_produto, quantidade, quantidade_texto, valor_unitario, acrescimo, total, modulo, tipo_produto, principal_id, montagem_id, obrigatorio_id, adicionais_id, observacao_pedido, titulo_especial FROM gw_vendas WHERE idloja=@p0 AND excluido=0 ORDER BY id", loja)
+    End Function
+End Class

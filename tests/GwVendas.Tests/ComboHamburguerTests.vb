@@ -1,0 +1,224 @@
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' A combo (frm_combo_lancamento with frm_combo_montagem: one item from each category) on the counter touch screen, store 9741.
+''' The combo costs 30,00: one sandwich (X-Burger 20,00) and one drink (soda 6,00 or juice 8,00).
+''' </summary>
+Public Class ComboTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9741
+    Private Const NumeroCaixa As Integer = 3
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        ambiente.InsereProduto(Loja, 801, "COMBO LANCHE", 30D)
+        ambiente.InsereProduto(Loja, 802, "X-BURGER", 20D)
+        ambiente.InsereProduto(Loja, 803, "REFRIGERANTE", 6D)
+        ambiente.InsereProduto(Loja, 804, "SUCO NATURAL", 8D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "COMBOS", 1, "COZINHA", 801)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "ITENS", 2, "COZINHA", 802, 803, 804)
+        AmbienteEspeciais.Especial(ambiente, Loja, 801, combo:=True, montagem:="COMBO LANCHE")
+        AmbienteEspeciais.ItemCombo(ambiente, Loja, "COMBO LANCHE", "LANCHE", 1, 802, 1, 1D)
+        AmbienteEspeciais.ItemCombo(ambiente, Loja, "COMBO LANCHE", "BEBIDA", 2, 803, 1, 1D)
+        AmbienteEspeciais.ItemCombo(ambiente, Loja, "COMBO LANCHE", "BEBIDA", 2, 804, 2, 1D)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteEspeciais.Limpa(ambiente, Loja)
+        ambiente.Dispose()
+    End Sub
+
+    ''' <summary>Taps the combo's tile and runs passos on the combo form while it is open.</summary>
+    Private Function MontaCombo(mensagens As RespondeMensagens, passos As Action(Of frm_combo_lancamento)) As frm_mesa_cartao_balcao_touch
+        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
+        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+        Using janela As New OperaJanela(Of frm_combo_lancamento)(passos)
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "COMBOS")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "COMBO LANCHE")
+            Assert.True(janela.Executou, "o formulário do combo não abriu: " & mensagens.ToString)
+            If janela.Erro IsNot Nothing Then Throw janela.Erro
+        End Using
+        Return tela
+    End Function
+
+    ''' <summary>The plus button of the item codigo on the assembly page's current category.</summary>
+    Private Shared Sub Mais(codigo As Integer)
+        Dim montagem = mdl_formularios.form_combo_montagem_touch
+        For i = 0 To montagem.tvProdutos.RowCount - 1
+            Dim linha = montagem.tvProdutos.GetDataRow(i)
+            If linha IsNot Nothing AndAlso CInt(linha("codigo")) = codigo Then
+                montagem.AlteraQuantidadeItem(True, i)
+                Return
+            End If
+        Next
+        Assert.Fail("sem o item " & codigo & " na categoria " & montagem.posicaoMontagem & ": " & montagem.tvProdutos.RowCount & " itens")
+    End Sub
+
+    ''' <summary>
+    ''' X-Burger from the first category, soda from the second: the combo and its two items are posted tied together
+    ''' (principal_id = montagem_id) and the combo's 30,00 is shared between the items; the cart shows one combo.
+    ''' </summary>
+    <Fact>
+    Public Sub Combo_UmItemDeCadaCategoriaChegaAoCarrinho()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim tela = MontaCombo(mensagens,
+                Sub(f)
+                    Mais(802)
+                    mdl_formularios.form_combo_montagem_touch.btnProximo.PerformClick()
+                    Mais(803)
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 3, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim linha = Function(codigo As Integer) itens.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("codigo_produto")) = codigo)
+            Assert.Equal("COMBO", linha(801)("tipo_produto").ToString)
+            Dim combo = CLng(linha(801)("principal_id"))
+            Assert.True(combo > 0)
+            Assert.Equal(combo, CLng(linha(802)("montagem_id")))
+            Assert.Equal(combo, CLng(linha(803)("montagem_id")))
+            Assert.Equal(30.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            Assert.Equal(1, tela.ltViewProdutos.RowCount)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>Finishing with the drink category still empty posts nothing and goes back to the assembly page.</summary>
+    <Fact>
+    Public Sub Combo_CategoriaSemItemNaoFinaliza()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim pagina As Object = Nothing
+            MontaCombo(mensagens,
+                Sub(f)
+                    Mais(802)
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                    pagina = f.navFrame.SelectedPage
+                    Assert.Same(f.pagMontagem, pagina)
+                End Sub)
+            Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>The sandwich category takes one item: a second one gets the code's message and is not added.</summary>
+    <Fact>
+    Public Sub Combo_AlemDoMaximoDaCategoriaRecusado()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim itensCombo As Integer = -1
+            MontaCombo(mensagens,
+                Sub(f)
+                    Mais(802)
+                    Mais(802)
+                    itensCombo = mdl_formularios.vendasFuncoes.LancamentoDados.ListagemLancamento.Where(Function(x) x.SetorLancamento = "MONTAGEM").Sum(Function(x) CInt(x.Quantidade))
+                    f.FecharForm(False)
+                End Sub)
+            Assert.True(mensagens.Disse("Quantidade superior ao permitido no grupo!"), mensagens.ToString)
+            Assert.Equal(1, itensCombo)
+            Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+End Class
+
+''' <summary>
+''' A burger (frm_hamburguer_lancamento with the required and add-on pages) on the counter touch screen, store 9742: the
+''' X-Salada (25,00) asks how the meat is done (required title PONTO) and takes an egg (3,00) as add-on.
+''' </summary>
+Public Class HamburguerTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9742
+    Private Const NumeroCaixa As Integer = 3
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        ambiente.InsereProduto(Loja, 901, "X-SALADA", 25D)
+        ambiente.InsereProduto(Loja, 902, "AO PONTO", 0D)
+        ambiente.InsereProduto(Loja, 903, "BEM PASSADO", 0D)
+        ambiente.InsereProduto(Loja, 904, "OVO", 3D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "LANCHES", 1, "COZINHA", 901)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "OPCOES", 2, "COZINHA", 902, 903, 904)
+        AmbienteEspeciais.Especial(ambiente, Loja, 901, hamburguer:=True, obrigatorio:="PONTO CARNE", adicional:="EXTRAS LANCHE")
+        AmbienteEspeciais.Obrigatorio(ambiente, Loja, "PONTO CARNE", "PONTO", 902, 1)
+        AmbienteEspeciais.Obrigatorio(ambiente, Loja, "PONTO CARNE", "PONTO", 903, 2)
+        AmbienteEspeciais.Adicional(ambiente, Loja, "EXTRAS LANCHE", 904, 1)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteEspeciais.Limpa(ambiente, Loja)
+        ambiente.Dispose()
+    End Sub
+
+    Private Function MontaLanche(mensagens As RespondeMensagens, passos As Action(Of frm_hamburguer_lancamento)) As frm_mesa_cartao_balcao_touch
+        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
+        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+        Using janela As New OperaJanela(Of frm_hamburguer_lancamento)(passos)
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "LANCHES")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "X-SALADA")
+            Assert.True(janela.Executou, "o formulário do lanche não abriu: " & mensagens.ToString)
+            If janela.Erro IsNot Nothing Then Throw janela.Erro
+        End Using
+        Return tela
+    End Function
+
+    ''' <summary>The required page's choice of product codigo, as tapping its row does.</summary>
+    Private Shared Sub EscolhePonto(f As frm_hamburguer_lancamento, codigo As Double)
+        AmbienteEspeciais.Toca(f.tbMenu, "OBRIGATÓRIO")
+        Dim obrig = mdl_formularios.form_pizza_obrigatorio_touch
+        ' Shown came while the page was hidden (Mono): the load its Shown runs for a visible form is run here.
+        If obrig.grdControlProdutos.DataSource Is Nothing Then obrig.NovoFormLoad()
+        For i = 0 To obrig.grdViewProdutos.RowCount - 1
+            Dim linha = obrig.grdViewProdutos.GetDataRow(i)
+            If linha IsNot Nothing AndAlso CDbl(linha("codigo")) = codigo Then obrig.grdViewProdutos.FocusedRowHandle = i
+        Next
+        obrig.GravaItemLancado()
+    End Sub
+
+    ''' <summary>
+    ''' Well done (the required choice, tapped after the other choice of its title, which it replaces) and an egg: the burger,
+    ''' its choice and its add-on are posted tied together, 28,00 in all.
+    ''' </summary>
+    <Fact>
+    Public Sub Hamburguer_PontoEOvoChegamAoCarrinho()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim tela = MontaLanche(mensagens,
+                Sub(f)
+                    EscolhePonto(f, 902)
+                    EscolhePonto(f, 903)
+                    AmbienteEspeciais.Toca(f.tbMenu, "ADICIONAIS")
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_adicionais_touch.tcProdutos, "OVO")
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 3, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim linha = Function(codigo As Integer) itens.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("codigo_produto")) = codigo)
+            Assert.Equal("HAMBURGUER", linha(901)("tipo_produto").ToString)
+            Dim lanche = CLng(linha(901)("principal_id"))
+            Assert.True(lanche > 0)
+            Assert.Equal(lanche, CLng(linha(903)("obrigatorio_id")))
+            Assert.Equal(lanche, CLng(linha(904)("adicionais_id")))
+            Assert.Equal(28.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            Assert.Equal(1, tela.ltViewProdutos.RowCount)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>Finishing without the required choice posts nothing and goes back to the required page.</summary>
+    <Fact>
+    Public Sub Hamburguer_SemOObrigatorioNaoFinaliza()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            MontaLanche(mensagens,
+                Sub(f)
+                    AmbienteEspeciais.Toca(f.tbMenu, "ADICIONAIS")
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_adicionais_touch.tcProdutos, "OVO")
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                    Assert.Same(f.pagObrigatorio, f.navFrame.SelectedPage)
+                End Sub)
+            Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+End Class

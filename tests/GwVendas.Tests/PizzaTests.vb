@@ -1,0 +1,154 @@
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' Building a pizza on the counter touch screen (store 9740, till 3): the pizza's product tile opens frm_pizza_lancamento_touch
+''' with its flavour (frm_pizza_montagem_touch), required (frm_pizza_obrigatorio_touch) and add-on (frm_pizza_adicionais_touch)
+''' pages; finishing it posts the pizza and its parts to the sale. Calabresa 40,00 and Mussarela 50,00 are flavours of the group
+''' PIZZA GRANDE (at most 2 flavours), the crust a required choice, bacon an add-on.
+''' </summary>
+Public Class PizzaTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9740
+    Private Const NumeroCaixa As Integer = 3
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
+        ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
+        ambiente.InsereProduto(Loja, 703, "BORDA CATUPIRY", 8D)
+        ambiente.InsereProduto(Loja, 704, "BACON EXTRA", 5D)
+        ambiente.InsereProduto(Loja, 705, "PIZZA PORTUGUESA", 45D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PIZZAS", 1, "COZINHA", 701, 702, 705)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "COMPLEMENTOS", 2, "COZINHA", 703, 704)
+        For Each codigo In {701, 702, 705}
+            AmbienteEspeciais.Especial(ambiente, Loja, codigo, pizza:=True, montagem:="PIZZA GRANDE", obrigatorio:="BORDAS", adicional:="EXTRAS")
+        Next
+        AmbienteEspeciais.Fracionado(ambiente, Loja, 701, 702, 705)
+        AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", 701, 1, 2)
+        AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", 702, 2, 2)
+        AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", 705, 3, 2)
+        AmbienteEspeciais.Obrigatorio(ambiente, Loja, "BORDAS", "BORDA", 703, 1)
+        AmbienteEspeciais.Adicional(ambiente, Loja, "EXTRAS", 704, 1)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteEspeciais.Limpa(ambiente, Loja)
+        ambiente.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Taps the pizza's tile on the counter screen and runs passos on the pizza form while it is open (its flavour page shows the
+    ''' group's flavours; the tapped pizza is its first flavour).
+    ''' </summary>
+    Private Function MontaPizza(mensagens As RespondeMensagens, passos As Action(Of frm_pizza_lancamento_touch)) As frm_mesa_cartao_balcao_touch
+        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
+        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+        Using janela As New OperaJanela(Of frm_pizza_lancamento_touch)(passos)
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "PIZZAS")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "PIZZA CALABRESA")
+            Assert.True(janela.Executou, "o formulário da pizza não abriu: " & mensagens.ToString)
+            If janela.Erro IsNot Nothing Then Throw janela.Erro
+        End Using
+        Return tela
+    End Function
+
+    ''' <summary>The required page's choice of product codigo, as tapping its row does.</summary>
+    Private Shared Sub EscolheObrigatorio(f As frm_pizza_lancamento_touch, codigo As Double)
+        AmbienteEspeciais.Toca(f.tbMenu, "OBRIGATÓRIO")
+        Dim obrig = mdl_formularios.form_pizza_obrigatorio_touch
+        ' Its Shown came while its page was hidden (Mono makes the handle of a hidden child form), and that handler loads only a
+        ' visible form: the load it runs is run here, as the page shows it.
+        If obrig.grdControlProdutos.DataSource Is Nothing Then obrig.NovoFormLoad()
+        For i = 0 To obrig.grdViewProdutos.RowCount - 1
+            Dim linha = obrig.grdViewProdutos.GetDataRow(i)
+            If linha IsNot Nothing AndAlso CDbl(linha("codigo")) = codigo Then obrig.grdViewProdutos.FocusedRowHandle = i
+        Next
+        obrig.GravaItemLancado()
+    End Sub
+
+    ''' <summary>
+    ''' Half Calabresa, half Mussarela, with the required crust and a bacon add-on: each flavour is half a pizza at half its price,
+    ''' the parts are tied to the pizza (principal_id = montagem_id = obrigatorio_id = adicionais_id) and the cart shows the pizza.
+    ''' </summary>
+    <Fact>
+    Public Sub Pizza_MeioAMeioComBordaEAdicionalChegaAoCarrinho()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim listados As String = ""
+            Dim tela = MontaPizza(mensagens,
+                Sub(f)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                    EscolheObrigatorio(f, 703)
+                    AmbienteEspeciais.Toca(f.tbMenu, "ADICIONAIS")
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_adicionais_touch.tcProdutos, "BACON EXTRA")
+                    listados = f.lblTotal.Text.Trim & " " & f.tvProdutos.RowCount
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Assert.Equal("R$ 58,00 4", listados)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 4, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim linha = Function(codigo As Integer) itens.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("codigo_produto")) = codigo)
+            Assert.Equal(0.5, CDbl(linha(701)("quantidade")))
+            Assert.Equal(20.0, CDbl(linha(701)("total")), 2)
+            Assert.Equal(25.0, CDbl(linha(702)("total")), 2)
+            Assert.Equal("PIZZA", linha(701)("tipo_produto").ToString)
+            Dim pizza = CLng(linha(701)("principal_id"))
+            Assert.True(pizza > 0)
+            Assert.Equal(pizza, CLng(linha(702)("montagem_id")))
+            Assert.Equal(pizza, CLng(linha(703)("obrigatorio_id")))
+            Assert.Equal(pizza, CLng(linha(704)("adicionais_id")))
+            Assert.Equal(58.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            ' The cart shows the pizza as one item that lists its parts.
+            Assert.Equal(1, tela.ltViewProdutos.RowCount)
+            Dim carrinho = CType(tela.grdControlProdutosCv.DataSource, DataTable).Rows(0)
+            Assert.Equal(58.0, CDbl(carrinho("total")), 2)
+            Assert.Contains("1/2 PIZZA MUSSARELA", carrinho("descricao_produto").ToString)
+            Assert.Contains("BORDA CATUPIRY", carrinho("descricao_produto").ToString)
+            Assert.False(mdl_formularios.form_pizza_lancamento_touch IsNot Nothing AndAlso mdl_formularios.form_pizza_lancamento_touch.Visible)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>With "pizza by the dearest flavour" set, half Calabresa (40,00) and half Mussarela (50,00) cost 50,00: the form shows it and the sale carries the 5,00 gap as a surcharge.</summary>
+    <Fact>
+    Public Sub Pizza_PeloMaiorPrecoCustaOSaborMaisCaro()
+        ambiente.Consulta("UPDATE mirevel SET pizza_maiorpreco='1' WHERE idloja=@p0", Loja)
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim total As String = ""
+            MontaPizza(mensagens,
+                Sub(f)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                    total = f.lblTotal.Text.Trim
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 2, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Assert.Equal(50.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            Assert.Equal("R$ 50,00", total)
+            Assert.Equal(5.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("acrescimo"))), 2)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>The group takes at most 2 flavours: a third gets the code's message and stays out of the pizza.</summary>
+    <Fact>
+    Public Sub Pizza_TerceiroSaborAlemDoMaximoRecusado()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim sabores As Integer = -1
+            MontaPizza(mensagens,
+                Sub(f)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA PORTUGUESA")
+                    sabores = f.tvProdutos.RowCount
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Assert.True(mensagens.Disse("Quantidade máxima permitida excedida!"), mensagens.ToString)
+            Assert.Equal(2, sabores)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.Equal({701, 702}, itens.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("codigo_produto"))).OrderBy(Function(c) c).ToArray())
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,165 @@
+Imports System.Reflection
+Imports GwVendas
+Imports Xunit
+
+''' <summary>
+''' Selling on the keyboard screen (frm_mesa_cartao_balcao_teclado), store 9743, till 3, opened as the program opens it (module
+''' tile, fiscal check, open till): on the counter the product code and quantity are typed and Enter posts the item to the
+''' cart; a text in the code field opens the product search; on a table the number typed goes to the table check, which
+''' re-reads the licence file.
+''' </summary>
+Public Class TecladoBalcaoTests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9743
+    Private Const NumeroCaixa As Integer = 3
+    Private ReadOnly ambiente As New AmbienteVendas()
+
+    Public Sub New()
+        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
+        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502)
+        ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
+        ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
+        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PIZZAS", 3, "COZINHA", 701, 702)
+        For Each codigo In {701, 702}
+            AmbienteEspeciais.Especial(ambiente, Loja, codigo, pizza:=True, montagem:="PIZZA GRANDE")
+            AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", codigo, codigo - 700, 2)
+        Next
+        AmbienteEspeciais.Fracionado(ambiente, Loja, 701, 702)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteEspeciais.Limpa(ambiente, Loja)
+        ambiente.Dispose()
+    End Sub
+
+    ''' <summary>The keyboard screen of the module's tile ("BalcãoTeclado", "MesaTeclado"), as the program reaches it.</summary>
+    Private Function AbreTela(modulo As String, mensagens As RespondeMensagens) As frm_mesa_cartao_balcao_teclado
+        ambiente.InsereAbertura(Loja, NumeroCaixa, 7, "ANA SOUZA", 0D)
+        AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
+        AmbienteGwVendas.EntraComo(ambiente, 7)
+        AmbienteGwVendas.EscolheModulo(modulo)
+        AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible)
+        AmbienteGwVendas.Espera(Function() False, 300)
+        Assert.True(mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible,
+                    "sem tela: " & mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        Return mdl_formularios.form_mesa_cartao_balcao_teclado
+    End Function
+
+    ''' <summary>The operator types texto in the field: its text, then the key's release (the field's KeyUp handler).</summary>
+    Private Shared Sub Digita(campo As Control, texto As String)
+        campo.Text = texto
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.A)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Enter in the field (its KeyDown handler).</summary>
+    Private Shared Sub Enter(campo As Control)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.Enter)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Code 501 (the description shows), Enter, quantity 3, Enter: 3 juices are posted on the counter and the cart lists them.</summary>
+    <Fact>
+    Public Sub Balcao_CodigoEQuantidadeLancamOItem()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            Dim tela = AbreTela("BalcãoTeclado", mensagens)
+            Digita(tela.txtCodigoProduto, "501")
+            Assert.Equal("Suco De Laranja", tela.lblDescricaoProduto.Text)
+            Enter(tela.txtCodigoProduto)
+            Digita(tela.txtQtd, "3")
+            Enter(tela.txtQtd)
+
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Assert.Equal(501, CInt(itens.Rows(0)("codigo_produto")))
+            Assert.Equal(3.0, CDbl(itens.Rows(0)("quantidade")))
+            Assert.Equal(25.5, CDbl(itens.Rows(0)("total")), 2)
+            Assert.Equal("BALCAO", itens.Rows(0)("modulo").ToString)
+            Assert.Equal(1, tela.grdViewProdutos.RowCount)
+            Assert.Equal("R$ 25,50", tela.lblTotal.Text.Trim)
+            ' The fields are cleared for the next item.
+            Assert.Equal("", tela.txtCodigoProduto.Text)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>A name in the code field opens the product search with it; the product chosen there is posted (quantity left empty: 1).</summary>
+    <Fact>
+    Public Sub Balcao_NomeNoCodigoAbreAPesquisaEOEscolhidoELancado()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            Dim tela = AbreTela("BalcãoTeclado", mensagens)
+            Dim listados As Integer = -1
+            Using pesquisa As New OperaJanela(Of frm_pesquisa_produtos)(
+                Sub(f)
+                    listados = CType(f.grdControlProdutos.DataSource, DataTable).Rows.Count
+                    f.tvProdutos.FocusedRowHandle = 0
+                    f.ConfirmaProduto()
+                End Sub)
+                Digita(tela.txtCodigoProduto, "PICANHA")
+                Assert.True(pesquisa.Executou, "a pesquisa não abriu: " & mensagens.ToString)
+                If pesquisa.Erro IsNot Nothing Then Throw pesquisa.Erro
+            End Using
+            Assert.Equal(1, listados)
+            Assert.Equal("502", tela.txtCodigoProduto.Text)
+            Enter(tela.txtQtd)
+
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Assert.Equal("PICANHA NA CHAPA", itens.Rows(0)("descricao_produto").ToString)
+            Assert.Equal(1.0, CDbl(itens.Rows(0)("quantidade")))
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A pizza's code on the keyboard counter opens the pizza builder (frm_pizza_lancamento_touch with the keyboard's code field)
+    ''' with the pizza as its first flavour; a second flavour tapped and the finish confirmed (the keyboard screen asks) post
+    ''' the two halves. (The screen's check that enables its pizza button re-reads the licence file as it loads and is logged.)
+    ''' </summary>
+    <Fact>
+    Public Sub Balcao_PizzaPeloCodigoAbreAMontagemELanca()
+        Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
+            Dim tela = AbreTela("BalcãoTeclado", mensagens)
+            Assert.Contains("VerificaProdutoComPizzaHabilitado", AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+            Using pizza As New OperaJanela(Of frm_pizza_lancamento_touch)(
+                Sub(f)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                    f.FinalizaPedido(True)
+                End Sub)
+                Digita(tela.txtCodigoProduto, "701")
+                Enter(tela.txtCodigoProduto)
+                Enter(tela.txtQtd)
+                Assert.True(pizza.Executou, "a montagem não abriu: " & mensagens.ToString)
+                If pizza.Erro IsNot Nothing Then Throw pizza.Erro
+            End Using
+            Assert.True(mensagens.Disse("Você confirma a finalização deste produto?"), mensagens.ToString)
+            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.Equal({701, 702}, itens.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("codigo_produto"))).OrderBy(Function(c) c).ToArray())
+            Assert.All(itens.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(0.5, CDbl(r("quantidade"))))
+            Assert.Equal(45.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The table keyboard screen: the table number typed goes to the table check, which re-reads the licence file
+    ''' (its block and closed-table checks in Vendas): the code's licence message, no table listed, nothing posted.
+    ''' </summary>
+    <Fact>
+    Public Sub Mesa_NumeroDaMesaRelêALicencaERecusa()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            Dim tela = AbreTela("MesaTeclado", mensagens)
+            mensagens.Textos.Clear()
+            Digita(tela.txtMesa, "12")
+            Enter(tela.txtMesa)
+            Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString)
+            Assert.Equal(0, tela.grdViewProdutos.RowCount)
+            Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+End Class
