@@ -99,7 +99,7 @@ Partial Public Class frm_combo_lancamento
             Dim ds As New DataTable
 
             '...carrega itens
-            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Combos, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Ordem)
+            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Combos, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 
             For i As Integer = 0 To ds.Rows.Count - 1
 
@@ -108,7 +108,7 @@ Partial Public Class frm_combo_lancamento
                 If i = 0 Then
                     cadastro.Produtos.DadosGerais.CodigoProduto = ds.Rows(i)("codigo_produto")
                     cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-                    cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.NOTEBOOK)
+                    cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.COMBO)
                 End If
 
                 ' With several base rows, the last row's code and quantity are the ones kept.
@@ -120,7 +120,7 @@ Partial Public Class frm_combo_lancamento
 
             Next
 
-            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Montagem, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Ordem)
+            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Montagem, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 
             '...carrega itens comboMontagem
             For i As Integer = 0 To ds.Rows.Count - 1
@@ -147,7 +147,7 @@ Partial Public Class frm_combo_lancamento
             Next
 
             '...carrega itens combo Obrigatório
-            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Obrigatorio, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Ordem)
+            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Obrigatorio, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
             For i As Integer = 0 To ds.Rows.Count - 1
 
                 '...carrega produto
@@ -168,7 +168,7 @@ Partial Public Class frm_combo_lancamento
             Next
 
             '...carrega combo Adicional
-            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.Adicionais, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Ordem)
+            ds = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.ADICIONAL, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
             For i As Integer = 0 To ds.Rows.Count - 1
 
                 '...carrega produto

@@ -181,10 +181,10 @@ Public Class frm_divisao_cupom_fiscal
 
             Dim modulo As ModuloVenda
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case CytaRio.ModuloSistema.VENDAS_DELIVERY
-                    modulo = ModuloVenda.VENDAS_DELIVERY
-                Case CytaRio.ModuloSistema.VENDAS_RESTAURANTE
-                    modulo = ModuloVenda.VENDAS_RESTAURANTE
+                Case CytaRio.ModuloSistema.DELIVERY
+                    modulo = ModuloVenda.DELIVERY
+                Case CytaRio.ModuloSistema.MESA
+                    modulo = ModuloVenda.MESA
             End Select
 
             vendasCupom.DivisaoCupomEmissao(vendasFuncoes.LancamentoDados.NumeroPedido, vendasFuncoes.Abertura.CodigoOperadorAbertura,

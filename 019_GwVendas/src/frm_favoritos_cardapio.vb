@@ -69,7 +69,7 @@ Public Class frm_favoritos_cardapio
         Try
             Dim dtFavorito As New DataTable
 
-            dtFavorito = vendasFuncoes.CardapioFavorito.CarregaListagemFavorito(OpcaoFavoritoEnum.AGRUPADO)
+            dtFavorito = vendasFuncoes.CardapioFavorito.CarregaListagemFavorito(OpcaoFavoritoEnum.AGRUPADO_PELO_TITULO)
             ' The list is rebuilt from scratch, so calling this again after a save or removal does
             ' not add the titles twice.
             cboTitulos.cbo.Properties.Items.Clear()
@@ -217,7 +217,7 @@ Public Class frm_favoritos_cardapio
 
             vendasFuncoes.CardapioFavorito.Titulo = cboTitulos.cbo.Text
             codigoProdutoSelecionado = 0
-            dt = vendasFuncoes.CardapioFavorito.CarregaListagemFavorito(OpcaoFavoritoEnum.FAVORITO_NOME)
+            dt = vendasFuncoes.CardapioFavorito.CarregaListagemFavorito(OpcaoFavoritoEnum.TITULO_SELECIONADO)
 
             If dt.Rows.Count > 0 Then
                 tcProdutosFavorito.ItemSize = 60

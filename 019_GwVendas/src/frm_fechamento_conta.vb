@@ -203,7 +203,7 @@ Public Class frm_fechamento_conta
                 ' the attendant box.
                 cadastro.Operadores.CodigoOperador = CInt(txtCodigoAtendente.Text)
 
-                If Not cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO_OPERADOR) Then
+                If Not cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) Then
                 End If
             End If
         Catch ex As Exception
@@ -290,7 +290,7 @@ Public Class frm_fechamento_conta
 
                 cadastro.Operadores.CodigoOperador = CInt(txtCodigoAtendente.Text)
 
-                If Not cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO_OPERADOR) Then
+                If Not cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) Then
                     MsgBox("Código do atendente inválido!", MsgBoxStyle.Critical, "Cydarel")
                     txtCodigoAtendente.Focus()
                     Return False
@@ -424,7 +424,7 @@ Public Class frm_fechamento_conta
                                                    .NomeOperador = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura,
                                                    .NumeroControle = vendasFuncoes.LancamentoDados.NumeroControleDelivery,
                                                    .NumeroPedido = vendasFuncoes.LancamentoDados.NumeroPedido,
-                                                   .Status = IIf(comServico, StatusGerenteVirtualEnum.GERENTE_STATUS_MESA_BLOQUEADA_FECHAMENTO_COM_SERVICO, StatusGerenteVirtualEnum.GERENTE_STATUS_MESA_BLOQUEADA_FECHAMENTO_SEM_SERVICO)},
+                                                   .Status = IIf(comServico, StatusGerenteVirtualEnum.FECHAMENTO_CONTA, StatusGerenteVirtualEnum.FECHAMENTO_SEM_SERVICO)},
                                                    False)
 
 

@@ -130,7 +130,7 @@ Public Class frm_fechamento_reimpressao
 
                     vendasFuncoes.Impressao.Conteudo = New List(Of cls_impressao)
                     vendasFuncoes.Impressao.Conteudo.Add(New cls_impressao(conteudo))
-                    vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.Padrao, "", 0)
+                    vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.NOVO, "", 0)
                 Catch ex As Exception
                     Me.Enabled = True
                     MsgBox("Erro na impressão da fita de fechamento!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Cydarel")

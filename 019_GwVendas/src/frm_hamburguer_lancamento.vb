@@ -131,7 +131,7 @@ Public Class frm_hamburguer_lancamento
                     'Caso nao tenha sido lancado o PRINCIPAL
                     cadastro.Produtos.DadosGerais.CodigoProduto = dtLocal.Rows(i)("codigo_produto")
                     cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-                    cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.MONTAGEM)
+                    cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.HAMBURGUER)
                 End If
 
                 codigoProdutoPrincipal = dtLocal.Rows(i)("codigo_produto")

@@ -460,7 +460,7 @@ Partial Public Class frm_menu_fiscal
 
                 ' The manager is checked first so that a manager that is down gets a different
                 ' message from a SAT that does not answer.
-                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.VERIFICAR_GERENCIADOR) Then
+                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GERENCIADOR_ATIVO) Then
                     lblStatus.Text = ""
                     Me.Enabled = True
                     MsgBox("Gerenciador do cupom fiscal não está respondendo!", MsgBoxStyle.Critical, "Cydarel")

@@ -51,7 +51,7 @@ Partial Public Class frm_menu_fiscal
                 lblStatus.Text = "Checando o gerenciador..."
                 ' Lets the status label repaint before the blocking manager call.
                 Application.DoEvents()
-                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GerenciadorVersao) Then
+                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GERENCIADOR_ATIVO) Then
                     lblStatus.Text = ""
                     Me.Enabled = True
                     MsgBox("Gerenciador do cupom fiscal não está respondendo!", MsgBoxStyle.Critical, "Cydarel")
@@ -62,7 +62,7 @@ Partial Public Class frm_menu_fiscal
                     'Verifica se o Sat Ativo
                     lblStatus.Text = "Checando o Sat Ativo..."
                     Application.DoEvents()
-                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.SatIsActive) Then
+                    If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_ATIVO) Then
                         lblStatus.Text = ""
                         Me.Enabled = True
                         MsgBox("Modem Sat não está respondendo!" & vbCrLf & vendasFuncoes.fiscal.GerenciadorSat.Resposta.MensangemGerenciador, MsgBoxStyle.Critical, "Cydarel")
@@ -73,7 +73,7 @@ Partial Public Class frm_menu_fiscal
                         'Verifica se o Sat Esta Operacional
                         lblStatus.Text = "Checando Status..."
                         Application.DoEvents()
-                        If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GerServiceOperational) Then
+                        If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_STATUS_OPERACIONAL) Then
                             lblStatus.Text = ""
                             Me.Enabled = True
                             MsgBox("Modem Sat não está respondendo!" & vbCrLf & vendasFuncoes.fiscal.GerenciadorSat.Resposta.MensangemGerenciador, MsgBoxStyle.Critical, "Cydarel")
@@ -173,7 +173,7 @@ Partial Public Class frm_menu_fiscal
                 'Verifica se o Gerenciador esta respondendo
                 lblStatus.Text = "Checando o gerenciador..."
                 Application.DoEvents()
-                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GerenciadorVersao) Then
+                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.GERENCIADOR_ATIVO) Then
                     lblStatus.Text = ""
                     Me.Enabled = True
                     MsgBox("Gerenciador do cupom fiscal não está respondendo!", MsgBoxStyle.Critical, "Cydarel")
@@ -184,7 +184,7 @@ Partial Public Class frm_menu_fiscal
                 'Verifica se a NFCe Esta Operacional
                 lblStatus.Text = "Checando o Serviço..."
                 Application.DoEvents()
-                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.SefazStatus) Then
+                If Not vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_SERVICO_ATIVO) Then
                     lblStatus.Text = ""
                     Me.Enabled = True
                     MsgBox(vendasFuncoes.fiscal.GerenciadorSat.Resposta.MensangemGerenciador, MsgBoxStyle.Critical, "Cydarel")
@@ -307,7 +307,7 @@ Partial Public Class frm_menu_fiscal
                 vendasFuncoes.fiscal.GerenciadorSat.NomeOperador = vendasFuncoes.Abertura.NomeOperadorAbertura
 
 
-                If vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.WrapperInutiliza) Then
+                If vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.NFE_INUTILIZACAO) Then
                     txtSerie.txt.Text = ""
                     txtInicial.txt.Text = ""
                     txtFinal.txt.Text = ""

@@ -222,12 +222,12 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 Case ModuloSistema.NaoInformado
                 Case ModuloSistema.Mesa, ModuloSistema.Cartao
                     If vendasFuncoes.LancamentoDados.MesaCartao > 0 Then
-                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_ASC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
+                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_DESC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
                     End If
                 Case ModuloSistema.Ficha
                 Case ModuloSistema.BALCAO
                     If vendasFuncoes.LancamentoDados.NumeroPedido > 0 Then
-                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_ASC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
+                        grdControlProdutos.DataSource = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.ID_DESC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.SEM_AGRUPAMENTO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
                         If grdViewProdutos.RowCount >= 0 Then
                             lblTotalContador.Text = "    Itens(" & grdViewProdutos.RowCount & ")"
                         End If

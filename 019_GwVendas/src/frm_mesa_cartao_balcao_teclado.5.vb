@@ -59,7 +59,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 codigoProdutoSelecionado = 0
             End If
 
-            form_combo_Lancamento_touch.opcaoProduto = OpcaoProdutosEspeciais.CombosDivisoes
+            form_combo_Lancamento_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
             form_combo_Lancamento_touch.codigoProdutoPrincipal = codigoProdutoSelecionado
             form_combo_Lancamento_touch.qtdBaseProduto = vendasFuncoes.LancamentoDados.Quantidade
 
@@ -106,13 +106,13 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             End If
             Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                Case ModuloSistema.DeliveryCartao
+                Case ModuloSistema.BALCAO
 
                     vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Lancamento, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
 
-                Case ModuloSistema.DeliveryMesa, ModuloSistema.Mesas
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     'VERIFICA SE EXISTE ALGUMA VENDA ABERTA
-                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Mesas Then
+                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Then
 
                         If funcoesLocais.VerificaVendaAberta(True) Then
                             Exit Sub
@@ -133,7 +133,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
             If grdViewProdutos.RowCount > 0 Then
 
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Mesas Or vendasFuncoes.LancamentoDados.Modulo = Nothing Then
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Or vendasFuncoes.LancamentoDados.Modulo = Nothing Then
                     NovaVenda()
                 Else
                     txtCodigoProduto.Focus()
@@ -228,7 +228,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                     Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                        Case ModuloSistema.DeliveryMesa, ModuloSistema.Mesas
+                        Case ModuloSistema.MESA, ModuloSistema.CARTAO
                             'SE EXISTIR ERU PRODUTO FINALIZADO VERIFICA SE EXIGE SENHA PARA CANCELAMENTO
                             If Convert.ToInt64(drLinha.Item("pedido_finalizado")) = 1 Or configuracao.Geral.Senha_produto_nao_finalizado_mesa_cartao Then
                                 exclusaoProdutoFinalizado = True
@@ -260,7 +260,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                                 vendasFuncoes.GravaProdutoPerda(form_motivo_cancelamento.listagemProduto, msgLog, vendasFuncoes.Abertura.CodigoGerente, vendasFuncoes.Abertura.NomeCompletoGerente, CInt(drLinha.Item("numero_pedido").ToString))
                             End If
 
-                        Case ModuloSistema.DeliveryCartao
+                        Case ModuloSistema.BALCAO
                             If configuracao.Geral.BalcaoPedirSenhaCancelamentoVenda Then
                                 If Not funcoesLocais.VerificaNivelAcessoUsuario(GwOffice.EnumGw.DescricaoPerfilEnum.CancelarVendasProdutosLancados) Then
                                     Exit Sub
@@ -305,7 +305,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                         Try
                             'SE CATRACA ATIVA
-                            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.DeliveryMesa And configuracao.Geral.Catraca Then
+                            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA And configuracao.Geral.Catraca Then
 
 
                                 'VERIFICA SE A MESA POSSUI AGRUPAMENTO
@@ -347,7 +347,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                     End If
 
                     'IMPRIME COMPROVANTE SE CONFIGURADO
-                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Mesas Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.DeliveryMesa Then
+                    If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.CARTAO Then
                         If configuracao.Geral.ImprimirComprovanteCancelamentoTransferencia = 1 Then
 
                             vendasFuncoes.ImprimeComprovanteCancelamento(CInt(drLinha.Item("numero_pedido").ToString))
@@ -413,9 +413,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                                 OperacoesFormularioEnum.Desconto, SetorOperacaoLogEnum.Vendas, 0, 0)
 
             Select Case vendasFuncoes.LancamentoDados.Modulo
-                Case ModuloSistema.DeliveryCartao
-                    vendasFuncoes.AbreDesconto(itensSelecionado, ModuloSistema.DeliveryCartao, "")
-                Case ModuloSistema.DeliveryMesa, ModuloSistema.Mesas
+                Case ModuloSistema.BALCAO
+                    vendasFuncoes.AbreDesconto(itensSelecionado, ModuloSistema.BALCAO, "")
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     vendasFuncoes.AbreDesconto(itensSelecionado, vendasFuncoes.LancamentoDados.Modulo, CStr(vendasFuncoes.LancamentoDados.MesaCartao))
             End Select
 
@@ -463,7 +463,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                     Select Case vendasFuncoes.LancamentoDados.Modulo
 
-                        Case ModuloSistema.DeliveryMesa, ModuloSistema.Mesas, ModuloSistema.DeliveryCartao
+                        Case ModuloSistema.MESA, ModuloSistema.CARTAO, ModuloSistema.BALCAO
 
                             grdViewProdutos.SetRowCellValue(0, "excluido", 1)
 
@@ -489,7 +489,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             End If
 
 
-            If vendasFuncoes.LancamentoDados.Modulo <> ModuloSistema.DeliveryCartao Then
+            If vendasFuncoes.LancamentoDados.Modulo <> ModuloSistema.BALCAO Then
 
 
                 Exit Sub

@@ -573,7 +573,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         Try
             Select Case vendasFuncoes.LancamentoDados.Modulo
                 ' Only table and card modes close accounts here. Any other module does nothing.
-                Case ModuloSistema.MODULO_MESA, ModuloSistema.MODULO_CARTAO
+                Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     'Verifica se existe pedido na tela
                     If funcoesLocais.VerificaVendaAberta(False) = True Then
                         vendasFuncoes.MesaFinalizaPedido(True)
@@ -613,7 +613,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
 
                 If IsNothing(drVencimento) Then Exit Sub
-                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MODULO_MESA Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MODULO_CARTAO Then
+                If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.CARTAO Then
                     ' Only a table that is part of a group can be ungrouped. The access check must
                     ' pass, and the confirmation defaults to No.
                     If Not vendasFuncoes.MesaAgrupaVerificaAgrupamento(CInt(drVencimento.Item("mesa").ToString())) > 0 Then Exit Sub

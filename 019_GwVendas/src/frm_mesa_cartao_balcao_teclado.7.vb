@@ -164,7 +164,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
             ' Card blocking is available only in the table/card module. In other modules the call
             ' does nothing.
-            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MesaCartao Then
+            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.CARTAO Then
 
                 If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
 

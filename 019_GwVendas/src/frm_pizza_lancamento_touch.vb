@@ -94,7 +94,7 @@ Public Class frm_pizza_lancamento_touch
 	Public Sub CarregaProdutosEdicao()
 		Try
 			Dim dtListagemPedidosPizza As New DataTable
-			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.PIZZAS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.ProdutosVendidos)
+			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.PIZZAS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 			For linha = 0 To dtListagemPedidosPizza.Rows.Count - 1
 				' The special product lists are loaded once, from the first stored flavor. The
 				' menu tiles and the mandatory check depend on them.
@@ -102,7 +102,7 @@ Public Class frm_pizza_lancamento_touch
 					'carrega o código principal e vinculos com produtos especiais
 					cadastro.Produtos.DadosGerais.CodigoProduto = dtListagemPedidosPizza.Rows(linha)("codigo_produto")
 					cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-					cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.Montagem)
+					cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.PIZZA)
 				End If
 				'carrega os ítens da pizza
 				codigoProdutoPrincipal = dtListagemPedidosPizza.Rows(linha)("codigo_produto")
@@ -110,13 +110,13 @@ Public Class frm_pizza_lancamento_touch
 				GravaItemLancamentoPizza("MONTAGEM", "")
 			Next
 
-			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.DIVERSOS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.ProdutosVendidos)
+			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.DIVERSOS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 			For linha = 0 To dtListagemPedidosPizza.Rows.Count - 1
 				vendasFuncoes.LancamentoDados.CodigoProduto = dtListagemPedidosPizza.Rows(linha)("codigo_produto")
 				GravaItemLancamentoPizza("MONTAGEM", "")
 			Next
 
-			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.OBRIGATORIOS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.ProdutosVendidos)
+			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.OBRIGATORIO, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 			For linha = 0 To dtListagemPedidosPizza.Rows.Count - 1
 				vendasFuncoes.LancamentoDados.CodigoProduto = dtListagemPedidosPizza.Rows(linha)("codigo_produto")
 				'faz check do produto obrigatório já selecionado
@@ -133,7 +133,7 @@ Public Class frm_pizza_lancamento_touch
 				GravaItemLancamentoPizza("OBRIGATORIO", dtListagemPedidosPizza.Rows(linha)("titulo_especial"))
 			Next
 
-			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.ADICIONAIS, TorvaBex.OpcaoTabelaProdutosVendidosEnum.ProdutosVendidos)
+			dtListagemPedidosPizza = vendasFuncoes.CarregaItensMontagem(idLancamentoEdicao, TorvaBex.SetorProdutoEspecial.ADICIONAL, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS)
 			For linha = 0 To dtListagemPedidosPizza.Rows.Count - 1
 				vendasFuncoes.LancamentoDados.CodigoProduto = dtListagemPedidosPizza.Rows(linha)("codigo_produto")
 				GravaItemLancamentoPizza("ADICIONAL", "")

@@ -42,7 +42,7 @@ Partial Public Class frm_recebimento_venda
                     Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Tele
                     Case CytaRio.ModuloSistema.MESA
-                        vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.Restaurante
+                        vendasFuncoes.fiscal.Sat.Modulo = GwFiscal.ModuloVenda.MESA
                 End Select
 
 
@@ -67,12 +67,12 @@ Partial Public Class frm_recebimento_venda
                                                               vendasFuncoes.Abertura.NomeCompletoOperadorAbertura,
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.identificacao.dataHoraEmissao,
                                                               Date.Now.Date,
-                                                              TipoEmissorSistema.SatEcf,
+                                                              TipoEmissorSistema.SAT,
                                                               "",
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.identificacao.nCFe,
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.identificacao.nserieSAT,
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.total.valorCupom,
-                                                              StatusOperacao.Normal,
+                                                              StatusOperacao.EMITIDO,
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.Id,
                                                               vendasFuncoes.fiscal.Sat.LinkDownloadServidor + vendasFuncoes.fiscal.Sat.nomeArquivoFiscal,
                                                               vendasFuncoes.fiscal.Sat.Modulo,
@@ -108,7 +108,7 @@ Partial Public Class frm_recebimento_venda
                     Case CytaRio.ModuloSistema.Tele
                         vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Tele
                     Case CytaRio.ModuloSistema.MESA
-                        vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.Restaurante
+                        vendasFuncoes.fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.MESA
                 End Select
 
                 ' Sat.MesaCartao is also set on this branch, even though the send below goes
@@ -116,7 +116,7 @@ Partial Public Class frm_recebimento_venda
                 vendasFuncoes.fiscal.Sat.MesaCartao = vendasFuncoes.LancamentoDados.MesaCartao
 
                 'Enviando cupom fiscal
-                If vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.EnviarCupomFiscal) Then
+                If vendasFuncoes.fiscal.GerenciadorSat.RealizaComunicacaoServidor(OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_CUPOM_FISCAL) Then
 
                     Return True
 
@@ -417,12 +417,12 @@ Partial Public Class frm_recebimento_venda
                                                           vendasFuncoes.Abertura.NomeCompletoOperadorAbertura,
                                                           vendasFuncoes.fiscal.Ecf.DadosCupomFiscal.DataHoraEmissor,
                                                           vendasFuncoes.Abertura.DataBaseMovimento,
-                                                          TipoEmissorSistema.EcfComum,
+                                                          TipoEmissorSistema.ECF,
                                                           "",
                                                           vendasFuncoes.fiscal.Ecf.DadosCupomFiscal.NumeroCupom,
                                                           vendasFuncoes.fiscal.Ecf.DadosCupomFiscal.NumeroSerieEquipamento,
                                                           vendasFuncoes.fiscal.Ecf.DadosCupomFiscal.TotalCupomFiscal,
-                                                          StatusOperacao.Normal, "", "", 0, 0)
+                                                          StatusOperacao.EMITIDO, "", "", 0, 0)
                 Catch ex As Exception
                     MsgBox("Não foi possível realizar a gravação dos dados do cupom fiscal no banco de dados, porem a emissão foi concluída com sucesso!" & vbNewLine &
                            ex.Message, MsgBoxStyle.Critical, "Cydarel")

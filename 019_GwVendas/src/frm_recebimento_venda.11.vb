@@ -186,7 +186,7 @@ Partial Public Class frm_recebimento_venda
         If e.KeyCode = Keys.Enter Then
             ' DDD has no Enter handler, so the lookup by DDD and mobile only starts from the
             ' mobile field.
-            ConsultaClienteIdentificacaoBalcao(gwcadastro.OpcaoPesquisaCliente.DDD_CELULAR)
+            ConsultaClienteIdentificacaoBalcao(gwcadastro.OpcaoPesquisaCliente.TELEFONE)
         End If
     End Sub
 

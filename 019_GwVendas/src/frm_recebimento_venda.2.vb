@@ -346,7 +346,7 @@ Partial Public Class frm_recebimento_venda
                     Case ModuloSistema.Forma_Pagamento
                         ' Forma_Pagamento has no table to reload, so the sale listing and totals
                         ' are refreshed instead.
-                        vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Descricao, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
+                        vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.DESCRICAO_PRODUTO_ASC, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
                         CarregaValoresVendas()
                     Case ModuloSistema.SVC
 

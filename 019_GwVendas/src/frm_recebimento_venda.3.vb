@@ -249,10 +249,10 @@ Partial Public Class frm_recebimento_venda
             ' client entry.
             cadastro.FormasRecebimento.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
 
-            ' Settling a pendura credit offers only the client credit method. Every other sale
-            ' gets the full list.
+            ' Settling a pendura credit offers plain tender only (no pendura, courtesy, voucher or
+            ' promotional). Every other sale gets the full list.
             If baixaCreditoPendura = True Then
-                grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.CREDITO_CLIENTE)
+                grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.PDV_SEM_ESPECIAIS)
             Else
                 grdControlFormasPagamento.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(OpcaoFormasRecebimento.PDV)
             End If

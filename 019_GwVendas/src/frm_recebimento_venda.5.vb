@@ -757,7 +757,7 @@ Partial Public Class frm_recebimento_venda
             If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO And configuracao.Geral.EstacionamentoHabilitado = True And
                      vendasFuncoes.LancamentoDados.Total > 0 Then
 
-                cv = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nenhum, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.CodigoProduto, False, False, True, OpcaoSmsProdutoVendidos.Nao, "")
+                cv = vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Nenhum, False, False, True, False, False, False, opcaoAgrupamentoProdutosVendidos.CODIGO_PRODUTO_RECIBO, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "")
 
                 If cv.Rows.Count > 0 Then
                     If cv.Select("codigo_produto=9991").Length > 0 Then
@@ -997,7 +997,7 @@ ConcluiBaixa:
                     .NomeOperador = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura,
                     .NumeroControle = vendasFuncoes.LancamentoDados.NumeroControleDelivery,
                     .NumeroPedido = vendasFuncoes.LancamentoDados.NumeroPedido,
-                    .Status = StatusGerenteVirtualEnum.Finalizada
+                    .Status = StatusGerenteVirtualEnum.BAIXA
                 }, True)
 
 

@@ -459,7 +459,7 @@ Partial Public Class frm_recebimento_venda
             End If
 
             If Not baixaCreditoPendura Then
-                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Descricao, False, False, False, False, False, False,
+                vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.DESCRICAO_PRODUTO_ASC, False, False, False, False, False, False,
                                                             opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Todos, "", False,
                                                             OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
             End If

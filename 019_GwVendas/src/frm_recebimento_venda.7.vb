@@ -314,7 +314,7 @@ Partial Public Class frm_recebimento_venda
                     cadastro.Cliente.CpfCnpj = Me.txtCpf.Text
                     ' A tax number with no customer leaves the name field untouched and moves
                     ' focus on.
-                    If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.Cpf) = False Then
+                    If cadastro.Cliente.CarregaVariavelCliente(OpcaoPesquisaCliente.CPF_CNPJ) = False Then
                         If Me.lciNumeroPessoas.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always And Me.txtNumeroPessoas.Enabled = True Then
                             txtNumeroPessoas.Focus()
                         Else

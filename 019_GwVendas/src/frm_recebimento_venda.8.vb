@@ -122,7 +122,7 @@ Partial Public Class frm_recebimento_venda
                 End If
             End If
 
-            vendasFuncoes.LancamentoDados.NumeroPedido = vendasFuncoes.MesaObterNumeroPedidoPelaMesa(CInt(txtMesa.Text))
+            vendasFuncoes.LancamentoDados.NumeroPedido = If(vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Delivery, vendasFuncoes.DeliveryObterNumeroPedidoPeloControle(CInt(txtMesa.Text)), vendasFuncoes.MesaObterNumeroPedidoPelaMesa(CInt(txtMesa.Text)))
 
             ' Cards never stop here. For a table with no order number, the load continues unless
             ' the SQL builder returns an empty string.
@@ -241,7 +241,7 @@ Partial Public Class frm_recebimento_venda
 
             ' Read again after grouping and value loading, so NumeroPedido is taken from the state
             ' after MesaAgrupaExcluir ran.
-            vendasFuncoes.LancamentoDados.NumeroPedido = vendasFuncoes.MesaObterNumeroPedidoPelaMesa(CInt(txtMesa.Text))
+            vendasFuncoes.LancamentoDados.NumeroPedido = If(vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.Delivery, vendasFuncoes.DeliveryObterNumeroPedidoPeloControle(CInt(txtMesa.Text)), vendasFuncoes.MesaObterNumeroPedidoPelaMesa(CInt(txtMesa.Text)))
 
             ' Tables and cards clear the field so another number can be added to the group.
             ' Delivery disables it, so only one order is loaded.

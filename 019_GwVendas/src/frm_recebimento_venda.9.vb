@@ -173,7 +173,7 @@ Partial Public Class frm_recebimento_venda
                         End If
                     End If
 
-                    cliente = cadastro.Cliente.PesquisaCliente(OpcaoPesquisaCliente.CpfCnpj, txtCpf.Text)
+                    cliente = cadastro.Cliente.PesquisaCliente(OpcaoPesquisaCliente.CPF_CNPJ, txtCpf.Text)
                 End If
 
                 If cliente.Rows.Count > 0 Then
@@ -203,7 +203,7 @@ Partial Public Class frm_recebimento_venda
                         cadastro.Cliente.ClienteFidelidade = True
                         cadastro.Cliente.GravaCliente()
 
-                        cadastro.Cliente.PesquisaCliente(OpcaoPesquisaCliente.CpfCnpj, fidelidade.gwResponseJson.CpfCnpj)
+                        cadastro.Cliente.PesquisaCliente(OpcaoPesquisaCliente.CPF_CNPJ, fidelidade.gwResponseJson.CpfCnpj)
                     Else
                         If MessageBox.Show("Cliente não cadastrado, deseja realizar o cadastro?", "GW", MessageBoxButtons.OKCancel, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
                             ' Returns False so the payment stays open while the customer is
@@ -351,7 +351,7 @@ Partial Public Class frm_recebimento_venda
                             End If
                             ' Rows with a zero or negative value are never sent to the terminal.
                             If CDbl(table.Rows(x).Item("valor")) > 0 Then
-                                If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.Autorizacao, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
+                                If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.VENDA, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
                                     If Not vendasFuncoes.Ocorrencia = "" Then
                                         ocorrencia &= vendasFuncoes.Ocorrencia + vbCrLf
                                     End If
@@ -378,7 +378,7 @@ Partial Public Class frm_recebimento_venda
                                 Case "OPCIONAL"
                                     If MessageBox.Show("Deseja receber o PIX de R$ " + utilitarios.FormataMoedaBrasil(table.Rows(x).Item("valor"), True, 2) + " no TEF?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                                         If CDbl(table.Rows(x).Item("valor")) > 0 Then
-                                            If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.Autorizacao, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
+                                            If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.VENDA, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
                                                 If Not vendasFuncoes.Ocorrencia = "" Then
                                                     ocorrencia &= vendasFuncoes.Ocorrencia + vbCrLf
                                                 End If
@@ -391,7 +391,7 @@ Partial Public Class frm_recebimento_venda
                                     End If
                                 Case "OBRIGATORIO"
                                     If CDbl(table.Rows(x).Item("valor")) > 0 Then
-                                        If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.Autorizacao, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
+                                        If vendasFuncoes.TefCRT(table.Rows(x).Item("id"), table.Rows(x).Item("valor"), vendasFuncoes.LancamentoDados.NumeroPedido, "", OperacaoTefEnum.VENDA, table.Rows(x).Item("tipo"), table.Rows(x).Item("tef_parcelado"), table.Rows(x).Item("tef_tipo_parcelamento")) = True Then
                                             If Not vendasFuncoes.Ocorrencia = "" Then
                                                 ocorrencia &= vendasFuncoes.Ocorrencia + vbCrLf
                                             End If

@@ -19,7 +19,7 @@ Partial Public Class frm_relatorio_base
             ' If the view has no "tipo" column, this throws and the error is logged instead of the
             ' grid being bound.
             grdViewRelatorio.Columns("tipo").Group()
-            grdControlRelatorio.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.Recebimento)
+            grdControlRelatorio.DataSource = cadastro.FormasRecebimento.CarregaFormasRecebimento(GwCadastro.OpcaoFormasRecebimento.TODOS)
             ' Groups exist only after the data source is bound, so they are expanded after
             ' binding.
             grdViewRelatorio.ExpandAllGroups()
@@ -53,7 +53,7 @@ Partial Public Class frm_relatorio_base
         Try
             modoPaisagem = False
             cadastro.Operadores.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-            grdControlRelatorio.DataSource = cadastro.Operadores.CarregaGridListaOperadores(GwCadastro.TipoContratoOperadorEnum.Operador, GwCadastro.OrdenacaoOperadorEnum.Nome)
+            grdControlRelatorio.DataSource = cadastro.Operadores.CarregaGridListaOperadores(GwCadastro.TipoContratoOperadorEnum.TODOS, GwCadastro.OrdenacaoOperadorEnum.Nome)
             grdViewRelatorio.BestFitColumns()
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
@@ -106,7 +106,7 @@ Partial Public Class frm_relatorio_base
             ' they were.
             If cboSelecaoRelatorio.Text = "" Then Exit Sub
 
-            If relatorioSelecionado = EnumGw.DescricaoPerfilEnum.Produtos Then
+            If relatorioSelecionado = EnumGw.DescricaoPerfilEnum.TelaRelCadastroProduto Then
                 ' This stays True only for the QR code entry and for any unlisted entry; every
                 ' named listing below sets it back to False.
                 modoPaisagem = True
@@ -119,11 +119,11 @@ Partial Public Class frm_relatorio_base
                     Case "QrCode Cardápio Digital"
                         ' This loads products with different flags than the other entries, then
                         ' generates the QR code. The grid is still bound to the result below.
-                        cadastro.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.TodosMenosInativos, "", False, False, False, False, GwEnum.Enuns.OrdenacaoCadastrosGerais.DescricaoGrupoSubGrupo, False, False)
+                        cadastro.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.TODOS, "", False, False, False, False, GwEnum.Enuns.OrdenacaoCadastrosGerais.DescricaoGrupoSubGrupo, False, False)
                         GeraQrCoodeCardapioDigital()
                     Case Else
 
-                        cadastro.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.TodosMenosInativos, "", True, False, False, True, GwEnum.Enuns.OrdenacaoCadastrosGerais.DescricaoGrupoSubGrupo, False, False)
+                        cadastro.Produtos.CarregaCadastroProdutosVendas(OpcaoPesquisaProduto.TODOS, "", True, False, False, True, GwEnum.Enuns.OrdenacaoCadastrosGerais.DescricaoGrupoSubGrupo, False, False)
                 End Select
 
                 ' Both branches fill DtProdutos, so the grid is bound only after the product load

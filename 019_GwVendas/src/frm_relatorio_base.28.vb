@@ -238,7 +238,7 @@ Partial Public Class frm_relatorio_base
             vendasFuncoes.Impressao.Conteudo = New List(Of cls_impressao)()
             vendasFuncoes.Impressao.Conteudo.Add(New cls_impressao(ImpressaoCompleta))
 
-            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.Padrao, "", 0)
+            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.NOVO, "", 0)
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
@@ -546,7 +546,7 @@ Partial Public Class frm_relatorio_base
             vendasFuncoes.Impressao.Conteudo = New List(Of cls_impressao)()
             vendasFuncoes.Impressao.Conteudo.Add(New cls_impressao(impressaorelatorio))
 
-            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.Padrao, "", 0)
+            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.NOVO, "", 0)
 
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)

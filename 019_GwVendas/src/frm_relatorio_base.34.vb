@@ -317,7 +317,7 @@ Partial Public Class frm_relatorio_base
             ' A new list holds only this text, so content from an earlier print is not sent again.
             vendasFuncoes.Impressao.Conteudo = New List(Of cls_impressao)
             vendasFuncoes.Impressao.Conteudo.Add(New cls_impressao(texto))
-            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.Padrao, "", 0)
+            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, VesaoSistemaEnum.NOVO, "", 0)
         Catch ex As Exception
             ' Errors are logged here and not passed to the caller.
             Call funcoesLocais.GravaErroGeral(ex, True)

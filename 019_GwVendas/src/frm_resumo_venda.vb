@@ -244,7 +244,7 @@ Public Class frm_resumo_venda
             vendasFuncoes.Impressao.Conteudo = New List(Of TorvaBex.cls_impressao)
             vendasFuncoes.Impressao.Conteudo.Add(New TorvaBex.cls_impressao(tituloRelatorio))
 
-            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, TorvaBex.VesaoSistemaEnum.PADRAO, "", 0)
+            vendasFuncoes.Impressao.ImprimeDocumentoNaoFiscal(vendasFuncoes.fiscal, TorvaBex.VesaoSistemaEnum.NOVO, "", 0)
 
             funcoesLocais.BarraFechar()
 

@@ -157,7 +157,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             If zerarCodigoProduto Then vendasFuncoes.LancamentoDados.CodigoProduto = 0
             If idEdicaoProduto > 0 Then codigoProdutoSelecionado = 0
 
-            form_combo_Lancamento_touch.opcaoProduto = OpcaoProdutosEspeciais.CombosDivisoes
+            form_combo_Lancamento_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
             form_combo_Lancamento_touch.codigoProdutoPrincipal = codigoProdutoSelecionado
             form_combo_Lancamento_touch.qtdBaseProduto = vendasFuncoes.LancamentoDados.Quantidade
             form_combo_Lancamento_touch.idLancamentoEdicao = idEdicaoProduto

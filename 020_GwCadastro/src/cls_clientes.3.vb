@@ -369,7 +369,7 @@ Partial Public Class cls_clientes
 
     ''' <summary>
     ''' The addresses (gw_clientes_endereco) of CodigoCliente in IdLoja, the active one first; with
-    ''' somenteAtivos only the active one.
+    ''' somenteAtivos only the active one. The same rows fill the Endereco list.
     ''' </summary>
     Public Function CarregaDadosEnderecoAsync(Optional somenteAtivos As Boolean = False) As Task(Of DataTable)
         Dim sql As String = "SELECT * FROM gw_clientes_endereco WHERE codigo_cliente=@cliente AND idloja=@loja AND excluido=0" &
@@ -377,7 +377,11 @@ Partial Public Class cls_clientes
         Dim parametros As New List(Of MySql.Data.MySqlClient.MySqlParameter) From {
             New MySql.Data.MySqlClient.MySqlParameter("@cliente", _codigoCliente),
             New MySql.Data.MySqlClient.MySqlParameter("@loja", _idLoja)}
-        Return Task.Run(Function() utilitarios.ExecutaConsulta(sql, parametros, "", "evrafen"))
+        Return Task.Run(Function()
+                            Dim tabela As DataTable = utilitarios.ExecutaConsulta(sql, parametros, "", "evrafen")
+                            _endereco = ListaEnderecos(tabela)
+                            Return tabela
+                        End Function)
     End Function
 
     Public Function CarregaDadosEndereco(Optional somenteAtivos As Boolean = False) As DataTable

@@ -47,11 +47,11 @@ Public Class frm_alteracao_quantidade_inteiro
         Try
 
             'OBJETOS
+            If IsNothing(utilitarios) Then utilitarios = New CytaRio.Funcoes
             If IsNothing(licenca) Then
                 licenca = New GwLicenca.Gw.Licenca
                 licenca.ObterDadosLicenca()
             End If
-            If IsNothing(utilitarios) Then utilitarios = New CytaRio.Funcoes
             If IsNothing(cadastros) Then cadastros = New GwCadastro.Operacoes
 
             GwTextComLinha302.SetFocus()

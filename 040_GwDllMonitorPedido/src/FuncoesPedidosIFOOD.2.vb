@@ -554,7 +554,7 @@ SaiDaRotina:
             fiscal.GerenciadorSat.CodigoOperador = 9999
             fiscal.GerenciadorSat.NomeOperador = "GW MONITOR"
             fiscal.GerenciadorSat.ModuloVendaSelecao = GwFiscal.ModuloVenda.ACOMPANHAMENTO
-            Return fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.APROVACAO_PEDIDO)
+            Return fiscal.GerenciadorSat.RealizaComunicacaoServidor(GwFiscal.OpcaoSolicitacaoGerenciadorFiscalEnum.SAT_EMISSAO_CUPOM_ANTIGA)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

@@ -65,7 +65,7 @@ Partial Public Class FuncoesPedidosIFOOD
                         End If
                         vendas.Recebimento.IdCadastro = cadastros.FormasRecebimento.IdFormaRecebimento
                         vendas.Recebimento.CodigoCliente = cadastros.Cliente.CodigoCliente
-                        vendas.LancamentoDados.Modulo = ModuloSistema.DeliveryIfood
+                        vendas.LancamentoDados.Modulo = ModuloSistema.DELIVERY
                         vendas.LancamentoDados.MesaCartao = 0
                         ' Operator code 9999 and the fixed name are written in place of a person
                         ' for entries made by the monitor.
@@ -223,11 +223,11 @@ Partial Public Class FuncoesPedidosIFOOD
                 vendas.LancamentoDados.CodigoProduto = CDbl(listaPedidos.items(x).externalCode)
 
                 vendas.LancamentoDados.Quantidade = CDbl(listaPedidos.items(x).quantity)
-                vendas.LancamentoDados.Modulo = ModuloSistema.DeliveryIfood
+                vendas.LancamentoDados.Modulo = ModuloSistema.DELIVERY
                 vendas.LancamentoDados.CodigoAtendente = 9999
                 vendas.LancamentoDados.NomeAtendente = "MONITOR DE PEDIDOS GW"
                 vendas.LancamentoDados.NumeroTerminalLancamento = licenca.Cliente(0).DadosFiscais.NumeroCaixa
-                vendas.LancamentoDados.SetorLancamentoPedido = SetorLancamento.Delivery
+                vendas.LancamentoDados.SetorLancamentoPedido = SetorLancamento.IFOOD
                 vendas.LancamentoDados.ObservacaoPedido = listaPedidos.items(x).observations
 
                 ' Checked in this order, so a product flagged both pizza and combo is recorded as
@@ -249,7 +249,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
                 ' On a failed save, the order launched under correlationId is removed before the
                 ' error is raised.
-                If Not vendas.GravaProdutoVenda(SetorLancamento.Delivery, False, False) Then
+                If Not vendas.GravaProdutoVenda(SetorLancamento.IFOOD, False, False) Then
                     ExcluiPedidoLancado(correlationId)
                     Throw New Exception("Erro ao realizar a gravação do pedido!")
                 End If

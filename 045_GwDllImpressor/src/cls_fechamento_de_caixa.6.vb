@@ -213,9 +213,9 @@ Partial Public Class cls_fechamento_de_caixa
 
             _pendurasRecebidas = TotalCreditoPendura()
 
-            _servico = TotalServico(GwEnum.Enuns.SetorComissaEnum.Servico)
+            _servico = TotalServico(GwEnum.Enuns.SetorComissaEnum.MESA)
 
-            _taxaEntrega = TotalServico(GwEnum.Enuns.SetorComissaEnum.Entrega)
+            _taxaEntrega = TotalServico(GwEnum.Enuns.SetorComissaEnum.DELIVERY)
 
             ' The combined totals are kept in fields, not printed in this section.
             _totalTaxaServico = _servico + _taxaEntrega

@@ -727,12 +727,12 @@ Partial Public Class cls_dfe_acbr
                 Case TipoEmissorSistema.NFE
                     EmissorFiscal = CytaRio.EmissorFiscalEnum.NFE
                 Case TipoEmissorSistema.NFS
-                    EmissorFiscal = CytaRio.EmissorFiscalEnum.NFS
+                    EmissorFiscal = CytaRio.EmissorFiscalEnum.NFSE
                 ' SAT assigns nothing, so EmissorFiscal keeps its default enum value.
                 Case TipoEmissorSistema.SAT
 
                 Case Else
-                    EmissorFiscal = CytaRio.EmissorFiscalEnum.NFS
+                    EmissorFiscal = CytaRio.EmissorFiscalEnum.NFSE
             End Select
 
             ' This runs before CarregarNFe so the emitter data it rewrites ends up in the loaded

@@ -153,19 +153,19 @@ Public Class frm_nfe_manifestacao
             Select Case pRowSelecao("menu").ToString
 
                 Case "PENDENTE"
-                    pStatus = GwEnum.Enuns.NfeStatusOperacao.PENDENTE
+                    pStatus = GwEnum.Enuns.NfeStatusOperacao.PENDENTES
                 Case "CIENCIA"
                     pStatus = GwEnum.Enuns.NfeStatusOperacao.CIENCIA
                 Case "CONFIRMADO"
-                    pStatus = GwEnum.Enuns.NfeStatusOperacao.CONFIRMADO
+                    pStatus = GwEnum.Enuns.NfeStatusOperacao.CONFIRMADA
                 Case "DESCONHECIMENTO"
                     pStatus = GwEnum.Enuns.NfeStatusOperacao.DESCONHECIMENTO
                 Case "CANCELADA"
-                    pStatus = GwEnum.Enuns.NfeStatusOperacao.CANCELADA
+                    pStatus = GwEnum.Enuns.NfeStatusOperacao.CANCELADO
                 Case "TODAS"
-                    pStatus = GwEnum.Enuns.NfeStatusOperacao.EVENTO_VALIDO
+                    pStatus = GwEnum.Enuns.NfeStatusOperacao.TODASAUTORIZADAS
                 Case "NAO REALIZADA"
-                    pStatus = GwEnum.Enuns.NfeStatusOperacao.NAO_REALIZADA
+                    pStatus = GwEnum.Enuns.NfeStatusOperacao.BAIXADA
             End Select
 
             ' The listing uses the status mapped from the focused menu row and the same dates as
@@ -243,7 +243,7 @@ Public Class frm_nfe_manifestacao
             pTableMenu.Columns.Add("texto", GetType(String))
             pTableMenu.Columns.Add("menu", GetType(String))
 
-            pTable = fiscal.GetListagemNotasEmitidas(_idloja, GwEnum.Enuns.NfeStatusOperacao.TODOS, CDate(dtInicial.EditValue), CDate(dtFinal.EditValue))
+            pTable = fiscal.GetListagemNotasEmitidas(_idloja, GwEnum.Enuns.NfeStatusOperacao.TODAS, CDate(dtInicial.EditValue), CDate(dtFinal.EditValue))
             For i As Int64 = 0 To pTable.Rows.Count - 1
                 ' The status counts include only AUTORIZADA rows. CANCELADA rows are counted once
                 ' below regardless of status, and "Todas Ativas" counts every AUTORIZADA row.

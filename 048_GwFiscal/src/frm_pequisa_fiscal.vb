@@ -223,7 +223,7 @@ Public Class frm_pequisa_fiscal
             End If
 
             ' Searches by period only, so the free-text filter is passed as an empty string.
-            Me.grdControlDoc.DataSource = fiscal.GetListagemFiscal(emissor, GwEnum.Enuns.OpcaoFiltroFiscal.PorPeriodo, idLoja, CDate(dtpInicial.EditValue), CDate(dtpFinal.EditValue), "", dtListagem)
+            Me.grdControlDoc.DataSource = fiscal.GetListagemFiscal(emissor, GwEnum.Enuns.OpcaoFiltroFiscal.DETALHA_CAIXA, idLoja, CDate(dtpInicial.EditValue), CDate(dtpFinal.EditValue), "", dtListagem)
 
             Me.grdViewDoc.BestFitColumns()
         Catch ex As Exception
@@ -291,10 +291,10 @@ Public Class frm_pequisa_fiscal
             ' If neither case matches, emissor keeps its previous value.
             Select Case cboDoc.Text
                 Case "SAT"
-                    emissor = GwEnum.Enuns.DFeModeloDocumento.HBL_SAT
+                    emissor = GwEnum.Enuns.DFeModeloDocumento.SAT
 
                 Case "NFCE"
-                    emissor = GwEnum.Enuns.DFeModeloDocumento.HBL_NFCE
+                    emissor = GwEnum.Enuns.DFeModeloDocumento.NFCe
 
             End Select
 

@@ -352,11 +352,11 @@ namespace DevExpress.Web.Bootstrap {
 			// client widget reads them together with the base classes.
 			JsonPropertyInfo cssClasses = jsonPropertiesInfo.Find((p) => p.Name == "cssClasses");
 			cssClasses.NestedProperties.PropertiesInfo.AddRange(new List<JsonPropertyInfo>() {
-				new JsonPropertyInfo("scrollBar", () => CssClasses.GetCssClassForRender(BootstrapChartCssClasses.ScrollBar), string.Empty),
-				new JsonPropertyInfo("crossHairLine", () => CssClasses.GetCssClassForRender(BootstrapChartCssClasses.CrosshairLine), string.Empty),
-				new JsonPropertyInfo("crossHairCircle", () => CssClasses.GetCssClassForRender(BootstrapChartCssClasses.CrosshairCircle), string.Empty),
-				new JsonPropertyInfo("crossHairLabelText", () => CssClasses.GetCssClassForRender(BootstrapChartCssClasses.CrosshairLabelText), string.Empty),
-				new JsonPropertyInfo("crossHairLabelRect", () => CssClasses.GetCssClassForRender(BootstrapChartCssClasses.CrosshairLabelRect), string.Empty)
+				new JsonPropertyInfo("scrollBar", () => CssClasses.GetCssClassForRender("ScrollBar"), string.Empty),
+				new JsonPropertyInfo("crossHairLine", () => CssClasses.GetCssClassForRender("CrossHairLine"), string.Empty),
+				new JsonPropertyInfo("crossHairCircle", () => CssClasses.GetCssClassForRender("CrossHairCircle"), string.Empty),
+				new JsonPropertyInfo("crossHairLabelText", () => CssClasses.GetCssClassForRender("CrossHairLabelText"), string.Empty),
+				new JsonPropertyInfo("crossHairLabelRect", () => CssClasses.GetCssClassForRender("CrossHairLabelRect"), string.Empty)
 			 });
 			if(ArgumentAxis.StripCollection.Count > 0)
 				cssClasses.NestedProperties.PropertiesInfo.Add(new JsonPropertyInfo("argumentAxisStripCollection", ArgumentAxis.StripCollection.GetCustomizedCssClasses));

@@ -1,9 +1,9 @@
+using System.Web.UI;
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.Drawing.Design;
 	using System.ComponentModel;
 	using System.ComponentModel.Design;
-	using System.Web.UI;
 	using System.Web.UI.HtmlControls;
 	using System.Web.UI.WebControls;
 	using DevExpress.Utils;

@@ -1,9 +1,9 @@
+using System.Web.UI;
 #pragma warning disable 1591
 
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.ComponentModel;
-	using System.Web.UI;
 	using System.Web.UI.HtmlControls;
 	using System.Web.UI.WebControls;
 	using DevExpress.Utils;

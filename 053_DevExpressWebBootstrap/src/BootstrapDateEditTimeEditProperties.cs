@@ -1,3 +1,4 @@
+using System.Web.UI;
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.Web;
@@ -5,7 +6,6 @@ namespace DevExpress.Web.Bootstrap {
 	using System.ComponentModel.Design;
 	using System.Drawing.Design;
 	using System.ComponentModel;
-	using System.Web.UI;
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
     using System.Security.Permissions;

@@ -88,7 +88,7 @@ namespace DevExpress.Web.Bootstrap {
 		/// Overloads without a setup pass null; the getter's field name becomes the group name.
 		/// </summary>
 		public BootstrapDialogFieldGroup<TViewModel> CreateGroup<TField>(Expression<Func<TViewModel, TField>> getter) {
-			return CreateGroup(getter, null);
+			return CreateGroup<TField>(getter, null);
 		}
 		public BootstrapDialogFieldGroup<TViewModel> CreateGroup<TField>(Expression<Func<TViewModel, TField>> getter, Action<BootstrapDialogFieldGroup<TViewModel>> setup) {
 			return CreateGroup(BuilderBase.GetFieldName(getter), setup);
@@ -121,7 +121,7 @@ namespace DevExpress.Web.Bootstrap {
 			return CreateTabbedGroup(null);
 		}
 		public BootstrapDialogTabbedFieldGroup<TViewModel> CreateTabbedGroup<TField>(Expression<Func<TViewModel, TField>> getter) {
-			return CreateTabbedGroup(getter, null);
+			return CreateTabbedGroup<TField>(getter, null);
 		}
 		public BootstrapDialogTabbedFieldGroup<TViewModel> CreateTabbedGroup<TField>(Expression<Func<TViewModel, TField>> getter, Action<BootstrapDialogTabbedFieldGroup<TViewModel>> setup) {
 			return CreateTabbedGroup(BuilderBase.GetFieldName(getter), setup);
@@ -152,7 +152,7 @@ namespace DevExpress.Web.Bootstrap {
 		private class BootstrapModelDialogField<TCustomViewModel> : BootstrapDialogField<TCustomViewModel> where TCustomViewModel : TViewModel {
 		}
 		public BootstrapDialogField<TViewModel> CreateField<TField>(Expression<Func<TViewModel, TField>> getter) {
-			return CreateField(getter, null);
+			return CreateField<TField>(getter, null);
 		}
 		public BootstrapDialogField<TViewModel> CreateField<TField>(Expression<Func<TViewModel, TField>> getter, Action<BootstrapDialogField<TViewModel>> setup) {
 			return CreateField<TViewModel, TField>(getter, setup);
@@ -171,7 +171,7 @@ namespace DevExpress.Web.Bootstrap {
 		#endregion
 		#region DialogOptionField
 		public BootstrapDialogOptionField CreateOptionField<TField>(Expression<Func<TViewModel, TField>> getter, TField value) {
-			return CreateOptionField(getter, value, null);
+			return CreateOptionField<TField>(getter, value, null);
 		}
 		public BootstrapDialogOptionField CreateOptionField<TField>(Expression<Func<TViewModel, TField>> getter, TField value, Action<BootstrapDialogOptionField> setup) {
 			return CreateOptionField<TViewModel, TField>(getter, value, setup);

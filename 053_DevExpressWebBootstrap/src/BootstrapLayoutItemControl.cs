@@ -24,9 +24,9 @@ namespace DevExpress.Web.Bootstrap {
 
         public BootstrapLayoutItemHelpTextPosition HelpTextPosition {
             get {
-                // A per-item position of FormDefault defers to the form-wide setting, as do items
+                // A per-item position of NotSet defers to the form-wide setting, as do items
                 // that do not implement IBootstrapLayoutItem.
-                if(LayoutItem is IBootstrapLayoutItem && ((IBootstrapLayoutItem)LayoutItem).HelpTextPosition != BootstrapLayoutItemHelpTextPosition.FormDefault)
+                if(LayoutItem is IBootstrapLayoutItem && ((IBootstrapLayoutItem)LayoutItem).HelpTextPosition != BootstrapLayoutItemHelpTextPosition.NotSet)
                     return ((IBootstrapLayoutItem)LayoutItem).HelpTextPosition;
 
                 return FormLayout.SettingsItemHelpTexts.Position;
@@ -35,9 +35,9 @@ namespace DevExpress.Web.Bootstrap {
 
         public BootstrapLayoutItemCaptionPosition CaptionPosition {
             get {
-                // As with the help text, FormDefault on the item means the form-wide caption
+                // As with the help text, NotSet on the item means the form-wide caption
                 // position applies.
-                if(LayoutItem is IBootstrapLayoutItem && ((IBootstrapLayoutItem)LayoutItem).CaptionPosition != BootstrapLayoutItemCaptionPosition.FormDefault)
+                if(LayoutItem is IBootstrapLayoutItem && ((IBootstrapLayoutItem)LayoutItem).CaptionPosition != BootstrapLayoutItemCaptionPosition.NotSet)
                     return ((IBootstrapLayoutItem)LayoutItem).CaptionPosition;
 
                 return FormLayout.SettingsItemCaptions.Position;

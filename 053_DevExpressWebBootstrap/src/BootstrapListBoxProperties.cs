@@ -1,3 +1,4 @@
+using System.Web.UI;
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.Collections.Specialized;
@@ -5,7 +6,6 @@ namespace DevExpress.Web.Bootstrap {
 	using System.ComponentModel.Design;
 	using System.Drawing.Design;
 	using System.Web;
-	using System.Web.UI;
 	using System.Web.UI.WebControls;
 	using DevExpress.Utils;
 	using DevExpress.Web.Bootstrap.Internal;

@@ -1,5 +1,5 @@
+using System.Web.UI;
 namespace DevExpress.Web.Bootstrap {
-	using System.Web.UI;
 	using System.Web.UI.WebControls;
 	using System.ComponentModel;
 	using DevExpress.Utils.Serializing;

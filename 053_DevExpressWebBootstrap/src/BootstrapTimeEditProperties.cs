@@ -1,8 +1,8 @@
+using System.Web.UI;
 namespace DevExpress.Web.Bootstrap
 {
     using System;
     using System.ComponentModel;
-    using System.Web.UI;
     using System.Web.UI.WebControls;
     using System.Drawing.Design;
 

@@ -64,7 +64,7 @@ NotifyParentProperty(true), PersistenceMode(PersistenceMode.InnerProperty), Desi
 		}
 		public override void CollectCustomProperties(System.Collections.Generic.List<DevExpress.Web.Bootstrap.Internal.JsonPropertyInfo> jsonPropertiesInfo) {
 			base.CollectCustomProperties(jsonPropertiesInfo);
-			jsonPropertiesInfo.Add(BootstrapWebClientUIWidget.CreateJsonPropertyInfoForColor("color", Color));
+			jsonPropertiesInfo.Add(BootstrapWebClientUIWidget.CreateJsonPropertyInfoForColor("color", Color, ""));
 		}
 		/// <summary>
 		/// The label is copied from the source's private field, not its Label property, so reading

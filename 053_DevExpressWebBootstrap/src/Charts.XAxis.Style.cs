@@ -42,7 +42,7 @@ namespace DevExpress.Web.Bootstrap {
 		/// </summary>
 		public override void CollectCustomProperties(System.Collections.Generic.List<DevExpress.Web.Bootstrap.Internal.JsonPropertyInfo> jsonPropertiesInfo) {
 			base.CollectCustomProperties(jsonPropertiesInfo);
-			jsonPropertiesInfo.Add(BootstrapWebClientUIWidget.CreateJsonPropertyInfoForColor("color", Color));
+			jsonPropertiesInfo.Add(BootstrapWebClientUIWidget.CreateJsonPropertyInfoForColor("color", Color, ""));
 		}
 		/// <summary>
 		/// Copies style values only when the source is a break style; other sources get just the

@@ -13,9 +13,10 @@ using DevExpress.XtraScheduler.Native;
 namespace DevExpress.Web.ASPxScheduler {
     /// <summary>The web scheduler: a storage of appointments and resources, the views, the selection, the open form and the
     /// callback commands. Renders the active view's interval and the appointments in it as a table.</summary>
-    public class ASPxScheduler : ASPxSchedulerDataWebControlBase {
+    public partial class ASPxScheduler : ASPxSchedulerDataWebControlBase {
         readonly InnerSchedulerControl innerControl;
-        readonly SchedulerViewRepository views = new SchedulerViewRepository();
+        readonly SchedulerViewRepository views;
+        readonly ASPxSchedulerOptionsForms optionsForms;
         readonly AppointmentBaseCollection selectedAppointments = new AppointmentBaseCollection();
         readonly TimeZoneHelper timeZoneHelper = new TimeZoneHelper();
         Appointment editedAppointment;
@@ -24,12 +25,13 @@ namespace DevExpress.Web.ASPxScheduler {
         ASPxSchedulerImages images;
 
         public ASPxScheduler() {
-            innerControl = new InnerSchedulerControl(this);
+            innerControl = CreateInnerControl();
+            views = (SchedulerViewRepository)CreateViewRepository();
             innerControl.AddService(typeof(XtraScheduler.Services.IDateTimeNavigationService), new DateTimeNavigationService(this));
             innerControl.AddService(typeof(IAppointmentSelectionService), new AppointmentSelectionService(this));
             innerControl.AddService(typeof(ISelectionService), new SelectionService(this));
             Selection = new ASPxSchedulerSelection();
-            OptionsForms = new ASPxSchedulerOptionsForms(this);
+            optionsForms = CreateOptionsForms();
             OptionsBehavior = new ASPxSchedulerOptionsBehavior();
             OptionsAdaptivity = new ASPxSchedulerOptionsAdaptivity();
             ResourceColorSchemas = new SchedulerColorSchemaCollection();
@@ -46,7 +48,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public SchedulerViewBase ActiveView { get { return views[ActiveViewType]; } }
         public DateTime Start { get; set; }
         public ASPxSchedulerSelection Selection { get; private set; }
-        public ASPxSchedulerOptionsForms OptionsForms { get; private set; }
+        public virtual ASPxSchedulerOptionsForms OptionsForms { get { return optionsForms; } }
         public ASPxSchedulerOptionsBehavior OptionsBehavior { get; private set; }
         public ASPxSchedulerOptionsAdaptivity OptionsAdaptivity { get; private set; }
         public SchedulerColorSchemaCollection ResourceColorSchemas { get; private set; }
@@ -55,7 +57,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public ASPxSchedulerNavigationButtonsBlock NavigationButtonsBlock { get; private set; }
         public ASPxSchedulerChangeAction UserChangeActions { get; set; }
         public override ASPxSchedulerServices Services { get { if(services == null) services = new ASPxSchedulerServices(this); return services; } }
-        public ASPxSchedulerStyles Styles { get { if(styles == null) styles = new ASPxSchedulerStyles(this); return styles; } }
+        public ASPxSchedulerStyles Styles { get { if(styles == null) styles = (ASPxSchedulerStyles)CreateStyles(); return styles; } }
         public ASPxSchedulerImages Images { get { if(images == null) images = new ASPxSchedulerImages(this); return images; } }
         public override TimeZoneHelper TimeZoneHelper { get { return timeZoneHelper; } }
         public AppointmentBaseCollection SelectedAppointments { get { return selectedAppointments; } }
@@ -64,8 +66,8 @@ namespace DevExpress.Web.ASPxScheduler {
         public bool IsFormRecreated { get; set; }
         public string ProtectedIdSeparator { get { return IdSeparator.ToString(); } }
         public WebViewInfoHolder ViewInfo { get { return new WebViewInfoHolder(ActiveView); } }
-        public bool EnableClientRender { get; set; }
-        public bool IsClientRenderForViewsEnabled() { return EnableClientRender; }
+        public virtual bool EnableClientRender { get; set; }
+        protected internal virtual bool IsClientRenderForViewsEnabled() { return EnableClientRender; }
 
         public object GetService(Type serviceType) { return innerControl.GetService(serviceType); }
         public Appointment GetEditedAppointment() { return editedAppointment; }
@@ -101,7 +103,7 @@ namespace DevExpress.Web.ASPxScheduler {
             AppointmentLabel label = Storage.Appointments.Labels.GetById(labelKey);
             return label == null ? System.Drawing.Color.Empty : label.Color;
         }
-        public bool CanGenerateStyleSheetForEntityStyles() { return true; }
+        protected internal virtual bool CanGenerateStyleSheetForEntityStyles() { return true; }
         public void RaiseInitClientAppointment(Appointment appointment, Dictionary<string, object> result) {
             EventHandler<InitClientAppointmentEventArgs> handler = InitClientAppointment;
             if(handler != null) handler(this, new InitClientAppointmentEventArgs(appointment, result));
@@ -132,7 +134,7 @@ namespace DevExpress.Web.ASPxScheduler {
             return separator < 0 ? new CallbackCommandInfoBase(callbackArgument, string.Empty)
                 : new CallbackCommandInfoBase(callbackArgument.Substring(0, separator), callbackArgument.Substring(separator + 1));
         }
-        protected internal override ISchedulerCallbackCommandManager CreateCallbackCommandManager() { return new ASPxSchedulerCallbackCommandManager(this); }
+        protected internal override ISchedulerCallbackCommandManager CreateCallbackCommandManager() { return new SchedulerCallbackCommandManager(this); }
         protected override string GetClientObjectClassName() { return "ASPxClientScheduler"; }
         /// <summary>A callback ("COMMANDID|parameters") runs the scheduler command of that id; the result is the new state.</summary>
         protected override void RaiseCallbackEvent(string eventArgument) { ExecuteCallback(eventArgument); }
@@ -192,9 +194,16 @@ namespace DevExpress.Web.ASPxScheduler {
         public bool IsNewlyCreated { get; private set; }
     }
     /// <summary>The view info of the active view, as the callback commands read it.</summary>
-    public class WebViewInfoHolder {
+    public class WebViewInfoHolder : Rendering.ISchedulerWebViewInfoBase {
         public WebViewInfoHolder(SchedulerViewBase view) { View = view; }
         public SchedulerViewBase View { get; private set; }
+        /// <summary>The view's layout, made by its factory helper (null until Create, or for a view without one).</summary>
+        public Rendering.ISchedulerWebViewInfoBase Layout { get; private set; }
+        public SchedulerTable CreateTable() { return Layout != null ? Layout.CreateTable() : new SchedulerTable(); }
+        public void Create() {
+            ViewFactoryHelper helper = View == null ? null : View.CreateFactoryHelper();
+            Layout = helper == null ? null : helper.CreateWebViewInfo(View);
+        }
         public List<string> CheckSums { get; private set; }
         public void InitCheckSums(List<string> checkSums) { CheckSums = checkSums; }
     }
@@ -248,15 +257,15 @@ namespace DevExpress.Web.ASPxScheduler {
     /// <summary>The scheduler's services: the render service and the services that its inner control offers.</summary>
     public class ASPxSchedulerServices {
         readonly ASPxScheduler owner;
-        ISchedulerRenderService renderService;
+        Services.Internal.ISchedulerRenderService renderService;
         public ASPxSchedulerServices(ASPxScheduler owner) { this.owner = owner; }
-        public ISchedulerRenderService RenderService {
-            get { if(renderService == null) renderService = new Services.Internal.ASPxSchedulerRenderService(owner); return renderService; }
+        public Services.Internal.ISchedulerRenderService RenderService {
+            get { if(renderService == null) renderService = owner.CreateRenderServiceInternal(); return renderService; }
             set { renderService = value; }
         }
         public object GetService(Type serviceType) { return owner.InnerControl.GetService(serviceType); }
     }
-    public class ASPxSchedulerStyles : ASPxSchedulerStylesBase {
+    public partial class ASPxSchedulerStyles : ASPxSchedulerStylesBase {
         public ASPxSchedulerStyles(ASPxScheduler scheduler) : base(scheduler) { ResourceNavigator = new ResourceNavigatorStyles(scheduler); }
         public ResourceNavigatorStyles ResourceNavigator { get; private set; }
     }
@@ -274,8 +283,14 @@ namespace DevExpress.Web.ASPxScheduler {
         public ImagesBase Menu { get; private set; }
         public ImagesBase ResourceNavigator { get; private set; }
     }
-    /// <summary>The pager of resources shown beside a scheduler.</summary>
-    public class ASPxResourceNavigator : ASPxWebControl {
+    /// <summary>The pager of resources shown beside a scheduler: first/previous page/previous/next/next page/last buttons, a combo
+    /// box of the resources and the buttons that show fewer or more resources a page; in tokens mode, a resource selector.</summary>
+    public class ASPxResourceNavigator : ASPxInternalWebControl {
+        /// <summary>The pager's buttons: first, previous page, previous, next, next page, last, decrease and increase the page.</summary>
+        public static readonly string[] ButtonIds = { "F", "PP", "P", "N", "NP", "L", "D", "I" };
+        readonly Dictionary<string, ASPxButton> buttons = new Dictionary<string, ASPxButton>();
+        readonly DisabledStyle disabledStyle = new DisabledStyle();
+        WebControl controlsContainer;
         public ASPxResourceNavigator() {
             Properties = new ResourceNavigator(this);
             Styles = new ResourceNavigatorStyles(this);
@@ -284,8 +299,88 @@ namespace DevExpress.Web.ASPxScheduler {
         public ResourceNavigator Properties { get; private set; }
         public ResourceNavigatorStyles Styles { get; private set; }
         public ImagesBase Images { get; private set; }
+        public ImagesBase ParentImages { get; set; }
+        public StylesBase ParentStyles { get; set; }
+        public virtual DisabledStyle DisabledStyle { get { return disabledStyle; } }
+        /// <summary>The scheduler whose resources the navigator pages (set by the scheduler's block).</summary>
+        public ASPxScheduler SchedulerControl { get; set; }
         public bool ShowResourceColor { get; set; } = true;
         public bool AllowSelectorShowResourceColor() { return ShowResourceColor; }
+        protected ASPxComboBox Combo { get; private set; }
+        protected ResourceNavigatorMode GetMode() { return Properties.Mode; }
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+        protected virtual Control ContentContainer { get { return this; } }
+        IList<Resource> AllResources { get { return SchedulerControl == null ? new List<Resource>() : SchedulerControl.Storage.GetVisibleResources(true).ToList(); } }
+        int ResourcesPerPage { get { return SchedulerControl == null ? 0 : SchedulerControl.ActiveView.ResourcesPerPage; } }
+        protected override void ClearControlFields() { buttons.Clear(); controlsContainer = null; Combo = null; }
+        protected override void CreateControlHierarchy() {
+            CreateOuterControlHierarchy();
+            if(GetMode() == ResourceNavigatorMode.Tokens) ContentContainer.Controls.Add(CreateResourceSelector());
+            else CreateResourcePager();
+        }
+        protected virtual void CreateOuterControlHierarchy() { }
+        protected virtual void PrepareOuterControlHierarchy() { }
+        protected virtual Internal.SchedulerResourceSelectorBase CreateResourceSelector() { return new Internal.SchedulerResourceSelector(this); }
+        protected virtual void CreateControlsContainer() {
+            controlsContainer = new WebControl(HtmlTextWriterTag.Div);
+            ContentContainer.Controls.Add(controlsContainer);
+        }
+        protected virtual WebControl CreateButtonContainer(string id) { return controlsContainer; }
+        protected virtual WebControl CreateComboBoxContainer() { return controlsContainer; }
+        protected virtual ASPxButton CreateNavigatorButton(string id) { return new ASPxButton(); }
+        protected virtual ASPxComboBox CreateComboBox() { return new ASPxComboBox(); }
+        protected virtual ListEditItem CreateResourceItem(Resource res) { return new ListEditItem(res.Caption, res.Id); }
+        protected virtual bool CanAddEmptyElementToComboBoxContainer() { return true; }
+        /// <summary>The six paging buttons, the combo box of the resources, then the fewer/more buttons.</summary>
+        protected virtual void CreateResourcePager() {
+            CreateControlsContainer();
+            foreach(string id in ButtonIds) {
+                if(id == "D") {
+                    Combo = CreateComboBox();
+                    Combo.ID = "cmb";
+                    foreach(Resource res in AllResources) Combo.Items.Add(CreateResourceItem(res));
+                    WebControl comboContainer = CreateComboBoxContainer();
+                    comboContainer.Controls.Add(Combo);
+                    if(CanAddEmptyElementToComboBoxContainer()) comboContainer.Controls.Add(new WebControl(HtmlTextWriterTag.Span));
+                }
+                ASPxButton button = CreateNavigatorButton(id);
+                button.ID = "btn" + id;
+                buttons[id] = button;
+                CreateButtonContainer(id).Controls.Add(button);
+            }
+        }
+        protected override void PrepareControlHierarchy() {
+            PrepareOuterControlHierarchy();
+            if(Combo == null) return;
+            foreach(KeyValuePair<string, ASPxButton> pair in buttons) {
+                PrepareButton(pair.Key, pair.Value);
+                PrepareButtonStyles(pair.Key, pair.Value);
+            }
+            PrepareCombo();
+            PrepareComboBoxStyles();
+            PrepareControlsContainer();
+        }
+        /// <summary>A button's text, and whether it can move: back only past the first page, forward only before the last,
+        /// fewer only above one resource a page, more only below all of them.</summary>
+        protected virtual void PrepareButton(string id, ASPxButton btn) {
+            int count = AllResources.Count, perPage = ResourcesPerPage;
+            bool paged = perPage > 0 && perPage < count;
+            switch(id) {
+                case "F": case "PP": case "P": btn.Enabled = false; break;
+                case "N": case "NP": case "L": btn.Enabled = paged; break;
+                case "D": btn.Enabled = perPage != 1 && count > 1; break;
+                case "I": btn.Enabled = paged; break;
+            }
+            btn.Text = id;
+        }
+        protected virtual void PrepareButtonStyles(string id, ASPxButton btn) { Styles.GetButtonStyle().AssignToControl(btn); }
+        /// <summary>The combo box shows the first resource the scheduler shows.</summary>
+        protected virtual void PrepareCombo() {
+            ResourceBaseCollection visible = SchedulerControl == null ? new ResourceBaseCollection() : SchedulerControl.ActiveView.VisibleResources;
+            Combo.Value = visible.Count == 0 ? null : visible[0].Id;
+        }
+        protected virtual void PrepareComboBoxStyles() { }
+        protected virtual void PrepareControlsContainer() { }
     }
 
     /// <summary>Keeps appointments and resources, raises the row and object events and answers interval queries.</summary>
@@ -513,9 +608,8 @@ namespace DevExpress.Web.ASPxScheduler {
     }
 
     /// <summary>The repository of the views, indexed by view type.</summary>
-    public class SchedulerViewTypedRepositoryBase<T> where T : SchedulerViewBase {
+    public class SchedulerViewTypedRepositoryBase<T> : SchedulerViewRepositoryBase where T : SchedulerViewBase {
         readonly List<T> views = new List<T>();
-        protected internal virtual void CreateViews(InnerSchedulerControl control) { }
         public void RegisterView(T view) { views.RemoveAll(v => v.Type == view.Type); views.Add(view); }
         public int Count { get { return views.Count; } }
         public T this[int index] { get { return views[index]; } }
@@ -524,6 +618,11 @@ namespace DevExpress.Web.ASPxScheduler {
     public class DayView : SchedulerViewBase {
         public DayView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Day; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.DayViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new DayViewStyles(Control); }
+        public new DayViewStyles Styles { get { return (DayViewStyles)InnerStyles; } }
+        public DayViewStyles DayViewStyles { get { return Styles; } }
+        public AppointmentDisplayOptions AppointmentDisplayOptions { get { return AppointmentDisplayOptionsInternal; } }
         public int DayCount { get; set; } = 1;
         public override TimeInterval GetVisibleInterval(DateTime start) { return new TimeInterval(start.Date, start.Date.AddDays(DayCount)); }
         public void Assign(DayView dayView) { base.Assign(dayView); DayCount = dayView.DayCount; }
@@ -531,6 +630,10 @@ namespace DevExpress.Web.ASPxScheduler {
     public class WorkWeekView : DayView {
         public WorkWeekView(ASPxScheduler control) : base(control) { DayCount = 5; }
         public override SchedulerViewType Type { get { return SchedulerViewType.WorkWeek; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.WorkWeekViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new WorkWeekViewStyles(Control); }
+        public new WorkWeekViewStyles Styles { get { return (WorkWeekViewStyles)InnerStyles; } }
+        public WorkWeekViewStyles WorkWeekViewStyles { get { return Styles; } }
         public override TimeInterval GetVisibleInterval(DateTime start) {
             DateTime monday = start.Date.AddDays(-(((int)start.DayOfWeek + 6) % 7));
             return new TimeInterval(monday, monday.AddDays(DayCount));
@@ -540,21 +643,32 @@ namespace DevExpress.Web.ASPxScheduler {
     public class FullWeekView : WorkWeekView {
         public FullWeekView(ASPxScheduler control) : base(control) { DayCount = 7; }
         public override SchedulerViewType Type { get { return SchedulerViewType.FullWeek; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.FullWeekViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new FullWeekViewStyles(Control); }
+        public new FullWeekViewStyles Styles { get { return (FullWeekViewStyles)InnerStyles; } }
+        public FullWeekViewStyles FullWeekViewStyles { get { return Styles; } }
         public void Assign(FullWeekView view) { base.Assign(view); }
     }
     public class WeekView : SchedulerViewBase {
         public WeekView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Week; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.WeekViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new WeekViewStyles(Control); }
+        public new WeekViewStyles Styles { get { return (WeekViewStyles)InnerStyles; } }
+        public WeekViewStyles WeekViewStyles { get { return Styles; } }
         public override TimeInterval GetVisibleInterval(DateTime start) {
             DateTime first = start.Date.AddDays(-(int)start.DayOfWeek);
             return new TimeInterval(first, first.AddDays(7));
         }
-        public ASPxSchedulerStylesBase InnerStyles { get; set; }
         public void Assign(WeekView view) { base.Assign(view); }
     }
     public class MonthView : WeekView {
         public MonthView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Month; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.MonthViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new MonthViewStyles(Control); }
+        public new MonthViewStyles Styles { get { return (MonthViewStyles)InnerStyles; } }
+        public MonthViewStyles MonthViewStyles { get { return Styles; } }
         public int WeekCount { get; set; } = 5;
         public override TimeInterval GetVisibleInterval(DateTime start) {
             DateTime first = new DateTime(start.Year, start.Month, 1);
@@ -566,6 +680,10 @@ namespace DevExpress.Web.ASPxScheduler {
     public class TimelineView : SchedulerViewBase {
         public TimelineView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Timeline; } }
+        protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.TimelineViewFactoryHelper(); }
+        protected internal override ASPxSchedulerStylesBase CreateStyles() { return new TimelineViewStyles(Control); }
+        public new TimelineViewStyles Styles { get { return (TimelineViewStyles)InnerStyles; } }
+        public TimelineViewStyles TimelineViewStyles { get { return Styles; } }
         public int IntervalCount { get; set; } = 10;
         public override TimeInterval GetVisibleInterval(DateTime start) { return new TimeInterval(start.Date, start.Date.AddDays(IntervalCount)); }
         public void Assign(TimelineView view) { base.Assign(view); IntervalCount = view.IntervalCount; }

@@ -40,8 +40,17 @@ namespace DevExpress.Web.ASPxScheduler {
         protected internal virtual void FinalizeCreateControlHierarchyCore(Control parent) { }
         protected internal virtual void PrepareControlHierarchyCore() { }
         public bool IsBlockVisible { get; set; }
+        WebControl contentControl;
+        /// <summary>The div the block puts its controls into (id: ContentControlID).</summary>
+        public WebControl ContentControl { get { return contentControl ?? (contentControl = new WebControl(HtmlTextWriterTag.Div) { ID = ContentControlID }); } }
         /// <summary>Ties a control to the scheduler: it takes the scheduler's look.</summary>
-        public void SetupRelatedControl(ASPxWebControl control) { control.ID = ContentControlID; }
+        public void SetupRelatedControl(ASPxWebControl control) {
+            control.ID = ContentControlID;
+            ASPxResourceNavigator navigator = control as ASPxResourceNavigator;
+            if(navigator != null) navigator.SchedulerControl = Owner;
+            ASPxSchedulerRelatedControlBase related = control as ASPxSchedulerRelatedControlBase;
+            if(related != null) related.SchedulerControl = Owner;
+        }
     }
     public class ASPxSchedulerDataDeletedEventArgs { }
     public delegate void ASPxSchedulerDataDeletedEventHandler(object sender, ASPxSchedulerDataDeletedEventArgs e);
@@ -68,8 +77,29 @@ namespace DevExpress.Web.ASPxScheduler {
         public LeftTopCornerStyle LeftTopCorner { get; set; }
         public GroupSeparatorStyle GroupSeparatorHorizontal { get; set; }
         public GroupSeparatorStyle GroupSeparatorVertical { get; set; }
-        public ASPxSchedulerStylesBase(ASPxScheduler scheduler) : base(scheduler) { }
+        public ASPxSchedulerStylesBase(ASPxScheduler scheduler) : base(scheduler) { Owner = scheduler; }
         public StateBag ReadOnlyViewState { get; set; }
+        /// <summary>The scheduler the styles belong to.</summary>
+        public ASPxScheduler Owner { get; private set; }
+        /// <summary>A default style: only its css class, "dxsc-" and the element's name.</summary>
+        protected static T Default<T>(string element) where T : AppearanceStyleBase, new() { return new T { CssClass = "dxsc-" + element }; }
+        protected internal virtual AppearanceStyle GetDefaultControlStyle() { return Default<AppearanceStyle>("control"); }
+        protected internal virtual AppearanceStyle GetDefaultTimeMarkerLineStyle() { return Default<AppearanceStyle>("time-marker-line"); }
+        protected internal virtual HeaderStyle GetDefaultDateHeaderStyle() { return Default<HeaderStyle>("date-hr"); }
+        protected internal virtual HeaderStyle GetDefaultAlternateDateHeaderStyle() { return Default<HeaderStyle>("alt-date-hr"); }
+        protected internal virtual HeaderStyle GetTimeLineDefaultDateHeaderStyle() { return Default<HeaderStyle>("timeline-date-hr"); }
+        protected internal virtual HeaderStyle GetAlternateTimeLineDefaultDateHeaderStyle() { return Default<HeaderStyle>("timeline-alt-date-hr"); }
+        protected internal virtual HeaderStyle GetDefaultDayHeaderStyle() { return Default<HeaderStyle>("day-hr"); }
+        protected internal virtual HeaderStyle GetDefaultVerticalResourceHeaderStyle() { return Default<HeaderStyle>("v-resource-hr"); }
+        protected internal virtual HorizontalResourceHeaderStyle GetDefaultHorizontalResourceHeaderStyle() { return Default<HorizontalResourceHeaderStyle>("h-resource-hr"); }
+        protected internal virtual RightTopCornerStyle GetDefaultRightTopCornerStyle() { return Default<RightTopCornerStyle>("right-top-corner"); }
+        protected internal virtual LeftTopCornerStyle GetDefaultLeftTopCornerStyle() { return Default<LeftTopCornerStyle>("left-top-corner"); }
+        protected internal virtual AppointmentStyle GetDefaultAppointmentStyle() { return Default<AppointmentStyle>("apt"); }
+        protected internal virtual AppointmentInnerBordersStyle GetDefaultAppointmentInnerBordersStyle() { return Default<AppointmentInnerBordersStyle>("apt-inner-borders"); }
+        protected internal virtual AppointmentHorizontalSeparatorStyle GetDefaultAppointmentHorizontalSeparatorStyle() { return Default<AppointmentHorizontalSeparatorStyle>("apt-h-separator"); }
+        protected internal virtual GroupSeparatorStyle GetDefaultGroupSeparatorVerticalStyle() { return Default<GroupSeparatorStyle>("v-group-separator"); }
+        protected internal virtual GroupSeparatorStyle GetDefaultGroupSeparatorHorizontalStyle() { return Default<GroupSeparatorStyle>("h-group-separator"); }
+        protected internal virtual MoreButtonStyle GetDefaultMoreButtonStyle() { return Default<MoreButtonStyle>("more-button"); }
     }
     public class AgendaAppointmentCellStyle : AppearanceStyle { }
     public class AgendaAppointmentEndArrowIconCellItem : Drawing.AgendaAppointmentTemplateItemBase {
@@ -89,26 +119,10 @@ namespace DevExpress.Web.ASPxScheduler {
         protected internal override AppearanceStyleBase GetStyle(AppearanceStyleBase appointmentStyle) { return new AgendaAppointmentCellStyle(); }
     }
     public class AgendaEmptyCellStyle : AppearanceStyle { }
-    public class AgendaHorizontalDateHeaderStyles {
-        public void CopyFrom(AgendaHorizontalDateHeaderStyles horizontalDateHeader) { }
-        public AgendaHorizontalDateHeaderStyles(ASPxScheduler scheduler) { }
-    }
     public enum AgendaIconCellVisibility { AnyIconShown }
     public enum AgendaResourceLocation { Auto }
     public class AgendaStylesBase : StylesBase {
         public AgendaStylesBase(ISkinOwner owner) : base(owner) { }
-    }
-    public class AgendaTodayHorizontalDateHeaderStyles {
-        public void CopyFrom(AgendaTodayHorizontalDateHeaderStyles todayHorizontalDateHeader) { }
-        public AgendaTodayHorizontalDateHeaderStyles(ASPxScheduler scheduler) { }
-    }
-    public class AgendaTodayVerticalDateHeaderStyles {
-        public void CopyFrom(AgendaTodayVerticalDateHeaderStyles todayVerticalDateHeader) { }
-        public AgendaTodayVerticalDateHeaderStyles(ASPxScheduler scheduler) { }
-    }
-    public class AgendaVerticalDateHeaderStyles {
-        public void CopyFrom(AgendaVerticalDateHeaderStyles verticalDateHeader) { }
-        public AgendaVerticalDateHeaderStyles(ASPxScheduler scheduler) { }
     }
     /// <summary>The agenda view's templates for the client: the css classes of its cells.</summary>
     public class AgendaViewStylesJSONHelper {
@@ -126,7 +140,6 @@ namespace DevExpress.Web.ASPxScheduler {
         }
     }
     public class AgendaViewTemplates : SchedulerTemplates { }
-    public class AllDayAreaTemplateContainer { }
     public class AppointmentBaseLayoutCalculator { }
     public class AppointmentContentLayoutCalculator { }
     /// <summary>The control that shows one appointment of a view: the appointment, its view info and template items.</summary>
@@ -148,21 +161,22 @@ namespace DevExpress.Web.ASPxScheduler {
         }
     }
     public enum AppointmentDatesHighlightMode { Bold, None }
-    public class AppointmentImageInfoCollection {
-        public AppointmentImageInfoCollection(AppointmentImageProvider appointmentImageProvider) { }
-    }
-    public class AppointmentImageProvider { }
-    public enum AppointmentImageType { }
     public class AppointmentInnerBordersStyle : AppearanceStyle { }
     public enum AppointmentSelectionAppearanceMode { Auto, OuterBorder }
     public class AppointmentStatusControl : WebControl {
         public AppointmentStatusControl() : base(HtmlTextWriterTag.Div) { }
     }
     public class AppointmentStyle : AppearanceStyle { }
-    public class AppointmentTemplateContainer { }
     /// <summary>An appointment as a view lays it out: its style, status and colours.</summary>
     public class AppointmentViewInfo {
         public AppointmentViewInfo(XtraScheduler.Appointment appointment) { Appointment = appointment; AppointmentStyle = new AppearanceStyleBase(); }
+        /// <summary>An appointment laid out in the client's time: its start and end as the client sees them.</summary>
+        public AppointmentViewInfo(XtraScheduler.Appointment appointment, XtraScheduler.TimeZoneHelper timeZoneHelper) : this(appointment) {
+            ClientStart = timeZoneHelper == null ? appointment.Start : timeZoneHelper.ToClientTime(appointment.Start);
+            ClientEnd = timeZoneHelper == null ? appointment.End : timeZoneHelper.ToClientTime(appointment.End);
+        }
+        public DateTime ClientStart { get; private set; }
+        public DateTime ClientEnd { get; private set; }
         public AppearanceStyleBase AppointmentStyle { get; set; }
         public System.Drawing.Color StatusColor { get; set; }
         public System.Drawing.Color StatusBackgroundColor { get; set; }
@@ -216,9 +230,7 @@ namespace DevExpress.Web.ASPxScheduler {
     public class ClientSideEvents : ClientSideEventsBase { }
     /// <summary>The fields of a list's items.</summary>
     public class DataColumnInfoCollection : List<DevExpress.Data.DataColumnInfo> { }
-    public class DateCellBodyTemplateContainer { }
     public class DateCellHeaderTemplateContainer { }
-    public class DateHeaderTemplateContainer { }
     /// <summary>Keeps the days of the visible interval that have appointments (of the visible resources) for a date navigator.</summary>
     public class DateNavigatorController {
         readonly HashSet<DateTime> appointmentDates = new HashSet<DateTime>();
@@ -247,9 +259,13 @@ namespace DevExpress.Web.ASPxScheduler {
             if(interval != null) PopulateAppointmentDatesMap(interval, GetVisibleResources());
         }
     }
-    public class DayOfWeekHeaderTemplateContainer { }
     public class DayViewStylesHelper : StylesHelper {
         public DayViewStylesHelper(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo, ASPxSchedulerStylesBase controlStyles) : base(view, viewInfo, controlStyles) { }
+        /// <summary>The time marker's style: the day view's default.</summary>
+        public AppearanceStyle GetTimeMarkerStyle() {
+            DayViewStyles styles = InnerStyles as DayViewStyles;
+            return styles != null ? styles.GetDefaultTimeMarkerStyle() : new AppearanceStyle();
+        }
     }
     public enum DialogFieldEditorType { CalendarPopup, CheckColumEditor, ComboBox, ComboBoxEdit, Hidden, RadioButtonList, TextBox }
     /// <summary>Where a form's default inputs are found: directly in its template container, by id.</summary>
@@ -258,7 +274,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public string FormPath { get; private set; }
         public static string GetDefaultInputPath(string id, string idSeparator) { return id; }
     }
-    public class GroupSeparatorStyle { }
+    public class GroupSeparatorStyle : AppearanceStyle { }
     /// <summary>The captions of a view's headers: dates, days of the week and time scales in the current culture.</summary>
     public class HeaderCaptionFormatProviderBase {
         static System.Globalization.DateTimeFormatInfo Format { get { return System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat; } }
@@ -269,7 +285,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public virtual string GetTimeScaleHeaderCaption(ITimeScaleHeaderCaptionServiceObject header) { return header.Interval.Start.ToString("t", Format); }
         public virtual string GetDayOfWeekAbbreviatedHeaderCaption(IDayOfWeekHeaderCaptionServiceObject header) { return Format.GetAbbreviatedDayName(header.DayOfWeek); }
     }
-    public class HorizontalResourceHeaderStyle { }
+    public class HorizontalResourceHeaderStyle : AppearanceStyle { }
     public interface IASPxDateNavigatorControllerOwner {
         bool IsAppointmentDatesHighlightEnabled();
         XtraScheduler.TimeInterval GetCalendarVisibleInterval();
@@ -317,7 +333,6 @@ namespace DevExpress.Web.ASPxScheduler {
         void GenerateItems();
     }
     public interface IContinuousCellsInfosCalculator { }
-    public interface IControlBlockImplementation { }
     public interface IDateNavigatorCalendar {
         DateTime TodayDate { get; set; }
         DateTime FirstDate { get; }
@@ -382,21 +397,6 @@ namespace DevExpress.Web.ASPxScheduler {
         bool HasFields();
         bool Contains(string field);
     }
-    public interface ISchedulerRenderService {
-        object GetAppointmentImageRenderResult(Drawing.AppointmentImageItem appointmentImageItem);
-        AppointmentImageInfoCollection CreateAppointmentImageCollection(AppointmentImageProvider appointmentImageProvider);
-        WebControl CreateClockImageItem(Drawing.HorizontalAppointmentContentLayoutCalculator aptCalculator, DateTime time);
-        string GetViewScrollCssClassName();
-        void AddResourceStyles(List<object> clientProperties, XtraScheduler.Resource resource, Rendering.ISchedulerWebViewInfoBase view);
-        MenuItem CreateMenuItem();
-        ASPxPopupMenu CreatePopupMenu(bool setParentSkinOwner);
-        IControlBlockImplementation GetControlBlockImplementation();
-        IDialogCallbackPanel CreateDialogCallbackPanel();
-        IDialogFormLayout CreateDialogFormLayout();
-        ILayoutBuilderControlProvider CreateDialogLayoutBuilderControlProvider(DialogControl dialogControl);
-        void PrepareCommandMenuItem(MenuItem item, XtraScheduler.Commands.SchedulerCommand command);
-        bool UseImmutableDialogIDs { get; }
-    }
     public interface ITimeScaleHeaderCaptionServiceObject {
         XtraScheduler.TimeInterval Interval { get; }
         TimeSpan Scale { get; }
@@ -409,9 +409,12 @@ namespace DevExpress.Web.ASPxScheduler {
     public interface IWebSchedulerDataProvider {
         object GetLastInsertedId();
     }
-    public interface IWebTimeCell { }
+    /// <summary>A cell of a view's layout: the table cell it renders as.</summary>
+    public interface IWebTimeCell {
+        TableCell ContentCell { get; }
+    }
     public interface IWebViewInfo { }
-    public class LeftTopCornerStyle { }
+    public class LeftTopCornerStyle : AppearanceStyle { }
     /// <summary>Reads the rows (list items) of a list source by field.</summary>
     public class ListSourceDataController {
         IList list;
@@ -445,17 +448,15 @@ namespace DevExpress.Web.ASPxScheduler {
     public class MappingsTokenInfos : Dictionary<string, TokenInfoDictionary> { }
     public class MasterControlDefaultImplementation { }
     public class MergingContainerBase { }
-    public class MoreButtonStyle { }
+    public class MoreButtonStyle : AppearanceStyle { }
     public enum ResourceColorFillArea { TimeCells, Cell, Header, All }
     public class ResourceHeaderContentLayoutCalculatorBase { }
     public class ResourceHeaderContentLayoutResult { }
-    public class ResourceHeaderTemplateContainer { }
     public class ResourceNavigatorButton : ASPxButton {
         public ImageProperties Image { get; } = new ImageProperties();
     }
-    public enum ResourceNavigatorMode { Pager }
-    public class RightTopCornerStyle { }
-    public class RightTopCornerTemplateContainer { }
+    public enum ResourceNavigatorMode { Pager, Tokens }
+    public class RightTopCornerStyle : AppearanceStyle { }
     /// <summary>The colours of a resource's cells and header.</summary>
     public class SchedulerColorSchema {
         public SchedulerColorSchema() : this(System.Drawing.Color.FromArgb(0xE6, 0xEE, 0xF8)) { }
@@ -498,7 +499,10 @@ namespace DevExpress.Web.ASPxScheduler {
         public void SetOnDataBoundRaised() { DataBoundRaised = true; }
     }
     public enum SchedulerFormVisibility { FillControlArea, PopupWindow, None }
-    public class SchedulerTable { }
+    /// <summary>A table of a view's layout; CreateTable makes the web table it renders as.</summary>
+    public class SchedulerTable {
+        public Table CreateTable() { return new Table { CssClass = "dxsc-table" }; }
+    }
     public enum ScrollBarMode { Auto }
     public class SelectionBarTemplateContainer { }
     /// <summary>The styles of a view's elements: the view's styles over the control's.</summary>
@@ -530,7 +534,20 @@ namespace DevExpress.Web.ASPxScheduler {
             if(controlStyles != null) result.CopyFrom(controlStyles.AppointmentInnerBorders);
             return result;
         }
-        public XtraScheduler.AppointmentHorizontalSeparatorStyle GetAppointmentHorizontalSeparatorStyle() { return new XtraScheduler.AppointmentHorizontalSeparatorStyle(); }
+        public AppointmentHorizontalSeparatorStyle GetAppointmentHorizontalSeparatorStyle() { return new AppointmentHorizontalSeparatorStyle(); }
+        /// <summary>The more button's style: the view's default, then the view's and the control's MoreButton style over it.</summary>
+        public AppearanceStyle GetMoreButtonStyle() {
+            ASPxSchedulerStylesBase styles = InnerStyles;
+            AppearanceStyle result = styles != null ? (AppearanceStyle)styles.GetDefaultMoreButtonStyle() : new MoreButtonStyle();
+            if(controlStyles != null && controlStyles.MoreButton != null) result.CopyFrom(controlStyles.MoreButton);
+            if(styles != null && styles != controlStyles && styles.MoreButton != null) result.CopyFrom(styles.MoreButton);
+            return result;
+        }
+        /// <summary>The time marker line's style: the view's default.</summary>
+        public AppearanceStyle GetTimeMarkerLineStyle() {
+            ASPxSchedulerStylesBase styles = InnerStyles ?? controlStyles;
+            return styles != null ? styles.GetDefaultTimeMarkerLineStyle() : new AppearanceStyle();
+        }
         /// <summary>The appointment style of the control, then of the view, over each other.</summary>
         public AppearanceStyleBase GetAppointmentStyle() {
             AppearanceStyleBase result = new AppointmentStyle();
@@ -539,17 +556,13 @@ namespace DevExpress.Web.ASPxScheduler {
             return result;
         }
     }
-    public class TimeCellBodyTemplateContainer { }
-    public class TimeRulerHeaderTemplateContainer { }
     public class TimeRulerHoursItemTemplateContainer { }
     public class TimeRulerMinuteItemTemplateContainer { }
-    public class TimelineCellBodyTemplateContainer { }
-    public class TimelineDateHeaderTemplateContainer { }
     public class TokenInfoDictionary : Dictionary<string, XtraScheduler.Native.TokenInfo> { }
     public class ToolbarViewNavigatorTemplateContainer { }
     public class ToolbarViewSelectorTemplateContainer { }
     public class ToolbarViewVisibleIntervalTemplateContainer { }
-    public class VerticalResourceHeaderStyle { }
+    public class VerticalResourceHeaderStyle : AppearanceStyle { }
     /// <summary>A part of a view info as the client reads it, with its check sum.</summary>
     public class ViewInfoJsonWithCheckSum {
         public ViewInfoJsonWithCheckSum(List<object> json, string checkSum) { Json = json; CheckSum = checkSum; }
@@ -579,8 +592,9 @@ namespace DevExpress.Web.ASPxScheduler {
     }
     /// <summary>A view's layout for the client: rows (cell containers) of its visible interval per resource, the resources and
     /// the settings, each part with a check sum so the client only asks again for what changed.</summary>
-    public class WebViewInfoBase<T> : Rendering.ISchedulerWebViewInfoBase where T : class {
+    public class WebViewInfoBase<T> : Rendering.ISchedulerWebViewInfoBase {
         readonly List<T> containers = new List<T>();
+        readonly List<List<T>> resourcesContainers = new List<List<T>>();
         public WebViewInfoBase(SchedulerViewBase view) { View = view; }
         public SchedulerViewBase View { get; private set; }
         SchedulerViewBase Rendering.ISchedulerWebViewInfoBase.View { get { return View; } }
@@ -588,20 +602,33 @@ namespace DevExpress.Web.ASPxScheduler {
         public virtual XtraScheduler.ResourceBaseCollection Resources { get { return View.VisibleResources.Count > 0 ? View.VisibleResources : EmptyResourceCollection; } }
         public IEnumerable<XtraScheduler.Resource> ActualResources { get { return Resources.Where(r => r != XtraScheduler.ResourceBase.Empty); } }
         public IList<T> CellContainers { get { return containers; } }
+        /// <summary>The cell containers of each resource, one per visible interval.</summary>
+        public IList<List<T>> ResourcesCellContainers { get { return resourcesContainers; } }
+        XtraScheduler.TimeIntervalCollection visibleIntervals;
+        /// <summary>The intervals a resource's containers cover (the whole visible interval unless a view splits it); made once.</summary>
+        public XtraScheduler.TimeIntervalCollection VisibleIntervals { get { return visibleIntervals ?? (visibleIntervals = CreateVisibleIntervals()); } }
+        protected virtual XtraScheduler.TimeIntervalCollection CreateVisibleIntervals() { return new XtraScheduler.TimeIntervalCollection { VisibleInterval }; }
+        public virtual SchedulerTable CreateTable() { return new SchedulerTable(); }
         public XtraScheduler.TimeInterval VisibleInterval { get { return View.GetVisibleInterval(View.Control == null ? DateTime.Today : View.Control.Start); } }
-        /// <summary>One cell container per resource over the visible interval.</summary>
+        /// <summary>For each resource, one cell container per visible interval.</summary>
         public virtual void Create() {
             containers.Clear();
+            resourcesContainers.Clear();
+            XtraScheduler.TimeIntervalCollection intervals = VisibleIntervals;
             foreach(XtraScheduler.Resource resource in Resources) {
-                T container = CreateCellContainer(VisibleInterval, resource);
-                if(container != null) containers.Add(container);
+                List<T> resourceContainers = new List<T>();
+                foreach(XtraScheduler.TimeInterval interval in intervals) {
+                    T container = CreateCellContainer(interval, resource);
+                    if(container != null) { resourceContainers.Add(container); containers.Add(container); }
+                }
+                resourcesContainers.Add(resourceContainers);
             }
         }
         protected internal virtual IWebViewInfo CreateAdditionalViewElements() { return new XtraScheduler.EmptyWebViewInfo(); }
         protected internal virtual ResourceHeaderContentLayoutResult CalculateResourceHeadersContentLayout() { return null; }
         protected internal virtual IWebViewInfo CreateResourceHeader(XtraScheduler.Resource resource) { return new XtraScheduler.EmptyWebViewInfo(); }
         protected internal virtual MergingContainerBase CreateMergingContainer() { return new MergingContainerBase(); }
-        protected internal virtual T CreateCellContainer(XtraScheduler.TimeInterval interval, XtraScheduler.Resource resource) { return null; }
+        protected internal virtual T CreateCellContainer(XtraScheduler.TimeInterval interval, XtraScheduler.Resource resource) { return default(T); }
         protected internal virtual MergingContainerBase CreateResourceHeaderAndCellContainersMergingContainer() { return new MergingContainerBase(); }
         protected internal virtual MergingContainerBase CreateCellContainersMergingContainer() { return new MergingContainerBase(); }
         protected internal virtual IWebCellContainer GetWebCellContainer(T resourceContainer) { return resourceContainer as IWebCellContainer; }
@@ -644,19 +671,36 @@ namespace DevExpress.Web.ASPxScheduler {
         }
     }
     /// <summary>Draws a view from its view info.</summary>
+    /// <summary>Renders a view: a scroll container (of the given height) holding the view's table.</summary>
     public class WebViewRenderer {
         public WebViewRenderer(SchedulerViewBase view, Rendering.ISchedulerWebViewInfoBase viewInfo) { View = view; ViewInfo = viewInfo; }
         public SchedulerViewBase View { get; private set; }
         public Rendering.ISchedulerWebViewInfoBase ViewInfo { get; private set; }
+        public WebControl ScrollContainer { get; private set; }
+        public Table WebTable { get; private set; }
+        protected virtual Table CreateViewTable() { return new Table(); }
+        protected virtual void PrepareScrollContainer(WebControl container, Unit height) { if(!height.IsEmpty) container.Height = height; }
+        public virtual void ApplyStyles() { }
+        public WebControl CreateViewControl(Unit scrollHeight) {
+            ScrollContainer = new WebControl(HtmlTextWriterTag.Div);
+            WebTable = CreateViewTable();
+            ScrollContainer.Controls.Add(WebTable);
+            PrepareScrollContainer(ScrollContainer, scrollHeight);
+            ApplyStyles();
+            return ScrollContainer;
+        }
+    }
+    public class AgendaViewWebRenderer : WebViewRenderer {
+        public AgendaViewWebRenderer(AgendaView view, Rendering.ISchedulerWebViewInfoBase viewInfo) : base(view, viewInfo) { }
     }
     /// <summary>The styles of the week views: the date cells and headers.</summary>
     public class WeekViewStyles : ASPxSchedulerStylesBase {
         public WeekViewStyles(ASPxScheduler scheduler) : base(scheduler) { }
-        public AppearanceStyle GetDefaultDateCellBodyStyle() { return new AppearanceStyle { CssClass = "dxsc-date-cell-body-default" }; }
+        public virtual CellBodyStyle GetDefaultDateCellBodyStyle() { return new CellBodyStyle { CssClass = "dxsc-date-cell-body-default" }; }
         public AppearanceStyle DateCellBody { get; } = new AppearanceStyle();
-        public AppearanceStyle GetDefaultTodayCellHeaderStyle() { return new AppearanceStyle { CssClass = "dxsc-today-cell-head-default" }; }
+        public virtual HeaderStyle GetDefaultTodayCellHeaderStyle() { return new HeaderStyle { CssClass = "dxsc-today-cell-head-default" }; }
         public AppearanceStyle TodayCellHeader { get; } = new AppearanceStyle();
-        public AppearanceStyle GetDefaultDateCellHeaderStyle() { return new AppearanceStyle { CssClass = "dxsc-date-cell-head-default" }; }
+        public virtual HeaderStyle GetDefaultDateCellHeaderStyle() { return new HeaderStyle { CssClass = "dxsc-date-cell-head-default" }; }
         public AppearanceStyle DateCellHeader { get; } = new AppearanceStyle();
     }
 }
@@ -676,6 +720,8 @@ namespace DevExpress.Web.ASPxScheduler.Rendering {
     public interface ISchedulerWebViewInfoBase {
         void Create();
         SchedulerViewBase View { get; }
+        /// <summary>The table the view's layout renders as.</summary>
+        SchedulerTable CreateTable();
     }
 }
 
@@ -720,5 +766,37 @@ namespace DevExpress.XtraScheduler.Utils {
     public sealed class ToolboxTabNameAttribute : Attribute {
         public ToolboxTabNameAttribute(string tabName) { TabName = tabName; }
         public string TabName { get; private set; }
+    }
+}
+
+namespace DevExpress.Web.ASPxScheduler.Services.Internal {
+    using DevExpress.Web.Internal.LayoutBuilder;
+    public interface ISchedulerRenderService {
+        object GetAppointmentImageRenderResult(global::DevExpress.Web.ASPxScheduler.Drawing.AppointmentImageItem appointmentImageItem);
+        global::DevExpress.Web.ASPxScheduler.Drawing.AppointmentImageInfoCollection CreateAppointmentImageCollection(global::DevExpress.Web.ASPxScheduler.Drawing.AppointmentImageProvider appointmentImageProvider);
+        System.Web.UI.WebControls.WebControl CreateClockImageItem(global::DevExpress.Web.ASPxScheduler.Drawing.HorizontalAppointmentContentLayoutCalculator aptCalculator, DateTime time);
+        string GetViewScrollCssClassName();
+        void AddResourceStyles(List<object> clientProperties, XtraScheduler.Resource resource, global::DevExpress.Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase view);
+        MenuItem CreateMenuItem();
+        ASPxPopupMenu CreatePopupMenu(bool setParentSkinOwner);
+        global::DevExpress.Web.ASPxScheduler.Internal.IControlBlockImplementation GetControlBlockImplementation();
+        IDialogCallbackPanel CreateDialogCallbackPanel();
+        IDialogFormLayout CreateDialogFormLayout();
+        ILayoutBuilderControlProvider CreateDialogLayoutBuilderControlProvider(DialogControl dialogControl);
+        void PrepareCommandMenuItem(MenuItem item, XtraScheduler.Commands.SchedulerCommand command);
+        bool UseImmutableDialogIDs { get; }
+    }
+}
+
+namespace DevExpress.Web.ASPxScheduler.Internal {
+    /// <summary>How a control block wraps its content: its root tag, its content control, and how it shows or hides it.</summary>
+    public interface IControlBlockImplementation {
+        void CollapseContent(WebControl el);
+        void CreateContentControl(WebControl el);
+        void EnsureHierarchyIsValid(WebControl el);
+        WebControl GetContentControl(WebControl owner);
+        HtmlTextWriterTag GetTagKey();
+        bool HasRootTag();
+        void SetBlockVisibility(WebControl contentControl, bool visible);
     }
 }

@@ -134,19 +134,44 @@ namespace DevExpress.Web.ASPxScheduler {
         }
     }
     /// <summary>Shows the warnings and errors that the scheduler's commands report.</summary>
-    public class ASPxSchedulerStatusInfo : WebControl {
-        public ASPxSchedulerStatusInfo() : base(HtmlTextWriterTag.Div) { }
+    public class ASPxSchedulerStatusInfo : ASPxInternalWebControl {
+        public ASPxSchedulerStatusInfo() { }
+        public ASPxSchedulerStatusInfo(ASPxScheduler scheduler) { MasterControl = scheduler; }
         /// <summary>Which messages are shown: those of this priority or higher.</summary>
         public int Priority { get; set; }
         public ASPxScheduler MasterControl { get; set; }
-        protected override void RenderContents(HtmlTextWriter writer) {
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+        /// <summary>Whether the control sits in a table row (it renders as a div either way here).</summary>
+        protected virtual bool IsInsideRow() { return false; }
+        /// <summary>One div per message of the scheduler.</summary>
+        protected override void CreateControlHierarchy() {
             if(MasterControl == null) return;
             foreach(string message in SchedulerStatusInfoHelper.GetMessages(MasterControl)) {
-                writer.RenderBeginTag(HtmlTextWriterTag.Div);
-                writer.WriteEncodedText(message);
-                writer.RenderEndTag();
+                WebControl div = new WebControl(HtmlTextWriterTag.Div);
+                div.Controls.Add(new LiteralControl(System.Web.HttpUtility.HtmlEncode(message)));
+                Controls.Add(div);
             }
         }
+    }
+    /// <summary>Shows the scheduler's status messages with a subject, a link and the details: an outer part and its content.</summary>
+    public class ASPxSchedulerStatusInfoManager : ASPxInternalWebControl {
+        public ASPxScheduler MasterControl { get; set; }
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+        /// <summary>No message, nothing to show.</summary>
+        protected bool IsContentInvisible() { return MasterControl == null || !SchedulerStatusInfoHelper.GetMessages(MasterControl).Any(); }
+        protected virtual void CreateOuterControlHierarchy() { }
+        protected virtual void PrepareOuterControlHierarchy() { }
+        protected virtual void CreateControlContentHierarchy() {
+            if(MasterControl == null) return;
+            foreach(string message in SchedulerStatusInfoHelper.GetMessages(MasterControl)) {
+                WebControl div = new WebControl(HtmlTextWriterTag.Div);
+                div.Controls.Add(new LiteralControl(System.Web.HttpUtility.HtmlEncode(message)));
+                Controls.Add(div);
+            }
+        }
+        protected virtual void PrepareControlContentHierarchy() { }
+        protected override void CreateControlHierarchy() { CreateOuterControlHierarchy(); CreateControlContentHierarchy(); }
+        protected override void PrepareControlHierarchy() { PrepareOuterControlHierarchy(); PrepareControlContentHierarchy(); }
     }
 }
 
@@ -255,15 +280,15 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
     }
     /// <summary>The colour schema of a resource: the one at its position in the view's resources (cycling through the schemas).</summary>
     public static class ResourceColorSchemaHelper {
-        public static SchedulerColorSchema GetResourceColorSchema(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) {
+        public static SchedulerColorSchema GetResourceColorSchema(Resource resource, global::DevExpress.Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) {
             if(schemas == null || schemas.Count == 0) return new SchedulerColorSchema();
             int index = 0;
             if(view != null && view.View != null && resource != null) index = Math.Max(0, view.View.VisibleResources.IndexOf(resource));
             System.Drawing.Color color = resource == null ? System.Drawing.Color.Empty : resource.Color;
             return schemas.GetSchema(color, index);
         }
-        public static System.Drawing.Color GetResourceHeaderColor(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderBackground; }
-        public static System.Drawing.Color GetResourceHeaderTextColor(Resource resource, Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderText; }
+        public static System.Drawing.Color GetResourceHeaderColor(Resource resource, global::DevExpress.Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderBackground; }
+        public static System.Drawing.Color GetResourceHeaderTextColor(Resource resource, global::DevExpress.Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase view, SchedulerColorSchemaCollection schemas) { return GetResourceColorSchema(resource, view, schemas).ResourceHeaderText; }
     }
     /// <summary>The ids of resources as the client knows them.</summary>
     public static class SchedulerIdHelper {
@@ -343,13 +368,6 @@ namespace DevExpress.XtraScheduler {
         public Web.AppearanceStyleBase GetAppointmentStatusCellStyle() { return GetCellStyle("dxsc-agenda-status-cell"); }
     }
     public class AgendaViewVisuallyContinuousCellsInfosCalculator : IContinuousCellsInfosCalculator { }
-    public class AgendaViewWebRenderer : WebViewRenderer {
-        public AgendaViewWebRenderer(AgendaView view, Web.ASPxScheduler.Rendering.ISchedulerWebViewInfoBase viewInfo) : base(view, viewInfo) { }
-    }
-    /// <summary>The separator line between an appointment's parts: a top border.</summary>
-    public class AppointmentHorizontalSeparatorStyle : Web.AppearanceStyleBase {
-        public BorderTopStyle BorderTop { get; } = new BorderTopStyle();
-    }
     public class BorderTopStyle {
         public System.Drawing.Color BorderColor { get; set; }
         public BorderStyle BorderStyle { get; set; }
@@ -447,6 +465,11 @@ namespace DevExpress.XtraScheduler {
     public class VerticalAppointmentStatusControl : AppointmentStatusControl { }
     /// <summary>A cell of a view: an interval of a resource.</summary>
     public class WebDateCell : IWebTimeCell, XtraScheduler.Drawing.ITimeCell {
+        TableCell contentCell;
+        /// <summary>The table cell the cell renders as (made on first use).</summary>
+        public TableCell ContentCell { get { return contentCell ?? (contentCell = new TableCell()); } }
+        /// <summary>What the cell's body shows (its interval and resource), as its template reads it.</summary>
+        public Web.ASPxScheduler.WebCellContent Content { get { return new Web.ASPxScheduler.WebCellContent(Interval, Resource, Control); } }
         public WebDateCell(TimeInterval interval, Resource resource, bool isAlternate, ASPxScheduler control) { Interval = interval; Resource = resource; IsAlternate = isAlternate; Control = control; }
         public TimeInterval Interval { get; set; }
         public Resource Resource { get; set; }
@@ -477,9 +500,24 @@ namespace DevExpress.XtraScheduler {
             control.ShowForm(Web.ASPxScheduler.Internal.SchedulerFormType.AppointmentInplace);
         }
     }
-    public class WebWeekBase : IWebCellContainer { }
+    /// <summary>A week row of a view for one resource: one date cell per day of its interval.</summary>
+    public class WebWeekBase : IWebViewInfo, IWebCellContainer {
+        public WebWeekBase(Web.ASPxScheduler.SchedulerViewBase view, TimeInterval interval, Resource resource) {
+            Interval = interval;
+            Resource = resource;
+            Cells = new List<WebDateCell>();
+            bool alternate = false;
+            for(DateTime day = interval.Start.Date; day < interval.End; day = day.AddDays(1)) {
+                Cells.Add(new WebDateCell(new TimeInterval(day, day.AddDays(1)), resource, alternate, view.Control));
+                alternate = !alternate;
+            }
+        }
+        public TimeInterval Interval { get; private set; }
+        public Resource Resource { get; private set; }
+        public List<WebDateCell> Cells { get; private set; }
+        public int CellCount { get { return Cells.Count; } }
+    }
     public delegate void DayCellPreparedEventHanlder(object sender, EventArgs e);
-    public enum ASPxperienceStringId { Loading, PagerDefaultAllButtonText, PagerDefaultPreviousPageText, PagerDefaultNextPageText, PagerDefaultFirstPageText, PagerDefaultLastPageText }
     public enum RemindersFormDefaultAction { Custom, DismissAll, SnoozeAll }
     public enum SchedulerControlChangeType { Other }
     public interface IAppointmentSelectionService {
@@ -494,19 +532,6 @@ namespace DevExpress.XtraScheduler {
         Resource SelectedResource { get; set; }
         void SetSelection(TimeInterval interval, Resource resource);
     }
-    public static class ASPxperienceLocalizer {
-        public static string GetString(ASPxperienceStringId id) {
-            switch(id) {
-                case ASPxperienceStringId.Loading: return "Loading…";
-                case ASPxperienceStringId.PagerDefaultAllButtonText: return "All";
-                case ASPxperienceStringId.PagerDefaultPreviousPageText: return "Prev";
-                case ASPxperienceStringId.PagerDefaultNextPageText: return "Next";
-                case ASPxperienceStringId.PagerDefaultFirstPageText: return "First";
-                case ASPxperienceStringId.PagerDefaultLastPageText: return "Last";
-                default: return id.ToString();
-            }
-        }
-    }
     /// <summary>The recurrence patterns of a set of appointments (an occurrence stands for its pattern), each once.</summary>
     public static class DistinctRecurrencePatternsProvider {
         public static IEnumerable<Appointment> GetFromAppointments(IEnumerable<Appointment> appointments) {
@@ -514,6 +539,16 @@ namespace DevExpress.XtraScheduler {
         }
     }
     public static class FindControlHelper {
+        /// <summary>The control of that id (and, when a type is given, of that type) within the given control's tree (depth first), or null.</summary>
+        public static Control LookupControlRecursive(Control control, string id, Type controlType) {
+            if(control == null) return null;
+            if(control.ID == id && (controlType == null || controlType.IsInstanceOfType(control))) return control;
+            foreach(Control child in control.Controls) {
+                Control found = LookupControlRecursive(child, id, controlType);
+                if(found != null) return found;
+            }
+            return null;
+        }
         /// <summary>The control of that id within the given control's tree (depth first), or null.</summary>
         public static Control LookupControlRecursive(Control control, string id) {
             if(control == null) return null;
@@ -592,5 +627,22 @@ namespace DevExpress.XtraScheduler.Native {
         public static void ThrowArgumentException(string name, object value) { throw new ArgumentException(string.Format(CultureInfo.InvariantCulture, "The value {0} is not valid for {1}.", value, name), name); }
         public static void ThrowInternalException() { throw new InvalidOperationException("Internal error of the scheduler."); }
         public static void ThrowArgumentNullException(string name) { throw new ArgumentNullException(name); }
+    }
+}
+
+namespace DevExpress.Web.Localization {
+    public enum ASPxperienceStringId { Loading, PagerDefaultAllButtonText, PagerDefaultPreviousPageText, PagerDefaultNextPageText, PagerDefaultFirstPageText, PagerDefaultLastPageText }
+    public static class ASPxperienceLocalizer {
+        public static string GetString(ASPxperienceStringId id) {
+            switch(id) {
+                case ASPxperienceStringId.Loading: return "Loading…";
+                case ASPxperienceStringId.PagerDefaultAllButtonText: return "All";
+                case ASPxperienceStringId.PagerDefaultPreviousPageText: return "Prev";
+                case ASPxperienceStringId.PagerDefaultNextPageText: return "Next";
+                case ASPxperienceStringId.PagerDefaultFirstPageText: return "First";
+                case ASPxperienceStringId.PagerDefaultLastPageText: return "Last";
+                default: return id.ToString();
+            }
+        }
     }
 }

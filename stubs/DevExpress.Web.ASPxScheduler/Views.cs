@@ -46,6 +46,13 @@ namespace DevExpress.Web.ASPxScheduler {
         }
         public ASPxSchedulerStylesBase InnerStyles { get { if(styles == null) styles = CreateStyles(); return styles; } }
         public ASPxSchedulerStylesBase Styles { get { return InnerStyles; } }
+        string shortDisplayName, menuCaption;
+        /// <summary>The view's name (the go-to-date dialog's caption).</summary>
+        public string DisplayName { get { return InnerView.DisplayName; } set { InnerView.DisplayName = value; } }
+        /// <summary>The view's name in the view selector (its display name unless set).</summary>
+        public string ShortDisplayName { get { return shortDisplayName ?? DisplayName; } set { shortDisplayName = value; } }
+        /// <summary>The view's caption in the context menu (its display name unless set).</summary>
+        public string MenuCaption { get { return menuCaption ?? DisplayName; } set { menuCaption = value; } }
         public SchedulerTemplates InnerTemplates { get { if(templates == null) templates = CreateTemplates(); return templates; } }
         public AppointmentDisplayOptions AppointmentDisplayOptionsInternal {
             get { if(appointmentDisplayOptions == null) appointmentDisplayOptions = CreateAppointmentDisplayOptionsCore(); return appointmentDisplayOptions; }
@@ -62,6 +69,10 @@ namespace DevExpress.Web.ASPxScheduler {
             }
         }
         public bool CanShowResources() { return GroupType != SchedulerGroupType.None; }
+        /// <summary>The appointments of the view's visible interval.</summary>
+        public AppointmentBaseCollection GetAppointments() {
+            return Control == null ? new AppointmentBaseCollection() : Control.Storage.GetAppointments(GetVisibleInterval(Control.Start), false);
+        }
         /// <summary>The days the view shows from a start date (the day view: that day).</summary>
         public virtual TimeInterval GetVisibleInterval(DateTime start) { return new TimeInterval(start.Date, start.Date.AddDays(1)); }
         protected internal virtual InnerSchedulerViewBase CreateInnerView() { return new InnerSchedulerViewBase(); }

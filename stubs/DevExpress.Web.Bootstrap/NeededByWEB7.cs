@@ -8,7 +8,12 @@ namespace DevExpress.Web.Bootstrap {
 	public partial class BootstrapButtonEdit : ASPxButtonEdit { }
 	public partial class BootstrapCheckBoxList : ASPxCheckListBase { }
 	public partial class BootstrapDateEditControl { }
-	public partial class BootstrapDropDownButton { }
+	/// <summary>The drop-down button of a Bootstrap drop-down editor, made by the editor's properties.</summary>
+	public partial class BootstrapDropDownButton : DropDownButton {
+		public BootstrapDropDownButton() { }
+		public BootstrapDropDownButton(EditPropertiesBase owner) { Owner = owner; }
+		protected EditPropertiesBase Owner { get; private set; }
+	}
 	public partial class BootstrapGridViewBandColumnCssClasses { }
 	public partial class BootstrapGridViewBehaviorSettings : PropertiesBase { }
 	public partial class BootstrapGridViewCommandColumnCssClasses { }
@@ -18,7 +23,14 @@ namespace DevExpress.Web.Bootstrap {
 	public partial class BootstrapGridViewTextSettings : PropertiesBase { }
 	public partial class BootstrapImageEditProperties : PropertiesBase { }
 	public partial class BootstrapMemo : ASPxMemo { }
-	public partial class BootstrapPager : ASPxPagerBase { }
+	/// <summary>The Bootstrap pager: the pager with its Bootstrap settings, css classes and pager settings.</summary>
+	public partial class BootstrapPager : ASPxPagerBase {
+		BootstrapPagerCssClasses cssClasses;
+		BootstrapPagerBootstrapSpecificSettings settingsBootstrap;
+		public BootstrapPagerCssClasses CssClasses { get { return cssClasses ?? (cssClasses = new BootstrapPagerCssClasses(this)); } }
+		public BootstrapPagerBootstrapSpecificSettings SettingsBootstrap { get { return settingsBootstrap ?? (settingsBootstrap = new BootstrapPagerBootstrapSpecificSettings(this)); } }
+		protected override PagerSettingsEx CreatePagerSettings() { return new BootstrapPagerSettings(this); }
+	}
 	public partial class BootstrapRadioButtonListProperties : PropertiesBase { }
 	public partial class BootstrapTextBox : ASPxTextBox { }
 	public partial class BootstrapTextBoxProperties : TextBoxProperties { }
@@ -32,6 +44,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
 	public partial class BSCalendarFastNav { }
 	public partial class BSCardViewCardControlBase : ASPxInternalWebControl { }
 	public partial class BSGridHeaderContentBase : ASPxInternalWebControl {
+		protected virtual void CreateTextCellContent() { }
 		protected virtual bool ShowFilterButton { get; set; }
 		protected virtual bool IsFilterActive { get; set; }
 		protected virtual string SortingDataToggle { get; set; }
@@ -40,7 +53,10 @@ namespace DevExpress.Web.Bootstrap.Internal {
 		protected virtual bool NeedFixHeaderContentContainer { get; set; }
 	}
 	public partial class BSGridHeaderFilterPopup { }
-	public partial class BSGridPager { }
+	public partial class BSGridPager : BootstrapPager {
+		/// <summary>Whether the pager adapts to narrow screens; a grid's pager asks its grid.</summary>
+		protected virtual bool IsAdaptivityEnebled() { return false; }
+	}
 	public partial class BSGridTableCell : ASPxInternalWebControl { }
 	public partial class BSGridViewTableRow { }
 }

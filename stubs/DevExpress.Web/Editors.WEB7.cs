@@ -11,6 +11,11 @@ namespace DevExpress.Web {
 		public HelpTextDisplayMode DisplayMode { get { return (HelpTextDisplayMode)GetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline); } set { SetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline, value); } }
 	}
 
+	public partial class ASPxInternalWebControl {
+		/// <summary>Whether the control and every control around it are enabled.</summary>
+		public new bool IsEnabled() { return Enabled && base.IsEnabled; }
+	}
+
 	public partial class ASPxEditBase {
 		/// <summary>Whether the editor and every control around it are enabled.</summary>
 		public new bool IsEnabled() { return Enabled && base.IsEnabled; }
@@ -84,16 +89,52 @@ namespace DevExpress.Web {
 
 	public partial class ButtonEditProperties {
 		EditButtonCollection buttons;
-		ClearButton clearButton;
 		TextEditHelpTextSettings helpTextSettings;
 		public EditButtonCollection Buttons { get { return buttons ?? (buttons = CreateButtons()); } }
-		public ClearButton ClearButton { get { return clearButton ?? (clearButton = CreateClearButton()); } }
 		public TextEditHelpTextSettings HelpTextSettings { get { return helpTextSettings ?? (helpTextSettings = CreateHelpTextSettings()); } }
+	}
+
+	public partial class EditPropertiesBase {
+		ClearButton clearButton;
+		/// <summary>The button that clears the editor's value; an editor without one never shows it.</summary>
+		public ClearButton ClearButton { get { return clearButton ?? (clearButton = CreateClearButton()); } }
+		protected virtual ClearButton CreateClearButton() { return new ClearButton(); }
 		public bool IsClearButtonVisible() { return ClearButton.Visible; }
 	}
+
+	public partial class DropDownButton : EditButton {
+		public DropDownButton() { }
+	}
+
 
 	public partial class ASPxDropDownEditBase {
 		/// <summary>Whether the editor draws the popup that holds its drop-down window.</summary>
 		public virtual bool NeedPopupControl { get { return true; } }
+	}
+}
+
+namespace DevExpress.Web.Internal {
+	using System;
+	using System.Web.UI.WebControls;
+
+	public static partial class RenderUtils {
+		/// <summary>Shows or hides a control; with setHidden a hidden control stays in the markup, hidden by its style.</summary>
+		public static void SetVisibility(WebControl control, bool visible, bool keepInMarkup = false, bool setHidden = false) {
+			SetVisibility(control, visible, keepInMarkup || setHidden);
+		}
+		/// <summary>Gives a textarea its size in characters (columns) and lines (rows); a zero leaves the size unset.</summary>
+		public static void PrepareTextArea(WebControl textArea, int columns, int rows) {
+			if(textArea == null) return;
+			if(columns > 0) textArea.Attributes["cols"] = columns.ToString(System.Globalization.CultureInfo.InvariantCulture);
+			if(rows > 0) textArea.Attributes["rows"] = rows.ToString(System.Globalization.CultureInfo.InvariantCulture);
+		}
+	}
+
+	public static partial class CommonUtils {
+		/// <summary>The text an input's value attribute gets: empty for no value, else the value in the invariant culture.</summary>
+		public static string ValueToString(object value) {
+			if(value == null || value is DBNull) return string.Empty;
+			return Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture);
+		}
 	}
 }

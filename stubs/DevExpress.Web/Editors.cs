@@ -24,7 +24,7 @@ namespace DevExpress.Web {
     public enum ButtonType { Link, Button, Image }
 
     /// <summary>A picture with its size and alternate text.</summary>
-    public partial class ImageProperties : PropertiesBase {
+    public partial class ImageProperties : ImagePropertiesBase {
         public ImageProperties() { }
         public ImageProperties(IPropertiesOwner owner) : base(owner) { }
         public ImageProperties(string url) { Url = url; }

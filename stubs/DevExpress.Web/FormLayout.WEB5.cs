@@ -470,6 +470,15 @@ namespace DevExpress.Web {
         }
         /// <summary>The item or group with the name, at any depth (null when none has it).</summary>
         public LayoutItemBase FindItemOrGroupByName(string name) { return Root.FindItemOrGroupByName(name); }
+        /// <summary>Runs the action for every item and group of the layout, depth first (a group before its items).</summary>
+        public void ForEach(Action<LayoutItemBase> action) { ForEach(Root.Items, action); }
+        static void ForEach(LayoutItemCollection items, Action<LayoutItemBase> action) {
+            foreach(LayoutItemBase item in items.ToList()) {
+                action(item);
+                LayoutGroupBase group = item as LayoutGroupBase;
+                if(group != null) ForEach(group.Items, action);
+            }
+        }
         protected virtual LayoutItem CreateNewLayoutItem() { return new LayoutItem(); }
         /// <summary>Adds an item for a property of the data item (its name, caption and type).</summary>
         protected void AddNewLayoutItem(PropertyDescriptor descriptor) {

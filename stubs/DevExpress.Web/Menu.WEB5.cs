@@ -131,6 +131,8 @@ namespace DevExpress.Web {
         public MenuItemCollection(MenuItem menuItem) { MenuItem = menuItem; }
         /// <summary>The item whose submenu these are.</summary>
         public MenuItem MenuItem { get; private set; }
+        /// <summary>The menu the items are in (null while the owner item is in none).</summary>
+        public ASPxMenuBase Menu { get { return MenuItem == null ? null : MenuItem.Menu; } }
         protected override Type GetKnownType() { return typeof(MenuItem); }
         /// <summary>The item at the index; setting one puts it in place of the item there.</summary>
         public MenuItem this[int index] {

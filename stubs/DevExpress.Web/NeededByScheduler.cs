@@ -37,7 +37,7 @@ namespace DevExpress.Web {
     }
     /// <summary>A control that a library control builds inside itself: the parts are made (CreateControlHierarchy), then styled
     /// (PrepareControlHierarchy) right before rendering.</summary>
-    public class ASPxInternalWebControl : ASPxWebControl {
+    public partial class ASPxInternalWebControl : ASPxWebControl {
         protected virtual void ClearControlFields() { }
         protected virtual void PrepareControlHierarchy() { }
         protected virtual void PrepareResourcesListBox() { }

@@ -18,26 +18,26 @@ namespace DevExpress.Web {
 	public partial class ASPxGridViewContextMenuItemVisibilityEventArgs : EventArgs { }
 	public partial class ASPxGridViewFillContextMenuItemsEventArgs : EventArgs { }
 	public partial class ASPxButtonEdit : ASPxButtonEditBase { }
-	public partial class ASPxCardViewAdaptivitySettings : PropertiesBase { }
+	public partial class ASPxCardViewAdaptivitySettings : PropertiesBase { public ASPxCardViewAdaptivitySettings() { } public ASPxCardViewAdaptivitySettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewBeforeColumnSortingEventArgs : ASPxGridBeforeColumnGroupingSortingEventArgs { }
 	public partial class ASPxCardViewBeforeHeaderFilterFillItemsEventArgs : ASPxGridBeforeHeaderFilterFillItemsEventArgs { }
-	public partial class ASPxCardViewBehaviorSettings : ASPxGridBehaviorSettings { }
+	public partial class ASPxCardViewBehaviorSettings : ASPxGridBehaviorSettings { public ASPxCardViewBehaviorSettings() { } public ASPxCardViewBehaviorSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewCardLayoutCreatedEventArgs : EventArgs { }
 	public delegate void ASPxCardViewCardLayoutCreatedEventHandler(object sender, ASPxCardViewCardLayoutCreatedEventArgs e);
 	public partial class ASPxCardViewColumnDataEventArgs : ASPxGridColumnDataEventArgs { }
 	public partial class ASPxCardViewColumnDisplayTextEventArgs : ASPxGridColumnDisplayTextEventArgs { }
 	public partial class ASPxCardViewCommandButtonEventArgs : ASPxGridCommandButtonEventArgs { public ASPxCardViewCommandButtonEventArgs(GridCommandButtonType p0, string p1, ImageProperties p2, ButtonControlStyles p3, int p4, bool p5, GridCommandButtonRenderMode p6) : base(p0, p1, p2, p3, p4, p5, p6) { } }
-	public partial class ASPxCardViewCommandButtonSettings : ASPxGridCommandButtonSettings { }
+	public partial class ASPxCardViewCommandButtonSettings : ASPxGridCommandButtonSettings { public ASPxCardViewCommandButtonSettings() { } public ASPxCardViewCommandButtonSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewCustomCommandButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxCardViewCustomCommandButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
-	public partial class ASPxCardViewEditingSettings : ASPxGridEditingSettings { }
+	public partial class ASPxCardViewEditingSettings : ASPxGridEditingSettings { public ASPxCardViewEditingSettings() { } public ASPxCardViewEditingSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewEditorEventArgs : EventArgs { }
-	public partial class ASPxCardViewFilterControlSettings : PropertiesBase { }
+	public partial class ASPxCardViewFilterControlSettings : PropertiesBase { public ASPxCardViewFilterControlSettings() { } public ASPxCardViewFilterControlSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
 	public partial class ASPxCardViewPagerSettings : ASPxGridPagerSettings { public ASPxCardViewPagerSettings(IPropertiesOwner owner) : base(owner) { } }
-	public partial class ASPxCardViewSettings : ASPxGridSettings { }
+	public partial class ASPxCardViewSettings : ASPxGridSettings { public ASPxCardViewSettings() { } public ASPxCardViewSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewSummaryDisplayTextEventArgs : ASPxGridSummaryDisplayTextEventArgs { }
 	public partial class ASPxCardViewSummaryItem : ASPxSummaryItemBase { }
-	public partial class ASPxCardViewTextSettings : ASPxGridTextSettings { }
+	public partial class ASPxCardViewTextSettings : ASPxGridTextSettings { public ASPxCardViewTextSettings() { } public ASPxCardViewTextSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCheckBox : ASPxEdit {
 		protected virtual string GetStartupScript() { return default(string); }
 	}
@@ -48,21 +48,21 @@ namespace DevExpress.Web {
 	public partial class ASPxDropDownEditBase : ASPxButtonEditBase { }
 	public partial class ASPxGridBeforeColumnGroupingSortingEventArgs : EventArgs { }
 	public partial class ASPxGridBeforeHeaderFilterFillItemsEventArgs : EventArgs { }
-	public partial class ASPxGridBehaviorSettings : PropertiesBase { }
+	public partial class ASPxGridBehaviorSettings : PropertiesBase { public ASPxGridBehaviorSettings() { } public ASPxGridBehaviorSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridColumnDataEventArgs : EventArgs { }
 	public partial class ASPxGridColumnDisplayTextEventArgs : EventArgs { }
-	public partial class ASPxGridCommandButtonSettings : PropertiesBase { }
-	public partial class ASPxGridCookiesSettings : PropertiesBase { }
-	public partial class ASPxGridDataSecuritySettings : PropertiesBase { }
-	public partial class ASPxGridEditingSettings : PropertiesBase { }
+	public partial class ASPxGridCommandButtonSettings : PropertiesBase { public ASPxGridCommandButtonSettings() { } public ASPxGridCommandButtonSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridCookiesSettings : PropertiesBase { public ASPxGridCookiesSettings() { } public ASPxGridCookiesSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridDataSecuritySettings : PropertiesBase { public ASPxGridDataSecuritySettings() { } public ASPxGridDataSecuritySettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridEditingSettings : PropertiesBase { public ASPxGridEditingSettings() { } public ASPxGridEditingSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridHeaderFilterEventArgs : EventArgs { }
-	public partial class ASPxGridPagerSettings : PagerSettingsEx { public ASPxGridPagerSettings(IPropertiesOwner owner) : base(owner) { } }
-	public partial class ASPxGridPopupControlSettings : PropertiesBase { }
-	public partial class ASPxGridSettings : PropertiesBase { }
+	public partial class ASPxGridPagerSettings : PagerSettingsEx { public ASPxGridPagerSettings() { } public ASPxGridPagerSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridPopupControlSettings : PropertiesBase { public ASPxGridPopupControlSettings() { } public ASPxGridPopupControlSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class ASPxGridSettings : PropertiesBase { public ASPxGridSettings() { } public ASPxGridSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridSummaryDisplayTextEventArgs : EventArgs { }
-	public partial class ASPxGridTextSettings : PropertiesBase { }
+	public partial class ASPxGridTextSettings : PropertiesBase { public ASPxGridTextSettings() { } public ASPxGridTextSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridToolbarItemClickEventArgs : EventArgs { }
-	public partial class ASPxGridViewAdaptivitySettings : PropertiesBase { }
+	public partial class ASPxGridViewAdaptivitySettings : PropertiesBase { public ASPxGridViewAdaptivitySettings() { } public ASPxGridViewAdaptivitySettings(IPropertiesOwner owner) : base(owner) { } }
 	public delegate void ASPxGridViewAddSummaryItemViaContextMenuEventHandler(object sender, ASPxGridViewAddSummaryItemViaContextMenuEventArgs e);
 	public partial class ASPxGridViewAutoFilterEventArgs : EventArgs { }
 	public partial class ASPxGridViewBeforeColumnGroupingSortingEventArgs : ASPxGridBeforeColumnGroupingSortingEventArgs { }
@@ -72,19 +72,19 @@ namespace DevExpress.Web {
 	public partial class ASPxGridViewCommandButtonEventArgs : ASPxGridCommandButtonEventArgs { public ASPxGridViewCommandButtonEventArgs(GridCommandButtonType p0, string p1, ImageProperties p2, ButtonControlStyles p3, int p4, bool p5, GridCommandButtonRenderMode p6) : base(p0, p1, p2, p3, p4, p5, p6) { } }
 	public delegate void ASPxGridViewContextMenuItemClickEventHandler(object sender, ASPxGridViewContextMenuItemClickEventArgs e);
 	public delegate void ASPxGridViewContextMenuItemVisibilityEventHandler(object sender, ASPxGridViewContextMenuItemVisibilityEventArgs e);
-	public partial class ASPxGridViewContextMenuSettings : PropertiesBase { }
+	public partial class ASPxGridViewContextMenuSettings : PropertiesBase { public ASPxGridViewContextMenuSettings() { } public ASPxGridViewContextMenuSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridViewCustomButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxGridViewCustomButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
 	public partial class ASPxGridViewCustomCellMergeEventArgs : EventArgs { }
 	public partial class ASPxGridViewEditorCreateEventArgs : EventArgs { }
 	public partial class ASPxGridViewEditorEventArgs : EventArgs { }
 	public delegate void ASPxGridViewFillContextMenuItemsEventHandler(object sender, ASPxGridViewFillContextMenuItemsEventArgs e);
-	public partial class ASPxGridViewFilterControlSettings : PropertiesBase { }
+	public partial class ASPxGridViewFilterControlSettings : PropertiesBase { public ASPxGridViewFilterControlSettings() { } public ASPxGridViewFilterControlSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
 	public partial class ASPxGridViewTableCommandCellEventArgs : EventArgs { }
 	public partial class ASPxGridViewTableDataCellEventArgs : EventArgs { }
 	public partial class ASPxGridViewTableFooterCellEventArgs : EventArgs { }
 	public partial class ASPxGridViewTemplateReplacement { }
-	public partial class ASPxGridViewTextSettings : ASPxGridTextSettings { }
+	public partial class ASPxGridViewTextSettings : ASPxGridTextSettings { public ASPxGridViewTextSettings() { } public ASPxGridViewTextSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxImage : ASPxWebControl { }
 	public partial class ASPxMemo : ASPxTextEdit { }
 	public partial class ASPxNavBar : ASPxDataWebControl { }
@@ -104,16 +104,23 @@ namespace DevExpress.Web {
 	public partial class ASPxTokenBox : ASPxComboBox { }
 	public partial class ASPxTreeView : ASPxDataWebControl { }
 	public partial class ASPxWebControlBase { }
-	public partial class AllButtonProperties : PagerButtonProperties { }
-	public partial class CalendarAdaptivitySettings : PropertiesBase { }
+	public partial class CalendarAdaptivitySettings : PropertiesBase { public CalendarAdaptivitySettings() { } public CalendarAdaptivitySettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class CalendarDayCell { }
 	public partial class CalendarFastNavStyle : AppearanceStyle { }
 	public partial class CalendarViewInfo { }
 	public partial class CalendarViewTable { }
-	public partial class CardViewBreakpointsLayoutSettings : PropertiesBase { }
+	public partial class CardViewBreakpointsLayoutSettings : PropertiesBase { public CardViewBreakpointsLayoutSettings() { } public CardViewBreakpointsLayoutSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class CardViewColumnCollection : GridColumnCollection { }
-	public partial class CardViewColumnDateRangeCalendarSettings : PropertiesBase { }
-	public partial class CardViewColumnDateRangePickerSettings : PropertiesBase { }
+	public partial class CardViewColumnDateRangeCalendarSettings : GridColumnDateRangeCalendarSettings {
+		CalendarProperties properties;
+		protected CalendarProperties Properties { get { return properties ?? (properties = CreateProperties()); } }
+		public CalendarFastNavProperties FastNavProperties { get { return Properties.FastNavProperties; } }
+	}
+	public partial class CardViewColumnDateRangePickerSettings : GridColumnDateRangePickerSettings {
+		DateEditProperties properties;
+		protected DateEditProperties Properties { get { return properties ?? (properties = CreateProperties()); } }
+		public CalendarFastNavProperties FastNavProperties { get { return Properties.CalendarProperties.FastNavProperties; } }
+	}
 	public partial class CardViewColumnLayoutItem : ColumnLayoutItem {
 		public CardViewColumnLayoutItem() { }
 		protected internal CardViewColumnLayoutItem(IWebGridColumn column) : base(column) { }
@@ -124,7 +131,7 @@ namespace DevExpress.Web {
 	public enum CardViewCommandButtonType { ApplySearchFilter, Cancel, ClearSearchFilter, Delete, Edit, New, Recover, Select, SelectCheckbox, Update }
 	public partial class CardViewCommandLayoutItem : CommandLayoutItem { }
 	public partial class CardViewCustomColumnSortEventArgs : GridCustomColumnSortEventArgs { }
-	public partial class CardViewDataColumnHeaderFilterSettings : PropertiesBase { }
+	public partial class CardViewDataColumnHeaderFilterSettings : GridDataColumnHeaderFilterSettings { public CardViewDataColumnHeaderFilterSettings(GridDataColumnAdapter columnAdapter) : base(columnAdapter) { } }
 	public enum CardViewEndlessPagingMode {  }
 	public partial class CardViewExportAppearance { }
 	public partial class CardViewExportHelper { }
@@ -148,7 +155,7 @@ namespace DevExpress.Web {
 		public CardViewTabbedLayoutGroup() { }
 		public CardViewTabbedLayoutGroup(string caption) : base(caption) { }
 	}
-	public partial class CardViewTableLayoutSettings : PropertiesBase { }
+	public partial class CardViewTableLayoutSettings : PropertiesBase { public CardViewTableLayoutSettings() { } public CardViewTableLayoutSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class CardViewToolbarCommand { }
 	public partial class CardViewToolbarHelper { }
 	public partial class ColumnCommandButtonType { }
@@ -165,14 +172,17 @@ namespace DevExpress.Web {
 	public enum CustomButtonsPosition {  }
 	public partial class CustomColumnSortEventArgs : EventArgs { }
 	public delegate void CustomFilterExpressionDisplayTextEventHandler(object sender, CustomFilterExpressionDisplayTextEventArgs e);
-	public partial class DataSecurityMode { }
-	public partial class DateEditCalendarProperties : PropertiesBase { }
+	/// <summary>How a list editor treats a posted value that is not among its items: Strict refuses it.</summary>
+	/// <summary>How a card view lays out its cards: a table of cards, a flow, or by breakpoints.</summary>
+	public enum Layout { Table, Flow, Breakpoints }
+	public enum DataSecurityMode { Default, Strict }
+	public partial class DateEditCalendarProperties : PropertiesBase { public DateEditCalendarProperties() { } public DateEditCalendarProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class DateEditTimeEditProperties : TimeEditProperties { public DateEditTimeEditProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class DateEditTimeSectionCellStyle : AppearanceStyle { }
-	public partial class DateEditTimeSectionProperties : PropertiesBase { }
+	public partial class DateEditTimeSectionProperties : PropertiesBase { public DateEditTimeSectionProperties() { } public DateEditTimeSectionProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class DayData { }
-	public partial class DropDownButton { }
-	public partial class DropDownStyle : AppearanceStyle { }
+	/// <summary>Whether a drop-down editor takes typed text (DropDown) or only its list's items (DropDownList).</summary>
+	public enum DropDownStyle { DropDown, DropDownList }
 	public partial class DropDownWindowStyle : AppearanceStyle { }
 	public partial class EditModeCommandLayoutItem : LayoutItem { }
 	public partial class EditorImages { }
@@ -189,10 +199,14 @@ namespace DevExpress.Web {
 	public delegate void FilterControlParseValueEventHandler(object sender, FilterControlParseValueEventArgs e);
 	public partial class FilterControlStyles : StylesBase { public FilterControlStyles(ISkinOwner owner) : base(owner) { } }
 	public partial class FilterValue { }
-	public partial class FirstButtonProperties : PagerButtonProperties { }
-	public partial class GridBatchEditSettings : PropertiesBase { }
-	public partial class GridColumnEditFormSettings : PropertiesBase { }
-	public partial class GridColumnEditFormSettingsBase { }
+	public partial class GridBatchEditSettings : PropertiesBase { public GridBatchEditSettings() { } public GridBatchEditSettings(IPropertiesOwner owner) : base(owner) { } }
+	public partial class GridColumnEditFormSettings : GridColumnEditFormSettingsBase { public GridColumnEditFormSettings() { } public GridColumnEditFormSettings(IPropertiesOwner owner) : base(owner) { } }
+	/// <summary>A column's place in the edit form; Assign copies another column's settings.</summary>
+	public partial class GridColumnEditFormSettingsBase : PropertiesBase {
+		public GridColumnEditFormSettingsBase() { }
+		public GridColumnEditFormSettingsBase(IPropertiesOwner owner) : base(owner) { }
+		public virtual void Assign(GridColumnEditFormSettingsBase source) { base.Assign(source); }
+	}
 	public partial class GridColumnHelper { }
 	public partial class GridCustomColumnSortEventArgs : CustomColumnSortEventArgs { }
 	public partial class GridExportHelper { }
@@ -207,7 +221,7 @@ namespace DevExpress.Web {
 	public partial class GridToolbar : CollectionItem { }
 	public partial class GridToolbarCollection : Collection { }
 	public partial class GridToolbarItem : CollectionItem {
-		protected virtual MenuItemCollection CreateItemsCollection() { return default(MenuItemCollection); }
+		protected virtual MenuItemCollection CreateItemsCollection() { return new MenuItemCollection(); }
 	}
 	public enum GridToolbarItemAlign {  }
 	public partial class GridToolbarItemCollection : Collection { }
@@ -224,7 +238,7 @@ namespace DevExpress.Web {
 	public partial class GridViewCommandColumnCustomButtonCollection : Collection { }
 	public partial class GridViewContextMenuStyles : StylesBase { public GridViewContextMenuStyles(ISkinOwner owner) : base(owner) { } }
 	public enum GridViewCustDialogPageType { Column, Filtering, Grouping, Sorting }
-	public partial class GridViewDataColumnHeaderFilterSettings : PropertiesBase { }
+	public partial class GridViewDataColumnHeaderFilterSettings : GridDataColumnHeaderFilterSettings { public GridViewDataColumnHeaderFilterSettings(GridDataColumnAdapter columnAdapter) : base(columnAdapter) { } }
 	public partial class GridViewEditCellStyle : AppearanceStyle { }
 	public partial class GridViewEditFormCaptionStyle : AppearanceStyle { }
 	public partial class GridViewEditFormLayout { }
@@ -261,13 +275,21 @@ namespace DevExpress.Web {
 	public partial class GridViewToolbarHelper { }
 	public enum GroupItemLinkMode {  }
 	public partial class HyperLinkDisplayControl : ASPxInternalWebControl { }
-	public interface ITreeViewVirtualNode { }
-	public interface IValueProvider { }
+	/// <summary>A tree view node made on demand: the data mediator that fills it and where it stands.</summary>
+	public interface ITreeViewVirtualNode {
+		bool SyncedWithMediator { get; set; }
+		VirtualModeTreeViewDataMediator DataMediator { get; set; }
+		VirtualModeTreeViewDataMediator InnerDataMediator { get; }
+		string ParentIndexPath { get; set; }
+		void ForceNodesPopulation();
+	}
+	/// <summary>Gives a field's value of the row or card it stands for.</summary>
+	public interface IValueProvider {
+		object GetValue(string fieldName);
+	}
 	public partial class ImageDisplayControl : ASPxInternalWebControl { }
-	public partial class ImagePropertiesBase { }
 	public partial class InternalTableRow : TableRow { }
 	public partial class ItemBulletStyle : AppearanceStyle { }
-	public partial class LastButtonProperties : PagerButtonProperties { }
 	public partial class ListBoxItemRowPreparedEventArgs : EventArgs { }
 	public partial class ListBoxItemTextCellPreparedEventArgs : EventArgs { }
 	public partial class ListBoxItemsSerializingHelper { }
@@ -289,10 +311,7 @@ namespace DevExpress.Web {
 	public partial class NavBarItemEventArgs : EventArgs { }
 	public partial class NavBarItemStyle : AppearanceStyle { }
 	public partial class NavBarItems { }
-	public partial class NextButtonProperties : PagerButtonProperties { }
-	public partial class PagerButtonProperties : PropertiesBase { }
 	public partial class PagerStyles : StylesBase { public PagerStyles(ISkinOwner owner) : base(owner) { } }
-	public partial class PrevButtonProperties : PagerButtonProperties { }
 	public partial class RadioButtonProperties : CheckBoxProperties { }
 	public partial class RealModeTreeViewDataMediator { }
 	public partial class SpinButtons { }
@@ -300,7 +319,8 @@ namespace DevExpress.Web {
 	public partial class TokenBoxClientSideEvents { }
 	public delegate void TokenBoxCustomTokensAddedEventHandler(object sender, TokenBoxCustomTokensAddedEventArgs e);
 	public partial class TokenCollection { }
-	public partial class TokenCollectionConverter { }
+	/// <summary>Turns a token collection into text and back (a type converter for the designer and view state).</summary>
+	public partial class TokenCollectionConverter : System.ComponentModel.TypeConverter { }
 	public partial class TreeViewDataMediator { }
 	public partial class TreeViewImages { }
 	public partial class TreeViewNode : CollectionItem {
@@ -338,7 +358,10 @@ namespace DevExpress.Web.Internal {
 	using System.Web.UI.WebControls;
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
-	public partial class CheckEditDisplayControl : ASPxInternalWebControl { }
+	/// <summary>Shows a check box value read-only: the check state it draws.</summary>
+	public partial class CheckEditDisplayControl : ASPxInternalWebControl {
+		public CheckState CheckState { get; set; }
+	}
 	public partial class GridBatchEditHelper { }
 	public partial class GridColumnCollection { }
 	public partial class GridToolbarHelper { }
@@ -347,7 +370,7 @@ namespace DevExpress.Web.Internal {
 	public interface IWebGridDataColumn : IWebGridDataColumnBase { }
 	public partial class ItemsControl<T> {
 		protected virtual void ClearControlFields() { }
-		protected virtual Control CreateItemControl(int index, ListEditItem item) { return default(Control); }
+		protected virtual Control CreateItemControl(int index, ListEditItem item) { return new Control(); }
 	}
 }
 namespace DevExpress.Web.Internal.InternalCheckBox {
@@ -377,4 +400,12 @@ namespace DevExpress.Data.Browsing.Design {
 namespace DevExpress.Web.Internal.Parsing {
 	// Marks the namespace that 053 imports.
 	internal static class DevExpressWebInternalParsingNamespace { }
+}
+namespace DevExpress.Web {
+	/// <summary>A grid column's adapter answers the header filter's questions through its column's data adapter.</summary>
+	public partial class GridDataColumnAdapter : DevExpress.Web.Internal.IDataColumnAdapter {
+		DevExpress.Web.Internal.IDataColumnAdapter DataAdapter { get { var column = Column as DevExpress.Web.Internal.IWebGridDataColumnBase; return column != null ? column.BaseAdapter : null; } }
+		string DevExpress.Web.Internal.IDataColumnAdapter.FilterExpression { get { return DataAdapter != null ? DataAdapter.FilterExpression : string.Empty; } }
+		bool DevExpress.Web.Internal.IDataColumnAdapter.HasHeaderFilter { get { return DataAdapter != null && DataAdapter.HasHeaderFilter; } }
+	}
 }

@@ -17,23 +17,23 @@ namespace DevExpress.Web {
 		public virtual AutoBoolean EnablePagingGestures { get; set; }
 		protected virtual DevExpress.Web.Internal.IWebGridDataColumn CreateEditColumn(Type dataType) { return default(DevExpress.Web.Internal.IWebGridDataColumn); }
 		protected virtual DevExpress.Web.Internal.GridColumnCollection CreateColumnCollection() { return default(DevExpress.Web.Internal.GridColumnCollection); }
-		protected virtual ASPxGridSettings CreateGridSettings() { return default(ASPxGridSettings); }
-		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return default(ASPxGridBehaviorSettings); }
-		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return default(ASPxGridEditingSettings); }
-		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return default(ASPxGridCommandButtonSettings); }
-		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return default(GridFormLayoutProperties); }
-		protected virtual CardViewFormLayoutProperties CreateCardLayoutProperties() { return default(CardViewFormLayoutProperties); }
-		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return default(ASPxGridPagerSettings); }
-		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return default(ASPxGridPopupControlSettings); }
-		protected virtual ASPxGridTextSettings CreateSettingsText() { return default(ASPxGridTextSettings); }
-		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return default(ASPxGridDataSecuritySettings); }
-		protected virtual GridToolbarCollection CreateToolbars() { return default(GridToolbarCollection); }
+		protected virtual ASPxGridSettings CreateGridSettings() { return new ASPxGridSettings(this); }
+		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return new ASPxGridBehaviorSettings(this); }
+		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return new ASPxGridEditingSettings(this); }
+		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxGridCommandButtonSettings(this); }
+		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new GridFormLayoutProperties(this); }
+		protected virtual CardViewFormLayoutProperties CreateCardLayoutProperties() { return new CardViewFormLayoutProperties(this); }
+		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxGridPagerSettings(this); }
+		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return new ASPxGridPopupControlSettings(this); }
+		protected virtual ASPxGridTextSettings CreateSettingsText() { return new ASPxGridTextSettings(this); }
+		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxGridDataSecuritySettings(this); }
+		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(); }
 		protected virtual DevExpress.Web.Internal.GridToolbarHelper CreateToolbarHelper() { return default(DevExpress.Web.Internal.GridToolbarHelper); }
-		protected virtual GridExportHelper CreateExportHelper() { return default(GridExportHelper); }
-		protected virtual CardViewFormLayoutProperties CreateDefaultLayoutProperties() { return default(CardViewFormLayoutProperties); }
-		protected virtual CardViewColumnLayoutItem CreateDefaultLayoutItem(CardViewColumn column, DevExpress.Web.Internal.GridUniqueColumnInfo info) { return default(CardViewColumnLayoutItem); }
-		protected virtual CardViewCommandLayoutItem CreateDefaultCommandLayoutItem() { return default(CardViewCommandLayoutItem); }
-		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem() { return default(EditModeCommandLayoutItem); }
+		protected virtual GridExportHelper CreateExportHelper() { return new GridExportHelper(); }
+		protected virtual CardViewFormLayoutProperties CreateDefaultLayoutProperties() { return new CardViewFormLayoutProperties(this); }
+		protected virtual CardViewColumnLayoutItem CreateDefaultLayoutItem(CardViewColumn column, DevExpress.Web.Internal.GridUniqueColumnInfo info) { return new CardViewColumnLayoutItem(); }
+		protected virtual CardViewCommandLayoutItem CreateDefaultCommandLayoutItem() { return new CardViewCommandLayoutItem(); }
+		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem() { return new EditModeCommandLayoutItem(); }
 		protected internal virtual void RaiseCardLayoutCreated(ASPxCardViewCardLayoutCreatedEventArgs e) { }
 		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { }
 		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { }
@@ -46,24 +46,24 @@ namespace DevExpress.Web {
 		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { }
 		protected internal virtual string RaiseSummaryDisplayTextCore(ASPxGridSummaryDisplayTextEventArgs e) { return default(string); }
 		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { }
-		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return default(ASPxGridColumnDisplayTextEventArgs); }
-		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return default(ASPxGridColumnDataEventArgs); }
-		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column) { return default(ASPxGridBeforeHeaderFilterFillItemsEventArgs); }
-		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column, GridHeaderFilterValues values) { return default(ASPxGridHeaderFilterEventArgs); }
+		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return new ASPxGridColumnDisplayTextEventArgs(); }
+		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return new ASPxGridColumnDataEventArgs(); }
+		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column) { return new ASPxGridBeforeHeaderFilterFillItemsEventArgs(); }
+		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column, GridHeaderFilterValues values) { return new ASPxGridHeaderFilterEventArgs(); }
 		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return default(ASPxGridEditorEventArgs); }
-		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return default(ASPxGridBeforeColumnGroupingSortingEventArgs); }
-		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return default(GridCustomColumnSortEventArgs); }
-		protected internal virtual ASPxGridSummaryDisplayTextEventArgs CreateSummaryDisplayTextEventArgs(ASPxSummaryItemBase item, object value, string text, int visibleIndex) { return default(ASPxGridSummaryDisplayTextEventArgs); }
-		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return default(ASPxGridToolbarItemClickEventArgs); }
+		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return new ASPxGridBeforeColumnGroupingSortingEventArgs(); }
+		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return new GridCustomColumnSortEventArgs(); }
+		protected internal virtual ASPxGridSummaryDisplayTextEventArgs CreateSummaryDisplayTextEventArgs(ASPxSummaryItemBase item, object value, string text, int visibleIndex) { return new ASPxGridSummaryDisplayTextEventArgs(); }
+		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return new ASPxGridToolbarItemClickEventArgs(); }
 		protected virtual bool HasClientInitialization() { return default(bool); }
 		protected internal virtual string GetPostponedStartupScript() { return default(string); }
 		protected internal virtual bool IsSwipeGesturesEnabled() { return default(bool); }
 		protected internal virtual bool IsSwipeGesturesDisabled() { return default(bool); }
 		protected virtual DevExpress.Web.Internal.GridBatchEditHelper CreateBatchEditHelper() { return default(DevExpress.Web.Internal.GridBatchEditHelper); }
 		protected virtual object FBFilterPopup(string[] args) { return default(object); }
-		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return default(ASPxPagerBase); }
+		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return new ASPxPagerBase { ID = id }; }
 		protected virtual string GetContainerRenderResult() { return default(string); }
-		protected virtual GridRenderHelper CreateRenderHelper() { return default(GridRenderHelper); }
+		protected virtual GridRenderHelper CreateRenderHelper() { return new GridRenderHelper(); }
 		protected virtual bool NeedRenderStylesInStartupScript() { return default(bool); }
 		protected virtual void SetPageSizeInternal(int newPageSize) { }
 	}
@@ -94,7 +94,7 @@ namespace DevExpress.Web {
 		public virtual EditorDecorationStyle NullTextStyle { get; set; }
 		public virtual void RegisterEditorIncludeScripts() { }
 		protected internal virtual ASPxListBox ListBox { get; set; }
-		protected virtual ASPxListBox CreateListBoxControlCore() { return default(ASPxListBox); }
+		protected virtual ASPxListBox CreateListBoxControlCore() { return new ASPxListBox(); }
 		protected virtual void PrepareDropDownControlHierarchy() { }
 		protected virtual Control GetLoadDropDownOnDemandControl() { return default(Control); }
 	}
@@ -118,22 +118,22 @@ namespace DevExpress.Web {
 		protected virtual void PrepareDropDownControlHierarchy() { }
 	}
 	public partial class ASPxGridView {
-		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return default(GridCustomColumnSortEventArgs); }
+		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return new GridCustomColumnSortEventArgs(); }
 		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { }
-		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return default(ASPxGridColumnDataEventArgs); }
+		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return new ASPxGridColumnDataEventArgs(); }
 		protected internal virtual void RaiseHeaderFilterFillItems(ASPxGridHeaderFilterEventArgs e) { }
-		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column, GridHeaderFilterValues values) { return default(ASPxGridHeaderFilterEventArgs); }
+		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column, GridHeaderFilterValues values) { return new ASPxGridHeaderFilterEventArgs(); }
 		protected internal virtual void RaiseEditorInitialize(ASPxGridEditorEventArgs e) { }
 		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return default(ASPxGridEditorEventArgs); }
 		protected internal virtual void RaiseCommandButtonInitialize(ASPxGridCommandButtonEventArgs e) { }
 		protected internal virtual void RaiseCustomButtonInitialize(ASPxGridCustomCommandButtonEventArgs e) { }
 		protected internal virtual void RaiseCustomGroupDisplayText(ASPxGridViewColumnDisplayTextEventArgs e) { }
 		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { }
-		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return default(ASPxGridColumnDisplayTextEventArgs); }
+		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return new ASPxGridColumnDisplayTextEventArgs(); }
 		protected internal virtual void RaiseHtmlFooterCellPrepared(GridViewColumn column, int visibleIndex, TableCell cell) { }
-		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return default(ASPxGridToolbarItemClickEventArgs); }
+		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return new ASPxGridToolbarItemClickEventArgs(); }
 		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { }
-		protected virtual ASPxGridViewCustomCellMergeEventArgs CreateCustomCellMergeEventArgs(IWebGridDataColumn column, int prevVisibleIndex, int visibleIndex) { return default(ASPxGridViewCustomCellMergeEventArgs); }
+		protected virtual ASPxGridViewCustomCellMergeEventArgs CreateCustomCellMergeEventArgs(IWebGridDataColumn column, int prevVisibleIndex, int visibleIndex) { return new ASPxGridViewCustomCellMergeEventArgs(); }
 		protected virtual void RaiseCustomCellMerge(EventArgs e) { }
 		protected internal virtual void RaiseProcessColumnAutoFilter(ASPxGridViewAutoFilterEventArgs e) { }
 		protected internal virtual void RaiseAutoFilterEditorCreate(ASPxGridViewEditorCreateEventArgs e) { }
@@ -143,42 +143,42 @@ namespace DevExpress.Web {
 		protected internal virtual bool IsSwipeGesturesEnabled() { return default(bool); }
 		protected internal virtual bool IsSwipeGesturesDisabled() { return default(bool); }
 		protected internal virtual bool IsAdaptivityEnabled() { return default(bool); }
-		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return default(ASPxPagerBase); }
+		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return new ASPxPagerBase { ID = id }; }
 		protected virtual string GetContainerRenderResult() { return default(string); }
-		protected virtual GridRenderHelper CreateRenderHelper() { return default(GridRenderHelper); }
-		protected virtual GridFilterHelper CreateFilterHelper() { return default(GridFilterHelper); }
+		protected virtual GridRenderHelper CreateRenderHelper() { return new GridRenderHelper(); }
+		protected virtual GridFilterHelper CreateFilterHelper() { return new GridFilterHelper(); }
 		protected virtual bool NeedRenderStylesInStartupScript() { return default(bool); }
 		protected virtual object FBFilterPopup(string[] args) { return default(object); }
-		protected virtual GridBatchEditHelper CreateBatchEditHelper() { return default(GridBatchEditHelper); }
+		protected virtual GridBatchEditHelper CreateBatchEditHelper() { return new GridBatchEditHelper(); }
 		protected virtual void AssignColumnEditFormSettingsToLayoutItem(ColumnLayoutItem layoutItem, GridViewEditFormLayoutItem item, int colCount) { }
 		public virtual AutoBoolean EnablePagingGestures { get; set; }
 		public virtual int FixedColumnCount { get; set; }
 		public virtual string SummaryText { get; set; }
-		protected virtual GridColumnCollection CreateColumnCollection() { return default(GridColumnCollection); }
+		protected virtual GridColumnCollection CreateColumnCollection() { return new GridColumnCollection(); }
 		protected virtual IWebGridDataColumn CreateEditColumn(Type dataType) { return default(IWebGridDataColumn); }
-		protected virtual GridToolbarCollection CreateToolbars() { return default(GridToolbarCollection); }
-		protected virtual GridToolbarHelper CreateToolbarHelper() { return default(GridToolbarHelper); }
-		protected virtual GridViewTemplates CreateTemplates() { return default(GridViewTemplates); }
-		protected virtual ASPxGridSettings CreateGridSettings() { return default(ASPxGridSettings); }
-		protected virtual ASPxGridViewAdaptivitySettings CreateAdaptivitySettings() { return default(ASPxGridViewAdaptivitySettings); }
-		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return default(ASPxGridBehaviorSettings); }
-		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return default(ASPxGridEditingSettings); }
-		protected virtual ASPxGridCookiesSettings CreateCookiesSettings() { return default(ASPxGridCookiesSettings); }
-		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return default(ASPxGridCommandButtonSettings); }
-		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return default(GridFormLayoutProperties); }
-		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return default(ASPxGridPagerSettings); }
-		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return default(ASPxGridPopupControlSettings); }
-		protected virtual ASPxGridTextSettings CreateSettingsText() { return default(ASPxGridTextSettings); }
+		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(); }
+		protected virtual GridToolbarHelper CreateToolbarHelper() { return new GridToolbarHelper(); }
+		protected virtual GridViewTemplates CreateTemplates() { return new GridViewTemplates(this); }
+		protected virtual ASPxGridSettings CreateGridSettings() { return new ASPxGridSettings(this); }
+		protected virtual ASPxGridViewAdaptivitySettings CreateAdaptivitySettings() { return new ASPxGridViewAdaptivitySettings(this); }
+		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return new ASPxGridBehaviorSettings(this); }
+		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return new ASPxGridEditingSettings(this); }
+		protected virtual ASPxGridCookiesSettings CreateCookiesSettings() { return new ASPxGridCookiesSettings(this); }
+		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxGridCommandButtonSettings(this); }
+		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new GridFormLayoutProperties(this); }
+		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxGridPagerSettings(this); }
+		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return new ASPxGridPopupControlSettings(this); }
+		protected virtual ASPxGridTextSettings CreateSettingsText() { return new ASPxGridTextSettings(this); }
 		protected virtual List<List<GridViewEditFormLayoutItem>> CreateLayout() { return default(List<List<GridViewEditFormLayoutItem>>); }
-		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return default(ASPxGridDataSecuritySettings); }
-		protected virtual GridViewFormLayoutProperties CreateDefaultLayoutProperties() { return default(GridViewFormLayoutProperties); }
-		protected virtual GridViewFormLayoutProperties CreateDefaultAdaptiveLayoutProperties() { return default(GridViewFormLayoutProperties); }
-		protected virtual GridViewColumnLayoutItem CreateDefaultLayoutItem(GridViewColumn column, GridUniqueColumnInfo info) { return default(GridViewColumnLayoutItem); }
-		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem(int colCount, Unit width) { return default(EditModeCommandLayoutItem); }
+		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxGridDataSecuritySettings(this); }
+		protected virtual GridViewFormLayoutProperties CreateDefaultLayoutProperties() { return new GridViewFormLayoutProperties(this); }
+		protected virtual GridViewFormLayoutProperties CreateDefaultAdaptiveLayoutProperties() { return new GridViewFormLayoutProperties(this); }
+		protected virtual GridViewColumnLayoutItem CreateDefaultLayoutItem(GridViewColumn column, GridUniqueColumnInfo info) { return new GridViewColumnLayoutItem(); }
+		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem(int colCount, Unit width) { return new EditModeCommandLayoutItem(); }
 		protected internal virtual void RaiseBeforeColumnSortingGrouping(ASPxGridBeforeColumnGroupingSortingEventArgs e) { }
-		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return default(ASPxGridBeforeColumnGroupingSortingEventArgs); }
+		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return new ASPxGridBeforeColumnGroupingSortingEventArgs(); }
 		protected internal virtual void RaiseBeforeHeaderFilterFillItems(ASPxGridBeforeHeaderFilterFillItemsEventArgs e) { }
-		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column) { return default(ASPxGridBeforeHeaderFilterFillItemsEventArgs); }
+		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column) { return new ASPxGridBeforeHeaderFilterFillItemsEventArgs(); }
 		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { }
 		protected internal virtual void RaiseCustomColumnGroup(GridCustomColumnSortEventArgs e) { }
 	}
@@ -188,18 +188,11 @@ namespace DevExpress.Web {
 	public partial class ASPxGridViewEditingSettings {
 		public virtual int EditFormColumnCount { get; set; }
 		protected virtual int GetDefaultEditFormColumnCount() { return default(int); }
-		protected virtual GridBatchEditSettings CreateBatchEditSettings() { return default(GridBatchEditSettings); }
+		protected virtual GridBatchEditSettings CreateBatchEditSettings() { return new GridBatchEditSettings(); }
 	}
-	public partial class ASPxGridViewPagerSettings {
-		public virtual string CurrentPageNumberFormat { get; set; }
-		public virtual bool ShowDefaultImages { get; set; }
-		public virtual bool ShowSeparators { get; set; }
-		protected virtual AllButtonProperties CreateAllButtonProperties(IPropertiesOwner owner) { return default(AllButtonProperties); }
-		protected virtual FirstButtonProperties CreateFirstButtonProperties(IPropertiesOwner owner) { return default(FirstButtonProperties); }
-		protected virtual LastButtonProperties CreateLastButtonProperties(IPropertiesOwner owner) { return default(LastButtonProperties); }
-		protected virtual NextButtonProperties CreateNextButtonProperties(IPropertiesOwner owner) { return default(NextButtonProperties); }
-		protected virtual PrevButtonProperties CreatePrevButtonProperties(IPropertiesOwner owner) { return default(PrevButtonProperties); }
-		protected virtual PageSizeItemSettings CreatePageSizeItemSettings(IPropertiesOwner owner) { return default(PageSizeItemSettings); }
+	public partial class ASPxGridViewPagerSettings : ASPxGridPagerSettings {
+		public ASPxGridViewPagerSettings() { }
+		public ASPxGridViewPagerSettings(IPropertiesOwner owner) : base(owner) { }
 	}
 	public partial class ASPxGridViewTemplateReplacement {
 		protected virtual string OutOfTemplateExceptionMessage { get; set; }
@@ -213,14 +206,14 @@ namespace DevExpress.Web {
 		public virtual bool EnableFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
 		protected internal virtual void ValidateProperties() { }
-		protected virtual ListBoxProperties CreatePropertiesCore() { return default(ListBoxProperties); }
+		protected virtual ListBoxProperties CreatePropertiesCore() { return new ListBoxProperties(); }
 		public virtual void RegisterEditorIncludeScripts() { }
 		protected virtual void GetCreateClientObjectStateStyleProperties(IDictionary properties) { }
 		protected virtual bool GetClientSyncEnabledDefaultValue() { return default(bool); }
 	}
 	public partial class ASPxNavBar {
-		protected virtual NavBarItems CreateNavBarItems() { return default(NavBarItems); }
-		protected virtual NavBarGroupCollection CreateGroupsCollection() { return default(NavBarGroupCollection); }
+		protected virtual NavBarItems CreateNavBarItems() { return new NavBarItems(); }
+		protected virtual NavBarGroupCollection CreateGroupsCollection() { return new NavBarGroupCollection(); }
 		protected virtual void OnItemClick(NavBarItemEventArgs e) { }
 		protected virtual void OnExpandedChanged(NavBarGroupEventArgs e) { }
 		protected virtual void OnExpandedChanging(ref NavBarGroupCancelEventArgs e) { }
@@ -229,12 +222,12 @@ namespace DevExpress.Web {
 		protected virtual void OnItemCommand(NavBarItemCommandEventArgs e) { }
 		protected virtual void OnItemDataBound(NavBarItemEventArgs e) { }
 		protected virtual void OnGroupDataBound(NavBarGroupEventArgs e) { }
-		protected virtual NavBarGroupDataFields CreateGroupDataFields() { return default(NavBarGroupDataFields); }
+		protected virtual NavBarGroupDataFields CreateGroupDataFields() { return new NavBarGroupDataFields(); }
 		protected virtual void DataBindGroupProperties(NavBarGroup group, object groupObject) { }
 		protected virtual NavBarItemDataFields GreateItemDataFields() { return default(NavBarItemDataFields); }
 		protected virtual void DataBindItemProperties(NavBarItem item, object itemObject) { }
-		protected virtual NavBarItem CreateNavBarItem() { return default(NavBarItem); }
-		protected virtual NavBarGroup CreateNavBarGroup() { return default(NavBarGroup); }
+		protected virtual NavBarItem CreateNavBarItem() { return new NavBarItem(); }
+		protected virtual NavBarGroup CreateNavBarGroup() { return new NavBarGroup(); }
 		public virtual bool EnableAnimation { get; set; }
 	}
 	public partial class ASPxPopupControl {
@@ -248,7 +241,7 @@ namespace DevExpress.Web {
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
 		public virtual DisabledStyle DisabledStyle { get; set; }
 		public virtual void RegisterEditorIncludeScripts() { }
-		protected virtual ASPxCheckBox CreateItemControlCore(int index, ListEditItem item) { return default(ASPxCheckBox); }
+		protected virtual ASPxCheckBox CreateItemControlCore(int index, ListEditItem item) { return new ASPxCheckBox(); }
 		protected virtual DevExpress.Web.Internal.ItemsControl<ListEditItem> GetCreateControl() { return default(DevExpress.Web.Internal.ItemsControl<ListEditItem>); }
 	}
 	public partial class ASPxSchedulerAppointmentDragToolTipControl {
@@ -294,8 +287,8 @@ namespace DevExpress.Web {
 		protected virtual void RaiseCustomTokenAddedCore(IEnumerable<string> customTokens) { }
 	}
 	public partial class ASPxTreeView {
-		protected virtual TreeViewDataMediator CreateRealModeDataMediator() { return default(TreeViewDataMediator); }
-		protected virtual TreeViewDataMediator CreateVirtualModeDataMediator() { return default(TreeViewDataMediator); }
+		protected virtual TreeViewDataMediator CreateRealModeDataMediator() { return new TreeViewDataMediator(); }
+		protected virtual TreeViewDataMediator CreateVirtualModeDataMediator() { return new TreeViewDataMediator(); }
 		protected internal virtual void OnNodeClick(TreeViewNodeEventArgs e) { }
 		protected internal virtual void OnExpandedChanging(TreeViewNodeCancelEventArgs e) { }
 		protected internal virtual void OnExpandedChanged(TreeViewNodeEventArgs e) { }
@@ -307,22 +300,16 @@ namespace DevExpress.Web {
 		protected virtual void ClearControlFields() { }
 		protected virtual void PrepareControlHierarchy() { }
 	}
-	public partial class AllButtonProperties {
-		public virtual ImagePropertiesEx Image { get; set; }
-		public virtual ImagePosition ImagePosition { get; set; }
-		public virtual bool ShowDefaultText { get; set; }
-	}
 	public partial class ButtonEditProperties {
 		public virtual bool EnableFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
 		public virtual EditorDecorationStyle NullTextStyle { get; set; }
 		protected virtual TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
 		protected virtual EditButtonCollection CreateButtons() { return new EditButtonCollection(); }
-		protected virtual ClearButton CreateClearButton() { return new ClearButton(); }
 	}
 	public partial class CalendarDayCell {
 		protected virtual void CreateControlHierarchy() { }
-		protected virtual InternalHyperLink CreateHyperlink() { return default(InternalHyperLink); }
+		protected virtual InternalHyperLink CreateHyperlink() { return new InternalHyperLink(); }
 		protected virtual void PrepareControlHierarchy() { }
 		protected virtual void ApplyMergedStyle() { }
 	}
@@ -338,7 +325,7 @@ namespace DevExpress.Web {
 		public virtual CardViewHeaderStyle HeaderStyle { get; set; }
 		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return default(Func<GridDataColumnAdapter, GridDataColumnSettings>); }
 		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return default(Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings>); }
-		protected virtual EditPropertiesBase CreateEditProperties() { return default(EditPropertiesBase); }
+		protected virtual EditPropertiesBase CreateEditProperties() { return new EditPropertiesBase(this); }
 		protected virtual IList GetDesignTimeItems() { return default(IList); }
 		protected virtual Type GetXlsExportDataType() { return default(Type); }
 		public virtual EditPropertiesBase PropertiesEdit { get; set; }
@@ -347,17 +334,13 @@ namespace DevExpress.Web {
 		protected virtual Type GetKnownType() { return default(Type); }
 	}
 	public partial class CardViewColumnDateRangeCalendarSettings {
-		protected virtual CalendarProperties CreateProperties() { return default(CalendarProperties); }
+		protected virtual CalendarProperties CreateProperties() { return new CalendarProperties(); }
 	}
 	public partial class CardViewColumnDateRangePickerSettings {
-		protected virtual DateEditProperties CreateProperties() { return default(DateEditProperties); }
+		protected virtual DateEditProperties CreateProperties() { return new DateEditProperties(); }
 	}
 	public partial class CardViewCommandLayoutItem {
-		protected virtual CardViewCustomCommandButtonCollection CreateCustomButtons() { return default(CardViewCustomCommandButtonCollection); }
-	}
-	public partial class CardViewDataColumnHeaderFilterSettings {
-		protected virtual GridColumnDateRangeCalendarSettings CreateCalendarSettings() { return default(GridColumnDateRangeCalendarSettings); }
-		protected virtual GridColumnDateRangePickerSettings CreateDateRangePickerSettings() { return default(GridColumnDateRangePickerSettings); }
+		protected virtual CardViewCustomCommandButtonCollection CreateCustomButtons() { return new CardViewCustomCommandButtonCollection(this); }
 	}
 	public partial class CardViewExportHelper {
 	}
@@ -368,13 +351,13 @@ namespace DevExpress.Web {
 	}
 	public partial class CardViewRenderHelper {
 		protected internal virtual ASPxGridCommandButtonEventArgs CreateGridCommandButtonEventArgs(object buttonOwner, GridCommandButtonType buttonType, string text, ImageProperties image, ButtonControlStyles style, int visibleIndex, bool isEditingRow, GridCommandButtonRenderMode renderType) { return default(ASPxGridCommandButtonEventArgs); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
 		protected virtual string CreateHighlightHTMLFormat() { return default(string); }
 		public virtual void ApplyEditorSettings(ASPxEditBase baseEditor, IWebGridDataColumn column) { }
 		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return default(bool); }
 		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return default(bool); }
-		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return default(ASPxWebControlBase); }
+		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return new ASPxWebControlBase(); }
 		protected virtual System.Web.UI.Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return default(System.Web.UI.Control); }
 	}
 	public partial class CardViewToolbarHelper {
@@ -396,20 +379,20 @@ namespace DevExpress.Web {
 	public partial class ComboBoxProperties {
 		protected virtual void OnDropDownStyleChanged() { }
 		public virtual Unit DisplayImageSpacing { get; set; }
-		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return default(ComboBoxListBoxProperties); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
+		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 	}
 	public partial class DateEditCalendarProperties {
-		protected virtual CalendarFastNavProperties CreateFastNavProperties() { return default(CalendarFastNavProperties); }
-		protected virtual ValidationSettings CreateValidationSettings() { return default(ValidationSettings); }
+		protected virtual CalendarFastNavProperties CreateFastNavProperties() { return new CalendarFastNavProperties(); }
+		protected virtual ValidationSettings CreateValidationSettings() { return new ValidationSettings(); }
 		protected virtual CaptionSettingsBase CreateCaptionSettings() { return default(CaptionSettingsBase); }
-		protected virtual CalendarAdaptivitySettings CreateCalendarAdaptivitySettings() { return default(CalendarAdaptivitySettings); }
+		protected virtual CalendarAdaptivitySettings CreateCalendarAdaptivitySettings() { return new CalendarAdaptivitySettings(); }
 		public virtual bool EnableFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
 	}
 	public partial class DateEditProperties {
-		protected virtual DateEditCalendarProperties CreateCalendarProperties() { return default(DateEditCalendarProperties); }
-		protected virtual DateEditTimeSectionProperties CreateTimeSectionProperties() { return default(DateEditTimeSectionProperties); }
+		protected virtual DateEditCalendarProperties CreateCalendarProperties() { return new DateEditCalendarProperties(this); }
+		protected virtual DateEditTimeSectionProperties CreateTimeSectionProperties() { return new DateEditTimeSectionProperties(this); }
 	}
 	public partial class DateEditTimeEditProperties {
 	}
@@ -417,31 +400,26 @@ namespace DevExpress.Web {
 		protected virtual DateEditTimeEditProperties CreateTimeEditProperties() { return default(DateEditTimeEditProperties); }
 	}
 	public partial class DropDownEditProperties {
-		protected virtual DropDownButton CreateDropDownButton() { return default(DropDownButton); }
+		protected virtual DropDownButton CreateDropDownButton() { return new DropDownButton(); }
 	}
 	public partial class EditorsFactory {
-		public virtual CheckEditDisplayControl CreateCheckEditDisplayControl(CreateDisplayControlArgs args, CheckBoxProperties properties) { return default(CheckEditDisplayControl); }
-		public virtual HyperLinkDisplayControl CreateHyperLinkDisplayControl(CreateDisplayControlArgs args, HyperLinkProperties properties) { return default(HyperLinkDisplayControl); }
-		public virtual ListEditDisplayControl CreateListEditDisplayControl() { return default(ListEditDisplayControl); }
-		public virtual ASPxTextBox CreateTextBox() { return default(ASPxTextBox); }
-		public virtual ASPxCheckBox CreateCheckBox() { return default(ASPxCheckBox); }
-		public virtual ASPxComboBox CreateComboBox() { return default(ASPxComboBox); }
-		public virtual ASPxDropDownEdit CreateDropDownEdit() { return default(ASPxDropDownEdit); }
-		public virtual ASPxButtonEdit CreateButtonEdit() { return default(ASPxButtonEdit); }
-		public virtual ASPxMemo CreateMemo() { return default(ASPxMemo); }
-		public virtual ASPxDateEdit CreateDateEdit() { return default(ASPxDateEdit); }
-		public virtual ASPxProgressBar CreateProgressBarDisplayControl(CreateDisplayControlArgs args) { return default(ASPxProgressBar); }
-		public virtual ASPxSpinEdit CreateSpinEdit() { return default(ASPxSpinEdit); }
-		public virtual ASPxBinaryImage CreateBinaryImage() { return default(ASPxBinaryImage); }
-		public virtual ASPxImage CreateImage() { return default(ASPxImage); }
-		public virtual ASPxTokenBox CreateTokenBox() { return default(ASPxTokenBox); }
-		public virtual ASPxTimeEdit CreateTimeEdit() { return default(ASPxTimeEdit); }
-		public virtual ImageDisplayControl CreateBinaryImageDisplayControl(CreateDisplayControlArgs args, BinaryImageEditProperties properties) { return default(ImageDisplayControl); }
-	}
-	public partial class FirstButtonProperties {
-		public virtual ImagePropertiesEx Image { get; set; }
-		public virtual ImagePosition ImagePosition { get; set; }
-		public virtual bool ShowDefaultText { get; set; }
+		public virtual CheckEditDisplayControl CreateCheckEditDisplayControl(CreateDisplayControlArgs args, CheckBoxProperties properties) { return new CheckEditDisplayControl(); }
+		public virtual HyperLinkDisplayControl CreateHyperLinkDisplayControl(CreateDisplayControlArgs args, HyperLinkProperties properties) { return new HyperLinkDisplayControl(); }
+		public virtual ListEditDisplayControl CreateListEditDisplayControl() { return new ListEditDisplayControl(); }
+		public virtual ASPxTextBox CreateTextBox() { return new ASPxTextBox(); }
+		public virtual ASPxCheckBox CreateCheckBox() { return new ASPxCheckBox(); }
+		public virtual ASPxComboBox CreateComboBox() { return new ASPxComboBox(); }
+		public virtual ASPxDropDownEdit CreateDropDownEdit() { return new ASPxDropDownEdit(); }
+		public virtual ASPxButtonEdit CreateButtonEdit() { return new ASPxButtonEdit(); }
+		public virtual ASPxMemo CreateMemo() { return new ASPxMemo(); }
+		public virtual ASPxDateEdit CreateDateEdit() { return new ASPxDateEdit(); }
+		public virtual ASPxProgressBar CreateProgressBarDisplayControl(CreateDisplayControlArgs args) { return new ASPxProgressBar(); }
+		public virtual ASPxSpinEdit CreateSpinEdit() { return new ASPxSpinEdit(); }
+		public virtual ASPxBinaryImage CreateBinaryImage() { return new ASPxBinaryImage(); }
+		public virtual ASPxImage CreateImage() { return new ASPxImage(); }
+		public virtual ASPxTokenBox CreateTokenBox() { return new ASPxTokenBox(); }
+		public virtual ASPxTimeEdit CreateTimeEdit() { return new ASPxTimeEdit(); }
+		public virtual ImageDisplayControl CreateBinaryImageDisplayControl(CreateDisplayControlArgs args, BinaryImageEditProperties properties) { return new ImageDisplayControl(); }
 	}
 	public partial class GridColumnEditFormSettings {
 	}
@@ -451,7 +429,7 @@ namespace DevExpress.Web {
 		protected virtual void PrepareControlHierarchy() { }
 	}
 	public partial class GridToolbar {
-		protected virtual GridToolbarItem CreateRootItem() { return default(GridToolbarItem); }
+		protected virtual GridToolbarItem CreateRootItem() { return new GridToolbarItem(); }
 	}
 	public partial class GridToolbarItem {
 		protected virtual object DefaultCommand { get; set; }
@@ -468,8 +446,8 @@ namespace DevExpress.Web {
 		public virtual GridViewHeaderStyle HeaderStyle { get; set; }
 		public virtual GridViewCellStyle CellStyle { get; set; }
 		public virtual GridViewExportAppearance ExportCellStyle { get; set; }
-		protected virtual GridViewCommandColumnCustomButtonCollection CreateCustomButtonsCollection() { return default(GridViewCommandColumnCustomButtonCollection); }
-		protected virtual GridViewColumnCollection CreateColumnCollection() { return default(GridViewColumnCollection); }
+		protected virtual GridViewCommandColumnCustomButtonCollection CreateCustomButtonsCollection() { return new GridViewCommandColumnCustomButtonCollection(); }
+		protected virtual GridViewColumnCollection CreateColumnCollection() { return new GridViewColumnCollection(this); }
 	}
 	public partial class GridViewCommandColumnCustomButton {
 		protected internal virtual string GetText() { return default(string); }
@@ -479,15 +457,11 @@ namespace DevExpress.Web {
 		public virtual GridViewHeaderStyle HeaderStyle { get; set; }
 		public virtual GridViewCellStyle CellStyle { get; set; }
 		public virtual GridViewExportAppearance ExportCellStyle { get; set; }
-		protected virtual GridColumnEditFormSettings CreateEditFormSettings() { return default(GridColumnEditFormSettings); }
+		protected virtual GridColumnEditFormSettings CreateEditFormSettings() { return new GridColumnEditFormSettings(this); }
 		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return default(Func<GridDataColumnAdapter, GridDataColumnSettings>); }
 		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return default(Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings>); }
-		protected virtual GridViewColumnCollection CreateColumnCollection() { return default(GridViewColumnCollection); }
-		protected virtual EditPropertiesBase CreateEditProperties() { return default(EditPropertiesBase); }
-	}
-	public partial class GridViewDataColumnHeaderFilterSettings {
-		protected virtual GridColumnDateRangeCalendarSettings CreateCalendarSettings() { return default(GridColumnDateRangeCalendarSettings); }
-		protected virtual GridColumnDateRangePickerSettings CreateDateRangePickerSettings() { return default(GridColumnDateRangePickerSettings); }
+		protected virtual GridViewColumnCollection CreateColumnCollection() { return new GridViewColumnCollection(this); }
+		protected virtual EditPropertiesBase CreateEditProperties() { return new EditPropertiesBase(this); }
 	}
 	public partial class GridViewEditFormLayout {
 		protected virtual int GetColSpan(GridViewDataColumn column) { return default(int); }
@@ -515,22 +489,17 @@ namespace DevExpress.Web {
 		protected virtual void CreateControlHierarchy() { }
 		protected virtual void PrepareControlHierarchy() { }
 	}
-	public partial class LastButtonProperties {
-		public virtual ImagePropertiesEx Image { get; set; }
-		public virtual ImagePosition ImagePosition { get; set; }
-		public virtual bool ShowDefaultText { get; set; }
-	}
 	public partial class ListBoxItemsSerializingHelper {
 		protected virtual void AdjustItemsRange(ListEditItemCollection items, ref int beginIndex, ref int endIndex) { }
 		protected virtual IDictionary GetItemClientProperties(ListEditItem item, bool needSelection, bool isNative, bool hasColumns, bool imageColumnExists, bool isItemTextCellPreparedAssigned, bool isAnyColumnHasTemplate, ITemplate itemTemplate, bool isItemRowPreparedAssigned, List<ListBoxColumn> ensuredColumns, Page page) { return default(IDictionary); }
-		protected virtual ListEditItem CreateListItem() { return default(ListEditItem); }
+		protected virtual ListEditItem CreateListItem() { return new ListEditItem(); }
 		protected virtual string GetItemTemplateRenderResult(ListEditItem item) { return default(string); }
 	}
 	public partial class ListBoxProperties {
-		protected virtual ListEditItemCollection CreateListEditItemCollection(bool withOwner) { return default(ListEditItemCollection); }
+		protected virtual ListEditItemCollection CreateListEditItemCollection(bool withOwner) { return new ListEditItemCollection(); }
 		protected virtual ListBoxColumnCollection CreateColumns() { return default(ListBoxColumnCollection); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
-		internal virtual ListBoxItemsSerializingHelper CreateSerializingHelper() { return default(ListBoxItemsSerializingHelper); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
+		internal virtual ListBoxItemsSerializingHelper CreateSerializingHelper() { return new ListBoxItemsSerializingHelper(); }
 		protected virtual DataSecurityMode GetDefaultDataSecurityMode() { return default(DataSecurityMode); }
 		protected virtual void CheckRowsValue(int value) { }
 		public virtual bool EnableFocusedStyle { get; set; }
@@ -543,7 +512,7 @@ namespace DevExpress.Web {
 		protected virtual TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
 	}
 	public partial class NavBarGroup {
-		protected virtual NavBarItemCollection CreateItemsCollection() { return default(NavBarItemCollection); }
+		protected virtual NavBarItemCollection CreateItemsCollection() { return new NavBarItemCollection(); }
 	}
 	public partial class NavBarGroupDataFields {
 		protected internal virtual void SpecifyDataFields() { }
@@ -551,54 +520,40 @@ namespace DevExpress.Web {
 	public partial class NavBarItemDataFields {
 		protected internal virtual void SpecifyDataFields() { }
 	}
-	public partial class NextButtonProperties {
-		public virtual ImagePropertiesEx Image { get; set; }
-		public virtual ImagePosition ImagePosition { get; set; }
-		public virtual bool ShowDefaultText { get; set; }
-	}
 	public partial class PagerSettingsEx {
-		public virtual string CurrentPageNumberFormat { get; set; }
-		public virtual bool ShowDefaultImages { get; set; }
-		public virtual bool ShowSeparators { get; set; }
-		protected virtual AllButtonProperties CreateAllButtonProperties(IPropertiesOwner owner) { return default(AllButtonProperties); }
-		protected virtual FirstButtonProperties CreateFirstButtonProperties(IPropertiesOwner owner) { return default(FirstButtonProperties); }
-		protected virtual LastButtonProperties CreateLastButtonProperties(IPropertiesOwner owner) { return default(LastButtonProperties); }
-		protected virtual NextButtonProperties CreateNextButtonProperties(IPropertiesOwner owner) { return default(NextButtonProperties); }
-		protected virtual PrevButtonProperties CreatePrevButtonProperties(IPropertiesOwner owner) { return default(PrevButtonProperties); }
-		protected virtual PageSizeItemSettings CreatePageSizeItemSettings(IPropertiesOwner owner) { return default(PageSizeItemSettings); }
-	}
-	public partial class PrevButtonProperties {
-		public virtual ImagePropertiesEx Image { get; set; }
-		public virtual ImagePosition ImagePosition { get; set; }
-		public virtual bool ShowDefaultText { get; set; }
+		protected virtual AllButtonProperties CreateAllButtonProperties(IPropertiesOwner owner) { return new AllButtonProperties(owner); }
+		protected virtual FirstButtonProperties CreateFirstButtonProperties(IPropertiesOwner owner) { return new FirstButtonProperties(owner); }
+		protected virtual LastButtonProperties CreateLastButtonProperties(IPropertiesOwner owner) { return new LastButtonProperties(owner); }
+		protected virtual NextButtonProperties CreateNextButtonProperties(IPropertiesOwner owner) { return new NextButtonProperties(owner); }
+		protected virtual PrevButtonProperties CreatePrevButtonProperties(IPropertiesOwner owner) { return new PrevButtonProperties(owner); }
+		protected virtual PageSizeItemSettings CreatePageSizeItemSettings(IPropertiesOwner owner) { return new PageSizeItemSettings(owner); }
 	}
 	public partial class ProgressBarProperties {
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 	}
 	public partial class RadioButtonProperties {
 	}
 	public partial class RealModeTreeViewDataMediator {
-		protected virtual TreeViewNode CreateRootNode() { return default(TreeViewNode); }
+		protected virtual TreeViewNode CreateRootNode() { return new TreeViewNode(); }
 		protected virtual void DataBindPropertiesToDataObjectProperties(TreeViewNode node, object dataObject) { }
 	}
 	public partial class SpinEditProperties {
-		protected virtual SpinButtons CreateSpinButtons() { return default(SpinButtons); }
+		protected virtual SpinButtons CreateSpinButtons() { return new SpinButtons(); }
 	}
 	public partial class TimeEditProperties {
-		protected virtual SpinButtons CreateSpinButtons() { return default(SpinButtons); }
+		protected virtual SpinButtons CreateSpinButtons() { return new SpinButtons(); }
 	}
 	public partial class TokenBoxClientSideEvents {
 		protected virtual void AddEventNames(List<string> names) { }
 	}
 	public partial class TokenBoxProperties {
 		public virtual Unit DisplayImageSpacing { get; set; }
-		protected virtual TokenCollection CreateTokens() { return default(TokenCollection); }
+		protected virtual TokenCollection CreateTokens() { return new TokenCollection(); }
 		protected virtual TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
 		protected virtual EditButtonCollection CreateButtons() { return new EditButtonCollection(); }
-		protected virtual DropDownButton CreateDropDownButton() { return default(DropDownButton); }
-		protected virtual ClearButton CreateClearButton() { return new ClearButton(); }
-		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return default(ComboBoxListBoxProperties); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
+		protected virtual DropDownButton CreateDropDownButton() { return new DropDownButton(); }
+		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual DropDownStyle DropDownStyleInternal { get; set; }
 		protected virtual void OnDropDownStyleChanged() { }
 		public virtual bool EnableFocusedStyle { get; set; }
@@ -606,22 +561,22 @@ namespace DevExpress.Web {
 		public virtual EditorDecorationStyle NullTextStyle { get; set; }
 	}
 	public partial class TokenCollectionConverter {
-		protected virtual TokenCollection CreateEmptyTokenCollection() { return default(TokenCollection); }
+		protected virtual TokenCollection CreateEmptyTokenCollection() { return new TokenCollection(); }
 	}
 	public partial class TreeViewNode {
-		protected virtual TreeViewNodeCollection CreateNodesCollection() { return default(TreeViewNodeCollection); }
+		protected virtual TreeViewNodeCollection CreateNodesCollection() { return new TreeViewNodeCollection(); }
 		public virtual bool Checked { get; set; }
-		public virtual CheckState CheckState { get; set; }
+		public virtual CheckState CheckState { get; internal set; }
 	}
 	public partial class TreeViewNodeCollection {
-		protected virtual TreeViewNode CreateNewNode(string text, string name, string iconCssClass, string navigateUrl, string target) { return default(TreeViewNode); }
+		protected virtual TreeViewNode CreateNewNode(string text, string name, string iconCssClass, string navigateUrl, string target) { return new TreeViewNode(); }
 		protected virtual Type[] GetKnownTypes() { return default(Type[]); }
 	}
 	public partial class TreeViewVirtualModeCreateChildrenEventArgs {
 		protected internal virtual IList<TreeViewNode> GetChildren() { return default(IList<TreeViewNode>); }
 	}
 	public partial class VirtualModeTreeViewDataMediator {
-		protected virtual TreeViewNode CreateRootNode() { return default(TreeViewNode); }
+		protected virtual TreeViewNode CreateRootNode() { return new TreeViewNode(); }
 	}
 }
 namespace DevExpress.Web.Internal {
@@ -634,7 +589,7 @@ namespace DevExpress.Web.Internal {
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
 	public partial class CheckEditDisplayControl {
-		protected virtual Control CreateInternalCheckboxControl() { return default(Control); }
+		protected virtual Control CreateInternalCheckboxControl() { return new Control(); }
 	}
 	public partial class ItemsControl<T> {
 		protected virtual bool HasRootTag() { return default(bool); }
@@ -655,23 +610,66 @@ namespace DevExpress.Web.Rendering {
 	using DevExpress.Web.Internal;
 	public partial class GridViewRenderHelper {
 		public virtual List<object> GetCustDialogCheckBoxProperties() { return default(List<object>); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return default(EditorsFactory); }
+		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual ASPxGridCommandButtonEventArgs CreateGridCommandButtonEventArgs(object buttonOwner, GridCommandButtonType buttonType, string text, ImageProperties image, ButtonControlStyles style, int visibleIndex, bool isEditingRow, GridCommandButtonRenderMode renderType) { return default(ASPxGridCommandButtonEventArgs); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
 		public virtual bool RequireRenderContextMenu { get; set; }
-		protected virtual TableCell CreateContentCell(System.Web.UI.WebControls.TableRow row, GridViewColumn column, int index, int visibleRowIndex) { return default(TableCell); }
-		protected virtual TableCell CreateInlineEditorCell(GridViewColumn column, int index, int visibleRowIndex) { return default(TableCell); }
+		protected virtual TableCell CreateContentCell(System.Web.UI.WebControls.TableRow row, GridViewColumn column, int index, int visibleRowIndex) { return new TableCell(); }
+		protected virtual TableCell CreateInlineEditorCell(GridViewColumn column, int index, int visibleRowIndex) { return new TableCell(); }
 		public virtual void ApplyEditorSettings(ASPxEditBase baseEditor, IWebGridDataColumn column) { }
 		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return default(bool); }
 		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return default(bool); }
-		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return default(ASPxWebControlBase); }
-		protected virtual TableCell CreateGridTableCell(bool removeLeftBorder, bool removeRightBorder) { return default(TableCell); }
-		protected virtual TableCell CreateTemplateCell(System.Web.UI.WebControls.TableRow row, int spanCount) { return default(TableCell); }
+		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return new ASPxWebControlBase(); }
+		protected virtual TableCell CreateGridTableCell(bool removeLeftBorder, bool removeRightBorder) { return new TableCell(); }
+		protected virtual TableCell CreateTemplateCell(System.Web.UI.WebControls.TableRow row, int spanCount) { return new TableCell(); }
 		protected virtual string CreateHighlightHTMLFormat() { return default(string); }
-		protected internal virtual EditPropertiesBase CreatePropertiesByDataType(Type type) { return default(EditPropertiesBase); }
-		protected internal virtual EditPropertiesBase CreateProperties(string editType) { return default(EditPropertiesBase); }
-		protected virtual Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return default(Control); }
+		protected internal virtual EditPropertiesBase CreatePropertiesByDataType(Type type) { return new EditPropertiesBase(); }
+		protected internal virtual EditPropertiesBase CreateProperties(string editType) { return new EditPropertiesBase(); }
+		protected virtual Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return new Control(); }
 		public virtual GridCommandColumnButtonControl CreateCommandButtonControl(object owner, GridCommandButtonType buttonType, int visibleIndex, bool postponeClick) { return default(GridCommandColumnButtonControl); }
 		protected virtual ImageProperties GetCommandButtonImage(GridCommandButtonType buttonType, GridCommandButtonSettings buttonSettings) { return default(ImageProperties); }
+	}
+}
+namespace DevExpress.Web {
+	using System;
+	using System.Collections.Specialized;
+	using System.Web;
+	using System.Web.UI;
+	using DevExpress.Data.Filtering;
+	using DevExpress.Web.Internal;
+
+	public partial class CardViewRenderHelper {
+		/// <summary>The card view lays its cards out as a table unless a derived helper says otherwise.</summary>
+		public virtual Layout LayoutMode { get { return Layout.Table; } }
+		/// <summary>The plain helper draws no command button control of its own; a derived helper makes one.</summary>
+		public virtual DevExpress.Web.Rendering.GridCommandColumnButtonControl CreateCommandButtonControl(object owner, GridCommandButtonType buttonType, int visibleIndex, bool postponeClick) { return null; }
+	}
+	public partial class ListBoxItemsSerializingHelper {
+		/// <summary>The markup an item's template gives, rendered into a string (empty without a template).</summary>
+		protected virtual string GetItemTemplateRenderResult(ListEditItem item, ITemplate template) {
+			if(template == null) return string.Empty;
+			var container = new System.Web.UI.WebControls.PlaceHolder();
+			template.InstantiateIn(container);
+			using(var writer = new System.IO.StringWriter()) {
+				using(var html = new HtmlTextWriter(writer)) container.RenderControl(html);
+				return writer.ToString();
+			}
+		}
+	}
+	public partial class ListBoxProperties {
+		/// <summary>Puts an item's value and text into the values a data source update takes.</summary>
+		protected virtual void InitializeValuesDictionary(ListEditItem item, OrderedDictionary values) {
+			if(item == null || values == null) return;
+			values["Value"] = item.Value;
+			values["Text"] = item.Text;
+		}
+	}
+	public partial class RealModeTreeViewDataMediator {
+		/// <summary>The plain mediator takes nothing from a site map node; a derived mediator copies what its nodes show.</summary>
+		protected virtual void DataBindPropertiesToSiteMapNode(TreeViewNode node, SiteMapNode siteMapNode) { }
+	}
+	public partial class GridViewFilterHelper {
+		/// <summary>The arguments of a column's auto-filter event: the criteria made from the typed value.</summary>
+		protected virtual GridAutoFilterEventArgs CreateCriteriaArgs(IWebGridDataColumnBase column, CriteriaOperator criteria, string value, GridViewAutoFilterEventKind kind) { return new GridAutoFilterEventArgs(criteria, kind, value); }
 	}
 }

@@ -12,7 +12,7 @@ Imports Xunit
 Public NotInheritable Class AmbienteDelivery
     Implements IDisposable
 
-    Public Const Loja As Integer = 9760
+    Public Const Loja As Integer = 9790
     Public Const Caixa As Integer = 1
     Public Const Operador As Integer = 940
     Public ReadOnly Banco As New AmbienteVendas
@@ -60,8 +60,8 @@ Public NotInheritable Class AmbienteDelivery
                                      "VALUES(@p0,@p1,@p2,@p3,@p4,NOW(),NOW(),'1990-05-17','1990-05-17',@p5,@p6,@p7,'FISICA',0,0,'FEMININO','Não Informado','Não Informado',@p8,@p9,'RUA DAS FLORES','10','CENTRO','NITEROI','RJ','RIO DE JANEIRO'); SELECT LAST_INSERT_ID() AS id",
                                      nome, sobrenome, nome & " " & sobrenome, Caixa, Loja, ddd, telefone, taxa,
                                      If(jaPediu, CObj(Date.Today), DBNull.Value), If(jaPediu, CObj(Date.Now), DBNull.Value)).Rows(0)(0))
-        Banco.Consulta("INSERT INTO gw_clientes_endereco(codigo_cliente,idloja,endereco,numero,complemento,bairro,cidade,uf,ativo,valor_taxa,excluido) " &
-                       "VALUES(@p0,@p1,'RUA DAS FLORES','10','','CENTRO','NITEROI','RJ',1,@p2,0)", id, Loja, taxa)
+        Banco.Consulta("INSERT INTO gw_clientes_endereco(codigo_cliente,idloja,cep,endereco,numero,complemento,referencia,bairro,cidade,estado,uf,ativo,valor_taxa,excluido) " &
+                       "VALUES(@p0,@p1,'24020000','RUA DAS FLORES','10','','','CENTRO','NITEROI','RJ','RJ',1,@p2,0)", id, Loja, taxa)
         Banco.Consulta("INSERT INTO gw_contatos_gerais(numero_caixa,idloja,codigo_setor,descricao_setor,ddd,telefone) VALUES(@p0,@p1,@p2,'CLIENTES',@p3,@p4)",
                        Caixa, Loja, id, ddd, telefone)
         Return id

@@ -66,14 +66,8 @@ Public Class DeliveryPedidosTests
         form.Dispose()
     End Sub
 
-    ''' <summary>
-    ''' Write-off (Baixa on the orders screen) of the focused order: the receipt screen opens on the order's control number
-    ''' and looks the order up by it (MesaObterNumeroPedidoPelaMesa, which matches the lines' table number; delivery lines
-    ''' carry their control number elsewhere): the code's own "Não foi possível obter o numero do pedido!", no total, and the
-    ''' order stays pending.
-    ''' </summary>
-    <Fact>
-    Public Sub BaixaDoPedido_AbreORecebimentoPeloControle()
+    ''' <summary>The orders screen listing the two finished orders 7001 (control 11) and 7002 (control 12), the first focused.</summary>
+    Private Function TelaComDoisPedidos() As frm_delivery_pedido_realizados
         Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 7.5D)
         ambiente.InserePedidoFinalizado(7001, 11, id, "MARIA SOUZA", Date.Now.AddMinutes(30), 45)
         ambiente.InserePedidoFinalizado(7002, 12, 2, "JOSE LIMA", Date.Now.AddMinutes(50), 30)
@@ -83,19 +77,46 @@ Public Class DeliveryPedidosTests
         form.CarregaListagemPedidos()
         form.tvPedidos.FocusedRowHandle = 0
         ambiente.MarcaLog()
-        Dim mesa = "", total = ""
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Write-off (Baixa on the orders screen) of the focused order: the receipt screen opens on the order's control number
+    ''' and finds the order by it (its lines carry it in numero_controle_delivery); the next step, the order's customer
+    ''' (DeliveryRetornaCodigoCliente), re-reads the licence file and refuses. The order stays pending.
+    ''' </summary>
+    <Fact>
+    Public Sub BaixaDoPedido_AchaOPedidoPeloControleEParaNaLicenca()
+        Dim form = TelaComDoisPedidos()
+        Dim mesa = ""
         Using janela As New OperaJanela(Of frm_recebimento_venda)(Sub(f)
                                                                       mesa = f.txtMesa.Text
-                                                                      total = f.lblTotal.Text
                                                                       f.Hide()
                                                                   End Sub)
             form.BaixaPedido()
             Assert.True(janela.Executou)
         End Using
         Assert.Equal("11", mesa)
-        Assert.Equal("0,00", total)
-        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Não foi possível obter o numero do pedido!"))
+        Assert.Equal(7001, mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido)
+        Assert.DoesNotContain(mensagens.Textos, Function(t) t.Contains("Não foi possível obter o numero do pedido!"))
+        Dim erros = ambiente.ErrosGravados()
+        Assert.Contains(SemLicenca, erros)
+        Assert.Contains("DeliveryRetornaCodigoCliente", erros)
         Assert.Equal(0, CInt(Coluna("SELECT baixa FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001", Loja)))
+        form.Dispose()
+    End Sub
+
+    ''' <summary>An order written off elsewhere after the list was loaded: its control number finds no open order, and the code says so.</summary>
+    <Fact>
+    Public Sub BaixaDePedidoJaBaixado_DizQueNaoObteveOPedido()
+        Dim form = TelaComDoisPedidos()
+        ambiente.Banco.Consulta("UPDATE gw_vendas SET baixa=1 WHERE idloja=@p0 AND numero_pedido=7001", Loja)
+        Using janela As New OperaJanela(Of frm_recebimento_venda)(Sub(f) f.Hide())
+            form.BaixaPedido()
+            Assert.True(janela.Executou)
+        End Using
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Não foi possível obter o numero do pedido!"))
+        Assert.Equal(0, mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido)
         form.Dispose()
     End Sub
 

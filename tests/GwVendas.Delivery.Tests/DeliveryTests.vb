@@ -271,9 +271,9 @@ Public Class DeliveryTests
         Dim tela = ambiente.TelaDelivery()
         tela.txtTelefone.Text = "988887777"
         mdl_formularios.cadastro.Cliente.CodigoCliente = id
-        Assert.True(tela.CarregaDadosCliente())
+        Assert.True(tela.CarregaDadosCliente(), ambiente.ErrosGravados())
         mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = mdl_formularios.vendasFuncoes.DeliveryObterNumeroPedidoPeloCodigoDoCliente(False)
-        Assert.True(tela.CarregaPedidoCliente())
+        Assert.True(tela.CarregaPedidoCliente(), ambiente.ErrosGravados())
         ambiente.MarcaLog()
         Return tela
     End Function
@@ -282,14 +282,24 @@ Public Class DeliveryTests
         Return ambiente.Banco.Consulta("SELECT descricao_produto, quantidade, total, servico, total_com_servico, numero_controle_delivery FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001 AND excluido=0 ORDER BY id", Loja)
     End Function
 
+    Private Function EnderecosDoCliente(codigoCliente As Integer) As DataTable
+        Return ambiente.Banco.Consulta("SELECT endereco, valor_taxa FROM gw_clientes_endereco WHERE idloja=@p0 AND codigo_cliente=@p1 ORDER BY id", Loja, codigoCliente)
+    End Function
+
     ''' <summary>
     ''' A new fee typed for the open order: the engine puts it on the order's first line (service and total with service).
-    ''' Its last step, keeping the fee on the customer's address, finds no address in the customer it reloads (the customer
-    ''' load fills no address list) and ends with the code's own message; the order keeps the new fee.
+    ''' Its last step keeps the fee on the customer's address: the customer it reloads holds his registered addresses, the
+    ''' active one first (here the newer of two), the fee is put on that one and the customer save is called, which re-reads
+    ''' the licence file and refuses. What that save does after its licence read (GravaEndereco of the list) is then run:
+    ''' the new fee lands on the active address only, and no address is added.
     ''' </summary>
     <Fact>
-    Public Sub TaxaDoPedido_GravaNoPedido()
+    Public Sub TaxaDoPedido_GravaNoPedidoENoEnderecoAtivo()
         Dim tela = TelaComPedido()
+        Dim id = mdl_formularios.cadastro.Cliente.CodigoCliente
+        ambiente.Banco.Consulta("UPDATE gw_clientes_endereco SET ativo=0 WHERE idloja=@p0 AND codigo_cliente=@p1", Loja, id)
+        ambiente.Banco.Consulta("INSERT INTO gw_clientes_endereco(codigo_cliente,idloja,cep,endereco,numero,complemento,referencia,bairro,cidade,estado,uf,ativo,valor_taxa,excluido) " &
+                                "VALUES(@p0,@p1,'24030000','RUA NOVA','200','','','INGA','NITEROI','RJ','RJ',1,7.5,0)", id, Loja)
         Assert.Equal("11", tela.lblNumeroControle.Text)
         tela.txtTaxa.Text = "9,00"
         tela.GravaTaxaEntrega()
@@ -297,7 +307,33 @@ Public Class DeliveryTests
         Assert.Equal(45D, CDec(linha("total")))
         Assert.Equal(9D, CDec(linha("servico")))
         Assert.Equal(54D, CDec(linha("total_com_servico")))
+        Assert.DoesNotContain(mensagens.Textos, Function(t) t.Contains("Endereço do cliente não localizado"))
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains(SemLicenca))
+        Assert.Contains("TorvaBex.Vendas.DeliveryAlteraTaxaEntregaFixa", ambiente.ErrosGravados())
+
+        ' The refusal comes from the customer save: the fee was already put on the reloaded customer's first address.
+        Dim cliente = mdl_formularios.vendasFuncoes.cadastro.Cliente
+        Assert.Equal({"RUA NOVA", "RUA DAS FLORES"}, cliente.Endereco.Select(Function(e) e.Endereco).ToArray())
+        Assert.Equal(9.0, cliente.Endereco(0).ValorTaxaEntrega)
+        cliente.GravaEndereco(cliente.Endereco)
+        Dim enderecos = EnderecosDoCliente(id)
+        Assert.Equal(2, enderecos.Rows.Count)
+        Assert.Equal("RUA DAS FLORES", enderecos.Rows(0)("endereco"))
+        Assert.Equal(7.5D, CDec(enderecos.Rows(0)("valor_taxa")))
+        Assert.Equal("RUA NOVA", enderecos.Rows(1)("endereco"))
+        Assert.Equal(9D, CDec(enderecos.Rows(1)("valor_taxa")))
+    End Sub
+
+    ''' <summary>A customer with no registered address: the fee goes on the order and its last step ends with the code's own message.</summary>
+    <Fact>
+    Public Sub TaxaDoPedido_ClienteSemEndereco_DizEnderecoNaoLocalizado()
+        Dim tela = TelaComPedido()
+        ambiente.Banco.Consulta("DELETE FROM gw_clientes_endereco WHERE idloja=@p0", Loja)
+        tela.txtTaxa.Text = "9,00"
+        tela.GravaTaxaEntrega()
+        Assert.Equal(54D, CDec(Linhas().Rows(0)("total_com_servico")))
         Assert.Contains(mensagens.Textos, Function(t) t.Contains("Endereço do cliente não localizado, não foi possível alterar a taxa de entrega!"))
+        Assert.Empty(mdl_formularios.vendasFuncoes.cadastro.Cliente.Endereco)
     End Sub
 
     ''' <summary>

@@ -43,6 +43,7 @@ Public Class FavoritosTests
             Assert.DoesNotContain("NullReferenceException", ambiente.ErrosGravados())
             Assert.Equal({"PIZZAS", "BEBIDAS"}, Textos(form.tcSubGrupo))
             Assert.Equal({"101", "102"}, Textos(form.tcProdutoCardapio))
+            ' A tile control starts with 5 rows (its default).
             form.tcProdutoCardapio.Groups(0).Items(0).Checked = True
             form.cboTitulos.cbo.Text = "NOITE"
             ambiente.MarcaLog()

@@ -162,3 +162,26 @@ Public NotInheritable Class AmbienteRelatorios
         Banco.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' What each report test class starts from: the shared set-up, the store's rows cleared, the program's state after the licence
+''' check, message boxes answered OK, and the two days the reports are asked about (today and two months back).
+''' </summary>
+Public MustInherit Class TestesRelatorios
+    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
+
+    Protected ReadOnly ambiente As AmbienteRelatorios
+    Protected ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
+    Protected ReadOnly hoje As Date = Date.Today
+    Protected ReadOnly antes As Date = Date.Today.AddMonths(-2)
+
+    Protected Sub New(a As AmbienteRelatorios)
+        ambiente = a
+        ambiente.Limpa()
+        ambiente.PreparaPrograma()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mensagens.Dispose()
+    End Sub
+End Class

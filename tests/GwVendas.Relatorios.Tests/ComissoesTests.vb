@@ -7,16 +7,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' recorded and the couriers' fees, for the period, and for the open till (Resumo de Comissões).
 ''' </summary>
 Public Class ComissoesTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
     End Sub
 
     ''' <summary>Table sales with 10% service for two waiters, a delivery with the courier's 6 fee, and tips.</summary>
@@ -53,9 +47,5 @@ Public Class ComissoesTests
         Assert.Equal({"JOAO=10", "MARIA=5"}, Secao(resumo, "Comissões", "nome_atendente", "servico"))
         Assert.Equal({"JOAO=3", "MARIA=2"}, Secao(resumo, "Repiques", "nome_atendente", "valor"))
         Assert.Equal({"5=6"}, Secao(resumo, "Taxas", "delivery_codigo_entregador", "servico"))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -7,16 +7,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' give-ups while the item was being entered), cover charge per person, ingredients used and fractional products.
 ''' </summary>
 Public Class ItensDaVendaTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
     End Sub
 
     Private Shared Function Pares(dados As DataTable, chave As String, valor As String) As IEnumerable(Of String)
@@ -99,9 +93,5 @@ Public Class ItensDaVendaTests
         Dim dados = ambiente.Gera(DescricaoPerfilEnum.TelaRelatorioVendaProduto, "Produtos Fracionados")
         Assert.Equal({"QUEIJO KG=2"}, Pares(dados, "descricao_produto", "contador"))
         Assert.Equal(0.85, CDbl(dados.Rows(0)("quantidade")), 3)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -8,15 +8,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' own licence message and leave nothing behind.
 ''' </summary>
 Public Class LicencaRelatoriosTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         ambiente.Banco.Consulta("DELETE FROM gw_impressor WHERE idloja=@p0", Loja)
     End Sub
 
@@ -41,9 +36,5 @@ Public Class LicencaRelatoriosTests
             Assert.Null(form.grdControlRelatorio.DataSource)
         End Using
         Assert.Contains("Arquivo de licença não foi encontrado!", ambiente.ErrosGravados())
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

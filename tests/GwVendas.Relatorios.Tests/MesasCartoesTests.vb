@@ -7,16 +7,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' partial bills, each from the rows those screens record.
 ''' </summary>
 Public Class MesasCartoesTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
     End Sub
 
     ''' <summary>
@@ -83,9 +77,5 @@ Public Class MesasCartoesTests
         Next
         Dim dados = ambiente.Gera(DescricaoPerfilEnum.TelaMapaSalaoConfig, opcao)
         Assert.Equal({faixa}, dados.Rows.Cast(Of DataRow).Select(Function(r) r("inicio") & "-" & r("final")))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

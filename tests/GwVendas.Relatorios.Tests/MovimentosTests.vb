@@ -7,17 +7,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' the rows the till's screens record, this month's only (an older row of each is left out).
 ''' </summary>
 Public Class MovimentosTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
-    Private ReadOnly antes As Date = Date.Today.AddMonths(-2)
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
     End Sub
 
     Private Function Valores(dados As DataTable, Optional campo As String = "valor") As IEnumerable(Of Double)
@@ -87,9 +80,5 @@ Public Class MovimentosTests
         Next
         Dim dados = ambiente.Gera(DescricaoPerfilEnum.TelaPendura, opcao)
         Assert.Equal(esperado.Split(";"c), dados.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("cupom"))).OrderBy(Function(s) s))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

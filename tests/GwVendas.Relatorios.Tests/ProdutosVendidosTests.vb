@@ -8,17 +8,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' NOITE), two months ago 3 juices (24).
 ''' </summary>
 Public Class ProdutosVendidosTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
-    Private ReadOnly antes As Date = Date.Today.AddMonths(-2)
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         ambiente.InsereItem(101, 10, "PIZZA CALABRESA", "PIZZAS", "SALGADAS", 2, 45, hoje.AddHours(12), modulo:="MESA", periodo:="TARDE", atendente:=1, nomeAtendente:="JOAO", custo:=30)
         ambiente.InsereItem(102, 10, "PIZZA CALABRESA", "PIZZAS", "SALGADAS", 1, 45, hoje.AddHours(20), modulo:="DELIVERY", atendente:=2, nomeAtendente:="MARIA", cliente:=7, nomeCliente:="ANA SOUZA", custo:=15)
         ambiente.InsereItem(102, 20, "SUCO LARANJA", "BEBIDAS", "SUCOS", 1, 8, hoje.AddHours(20), modulo:="DELIVERY", atendente:=2, nomeAtendente:="MARIA", cliente:=7, nomeCliente:="ANA SOUZA", custo:=3)
@@ -91,9 +84,5 @@ Public Class ProdutosVendidosTests
         Assert.Equal(2, dados.Rows.Count)
         Assert.Equal(45.0, CDbl(pizza("custo")))
         Assert.Equal(90.0, CDbl(pizza("lucro_prejuizo")))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

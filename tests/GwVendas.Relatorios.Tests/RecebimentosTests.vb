@@ -8,16 +8,10 @@ Imports GwVendas.Relatorios.Tests.AmbienteRelatorios
 ''' (till 2, closing 6, delivery, NOITE), a voided PIX 10 today, cash 24 two months ago.
 ''' </summary>
 Public Class RecebimentosTests
-    Implements IClassFixture(Of AmbienteRelatorios), IDisposable
-
-    Private ReadOnly ambiente As AmbienteRelatorios
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.OK)
-    Private ReadOnly hoje As Date = Date.Today
+    Inherits TestesRelatorios
 
     Public Sub New(a As AmbienteRelatorios)
-        ambiente = a
-        ambiente.Limpa()
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         ambiente.InsereItem(101, 10, "PIZZA CALABRESA", "PIZZAS", "SALGADAS", 2, 45, hoje.AddHours(12))
         ambiente.InsereItem(102, 10, "PIZZA CALABRESA", "PIZZAS", "SALGADAS", 1, 45, hoje.AddHours(20), caixaNumero:=2)
         ambiente.InsereItem(102, 20, "SUCO LARANJA", "BEBIDAS", "SUCOS", 1, 8, hoje.AddHours(20), caixaNumero:=2)
@@ -96,9 +90,5 @@ Public Class RecebimentosTests
         Dim base = ambiente.Gera(DescricaoPerfilEnum.TelaPrevisaoMovimento, "1", Sub(f) f.cboStatus.Text = "BAIXA REALIZADA")
         Assert.Equal({"HAMBURGUER"}, base.DataSet.Tables("Produtos Vendidos").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("descricao_produto"))))
         Assert.Equal({"DINHEIRO=40"}, base.DataSet.Tables("Recebimentos").Rows.Cast(Of DataRow).Select(Function(r) r("descricao") & "=" & CDbl(r("valor"))))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -151,4 +151,81 @@ Public Class PizzaTests
             Assert.Empty(vigia.Abertas)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Editing the posted pizza from the counter touch screen (its edit of a special item, EditaProdutoEspecial): the pizza builder
+    ''' opens on the posted pizza (idLancamentoEdicao), and its loader of the posted parts (Vendas.CarregaItensMontagem) re-reads
+    ''' the licence file: the code's licence message, the builder lists nothing, and the posted rows stay as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub Pizza_EdicaoDaPizzaLancadaRelêALicenca()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim tela = MontaPizza(mensagens,
+                Sub(f)
+                    EscolheObrigatorio(f, 703)
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Dim antes = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.True(antes.Rows.Count = 2, "itens: " & antes.Rows.Count & " " & mensagens.ToString)
+            Dim pizza = CLng(antes.Rows(0)("principal_id"))
+            mensagens.Textos.Clear()
+            Dim listados As Integer = -1
+            Dim edicao As Double = 0
+            Using janela As New OperaJanela(Of frm_pizza_lancamento_touch)(
+                Sub(f)
+                    edicao = f.idLancamentoEdicao
+                    listados = f.tvProdutos.RowCount
+                End Sub)
+                tela.EditaProdutoEspecial()
+                Assert.True(janela.Executou, "a montagem não abriu: " & mensagens.ToString)
+                If janela.Erro IsNot Nothing Then Throw janela.Erro
+            End Using
+            Assert.Equal(CDbl(pizza), edicao)
+            Assert.Equal(0, listados)
+            Assert.True(mensagens.Disse("licença"), mensagens.ToString)
+            Dim depois = AmbienteEspeciais.Itens(ambiente, Loja)
+            Assert.Equal(2, depois.Rows.Count)
+            Assert.Equal(antes.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), depois.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The search inside the pizza builder: a name typed in its code field opens the product search with it (PesquisaProduto, as
+    ''' the field's key does); the flavour chosen there comes back with its description. Adding it with Enter (GravaProdutoTeclado)
+    ''' goes through the product's group checks, which re-read the licence file: the code's licence message, the flavour not added.
+    ''' </summary>
+    <Fact>
+    Public Sub Pizza_PesquisaNaMontagemAchaOSaborEOLancamentoRelêALicenca()
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim descricao As String = ""
+            Dim listados As Integer = -1
+            Dim linhas As Integer = -1
+            Dim disse As String = ""
+            MontaPizza(mensagens,
+                Sub(f)
+                    Using pesquisa As New OperaJanela(Of frm_pesquisa_produtos)(
+                        Sub(p)
+                            listados = p.tvProdutos.RowCount
+                            p.tvProdutos.FocusedRowHandle = 0
+                            p.ConfirmaProduto()
+                        End Sub)
+                        f.txtCodigo.txt.Text = "PORTUGUESA"
+                        f.PesquisaProduto()
+                        If pesquisa.Erro IsNot Nothing Then Throw pesquisa.Erro
+                    End Using
+                    descricao = f.lblDescricao.Text & " " & f.txtCodigo.txt.Text
+                    mensagens.Textos.Clear()
+                    f.GravaProdutoTeclado()
+                    disse = mensagens.ToString
+                    linhas = f.tvProdutos.RowCount
+                End Sub)
+            Assert.Equal(1, listados)
+            Assert.Equal("Pizza Portuguesa 705", descricao)
+            Assert.Contains("Arquivo de licença não foi encontrado!", disse)
+            Assert.Equal(1, linhas)
+            Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
 End Class

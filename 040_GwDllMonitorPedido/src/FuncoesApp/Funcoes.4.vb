@@ -147,7 +147,7 @@ Partial Public Class Funcoes
                             Exit Select
                         Case Else
 
-                            vendas.LancamentoDados.Modulo = ModuloSistema.App_Delivery
+                            vendas.LancamentoDados.Modulo = ModuloSistema.DELIVERY
                             vendas.LancamentoDados.CodigoAtendente = 9999
                             vendas.LancamentoDados.NomeAtendente = "MONITOR DE PEDIDO GW"
                             vendas.LancamentoDados.MesaCartao = 0

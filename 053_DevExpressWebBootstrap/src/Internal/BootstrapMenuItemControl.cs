@@ -74,7 +74,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
 		protected override bool IsAccessible {
 			get { return Menu.IsAccessibilityCompliantRender(); }
 		}
-		protected override Internal.BootstrapBadgeProperties Badge {
+		protected override BootstrapBadgeProperties Badge {
 			get { 
 				if(Item is BootstrapMenuItem)
 					return ((BootstrapMenuItem)Item).Badge;

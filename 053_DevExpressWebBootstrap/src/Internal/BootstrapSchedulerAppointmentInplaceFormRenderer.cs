@@ -4,6 +4,7 @@ using System.Web.UI.WebControls;
 using DevExpress.Web.ASPxScheduler;
 using DevExpress.Web.ASPxScheduler.Internal;
 using DevExpress.Web.Internal;
+using DevExpress.XtraScheduler;
 namespace DevExpress.Web.Bootstrap.Internal {
 	/// <summary>
 	/// Renders the inline subject editor; it is always shown as a non-modal popup next to the

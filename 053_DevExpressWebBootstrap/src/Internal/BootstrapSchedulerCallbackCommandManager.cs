@@ -1,6 +1,7 @@
 using System;
 using System.Web.UI;
 using DevExpress.Web.ASPxScheduler;
+using DevExpress.Web.ASPxScheduler.Dialogs;
 using DevExpress.Web.ASPxScheduler.Internal;
 using DevExpress.Web.Internal;
 using DevExpress.XtraScheduler;

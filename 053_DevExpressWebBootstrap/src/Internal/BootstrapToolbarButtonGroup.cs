@@ -66,11 +66,11 @@ namespace DevExpress.Web.Bootstrap.Internal {
 			: base(item, new BootstrapToolbarItem[] { item }) {
 		}
 		protected override void CreateControlHierarchy() {
-			Controls.Add(CreateItemControl(ParentItem));
+			Controls.Add(CreateItemControl((BootstrapToolbarItem)ParentItem));
 			// In drop-down mode the item itself stays clickable, and a separate caret button opens
 			// the submenu.
 			if(Toolbar.IsDropDownMode(ParentItem))
-				Controls.Add(new BootstrapToolbarPopOutButton(ParentItem));
+				Controls.Add(new BootstrapToolbarPopOutButton((BootstrapToolbarItem)ParentItem));
 			// Submenu lists are skipped in the designer, which shows only the top-level button.
 			if(!DesignMode) {
 				if(Toolbar.GetMenuTemplate(ParentItem) != null)

@@ -1,0 +1,70 @@
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports Xunit
+
+''' <summary>
+''' The till closing report's summary (045 cls_fechamento_de_caixa.ObtemResumoFechamento) from the closed till's sales in
+''' gw_vendas_acumulado: the service of the tables and cards and the delivery fee, each from its own module. Store 9453,
+''' closing 77. The report object is built as the service holds it after the licence check (its constructor stops at the
+''' missing licence file).
+''' </summary>
+Public Class FechamentoEnums2Tests
+    Implements IDisposable
+
+    Private Const Loja As Integer = 9453
+    Private Const NumeroCaixa As Integer = 5
+    Private Const Fechamento As Integer = 77
+    Private ReadOnly ambiente As New AmbienteConfiguracao()
+
+    Public Sub New()
+        Limpa()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Limpa()
+        ambiente.Dispose()
+    End Sub
+
+    Private Sub Limpa()
+        For Each tabela In {"gw_vendas_acumulado", "gw_caixa_detalha_acumulado", "gw_caixa_detalha", "gw_vendas"}
+            ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
+        Next
+    End Sub
+
+    Private Sub Venda(numeroPedido As Integer, modulo As String, total As Decimal, servico As Decimal)
+        ambiente.Consulta("INSERT INTO gw_vendas_acumulado (idloja, numero_caixa, numero_abertura_caixa, numero_pedido, mesa, modulo, descricao_produto, quantidade, total, servico, excluido, baixa) " &
+                          "VALUES (@p0, @p1, @p2, @p3, 1, @p4, 'PRATO', 1, @p5, @p6, 0, 1)", Loja, NumeroCaixa, Fechamento, numeroPedido, modulo, total, servico)
+    End Sub
+
+    <Fact>
+    Public Sub ResumoDoFechamento_ServicoDasMesasETaxaDeEntrega()
+        Venda(9001, "MESA", 100D, 10D)
+        Venda(9002, "CARTAO", 50D, 5D)
+        Venda(9003, "DELIVERY", 40D, 7D)
+        Venda(9004, "BALCAO", 30D, 0D)
+
+        Dim relatorio = NovoRelatorio()
+        relatorio.IdLoja = Loja
+        relatorio.NumeroFechamento = Fechamento
+        Assert.True(relatorio.ObtemResumoFechamento())
+
+        Assert.Equal(15D, relatorio.Servico)
+        Assert.Equal(7D, relatorio.TaxaEntrega)
+        Assert.Contains("Taxa Entrega(+)", relatorio.ConteudoFechamento)
+    End Sub
+
+    ''' <summary>The report as its construction leaves it after a valid licence: the services it makes, its licence holding this store.</summary>
+    Private Function NovoRelatorio() As GwDllImpressor.cls_fechamento_de_caixa
+        Dim tipo = GetType(GwDllImpressor.cls_fechamento_de_caixa)
+        Dim relatorio = CType(FormatterServices.GetUninitializedObject(tipo), GwDllImpressor.cls_fechamento_de_caixa)
+        Dim licenca As New GwLicenca.Gw.Licenca
+        licenca.Cliente.Add(Ambiente.DadosLicenca(Loja, NumeroCaixa))
+        For Each par In {New KeyValuePair(Of String, Object)("licenca", licenca), New KeyValuePair(Of String, Object)("utilitarios", New CytaRio.Funcoes),
+                         New KeyValuePair(Of String, Object)("configuracao", ambiente.NovaConfiguracao(NumeroCaixa, Loja))}
+            tipo.GetField(par.Key, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(relatorio, par.Value)
+        Next
+        tipo.GetField("_conteudoFechamento", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(relatorio, "")
+        tipo.GetField("_qtdColunasImpressora", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(relatorio, 40)
+        Return relatorio
+    End Function
+End Class
