@@ -18,7 +18,7 @@ Public Class CertificadoListagemTests
         loja.Open(OpenFlags.ReadWrite)
         loja.Add(certificado)
         Try
-            Using tela As New GwFiscal.frm_certificado_listagem
+            Using mensagens As New RespondeMensagens(), tela As New GwFiscal.frm_certificado_listagem
                 tela.NovoFormLoad()
                 Dim vista = CType(GetType(GwFiscal.frm_certificado_listagem).GetProperty("grdViewCert", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(tela), DevExpress.XtraGrid.Views.Grid.GridView)
                 Dim linha = -1
@@ -33,6 +33,7 @@ Public Class CertificadoListagemTests
                 Assert.Equal("11222333000181", tela.certificado.cnpj)
                 Assert.Equal("LOJA CERTIFICADA 9820", tela.certificado.razaoSocial)
                 Assert.Equal(certificado.GetSerialNumberString(), tela.certificado.numeroSerie)
+                Assert.Empty(mensagens.Textos)
             End Using
         Finally
             loja.Remove(certificado)

@@ -27,13 +27,14 @@ Public Class ManifestacaoConfirmadasTests
         Nota("NOTA-CONFIRMADA", "CONFIRMADO")
         Nota("NOTA-PENDENTE", "PENDENTE")
 
-        Using tela As New GwFiscal.frm_nfe_manifestacao_confirmadas(1, "OPERADOR", Loja)
+        Using mensagens As New RespondeMensagens(), tela As New GwFiscal.frm_nfe_manifestacao_confirmadas(1, "OPERADOR", Loja)
             GetType(GwFiscal.frm_nfe_manifestacao_confirmadas).GetField("fiscal", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(tela, ambiente.NovoEmissor())
             tela.NovoFormLoad()
 
             Dim grade = CType(GetType(GwFiscal.frm_nfe_manifestacao_confirmadas).GetProperty("grdControlNfe", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(tela), DevExpress.XtraGrid.GridControl)
             Dim dados = CType(grade.DataSource, DataTable)
             Assert.Equal({"NOTA-CONFIRMADA"}, dados.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("chave"))).ToArray())
+            Assert.Empty(mensagens.Textos)
         End Using
     End Sub
 End Class

@@ -27,11 +27,12 @@ Public Class NfseEmissorTests
         Nota(1, 0)
         Nota(2, 1)
 
-        Using tela = TelaAposLicenca()
+        Using mensagens As New RespondeMensagens(), tela = TelaAposLicenca()
             tela.NovoFormLoad()
             Assert.Equal({1L}, Controles(tela, "grdControlPendente"))
             tela.FiltroNFSe()
             Assert.Equal({2L}, Controles(tela, "grdControlGeradas"))
+            Assert.Empty(mensagens.Textos)
         End Using
     End Sub
 

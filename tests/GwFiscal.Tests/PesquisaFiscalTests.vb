@@ -28,7 +28,7 @@ Public Class PesquisaFiscalTests
         Cupom(2, "NFCE", 0)
         Cupom(3, "SAT", -3)
 
-        Using tela = TelaAposLicenca()
+        Using mensagens As New RespondeMensagens(), tela = TelaAposLicenca()
             tela.NovoFormLoad()
             tela.Pesquisa()
             Assert.Equal({1L}, Pedidos(tela))
@@ -36,6 +36,7 @@ Public Class PesquisaFiscalTests
             Controle(Of DevExpress.XtraEditors.ComboBoxEdit)(tela, "cboDoc").Text = "NFCE"
             tela.Pesquisa()
             Assert.Equal({2L}, Pedidos(tela))
+            Assert.Empty(mensagens.Textos)
         End Using
     End Sub
 

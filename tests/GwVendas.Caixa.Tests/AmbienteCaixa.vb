@@ -66,6 +66,19 @@ Public NotInheritable Class AmbienteCaixa
         If Not Vendas.GravaProdutoVenda(TorvaBex.SetorLancamento.CAIXA, False, False) Then Throw New InvalidOperationException("item não lançado")
     End Sub
 
+    ''' <summary>
+    ''' A table's bill as the table screen leaves it: the till's emitter set, the till opened with troco, 2 units of a new product
+    ''' posted by the counter engine (posting on a table re-reads the licence file) and moved to the table, the engine on MESA.
+    ''' </summary>
+    Public Sub ContaDeMesa(produto As Integer, descricao As String, preco As Decimal, troco As Decimal, mesa As Integer)
+        Ambiente.InsereProduto(Loja, produto, descricao, preco)
+        DefineEmissor()
+        AbreCaixa(troco)
+        VendaNoBalcao(produto, 2)
+        Ambiente.Consulta("UPDATE gw_vendas SET modulo='MESA', mesa=@p1, numero_mesa=@p1, pedido_finalizado=1 WHERE idloja=@p0", Loja, mesa)
+        Vendas.LancamentoDados.Modulo = CytaRio.ModuloSistema.MESA
+    End Sub
+
     ''' <summary>mdl_formularios.CarregaFormularios and what frm_load_sistema sets after the licence check and the login.</summary>
     Public Sub CarregaFormularios()
         Define("utilitarios", New CytaRio.Funcoes)

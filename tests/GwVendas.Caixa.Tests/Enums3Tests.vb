@@ -16,12 +16,7 @@ Public Class Enums3FechamentoContaTests
     Private ReadOnly caixa As New AmbienteCaixa(9810, 1, 981, "ELISA", "ROCHA")
 
     Public Sub New()
-        caixa.Ambiente.InsereProduto(caixa.Loja, 781, "REFRIGERANTE", 6D)
-        caixa.DefineEmissor()
-        caixa.AbreCaixa(50D)
-        caixa.VendaNoBalcao(781, 2)
-        caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo='MESA', mesa=@p1, numero_mesa=@p1, pedido_finalizado=1 WHERE idloja=@p0", caixa.Loja, Mesa)
-        caixa.Vendas.LancamentoDados.Modulo = ModuloSistema.MESA
+        caixa.ContaDeMesa(781, "REFRIGERANTE", 6D, 50D, Mesa)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -135,39 +130,32 @@ Public Class Enums3RelatorioProdutosTests
         Return form
     End Function
 
+    ''' <summary>A column of the rows that the report screen shows (its grid's data), every message box answered.</summary>
+    Private Function ListaDoRelatorio(tela As GwOffice.EnumGw.DescricaoPerfilEnum, coluna As String) As String()
+        Using mensagens As New RespondeMensagens()
+            Using form = TelaDeRelatorio(tela)
+                Dim dados = TryCast(form.grdControlRelatorio.DataSource, DataTable)
+                Assert.NotNull(dados)
+                Return dados.Rows.Cast(Of DataRow).Select(Function(l) CStr(l(coluna))).ToArray()
+            End Using
+        End Using
+    End Function
+
     ''' <summary>The operators report lists the store's operators (whatever their contract).</summary>
     <Fact>
     Public Sub RelatorioDeOperadores_ListaOsOperadores()
-        Using mensagens As New RespondeMensagens()
-            Using form = TelaDeRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaCadastroOperadores)
-                Dim dados = TryCast(form.grdControlRelatorio.DataSource, DataTable)
-                Assert.NotNull(dados)
-                Assert.Equal({"LUANA"}, dados.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("nome"))).ToArray())
-            End Using
-        End Using
+        Assert.Equal({"LUANA"}, ListaDoRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaCadastroOperadores, "nome"))
     End Sub
 
     ''' <summary>The payment forms report lists the store's payment forms.</summary>
     <Fact>
     Public Sub RelatorioDeFormasDeRecebimento_ListaAsFormas()
-        Using mensagens As New RespondeMensagens()
-            Using form = TelaDeRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaCadastroFormasRecebimento)
-                Dim dados = TryCast(form.grdControlRelatorio.DataSource, DataTable)
-                Assert.NotNull(dados)
-                Assert.Equal({"DINHEIRO", "VISA"}, dados.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("descricao"))).ToArray())
-            End Using
-        End Using
+        Assert.Equal({"DINHEIRO", "VISA"}, ListaDoRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaCadastroFormasRecebimento, "descricao"))
     End Sub
 
     ''' <summary>The products report, opened as the menu opens it (its default option, by group and subgroup), lists the store's products.</summary>
     <Fact>
     Public Sub ListagemDeProdutos_ListaOsProdutosDaLoja()
-        Using mensagens As New RespondeMensagens()
-            Using form = TelaDeRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaRelCadastroProduto)
-                Dim dados = TryCast(form.grdControlRelatorio.DataSource, DataTable)
-                Assert.NotNull(dados)
-                Assert.Equal({"TORTA DE LIMAO"}, dados.Rows.Cast(Of DataRow).Select(Function(l) CStr(l("descricao"))).ToArray())
-            End Using
-        End Using
+        Assert.Equal({"TORTA DE LIMAO"}, ListaDoRelatorio(GwOffice.EnumGw.DescricaoPerfilEnum.TelaRelCadastroProduto, "descricao"))
     End Sub
 End Class

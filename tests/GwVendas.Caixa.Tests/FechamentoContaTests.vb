@@ -14,12 +14,7 @@ Public Class FechamentoContaTests
     Private ReadOnly caixa As New AmbienteCaixa(9501, 4, 21, "CARLA", "DIAS")
 
     Public Sub New()
-        caixa.Ambiente.InsereProduto(caixa.Loja, 701, "CERVEJA LATA", 7.5D)
-        caixa.DefineEmissor()
-        caixa.AbreCaixa(100D)
-        caixa.VendaNoBalcao(701, 2)
-        caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo='MESA', mesa=@p1, numero_mesa=@p1, pedido_finalizado=1 WHERE idloja=@p0", caixa.Loja, Mesa)
-        caixa.Vendas.LancamentoDados.Modulo = ModuloSistema.MESA
+        caixa.ContaDeMesa(701, "CERVEJA LATA", 7.5D, 100D, Mesa)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -28,6 +28,15 @@ Public Class MovimentoCaixaTests
         Return CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM " & tabela & " WHERE idloja=@p0", caixa.Loja).Rows(0)(0))
     End Function
 
+    ''' <summary>The save confirmed (every question answered Yes) stops at the engine's licence re-read, with no success message.</summary>
+    Private Shared Sub ConfirmaERecusaALicenca(grava As Action)
+        Using sim As New RespondeMensagens(DialogResult.Yes)
+            grava()
+            Assert.True(sim.Disse("Arquivo de licença não foi encontrado!"), sim.ToString)
+            Assert.False(sim.Disse("Operação concluída com sucesso!"), sim.ToString)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The payment screen offers the store's cash forms only (as "descricao|id"), checks reason, value and confirmation, and the
     ''' confirmed withdrawal stops at the till's values (CarregaValoresCaixa re-reads the licence file).
@@ -102,11 +111,7 @@ Public Class MovimentoCaixaTests
             Assert.True(mensagens.Disse("Você confirma a gravação deste repique?" & vbNewLine & "Atendente: " & caixa.NomeOperador & vbNewLine & "Valor: 12,50"), mensagens.ToString)
             Assert.True(form.Enabled)
         End Using
-        Using sim As New RespondeMensagens(DialogResult.Yes)
-            form.GravaRepique()
-            Assert.True(sim.Disse("Arquivo de licença não foi encontrado!"), sim.ToString)
-            Assert.False(sim.Disse("Operação concluída com sucesso!"), sim.ToString)
-        End Using
+        ConfirmaERecusaALicenca(AddressOf form.GravaRepique)
         Assert.True(form.Enabled)
         Assert.Equal(0, Linhas("gw_controle_repique"))
     End Sub
@@ -127,11 +132,7 @@ Public Class MovimentoCaixaTests
             form.GravaTroco()
             Assert.True(mensagens.Disse("Você confirma a inserção do troco extra?"), mensagens.ToString)
         End Using
-        Using sim As New RespondeMensagens(DialogResult.Yes)
-            form.GravaTroco()
-            Assert.True(sim.Disse("Arquivo de licença não foi encontrado!"), sim.ToString)
-            Assert.False(sim.Disse("Operação concluída com sucesso!"), sim.ToString)
-        End Using
+        ConfirmaERecusaALicenca(AddressOf form.GravaTroco)
         Assert.True(form.Enabled)
         Assert.Equal(0, Linhas("gw_troco_extra"))
         Assert.Equal(50D, CDec(caixa.Ambiente.Consulta("SELECT troco FROM gw_abertura_caixa WHERE id=@p0", caixa.Abertura).Rows(0)(0)))

@@ -197,3 +197,26 @@ Public NotInheritable Class AmbienteDelivery
         Banco.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' A test class on the delivery fixture: every message box of a test is answered (Yes / OK) and its text kept; the program
+''' prepared (the delivery tables cleared first where asked) and the error log marked.
+''' </summary>
+Public MustInherit Class TestesDelivery
+    Implements IClassFixture(Of AmbienteDelivery), IDisposable
+
+    Protected Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
+    Protected ReadOnly ambiente As AmbienteDelivery
+    Protected ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+
+    Protected Sub New(a As AmbienteDelivery, Optional limpaDelivery As Boolean = False)
+        ambiente = a
+        If limpaDelivery Then ambiente.LimpaDelivery()
+        ambiente.PreparaPrograma()
+        ambiente.MarcaLog()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mensagens.Dispose()
+    End Sub
+End Class

@@ -7,14 +7,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' licence-conflict check of tmrThreadInternet, the offline NFC-e count of the NFCeMonitoramento thread (the methods they call).
 ''' </summary>
 Public Class CargaSistemaTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         ambiente.Banco.Consulta("DELETE FROM gw_licenca_controle WHERE idloja=@p0", Loja)
         ambiente.Banco.Consulta("DELETE FROM gw_fiscal WHERE idloja=@p0", Loja)
         ambiente.MarcaLog()
@@ -83,9 +79,5 @@ Public Class CargaSistemaTests
         Dim emissor As New GwFiscal.Emissor.Funcoes
         AmbienteVendas.PreencheLicencas(emissor, Loja, Caixa)
         Assert.StartsWith("Arquivo de licença não foi encontrado!", Assert.ThrowsAny(Of Exception)(Function() emissor.NFCeQtdCupomOffLine()).Message)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -10,17 +10,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' that list selects (ListaDoMotor).
 ''' </summary>
 Public Class DeliveryPedidosTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.LimpaDelivery()
-        ambiente.PreparaPrograma()
-        ambiente.MarcaLog()
+        MyBase.New(a, limpaDelivery:=True)
     End Sub
 
     ''' <summary>
@@ -301,9 +294,5 @@ Public Class DeliveryPedidosTests
         Assert.False(form.pedidoFinalizado)
         ambiente.SemErros()
         Assert.Equal(0, CInt(Coluna("SELECT pedido_finalizado FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7005", Loja)))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -9,18 +9,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' are tested to stop with the code's own licence message, writing nothing.
 ''' </summary>
 Public Class DeliveryTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
-    Private ReadOnly ambiente As AmbienteDelivery
-    ''' <summary>Every message box of a test is answered (Yes / OK) and its text kept.</summary>
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.LimpaDelivery()
-        ambiente.PreparaPrograma()
-        ambiente.MarcaLog()
+        MyBase.New(a, limpaDelivery:=True)
     End Sub
 
     ''' <summary>The phone of a registered customer: the screen finds him and loads him; the order step then refuses (licence).</summary>
@@ -371,8 +363,4 @@ Public Class DeliveryTests
     Private Function Explica() As String
         Return ambiente.ErrosGravados() & " | caixas: " & String.Join(" || ", mensagens.Textos)
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
-    End Sub
 End Class

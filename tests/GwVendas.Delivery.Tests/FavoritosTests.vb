@@ -7,15 +7,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' their products as tiles; the favourites engine (TorvaBex.cls_cardapio_favorito) re-reads the licence file on every call.
 ''' </summary>
 Public Class FavoritosTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         For Each tabela In {"gw_produto", "gw_grupo", "gw_venda_favorito"}
             ambiente.Banco.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
@@ -69,9 +64,5 @@ Public Class FavoritosTests
         End Using
         Assert.Contains(mensagens.Textos, Function(t) t.Contains("Necessário informar o título do favorito!"))
         ambiente.SemErros()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -7,15 +7,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' terminals and menu favourites, each loaded as its Shown handler loads it.
 ''' </summary>
 Public Class MenuAppsTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.PreparaPrograma()
-        ambiente.MarcaLog()
+        MyBase.New(a)
     End Sub
 
     ''' <summary>
@@ -42,9 +37,5 @@ Public Class MenuAppsTests
         End Using
         Assert.Empty(mensagens.Textos)
         ambiente.SemErros()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -9,15 +9,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 ''' loading screen (frm_load_sistema).
 ''' </summary>
 Public Class MenuElevadoTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
-    Private Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.PreparaPrograma()
+        MyBase.New(a)
         ambiente.Banco.Consulta("DELETE FROM gw_perfil_novo WHERE idloja=@p0", Loja)
         mdl_formularios.vendasFuncoes.Abertura.PerfilOperadorCaixa = "CAIXA"
         mdl_formularios.cadastro.Operadores.CodigoOperador = Operador
@@ -94,8 +89,4 @@ Public Class MenuElevadoTests
     Private Function LogoGravado() As String
         Return CStr(ambiente.Banco.Consulta("SELECT logo FROM mirevel WHERE idloja=@p0", Loja).Rows(0)(0))
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
-    End Sub
 End Class

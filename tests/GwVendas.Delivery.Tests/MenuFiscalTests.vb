@@ -5,15 +5,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 
 ''' <summary>The fiscal menu (frm_menu_fiscal): the options of the till's emitter, NFC-e status and voids, SAT status, ECF reports.</summary>
 Public Class MenuFiscalTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.PreparaPrograma()
-        ambiente.MarcaLog()
+        MyBase.New(a)
     End Sub
 
     ''' <summary>The menu as btnMenuFiscal opens it (NovoFormLoad on Shown) for the till's emitter.</summary>
@@ -90,9 +85,5 @@ Public Class MenuFiscalTests
         End Using
         Assert.Single(mensagens.Textos)
         Assert.Contains(SemLicenca, mensagens.Textos(0))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

@@ -5,16 +5,10 @@ Imports GwVendas.Delivery.Tests.AmbienteDelivery
 
 ''' <summary>The reports (frm_relatorio_base), each from the sales recorded for the store.</summary>
 Public Class RelatoriosTests
-    Implements IClassFixture(Of AmbienteDelivery), IDisposable
-
-    Private ReadOnly ambiente As AmbienteDelivery
-    Private ReadOnly mensagens As New RespondeMensagens(DialogResult.Yes)
+    Inherits TestesDelivery
 
     Public Sub New(a As AmbienteDelivery)
-        ambiente = a
-        ambiente.LimpaDelivery()
-        ambiente.PreparaPrograma()
-        ambiente.MarcaLog()
+        MyBase.New(a, limpaDelivery:=True)
     End Sub
 
     ''' <summary>The report screen as the menu opens it for one report (NovoFormLoad on Shown).</summary>
@@ -78,9 +72,5 @@ Public Class RelatoriosTests
             Assert.Null(form.grdControlRelatorio.DataSource)
         End Using
         Assert.Contains(mensagens.Textos, Function(t) t.Contains("Data inicial superior a data final!"))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mensagens.Dispose()
     End Sub
 End Class

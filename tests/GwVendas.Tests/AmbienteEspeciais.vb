@@ -94,6 +94,63 @@ Public NotInheritable Class AmbienteEspeciais
         Return mdl_formularios.form_mesa_cartao_balcao_touch
     End Function
 
+    ''' <summary>
+    ''' The counter touch screen (AbreBalcaoTouch) with the sub-group's and the product's tiles tapped; passos run on the form (T)
+    ''' that the product opens while it is open (descricao names it in the failure).
+    ''' </summary>
+    Public Shared Function MontaNoBalcao(Of T As Form)(ambiente As AmbienteVendas, loja As Integer, numeroCaixa As Integer, mensagens As RespondeMensagens,
+                                                       subGrupo As String, produto As String, descricao As String, passos As Action(Of T)) As frm_mesa_cartao_balcao_touch
+        Dim tela = AbreBalcaoTouch(ambiente, loja, numeroCaixa, mensagens)
+        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
+        Using janela As New OperaJanela(Of T)(passos)
+            Toca(tiles.tcSubGrupos, subGrupo)
+            Toca(tiles.tcProdutos, produto)
+            Assert.True(janela.Executou, "o formulário " & descricao & " não abriu: " & mensagens.ToString)
+            If janela.Erro IsNot Nothing Then Throw janela.Erro
+        End Using
+        Return tela
+    End Function
+
+    ''' <summary>The required page's choice of product codigo (menu: the special form's tabs), as tapping its row does.</summary>
+    Public Shared Sub EscolheObrigatorio(menu As TileControl, codigo As Double)
+        Toca(menu, "OBRIGATÓRIO")
+        Dim obrig = mdl_formularios.form_pizza_obrigatorio_touch
+        ' Its Shown came while its page was hidden (Mono makes the handle of a hidden child form), and that handler loads only a
+        ' visible form: the load it runs is run here, as the page shows it.
+        If obrig.grdControlProdutos.DataSource Is Nothing Then obrig.NovoFormLoad()
+        For i = 0 To obrig.grdViewProdutos.RowCount - 1
+            Dim linha = obrig.grdViewProdutos.GetDataRow(i)
+            If linha IsNot Nothing AndAlso CDbl(linha("codigo")) = codigo Then obrig.grdViewProdutos.FocusedRowHandle = i
+        Next
+        obrig.GravaItemLancado()
+    End Sub
+
+    ''' <summary>The keyboard screen of the module's tile ("BalcãoTeclado", "MesaTeclado"), as the program reaches it.</summary>
+    Public Shared Function AbreTeclado(ambiente As AmbienteVendas, loja As Integer, numeroCaixa As Integer, modulo As String, mensagens As RespondeMensagens) As frm_mesa_cartao_balcao_teclado
+        ambiente.InsereAbertura(loja, numeroCaixa, 7, "ANA SOUZA", 0D)
+        AmbienteGwVendas.CarregaSistema(ambiente, loja, numeroCaixa)
+        AmbienteGwVendas.EntraComo(ambiente, 7)
+        AmbienteGwVendas.EscolheModulo(modulo)
+        AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible)
+        AmbienteGwVendas.Espera(Function() False, 300)
+        Assert.True(mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible,
+                    "sem tela: " & mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        Return mdl_formularios.form_mesa_cartao_balcao_teclado
+    End Function
+
+    ''' <summary>The operator types texto in the field: its text, then the key's release (the field's KeyUp handler).</summary>
+    Public Shared Sub Digita(campo As Control, texto As String)
+        campo.Text = texto
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.A)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A key pressed on a control (its KeyDown handlers; on the form, the screen's function keys).</summary>
+    Public Shared Sub Tecla(alvo As Control, tecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(alvo, {New KeyEventArgs(tecla)})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>The texts of a tile control's tiles.</summary>
     Public Shared Function Tiles(controle As TileControl) As List(Of String)
         Return controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).Select(Function(i) i.Text).ToList()
@@ -103,7 +160,7 @@ Public NotInheritable Class AmbienteEspeciais
     Public Shared Sub Toca(controle As TileControl, texto As String)
         Dim itens = controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).ToList()
         Dim item = itens.FirstOrDefault(Function(i) i.Text.StartsWith(texto, StringComparison.OrdinalIgnoreCase))
-        Assert.True(item IsNot Nothing, "sem o tile " & texto & " em " & controle.Name & ": " & String.Join(" / ", itens.Select(Function(i) i.Text)) & " " & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
+        Assert.True(item IsNot Nothing, "sem o tile " & texto & " em " & controle.Name & ": " & String.Join(" / ", itens.Select(Function(i) i.Text)) & " grupos=" & controle.Groups.Count & " dtsub=" & If(mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem Is Nothing, -1, mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem.Rows.Count) & " " & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
         GetType(TileItem).GetMethod("OnItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {New TileItemEventArgs With {.Item = item}})
         Application.DoEvents()
     End Sub
@@ -112,4 +169,25 @@ Public NotInheritable Class AmbienteEspeciais
     Public Shared Function Itens(ambiente As AmbienteVendas, loja As Integer) As DataTable
         Return ambiente.Consulta("SELECT id, codigo_produto, descricao_produto, quantidade, quantidade_texto, valor_unitario, acrescimo, total, modulo, tipo_produto, principal_id, montagem_id, obrigatorio_id, adicionais_id, observacao_pedido, titulo_especial FROM gw_vendas WHERE idloja=@p0 AND excluido=0 ORDER BY id", loja)
     End Function
+End Class
+
+''' <summary>
+''' A test class on a store of its own for the counter's special items (AmbienteEspeciais.PreparaLoja before each test),
+''' its forms discarded and its rows cleared after each.
+''' </summary>
+Public MustInherit Class TestesEspeciais
+    Implements IDisposable
+
+    Protected ReadOnly ambiente As New AmbienteVendas()
+    Private ReadOnly loja As Integer
+
+    Protected Sub New(loja As Integer, numeroCaixa As Integer)
+        Me.loja = loja
+        AmbienteEspeciais.PreparaLoja(ambiente, loja, numeroCaixa)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AmbienteEspeciais.Limpa(ambiente, loja)
+        ambiente.Dispose()
+    End Sub
 End Class

@@ -6,14 +6,13 @@ Imports Xunit
 ''' The combo costs 30,00: one sandwich (X-Burger 20,00) and one drink (soda 6,00 or juice 8,00).
 ''' </summary>
 Public Class ComboTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9741
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 801, "COMBO LANCHE", 30D)
         ambiente.InsereProduto(Loja, 802, "X-BURGER", 20D)
         ambiente.InsereProduto(Loja, 803, "REFRIGERANTE", 6D)
@@ -26,22 +25,9 @@ Public Class ComboTests
         AmbienteEspeciais.ItemCombo(ambiente, Loja, "COMBO LANCHE", "BEBIDA", 2, 804, 2, 1D)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
-    End Sub
-
     ''' <summary>Taps the combo's tile and runs passos on the combo form while it is open.</summary>
     Private Function MontaCombo(mensagens As RespondeMensagens, passos As Action(Of frm_combo_lancamento)) As frm_mesa_cartao_balcao_touch
-        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
-        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
-        Using janela As New OperaJanela(Of frm_combo_lancamento)(passos)
-            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "COMBOS")
-            AmbienteEspeciais.Toca(tiles.tcProdutos, "COMBO LANCHE")
-            Assert.True(janela.Executou, "o formulário do combo não abriu: " & mensagens.ToString)
-            If janela.Erro IsNot Nothing Then Throw janela.Erro
-        End Using
-        Return tela
+        Return AmbienteEspeciais.MontaNoBalcao(ambiente, Loja, NumeroCaixa, mensagens, "COMBOS", "COMBO LANCHE", "do combo", passos)
     End Function
 
     ''' <summary>The plus button of the item codigo on the assembly page's current category.</summary>
@@ -127,14 +113,13 @@ End Class
 ''' X-Salada (25,00) asks how the meat is done (required title PONTO) and takes an egg (3,00) as add-on.
 ''' </summary>
 Public Class HamburguerTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9742
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 901, "X-SALADA", 25D)
         ambiente.InsereProduto(Loja, 902, "AO PONTO", 0D)
         ambiente.InsereProduto(Loja, 903, "BEM PASSADO", 0D)
@@ -147,35 +132,9 @@ Public Class HamburguerTests
         AmbienteEspeciais.Adicional(ambiente, Loja, "EXTRAS LANCHE", 904, 1)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
-    End Sub
-
     Private Function MontaLanche(mensagens As RespondeMensagens, passos As Action(Of frm_hamburguer_lancamento)) As frm_mesa_cartao_balcao_touch
-        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
-        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
-        Using janela As New OperaJanela(Of frm_hamburguer_lancamento)(passos)
-            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "LANCHES")
-            AmbienteEspeciais.Toca(tiles.tcProdutos, "X-SALADA")
-            Assert.True(janela.Executou, "o formulário do lanche não abriu: " & mensagens.ToString)
-            If janela.Erro IsNot Nothing Then Throw janela.Erro
-        End Using
-        Return tela
+        Return AmbienteEspeciais.MontaNoBalcao(ambiente, Loja, NumeroCaixa, mensagens, "LANCHES", "X-SALADA", "do lanche", passos)
     End Function
-
-    ''' <summary>The required page's choice of product codigo, as tapping its row does.</summary>
-    Private Shared Sub EscolhePonto(f As frm_hamburguer_lancamento, codigo As Double)
-        AmbienteEspeciais.Toca(f.tbMenu, "OBRIGATÓRIO")
-        Dim obrig = mdl_formularios.form_pizza_obrigatorio_touch
-        ' Shown came while the page was hidden (Mono): the load its Shown runs for a visible form is run here.
-        If obrig.grdControlProdutos.DataSource Is Nothing Then obrig.NovoFormLoad()
-        For i = 0 To obrig.grdViewProdutos.RowCount - 1
-            Dim linha = obrig.grdViewProdutos.GetDataRow(i)
-            If linha IsNot Nothing AndAlso CDbl(linha("codigo")) = codigo Then obrig.grdViewProdutos.FocusedRowHandle = i
-        Next
-        obrig.GravaItemLancado()
-    End Sub
 
     ''' <summary>
     ''' Well done (the required choice, tapped after the other choice of its title, which it replaces) and an egg: the burger,
@@ -186,8 +145,8 @@ Public Class HamburguerTests
         Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
             Dim tela = MontaLanche(mensagens,
                 Sub(f)
-                    EscolhePonto(f, 902)
-                    EscolhePonto(f, 903)
+                    AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 902)
+                    AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 903)
                     AmbienteEspeciais.Toca(f.tbMenu, "ADICIONAIS")
                     AmbienteEspeciais.Toca(mdl_formularios.form_pizza_adicionais_touch.tcProdutos, "OVO")
                     AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")

@@ -8,14 +8,13 @@ Imports Xunit
 ''' screen the note tiles of frm_touch_subgrupos_produtos_obs, whose writing on a posted item re-reads the licence file.
 ''' </summary>
 Public Class ObservacaoTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9744
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
         ambiente.InsereProduto(Loja, 901, "X-SALADA", 25D)
         ambiente.InsereProduto(Loja, 902, "AO PONTO", 0D)
@@ -25,11 +24,6 @@ Public Class ObservacaoTests
         AmbienteEspeciais.Especial(ambiente, Loja, 901, hamburguer:=True, obrigatorio:="PONTO CARNE")
         AmbienteEspeciais.Obrigatorio(ambiente, Loja, "PONTO CARNE", "PONTO", 902, 1)
         AmbienteEspeciais.Observacoes(ambiente, Loja, "OBS LANCHE", 901, "SEM CEBOLA")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
     End Sub
 
     Private Shared Sub Tecla(campo As Control, metodo As String, tecla As Keys)

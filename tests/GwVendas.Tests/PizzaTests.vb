@@ -8,14 +8,13 @@ Imports Xunit
 ''' PIZZA GRANDE (at most 2 flavours), the crust a required choice, bacon an add-on.
 ''' </summary>
 Public Class PizzaTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9740
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
         ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
         ambiente.InsereProduto(Loja, 703, "BORDA CATUPIRY", 8D)
@@ -34,40 +33,13 @@ Public Class PizzaTests
         AmbienteEspeciais.Adicional(ambiente, Loja, "EXTRAS", 704, 1)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
-    End Sub
-
     ''' <summary>
     ''' Taps the pizza's tile on the counter screen and runs passos on the pizza form while it is open (its flavour page shows the
     ''' group's flavours; the tapped pizza is its first flavour).
     ''' </summary>
     Private Function MontaPizza(mensagens As RespondeMensagens, passos As Action(Of frm_pizza_lancamento_touch)) As frm_mesa_cartao_balcao_touch
-        Dim tela = AmbienteEspeciais.AbreBalcaoTouch(ambiente, Loja, NumeroCaixa, mensagens)
-        Dim tiles = mdl_formularios.form_touch_sub_prod_obs
-        Using janela As New OperaJanela(Of frm_pizza_lancamento_touch)(passos)
-            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "PIZZAS")
-            AmbienteEspeciais.Toca(tiles.tcProdutos, "PIZZA CALABRESA")
-            Assert.True(janela.Executou, "o formulário da pizza não abriu: " & mensagens.ToString)
-            If janela.Erro IsNot Nothing Then Throw janela.Erro
-        End Using
-        Return tela
+        Return AmbienteEspeciais.MontaNoBalcao(ambiente, Loja, NumeroCaixa, mensagens, "PIZZAS", "PIZZA CALABRESA", "da pizza", passos)
     End Function
-
-    ''' <summary>The required page's choice of product codigo, as tapping its row does.</summary>
-    Private Shared Sub EscolheObrigatorio(f As frm_pizza_lancamento_touch, codigo As Double)
-        AmbienteEspeciais.Toca(f.tbMenu, "OBRIGATÓRIO")
-        Dim obrig = mdl_formularios.form_pizza_obrigatorio_touch
-        ' Its Shown came while its page was hidden (Mono makes the handle of a hidden child form), and that handler loads only a
-        ' visible form: the load it runs is run here, as the page shows it.
-        If obrig.grdControlProdutos.DataSource Is Nothing Then obrig.NovoFormLoad()
-        For i = 0 To obrig.grdViewProdutos.RowCount - 1
-            Dim linha = obrig.grdViewProdutos.GetDataRow(i)
-            If linha IsNot Nothing AndAlso CDbl(linha("codigo")) = codigo Then obrig.grdViewProdutos.FocusedRowHandle = i
-        Next
-        obrig.GravaItemLancado()
-    End Sub
 
     ''' <summary>
     ''' Half Calabresa, half Mussarela, with the required crust and a bacon add-on: each flavour is half a pizza at half its price,
@@ -80,7 +52,7 @@ Public Class PizzaTests
             Dim tela = MontaPizza(mensagens,
                 Sub(f)
                     AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
-                    EscolheObrigatorio(f, 703)
+                    AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 703)
                     AmbienteEspeciais.Toca(f.tbMenu, "ADICIONAIS")
                     AmbienteEspeciais.Toca(mdl_formularios.form_pizza_adicionais_touch.tcProdutos, "BACON EXTRA")
                     listados = f.lblTotal.Text.Trim & " " & f.tvProdutos.RowCount
@@ -162,7 +134,7 @@ Public Class PizzaTests
         Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
             Dim tela = MontaPizza(mensagens,
                 Sub(f)
-                    EscolheObrigatorio(f, 703)
+                    AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 703)
                     AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
                 End Sub)
             Dim antes = AmbienteEspeciais.Itens(ambiente, Loja)

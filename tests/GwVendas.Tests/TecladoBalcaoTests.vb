@@ -9,14 +9,13 @@ Imports Xunit
 ''' re-reads the licence file.
 ''' </summary>
 Public Class TecladoBalcaoTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9743
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
         ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
         AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
@@ -31,47 +30,16 @@ Public Class TecladoBalcaoTests
         AmbienteEspeciais.Fracionado(ambiente, Loja, 701, 702)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
-    End Sub
-
-    ''' <summary>The keyboard screen of the module's tile ("BalcãoTeclado", "MesaTeclado"), as the program reaches it.</summary>
-    Private Function AbreTela(modulo As String, mensagens As RespondeMensagens) As frm_mesa_cartao_balcao_teclado
-        ambiente.InsereAbertura(Loja, NumeroCaixa, 7, "ANA SOUZA", 0D)
-        AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
-        AmbienteGwVendas.EntraComo(ambiente, 7)
-        AmbienteGwVendas.EscolheModulo(modulo)
-        AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible)
-        AmbienteGwVendas.Espera(Function() False, 300)
-        Assert.True(mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible,
-                    "sem tela: " & mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
-        Return mdl_formularios.form_mesa_cartao_balcao_teclado
-    End Function
-
-    ''' <summary>The operator types texto in the field: its text, then the key's release (the field's KeyUp handler).</summary>
-    Private Shared Sub Digita(campo As Control, texto As String)
-        campo.Text = texto
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.A)})
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Enter in the field (its KeyDown handler).</summary>
-    Private Shared Sub Enter(campo As Control)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.Enter)})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Code 501 (the description shows), Enter, quantity 3, Enter: 3 juices are posted on the counter and the cart lists them.</summary>
     <Fact>
     Public Sub Balcao_CodigoEQuantidadeLancamOItem()
         Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
-            Dim tela = AbreTela("BalcãoTeclado", mensagens)
-            Digita(tela.txtCodigoProduto, "501")
+            Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "BalcãoTeclado", mensagens)
+            AmbienteEspeciais.Digita(tela.txtCodigoProduto, "501")
             Assert.Equal("Suco De Laranja", tela.lblDescricaoProduto.Text)
-            Enter(tela.txtCodigoProduto)
-            Digita(tela.txtQtd, "3")
-            Enter(tela.txtQtd)
+            AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
+            AmbienteEspeciais.Digita(tela.txtQtd, "3")
+            AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
 
             Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
             Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
@@ -91,7 +59,7 @@ Public Class TecladoBalcaoTests
     <Fact>
     Public Sub Balcao_NomeNoCodigoAbreAPesquisaEOEscolhidoELancado()
         Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
-            Dim tela = AbreTela("BalcãoTeclado", mensagens)
+            Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "BalcãoTeclado", mensagens)
             Dim listados As Integer = -1
             Using pesquisa As New OperaJanela(Of frm_pesquisa_produtos)(
                 Sub(f)
@@ -99,13 +67,13 @@ Public Class TecladoBalcaoTests
                     f.tvProdutos.FocusedRowHandle = 0
                     f.ConfirmaProduto()
                 End Sub)
-                Digita(tela.txtCodigoProduto, "PICANHA")
+                AmbienteEspeciais.Digita(tela.txtCodigoProduto, "PICANHA")
                 Assert.True(pesquisa.Executou, "a pesquisa não abriu: " & mensagens.ToString)
                 If pesquisa.Erro IsNot Nothing Then Throw pesquisa.Erro
             End Using
             Assert.Equal(1, listados)
             Assert.Equal("502", tela.txtCodigoProduto.Text)
-            Enter(tela.txtQtd)
+            AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
 
             Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
             Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
@@ -123,16 +91,16 @@ Public Class TecladoBalcaoTests
     <Fact>
     Public Sub Balcao_PizzaPeloCodigoAbreAMontagemELanca()
         Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
-            Dim tela = AbreTela("BalcãoTeclado", mensagens)
+            Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "BalcãoTeclado", mensagens)
             Assert.Contains("VerificaProdutoComPizzaHabilitado", AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
             Using pizza As New OperaJanela(Of frm_pizza_lancamento_touch)(
                 Sub(f)
                     AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
                     f.FinalizaPedido(True)
                 End Sub)
-                Digita(tela.txtCodigoProduto, "701")
-                Enter(tela.txtCodigoProduto)
-                Enter(tela.txtQtd)
+                AmbienteEspeciais.Digita(tela.txtCodigoProduto, "701")
+                AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
+                AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
                 Assert.True(pizza.Executou, "a montagem não abriu: " & mensagens.ToString)
                 If pizza.Erro IsNot Nothing Then Throw pizza.Erro
             End Using
@@ -152,10 +120,10 @@ Public Class TecladoBalcaoTests
     <Fact>
     Public Sub Mesa_NumeroDaMesaRelêALicencaERecusa()
         Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
-            Dim tela = AbreTela("MesaTeclado", mensagens)
+            Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "MesaTeclado", mensagens)
             mensagens.Textos.Clear()
-            Digita(tela.txtMesa, "12")
-            Enter(tela.txtMesa)
+            AmbienteEspeciais.Digita(tela.txtMesa, "12")
+            AmbienteEspeciais.Tecla(tela.txtMesa, Keys.Enter)
             Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString)
             Assert.Equal(0, tela.grdViewProdutos.RowCount)
             Assert.Equal(0, AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count)

@@ -8,14 +8,13 @@ Imports Xunit
 ''' product search, discount, edit of a posted pizza).
 ''' </summary>
 Public Class TecladoOperacoesTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9800
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         AmbienteGwVendas.InsereDireito(ambiente, Loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.ConcederDescontoComercial)
         ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
         ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
@@ -23,42 +22,18 @@ Public Class TecladoOperacoesTests
         AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
-    End Sub
-
     ''' <summary>The counter keyboard screen as the program reaches it, with the items (code, quantity) posted by typing.</summary>
     Private Function AbreComItens(mensagens As RespondeMensagens, ParamArray itens As Integer()) As frm_mesa_cartao_balcao_teclado
-        ambiente.InsereAbertura(Loja, NumeroCaixa, 7, "ANA SOUZA", 0D)
-        AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
-        AmbienteGwVendas.EntraComo(ambiente, 7)
-        AmbienteGwVendas.EscolheModulo("BalcãoTeclado")
-        AmbienteGwVendas.Espera(Function() mdl_formularios.form_mesa_cartao_balcao_teclado IsNot Nothing AndAlso mdl_formularios.form_mesa_cartao_balcao_teclado.Visible)
-        AmbienteGwVendas.Espera(Function() False, 300)
-        Dim tela = mdl_formularios.form_mesa_cartao_balcao_teclado
-        Assert.True(tela IsNot Nothing AndAlso tela.Visible, "sem tela: " & mensagens.ToString)
+        Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "BalcãoTeclado", mensagens)
         For i = 0 To itens.Length - 1 Step 2
-            Digita(tela.txtCodigoProduto, itens(i).ToString)
-            Tecla(tela.txtCodigoProduto, Keys.Enter)
-            Digita(tela.txtQtd, itens(i + 1).ToString)
-            Tecla(tela.txtQtd, Keys.Enter)
+            AmbienteEspeciais.Digita(tela.txtCodigoProduto, itens(i).ToString)
+            AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
+            AmbienteEspeciais.Digita(tela.txtQtd, itens(i + 1).ToString)
+            AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
         Next
         Assert.True(AmbienteEspeciais.Itens(ambiente, Loja).Rows.Count = itens.Length \ 2, "itens não lançados: " & mensagens.ToString)
         Return tela
     End Function
-
-    Private Shared Sub Digita(campo As Control, texto As String)
-        campo.Text = texto
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {New KeyEventArgs(Keys.A)})
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>A key pressed on a control (its KeyDown handlers; on the form, the screen's function keys).</summary>
-    Private Shared Sub Tecla(alvo As Control, tecla As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(alvo, {New KeyEventArgs(tecla)})
-        Application.DoEvents()
-    End Sub
 
     Private Function Excluidos() As DataTable
         Return ambiente.Consulta("SELECT codigo_produto, motivo_exclusao FROM gw_vendas WHERE idloja=@p0 AND excluido=1", Loja)
@@ -70,7 +45,7 @@ Public Class TecladoOperacoesTests
         Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
             Dim tela = AbreComItens(mensagens, 501, 2, 502, 1)
             Assert.Equal(2, tela.grdViewProdutos.RowCount)
-            Tecla(tela, Keys.Subtract)
+            AmbienteEspeciais.Tecla(tela, Keys.Subtract)
 
             Dim excluidos = Me.Excluidos()
             Assert.True(excluidos.Rows.Count = 1, "excluídos: " & excluidos.Rows.Count & " " & mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
@@ -147,13 +122,13 @@ Public Class TecladoOperacoesTests
                     f.tvProdutos.FocusedRowHandle = 0
                     f.ConfirmaProduto()
                 End Sub)
-                Tecla(tela, Keys.F12)
+                AmbienteEspeciais.Tecla(tela, Keys.F12)
                 Assert.True(pesquisa.Executou, "a pesquisa não abriu: " & mensagens.ToString)
                 If pesquisa.Erro IsNot Nothing Then Throw pesquisa.Erro
             End Using
             Assert.Equal("502", tela.txtCodigoProduto.Text)
             Assert.Equal("Picanha Na Chapa", tela.lblDescricaoProduto.Text)
-            Tecla(tela.txtQtd, Keys.Enter)
+            AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
             Assert.Equal(80.0, CDbl(AmbienteEspeciais.Itens(ambiente, Loja).Rows(0)("total")), 2)
             Assert.Empty(vigia.Abertas)
         End Using
@@ -170,7 +145,7 @@ Public Class TecladoOperacoesTests
             mensagens.Textos.Clear()
             tela.grdViewProdutos.FocusedRowHandle = 0
             tela.grdViewProdutos.SelectRow(0)
-            Tecla(tela, Keys.F4)
+            AmbienteEspeciais.Tecla(tela, Keys.F4)
             Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
             Assert.Equal(0.0, CDbl(ambiente.Consulta("SELECT desconto FROM gw_vendas WHERE idloja=@p0", Loja).Rows(0)(0)), 2)
             Assert.Empty(vigia.Abertas)
@@ -199,9 +174,9 @@ Public Class TecladoOperacoesTests
                     AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
                     f.FinalizaPedido(True)
                 End Sub)
-                Digita(tela.txtCodigoProduto, "701")
-                Tecla(tela.txtCodigoProduto, Keys.Enter)
-                Tecla(tela.txtQtd, Keys.Enter)
+                AmbienteEspeciais.Digita(tela.txtCodigoProduto, "701")
+                AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
+                AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
                 If pizza.Erro IsNot Nothing Then Throw pizza.Erro
             End Using
             Dim antes = AmbienteEspeciais.Itens(ambiente, Loja)

@@ -6,24 +6,18 @@ Imports Xunit
 ''' part of a name typed lists the matching products as tiles, and the touched one is posted.
 ''' </summary>
 Public Class TouchPesquisaTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9803
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
         ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
         ambiente.InsereProduto(Loja, 503, "PICANHA ACEBOLADA", 85D)
         AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
         AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502, 503)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
     End Sub
 
     ''' <summary>"PICANHA" typed in the search box: the two picanhas are the product tiles; the touched one is posted on the counter.</summary>

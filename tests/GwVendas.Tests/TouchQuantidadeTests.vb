@@ -7,21 +7,15 @@ Imports Xunit
 ''' frm_touch_subgrupos_produtos_obs), store 9801, till 3: the quantity typed on its keys is the next product tile's quantity.
 ''' </summary>
 Public Class TouchQuantidadeTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9801
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
         AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 1, "COZINHA", 502)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
-        ambiente.Dispose()
     End Sub
 
     ''' <summary>The operator touches the default quantity (the label's Click).</summary>

@@ -53,15 +53,6 @@ Public Class VendaTouchTests
         Return mdl_formularios.form_mesa_cartao_balcao_touch
     End Function
 
-    ''' <summary>Clicks a tile of a tile control as the operator's touch does (the tile raises its ItemClick).</summary>
-    Private Shared Sub Toca(controle As TileControl, texto As String)
-        Dim itens = controle.Groups.Cast(Of TileGroup).SelectMany(Function(g) g.Items.Cast(Of TileItem)).ToList()
-        Dim item = itens.FirstOrDefault(Function(i) i.Text.StartsWith(texto, StringComparison.OrdinalIgnoreCase))
-        Assert.True(item IsNot Nothing, "sem o tile " & texto & " em " & controle.Name & ": " & String.Join(" / ", itens.Select(Function(i) i.Text)) & " grupos=" & controle.Groups.Count & " dtsub=" & If(mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem Is Nothing, -1, mdl_formularios.cadastro.Produtos.DtSubGrupoPorOrdem.Rows.Count) & " " & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
-        GetType(TileItem).GetMethod("OnItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {New TileItemEventArgs With {.Item = item}})
-        Application.DoEvents()
-    End Sub
-
     Private Function Itens() As DataTable
         Return ambiente.Consulta("SELECT codigo_produto, descricao_produto, quantidade, total, mesa, modulo, local_impressao, impressao, pedido_finalizado FROM gw_vendas WHERE idloja=@p0 AND excluido=0 ORDER BY id", Loja)
     End Function
@@ -99,8 +90,8 @@ Public Class VendaTouchTests
             AbreTela("MesaTouch", mensagens)
             AmbienteGwVendas.AposTecladoMesaCartao(CytaRio.ModuloSistema.MESA, 12)
             Dim tiles = mdl_formularios.form_touch_sub_prod_obs
-            Toca(tiles.tcSubGrupos, "PRATOS")
-            Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "PRATOS")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
             Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
             Assert.Equal(0, Itens().Rows.Count)
             Assert.Empty(vigia.Abertas)
@@ -117,12 +108,12 @@ Public Class VendaTouchTests
             Dim tela = AbreTela("BalcãoTouch", mensagens)
             Dim tiles = mdl_formularios.form_touch_sub_prod_obs
 
-            Toca(tiles.tcSubGrupos, "PRATOS")
-            Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
-            Toca(tiles.tcSubGrupos, "BEBIDAS")
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "PRATOS")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
+            AmbienteEspeciais.Toca(tiles.tcSubGrupos, "BEBIDAS")
             tiles.btnMais.PerformClick()
             Assert.Equal("2", tiles.lblQtdPadrao.Text)
-            Toca(tiles.tcProdutos, "SUCO DE LARANJA")
+            AmbienteEspeciais.Toca(tiles.tcProdutos, "SUCO DE LARANJA")
 
             Dim itens = Me.Itens()
             Assert.True(itens.Rows.Count = 2, "itens: " & itens.Rows.Count & " / " & String.Join(" / ", mensagens.Textos))
