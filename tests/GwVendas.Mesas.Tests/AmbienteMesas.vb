@@ -102,3 +102,11 @@ Public Class AmbienteMesas
         Vendas.Dispose()
     End Sub
 End Class
+
+''' <summary>Reaches the screens' fields.</summary>
+Public Module TelasMesas
+    ''' <summary>The text box inside one of the screen's GwTextComLinha fields.</summary>
+    Public Function Texto(tela As Object, nome As String) As DevExpress.XtraEditors.TextEdit
+        Return Teclas.Campo(Of GwVendas.GwTextComLinha)(tela, nome).txt
+    End Function
+End Module

@@ -17,10 +17,6 @@ Public Class BloqueiosTests
         ambiente.Dispose()
     End Sub
 
-    Private Shared Function Texto(tela As Object, nome As String) As DevExpress.XtraEditors.TextEdit
-        Return Teclas.Campo(Of GwTextComLinha)(tela, nome).txt
-    End Function
-
     Private Function ProdutoBloqueado() As Boolean
         Return CBool(ambiente.Consulta("SELECT bloqueado FROM gw_produto WHERE idloja=@p0 AND codigo=@p1", AmbienteMesas.Loja, AmbienteMesas.Produto).Rows(0)(0))
     End Function

@@ -15,10 +15,6 @@ Public Class CaixaTests
         ambiente.Dispose()
     End Sub
 
-    Private Shared Function Texto(tela As Object, nome As String) As DevExpress.XtraEditors.TextEdit
-        Return Teclas.Campo(Of GwTextComLinha)(tela, nome).txt
-    End Function
-
     <Fact>
     Public Sub TrocoExtra_ReleALicencaENaoGrava()
         Using tela As New frm_controle_troco()

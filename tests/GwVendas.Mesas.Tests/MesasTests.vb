@@ -17,10 +17,6 @@ Public Class MesasTests
         ambiente.Dispose()
     End Sub
 
-    Private Shared Function Texto(tela As Object, nome As String) As DevExpress.XtraEditors.TextEdit
-        Return Teclas.Campo(Of GwTextComLinha)(tela, nome).txt
-    End Function
-
     Private Shared Function Licenca(mensagens As RespondeMensagens) As Boolean
         Return mensagens.Textos.Any(Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
     End Function
