@@ -5,9 +5,10 @@ Public Enum OperadorEstoqueEnum
     ACERTO
     ENTRADA
     SAIDA
-    ' The names that 034 passes: Pos and IdOperador follow on; SUBTRACAO and MENOS are SAIDA.
-    Pos
-    IdOperador
+    ' The names that 034 passes: Pos (its sales write-off) and SUBTRACAO and MENOS are SAIDA; IdOperador (its
+    ' stock return, AumentaEstoque) is ENTRADA.
+    Pos = SAIDA
+    IdOperador = ENTRADA
     SUBTRACAO = SAIDA
     MENOS = SAIDA
 End Enum

@@ -16,7 +16,7 @@ namespace DevExpress.Web.Bootstrap {
 	using DevExpress.Web.Localization;
 	using DevExpress.Web.Internal;
 	using DevExpress.Utils.Html.Internal;
-	using DevExpress.Web.RenderUtils;
+	using static DevExpress.Web.Internal.RenderUtils;
 
 	[
 	ToolboxTabName("DX.18.1: Bootstrap Controls"),

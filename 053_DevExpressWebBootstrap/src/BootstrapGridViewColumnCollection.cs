@@ -4,7 +4,7 @@ namespace DevExpress.Web.Bootstrap {
     /// Column collection for the Bootstrap grid and its bands.
     /// </summary>
     public class BootstrapGridViewColumnCollection : GridViewColumnCollection {
-        public BootstrapGridViewColumnCollection(Internal.IWebControlObject webControlObject) : base(webControlObject) { }
+        public BootstrapGridViewColumnCollection(DevExpress.Web.Internal.IWebControlObject webControlObject) : base(webControlObject) { }
         [Browsable(false)]
         public new virtual BootstrapGridView Grid {
             // The cast throws if the owning grid is not a BootstrapGridView.

@@ -5,7 +5,7 @@ namespace DevExpress.Web.Bootstrap {
     /// Header filter settings whose date range calendar and picker use Bootstrap types.
     /// </summary>
     public class BootstrapGridViewDataColumnHeaderFilterSettings : GridViewDataColumnHeaderFilterSettings {
-        protected internal BootstrapGridViewDataColumnHeaderFilterSettings(Internal.GridDataColumnAdapter columnAdapter) : base(columnAdapter) { }
+        protected internal BootstrapGridViewDataColumnHeaderFilterSettings(GridDataColumnAdapter columnAdapter) : base(columnAdapter) { }
         [NotifyParentProperty(true), AutoFormatDisable]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         [PersistenceMode(PersistenceMode.InnerProperty)]

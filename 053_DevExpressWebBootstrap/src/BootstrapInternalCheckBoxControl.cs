@@ -122,8 +122,8 @@ namespace DevExpress.Web.Bootstrap {
 			base.PrepareControlHierarchy();
 			// The element class depends on both the input type and the inline flag, giving four
 			// possible combinations.
-			var normalModeElement = Owner.InputType == "radio" ? Internal.BootstrapRenderElement.FormRadio : Internal.BootstrapRenderElement.FormCheck;
-			var inlineModeElement = Owner.InputType == "radio" ? Internal.BootstrapRenderElement.FormRadioInline : Internal.BootstrapRenderElement.FormCheckInline;
+			var normalModeElement = Owner.InputType == "radio" ? Internal.BootstrapRenderElement.RadioButton : Internal.BootstrapRenderElement.CheckBox;
+			var inlineModeElement = Owner.InputType == "radio" ? Internal.BootstrapRenderElement.InlineRadioButton : Internal.BootstrapRenderElement.InlineCheckBox;
 			Internal.BootstrapRenderUtils.SetRenderElement(this, Owner.InlineMode ? inlineModeElement : normalModeElement);
 			if(LabelControl != null) {
 				Internal.BootstrapRenderUtils.SetRenderElement(LabelControl, Internal.BootstrapRenderElement.FormCheckLabel);

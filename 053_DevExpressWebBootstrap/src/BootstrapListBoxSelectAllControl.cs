@@ -12,7 +12,7 @@ namespace DevExpress.Web.Bootstrap {
 			AllowGrayedByClick = false;
 			EncodeHtml = false;
 			// Inline mode is used only for Bootstrap versions above V3.
-			SettingsBootstrap.InlineMode = Internal.BootstrapRenderUtils.BootstrapMode > Internal.BootstrapMode.V3;
+			SettingsBootstrap.InlineMode = Internal.BootstrapRenderUtils.BootstrapMode > BootstrapMode.v3;
 		}
 		/// <summary>
 		/// No startup script of its own; an empty string stops a separate client object from being

@@ -66,7 +66,7 @@ namespace DevExpress.Web.Bootstrap {
                 comboBox.Items.Add(item.ToString(), item);
         }
         static bool IsValidValueType(Type dataType) {
-            return dataType.IsValueType && Internal.ReflectionUtils.IsSerializable(dataType) && dataType.GetProperties().Count() == 0;
+            return dataType.IsValueType && DevExpress.Web.Internal.ReflectionUtils.IsSerializable(dataType) && dataType.GetProperties().Count() == 0;
         }
         /// <summary>
         /// Checks the type and its Nullable underlying type, so int? maps to the spin editor. The

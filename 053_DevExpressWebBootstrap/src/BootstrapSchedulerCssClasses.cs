@@ -339,8 +339,8 @@ namespace DevExpress.Web.Bootstrap {
         /// <summary>
         /// The day view marker class takes the place of the scheduler class under the control key.
         /// </summary>
-        const string DayViewSystemCssClass = SystemCssClassPrefix + "sc-dayview";
-        const string TimeMarkerSystemCssClass = SystemCssClassPrefix + "sc-tm";
+        const string DayViewSystemCssClass = BootstrapSchedulerCssClasses.SystemCssClassPrefix + "sc-dayview";
+        const string TimeMarkerSystemCssClass = BootstrapSchedulerCssClasses.SystemCssClassPrefix + "sc-tm";
         const string AllDayAreaKey = "AllDayArea",
             BottomMoreButtonKey = "BottomMoreButton",
             TimeCellBodyKey = "TimeCellBody",

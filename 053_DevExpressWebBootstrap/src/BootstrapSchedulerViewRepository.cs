@@ -85,25 +85,25 @@ namespace DevExpress.Web.Bootstrap {
         /// Every Create...ByControl override below hands a BootstrapScheduler to a Bootstrap view
         /// constructor, so the casts in the typed properties above succeed.
         /// </summary>
-        protected override AgendaView CreateAgendaViewByControl(ASPxScheduler control) {
+        protected override AgendaView CreateAgendaViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapAgendaView>(control, s => new BootstrapAgendaView(s));
         }
-        protected override DayView CreateDayViewByControl(ASPxScheduler control) {
+        protected override DayView CreateDayViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapDayView>(control, s => new BootstrapDayView(s));
         }
-        protected override FullWeekView CreateFullWeekViewByControl(ASPxScheduler control) {
+        protected override FullWeekView CreateFullWeekViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapFullWeekView>(control, s => new BootstrapFullWeekView(s));
         }
-        protected override MonthView CreateMonthViewByControl(ASPxScheduler control) {
+        protected override MonthView CreateMonthViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapMonthView>(control, s => new BootstrapMonthView(s));
         }
-        protected override TimelineView CreateTimelineViewByControl(ASPxScheduler control) {
+        protected override TimelineView CreateTimelineViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapTimelineView>(control, s => new BootstrapTimelineView(s));
         }
-        protected override WeekView CreateWeekViewByControl(ASPxScheduler control) {
+        protected override WeekView CreateWeekViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapWeekView>(control, s => new BootstrapWeekView(s));
         }
-        protected override WorkWeekView CreateWorkWeekViewByControl(ASPxScheduler control) {
+        protected override WorkWeekView CreateWorkWeekViewByControl(ASPxScheduler.ASPxScheduler control) {
             return CreateView<BootstrapWorkWeekView>(control, s => new BootstrapWorkWeekView(s));
         }
 
@@ -111,7 +111,7 @@ namespace DevExpress.Web.Bootstrap {
         /// Throws ArgumentException when the control is not a BootstrapScheduler, because Bootstrap
         /// views can only be built on one.
         /// </summary>
-        private T CreateView<T>(ASPxScheduler control, Func<BootstrapScheduler, T> createFunc) {
+        private T CreateView<T>(ASPxScheduler.ASPxScheduler control, Func<BootstrapScheduler, T> createFunc) {
             BootstrapScheduler bsScheduler = control as BootstrapScheduler;
             if (bsScheduler == null)
                 throw new ArgumentException("Expected instance of BootstrapScheduler");

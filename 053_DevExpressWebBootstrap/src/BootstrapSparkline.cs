@@ -533,7 +533,7 @@ namespace DevExpress.Web.Bootstrap {
 		 public override void CollectCustomProperties(List<JsonPropertyInfo> jsonPropertiesInfo) {
 			 base.CollectCustomProperties(jsonPropertiesInfo);
 			 // Unlike the control's colors, this entry passes the white default.
-			 jsonPropertiesInfo.Add(CreateJsonPropertyInfoForColor("color", Color, ColorDefaultValue));
+			 jsonPropertiesInfo.Add(BootstrapWebClientUIWidget.CreateJsonPropertyInfoForColor("color", Color, ColorDefaultValue));
 		 }
 		protected override IStateManager[] GetStateManagedObjects() {
 			 // Reading Format and Font here creates them through their lazy getters, so both

@@ -84,6 +84,16 @@ namespace WebControlsHost {
         }
     }
 
+    /// <summary>A page holding a Bootstrap pager (053's pager controls and page-size menu) over 95 items, as an .aspx page would.</summary>
+    class PagerPage : Page {
+        protected override void OnInit(EventArgs e) {
+            base.OnInit(e);
+            DevExpress.Web.Bootstrap.BootstrapPager pager = new DevExpress.Web.Bootstrap.BootstrapPager { ID = "pager1", ItemCount = 95, ItemsPerPage = 10, PageIndex = 3 };
+            pager.PageSizeItemSettings.Visible = true;
+            Controls.Add(pager);
+        }
+    }
+
     static class Program {
         static string RenderPage(Page page) {
             StringWriter html = new StringWriter();
@@ -171,6 +181,30 @@ namespace WebControlsHost {
             using(HtmlTextWriter writer = new HtmlTextWriter(buttonHtml))
                 button.RenderControl(writer);
             Console.WriteLine(buttonHtml.ToString());
+
+            // 053: a Bootstrap binary-image editor holding a picture's bytes, rendered to HTML (053's control draws them as a data url)
+            Console.WriteLine("== 053 BootstrapBinaryImage: markup");
+            DevExpress.Web.Bootstrap.BootstrapBinaryImage image = new DevExpress.Web.Bootstrap.BootstrapBinaryImage { ID = "photo1" };
+            image.Value = new byte[] { 0x89, 0x50, 0x4E, 0x47, 0x0D, 0x0A, 0x1A, 0x0A };
+            StringWriter imageHtml = new StringWriter();
+            using(HtmlTextWriter writer = new HtmlTextWriter(imageHtml))
+                image.RenderControl(writer);
+            Console.WriteLine(imageHtml.ToString());
+
+            // 053: a Bootstrap spin editor set up as a page would (caption, value, steps, large-step buttons), rendered to HTML
+            // through 053's own spin-edit render control (input group, spin button group)
+            Console.WriteLine("== 053 BootstrapSpinEdit: markup");
+            DevExpress.Web.Bootstrap.BootstrapSpinEdit spin = new DevExpress.Web.Bootstrap.BootstrapSpinEdit { ID = "quantity1", Caption = "Quantity", Increment = 2, LargeIncrement = 10 };
+            spin.Value = 4m;
+            spin.SpinButtons.ShowLargeIncrementButtons = true;
+            StringWriter spinHtml = new StringWriter();
+            using(HtmlTextWriter writer = new HtmlTextWriter(spinHtml))
+                spin.RenderControl(writer);
+            Console.WriteLine(spinHtml.ToString());
+
+            // 053: a Bootstrap pager on a page: page 4 of 95 items, with the summary and the page-size drop-down (053's page-size control)
+            Console.WriteLine("== 053 BootstrapPager on a page: markup");
+            Console.WriteLine(RenderPage(new PagerPage()));
             return 0;
         }
     }

@@ -305,7 +305,10 @@ namespace DevExpress.Web.ASPxScheduler {
         /// <summary>The scheduler whose resources the navigator pages (set by the scheduler's block).</summary>
         public ASPxScheduler SchedulerControl { get; set; }
         public bool ShowResourceColor { get; set; } = true;
-        public bool AllowSelectorShowResourceColor() { return ShowResourceColor; }
+        /// <summary>Whether the resource selector shows each resource's colour (a derived navigator may add its own conditions).</summary>
+        protected virtual bool AllowSelectorShowResourceColor() { return ShowResourceColor; }
+        /// <summary>AllowSelectorShowResourceColor for the navigator's selector (a class of its own).</summary>
+        protected internal bool GetAllowSelectorShowResourceColor() { return AllowSelectorShowResourceColor(); }
         protected ASPxComboBox Combo { get; private set; }
         protected ResourceNavigatorMode GetMode() { return Properties.Mode; }
         protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
@@ -387,14 +390,17 @@ namespace DevExpress.Web.ASPxScheduler {
     public class ASPxSchedulerStorage : IInternalSchedulerStorageBase {
         readonly ASPxSchedulerDataWebControlBase control;
         int updateCount;
+        public ASPxSchedulerStorage() : this(null) { }
         public ASPxSchedulerStorage(ASPxSchedulerDataWebControlBase control) {
             this.control = control;
-            Appointments = new ASPxAppointmentStorage(this);
+            Appointments = (ASPxAppointmentStorage)CreateAppointmentStorage();
             Resources = new ASPxResourceStorage(this);
             TimeZoneEngine = new TimeZoneEngine();
             AppointmentDataProvider = new AppointmentDataProvider(this);
         }
         public ASPxSchedulerDataWebControlBase Control { get { return control; } }
+        /// <summary>Makes the storage's appointments (a derived storage makes its own kind).</summary>
+        protected internal virtual AppointmentStorageBase CreateAppointmentStorage() { return new ASPxAppointmentStorage(this); }
         public ASPxAppointmentStorage Appointments { get; private set; }
         public ASPxResourceStorage Resources { get; private set; }
         public TimeZoneEngine TimeZoneEngine { get; private set; }
@@ -514,7 +520,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public static T Also<T>(this T value, Action<T> action) { action(value); return value; }
     }
     /// <summary>The appointments of a storage, their field mappings, labels and statuses, and the data source they are read from.</summary>
-    public class ASPxAppointmentStorage : ISchedulerMappingFieldChecker, IEnumerable<Appointment> {
+    public class ASPxAppointmentStorage : AppointmentStorageBase, ISchedulerMappingFieldChecker, IEnumerable<Appointment> {
         public IEnumerator<Appointment> GetEnumerator() { return Items.Cast<Appointment>().GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
         public bool Contains(string field) { return Mappings.GetMappedFields().Contains(field); }
@@ -524,17 +530,33 @@ namespace DevExpress.Web.ASPxScheduler {
             this.storage = storage;
             Items = new AppointmentCollection();
             Mappings = new ASPxAppointmentMappingInfo();
-            Labels = new AppointmentLabelCollection();
-            Statuses = new AppointmentStatusCollection();
         }
+        AppointmentLabelCollection labels;
+        AppointmentStatusCollection statuses;
+        protected internal ASPxSchedulerStorage Storage { get { return storage; } }
         public AppointmentCollection Items { get; private set; }
         public ASPxAppointmentMappingInfo Mappings { get; private set; }
+        public ASPxAppointmentCustomFieldMappingCollection CustomFieldMappings { get; } = new ASPxAppointmentCustomFieldMappingCollection();
         public MappingCollection ActualMappings { get { return Mappings.ToMappingCollection(); } }
-        public AppointmentLabelCollection Labels { get; private set; }
-        public AppointmentStatusCollection Statuses { get; private set; }
+        /// <summary>The labels, made by CreateAppointmentLabelCollection and filled with the defaults on first use.</summary>
+        public AppointmentLabelCollection Labels {
+            get {
+                if(labels == null) { labels = (AppointmentLabelCollection)CreateAppointmentLabelCollection(); labels.LoadDefaults(); }
+                return labels;
+            }
+        }
+        /// <summary>The statuses, made by CreateAppointmentStatusCollection and filled with the defaults on first use.</summary>
+        public AppointmentStatusCollection Statuses {
+            get {
+                if(statuses == null) { statuses = (AppointmentStatusCollection)CreateAppointmentStatusCollection(); statuses.LoadDefaults(); }
+                return statuses;
+            }
+        }
+        protected virtual IAppointmentLabelStorage CreateAppointmentLabelCollection() { return new AppointmentLabelCollection(); }
+        protected virtual IAppointmentStatusStorage CreateAppointmentStatusCollection() { return new AppointmentStatusCollection(); }
         public bool AutoRetrieveId { get; set; }
         public bool CommitIdToDataSource { get; set; } = true;
-        public int Count { get { return Items.Count; } }
+        public override int Count { get { return Items.Count; } }
         public void Add(Appointment apt) { storage.AddAppointment(apt); }
         /// <summary>Setting a data source loads its rows as appointments through the mappings.</summary>
         public object DataSource {
@@ -619,6 +641,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public DayView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Day; } }
         protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.DayViewFactoryHelper(); }
+        protected internal override SchedulerTemplates CreateTemplates() { return new DayViewTemplates(); }
         protected internal override ASPxSchedulerStylesBase CreateStyles() { return new DayViewStyles(Control); }
         public new DayViewStyles Styles { get { return (DayViewStyles)InnerStyles; } }
         public DayViewStyles DayViewStyles { get { return Styles; } }
@@ -631,6 +654,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public WorkWeekView(ASPxScheduler control) : base(control) { DayCount = 5; }
         public override SchedulerViewType Type { get { return SchedulerViewType.WorkWeek; } }
         protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.WorkWeekViewFactoryHelper(); }
+        protected internal override SchedulerTemplates CreateTemplates() { return new WorkWeekViewTemplates(); }
         protected internal override ASPxSchedulerStylesBase CreateStyles() { return new WorkWeekViewStyles(Control); }
         public new WorkWeekViewStyles Styles { get { return (WorkWeekViewStyles)InnerStyles; } }
         public WorkWeekViewStyles WorkWeekViewStyles { get { return Styles; } }
@@ -653,26 +677,30 @@ namespace DevExpress.Web.ASPxScheduler {
         public WeekView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Week; } }
         protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.WeekViewFactoryHelper(); }
+        protected internal override SchedulerTemplates CreateTemplates() { return new WeekViewTemplates(); }
         protected internal override ASPxSchedulerStylesBase CreateStyles() { return new WeekViewStyles(Control); }
         public new WeekViewStyles Styles { get { return (WeekViewStyles)InnerStyles; } }
         public WeekViewStyles WeekViewStyles { get { return Styles; } }
         public override TimeInterval GetVisibleInterval(DateTime start) {
-            DateTime first = start.Date.AddDays(-(int)start.DayOfWeek);
+            DateTime first = start.Date.AddDays(-(((int)start.DayOfWeek - (int)FirstDayOfWeek + 7) % 7));
             return new TimeInterval(first, first.AddDays(7));
         }
+        /// <summary>The day a week row starts on: the scheduler's first day of the week.</summary>
+        protected DayOfWeek FirstDayOfWeek { get { return Control == null ? DayOfWeek.Sunday : Control.FirstDayOfWeek; } }
         public void Assign(WeekView view) { base.Assign(view); }
     }
     public class MonthView : WeekView {
         public MonthView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Month; } }
         protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.MonthViewFactoryHelper(); }
+        protected internal override SchedulerTemplates CreateTemplates() { return new MonthViewTemplates(); }
         protected internal override ASPxSchedulerStylesBase CreateStyles() { return new MonthViewStyles(Control); }
         public new MonthViewStyles Styles { get { return (MonthViewStyles)InnerStyles; } }
         public MonthViewStyles MonthViewStyles { get { return Styles; } }
         public int WeekCount { get; set; } = 5;
         public override TimeInterval GetVisibleInterval(DateTime start) {
             DateTime first = new DateTime(start.Year, start.Month, 1);
-            first = first.AddDays(-(int)first.DayOfWeek);
+            first = first.AddDays(-(((int)first.DayOfWeek - (int)FirstDayOfWeek + 7) % 7));
             return new TimeInterval(first, first.AddDays(7 * WeekCount));
         }
         public void Assign(MonthView view) { base.Assign(view); WeekCount = view.WeekCount; }
@@ -681,6 +709,7 @@ namespace DevExpress.Web.ASPxScheduler {
         public TimelineView(ASPxScheduler control) : base(control) { }
         public override SchedulerViewType Type { get { return SchedulerViewType.Timeline; } }
         protected internal override Internal.ViewFactoryHelper CreateFactoryHelper() { return new Internal.TimelineViewFactoryHelper(); }
+        protected internal override SchedulerTemplates CreateTemplates() { return new TimelineViewTemplates(); }
         protected internal override ASPxSchedulerStylesBase CreateStyles() { return new TimelineViewStyles(Control); }
         public new TimelineViewStyles Styles { get { return (TimelineViewStyles)InnerStyles; } }
         public TimelineViewStyles TimelineViewStyles { get { return Styles; } }
@@ -791,5 +820,12 @@ namespace DevExpress.XtraScheduler.Native {
     }
     public class SchedulerOptionsViewCore {
         public bool ShowOnlyResourceAppointments { get; set; }
+    }
+}
+
+namespace DevExpress.Web.ASPxScheduler.Internal {
+    /// <summary>Lets the resource selector ask its navigator's (protected) AllowSelectorShowResourceColor through the navigator's wrapper.</summary>
+    static class ResourceNavigatorSelectorExtensions {
+        public static bool AllowSelectorShowResourceColor(this ASPxResourceNavigator navigator) { return navigator.GetAllowSelectorShowResourceColor(); }
     }
 }

@@ -328,7 +328,12 @@ namespace DevExpress.Web.ASPxScheduler.Rendering {
         public bool IsVertical { get; private set; }
     }
     public class WebDateHeader : WebHeaderItemBase {
-        public WebDateHeader(TimeInterval interval, Resource resource, ASPxScheduler scheduler) : base(interval, resource, scheduler) { }
+        public WebDateHeader(TimeInterval interval, Resource resource, ASPxScheduler scheduler) : base(interval, resource, scheduler) { Resources = new ResourceBaseCollection { resource }; }
+        /// <summary>A header shared by the resources (the first of them, or the empty resource).</summary>
+        public WebDateHeader(TimeInterval interval, ResourceBaseCollection resources, ASPxScheduler scheduler)
+            : base(interval, resources != null && resources.Count > 0 ? resources[0] : ResourceBase.Empty, scheduler) { Resources = resources ?? new ResourceBaseCollection(); }
+        /// <summary>The resources the header stands over (its own resource alone when made for one).</summary>
+        public ResourceBaseCollection Resources { get; private set; }
     }
     public class WebDayOfWeekHeader : WebHeaderItemBase {
         public WebDayOfWeekHeader(DayOfWeek dayOfWeek, Resource resource, ASPxScheduler scheduler) : base(null, resource, scheduler) { DayOfWeek = dayOfWeek; }
@@ -575,7 +580,10 @@ namespace DevExpress.XtraScheduler {
 namespace DevExpress.XtraScheduler.Localization {
     public enum SchedulerStringId { AppointmentNotFound, Error_IncorrectFormFields, Msg_ConflictResolveFailed, Msg_FutureRepeat, TimeBeforeStart, Win_Reminders_Count1, Win_Reminders_CountN,
         WeekDays_EveryDay, WeekDays_WeekendDays, WeekDays_WorkDays, WeekOfMonthFirst, WeekOfMonthSecond, WeekOfMonthThird, WeekOfMonthFourth, WeekOfMonthLast,
-        WeekOfMonth_First, WeekOfMonth_Second, WeekOfMonth_Third, WeekOfMonth_Fourth, WeekOfMonth_Last }
+        WeekOfMonth_First, WeekOfMonth_Second, WeekOfMonth_Third, WeekOfMonth_Fourth, WeekOfMonth_Last,
+        AptStatus_None, AptStatus_Important, AptStatus_Business, AptStatus_Personal, AptStatus_Vacation, AptStatus_MustAttend,
+        AptStatus_TravelRequired, AptStatus_NeedsPreparation, AptStatus_BirthDay,
+        UDAptLabel_Free, UDAptLabel_Tentative, UDAptLabel_Busy, UDAptLabel_OutOfOffice, UDAptLabel_WorkingElsewhere }
     /// <summary>The scheduler's texts.</summary>
     public static class SchedulerLocalizer {
         static readonly Dictionary<SchedulerStringId, string> texts = new Dictionary<SchedulerStringId, string> {
@@ -589,6 +597,20 @@ namespace DevExpress.XtraScheduler.Localization {
             { SchedulerStringId.WeekDays_EveryDay, "day" },
             { SchedulerStringId.WeekDays_WeekendDays, "weekend day" },
             { SchedulerStringId.WeekDays_WorkDays, "weekday" },
+            { SchedulerStringId.AptStatus_None, "None" },
+            { SchedulerStringId.AptStatus_Important, "Important" },
+            { SchedulerStringId.AptStatus_Business, "Business" },
+            { SchedulerStringId.AptStatus_Personal, "Personal" },
+            { SchedulerStringId.AptStatus_Vacation, "Vacation" },
+            { SchedulerStringId.AptStatus_MustAttend, "Must Attend" },
+            { SchedulerStringId.AptStatus_TravelRequired, "Travel Required" },
+            { SchedulerStringId.AptStatus_NeedsPreparation, "Needs Preparation" },
+            { SchedulerStringId.AptStatus_BirthDay, "Birthday" },
+            { SchedulerStringId.UDAptLabel_Free, "Free" },
+            { SchedulerStringId.UDAptLabel_Tentative, "Tentative" },
+            { SchedulerStringId.UDAptLabel_Busy, "Busy" },
+            { SchedulerStringId.UDAptLabel_OutOfOffice, "Out Of Office" },
+            { SchedulerStringId.UDAptLabel_WorkingElsewhere, "Working Elsewhere" },
         };
         public static string GetString(SchedulerStringId id) {
             string text;

@@ -6,6 +6,7 @@ using System.Linq;
 using DevExpress.Utils;
 using DevExpress.XtraScheduler;
 using DevExpress.XtraScheduler.Native;
+using DevExpress.XtraScheduler.Localization;
 
 namespace DevExpress.XtraScheduler {
     public interface IAppointmentLabel : Web.ASPxScheduler.IUserInterfaceObject { }
@@ -21,28 +22,84 @@ namespace DevExpress.Web.ASPxScheduler {
         string DisplayName { get; }
         Color GetColor();
     }
+    /// <summary>A label an appointment is marked with: a caption for the appointment, one for the menu, and a colour.</summary>
     public class AppointmentLabel : IAppointmentLabel {
-        public AppointmentLabel(object id, string displayName, Color color) { Id = id; DisplayName = displayName; Color = color; }
-        public object Id { get; private set; }
+        public AppointmentLabel() : this(null, Color.Empty, string.Empty, string.Empty) { }
+        public AppointmentLabel(object id, string displayName, Color color) : this(id, color, displayName, displayName) { }
+        public AppointmentLabel(object id, Color color, string displayName, string menuCaption) { Id = id; Color = color; DisplayName = displayName; MenuCaption = menuCaption; }
+        public object Id { get; set; }
         public string DisplayName { get; set; }
+        public string MenuCaption { get; set; }
         public Color Color { get; set; }
         public Color GetColor() { return Color; }
     }
+    /// <summary>A status of an appointment (free, busy ...): its kind, captions and colour.</summary>
     public class AppointmentStatus : IAppointmentStatus {
         public static readonly AppointmentStatus Empty = new AppointmentStatus(0, "Free", Color.White);
-        public AppointmentStatus(object id, string displayName, Color color) { Id = id; DisplayName = displayName; Color = color; }
-        public object Id { get; private set; }
+        public AppointmentStatus() : this(null, AppointmentStatusType.Custom, string.Empty, string.Empty) { }
+        public AppointmentStatus(object id, string displayName, Color color) : this(id, AppointmentStatusType.Custom, displayName, displayName) { Color = color; }
+        public AppointmentStatus(object id, AppointmentStatusType type, string displayName, string menuCaption) { Id = id; Type = type; DisplayName = displayName; MenuCaption = menuCaption; }
+        public object Id { get; set; }
+        public AppointmentStatusType Type { get; set; }
         public string DisplayName { get; set; }
+        public string MenuCaption { get; set; }
         public Color Color { get; set; }
         public Color GetColor() { return Color; }
     }
-    public class AppointmentLabelCollection : DXCollectionBase<IAppointmentLabel> {
+    /// <summary>The labels of a storage; a new collection is filled with the default labels by LoadDefaults.</summary>
+    public class AppointmentLabelCollection : UserInterfaceObjectCollection<IAppointmentLabel>, IAppointmentLabelStorage {
         public AppointmentLabel GetById(object id) { return this.OfType<AppointmentLabel>().FirstOrDefault(l => Equals(l.Id, id)); }
-        public AppointmentLabel Add(object id, string displayName, Color color) { AppointmentLabel label = new AppointmentLabel(id, displayName, color); Add(label); return label; }
+        public int Add(string displayName, string menuCaption) { return Add(null, displayName, menuCaption, Color.Empty); }
+        public int Add(Color color, string displayName, string menuCaption) { return Add(null, displayName, menuCaption, color); }
+        public int Add(string displayName, string menuCaption, Color labelColor) { return Add(null, displayName, menuCaption, labelColor); }
+        public int Add(object id, string displayName, string menuCaption, Color labelColor) {
+            AppointmentLabel label = (AppointmentLabel)CreateItem(id ?? ProvideDefaultId(), displayName, menuCaption);
+            label.Color = labelColor;
+            return Add(label);
+        }
+        protected internal override IAppointmentLabel CreateItemInstance(object id, string text, string menuCaption) { return new AppointmentLabel(id, Color.Empty, text, menuCaption); }
+        /// <summary>The default labels, each with its own colour.</summary>
+        protected internal override UserInterfaceObjectCollection<IAppointmentLabel> CreateDefaultContent() {
+            AppointmentLabelCollection labels = new AppointmentLabelCollection();
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_None), string.Empty, Color.White);
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_Important), string.Empty, Color.FromArgb(255, 194, 190));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_Business), string.Empty, Color.FromArgb(168, 213, 255));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_Personal), string.Empty, Color.FromArgb(193, 244, 156));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_Vacation), string.Empty, Color.FromArgb(243, 228, 199));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_MustAttend), string.Empty, Color.FromArgb(244, 206, 147));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_TravelRequired), string.Empty, Color.FromArgb(199, 244, 255));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_NeedsPreparation), string.Empty, Color.FromArgb(207, 219, 152));
+            labels.Add(SchedulerLocalizer.GetString(SchedulerStringId.AptStatus_BirthDay), string.Empty, Color.FromArgb(224, 207, 233));
+            foreach(AppointmentLabel label in labels.OfType<AppointmentLabel>()) label.MenuCaption = label.DisplayName;
+            return labels;
+        }
     }
-    public class AppointmentStatusCollection : DXCollectionBase<IAppointmentStatus> {
+    /// <summary>The statuses of a storage; a new collection is filled with one status per kind (but Custom) by LoadDefaults.</summary>
+    public class AppointmentStatusCollection : UserInterfaceObjectCollection<IAppointmentStatus>, IAppointmentStatusStorage {
         public AppointmentStatus GetById(object id) { return this.OfType<AppointmentStatus>().FirstOrDefault(s => Equals(s.Id, id)); }
-        public AppointmentStatus Add(object id, string displayName, Color color) { AppointmentStatus status = new AppointmentStatus(id, displayName, color); Add(status); return status; }
+        public int Add(Color color, string displayName, string menuCaption) { return Add(null, AppointmentStatusType.Custom, displayName, menuCaption, color); }
+        public int Add(AppointmentStatusType type, string displayName, string menuCaption, Color color) { return Add(null, type, displayName, menuCaption, color); }
+        public int Add(object id, AppointmentStatusType type, string displayName, string menuCaption, Color color) {
+            AppointmentStatus status = (AppointmentStatus)CreateItem(id ?? ProvideDefaultId(), displayName, menuCaption);
+            status.Type = type;
+            status.Color = color;
+            return Add(status);
+        }
+        protected internal override IAppointmentStatus CreateItemInstance(object id, string text, string menuCaption) { return new AppointmentStatus(id, AppointmentStatusType.Custom, text, menuCaption); }
+        /// <summary>The default statuses: free, tentative, busy, out of office and working elsewhere, each with its colour.</summary>
+        protected internal override UserInterfaceObjectCollection<IAppointmentStatus> CreateDefaultContent() {
+            AppointmentStatusCollection statuses = new AppointmentStatusCollection();
+            AddDefault(statuses, AppointmentStatusType.Free, SchedulerStringId.UDAptLabel_Free, Color.White);
+            AddDefault(statuses, AppointmentStatusType.Tentative, SchedulerStringId.UDAptLabel_Tentative, Color.FromArgb(217, 232, 255));
+            AddDefault(statuses, AppointmentStatusType.Busy, SchedulerStringId.UDAptLabel_Busy, Color.FromArgb(78, 125, 201));
+            AddDefault(statuses, AppointmentStatusType.OutOfOffice, SchedulerStringId.UDAptLabel_OutOfOffice, Color.FromArgb(128, 0, 128));
+            AddDefault(statuses, AppointmentStatusType.WorkingElsewhere, SchedulerStringId.UDAptLabel_WorkingElsewhere, Color.FromArgb(255, 222, 173));
+            return statuses;
+        }
+        static void AddDefault(AppointmentStatusCollection statuses, AppointmentStatusType type, SchedulerStringId textId, Color color) {
+            string text = SchedulerLocalizer.GetString(textId);
+            statuses.Add(type, text, text, color);
+        }
     }
 }
 

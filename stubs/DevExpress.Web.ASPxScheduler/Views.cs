@@ -9,7 +9,7 @@ using DevExpress.XtraScheduler.Native;
 
 namespace DevExpress.Web.ASPxScheduler {
     /// <summary>The base of the web scheduler's views (day, week, month, timeline, agenda): their options, styles and templates.</summary>
-    public class SchedulerViewBase : StateManager {
+    public partial class SchedulerViewBase : StateManager {
         InnerSchedulerViewBase innerView;
         ASPxSchedulerStylesBase styles;
         SchedulerTemplates templates;

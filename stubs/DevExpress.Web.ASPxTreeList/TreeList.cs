@@ -710,6 +710,10 @@ namespace DevExpress.Web.ASPxTreeList {
     public class TreeListColumnAdapter : IDataColumnAdapter, IFilterColumn, IFilterablePropertyInfo {
         public TreeListColumnAdapter(TreeListDataColumn column) { Column = column; }
         public TreeListDataColumn Column { get; private set; }
+        GridDataColumnHeaderFilterSettings settingsHeaderFilter;
+        /// <summary>The column's header filter settings (a list filter by default).</summary>
+        public GridDataColumnHeaderFilterSettings SettingsHeaderFilter { get { return settingsHeaderFilter ?? (settingsHeaderFilter = new GridDataColumnHeaderFilterSettings(this)); } }
+        public bool ShowHeaderFilterListBoxSearchUI { get { return HasHeaderFilter; } }
         public string FilterExpression {
             get {
                 ASPxTreeList treeList = Column.TreeList;

@@ -7,7 +7,7 @@ using DevExpress.Web.Internal;
 
 namespace DevExpress.Web.Bootstrap {
     /// <summary>A menu rendered with Bootstrap markup: its css classes (made by the derived menu) and the control that renders its items.</summary>
-    public abstract class BootstrapMenuBase : ASPxMenuBase, IBootstrapMenuCssClassesOwner {
+    public abstract class BootstrapMenuBase : ASPxMenu, IBootstrapMenuCssClassesOwner {
         BootstrapMenuCssClassesBase cssClasses;
         protected BootstrapMenuBase() { }
         /// <summary>The css classes, made on first use.</summary>

@@ -6,7 +6,7 @@ namespace DevExpress.Web.Bootstrap {
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
 	public partial class BootstrapButtonEdit : ASPxButtonEdit { }
-	public partial class BootstrapCheckBoxList : ASPxCheckListBase { }
+	public partial class BootstrapCheckBoxList : ASPxCheckBoxList { }
 	public partial class BootstrapDateEditControl { }
 	/// <summary>The drop-down button of a Bootstrap drop-down editor, made by the editor's properties.</summary>
 	public partial class BootstrapDropDownButton : DropDownButton {
@@ -15,13 +15,13 @@ namespace DevExpress.Web.Bootstrap {
 		protected EditPropertiesBase Owner { get; private set; }
 	}
 	public partial class BootstrapGridViewBandColumnCssClasses { }
-	public partial class BootstrapGridViewBehaviorSettings : PropertiesBase { }
+	public partial class BootstrapGridViewBehaviorSettings : ASPxGridViewBehaviorSettings { }
 	public partial class BootstrapGridViewCommandColumnCssClasses { }
 	public partial class BootstrapGridViewEditorCssClasses { }
 	public partial class BootstrapGridViewFormLayoutCssClasses { }
 	public partial class BootstrapGridViewPagerCssClasses { }
-	public partial class BootstrapGridViewTextSettings : PropertiesBase { }
-	public partial class BootstrapImageEditProperties : PropertiesBase { }
+	public partial class BootstrapGridViewTextSettings : ASPxGridViewTextSettings { }
+	public partial class BootstrapImageEditProperties : ImageEditProperties { }
 	public partial class BootstrapMemo : ASPxMemo { }
 	/// <summary>The Bootstrap pager: the pager with its Bootstrap settings, css classes and pager settings.</summary>
 	public partial class BootstrapPager : ASPxPagerBase {
@@ -31,7 +31,7 @@ namespace DevExpress.Web.Bootstrap {
 		public BootstrapPagerBootstrapSpecificSettings SettingsBootstrap { get { return settingsBootstrap ?? (settingsBootstrap = new BootstrapPagerBootstrapSpecificSettings(this)); } }
 		protected override PagerSettingsEx CreatePagerSettings() { return new BootstrapPagerSettings(this); }
 	}
-	public partial class BootstrapRadioButtonListProperties : PropertiesBase { }
+	public partial class BootstrapRadioButtonListProperties : RadioButtonListProperties { }
 	public partial class BootstrapTextBox : ASPxTextBox { }
 	public partial class BootstrapTextBoxProperties : TextBoxProperties { }
 }
@@ -42,9 +42,8 @@ namespace DevExpress.Web.Bootstrap.Internal {
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
 	public partial class BSCalendarFastNav { }
-	public partial class BSCardViewCardControlBase : ASPxInternalWebControl { }
+	public partial class BSCardViewCardControlBase { }
 	public partial class BSGridHeaderContentBase : ASPxInternalWebControl {
-		protected virtual void CreateTextCellContent() { }
 		protected virtual bool ShowFilterButton { get; set; }
 		protected virtual bool IsFilterActive { get; set; }
 		protected virtual string SortingDataToggle { get; set; }
@@ -57,7 +56,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
 		/// <summary>Whether the pager adapts to narrow screens; a grid's pager asks its grid.</summary>
 		protected virtual bool IsAdaptivityEnebled() { return false; }
 	}
-	public partial class BSGridTableCell : ASPxInternalWebControl { }
+	public partial class BSGridTableCell { }
 	public partial class BSGridViewTableRow { }
 }
 namespace DevExpress.Web.Bootstrap.Resources {

@@ -9,7 +9,7 @@ namespace DevExpress.Web {
     public enum ButtonRenderMode { Button, Link, Outline, Secondary, Danger }
     /// <summary>The button's image, with a picture for the checked state.</summary>
     public class CheckedButtonImageProperties : ButtonImageProperties { }
-    public class ASPxButton : ASPxWebControl {
+    public partial class ASPxButton : ASPxWebControl {
         readonly AppearanceSelectedStyle hoverStyle = new AppearanceSelectedStyle(), pressedStyle = new AppearanceSelectedStyle(), checkedStyle = new AppearanceSelectedStyle();
         readonly DisabledStyle disabledStyle = new DisabledStyle();
         readonly Paddings paddings = new Paddings(), focusRectPaddings = new Paddings();

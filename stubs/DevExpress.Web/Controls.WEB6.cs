@@ -31,30 +31,13 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Spin buttons of an editor (increment, decrement and the large steps), their images, side and width.</summary>
-    public class SimpleSpinButtons : PropertiesBase {
-        readonly ButtonImageProperties incrementImage = new ButtonImageProperties(), decrementImage = new ButtonImageProperties(),
-            largeIncrementImage = new ButtonImageProperties(), largeDecrementImage = new ButtonImageProperties();
+    public class SimpleSpinButtons : SpinButtons {
         public SimpleSpinButtons() { }
-        public SimpleSpinButtons(IWebControlObject owner) : base(owner as IPropertiesOwner) { }
-        public ButtonImageProperties IncrementImage { get { return incrementImage; } }
-        public ButtonImageProperties DecrementImage { get { return decrementImage; } }
-        public ButtonImageProperties LargeIncrementImage { get { return largeIncrementImage; } }
-        public ButtonImageProperties LargeDecrementImage { get { return largeDecrementImage; } }
-        public ButtonsPosition Position { get { return (ButtonsPosition)GetEnumProperty("Position", ButtonsPosition.Right); } set { SetEnumProperty("Position", ButtonsPosition.Right, value); } }
-        public Unit Width { get { return GetUnitProperty("Width", Unit.Empty); } set { SetUnitProperty("Width", Unit.Empty, value); } }
-        public override void Assign(PropertiesBase source) {
-            base.Assign(source);
-            SimpleSpinButtons src = source as SimpleSpinButtons;
-            if(src == null) return;
-            IncrementImage.Assign(src.IncrementImage);
-            DecrementImage.Assign(src.DecrementImage);
-            LargeIncrementImage.Assign(src.LargeIncrementImage);
-            LargeDecrementImage.Assign(src.LargeDecrementImage);
-        }
+        public SimpleSpinButtons(IWebControlObject owner) : base(owner) { }
     }
 
     /// <summary>A label editor: a label element with the editor's text, drawn by the control that CreateMainControl makes.</summary>
-    public class ASPxLabel : ASPxEditBase {
+    public partial class ASPxLabel : ASPxEditBase {
         public ASPxLabel() { }
         public string Text { get { return GetStringProperty("Text", string.Empty); } set { SetStringProperty("Text", string.Empty, value); } }
         public string AssociatedControlID { get { return GetStringProperty("AssociatedControlID", string.Empty); } set { SetStringProperty("AssociatedControlID", string.Empty, value); } }
@@ -153,9 +136,9 @@ namespace DevExpress.Web.Rendering {
     using DevExpress.Web;
     using System.Web.UI.WebControls;
     /// <summary>The render side of a grid view: where a column's cells align.</summary>
-    public partial class GridViewRenderHelper {
-        public GridViewRenderHelper(ASPxGridView grid) { Grid = grid; }
-        public ASPxGridView Grid { get; private set; }
+    public partial class GridViewRenderHelper : GridRenderHelper {
+        public GridViewRenderHelper(ASPxGridView grid) : base(grid) { }
+        public new ASPxGridView Grid { get { return (ASPxGridView)base.Grid; } }
         /// <summary>The alignment of a column's display control; the stand-in's columns carry no alignment of their own, so NotSet leaves the browser's default.</summary>
         public virtual HorizontalAlign GetColumnDisplayControlDefaultAlignment(GridViewDataColumn column) {
             return HorizontalAlign.NotSet;

@@ -44,6 +44,12 @@ namespace DevExpress.Web {
     /// <summary>The data helper that a data-bound control makes by default.</summary>
     public class DataHelper : DevExpress.XtraScheduler.DataHelperBase {
         public DataHelper(ASPxDataWebControl control, string name) : base(control, name) { }
+        /// <summary>The default helper selects its control's own data source (DataSource or DataSourceID, and DataMember), as it is when the control binds.</summary>
+        protected override void ConnectToData() {
+            DataSource = Control.DataSource;
+            DataSourceID = Control.DataSourceID;
+            DataMember = Control.DataMember;
+        }
     }
     /// <summary>The data helpers of a control, by name.</summary>
     public class DataContainer {
@@ -97,8 +103,8 @@ namespace DevExpress.Web {
         }
         public DataSourceView GetData(string dataHelperName) { DevExpress.XtraScheduler.DataHelperBase helper = DataContainer[dataHelperName]; return helper == null ? null : helper.GetView(); }
     }
-    public enum FastNavigationDisplayMode { Inline, Popup, Advanced }
-    public class CalendarFastNavProperties : PropertiesBase {
+    public enum FastNavigationDisplayMode { Inline, Popup, Advanced, DropDown }
+    public partial class CalendarFastNavProperties : PropertiesBase {
         public CalendarFastNavProperties() { }
         public CalendarFastNavProperties(IPropertiesOwner owner) : base(owner) { }
         public virtual FastNavigationDisplayMode DisplayMode {
@@ -125,13 +131,12 @@ namespace DevExpress.Web {
         public string ClientInstanceName { get { return GetStringProperty("ClientInstanceName", string.Empty); } set { SetStringProperty("ClientInstanceName", string.Empty, value); } }
         public bool ConvertEmptyStringToNull { get { return GetBoolProperty("ConvertEmptyStringToNull", true); } set { SetBoolProperty("ConvertEmptyStringToNull", true, value); } }
         public bool EnableClientSideAPI { get { return GetBoolProperty("EnableClientSideAPI", false); } set { SetBoolProperty("EnableClientSideAPI", false, value); } }
-        public ValidationSettings ValidationSettings { get; } = new ValidationSettings();
         CalendarFastNavProperties fastNavProperties;
         public CalendarFastNavProperties FastNavProperties { get { return fastNavProperties ?? (fastNavProperties = CreateFastNavProperties()); } }
         protected virtual CalendarFastNavProperties CreateFastNavProperties() { return new CalendarFastNavProperties(); }
     }
     /// <summary>A month calendar: Columns x Rows months from the visible date, as a table of days.</summary>
-    public partial class ASPxCalendar : ASPxEditBase {
+    public partial class ASPxCalendar : ASPxEdit {
         DateTime visibleDate = DateTime.Today;
         protected EventHandler DayCellPreparedEventHanlder;
         public event EventHandler DayCellPrepared { add { DayCellPreparedEventHanlder += value; } remove { DayCellPreparedEventHanlder -= value; } }
@@ -175,8 +180,8 @@ namespace DevExpress.Web {
             }
         }
     }
-    public partial class ASPxDateEdit : ASPxEditBase {
+    public partial class ASPxDateEdit : ASPxDropDownEditBase {
         public DateTime Date { get { return Value is DateTime ? (DateTime)Value : DateTime.MinValue; } set { Value = value; } }
-        public CalendarProperties CalendarProperties { get; } = new CalendarProperties();
+        public DateEditCalendarProperties CalendarProperties { get { return ((DateEditProperties)Properties).CalendarProperties; } }
     }
 }

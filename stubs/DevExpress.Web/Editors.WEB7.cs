@@ -36,11 +36,20 @@ namespace DevExpress.Web {
 		public string Caption { get { return Properties.Caption; } set { Properties.Caption = value; } }
 		public EditorCaptionSettings CaptionSettings { get { return Properties.CaptionSettings; } }
 		public string HelpText { get { return GetStringProperty("HelpText", string.Empty); } set { SetStringProperty("HelpText", string.Empty, value); } }
-		public TextEditHelpTextSettings HelpTextSettings { get { return helpTextSettings ?? (helpTextSettings = new TextEditHelpTextSettings(this)); } }
+		/// <summary>The help text settings: those of the editor's properties (button editors, memos), else the editor's own.</summary>
+		public TextEditHelpTextSettings HelpTextSettings {
+			get {
+				ButtonEditProperties buttonEditProperties = Properties as ButtonEditProperties;
+				if(buttonEditProperties != null) return buttonEditProperties.HelpTextSettings;
+				MemoProperties memoProperties = Properties as MemoProperties;
+				if(memoProperties != null) return memoProperties.HelpTextSettings;
+				return helpTextSettings ?? (helpTextSettings = new TextEditHelpTextSettings(this));
+			}
+		}
 		public int MaxLength { get { return TextEditProperties.MaxLength; } set { TextEditProperties.MaxLength = value; } }
 		public bool ReadOnly { get { return GetBoolProperty("ReadOnly", false); } set { SetBoolProperty("ReadOnly", false, value); } }
 		public bool Password { get { return GetBoolProperty("Password", false); } set { SetBoolProperty("Password", false, value); } }
-		public bool EncodeHtml { get { return GetBoolProperty("EncodeHtml", true); } set { SetBoolProperty("EncodeHtml", true, value); } }
+		public override bool EncodeHtml { get { return GetBoolProperty("EncodeHtml", true); } set { SetBoolProperty("EncodeHtml", true, value); } }
 		/// <summary>Whether the input posts its value back (an input with no name posts nothing).</summary>
 		public bool SendValueToServer { get { return GetBoolProperty("SendValueToServer", true); } set { SetBoolProperty("SendValueToServer", true, value); } }
 		/// <summary>The caption as drawn: the text with a colon when the caption settings ask for one.</summary>
@@ -49,8 +58,9 @@ namespace DevExpress.Web {
 			if(string.IsNullOrEmpty(caption) || !Properties.CaptionSettingsInternal.ShowColonInternal || caption.EndsWith(":")) return caption;
 			return caption + ":";
 		}
-		public string GetRequiredMark() { return Properties.CaptionSettingsInternal.RequiredMarkInternal; }
-		public string GetOptionalMark() { return Properties.CaptionSettingsInternal.OptionalMarkInternal; }
+		/// <summary>The caption's required (optional) mark, when its settings ask for one; else empty.</summary>
+		public string GetRequiredMark() { return ShowRequiredMark() ? Properties.CaptionSettingsInternal.RequiredMarkInternal : string.Empty; }
+		public string GetOptionalMark() { return ShowOptionalMark() ? Properties.CaptionSettingsInternal.OptionalMarkInternal : string.Empty; }
 		/// <summary>The id of the input element that a caption label points at.</summary>
 		public virtual string GetAssociatedControlID() { return ClientID + "_I"; }
 		public virtual string GetInputText() { return Properties.GetDisplayText(Value); }
@@ -69,8 +79,8 @@ namespace DevExpress.Web {
 		protected override EditPropertiesBase CreateProperties() { return new MemoProperties(this); }
 		public int Rows { get { return ((MemoProperties)Properties).Rows; } set { ((MemoProperties)Properties).Rows = value; } }
 		public int Columns { get { return GetIntProperty("Columns", 0); } set { SetIntProperty("Columns", 0, value); } }
-		/// <summary>The textarea's maxlength attribute does the limiting; no script is needed for it.</summary>
-		public bool MaxLengthScriptNativeImplementation() { return true; }
+		/// <summary>With a limit set, the textarea's maxlength attribute does the limiting; no script is needed for it.</summary>
+		public bool MaxLengthScriptNativeImplementation() { return MaxLength > 0; }
 	}
 
 	/// <summary>A text editor with buttons: its buttons and their ids.</summary>

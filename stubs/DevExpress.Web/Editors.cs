@@ -9,7 +9,7 @@ using DevExpress.Utils;
 using DevExpress.Web.Internal;
 
 namespace DevExpress.Web {
-    public enum EditorInplaceMode { StandAlone, Inplace, EditForm, Inline }
+    public enum EditorInplaceMode { None, StandAlone, Inplace, EditForm, Inline }
     public enum AutoBoolean { Auto, True, False }
     public enum PopupHorizontalAlign { NotSet, LeftSides, RightSides, Center, OutsideLeft, OutsideRight, WindowCenter }
     public enum PopupVerticalAlign { NotSet, TopSides, BottomSides, Middle, Above, Below, WindowCenter }
@@ -19,7 +19,6 @@ namespace DevExpress.Web {
     public enum AutoFilterCondition { Default, BeginsWith, EndsWith, Contains, DoesNotContain, Equals, Less, LessOrEqual, Greater, GreaterOrEqual, NotEqual, Like }
     public enum GridViewAutoFilterEventKind { CreateCriteria, ExtractDisplayText }
     public enum GridViewFilterRowMode { Auto, OnClick }
-    public enum GridCommandButtonType { Edit, New, Delete, Select, Update, Cancel, ApplyFilter, ClearFilter, Recover, ApplySearchPanelFilter, ClearSearchPanelFilter }
     public enum GetDataSourceParametersMode { Insert, Update, Delete }
     public enum ButtonType { Link, Button, Image }
 
@@ -74,6 +73,8 @@ namespace DevExpress.Web {
             ASPxEditBase editor = CreateEditInstance();
             editor.Properties = this;
             editor.Value = args != null ? args.EditValue : null;
+            ASPxEdit edit = editor as ASPxEdit;
+            if(edit != null && args != null) edit.InplaceMode = args.InplaceMode;
             return editor;
         }
         public override void Assign(PropertiesBase source) {
@@ -82,7 +83,7 @@ namespace DevExpress.Web {
         }
     }
 
-    public class TextEditProperties : EditPropertiesBase {
+    public partial class TextEditProperties : EditPropertiesBase {
         public TextEditProperties() { }
         public TextEditProperties(IPropertiesOwner owner) : base(owner) { }
         public int MaxLength { get { return GetIntProperty("MaxLength", 0); } set { SetIntProperty("MaxLength", 0, value); } }
@@ -121,7 +122,7 @@ namespace DevExpress.Web {
         public string TextField { get { return GetStringProperty("TextField", string.Empty); } set { SetStringProperty("TextField", string.Empty, value); } }
         public string ValueField { get { return GetStringProperty("ValueField", string.Empty); } set { SetStringProperty("ValueField", string.Empty, value); } }
     }
-    public partial class TokenBoxProperties : TextBoxProperties {
+    public partial class TokenBoxProperties : ComboBoxProperties {
         public TokenBoxProperties() { }
         public TokenBoxProperties(IPropertiesOwner owner) : base(owner) { }
     }

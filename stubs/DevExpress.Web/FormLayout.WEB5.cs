@@ -374,7 +374,7 @@ namespace DevExpress.Web {
         public int SwitchToSingleColumnAtWindowInnerWidth { get { return GetIntProperty("SwitchToSingleColumnAtWindowInnerWidth", 0); } set { SetIntProperty("SwitchToSingleColumnAtWindowInnerWidth", 0, value); } }
     }
     /// <summary>A form layout's settings: its root group (its items, columns and item settings) and its adaptivity.</summary>
-    public class FormLayoutProperties : PropertiesBase {
+    public partial class FormLayoutProperties : PropertiesBase {
         LayoutGroup root;
         FormLayoutAdaptivitySettings adaptivity;
         public FormLayoutProperties(IPropertiesOwner owner) : base(owner) { FormLayout = owner as ASPxFormLayout; }
@@ -386,7 +386,7 @@ namespace DevExpress.Web {
         public LayoutItemCaptionSettings SettingsItemCaptions { get { return Root.SettingsItemCaptions; } }
         public LayoutItemHelpTextSettings SettingsItemHelpTexts { get { return Root.SettingsItemHelpTexts; } }
         public LayoutGroupItemSettings SettingsItems { get { return Root.SettingsItems; } }
-        public FormLayoutAdaptivitySettings SettingsAdaptivity { get { return adaptivity ?? (adaptivity = new FormLayoutAdaptivitySettings(Owner)); } }
+        public virtual FormLayoutAdaptivitySettings SettingsAdaptivity { get { return adaptivity ?? (adaptivity = new FormLayoutAdaptivitySettings(Owner)); } }
         protected virtual bool DefaultAlignItemCaptionsInAllGroups { get { return false; } }
         public virtual bool AlignItemCaptionsInAllGroups { get { return GetBoolProperty("AlignItemCaptionsInAllGroups", DefaultAlignItemCaptionsInAllGroups); } set { SetBoolProperty("AlignItemCaptionsInAllGroups", DefaultAlignItemCaptionsInAllGroups, value); } }
         public override void Assign(PropertiesBase source) {

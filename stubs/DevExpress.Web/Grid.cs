@@ -121,7 +121,8 @@ namespace DevExpress.Web.Internal.XtraSerializers {
 
 namespace DevExpress.Web.Localization {
     /// <summary>Texts of the grid family, by id.</summary>
-    public enum ASPxGridViewStringId { CommandApplyFilter, CommandClearFilter, HeaderFilterOkButton, HeaderFilterCancelButton, SearchPanelEditorNullText, FilterRowMenuNoFilter }
+    public enum ASPxGridViewStringId { CommandApplyFilter, CommandClearFilter, HeaderFilterOkButton, HeaderFilterCancelButton, SearchPanelEditorNullText, FilterRowMenuNoFilter,
+        AutoFilterBeginsWith, AutoFilterContains, AutoFilterDoesNotContain, AutoFilterEndsWith, AutoFilterEquals, AutoFilterNotEqual, AutoFilterGreater, AutoFilterGreaterOrEqual, AutoFilterLess, AutoFilterLessOrEqual, AutoFilterLike, AutoFilterLikeToolTip, AlternateTextSelectAllCheckbox, AlternateTextSelectAllCheckboxPage }
     public static class ASPxGridViewLocalizer {
         static readonly Dictionary<ASPxGridViewStringId, string> texts = new Dictionary<ASPxGridViewStringId, string> {
             { ASPxGridViewStringId.CommandApplyFilter, "Apply" }, { ASPxGridViewStringId.CommandClearFilter, "Clear" },
@@ -129,6 +130,8 @@ namespace DevExpress.Web.Localization {
             { ASPxGridViewStringId.SearchPanelEditorNullText, "Enter text to search..." }, { ASPxGridViewStringId.FilterRowMenuNoFilter, "[None]" }
         };
         public static string GetString(ASPxGridViewStringId id) { string text; return texts.TryGetValue(id, out text) ? text : id.ToString(); }
+        /// <summary>A text by the name of its id (the name itself when no id has it).</summary>
+        public static string GetString(string id) { ASPxGridViewStringId value; return Enum.TryParse(id, out value) ? GetString(value) : id; }
     }
 }
 
@@ -161,7 +164,7 @@ namespace DevExpress.Web.Internal {
     }
 
     /// <summary>The data side of a column: its filter and whether it shows a header filter.</summary>
-    public interface IDataColumnAdapter {
+    public partial interface IDataColumnAdapter {
         string FilterExpression { get; }
         bool HasHeaderFilter { get; }
     }
@@ -573,14 +576,14 @@ namespace DevExpress.Web {
         public DateTime MinDate { get { return (DateTime)GetObjectProperty("MinDate", DateTime.MinValue); } set { SetObjectProperty("MinDate", DateTime.MinValue, value); } }
         public DateTime MaxDate { get { return (DateTime)GetObjectProperty("MaxDate", DateTime.MaxValue); } set { SetObjectProperty("MaxDate", DateTime.MaxValue, value); } }
     }
-    public class GridColumnDateRangePeriodsSettings : PropertiesBase {
+    public partial class GridColumnDateRangePeriodsSettings : PropertiesBase {
         public bool ShowDaysSection { get { return GetBoolProperty("ShowDaysSection", true); } set { SetBoolProperty("ShowDaysSection", true, value); } }
         public bool ShowWeeksSection { get { return GetBoolProperty("ShowWeeksSection", true); } set { SetBoolProperty("ShowWeeksSection", true, value); } }
         public bool ShowMonthsSection { get { return GetBoolProperty("ShowMonthsSection", true); } set { SetBoolProperty("ShowMonthsSection", true, value); } }
         public bool ShowYearsSection { get { return GetBoolProperty("ShowYearsSection", true); } set { SetBoolProperty("ShowYearsSection", true, value); } }
     }
     public enum GridHeaderFilterMode { Default, List, CheckedList, DateRangePicker, DateRangeCalendar }
-    public class GridDataColumnHeaderFilterSettings : PropertiesBase {
+    public partial class GridDataColumnHeaderFilterSettings : PropertiesBase {
         GridColumnDateRangeCalendarSettings calendar;
         GridColumnDateRangePickerSettings picker;
         GridColumnDateRangePeriodsSettings periods;
@@ -647,7 +650,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>The search panel of a grid.</summary>
-    public class ASPxGridSearchPanelSettings : PropertiesBase {
+    public partial class ASPxGridSearchPanelSettings : PropertiesBase {
         public ASPxGridSearchPanelSettings(IPropertiesOwner owner) : base(owner) { }
         public bool Visible { get { return GetBoolProperty("Visible", false); } set { SetBoolProperty("Visible", false, value); Changed(); } }
         public int Delay { get { return GetIntProperty("Delay", 1200); } set { SetIntProperty("Delay", 1200, value); } }
@@ -690,6 +693,13 @@ namespace DevExpress.Web {
         }
     }
 
+}
+
+namespace DevExpress.Utils.Design {
+    using System;
+    using System.Collections;
+    using System.ComponentModel;
+    using System.Globalization;
     /// <summary>A type converter for collection properties in the designer: shows the collection as text.</summary>
     public class UniversalCollectionTypeConverter : TypeConverter {
         public override object ConvertTo(ITypeDescriptorContext context, CultureInfo culture, object value, Type destinationType) {

@@ -6,7 +6,7 @@ using DevExpress.Web.Internal;
 
 namespace DevExpress.Web {
     /// <summary>The base of the grid controls (grid view, card view).</summary>
-    public class ASPxGridBase : ASPxWebControl {
+    public partial class ASPxGridBase : ASPxWebControl {
         public ASPxGridBase() { }
         /// <summary>The client-side call that performs a command button's action for a row.</summary>
         protected internal virtual string GetCommandButtonClickScript(string command, object[] args) {

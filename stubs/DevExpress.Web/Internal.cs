@@ -111,10 +111,12 @@ namespace DevExpress.Web.Internal {
             }
             sb.Append('\'');
         }
-        public static object ToHtml(System.Drawing.Color arg0) { return default(object); }
+        /// <summary>The color as html text ("#RRGGBB" or its name); an empty color gives an empty text.</summary>
+        public static object ToHtml(System.Drawing.Color arg0) { return arg0.IsEmpty ? string.Empty : System.Drawing.ColorTranslator.ToHtml(arg0); }
         public static IDictionary FromJSON<T>(string parameters) { return default(IDictionary); }
         public static IDictionary FromJSON(string parameters) { return default(IDictionary); }
-        public static string EncodeHtml(object errorMessage) { return default(string); }
+        /// <summary>The value's text with html's special characters encoded (null stays null).</summary>
+        public static string EncodeHtml(object errorMessage) { return errorMessage == null ? null : System.Web.HttpUtility.HtmlEncode(Convert.ToString(errorMessage, CultureInfo.InvariantCulture)); }
     }
 
     /// <summary>The licence check of the controls. This stand-in holds no licence and makes none: every type is found unlicensed.</summary>

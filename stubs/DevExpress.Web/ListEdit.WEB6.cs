@@ -19,7 +19,7 @@ namespace DevExpress.Web {
         protected override string GetDisplayText() { return string.IsNullOrEmpty(Text) ? base.GetDisplayText() : Text; }
     }
     /// <summary>An item of a list editor (a combo box, list box or radio button list).</summary>
-    public class ListEditItem : ListEditItemBase {
+    public partial class ListEditItem : ListEditItemBase {
         public ListEditItem() { }
         public ListEditItem(string text) : base(text, text) { }
         public ListEditItem(string text, object value) : base(text, value) { }

@@ -25,6 +25,7 @@ namespace DevExpress.Web {
     /// <summary>Client-side events of any control, set by name (the framework's helpers assign handlers to events they name).</summary>
     public class NamedClientSideEvents : ClientSideEventsBase {
         readonly List<string> names = new List<string>();
+        public NamedClientSideEvents() { }
         public NamedClientSideEvents(IPropertiesOwner owner) : base(owner) { }
         public string this[string eventName] {
             get { return GetEventHandler(eventName); }
@@ -42,14 +43,14 @@ namespace DevExpress.Web {
     /// <summary>An editor that checks its value on the client: validation settings, client properties and events by name.</summary>
     public partial class ASPxEdit : ASPxEditBase {
         readonly ValidationSettings validationSettings = new ValidationSettings();
-        public ValidationSettings ValidationSettings { get { return validationSettings; } }
+        public ValidationSettings ValidationSettings { get { return Properties != null ? Properties.ValidationSettings : validationSettings; } }
         public Dictionary<string, object> JSProperties { get { return JSPropertiesInternal; } }
         public NamedClientSideEvents ClientSideEvents { get { return (NamedClientSideEvents)ClientSideEventsInternal; } }
         protected override ClientSideEventsBase CreateClientSideEvents() { return new NamedClientSideEvents(this); }
     }
 
     /// <summary>A column of a grid view.</summary>
-    public class GridViewColumn : WebColumnBase { }
+    public partial class GridViewColumn : WebColumnBase { }
     /// <summary>A column bound to a data field; its edit template (when set) makes the cell's editor.</summary>
     public partial class GridViewDataColumn : GridViewColumn {
         public GridViewDataColumn() { }
@@ -60,16 +61,16 @@ namespace DevExpress.Web {
     /// <summary>The column of the row commands (edit, delete ...).</summary>
     public partial class GridViewCommandColumn : GridViewColumn { }
     /// <summary>The columns of a grid view, also found by field name or name.</summary>
-    public class GridViewColumnCollection : Collection<GridViewColumn> {
+    public partial class GridViewColumnCollection : GridColumnCollection {
         public GridViewColumnCollection(IWebControlObject owner) : base(owner) { }
         public GridViewColumn this[string fieldNameOrName] {
             get {
-                return this.FirstOrDefault(c => c is GridViewDataColumn && ((GridViewDataColumn)c).FieldName == fieldNameOrName)
-                    ?? this.FirstOrDefault(c => c.Name == fieldNameOrName);
+                return this.OfType<GridViewColumn>().FirstOrDefault(c => c is GridViewDataColumn && ((GridViewDataColumn)c).FieldName == fieldNameOrName)
+                    ?? this.OfType<GridViewColumn>().FirstOrDefault(c => c.Name == fieldNameOrName);
             }
         }
     }
-    public partial class ASPxGridViewSettings : PropertiesBase {
+    public partial class ASPxGridViewSettings : ASPxGridSettings {
         public ASPxGridViewSettings() { }
         public ASPxGridViewSettings(ASPxGridView grid) : base(grid) { }
         public GridViewStatusBarMode ShowStatusBar { get { return (GridViewStatusBarMode)GetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto); } set { SetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto, value); } }
@@ -80,30 +81,29 @@ namespace DevExpress.Web {
     public partial class ASPxGridViewPagerSettings {
         public GridViewPagerMode Mode { get; set; }
     }
-    public class GridViewBatchEditSettings : PropertiesBase {
+    public class GridViewBatchEditSettings : GridBatchEditSettings {
         public GridViewBatchEditSettings() { }
         public GridViewBatchEditSettings(ASPxGridView grid) : base(grid) { }
         public bool AllowValidationOnEndEdit { get { return GetBoolProperty("AllowValidationOnEndEdit", false); } set { SetBoolProperty("AllowValidationOnEndEdit", false, value); } }
     }
     public partial class ASPxGridViewEditingSettings {
-        readonly GridViewBatchEditSettings batchEditSettings = new GridViewBatchEditSettings();
-        public GridViewBatchEditSettings BatchEditSettings { get { return batchEditSettings; } }
+        GridViewBatchEditSettings batchEditSettings;
+        public GridViewBatchEditSettings BatchEditSettings { get { return batchEditSettings ?? (batchEditSettings = CreateBatchEditSettings() as GridViewBatchEditSettings ?? new GridViewBatchEditSettings(Grid)); } }
     }
     /// <summary>A grid of rows and columns with its settings, client properties and client events.</summary>
     public partial class ASPxGridView : ASPxGridBase {
-        readonly GridViewColumnCollection columns;
-        readonly ASPxGridViewSettings settings = new ASPxGridViewSettings();
-        readonly ASPxGridViewPagerSettings settingsPager = new ASPxGridViewPagerSettings();
-        readonly ASPxGridViewEditingSettings settingsEditing = new ASPxGridViewEditingSettings();
-        public ASPxGridView() { columns = new GridViewColumnCollection(this); }
-        public GridViewColumnCollection Columns { get { return columns; } }
-        public IList<GridViewDataColumn> DataColumns { get { return columns.OfType<GridViewDataColumn>().ToList(); } }
-        public ASPxGridViewSettings Settings { get { return settings; } }
-        public ASPxGridViewPagerSettings SettingsPager { get { return settingsPager; } }
-        public ASPxGridViewEditingSettings SettingsEditing { get { return settingsEditing; } }
+        GridViewColumnCollection columns;
+        ASPxGridViewPagerSettings settingsPager;
+        ASPxGridViewEditingSettings settingsEditing;
+        public ASPxGridView() { }
+        public GridViewColumnCollection Columns { get { return columns ?? (columns = CreateColumnCollection() as GridViewColumnCollection ?? new GridViewColumnCollection(this)); } }
+        public IList<GridViewDataColumn> DataColumns { get { return Columns.OfType<GridViewDataColumn>().ToList(); } }
+        public new ASPxGridViewSettings Settings { get { return (ASPxGridViewSettings)base.Settings; } }
+        public ASPxGridViewPagerSettings SettingsPager { get { return settingsPager ?? (settingsPager = CreateSettingsPager() as ASPxGridViewPagerSettings ?? new ASPxGridViewPagerSettings(this)); } }
+        public ASPxGridViewEditingSettings SettingsEditing { get { return settingsEditing ?? (settingsEditing = CreateSettingsEditing() as ASPxGridViewEditingSettings ?? new ASPxGridViewEditingSettings(this)); } }
         public Dictionary<string, object> JSProperties { get { return JSPropertiesInternal; } }
-        public NamedClientSideEvents ClientSideEvents { get { return (NamedClientSideEvents)ClientSideEventsInternal; } }
-        protected override ClientSideEventsBase CreateClientSideEvents() { return new NamedClientSideEvents(this); }
+        public GridViewClientSideEvents ClientSideEvents { get { return (GridViewClientSideEvents)ClientSideEventsInternal; } }
+        protected override ClientSideEventsBase CreateClientSideEvents() { return new GridViewClientSideEvents(this); }
     }
     public class ASPxGridViewClientJSPropertiesEventArgs : CustomJSPropertiesEventArgs {
         public ASPxGridViewClientJSPropertiesEventArgs(Dictionary<string, object> properties) : base(properties) { }

@@ -17,7 +17,7 @@ namespace DevExpress.Utils {
 
 namespace DevExpress.Utils.Serializing {
     [Flags] public enum XtraSerializationFlags { Cached = 1, DefaultValue = 2 }
-    public enum XtraSerializationVisibility { Content, Hidden, Collection }
+    public enum XtraSerializationVisibility { Content, Hidden, Collection, Reference }
 }
 
 namespace DevExpress.Web {
@@ -25,15 +25,14 @@ namespace DevExpress.Web {
     public partial class ValidationSettings { }
     // ListEditItem and ListEditItemCollection: see ListEdit.WEB6.cs (collection items, as fragment 053's list editors derive from them).
     /// <summary>An editor that picks from a list of items; Value is the selected item's value.</summary>
-    public class ASPxListEdit : ASPxEditBase {
-        public ListEditItemCollection Items { get; } = new ListEditItemCollection();
+    public partial class ASPxListEdit : ASPxEdit {
+        public ListEditItemCollection Items { get { return ListEditProperties.Items; } }
         public ListEditItem SelectedItem { get { return Items.Find(i => Equals(i.Value, Value)); } }
     }
-    public partial class ASPxComboBox : ASPxListEdit { }
-    public partial class ASPxRadioButtonList : ASPxListEdit { }
-    public class ASPxCheckBoxList : ASPxListEdit {
-        /// <summary>How many items a row shows (0: all in one row).</summary>
-        public int RepeatColumns { get; set; }
+    public partial class ASPxComboBox : ASPxDropDownEditBase { }
+    public partial class ASPxRadioButtonList : ASPxCheckListBase { }
+    public class ASPxCheckBoxList : ASPxCheckListBase {
+        // RepeatColumns (how many items a row shows) is ASPxCheckListBase's (ListEditors.S5LIST.cs).
     }
     /// <summary>A control that a library control builds inside itself: the parts are made (CreateControlHierarchy), then styled
     /// (PrepareControlHierarchy) right before rendering.</summary>
@@ -41,7 +40,14 @@ namespace DevExpress.Web {
         protected virtual void ClearControlFields() { }
         protected virtual void PrepareControlHierarchy() { }
         protected virtual void PrepareResourcesListBox() { }
-        protected override void CreateChildControls() { ClearControlFields(); base.CreateChildControls(); }
+        bool hierarchyCreated;
+        /// <summary>Builds the control's children; on its first build a control keeps the children its parent gave it before (a container filled from outside).</summary>
+        protected override void CreateChildControls() {
+            ClearControlFields();
+            bool keepGiven = !hierarchyCreated && Controls.Count > 0;
+            hierarchyCreated = true;
+            if(keepGiven) CreateControlHierarchy(); else base.CreateChildControls();
+        }
         protected override void Render(HtmlTextWriter writer) {
             EnsureChildControls();
             PrepareControlHierarchy();
@@ -55,10 +61,10 @@ namespace DevExpress.Web {
     public enum CloseAction { None, CloseButton, OuterMouseClick, MouseOut }
     public enum ShowSizeGrip { Auto, True, False }
     public enum PopupAdaptiveHorizontalAlign { Left, Center, Right }
-    public enum PopupAdaptiveVerticalAlign { Top, Center, Bottom }
+    public enum PopupAdaptiveVerticalAlign { Top, Center, Bottom, Middle }
     public enum PopupControlAdaptivityMode { Disabled, OnWindowInnerWidth, Always }
     /// <summary>How a popup adapts to a small window.</summary>
-    public class PopupControlAdaptivitySettings {
+    public partial class PopupControlAdaptivitySettings {
         public PopupControlAdaptivityMode Mode { get; set; }
         public PopupAdaptiveVerticalAlign VerticalAlign { get; set; }
         public PopupAdaptiveHorizontalAlign HorizontalAlign { get; set; }

@@ -17,7 +17,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>What a grid keeps in a cookie between visits.</summary>
-    public class ASPxGridViewCookiesSettings : PropertiesBase {
+    public class ASPxGridViewCookiesSettings : ASPxGridCookiesSettings {
         public ASPxGridViewCookiesSettings(ASPxGridView grid) : base(grid) { }
         public bool Enabled { get { return GetBoolProperty("Enabled", false); } set { SetBoolProperty("Enabled", false, value); } }
         public string CookiesID { get { return GetStringProperty("CookiesID", string.Empty); } set { SetStringProperty("CookiesID", string.Empty, value); } }
@@ -25,7 +25,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Which data changes a grid allows; each default comes from the derived class.</summary>
-    public class ASPxGridViewDataSecuritySettings : PropertiesBase, IGridDataSecuritySettings {
+    public class ASPxGridViewDataSecuritySettings : ASPxGridDataSecuritySettings, IGridDataSecuritySettings {
         public ASPxGridViewDataSecuritySettings(ASPxGridView grid) : base(grid) { }
         protected virtual bool GetDefaultAllowInsert() { return true; }
         protected virtual bool GetDefaultAllowEdit() { return true; }
@@ -72,7 +72,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>The client-side events of a grid.</summary>
-    public class GridViewClientSideEvents : ClientSideEventsBase {
+    public class GridViewClientSideEvents : NamedClientSideEvents {
         public GridViewClientSideEvents() { }
         public GridViewClientSideEvents(IPropertiesOwner owner) : base(owner) { }
         public string ContextMenu { get { return GetEventHandler("ContextMenu"); } set { SetEventHandler("ContextMenu", value); } }
@@ -98,19 +98,14 @@ namespace DevExpress.Web {
         public CalendarFastNavProperties FastNavProperties { get { return Properties.CalendarProperties.FastNavProperties; } }
     }
     public partial class DateEditProperties {
-        CalendarProperties calendarProperties;
+        DateEditCalendarProperties calendarProperties;
         /// <summary>The drop-down calendar's settings.</summary>
-        public CalendarProperties CalendarProperties { get { return calendarProperties ?? (calendarProperties = new CalendarProperties()); } }
+        public DateEditCalendarProperties CalendarProperties { get { return calendarProperties ?? (calendarProperties = CreateCalendarProperties()); } }
     }
 
     /// <summary>When a date editor's drop-down calendar shows a single month: below a window width.</summary>
-    public class DateEditCalendarAdaptivitySettings : PropertiesBase {
+    public class DateEditCalendarAdaptivitySettings : CalendarAdaptivitySettings {
         public DateEditCalendarAdaptivitySettings(IPropertiesOwner owner) : base(owner) { }
-        protected virtual int DefaultSwitchToSingleMonthAtWindowInnerWidth { get { return 0; } }
-        public virtual int SwitchToSingleMonthAtWindowInnerWidth {
-            get { return GetIntProperty("SwitchToSingleMonthAtWindowInnerWidth", DefaultSwitchToSingleMonthAtWindowInnerWidth); }
-            set { SetIntProperty("SwitchToSingleMonthAtWindowInnerWidth", DefaultSwitchToSingleMonthAtWindowInnerWidth, value); }
-        }
     }
 }
 

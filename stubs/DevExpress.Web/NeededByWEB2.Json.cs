@@ -79,7 +79,8 @@ namespace DevExpress.Web.Internal {
                 if(property.GetIndexParameters().Length == 0 && property.CanRead) members[property.Name] = property.GetValue(value, null);
             if(options.ProcessObjectFields)
                 foreach(FieldInfo field in type.GetFields(BindingFlags.Public | BindingFlags.Instance)) members[field.Name] = field.GetValue(value);
-            WriteMembers(sb, members, options, depth, options.LowerCaseFirstLetter);
+            // Member names are written as they are: a widget's field settings (ArgumentField, ValueField ...) name them so, as a table's columns are.
+            WriteMembers(sb, members, options, depth, false);
         }
         static void WriteMembers(StringBuilder sb, IDictionary<string, object> members, JSONOptions options, int depth, bool lowerFirst) {
             sb.Append('{');

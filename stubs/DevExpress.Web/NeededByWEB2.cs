@@ -29,7 +29,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>A button drawn beside an editor's input: its text, image, width and visibility.</summary>
-    public class EditButton : CollectionItem {
+    public partial class EditButton : CollectionItem {
         ButtonImageProperties image;
         public EditButton() { }
         public EditButton(string text) { Text = text; }
@@ -65,10 +65,10 @@ namespace DevExpress.Web {
         protected override Type GetKnownType() { return typeof(EditButton); }
     }
 
-    /// <summary>The button that empties an editor; it stands on the left by default.</summary>
+    /// <summary>The button that empties an editor; it stands on the left by default and shows only when asked for.</summary>
     public class ClearButton : EditButton {
-        public ClearButton() { }
-        public ClearButton(IWebControlObject control) { Control = control; }
+        public ClearButton() { Visible = false; }
+        public ClearButton(IWebControlObject control) { Control = control; Visible = false; }
         protected IWebControlObject Control { get; private set; }
         public new ButtonsPosition Position { get { return (ButtonsPosition)GetEnumProperty("ClearPosition", ButtonsPosition.Left); } set { SetEnumProperty("ClearPosition", ButtonsPosition.Left, value); } }
     }
@@ -114,7 +114,7 @@ namespace DevExpress.Web {
 
 namespace DevExpress.Web.Internal {
     /// <summary>The texts screen readers announce for the editors' parts.</summary>
-    public static class AccessibilityUtils {
+    public static partial class AccessibilityUtils {
         public const string ButtonEditEllipsisButtonAltText = "Open";
         public const string ButtonEditClearButtonAltText = "Clear";
         public const string DropDownEditDropDownButtonAltText = "Show list";
@@ -199,7 +199,7 @@ namespace DevExpress.Web.Internal {
         public static void EnsureChildControlsRecursive(Control control, bool skipSelf) {
             if(control == null) return;
             if(!skipSelf) { control.FindControl("__ensure"); }
-            foreach(Control child in control.Controls) EnsureChildControlsRecursive(child, false);
+            foreach(Control child in new System.Collections.ArrayList(control.Controls)) EnsureChildControlsRecursive(child, false);
         }
         /// <summary>A list item's text: HTML-encoded, a no-break space when empty.</summary>
         public static string ProtectItemText(string text) { return string.IsNullOrEmpty(text) ? ProtectedSpaceChar : System.Web.HttpUtility.HtmlEncode(text); }

@@ -52,7 +52,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Which data changes a card view allows; each default comes from the derived class.</summary>
-    public partial class ASPxCardViewDataSecuritySettings : PropertiesBase, IGridDataSecuritySettings {
+    public partial class ASPxCardViewDataSecuritySettings : ASPxGridDataSecuritySettings, IGridDataSecuritySettings {
         public ASPxCardViewDataSecuritySettings(ASPxCardView grid) : base(grid) { }
         protected virtual bool GetDefaultAllowInsert() { return true; }
         protected virtual bool GetDefaultAllowEdit() { return true; }
@@ -115,7 +115,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>The popups of a grid (customization window, filter control, header filter, edit form); the derived class makes the header filter and edit form settings.</summary>
-    public abstract class GridPopupControlSettingsBase : PropertiesBase {
+    public abstract class GridPopupControlSettingsBase : ASPxGridPopupControlSettings {
         GridHeaderFilterPopupSettings headerFilter;
         GridEditFormPopupSettings editForm;
         protected GridPopupControlSettingsBase(IPropertiesOwner owner) : base(owner) { }
@@ -163,7 +163,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>The command buttons of a grid, one settings object per kind; the derived class makes them.</summary>
-    public partial class ASPxGridViewCommandButtonSettings : PropertiesBase {
+    public partial class ASPxGridViewCommandButtonSettings : ASPxGridCommandButtonSettings {
         GridCommandButtonSettings newButton, updateButton, cancelButton, editButton, deleteButton, selectButton, recoverButton, applyFilterButton, clearFilterButton;
         GridCommandButtonSettings searchPanelApplyButton, searchPanelClearButton, hideAdaptiveDetailButton, showAdaptiveDetailButton;
         GridViewCustomizationDialogCommandButtonSettings customizationDialogApplyButton, customizationDialogCloseButton;

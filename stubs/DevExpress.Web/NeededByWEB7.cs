@@ -30,7 +30,7 @@ namespace DevExpress.Web {
 	public partial class ASPxCardViewCommandButtonSettings : ASPxGridCommandButtonSettings { public ASPxCardViewCommandButtonSettings() { } public ASPxCardViewCommandButtonSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewCustomCommandButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxCardViewCustomCommandButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
 	public partial class ASPxCardViewEditingSettings : ASPxGridEditingSettings { public ASPxCardViewEditingSettings() { } public ASPxCardViewEditingSettings(IPropertiesOwner owner) : base(owner) { } }
-	public partial class ASPxCardViewEditorEventArgs : EventArgs { }
+	public partial class ASPxCardViewEditorEventArgs : ASPxGridEditorEventArgs { }
 	public partial class ASPxCardViewFilterControlSettings : PropertiesBase { public ASPxCardViewFilterControlSettings() { } public ASPxCardViewFilterControlSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCardViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
 	public partial class ASPxCardViewPagerSettings : ASPxGridPagerSettings { public ASPxCardViewPagerSettings(IPropertiesOwner owner) : base(owner) { } }
@@ -64,7 +64,7 @@ namespace DevExpress.Web {
 	public partial class ASPxGridToolbarItemClickEventArgs : EventArgs { }
 	public partial class ASPxGridViewAdaptivitySettings : PropertiesBase { public ASPxGridViewAdaptivitySettings() { } public ASPxGridViewAdaptivitySettings(IPropertiesOwner owner) : base(owner) { } }
 	public delegate void ASPxGridViewAddSummaryItemViaContextMenuEventHandler(object sender, ASPxGridViewAddSummaryItemViaContextMenuEventArgs e);
-	public partial class ASPxGridViewAutoFilterEventArgs : EventArgs { }
+	public partial class ASPxGridViewAutoFilterEventArgs : GridAutoFilterEventArgs { }
 	public partial class ASPxGridViewBeforeColumnGroupingSortingEventArgs : ASPxGridBeforeColumnGroupingSortingEventArgs { }
 	public partial class ASPxGridViewBeforeHeaderFilterFillItemsEventArgs : ASPxGridBeforeHeaderFilterFillItemsEventArgs { }
 	public partial class ASPxGridViewColumnDataEventArgs : ASPxGridColumnDataEventArgs { }
@@ -75,8 +75,8 @@ namespace DevExpress.Web {
 	public partial class ASPxGridViewContextMenuSettings : PropertiesBase { public ASPxGridViewContextMenuSettings() { } public ASPxGridViewContextMenuSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridViewCustomButtonEventArgs : ASPxGridCustomCommandButtonEventArgs { public ASPxGridViewCustomButtonEventArgs(string p0, string p1, int p2, bool p3) : base(p0, p1, p2, p3) { } }
 	public partial class ASPxGridViewCustomCellMergeEventArgs : EventArgs { }
-	public partial class ASPxGridViewEditorCreateEventArgs : EventArgs { }
-	public partial class ASPxGridViewEditorEventArgs : EventArgs { }
+	public partial class ASPxGridViewEditorCreateEventArgs : ASPxGridEditorCreateEventArgs { }
+	public partial class ASPxGridViewEditorEventArgs : ASPxGridEditorEventArgs { }
 	public delegate void ASPxGridViewFillContextMenuItemsEventHandler(object sender, ASPxGridViewFillContextMenuItemsEventArgs e);
 	public partial class ASPxGridViewFilterControlSettings : PropertiesBase { public ASPxGridViewFilterControlSettings() { } public ASPxGridViewFilterControlSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxGridViewHeaderFilterEventArgs : ASPxGridHeaderFilterEventArgs { }
@@ -125,9 +125,7 @@ namespace DevExpress.Web {
 		public CardViewColumnLayoutItem() { }
 		protected internal CardViewColumnLayoutItem(IWebGridColumn column) : base(column) { }
 	}
-	public partial class CardViewCommandButtonSettings : PropertiesBase {
-		protected virtual GridCommandButtonRenderMode DefaultButtonRenderMode { get; set; }
-	}
+	public partial class CardViewCommandButtonSettings : GridCommandButtonSettings { }
 	public enum CardViewCommandButtonType { ApplySearchFilter, Cancel, ClearSearchFilter, Delete, Edit, New, Recover, Select, SelectCheckbox, Update }
 	public partial class CardViewCommandLayoutItem : CommandLayoutItem { }
 	public partial class CardViewCustomColumnSortEventArgs : GridCustomColumnSortEventArgs { }
@@ -148,7 +146,7 @@ namespace DevExpress.Web {
 		public CardViewLayoutItemCollection(IWebControlObject owner) : base(owner) { }
 	}
 	public partial class CardViewPopupControlStyles : StylesBase { public CardViewPopupControlStyles(ISkinOwner owner) : base(owner) { } }
-	public partial class CardViewRenderHelper { }
+	public partial class CardViewRenderHelper : GridRenderHelper { }
 	public partial class CardViewStyleBase { }
 	public partial class CardViewStyles : StylesBase { public CardViewStyles(ISkinOwner owner) : base(owner) { } }
 	public partial class CardViewTabbedLayoutGroup : TabbedLayoutGroup {
@@ -156,9 +154,9 @@ namespace DevExpress.Web {
 		public CardViewTabbedLayoutGroup(string caption) : base(caption) { }
 	}
 	public partial class CardViewTableLayoutSettings : PropertiesBase { public CardViewTableLayoutSettings() { } public CardViewTableLayoutSettings(IPropertiesOwner owner) : base(owner) { } }
-	public partial class CardViewToolbarCommand { }
+	/// <summary>The commands a card view toolbar item can run.</summary>
+	public enum CardViewToolbarCommand { Custom, New, Edit, Delete, Update, Cancel, Refresh, ClearFilter, ClearSorting, ShowSummaryPanel, ShowHeaderPanel, ShowSearchPanel, ShowCardHeader, ShowCardFooter, DeleteSelectedCardsOnPage }
 	public partial class CardViewToolbarHelper { }
-	public partial class ColumnCommandButtonType { }
 	/// <summary>A layout item that shows one grid column: the column it was made for.</summary>
 	public partial class ColumnLayoutItem : LayoutItem {
 		public ColumnLayoutItem() { }
@@ -166,17 +164,17 @@ namespace DevExpress.Web {
 		public IWebGridColumn Column { get; private set; }
 	}
 	public partial class ComboBoxListBoxProperties : ListBoxProperties { }
-	public partial class CommandLayoutItem : LayoutItem { }
+	public partial class CommandLayoutItem : ContentPlaceholderLayoutItem { }
 	public partial class ContentPlaceholderLayoutItem : LayoutItem { }
 	public partial class CreateDisplayControlArgs { }
 	public enum CustomButtonsPosition {  }
-	public partial class CustomColumnSortEventArgs : EventArgs { }
+	public partial class CustomColumnSortEventArgs : GridCustomColumnSortEventArgs { }
 	public delegate void CustomFilterExpressionDisplayTextEventHandler(object sender, CustomFilterExpressionDisplayTextEventArgs e);
 	/// <summary>How a list editor treats a posted value that is not among its items: Strict refuses it.</summary>
 	/// <summary>How a card view lays out its cards: a table of cards, a flow, or by breakpoints.</summary>
 	public enum Layout { Table, Flow, Breakpoints }
 	public enum DataSecurityMode { Default, Strict }
-	public partial class DateEditCalendarProperties : PropertiesBase { public DateEditCalendarProperties() { } public DateEditCalendarProperties(IPropertiesOwner owner) : base(owner) { } }
+	public partial class DateEditCalendarProperties : CalendarProperties { public DateEditCalendarProperties() { } public DateEditCalendarProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class DateEditTimeEditProperties : TimeEditProperties { public DateEditTimeEditProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class DateEditTimeSectionCellStyle : AppearanceStyle { }
 	public partial class DateEditTimeSectionProperties : PropertiesBase { public DateEditTimeSectionProperties() { } public DateEditTimeSectionProperties(IPropertiesOwner owner) : base(owner) { } }
@@ -184,12 +182,11 @@ namespace DevExpress.Web {
 	/// <summary>Whether a drop-down editor takes typed text (DropDown) or only its list's items (DropDownList).</summary>
 	public enum DropDownStyle { DropDown, DropDownList }
 	public partial class DropDownWindowStyle : AppearanceStyle { }
-	public partial class EditModeCommandLayoutItem : LayoutItem { }
+	public partial class EditModeCommandLayoutItem : CommandLayoutItem { }
 	public partial class EditorImages { }
 	public partial class EditorStyles : StylesBase { public EditorStyles(ISkinOwner owner) : base(owner) { } }
 	public partial class EditorsFactory { }
 	public partial class ExtendedStyleBase { }
-	public partial class ExtractedCssStylesheetHelper { }
 	public delegate void FilterControlColumnsCreatedEventHandler(object sender, FilterControlColumnsCreatedEventArgs e);
 	public delegate void FilterControlCriteriaValueEditorCreateEventHandler(object sender, FilterControlCriteriaValueEditorCreateEventArgs e);
 	public delegate void FilterControlCriteriaValueEditorInitializeEventHandler(object sender, FilterControlCriteriaValueEditorInitializeEventArgs e);
@@ -207,24 +204,20 @@ namespace DevExpress.Web {
 		public GridColumnEditFormSettingsBase(IPropertiesOwner owner) : base(owner) { }
 		public virtual void Assign(GridColumnEditFormSettingsBase source) { base.Assign(source); }
 	}
-	public partial class GridColumnHelper { }
-	public partial class GridCustomColumnSortEventArgs : CustomColumnSortEventArgs { }
+	public partial class GridCustomColumnSortEventArgs : EventArgs { }
 	public partial class GridExportHelper { }
 	public partial class GridFilterHelper { }
 	public partial class GridFormLayoutProperties : FormLayoutProperties { public GridFormLayoutProperties(IPropertiesOwner owner) : base(owner) { } }
 	public partial class GridHeaderFilterHelper { }
 	public partial class GridHeaderFilterValues { }
-	public enum GridHeaderLocation { Default }
 	public partial class GridHtmlSummaryPanel { }
 	public partial class GridRenderHelper { }
 	public enum GridSelectCheckBoxPosition {  }
 	public partial class GridToolbar : CollectionItem { }
 	public partial class GridToolbarCollection : Collection { }
-	public partial class GridToolbarItem : CollectionItem {
-		protected virtual MenuItemCollection CreateItemsCollection() { return new MenuItemCollection(); }
-	}
+	public partial class GridToolbarItem : MenuItem { }
 	public enum GridToolbarItemAlign {  }
-	public partial class GridToolbarItemCollection : Collection { }
+	public partial class GridToolbarItemCollection : MenuItemCollection { }
 	public partial class GridToolbarItemSettingsAccessor { }
 	public enum GridToolbarPosition { Bottom, Top }
 	public partial class GridViewBandColumn { }
@@ -270,8 +263,6 @@ namespace DevExpress.Web {
 		public GridViewTabbedLayoutGroup() { }
 		public GridViewTabbedLayoutGroup(string caption) : base(caption) { }
 	}
-	public partial class GridViewTableCommandCellType { }
-	public partial class GridViewToolbarCommand { }
 	public partial class GridViewToolbarHelper { }
 	public enum GroupItemLinkMode {  }
 	public partial class HyperLinkDisplayControl : ASPxInternalWebControl { }
@@ -293,7 +284,7 @@ namespace DevExpress.Web {
 	public partial class ListBoxItemRowPreparedEventArgs : EventArgs { }
 	public partial class ListBoxItemTextCellPreparedEventArgs : EventArgs { }
 	public partial class ListBoxItemsSerializingHelper { }
-	public partial class ListBoxProperties : EditPropertiesBase { }
+	public partial class ListBoxProperties : ListEditProperties { }
 	public partial class LoadingDivStyle : AppearanceStyle { }
 	public partial class MaskHintStyle : AppearanceStyle { }
 	public partial class NavBarGroup : CollectionItem { }
@@ -323,14 +314,7 @@ namespace DevExpress.Web {
 	public partial class TokenCollectionConverter : System.ComponentModel.TypeConverter { }
 	public partial class TreeViewDataMediator { }
 	public partial class TreeViewImages { }
-	public partial class TreeViewNode : CollectionItem {
-		protected internal virtual TreeViewNodeCollection NodesInternal { get; set; }
-		protected internal virtual int Depth { get; set; }
-		protected internal virtual string GetIndexPath() { return default(string); }
-		public virtual string Name { get; set; }
-		public virtual bool Expanded { get; set; }
-		protected internal virtual void SetCheckState(CheckState value) { }
-	}
+	public partial class TreeViewNode : CollectionItem { }
 	public partial class TreeViewNodeCancelEventArgs : TreeViewNodeEventArgs { }
 	public partial class TreeViewNodeCheckBoxStyle : AppearanceStyle { }
 	public partial class TreeViewNodeCollection : Collection { }
@@ -367,10 +351,10 @@ namespace DevExpress.Web.Internal {
 	public partial class GridToolbarHelper { }
 	public partial class GridToolbarHelperBase { }
 	public partial class GridUniqueColumnInfo { }
-	public interface IWebGridDataColumn : IWebGridDataColumnBase { }
+	public partial interface IWebGridDataColumn : IWebGridDataColumnBase { }
 	public partial class ItemsControl<T> {
-		protected virtual void ClearControlFields() { }
-		protected virtual Control CreateItemControl(int index, ListEditItem item) { return new Control(); }
+		protected override void ClearControlFields() { }
+		protected virtual Control CreateItemControl(int index, T item) { return new Control(); }
 	}
 }
 namespace DevExpress.Web.Internal.InternalCheckBox {

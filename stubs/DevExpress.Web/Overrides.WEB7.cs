@@ -15,57 +15,56 @@ namespace DevExpress.Web {
 	}
 	public partial class ASPxCardView {
 		public virtual AutoBoolean EnablePagingGestures { get; set; }
-		protected virtual DevExpress.Web.Internal.IWebGridDataColumn CreateEditColumn(Type dataType) { return default(DevExpress.Web.Internal.IWebGridDataColumn); }
-		protected virtual DevExpress.Web.Internal.GridColumnCollection CreateColumnCollection() { return default(DevExpress.Web.Internal.GridColumnCollection); }
-		protected virtual ASPxGridSettings CreateGridSettings() { return new ASPxGridSettings(this); }
-		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return new ASPxGridBehaviorSettings(this); }
-		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return new ASPxGridEditingSettings(this); }
-		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxGridCommandButtonSettings(this); }
-		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new GridFormLayoutProperties(this); }
+		protected virtual DevExpress.Web.Internal.IWebGridDataColumn CreateEditColumn(Type dataType) { return new CardViewColumn(); }
+		protected virtual DevExpress.Web.Internal.GridColumnCollection CreateColumnCollection() { return new CardViewColumnCollection(this); }
+		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return new ASPxCardViewBehaviorSettings(this); }
+		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return new ASPxCardViewEditingSettings(this); }
+		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxCardViewCommandButtonSettings(this); }
+		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new CardViewFormLayoutProperties(this); }
 		protected virtual CardViewFormLayoutProperties CreateCardLayoutProperties() { return new CardViewFormLayoutProperties(this); }
-		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxGridPagerSettings(this); }
-		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return new ASPxGridPopupControlSettings(this); }
-		protected virtual ASPxGridTextSettings CreateSettingsText() { return new ASPxGridTextSettings(this); }
-		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxGridDataSecuritySettings(this); }
-		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(); }
-		protected virtual DevExpress.Web.Internal.GridToolbarHelper CreateToolbarHelper() { return default(DevExpress.Web.Internal.GridToolbarHelper); }
-		protected virtual GridExportHelper CreateExportHelper() { return new GridExportHelper(); }
+		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxCardViewPagerSettings(this); }
+		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxCardViewDataSecuritySettings(this); }
+		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(this); }
+		protected virtual GridExportHelper CreateExportHelper() { return new CardViewExportHelper(this); }
 		protected virtual CardViewFormLayoutProperties CreateDefaultLayoutProperties() { return new CardViewFormLayoutProperties(this); }
-		protected virtual CardViewColumnLayoutItem CreateDefaultLayoutItem(CardViewColumn column, DevExpress.Web.Internal.GridUniqueColumnInfo info) { return new CardViewColumnLayoutItem(); }
+		protected virtual CardViewColumnLayoutItem CreateDefaultLayoutItem(CardViewColumn column, DevExpress.Web.Internal.GridUniqueColumnInfo info) { return info != null ? new CardViewColumnLayoutItem() { ColumnName = info.GetUniqueColumnName(column) } : new CardViewColumnLayoutItem(column); }
 		protected virtual CardViewCommandLayoutItem CreateDefaultCommandLayoutItem() { return new CardViewCommandLayoutItem(); }
 		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem() { return new EditModeCommandLayoutItem(); }
-		protected internal virtual void RaiseCardLayoutCreated(ASPxCardViewCardLayoutCreatedEventArgs e) { }
-		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { }
-		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { }
-		protected internal virtual void RaiseBeforeHeaderFilterFillItems(ASPxGridBeforeHeaderFilterFillItemsEventArgs e) { }
-		protected internal virtual void RaiseHeaderFilterFillItems(ASPxGridHeaderFilterEventArgs e) { }
-		protected internal virtual void RaiseCommandButtonInitialize(ASPxGridCommandButtonEventArgs e) { }
-		protected internal virtual void RaiseCustomButtonInitialize(ASPxGridCustomCommandButtonEventArgs e) { }
-		protected internal virtual void RaiseEditorInitialize(ASPxGridEditorEventArgs e) { }
-		protected internal virtual void RaiseBeforeColumnSortingGrouping(ASPxGridBeforeColumnGroupingSortingEventArgs e) { }
-		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { }
-		protected internal virtual string RaiseSummaryDisplayTextCore(ASPxGridSummaryDisplayTextEventArgs e) { return default(string); }
-		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { }
-		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return new ASPxGridColumnDisplayTextEventArgs(); }
-		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return new ASPxGridColumnDataEventArgs(); }
-		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column) { return new ASPxGridBeforeHeaderFilterFillItemsEventArgs(); }
-		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column, GridHeaderFilterValues values) { return new ASPxGridHeaderFilterEventArgs(); }
-		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return default(ASPxGridEditorEventArgs); }
-		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return new ASPxGridBeforeColumnGroupingSortingEventArgs(); }
-		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return new GridCustomColumnSortEventArgs(); }
-		protected internal virtual ASPxGridSummaryDisplayTextEventArgs CreateSummaryDisplayTextEventArgs(ASPxSummaryItemBase item, object value, string text, int visibleIndex) { return new ASPxGridSummaryDisplayTextEventArgs(); }
-		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return new ASPxGridToolbarItemClickEventArgs(); }
-		protected virtual bool HasClientInitialization() { return default(bool); }
-		protected internal virtual string GetPostponedStartupScript() { return default(string); }
-		protected internal virtual bool IsSwipeGesturesEnabled() { return default(bool); }
-		protected internal virtual bool IsSwipeGesturesDisabled() { return default(bool); }
-		protected virtual DevExpress.Web.Internal.GridBatchEditHelper CreateBatchEditHelper() { return default(DevExpress.Web.Internal.GridBatchEditHelper); }
-		protected virtual object FBFilterPopup(string[] args) { return default(object); }
-		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return new ASPxPagerBase { ID = id }; }
-		protected virtual string GetContainerRenderResult() { return default(string); }
-		protected virtual GridRenderHelper CreateRenderHelper() { return new GridRenderHelper(); }
-		protected virtual bool NeedRenderStylesInStartupScript() { return default(bool); }
-		protected virtual void SetPageSizeInternal(int newPageSize) { }
+		protected internal virtual void RaiseCardLayoutCreated(ASPxCardViewCardLayoutCreatedEventArgs e) { RaiseEvent(EventCardLayoutCreated, e); }
+		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { RaiseEvent(EventCustomColumnDisplayText, e); }
+		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { RaiseEvent(EventCustomUnboundColumnData, e); }
+		protected internal virtual void RaiseBeforeHeaderFilterFillItems(ASPxGridBeforeHeaderFilterFillItemsEventArgs e) { RaiseEvent(EventBeforeHeaderFilterFillItems, e); }
+		protected internal virtual void RaiseHeaderFilterFillItems(ASPxGridHeaderFilterEventArgs e) { RaiseEvent(EventHeaderFilterFillItems, e); }
+		protected internal virtual void RaiseCommandButtonInitialize(ASPxGridCommandButtonEventArgs e) { RaiseEvent(EventCommandButtonInitialize, e); }
+		protected internal virtual void RaiseCustomButtonInitialize(ASPxGridCustomCommandButtonEventArgs e) { RaiseEvent(EventCustomButtonInitialize, e); }
+		protected internal virtual void RaiseEditorInitialize(ASPxGridEditorEventArgs e) { RaiseEvent(EventCellEditorInitialize, e); }
+		protected internal virtual void RaiseBeforeColumnSortingGrouping(ASPxGridBeforeColumnGroupingSortingEventArgs e) { RaiseEvent(EventBeforeColumnSortingGrouping, e); }
+		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { RaiseEvent(EventCustomColumnSort, e); }
+		protected internal virtual string RaiseSummaryDisplayTextCore(ASPxGridSummaryDisplayTextEventArgs e) { RaiseEvent(EventSummaryDisplayText, e); return e.Text; }
+		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { RaiseEvent(EventToolbarItemClick, e); }
+		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return new ASPxCardViewColumnDisplayTextEventArgs(column as CardViewColumn, visibleIndex, value, provider); }
+		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return new ASPxCardViewColumnDataEventArgs(column as CardViewColumn, listSourceRowIndex, value, isGetAction); }
+		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column) { return new ASPxCardViewBeforeHeaderFilterFillItemsEventArgs(column as CardViewColumn); }
+		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(DevExpress.Web.Internal.IWebGridDataColumnBase column, GridHeaderFilterValues values) { return new ASPxCardViewHeaderFilterEventArgs(column as CardViewColumn, values); }
+		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return new ASPxCardViewEditorEventArgs(column as CardViewColumn, visibleIndex, editor, keyValue, value); }
+		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return new ASPxCardViewBeforeColumnSortingEventArgs(column as CardViewColumn, sortOrder, sortIndex); }
+		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(DevExpress.Web.Internal.IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return new CardViewCustomColumnSortEventArgs(column as CardViewColumn, value1, value2, sortOrder); }
+		protected internal virtual ASPxGridSummaryDisplayTextEventArgs CreateSummaryDisplayTextEventArgs(ASPxSummaryItemBase item, object value, string text, int visibleIndex) { return new ASPxCardViewSummaryDisplayTextEventArgs(this, item as ASPxCardViewSummaryItem, value, text); }
+		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return new ASPxGridToolbarItemClickEventArgs(item); }
+		/// <summary>The card view makes its client object when the page starts.</summary>
+		protected virtual bool HasClientInitialization() { return true; }
+		/// <summary>No script runs after the client object is made unless a derived grid gives one.</summary>
+		protected internal virtual string GetPostponedStartupScript() { return string.Empty; }
+		protected internal virtual bool IsSwipeGesturesEnabled() { return EnablePagingGestures == AutoBoolean.True; }
+		protected internal virtual bool IsSwipeGesturesDisabled() { return EnablePagingGestures == AutoBoolean.False; }
+		protected virtual DevExpress.Web.Internal.GridBatchEditHelper CreateBatchEditHelper() { return new DevExpress.Web.Internal.GridBatchEditHelper(this); }
+		/// <summary>The plain card view draws no header filter popup (no result); a derived grid renders one.</summary>
+		protected virtual object FBFilterPopup(string[] args) { return null; }
+		/// <summary>What a callback sends back: the card view's children as markup.</summary>
+		protected virtual string GetContainerRenderResult() { return RenderUtils.GetControlChildrenRenderResult(this); }
+		protected override GridRenderHelper CreateRenderHelper() { return new CardViewRenderHelper(this); }
+		protected virtual bool NeedRenderStylesInStartupScript() { return true; }
+		protected virtual void SetPageSizeInternal(int newPageSize) { SettingsPager.PageSize = newPageSize; }
 	}
 	public partial class ASPxCardViewCommandButtonSettings {
 		protected virtual GridCommandButtonSettings CreateButtonSettings() { return default(GridCommandButtonSettings); }
@@ -73,7 +72,7 @@ namespace DevExpress.Web {
 	}
 	public partial class ASPxCardViewPagerSettings {
 		protected virtual CardViewFlowLayoutSettings CreateFlowLayoutSettings() { return default(CardViewFlowLayoutSettings); }
-		protected internal virtual int PageSize { get; set; }
+		protected internal virtual int PageSize { get { return SettingsFlowLayout.ItemsPerPage; } set { SettingsFlowLayout.ItemsPerPage = value; } }
 	}
 	public partial class ASPxCheckBox {
 		public virtual bool ReadOnly { get; set; }
@@ -143,10 +142,8 @@ namespace DevExpress.Web {
 		protected internal virtual bool IsSwipeGesturesEnabled() { return default(bool); }
 		protected internal virtual bool IsSwipeGesturesDisabled() { return default(bool); }
 		protected internal virtual bool IsAdaptivityEnabled() { return default(bool); }
-		protected internal virtual ASPxPagerBase CreatePagerControl(string id) { return new ASPxPagerBase { ID = id }; }
 		protected virtual string GetContainerRenderResult() { return default(string); }
-		protected virtual GridRenderHelper CreateRenderHelper() { return new GridRenderHelper(); }
-		protected virtual GridFilterHelper CreateFilterHelper() { return new GridFilterHelper(); }
+		protected override GridRenderHelper CreateRenderHelper() { return new DevExpress.Web.Rendering.GridViewRenderHelper(this); }
 		protected virtual bool NeedRenderStylesInStartupScript() { return default(bool); }
 		protected virtual object FBFilterPopup(string[] args) { return default(object); }
 		protected virtual GridBatchEditHelper CreateBatchEditHelper() { return new GridBatchEditHelper(); }
@@ -157,9 +154,7 @@ namespace DevExpress.Web {
 		protected virtual GridColumnCollection CreateColumnCollection() { return new GridColumnCollection(); }
 		protected virtual IWebGridDataColumn CreateEditColumn(Type dataType) { return default(IWebGridDataColumn); }
 		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(); }
-		protected virtual GridToolbarHelper CreateToolbarHelper() { return new GridToolbarHelper(); }
 		protected virtual GridViewTemplates CreateTemplates() { return new GridViewTemplates(this); }
-		protected virtual ASPxGridSettings CreateGridSettings() { return new ASPxGridSettings(this); }
 		protected virtual ASPxGridViewAdaptivitySettings CreateAdaptivitySettings() { return new ASPxGridViewAdaptivitySettings(this); }
 		protected virtual ASPxGridBehaviorSettings CreateBehaviorSettings() { return new ASPxGridBehaviorSettings(this); }
 		protected virtual ASPxGridEditingSettings CreateSettingsEditing() { return new ASPxGridEditingSettings(this); }
@@ -167,8 +162,6 @@ namespace DevExpress.Web {
 		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxGridCommandButtonSettings(this); }
 		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new GridFormLayoutProperties(this); }
 		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxGridPagerSettings(this); }
-		protected virtual ASPxGridPopupControlSettings CreatePopupSettings() { return new ASPxGridPopupControlSettings(this); }
-		protected virtual ASPxGridTextSettings CreateSettingsText() { return new ASPxGridTextSettings(this); }
 		protected virtual List<List<GridViewEditFormLayoutItem>> CreateLayout() { return default(List<List<GridViewEditFormLayoutItem>>); }
 		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxGridDataSecuritySettings(this); }
 		protected virtual GridViewFormLayoutProperties CreateDefaultLayoutProperties() { return new GridViewFormLayoutProperties(this); }
@@ -244,30 +237,6 @@ namespace DevExpress.Web {
 		protected virtual ASPxCheckBox CreateItemControlCore(int index, ListEditItem item) { return new ASPxCheckBox(); }
 		protected virtual DevExpress.Web.Internal.ItemsControl<ListEditItem> GetCreateControl() { return default(DevExpress.Web.Internal.ItemsControl<ListEditItem>); }
 	}
-	public partial class ASPxSchedulerAppointmentDragToolTipControl {
-		protected virtual void ClearControlFields() { }
-		protected virtual void CreateControlHierarchy() { }
-		protected virtual void PrepareControlHierarchy() { }
-		public virtual void RegisterStyleSheets() { }
-		protected virtual string GetClientObjectClassName() { return default(string); }
-		protected virtual void RegisterIncludeScripts() { }
-	}
-	public partial class ASPxSchedulerAppointmentToolTipControl {
-		protected virtual void ClearControlFields() { }
-		protected virtual void CreateControlHierarchy() { }
-		protected virtual void PrepareControlHierarchy() { }
-		protected virtual string GetClientObjectClassName() { return default(string); }
-		public virtual void RegisterStyleSheets() { }
-		protected virtual void RegisterIncludeScripts() { }
-		protected virtual void GetCreateClientObjectProperties(IDictionary properties) { }
-	}
-	public partial class ASPxSchedulerSelectionToolTtipControl {
-		protected virtual void CreateControlHierarchy() { }
-		protected virtual void PrepareControlHierarchy() { }
-		protected virtual string GetClientObjectClassName() { return default(string); }
-		public virtual void RegisterStyleSheets() { }
-		protected virtual void RegisterIncludeScripts() { }
-	}
 	public partial class ASPxSpinEdit {
 		public virtual DisabledStyle DisabledStyle { get; set; }
 		public virtual bool EnableFocusedStyle { get; set; }
@@ -307,12 +276,6 @@ namespace DevExpress.Web {
 		protected virtual TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
 		protected virtual EditButtonCollection CreateButtons() { return new EditButtonCollection(); }
 	}
-	public partial class CalendarDayCell {
-		protected virtual void CreateControlHierarchy() { }
-		protected virtual InternalHyperLink CreateHyperlink() { return new InternalHyperLink(); }
-		protected virtual void PrepareControlHierarchy() { }
-		protected virtual void ApplyMergedStyle() { }
-	}
 	public partial class CalendarProperties {
 		public virtual bool EnableFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
@@ -329,9 +292,6 @@ namespace DevExpress.Web {
 		protected virtual IList GetDesignTimeItems() { return default(IList); }
 		protected virtual Type GetXlsExportDataType() { return default(Type); }
 		public virtual EditPropertiesBase PropertiesEdit { get; set; }
-	}
-	public partial class CardViewColumnCollection {
-		protected virtual Type GetKnownType() { return default(Type); }
 	}
 	public partial class CardViewColumnDateRangeCalendarSettings {
 		protected virtual CalendarProperties CreateProperties() { return new CalendarProperties(); }
@@ -350,7 +310,6 @@ namespace DevExpress.Web {
 		public virtual int LeftAndRightCaptionsWidth { get; set; }
 	}
 	public partial class CardViewRenderHelper {
-		protected internal virtual ASPxGridCommandButtonEventArgs CreateGridCommandButtonEventArgs(object buttonOwner, GridCommandButtonType buttonType, string text, ImageProperties image, ButtonControlStyles style, int visibleIndex, bool isEditingRow, GridCommandButtonRenderMode renderType) { return default(ASPxGridCommandButtonEventArgs); }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
 		protected virtual string CreateHighlightHTMLFormat() { return default(string); }
@@ -358,14 +317,7 @@ namespace DevExpress.Web {
 		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return default(bool); }
 		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return default(bool); }
 		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return new ASPxWebControlBase(); }
-		protected virtual System.Web.UI.Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return default(System.Web.UI.Control); }
-	}
-	public partial class CardViewToolbarHelper {
-		public virtual System.Web.UI.Control FindControlInToolbarItem(string id, GridToolbarItem item) { return default(System.Web.UI.Control); }
-		public virtual void SetPredefinedItemsCheckedState(MenuItemCollection menuItems) { }
-		protected virtual void RegisterItemSettings(Object command, Action<GridToolbarItemSettingsAccessor> config) { }
-		protected virtual ImagePropertiesBase GetImageProperties(string imageName) { return default(ImagePropertiesBase); }
-		protected virtual string GetText(MenuItem item, GridToolbarItemSettingsAccessor itemSettings) { return default(string); }
+		protected virtual System.Web.UI.Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return new System.Web.UI.LiteralControl(GetDisplayText(column, visibleIndex, row)); }
 	}
 	public partial class CheckBoxProperties {
 		public virtual InternalCheckBoxImageProperties DisplayImageChecked { get; set; }
@@ -379,16 +331,8 @@ namespace DevExpress.Web {
 	public partial class ComboBoxProperties {
 		protected virtual void OnDropDownStyleChanged() { }
 		public virtual Unit DisplayImageSpacing { get; set; }
-		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(); }
+		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(this); }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
-	}
-	public partial class DateEditCalendarProperties {
-		protected virtual CalendarFastNavProperties CreateFastNavProperties() { return new CalendarFastNavProperties(); }
-		protected virtual ValidationSettings CreateValidationSettings() { return new ValidationSettings(); }
-		protected virtual CaptionSettingsBase CreateCaptionSettings() { return default(CaptionSettingsBase); }
-		protected virtual CalendarAdaptivitySettings CreateCalendarAdaptivitySettings() { return new CalendarAdaptivitySettings(); }
-		public virtual bool EnableFocusedStyle { get; set; }
-		public virtual EditorDecorationStyle FocusedStyle { get; set; }
 	}
 	public partial class DateEditProperties {
 		protected virtual DateEditCalendarProperties CreateCalendarProperties() { return new DateEditCalendarProperties(this); }
@@ -397,13 +341,13 @@ namespace DevExpress.Web {
 	public partial class DateEditTimeEditProperties {
 	}
 	public partial class DateEditTimeSectionProperties {
-		protected virtual DateEditTimeEditProperties CreateTimeEditProperties() { return default(DateEditTimeEditProperties); }
+		protected virtual DateEditTimeEditProperties CreateTimeEditProperties() { return new DateEditTimeEditProperties(Owner); }
 	}
 	public partial class DropDownEditProperties {
 		protected virtual DropDownButton CreateDropDownButton() { return new DropDownButton(); }
 	}
 	public partial class EditorsFactory {
-		public virtual CheckEditDisplayControl CreateCheckEditDisplayControl(CreateDisplayControlArgs args, CheckBoxProperties properties) { return new CheckEditDisplayControl(); }
+		public virtual CheckEditDisplayControl CreateCheckEditDisplayControl(CreateDisplayControlArgs args, CheckBoxProperties properties) { return new CheckEditDisplayControl(properties, args); }
 		public virtual HyperLinkDisplayControl CreateHyperLinkDisplayControl(CreateDisplayControlArgs args, HyperLinkProperties properties) { return new HyperLinkDisplayControl(); }
 		public virtual ListEditDisplayControl CreateListEditDisplayControl() { return new ListEditDisplayControl(); }
 		public virtual ASPxTextBox CreateTextBox() { return new ASPxTextBox(); }
@@ -426,7 +370,6 @@ namespace DevExpress.Web {
 	public partial class GridHtmlSummaryPanel {
 		protected virtual AppearanceStyle PanelStyle { get; set; }
 		protected virtual AppearanceStyle ItemStyle { get; set; }
-		protected virtual void PrepareControlHierarchy() { }
 	}
 	public partial class GridToolbar {
 		protected virtual GridToolbarItem CreateRootItem() { return new GridToolbarItem(); }
@@ -468,7 +411,6 @@ namespace DevExpress.Web {
 		public virtual void BuildLayout() { }
 	}
 	public partial class GridViewFilterHelper {
-		protected virtual void SetupFilterEditor(ASPxEditBase editor) { }
 		protected internal virtual void SetAccessibilityEditorDescription(AutoFilterCondition condition, ASPxEditBase editor, string columnHeaderCaption) { }
 		protected virtual ASPxGridEditorCreateEventArgs CreateEditorCreateArgs(IWebGridDataColumnBase column, EditPropertiesBase prop, object value) { return default(ASPxGridEditorCreateEventArgs); }
 		protected virtual ASPxGridEditorEventArgs CreateEditorEventArgs(IWebGridDataColumnBase column, ASPxEditBase editor, object value) { return default(ASPxGridEditorEventArgs); }
@@ -479,11 +421,6 @@ namespace DevExpress.Web {
 		public virtual Unit NestedControlWidth { get; set; }
 	}
 	public partial class GridViewToolbarHelper {
-		public virtual Control FindControlInToolbarItem(string id, GridToolbarItem item) { return default(Control); }
-		public virtual void SetPredefinedItemsCheckedState(MenuItemCollection menuItems) { }
-		protected virtual void RegisterItemSettings(object command, System.Action<GridToolbarItemSettingsAccessor> config) { }
-		protected virtual ImagePropertiesBase GetImageProperties(string imageName) { return default(ImagePropertiesBase); }
-		protected virtual string GetText(MenuItem item, GridToolbarItemSettingsAccessor itemSettings) { return default(string); }
 	}
 	public partial class InternalTableRow {
 		protected virtual void CreateControlHierarchy() { }
@@ -499,7 +436,7 @@ namespace DevExpress.Web {
 		protected virtual ListEditItemCollection CreateListEditItemCollection(bool withOwner) { return new ListEditItemCollection(); }
 		protected virtual ListBoxColumnCollection CreateColumns() { return default(ListBoxColumnCollection); }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
-		internal virtual ListBoxItemsSerializingHelper CreateSerializingHelper() { return new ListBoxItemsSerializingHelper(); }
+		internal virtual ListBoxItemsSerializingHelper CreateSerializingHelper() { return new ListBoxItemsSerializingHelper(this); }
 		protected virtual DataSecurityMode GetDefaultDataSecurityMode() { return default(DataSecurityMode); }
 		protected virtual void CheckRowsValue(int value) { }
 		public virtual bool EnableFocusedStyle { get; set; }
@@ -547,18 +484,18 @@ namespace DevExpress.Web {
 		protected virtual void AddEventNames(List<string> names) { }
 	}
 	public partial class TokenBoxProperties {
-		public virtual Unit DisplayImageSpacing { get; set; }
+		public override Unit DisplayImageSpacing { get; set; }
 		protected virtual TokenCollection CreateTokens() { return new TokenCollection(); }
-		protected virtual TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
-		protected virtual EditButtonCollection CreateButtons() { return new EditButtonCollection(); }
-		protected virtual DropDownButton CreateDropDownButton() { return new DropDownButton(); }
-		protected virtual ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(); }
-		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
-		protected internal virtual DropDownStyle DropDownStyleInternal { get; set; }
-		protected virtual void OnDropDownStyleChanged() { }
-		public virtual bool EnableFocusedStyle { get; set; }
-		public virtual EditorDecorationStyle FocusedStyle { get; set; }
-		public virtual EditorDecorationStyle NullTextStyle { get; set; }
+		protected override TextEditHelpTextSettings CreateHelpTextSettings() { return new TextEditHelpTextSettings(this); }
+		protected override EditButtonCollection CreateButtons() { return new EditButtonCollection(); }
+		protected override DropDownButton CreateDropDownButton() { return new DropDownButton(); }
+		protected override ComboBoxListBoxProperties CreateListBoxProperties() { return new ComboBoxListBoxProperties(this); }
+		protected override EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
+		protected internal override DropDownStyle DropDownStyleInternal { get; set; }
+		protected override void OnDropDownStyleChanged() { }
+		public override bool EnableFocusedStyle { get; set; }
+		public override EditorDecorationStyle FocusedStyle { get; set; }
+		public override EditorDecorationStyle NullTextStyle { get; set; }
 	}
 	public partial class TokenCollectionConverter {
 		protected virtual TokenCollection CreateEmptyTokenCollection() { return new TokenCollection(); }
@@ -592,10 +529,10 @@ namespace DevExpress.Web.Internal {
 		protected virtual Control CreateInternalCheckboxControl() { return new Control(); }
 	}
 	public partial class ItemsControl<T> {
-		protected virtual bool HasRootTag() { return default(bool); }
-		protected virtual HtmlTextWriterTag TagKey { get; set; }
-		protected virtual void CreateControlHierarchy() { }
-		protected virtual void PrepareControlHierarchy() { }
+		protected override bool HasRootTag() { return default(bool); }
+		protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
+		protected override void CreateControlHierarchy() { }
+		protected override void PrepareControlHierarchy() { }
 		protected virtual void PrepareItemControl(Control control, int index, T item) { }
 	}
 }
@@ -611,7 +548,6 @@ namespace DevExpress.Web.Rendering {
 	public partial class GridViewRenderHelper {
 		public virtual List<object> GetCustDialogCheckBoxProperties() { return default(List<object>); }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
-		protected internal virtual ASPxGridCommandButtonEventArgs CreateGridCommandButtonEventArgs(object buttonOwner, GridCommandButtonType buttonType, string text, ImageProperties image, ButtonControlStyles style, int visibleIndex, bool isEditingRow, GridCommandButtonRenderMode renderType) { return default(ASPxGridCommandButtonEventArgs); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
 		public virtual bool RequireRenderContextMenu { get; set; }
 		protected virtual TableCell CreateContentCell(System.Web.UI.WebControls.TableRow row, GridViewColumn column, int index, int visibleRowIndex) { return new TableCell(); }
@@ -626,8 +562,6 @@ namespace DevExpress.Web.Rendering {
 		protected internal virtual EditPropertiesBase CreatePropertiesByDataType(Type type) { return new EditPropertiesBase(); }
 		protected internal virtual EditPropertiesBase CreateProperties(string editType) { return new EditPropertiesBase(); }
 		protected virtual Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return new Control(); }
-		public virtual GridCommandColumnButtonControl CreateCommandButtonControl(object owner, GridCommandButtonType buttonType, int visibleIndex, bool postponeClick) { return default(GridCommandColumnButtonControl); }
-		protected virtual ImageProperties GetCommandButtonImage(GridCommandButtonType buttonType, GridCommandButtonSettings buttonSettings) { return default(ImageProperties); }
 	}
 }
 namespace DevExpress.Web {
@@ -642,7 +576,6 @@ namespace DevExpress.Web {
 		/// <summary>The card view lays its cards out as a table unless a derived helper says otherwise.</summary>
 		public virtual Layout LayoutMode { get { return Layout.Table; } }
 		/// <summary>The plain helper draws no command button control of its own; a derived helper makes one.</summary>
-		public virtual DevExpress.Web.Rendering.GridCommandColumnButtonControl CreateCommandButtonControl(object owner, GridCommandButtonType buttonType, int visibleIndex, bool postponeClick) { return null; }
 	}
 	public partial class ListBoxItemsSerializingHelper {
 		/// <summary>The markup an item's template gives, rendered into a string (empty without a template).</summary>

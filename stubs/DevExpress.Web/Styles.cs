@@ -62,13 +62,17 @@ namespace DevExpress.Web.Internal {
             foreach(string key in source.Style.Keys) target.Style[key] = source.Style[key];
             foreach(string key in source.Attributes.Keys) if(target.Attributes[key] == null) target.Attributes[key] = source.Attributes[key];
         }
-        public static void SetStringAttribute(WebControl control, string name, string value) { if(control != null) control.Attributes[name] = value; }
+        /// <summary>Sets the attribute; an empty value removes it (so "checked" with "" leaves the input unchecked).</summary>
+        public static void SetStringAttribute(WebControl control, string name, string value) {
+            if(control == null) return;
+            if(string.IsNullOrEmpty(value)) control.Attributes.Remove(name); else control.Attributes[name] = value;
+        }
         public static void SetStyleStringAttribute(WebControl control, string name, string value) { if(control != null && !string.IsNullOrEmpty(value)) control.Style[name] = value; }
         public static System.Web.UI.LiteralControl CreateLiteralControl() { return new System.Web.UI.LiteralControl(); }
-        /// <summary>The text, HTML-encoded, with runs of spaces kept (every second one a no-break space).</summary>
+        /// <summary>The text (already HTML-encoded by the caller) with runs of spaces kept (every second one a no-break space).</summary>
         public static string ProtectTextWhitespaces(string text) {
             if(string.IsNullOrEmpty(text)) return "&nbsp;";
-            return System.Web.HttpUtility.HtmlEncode(text).Replace("  ", " &nbsp;");
+            return text.Replace("  ", " &nbsp;");
         }
         public static void AppendCssClass(AppearanceStyleBase style, string cssClass) {
             if(style == null || string.IsNullOrEmpty(cssClass)) return;

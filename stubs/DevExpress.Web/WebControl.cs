@@ -77,7 +77,7 @@ namespace DevExpress.Web {
     }
 
     /// <summary>Base of the library's controls.</summary>
-    public partial class ASPxWebControl : WebControl, IPropertiesOwner, ISkinOwner, IPostBackEventHandler, ICallbackEventHandler, IWebControlObject {
+    public partial class ASPxWebControl : ASPxWebControlBase, IPropertiesOwner, ISkinOwner, IPostBackEventHandler, ICallbackEventHandler, IWebControlObject {
         protected static readonly object EventCustomJsProperties = new object();
         protected static readonly object EventCustomDataCallback = new object();
 
@@ -207,8 +207,11 @@ namespace DevExpress.Web {
         }
 
         protected virtual void CreateControlHierarchy() { }
+        bool hierarchyBuilt;
+        /// <summary>Builds the children; a rebuild drops the old ones first, the first build keeps the controls a parent put in before.</summary>
         protected override void CreateChildControls() {
-            Controls.Clear();
+            if(hierarchyBuilt) Controls.Clear();
+            hierarchyBuilt = true;
             CreateControlHierarchy();
         }
 
@@ -242,7 +245,7 @@ namespace DevExpress.Web {
                     writer.Write("<!-- " + GetLicenseType().Name + ": no licence found; unlicensed copy -->");
                 if(HasRootTag()) {
                     AddAttributesToRender(writer);
-                    writer.RenderBeginTag(TagKey);
+                    if(TagKey == HtmlTextWriterTag.Unknown) writer.RenderBeginTag(TagName); else writer.RenderBeginTag(TagKey);
                     RenderChildren(writer);
                     writer.RenderEndTag();
                 } else {

@@ -49,7 +49,7 @@ namespace DevExpress.XtraScheduler {
         public bool HasReminder { get { return Reminder != null; } }
         public Reminder CreateReminder() { Reminder = new Reminder(this); return Reminder; }
         /// <summary>Removes the appointment from the storage collection that holds it.</summary>
-        public void Delete() { if(Owner != null) Owner.Remove(this); }
+        public void Delete() { if(Owner != null) Owner.Remove(this); Dispose(); }
     }
 
     /// <summary>A recurrence rule: every Periodicity days/weeks/months/years from Start, until End or OccurrenceCount times.</summary>

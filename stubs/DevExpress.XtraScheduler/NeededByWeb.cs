@@ -88,6 +88,12 @@ namespace DevExpress.XtraScheduler {
         public T GetSchema(int index) { return Count == 0 ? default(T) : this[index % Count]; }
         /// <summary>The schema at the position (cycling); the colour (ARGB) is for a derived list that keeps colour schemas.</summary>
         public virtual T GetSchema(int argb, int index) { return GetSchema(index); }
+        /// <summary>Replaces the schemas with those of the source.</summary>
+        public void Assign(SchedulerColorSchemaCollectionBase<T> source) {
+            if(source == null || ReferenceEquals(source, this)) return;
+            Clear();
+            foreach(T schema in source) Add(schema);
+        }
     }
     /// <summary>Converts times between the scheduler's operation time zone and the client's.</summary>
     public class TimeZoneHelper {

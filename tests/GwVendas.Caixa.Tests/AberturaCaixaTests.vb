@@ -191,7 +191,7 @@ Public NotInheritable Class ProgramaEmOutroDominio
     Public Function Roda(loja As Integer, numeroCaixa As Integer, operador As Integer, cenario As String) As Resultado
         Dim resultado As New Resultado
         ' The test's own domain has already made the schema (043's CriaBancoDados): this domain doesn't make it again.
-        GetType(AmbienteVendas).GetField("_esquemaCriado", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, True)
+        GetType(Ambiente).GetField("_esquemaCriado", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, True)
         Dim caixa As New AmbienteCaixa(loja, numeroCaixa, operador, "LUCIA", "PRADO")
         Try
             AberturaCaixaTests.PreparaCaixa(caixa)

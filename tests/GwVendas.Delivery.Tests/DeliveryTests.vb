@@ -329,7 +329,8 @@ Public Class DeliveryTests
     End Sub
 
     ''' <summary>
-    ''' An item typed by its code and quantity on the customer's open order: the product is found and the launch begins;
+    ''' An item typed by its code and quantity on the customer's open order, the user passing from the phone to the code
+    ''' field: the order stays a delivery, the product is found and the launch begins;
     ''' the engine's launch (GravaProduto) makes a new customer object and reloads the customer through it, and that object
     ''' reads the licence file: the launch refuses with the code's own message and the order keeps its one line.
     ''' </summary>
@@ -339,6 +340,10 @@ Public Class DeliveryTests
         ambiente.Banco.InsereProduto(Loja, 102, "GUARANA LATA", 6D)
         Dim tela = TelaComPedido()
         mdl_formularios.configuracao.Caixa.IgnorarProdutosEspeciais = True
+        For Each campo As Control In {tela.txtTelefone, tela.txtCodigo}
+            GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(campo.Controls(0), {EventArgs.Empty})
+        Next
+        Assert.Equal(CytaRio.ModuloSistema.Delivery, mdl_formularios.vendasFuncoes.LancamentoDados.Modulo)
         tela.txtCodigo.Text = "102"
         tela.txtQtd.Text = "2"
         Assert.False(tela.GravaProduto())

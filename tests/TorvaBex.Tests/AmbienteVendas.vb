@@ -8,17 +8,11 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The tests' working folder (under Mono the code's C:\EvraFen\Gwconfig.ini is a file of that name in it), pointing the
-''' database at 127.0.0.1. The schema is made once by 043's own code (cls_database.CriaBancoDados). Each test class uses its
-''' own store id, whose rows it deletes before it starts.
+''' The sales tests' set-up: the shared working folder and database of tests/Comum/Ambiente.vb, with the sale tables each test
+''' class clears for its own store id and the rows a sale starts from.
 ''' </summary>
 Public NotInheritable Class AmbienteVendas
-    Implements IDisposable
-
-    Private Shared _esquemaCriado As Boolean
-    Public ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "TorvaBex.Tests." & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _pastaAnterior As String = Environment.CurrentDirectory
-    Private ReadOnly _culturaAnterior As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+    Inherits Ambiente
 
     ''' <summary>The tables of a sale that the tests clear per store.</summary>
     Public Shared ReadOnly TabelasVenda As String() = {"gw_vendas", "gw_caixa_detalha", "gw_abertura_caixa", "gw_abertura_sequencia", "gw_troco",
@@ -26,34 +20,11 @@ Public NotInheritable Class AmbienteVendas
                                                         "gw_vendas_gerente"}
 
     Public Sub New()
-        Directory.CreateDirectory(Pasta)
-        Environment.CurrentDirectory = Pasta
-        ' The code formats and reads numbers with the pt-BR separators of the machines it runs on.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
-        Dim utilitarios As New CytaRio.Funcoes
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "SERVER", "127.0.0.1")
-        utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTA", "3306")
-        utilitarios.ObterConfigServidor()
-        If Not _esquemaCriado Then
-            Dim banco As New GwGeradorBd.cls_database()
-            banco.CriaBancoDados()
-            _esquemaCriado = True
-        End If
+        MyBase.New("TorvaBex.Tests")
     End Sub
 
-    ''' <summary>Runs sql on evrafen with its values as parameters (@p0, @p1...).</summary>
-    Public Function Consulta(sql As String, ParamArray valores As Object()) As DataTable
-        Dim parametros As New List(Of MySqlParameter)
-        For i As Integer = 0 To valores.Length - 1
-            parametros.Add(New MySqlParameter("@p" & i, valores(i)))
-        Next
-        Return New CytaRio.Funcoes().ExecutaConsulta(sql, parametros)
-    End Function
-
-    Public Sub LimpaLoja(loja As Integer)
-        For Each tabela In TabelasVenda
-            Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", loja)
-        Next
+    Public Overloads Sub LimpaLoja(loja As Integer)
+        LimpaLoja(loja, TabelasVenda)
     End Sub
 
     ''' <summary>The store's general and till settings rows, as the configuration program creates them.</summary>
@@ -201,12 +172,4 @@ Public NotInheritable Class AmbienteVendas
         End Function
     End Class
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = _pastaAnterior
-        Threading.Thread.CurrentThread.CurrentCulture = _culturaAnterior
-        Try
-            Directory.Delete(Pasta, True)
-        Catch
-        End Try
-    End Sub
 End Class

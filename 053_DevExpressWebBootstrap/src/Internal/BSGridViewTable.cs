@@ -36,9 +36,9 @@ namespace DevExpress.Web.Bootstrap.Internal {
 		}
 		protected override void PrepareControlHierarchy() {
 			base.PrepareControlHierarchy();
-			// Bootstrap modes above Future1 mark the row through the table danger option; older
+			// Bootstrap modes above Bootstrap4 mark the row through the table danger option; older
 			// modes fall back to the danger render state.
-			if(BootstrapRenderUtils.BootstrapMode > BootstrapMode.Future1)
+			if(BootstrapRenderUtils.BootstrapMode > BootstrapMode.Bootstrap4)
 				BootstrapRenderUtils.SetRenderElement(this, BootstrapRenderElement.Table, BootstrapRenderOption.Danger, true);
 			else
 				BootstrapRenderUtils.SetRenderState(this, BootstrapRenderState.Danger);

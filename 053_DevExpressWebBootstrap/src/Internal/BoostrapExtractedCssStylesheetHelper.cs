@@ -5,7 +5,7 @@ using System.Collections;
 using System.Drawing;
 
 namespace DevExpress.Web.Bootstrap.Internal {
-    public class BoostrapExtractedCssStylesheetHelper : ExtractedCssStylesheetHelper {
+    public class BoostrapExtractedCssStylesheetHelper : DevExpress.Web.ASPxScheduler.ExtractedCssStylesheetHelper {
         /// <summary>
         /// Builds one colour rule per appointment label under the "alc" prefix, each rule setting
         /// "c" to the label colour as hex.

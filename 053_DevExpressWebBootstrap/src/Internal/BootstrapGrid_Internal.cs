@@ -25,19 +25,19 @@ namespace DevExpress.Web.Bootstrap.Internal {
 					// CSS classes are optional. When they are null, the element kind is still set
 					// and only the extra class is skipped.
 					if(CssClasses != null) {
-						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender(BootstrapGridCssClasses.PanelHeading));
+						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender("PanelHeading"));
 					}
 					break;
 				case BSGridPanelsContainerType.BodyTop:
 					BootstrapRenderUtils.SetRenderElement(this, BootstrapRenderElement.PanelBody);
 					if(CssClasses != null) {
-						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender(BootstrapGridCssClasses.PanelBodyTop));
+						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender("PanelBodyTop"));
 					}
 					break;
 				case BSGridPanelsContainerType.BodyBottom:
 					BootstrapRenderUtils.SetRenderElement(this, BootstrapRenderElement.PanelBody);
 					if(CssClasses != null) {
-						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender(BootstrapGridCssClasses.PanelBodyBottom));
+						RenderUtils.AppendDefaultDXClassName(this, CssClasses.GetCssClassForRender("PanelBodyBottom"));
 					}
 					break;
 			}

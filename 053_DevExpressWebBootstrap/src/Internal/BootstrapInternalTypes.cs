@@ -135,7 +135,9 @@ namespace DevExpress.Web.Bootstrap.Internal {
 		TooltipTop,
 		TooltipRight,
 		TooltipBottom,
-		TooltipLeft
+		TooltipLeft,
+		Component,
+		CustomComponent
 	}
 	/// <summary>
 	/// States drawn on top of an element's render class; several can apply at once, such as

@@ -150,6 +150,8 @@ namespace DevExpress.Web.Bootstrap.Internal {
 			RenderElementCssClasses.Add(BootstrapRenderElement.ListGroupFlush, new BootstrapRenderCssClass("", "list-group-flush"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.ListGroupItem, new BootstrapRenderCssClass("list-group-item"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.ListGroupItemAction, new BootstrapRenderCssClass("", "list-group-item-action"));
+			RenderElementCssClasses.Add(BootstrapRenderElement.Component, new BootstrapRenderCssClass(""));
+			RenderElementCssClasses.Add(BootstrapRenderElement.CustomComponent, new BootstrapRenderCssClass(""));
 			RenderElementCssClasses.Add(BootstrapRenderElement.Badge, new BootstrapRenderCssClass("badge"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.Image, new BootstrapRenderCssClass("img"));
 			RenderElementCssClasses.Add(BootstrapRenderElement.Well, new BootstrapRenderCssClass("well"));

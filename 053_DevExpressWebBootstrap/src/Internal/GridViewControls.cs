@@ -194,7 +194,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
         /// the copied tree has the same shape as the grid's item tree.
         /// </summary>
         private void AssignItems(BSGridToolbar control, BootstrapToolbarItemCollection controlItems, BootstrapGridViewToolbarItemCollection gridItems) {
-            foreach (var item in gridItems) {
+            foreach (BootstrapGridViewToolbarItem item in gridItems) {
                 var controlItem = controlItems.Add();
                 AssignItemProperties(control, controlItem, item);
                 controlItem.SettingsBootstrap.Assign(item.SettingsBootstrap);
@@ -206,7 +206,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
         /// recursion as top-level items.
         /// </summary>
         private void AssignItems(BSGridToolbar control, BootstrapToolbarMenuItemCollection controlItems, BootstrapGridViewToolbarMenuItemCollection gridItems) {
-            foreach(var item in gridItems) {
+            foreach(BootstrapGridViewToolbarMenuItem item in gridItems) {
                 var controlItem = controlItems.Add();
                 AssignItemProperties(control, controlItem, item);
                 AssignItems(control, controlItem.Items, item.Items);

@@ -93,7 +93,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
             res.ID = "rn";
             return res;
         }
-        protected override void PrepareControlHierarchyCore() {
+        protected internal override void PrepareControlHierarchyCore() {
             base.PrepareControlHierarchyCore();
             // ContentControl receives the panel-body element first, then the panel element with
             // the last argument set to false.
