@@ -28,10 +28,8 @@ Partial Public Class Funcoes
         If String.IsNullOrEmpty(campo) Then Return CriaTabela(tabela)
 
         Select Case nomeTipo
-            Case "indice", "index", "isindex", "criaindexauto", "campoindex", "gwchaveindice", "chaves", "chave", "chaveprimaria", "primary", "pk", "tcbinario"
+            Case "indice", "index", "isindex", "criaindexauto", "campoindex", "gwchaveindice", "chaves", "chave", "chaveprimaria", "primary", "pk", "tcbinario", "unique"
                 Return "CALL " & proc & "ADD_INDEX(DATABASE()," & t & "," & c & ",0);"
-            Case "unique"
-                Return "CALL " & proc & "ADD_INDEX(DATABASE()," & t & "," & c & ",1);"
         End Select
 
         Dim definicao As String

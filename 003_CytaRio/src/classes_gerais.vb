@@ -78,6 +78,7 @@ Partial Public Class Criptografia
     ''' </summary>
     Public Overloads Function GetKey() As Byte()
         Dim concatenate As String = String.Empty
+        Dim keyLength As Integer = 0
         If Me._algorithm.LegalKeySizes.Length > 0 Then
             Dim currentProposedKeySize As Integer = (Me._key.Length * 8)
             Dim diff As Integer = Me._algorithm.LegalKeySizes(0).MinSize
@@ -92,7 +93,8 @@ Partial Public Class Criptografia
 
                 Dim validSize As Integer = 0
                 If currentProposedKeySize > diff Then
-                    validSize = CInt(currentProposedKeySize - (currentProposedKeySize / skipLength))
+                    validSize = diff + CInt(Math.Ceiling((currentProposedKeySize - diff) / skipLength)) * skipLength
+                    keyLength = validSize \ 8
 
                 Else
                     validSize = diff
@@ -105,7 +107,7 @@ Partial Public Class Criptografia
         End If
 
         Dim pdb As New PasswordDeriveBytes(Me._key, Encoding.ASCII.GetBytes(concatenate))
-        Return pdb.GetBytes(Me._key.Length)
+        Return pdb.GetBytes(Math.Max(keyLength, Me._key.Length))
 
     End Function
     Private Sub SetIV()

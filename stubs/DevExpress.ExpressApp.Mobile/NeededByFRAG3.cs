@@ -1,4 +1,4 @@
-// Stand-in for the outside mobile platform's own types that fragment 054 uses and no folder holds (built into 054's assembly): the image property editor, the mobile modifications controller, the editors' context menu, the mobile action-container node, the system module, a resource-reader overload and the argument checks.
+// Stand-in for the outside mobile platform's own types that fragment 054 uses and no folder holds (built into 054's assembly): the image property editor, the mobile modifications controller, the editors' context menu, the mobile action-container node, the system module and a resource-reader overload (the argument checks DevExpress.Utils.Guard come from stubs/DevExpress.Xpf/Utils.cs, linked in by 054's project).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -71,18 +71,6 @@ namespace DevExpress.ExpressApp.Mobile.ResourcesHttpHandler {
             if(!reader.TryReadResource(resourceName, out read)) return false;
             contents = read;
             return true;
-        }
-    }
-}
-
-namespace DevExpress.Utils {
-    /// <summary>Argument checks of the outside utilities, as 054 calls them; internal so that parts seeing DevExpress.ExpressApp.Utils.Guard too stay unambiguous.</summary>
-    internal static class Guard {
-        public static void ArgumentNotNull(object value, string name) {
-            if(value == null) throw new ArgumentNullException(name);
-        }
-        public static void ArgumentIsNotNullOrEmpty(string value, string name) {
-            if(string.IsNullOrEmpty(value)) throw new ArgumentException("The value must not be empty.", name);
         }
     }
 }

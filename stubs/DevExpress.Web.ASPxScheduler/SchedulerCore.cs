@@ -343,9 +343,6 @@ namespace DevExpress.Web.ASPxScheduler.Rendering {
         public WebTimeScaleHeader(TimeInterval interval, TimeSpan scale, ASPxScheduler scheduler) : base(interval, null, scheduler) { Scale = scale; }
         public TimeSpan Scale { get; private set; }
     }
-    public static class Guard {
-        public static void ArgumentNotNull(object value, string name) { if(value == null) throw new ArgumentNullException(name); }
-    }
 }
 
 namespace DevExpress.XtraScheduler {

@@ -242,8 +242,6 @@ namespace DevExpress.XtraReports.UI {
 namespace DevExpress.XtraRichEdit {
 	public partial class DocumentLayoutUnit {
 	}
-	public partial class RichEditViewType {
-	}
 }
 namespace DevExpress.XtraRichEdit.Drawing {
 	public partial class GlyphTextBlock : global::System.Windows.UIElement {

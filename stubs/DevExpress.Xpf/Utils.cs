@@ -1,13 +1,10 @@
-// Stand-in for the outside library's argument checks (DevExpress.Utils.Guard).
+// Stand-in for the outside library's argument checks (DevExpress.Utils.Guard): one source, linked into each fragment assembly that calls it (010 with its scheduler stand-in, 004, 054); internal there, so that parts seeing DevExpress.ExpressApp.Utils.Guard too stay unambiguous.
 using System;
 
 namespace DevExpress.Utils {
-    public static class Guard {
+    internal static class Guard {
         public static void ArgumentNotNull(object value, string name) {
             if(value == null) throw new ArgumentNullException(name);
-        }
-        public static void ArgumentIsNotNullOrEmpty(string value, string name) {
-            if(string.IsNullOrEmpty(value)) throw new ArgumentException("The value must not be empty", name);
         }
     }
 }

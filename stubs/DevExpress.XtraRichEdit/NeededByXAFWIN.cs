@@ -23,7 +23,6 @@ using DevExpress.XtraRichEdit.Services;
 using DevExpress.XtraRichEdit.UI;
 
 namespace DevExpress.XtraRichEdit {
-    public enum RichEditViewType { Simple, Draft, PrintLayout }
     public enum DocumentFormat { Undefined, PlainText, Rtf, Html, OpenXml }
     /// <summary>The bars (and ribbon pages) of the editor's UI; MailMerge is 32.</summary>
     [Flags]

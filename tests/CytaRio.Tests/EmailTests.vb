@@ -37,6 +37,7 @@ Public Class EmailTests
         If _form IsNot Nothing Then _form.Dispose()
         _smtp.Dispose()
         IO.File.Delete(_anexo)
+        utilitarios.ExecutaConsulta("DELETE FROM gw_email_configuracao WHERE idloja=@l", {New MySqlParameter("@l", _loja)})
     End Sub
 
     Private Sub GravaConfiguracao(porta As Object)
@@ -56,7 +57,7 @@ Public Class EmailTests
         Return _form.Controls.Find(nome, True)(0)
     End Function
 
-    <Fact(Skip:="Hangs: with RespondeMensagens answering the boxes, the e-mail tests still stopped the test host until killed at 300 s (20:23-20:28 this session); enable when frm_email's send and save run under the test host.")>
+    <Fact>
     Public Sub EnviaEmailPeloSmtpDaConfiguracao()
         GravaConfiguracao(_smtp.Porta)
         Dim form = AbreFormulario("cliente@exemplo.com.br")
@@ -75,7 +76,7 @@ Public Class EmailTests
         Assert.False(form.Visible)
     End Sub
 
-    <Fact(Skip:="Does not hang now (RespondeMensagens answers the box), but frm_email first says 'Senha do Email inválido!' for the stored password (Criptografar with CHAVE_CRIPTOGRAFIA), so the check this test names is never reached: enable when the form reads the stored password.")>
+    <Fact>
     Public Sub PortaInvalidaNaoEnvia()
         GravaConfiguracao("smtp")
         Dim form = AbreFormulario("cliente@exemplo.com.br")
@@ -89,7 +90,7 @@ Public Class EmailTests
         Assert.True(form.Visible)
     End Sub
 
-    <Fact(Skip:="Does not hang now (RespondeMensagens answers the box), but frm_email first says 'Senha do Email inválido!' for the stored password (Criptografar with CHAVE_CRIPTOGRAFIA), so the check this test names is never reached: enable when the form reads the stored password.")>
+    <Fact>
     Public Sub SemDestinatarioNaoEnvia()
         GravaConfiguracao(_smtp.Porta)
         Dim form = AbreFormulario("")
@@ -102,19 +103,19 @@ Public Class EmailTests
         Assert.Empty(_smtp.Mensagens)
     End Sub
 
-    <Fact(Skip:="Hangs: with RespondeMensagens answering the boxes, the e-mail tests still stopped the test host until killed at 300 s (20:23-20:28 this session); enable when frm_email's send and save run under the test host.")>
+    <Fact>
     Public Sub GravarGuardaASenhaCifradaComAChaveDoCodigo()
-        Dim form As CytaRio.frm_email
         Using respostas As New RespondeMensagens(DialogResult.OK)
-            form = AbreFormulario("cliente@exemplo.com.br")
-        End Using
-        Campo("txtConfigEmail").Text = "caixa@exemplo.com.br"
-        Campo("txtConfigSenha").Text = "nova senha"
-        Campo("txtConfigSmtp").Text = "127.0.0.1"
-        Campo("txtConfigPortaSmtp").Text = "2525"
+            Dim form = AbreFormulario("cliente@exemplo.com.br")
+            Campo("txtConfigEmail").Text = "caixa@exemplo.com.br"
+            Campo("txtConfigSenha").Text = "nova senha"
+            Campo("txtConfigSmtp").Text = "127.0.0.1"
+            Campo("txtConfigPortaSmtp").Text = "2525"
 
-        form.Gravar()
-        form.Gravar()
+            form.Gravar()
+            form.Gravar()
+            Assert.False(respostas.Disse("Ocorreu um erro"), respostas.ToString())
+        End Using
 
         Dim dt As DataTable = utilitarios.ExecutaConsulta("SELECT * FROM gw_email_configuracao WHERE idloja=@l", {New MySqlParameter("@l", _loja)})
         Assert.Equal(1, dt.Rows.Count)

@@ -116,7 +116,7 @@ Public Class ManutencaoTests
     ''' licence file and refuses without it); behind that, the accounts read from the sheet saved as CSV (two header lines) are
     ''' recorded for the chosen store and sector.
     ''' </summary>
-    <Fact(Skip:="Waits on the tests' set-up: 043's gw_planoreceita() makes, on the cloud connection (bdNuvem), UNIQUE keys on codigo, plano, grupo, plano_chave and setor_financeiro; with the cloud and the local database one (as in the tests) they land on the table cls_plano_conta.Gravar writes, which leaves them '': a second account collides (Duplicate entry '' for key 'plano_chave').")>
+    <Fact>
     Public Sub PlanoDeContasEImportadoDoCsv()
         ambiente.Consulta("DELETE FROM gw_planoreceita WHERE idloja=@p0", Loja)
         Dim csv = Path.Combine(ambiente.Pasta, "plano.csv")

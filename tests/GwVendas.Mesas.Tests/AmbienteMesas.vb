@@ -81,6 +81,21 @@ Public Class AmbienteMesas
         Return Vendas.Consulta(sql, valores)
     End Function
 
+    ''' <summary>A customer of the store (its code is its id); returns the id.</summary>
+    Public Function InsereCliente(nome As String, sobrenome As String, aniversario As String) As Integer
+        Dim id = CInt(Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,data_ultimo_pedido,datahora_ultimo_pedido,data_aniversarionew,tipo_cliente,excluido,desativado,saldo,valortaxa,plano1despesa,plano2despesa,plano3despesa,plano4despesa,dia_vencimento_revenda) " &
+                               "VALUES(@p2,@p3,@p4,@p1,@p0,NOW(),CURDATE(),CURDATE(),NOW(),@p5,'FISICA',0,0,0,'0','0','0','0','0','0'); SELECT LAST_INSERT_ID()",
+                               Loja, NumeroCaixa, nome, sobrenome, nome & " " & sobrenome, aniversario).Rows(0)(0))
+        Consulta("UPDATE gw_clientes SET codigo_cliente=id WHERE id=@p0", id)
+        Return id
+    End Function
+
+    ''' <summary>Removes the customer and the store's house-account entries.</summary>
+    Public Sub ExcluiCliente(id As Integer)
+        Consulta("DELETE FROM gw_penduras WHERE idloja=@p0", Loja)
+        Consulta("DELETE FROM gw_clientes WHERE id=@p0", id)
+    End Sub
+
     ''' <summary>The error log the program writes (GravaErroGeral).</summary>
     Public Function LogErros() As String
         Dim arquivo = CytaRio.Funcoes.ArquivoLogErros
@@ -100,6 +115,18 @@ Public Class AmbienteMesas
         Next
         Limpa()
         Vendas.Dispose()
+    End Sub
+End Class
+
+''' <summary>A test class on the table/card fixture: a fresh AmbienteMesas for each test, disposed after it.</summary>
+Public MustInherit Class TestesMesas
+    Implements IDisposable
+
+    Protected Const SemLicenca As String = "Arquivo de licença não foi encontrado!"
+    Protected ReadOnly ambiente As New AmbienteMesas()
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        ambiente.Dispose()
     End Sub
 End Class
 

@@ -9,13 +9,7 @@ Imports Xunit
 ''' the device list behind the licence screen is driven through the form's own methods.
 ''' </summary>
 Public Class AppTests
-    Implements IDisposable
-
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Dispose()
-    End Sub
+    Inherits TestesMesas
 
     Private Function AutoAtendimentoLigado() As Boolean
         Return CBool(ambiente.Consulta("SELECT auto_atendimento_mesa FROM mirevel WHERE idloja=@p0", AmbienteMesas.Loja).Rows(0)(0))
@@ -68,7 +62,7 @@ Public Class AppTests
         Using mensagens
             Using tela As New frm_controle_licenca_app()
                 tela.NovoFormLoad()
-                Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+                Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
                 mensagens.Textos.Clear()
                 ' Behind the licence read, the list of authenticated devices and their removal.
                 tela.CarregaListagemLicenca()
@@ -147,7 +141,7 @@ Public Class AppTests
         Using tela As New frm_gerar_codigo_validacao()
             Using mensagens As New RespondeMensagens()
                 tela.NovoForm()
-                Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+                Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
             End Using
         End Using
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_auto_atendimento_senha WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)

@@ -7,38 +7,32 @@ Imports Xunit
 ''' "could not process" message and lists nothing. (The counter's order-ready SMS is in ClubeSmsTests.)
 ''' </summary>
 Public Class BalcaoTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Dispose()
-    End Sub
+    ''' <summary>Checks a ticket typed with its e-mail (the screen refuses each time); returns what the screen said.</summary>
+    Private Shared Function Valida(ticket As String, email As String) As RespondeMensagens
+        Dim mensagens As New RespondeMensagens()
+        Using mensagens
+            Using tela As New frm_estacionamento()
+                mensagens.Textos.Clear()
+                Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = ticket
+                If email IsNot Nothing Then Teclas.Campo(Of Control)(tela, "txtEmail").Text = email
+                Assert.False(tela.Validar())
+            End Using
+        End Using
+        Return mensagens
+    End Function
 
     <Fact>
     Public Sub EstacionamentoSemTicket_Recusa()
-        Using mensagens As New RespondeMensagens()
-            Using tela As New frm_estacionamento()
-                mensagens.Textos.Clear()
-                Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = ""
-                Assert.False(tela.Validar())
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Ticket ou Placa não informado, operação cancelada!"))
-            End Using
-        End Using
+        Assert.True(Valida("", Nothing).Disse("Ticket ou Placa não informado, operação cancelada!"))
     End Sub
 
     <Fact>
     Public Sub EstacionamentoEmailInvalido_Recusa()
-        Using mensagens As New RespondeMensagens()
-            Using tela As New frm_estacionamento()
-                mensagens.Textos.Clear()
-                Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
-                Teclas.Campo(Of Control)(tela, "txtEmail").Text = "cliente-sem-arroba"
-                Assert.False(tela.Validar())
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Email inválido!"))
-            End Using
-        End Using
+        Assert.True(Valida("ABC1D23", "cliente-sem-arroba").Disse("Email inválido!"))
     End Sub
+
     <Fact>
     Public Sub Estacionamento_CalculoSemSistemaDeEstacionamento_NaoLista()
         Using mensagens As New RespondeMensagens()

@@ -8,13 +8,11 @@ Imports Xunit
 ''' MesaBloqueiaMesaCartao): on this PC they stop with the code's own message.
 ''' </summary>
 Public Class BloqueiosTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         ambiente.Consulta("DELETE FROM gw_produto_bloqueio WHERE idloja=@p0", AmbienteMesas.Loja)
-        ambiente.Dispose()
+        MyBase.Dispose()
     End Sub
 
     Private Function ProdutoBloqueado() As Boolean
@@ -82,27 +80,27 @@ Public Class BloqueiosTests
         End Using
     End Sub
 
+    ''' <summary>Blocks the card (the first option of the screen); returns what the screen said.</summary>
+    Private Shared Function GravaCartao(cartao As String) As RespondeMensagens
+        Using tela As New frm_bloquear_cartao()
+            Texto(tela, "gwTxtCartao").Text = cartao
+            Teclas.Campo(Of DevExpress.XtraEditors.RadioGroup)(tela, "optOpcao").SelectedIndex = 0
+            Dim mensagens As New RespondeMensagens()
+            Using mensagens
+                tela.GravaCartao()
+            End Using
+            Return mensagens
+        End Using
+    End Function
+
     <Fact>
     Public Sub BloquearCartao_ReleALicenca()
-        Using tela As New frm_bloquear_cartao()
-            Texto(tela, "gwTxtCartao").Text = "120"
-            Teclas.Campo(Of DevExpress.XtraEditors.RadioGroup)(tela, "optOpcao").SelectedIndex = 0
-            Using mensagens As New RespondeMensagens()
-                tela.GravaCartao()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
-            End Using
-        End Using
+        Assert.True(GravaCartao("120").Disse(SemLicenca))
     End Sub
 
     <Fact>
     Public Sub BloquearCartaoSemNumero_Recusa()
-        Using tela As New frm_bloquear_cartao()
-            Texto(tela, "gwTxtCartao").Text = "0"
-            Using mensagens As New RespondeMensagens()
-                tela.GravaCartao()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Necessário informar o numero do cartão!"))
-            End Using
-        End Using
+        Assert.True(GravaCartao("0").Disse("Necessário informar o numero do cartão!"))
     End Sub
 
     <Fact>
@@ -111,7 +109,7 @@ Public Class BloqueiosTests
             Texto(tela, "gwTxtMesa").Text = "15"
             Using mensagens As New RespondeMensagens()
                 tela.ConfirmaDesbloqueio()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+                Assert.Contains(mensagens.Textos, Function(t) t.Contains(SemLicenca))
             End Using
             Assert.True(tela.Enabled)
         End Using
@@ -150,13 +148,6 @@ Public Class BloqueiosTests
 
     <Fact>
     Public Sub RestringirMesas_InicioAcimaDoFinal_Recusa()
-        Using tela As New frm_restringir_mesa_servico()
-            Teclas.Campo(Of Control)(tela, "txtInicio").Text = "30"
-            Teclas.Campo(Of Control)(tela, "txtFinal").Text = "20"
-            Using mensagens As New RespondeMensagens()
-                tela.Gravar()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Valor inicial superior ao final!"))
-            End Using
-        End Using
+        Assert.True(GravaRestricao("30", "20").Disse("Valor inicial superior ao final!"))
     End Sub
 End Class

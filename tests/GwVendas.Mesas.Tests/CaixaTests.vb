@@ -7,13 +7,7 @@ Imports Xunit
 ''' till's values (CarregaValoresCaixa, which reads it): on this PC each stops with the code's own message and writes no row.
 ''' </summary>
 Public Class CaixaTests
-    Implements IDisposable
-
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Dispose()
-    End Sub
+    Inherits TestesMesas
 
     <Fact>
     Public Sub TrocoExtra_ReleALicencaENaoGrava()
@@ -21,7 +15,7 @@ Public Class CaixaTests
             Texto(tela, "txtValorNew").Text = "20,00"
             Using mensagens As New RespondeMensagens()
                 tela.GravaTroco()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+                Assert.Contains(mensagens.Textos, Function(t) t.Contains(SemLicenca))
             End Using
             Assert.True(tela.Enabled)
         End Using

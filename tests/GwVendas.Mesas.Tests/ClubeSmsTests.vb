@@ -8,9 +8,8 @@ Imports Xunit
 ''' billing stand-in (GwFinanceiro), which has none.
 ''' </summary>
 Public Class ClubeSmsTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
     Private ReadOnly servidor As New ServidorClubeSms.Servidor()
     Private ReadOnly utilitarios As New CytaRio.Funcoes
 
@@ -21,13 +20,13 @@ Public Class ClubeSmsTests
         utilitarios.GravaArquivoINI("", "URLS", "PROVEDOR", servidor.UrlProvedor)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", "80")
         utilitarios.ObterConfigServidor()
         utilitarios.GravaArquivoINI("", "URLS", "PROVEDOR", "http://127.0.0.1:5000/office")
         ambiente.Consulta("UPDATE mirevel SET controle_clube='0' WHERE idloja=@p0", AmbienteMesas.Loja)
         servidor.Dispose()
-        ambiente.Dispose()
+        MyBase.Dispose()
     End Sub
 
     ''' <summary>The club integration switched on in the store's settings, and a counter sale (the module the search serves).</summary>

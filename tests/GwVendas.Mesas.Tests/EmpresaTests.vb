@@ -8,9 +8,8 @@ Imports Xunit
 ''' (Licenca.FormataDadosEmpresa(True)): on this PC that part stops with the code's own message.
 ''' </summary>
 Public Class EmpresaTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
     Private ReadOnly servidor As New ServidorClubeSms.Servidor()
     Private ReadOnly utilitarios As New CytaRio.Funcoes
     ' Where the program keeps the logo it fetched and the one it sends (its own Windows-style paths).
@@ -24,13 +23,13 @@ Public Class EmpresaTests
         If IO.File.Exists(logoLocal) Then IO.File.Delete(logoLocal)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", "80")
         utilitarios.ObterConfigServidor()
         If IO.File.Exists(logoLocal) Then IO.File.Delete(logoLocal)
         If IO.File.Exists(logoEnviado) Then IO.File.Delete(logoEnviado)
         servidor.Dispose()
-        ambiente.Dispose()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
@@ -49,7 +48,7 @@ Public Class EmpresaTests
                 tela.Gravar()
             End Using
         End Using
-        Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+        Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
         Assert.True(mensagens.Disse("Operação concluída com sucesso!"), mensagens.ToString() & ambiente.LogErros())
         Dim enviado = servidor.Arquivo("imagens/logo/" & AmbienteMesas.Loja & ".jpg")
         Assert.NotNull(enviado)

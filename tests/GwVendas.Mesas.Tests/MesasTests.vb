@@ -9,26 +9,26 @@ Imports Xunit
 ''' again: on this PC each stops with the code's own message and writes nothing; the screens' own rules come first.
 ''' </summary>
 Public Class MesasTests
-    Implements IDisposable
-
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Dispose()
-    End Sub
+    Inherits TestesMesas
 
     Private Shared Function Licenca(mensagens As RespondeMensagens) As Boolean
-        Return mensagens.Textos.Any(Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+        Return mensagens.Disse(SemLicenca)
+    End Function
+
+    ''' <summary>Runs one of the screen's own methods with every message box answered; returns what they said.</summary>
+    Private Shared Function Responde(acao As Action) As RespondeMensagens
+        Dim mensagens As New RespondeMensagens()
+        Using mensagens
+            acao()
+        End Using
+        Return mensagens
     End Function
 
     <Fact>
     Public Sub AgruparMesa_ReleALicencaENaoEntraNaLista()
         Using tela As New frm_agrupar_mesa_cartao()
             Texto(tela, "gwtxtMesaSalao").Text = "21"
-            Using mensagens As New RespondeMensagens()
-                AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista")
-                Assert.True(Licenca(mensagens))
-            End Using
+            Assert.True(Licenca(Responde(Sub() AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista"))))
             Assert.Equal(0, Teclas.Campo(Of DataTable)(tela, "dtDadosLista").Rows.Count)
         End Using
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_cartaoagrupado WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
@@ -38,132 +38,107 @@ Public Class MesasTests
     Public Sub AgruparSemAdicionarALista_Recusa()
         Using tela As New frm_agrupar_mesa_cartao()
             Texto(tela, "gwtxtMesaSalao").Text = "21"
-            Using mensagens As New RespondeMensagens()
-                AmbienteMesas.Chama(tela, "AgruparCartaoMesa")
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Adicione a Mesa/Cartão a lista!"))
-            End Using
+            Assert.True(Responde(Sub() AmbienteMesas.Chama(tela, "AgruparCartaoMesa")).Disse("Adicione a Mesa/Cartão a lista!"))
         End Using
     End Sub
 
+    ''' <summary>Types a card on the ungroup screen and adds it to the list; returns what the screen said and its list's size.</summary>
+    Private Shared Function Desagrupa(cartao As String, ByRef naLista As Integer) As RespondeMensagens
+        Using tela As New frm_desagrupar_mesa_cartao()
+            Texto(tela, "gwTxtMesaCartao").Text = cartao
+            Dim mensagens = Responde(Sub() tela.AdicionaCartoesNaLista())
+            naLista = Teclas.Campo(Of DataTable)(tela, "dtListaCartoes").Rows.Count
+            Return mensagens
+        End Using
+    End Function
+
     <Fact>
     Public Sub DesagruparCartaoZero_Recusa()
-        Using tela As New frm_desagrupar_mesa_cartao()
-            Texto(tela, "gwTxtMesaCartao").Text = "0"
-            Using mensagens As New RespondeMensagens()
-                tela.AdicionaCartoesNaLista()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("O número da mesa ou cartão não pode ser 0!"))
-            End Using
-        End Using
+        Assert.True(Desagrupa("0", 0).Disse("O número da mesa ou cartão não pode ser 0!"))
     End Sub
 
     <Fact>
     Public Sub DesagruparCartaoNaoAgrupado_Avisa()
-        Using tela As New frm_desagrupar_mesa_cartao()
-            Texto(tela, "gwTxtMesaCartao").Text = "41"
-            Using mensagens As New RespondeMensagens()
-                tela.AdicionaCartoesNaLista()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Cartão não agrupado!"))
-            End Using
-            Assert.Equal(0, Teclas.Campo(Of DataTable)(tela, "dtListaCartoes").Rows.Count)
-        End Using
+        Dim naLista = -1
+        Assert.True(Desagrupa("41", naLista).Disse("Cartão não agrupado!"))
+        Assert.Equal(0, naLista)
     End Sub
 
-    <Fact>
-    Public Sub TransferirPosicao_ReleALicenca()
+    ''' <summary>Moves seat 2 of table 5 to the table destino; returns what the screen said (TransferePosicao is False each time).</summary>
+    Private Shared Function TransferePosicao(destino As String) As RespondeMensagens
         Using tela As New frm_transferencia_posicao_mesa()
             tela.NovaTransferencia()
             Teclas.Campo(Of Control)(tela, "txtMesa").Text = "5"
             Teclas.Campo(Of Control)(tela, "txtPosicao").Text = "2"
-            Teclas.Campo(Of Control)(tela, "txtDestino").Text = "6"
-            Using mensagens As New RespondeMensagens()
-                Assert.False(tela.TransferePosicao())
-                Assert.True(Licenca(mensagens))
-            End Using
+            Teclas.Campo(Of Control)(tela, "txtDestino").Text = destino
+            Return Responde(Sub() Assert.False(tela.TransferePosicao()))
         End Using
+    End Function
+
+    <Fact>
+    Public Sub TransferirPosicao_ReleALicenca()
+        Assert.True(Licenca(TransferePosicao("6")))
     End Sub
 
     <Fact>
     Public Sub TransferirPosicaoParaAMesmaMesa_Recusa()
-        Using tela As New frm_transferencia_posicao_mesa()
-            tela.NovaTransferencia()
-            Teclas.Campo(Of Control)(tela, "txtMesa").Text = "5"
-            Teclas.Campo(Of Control)(tela, "txtPosicao").Text = "2"
-            Teclas.Campo(Of Control)(tela, "txtDestino").Text = "5"
-            Using mensagens As New RespondeMensagens()
-                Assert.False(tela.TransferePosicao())
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Mesa de origem e destino não podem ser iguais!"))
-            End Using
-        End Using
+        Assert.True(TransferePosicao("5").Disse("Mesa de origem e destino não podem ser iguais!"))
     End Sub
+
+    ''' <summary>Saves the floor plan for the range inicio..final; returns what the screen said.</summary>
+    Private Shared Function GravaMapa(inicio As String, final As String) As RespondeMensagens
+        Using tela As New frm_configuracao_mapa_mesa_cartao()
+            Texto(tela, "gwTxtInicio").Text = inicio
+            Texto(tela, "gwTxtFinal").Text = final
+            Return Responde(Sub() tela.GravaMapa())
+        End Using
+    End Function
 
     <Fact>
     Public Sub ConfigurarMapa_ReleALicencaENaoGrava()
-        Using tela As New frm_configuracao_mapa_mesa_cartao()
-            Texto(tela, "gwTxtInicio").Text = "1"
-            Texto(tela, "gwTxtFinal").Text = "30"
-            Using mensagens As New RespondeMensagens()
-                tela.GravaMapa()
-                Assert.True(Licenca(mensagens))
-            End Using
-        End Using
+        Assert.True(Licenca(GravaMapa("1", "30")))
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_vendas_mapa WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
     End Sub
 
     <Fact>
     Public Sub ConfigurarMapa_InicioAcimaDoFinal_Recusa()
-        Using tela As New frm_configuracao_mapa_mesa_cartao()
-            Texto(tela, "gwTxtInicio").Text = "40"
-            Texto(tela, "gwTxtFinal").Text = "30"
-            Using mensagens As New RespondeMensagens()
-                tela.GravaMapa()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Inicio superior ao final!"))
-            End Using
-        End Using
+        Assert.True(GravaMapa("40", "30").Disse("Inicio superior ao final!"))
     End Sub
+
+    ''' <summary>Looks a card's consumption up by criterio; returns what the screen said.</summary>
+    Private Shared Function PesquisaCartao(criterio As String) As RespondeMensagens
+        Using tela As New frm_consulta_consumo_cartao()
+            Texto(tela, "gwTxtCriterio").Text = criterio
+            Return Responde(Sub() tela.PesquisaCartao())
+        End Using
+    End Function
 
     <Fact>
     Public Sub ConsultarConsumo_ReleALicenca()
-        Using tela As New frm_consulta_consumo_cartao()
-            Texto(tela, "gwTxtCriterio").Text = "120"
-            Using mensagens As New RespondeMensagens()
-                tela.PesquisaCartao()
-                Assert.True(Licenca(mensagens))
-            End Using
-        End Using
+        Assert.True(Licenca(PesquisaCartao("120")))
     End Sub
 
     <Fact>
     Public Sub ConsultarConsumoSemCriterio_Recusa()
-        Using tela As New frm_consulta_consumo_cartao()
-            Texto(tela, "gwTxtCriterio").Text = ""
-            Using mensagens As New RespondeMensagens()
-                tela.PesquisaCartao()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Necessário informar o critério da pesquisa!"))
-            End Using
-        End Using
+        Assert.True(PesquisaCartao("").Disse("Necessário informar o critério da pesquisa!"))
     End Sub
+
+    ''' <summary>Order 7's waiting-list screen with the title typed, running gravacao on it; returns what the screen said.</summary>
+    Private Function Espera(titulo As String, gravacao As Action(Of frm_controle_espera)) As RespondeMensagens
+        ambiente.VendasFuncoes.LancamentoDados.NumeroPedido = 7
+        Using tela As New frm_controle_espera()
+            Texto(tela, "txtTituloNew").Text = titulo
+            Return Responde(Sub() gravacao(tela))
+        End Using
+    End Function
 
     <Fact>
     Public Sub EsperaDoBalcao_ReleALicenca()
-        ambiente.VendasFuncoes.LancamentoDados.NumeroPedido = 7
-        Using tela As New frm_controle_espera()
-            Texto(tela, "txtTituloNew").Text = "MESA DO FUNDO"
-            Using mensagens As New RespondeMensagens()
-                tela.GravacaoGeral()
-                Assert.True(Licenca(mensagens))
-            End Using
-        End Using
+        Assert.True(Licenca(Espera("MESA DO FUNDO", Sub(tela) tela.GravacaoGeral())))
     End Sub
 
     <Fact>
     Public Sub EsperaDoBalcaoSemTitulo_Recusa()
-        ambiente.VendasFuncoes.LancamentoDados.NumeroPedido = 7
-        Using tela As New frm_controle_espera()
-            Texto(tela, "txtTituloNew").Text = " "
-            Using mensagens As New RespondeMensagens()
-                tela.GravaEspera()
-                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Necessário informar o título da espera"))
-            End Using
-        End Using
+        Assert.True(Espera(" ", Sub(tela) tela.GravaEspera()).Disse("Necessário informar o título da espera"))
     End Sub
 End Class

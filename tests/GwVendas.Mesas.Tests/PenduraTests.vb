@@ -8,21 +8,13 @@ Imports Xunit
 ''' the licence file again and stop there with the code's own message.
 ''' </summary>
 Public Class PenduraTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
-    Private ReadOnly cliente As Integer
+    Private ReadOnly cliente As Integer = ambiente.InsereCliente("BETO", "LIMA", "1990-05-01")
 
-    Public Sub New()
-        cliente = CInt(ambiente.Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,data_ultimo_pedido,datahora_ultimo_pedido,data_aniversarionew,tipo_cliente,excluido,desativado,saldo,valortaxa,plano1despesa,plano2despesa,plano3despesa,plano4despesa,dia_vencimento_revenda) " &
-                                         "VALUES('BETO','LIMA','BETO LIMA',@p1,@p0,NOW(),CURDATE(),CURDATE(),NOW(),'1990-05-01','FISICA',0,0,0,'0','0','0','0','0','0'); SELECT LAST_INSERT_ID()", AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa).Rows(0)(0))
-        ambiente.Consulta("UPDATE gw_clientes SET codigo_cliente=id WHERE id=@p0", cliente)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Consulta("DELETE FROM gw_penduras WHERE idloja=@p0", AmbienteMesas.Loja)
-        ambiente.Consulta("DELETE FROM gw_clientes WHERE id=@p0", cliente)
-        ambiente.Dispose()
+    Public Overrides Sub Dispose()
+        ambiente.ExcluiCliente(cliente)
+        MyBase.Dispose()
     End Sub
 
     Private Function Lanca(operacao As OperacaoPedura, valor As String, motivo As String) As RespondeMensagens
@@ -56,7 +48,7 @@ Public Class PenduraTests
         Assert.Equal("CONSUMO NO BAR", CStr(linhas.Rows(0)("motivo")).ToUpper())
         Assert.Equal(AmbienteMesas.Operador, CInt(linhas.Rows(0)("codigo_operador")))
         ' The customer's balance (cls_clientes.EditaSaldoCliente) and the receipt read the licence file again.
-        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains(SemLicenca))
     End Sub
 
     <Fact>

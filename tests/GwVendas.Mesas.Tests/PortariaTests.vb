@@ -10,13 +10,7 @@ Imports Xunit
 ''' this PC the screen never opens; the engine call it makes after that (Vendas.PortariaAlteraLimite) is run directly.
 ''' </summary>
 Public Class PortariaTests
-    Implements IDisposable
-
-    Private ReadOnly ambiente As New AmbienteMesas()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Dispose()
-    End Sub
+    Inherits TestesMesas
 
     <Fact>
     Public Sub GerarCartoes_InicioAcimaDoFinal_Recusa()
@@ -34,7 +28,7 @@ Public Class PortariaTests
     <Fact>
     Public Sub AlterarLimite_TelaLeALicencaAoAbrir()
         Dim erro = Assert.ThrowsAny(Of Exception)(Function() New frm_portaria_altera_limite(1, "BETO", AmbienteMesas.Operador, "ANA SOUZA"))
-        Assert.Contains("Arquivo de licença não foi encontrado!", erro.ToString())
+        Assert.Contains(SemLicenca, erro.ToString())
     End Sub
 
     ''' <summary>PortariaAlteraLimite sets the card's new limit and gw_portaria_cadastro.datahora.</summary>
@@ -83,7 +77,7 @@ Public Class PortariaTests
                 ' Past the permission check: no products, go on anyway (Yes), then the engine stops on the licence file.
                 Assert.True(mensagens.Disse("Não foi informado nenhum produto deseja continuar assim mesmo?"), mensagens.ToString())
                 Assert.False(mensagens.Disse("Nível de acesso insuficiente!"), mensagens.ToString())
-                Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString() & ambiente.LogErros())
+                Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString() & ambiente.LogErros())
                 Assert.False(mensagens.Disse("Operação concluída"), mensagens.ToString())
             End Using
             Assert.True(tela.Enabled)
@@ -104,7 +98,7 @@ Public Class PortariaTests
             End Using
         End Using
         ' The card look-up (PortariaConsultaCartaoGeradoOuValidado) read the licence file: its error is in the program's log.
-        Assert.Contains("Arquivo de licença não foi encontrado!", ambiente.LogErros())
+        Assert.Contains(SemLicenca, ambiente.LogErros())
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
     End Sub
 
@@ -130,7 +124,7 @@ Public Class PortariaTests
             End Using
         End Using
         Assert.True(abriu)
-        Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+        Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
         Dim linha = ambiente.Consulta("SELECT cartao_master, mesa_vinculacao FROM gw_portaria_cadastro WHERE idloja=@p0 AND numero_cartao=502", AmbienteMesas.Loja).Rows(0)
         Assert.Equal(0L, CLng(linha("cartao_master")))
     End Sub

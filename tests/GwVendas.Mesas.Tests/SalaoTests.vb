@@ -7,21 +7,13 @@ Imports Xunit
 ''' runs to its printed lines; the unblock re-reads the licence file and stops with the code's own message.
 ''' </summary>
 Public Class SalaoTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
-    Private ReadOnly cliente As Integer
+    Private ReadOnly cliente As Integer = ambiente.InsereCliente("CARLA", "DIAS", "1985-03-02")
 
-    Public Sub New()
-        cliente = CInt(ambiente.Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,data_ultimo_pedido,datahora_ultimo_pedido,data_aniversarionew,tipo_cliente,excluido,desativado,saldo,valortaxa,plano1despesa,plano2despesa,plano3despesa,plano4despesa,dia_vencimento_revenda) " &
-                                         "VALUES('CARLA','DIAS','CARLA DIAS',@p1,@p0,NOW(),CURDATE(),CURDATE(),NOW(),'1985-03-02','FISICA',0,0,0,'0','0','0','0','0','0'); SELECT LAST_INSERT_ID()", AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa).Rows(0)(0))
-        ambiente.Consulta("UPDATE gw_clientes SET codigo_cliente=id WHERE id=@p0", cliente)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ambiente.Consulta("DELETE FROM gw_penduras WHERE idloja=@p0", AmbienteMesas.Loja)
-        ambiente.Consulta("DELETE FROM gw_clientes WHERE id=@p0", cliente)
-        ambiente.Dispose()
+    Public Overrides Sub Dispose()
+        ambiente.ExcluiCliente(cliente)
+        MyBase.Dispose()
     End Sub
 
     <Fact>
@@ -89,7 +81,7 @@ Public Class SalaoTests
                 Application.DoEvents()
             End Using
             ' The unblock itself (GwCadastro cls_clientes.BloquearDesbloquearCliente) reads the licence file again.
-            Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+            Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
             Assert.True(tela.Enabled)
             Assert.True(CBool(ambiente.Consulta("SELECT desativado FROM gw_clientes WHERE id=@p0", cliente).Rows(0)(0)))
         End Using
@@ -105,24 +97,26 @@ Public Class SalaoTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>Makes the screen (novaTela): it reads the licence file as it is made and stops with the code's own message.</summary>
+    Private Shared Sub ParaNaLicencaAoAbrir(novaTela As Func(Of Form))
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub()
+                                                       Using tela = novaTela()
+                                                       End Using
+                                                   End Sub)
+        Assert.StartsWith(SemLicenca, erro.Message)
+    End Sub
+
     <Fact>
     Public Sub DivisaoComissao_ParaNaLicenca()
         ' The commission-split screen makes its own TorvaBex.Vendas and licence object as it is made: both read the file.
-        Dim erro = Assert.ThrowsAny(Of Exception)(Sub()
-                                                       Using tela As New frm_divisao_comissao()
-                                                       End Using
-                                                   End Sub)
-        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        ParaNaLicencaAoAbrir(Function() New frm_divisao_comissao())
     End Sub
 
     <Fact>
     Public Sub MapaSalao_ParaNaLicenca()
         ' The floor map makes its own two TorvaBex.Vendas as it is made: they read the licence file.
-        Dim erro = Assert.ThrowsAny(Of Exception)(Sub()
-                                                       Using tela As New frm_mapa_salao()
-                                                       End Using
-                                                   End Sub)
-        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        ParaNaLicencaAoAbrir(Function() New frm_mapa_salao())
     End Sub
     ''' <summary>
     ''' Blocking asks for the reason in the modal reason dialog (frm_motivo_cancelamento, typed and saved as the operator
@@ -149,7 +143,7 @@ Public Class SalaoTests
             ' After the confirmation, the block itself stops on the licence file.
             Dim confirmou = mensagens.Textos.FindIndex(Function(t) t.Contains("Você confirma esta operação?"))
             Assert.True(confirmou >= 0, mensagens.ToString())
-            Assert.Contains(mensagens.Textos.Skip(confirmou + 1), Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+            Assert.Contains(mensagens.Textos.Skip(confirmou + 1), Function(t) t.Contains(SemLicenca))
             Assert.True(tela.Enabled)
         End Using
         Assert.Equal("Cheque devolvido", motivoVisto)

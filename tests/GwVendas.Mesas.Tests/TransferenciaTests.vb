@@ -8,14 +8,13 @@ Imports Xunit
 ''' before that point and its item selection are tested on the screen.
 ''' </summary>
 Public Class TransferenciaTests
-    Implements IDisposable
+    Inherits TestesMesas
 
-    Private ReadOnly ambiente As New AmbienteMesas()
     Private ReadOnly tela As New frm_transferncia()
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         tela.Dispose()
-        ambiente.Dispose()
+        MyBase.Dispose()
     End Sub
 
     Private Function Texto(nome As String) As DevExpress.XtraEditors.TextEdit
@@ -28,7 +27,7 @@ Public Class TransferenciaTests
         Texto("gwTxtOrigem").Text = "10"
         Using mensagens As New RespondeMensagens(DialogResult.OK)
             tela.CarregaProdutosOrigem(True)
-            Assert.Contains(mensagens.Textos, Function(t) t.Contains("Arquivo de licença não foi encontrado!"))
+            Assert.Contains(mensagens.Textos, Function(t) t.Contains(SemLicenca))
         End Using
         Assert.Null(Teclas.Campo(Of DevExpress.XtraGrid.GridControl)(tela, "grdControlProdutos").DataSource)
         Assert.True(Teclas.Campo(Of Control)(tela, "gwTxtOrigem").Enabled)

@@ -186,7 +186,50 @@ Public MustInherit Class TestesEspeciais
         AmbienteEspeciais.PreparaLoja(ambiente, loja, numeroCaixa)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>The products (code, description, price) and the kitchen sub-group they are sold in.</summary>
+    Protected Sub InsereProdutos(subGrupo As String, ordem As Integer, ParamArray produtos As (Codigo As Integer, Descricao As String, Preco As Decimal)())
+        For Each produto In produtos
+            ambiente.InsereProduto(loja, produto.Codigo, produto.Descricao, produto.Preco)
+        Next
+        AmbienteGwVendas.InsereSubGrupo(ambiente, loja, subGrupo, ordem, "COZINHA", produtos.Select(Function(p) p.Codigo).ToArray())
+    End Sub
+
+    ''' <summary>Calabresa (40,00) and Mussarela (50,00), the flavours of PIZZA GRANDE (at most 2), sold by halves, third sub-group.</summary>
+    Protected Sub InserePizzas()
+        InsereProdutos("PIZZAS", 3, (701, "PIZZA CALABRESA", 40D), (702, "PIZZA MUSSARELA", 50D))
+        For Each codigo In {701, 702}
+            AmbienteEspeciais.Especial(ambiente, loja, codigo, pizza:=True, montagem:="PIZZA GRANDE")
+            AmbienteEspeciais.SaborPizza(ambiente, loja, "PIZZA GRANDE", codigo, codigo - 700, 2)
+        Next
+        AmbienteEspeciais.Fracionado(ambiente, loja, 701, 702)
+    End Sub
+
+    ''' <summary>
+    ''' Pizza 701 typed on the keyboard counter (code, Enter, Enter): the builder opens, Mussarela is tapped as the second flavour
+    ''' and the pizza finished. Returns whether the builder opened.
+    ''' </summary>
+    Protected Shared Function LancaPizzaPeloCodigo(tela As frm_mesa_cartao_balcao_teclado) As Boolean
+        Using pizza As New OperaJanela(Of frm_pizza_lancamento_touch)(
+            Sub(f)
+                AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                f.FinalizaPedido(True)
+            End Sub)
+            AmbienteEspeciais.Digita(tela.txtCodigoProduto, "701")
+            AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
+            AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
+            If pizza.Erro IsNot Nothing Then Throw pizza.Erro
+            Return pizza.Executou
+        End Using
+    End Function
+
+    ''' <summary>The store's sale rows, which must be quantos (else what the boxes said is shown).</summary>
+    Protected Function Lancados(quantos As Integer, mensagens As RespondeMensagens) As DataTable
+        Dim itens = AmbienteEspeciais.Itens(ambiente, loja)
+        Assert.True(itens.Rows.Count = quantos, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+        Return itens
+    End Function
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         AmbienteEspeciais.Limpa(ambiente, loja)
         ambiente.Dispose()
     End Sub

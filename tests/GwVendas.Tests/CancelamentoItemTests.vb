@@ -6,27 +6,23 @@ Imports Xunit
 ''' the item and asks the reason on frm_motivo_cancelamento; the item is cancelled with that reason.
 ''' </summary>
 Public Class CancelamentoItemTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9745
     Private Const NumeroCaixa As Integer = 3
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteEspeciais.PreparaLoja(ambiente, Loja, NumeroCaixa)
+        MyBase.New(Loja, NumeroCaixa)
         AmbienteGwVendas.InsereDireito(ambiente, Loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.CancelaVenda)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 1, "COZINHA", 501, 502)
+        InsereProdutos("PRATOS", 1, (501, "SUCO DE LARANJA", 8.5D), (502, "PICANHA NA CHAPA", 80D))
         ambiente.Consulta("DELETE FROM gw_estoque_perdas WHERE idloja=@p0", Loja)
         ' The kitchen is told of cancelled items (setting "print production cancellations").
         ambiente.Consulta("UPDATE mirevel SET imprimir_cancelamentoproducao='1' WHERE idloja=@p0", Loja)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteEspeciais.Limpa(ambiente, Loja)
+    Public Overrides Sub Dispose()
         ambiente.Consulta("DELETE FROM gw_estoque_perdas WHERE idloja=@p0", Loja)
-        ambiente.Dispose()
+        MyBase.Dispose()
     End Sub
 
     ''' <summary>The table screen on table 12, whose order (juice and picanha) was finished and sent to the kitchen.</summary>

@@ -15,11 +15,8 @@ Public Class ObservacaoTests
 
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 901, "X-SALADA", 25D)
-        ambiente.InsereProduto(Loja, 902, "AO PONTO", 0D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "LANCHES", 2, "COZINHA", 901, 902)
+        InsereProdutos("BEBIDAS", 1, (501, "SUCO DE LARANJA", 8.5D))
+        InsereProdutos("LANCHES", 2, (901, "X-SALADA", 25D), (902, "AO PONTO", 0D))
         AmbienteEspeciais.Observacoes(ambiente, Loja, "OBS BEBIDA", 501, "SEM GELO", "COM LIMAO")
         AmbienteEspeciais.Especial(ambiente, Loja, 901, hamburguer:=True, obrigatorio:="PONTO CARNE")
         AmbienteEspeciais.Obrigatorio(ambiente, Loja, "PONTO CARNE", "PONTO", 902, 1)
@@ -65,8 +62,7 @@ Public Class ObservacaoTests
             Assert.Equal("SEM GELO", tela.cmbObservacoes.Text.Trim)
             Tecla(tela.cmbObservacoes, "OnKeyDown", Keys.Enter)
 
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(1, mensagens)
             Assert.Equal("SEM GELO", itens.Rows(0)("observacao_pedido").ToString.Trim)
             Assert.Empty(vigia.Abertas)
         End Using

@@ -15,13 +15,8 @@ Public Class PizzaTests
 
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
-        ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
-        ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
-        ambiente.InsereProduto(Loja, 703, "BORDA CATUPIRY", 8D)
-        ambiente.InsereProduto(Loja, 704, "BACON EXTRA", 5D)
-        ambiente.InsereProduto(Loja, 705, "PIZZA PORTUGUESA", 45D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PIZZAS", 1, "COZINHA", 701, 702, 705)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "COMPLEMENTOS", 2, "COZINHA", 703, 704)
+        InsereProdutos("PIZZAS", 1, (701, "PIZZA CALABRESA", 40D), (702, "PIZZA MUSSARELA", 50D), (705, "PIZZA PORTUGUESA", 45D))
+        InsereProdutos("COMPLEMENTOS", 2, (703, "BORDA CATUPIRY", 8D), (704, "BACON EXTRA", 5D))
         For Each codigo In {701, 702, 705}
             AmbienteEspeciais.Especial(ambiente, Loja, codigo, pizza:=True, montagem:="PIZZA GRANDE", obrigatorio:="BORDAS", adicional:="EXTRAS")
         Next
@@ -59,8 +54,7 @@ Public Class PizzaTests
                     AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
                 End Sub)
             Assert.Equal("R$ 58,00 4", listados)
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 4, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(4, mensagens)
             Dim linha = Function(codigo As Integer) itens.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("codigo_produto")) = codigo)
             Assert.Equal(0.5, CDbl(linha(701)("quantidade")))
             Assert.Equal(20.0, CDbl(linha(701)("total")), 2)
@@ -95,8 +89,7 @@ Public Class PizzaTests
                     total = f.lblTotal.Text.Trim
                     AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
                 End Sub)
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 2, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(2, mensagens)
             Assert.Equal(50.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("total"))), 2)
             Assert.Equal("R$ 50,00", total)
             Assert.Equal(5.0, itens.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("acrescimo"))), 2)
@@ -137,8 +130,7 @@ Public Class PizzaTests
                     AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 703)
                     AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
                 End Sub)
-            Dim antes = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(antes.Rows.Count = 2, "itens: " & antes.Rows.Count & " " & mensagens.ToString)
+            Dim antes = Lancados(2, mensagens)
             Dim pizza = CLng(antes.Rows(0)("principal_id"))
             mensagens.Textos.Clear()
             Dim listados As Integer = -1

@@ -16,18 +16,9 @@ Public Class TecladoBalcaoTests
 
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502)
-        ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
-        ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PIZZAS", 3, "COZINHA", 701, 702)
-        For Each codigo In {701, 702}
-            AmbienteEspeciais.Especial(ambiente, Loja, codigo, pizza:=True, montagem:="PIZZA GRANDE")
-            AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", codigo, codigo - 700, 2)
-        Next
-        AmbienteEspeciais.Fracionado(ambiente, Loja, 701, 702)
+        InsereProdutos("BEBIDAS", 1, (501, "SUCO DE LARANJA", 8.5D))
+        InsereProdutos("PRATOS", 2, (502, "PICANHA NA CHAPA", 80D))
+        InserePizzas()
     End Sub
 
     ''' <summary>Code 501 (the description shows), Enter, quantity 3, Enter: 3 juices are posted on the counter and the cart lists them.</summary>
@@ -41,8 +32,7 @@ Public Class TecladoBalcaoTests
             AmbienteEspeciais.Digita(tela.txtQtd, "3")
             AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
 
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(1, mensagens)
             Assert.Equal(501, CInt(itens.Rows(0)("codigo_produto")))
             Assert.Equal(3.0, CDbl(itens.Rows(0)("quantidade")))
             Assert.Equal(25.5, CDbl(itens.Rows(0)("total")), 2)
@@ -75,8 +65,7 @@ Public Class TecladoBalcaoTests
             Assert.Equal("502", tela.txtCodigoProduto.Text)
             AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
 
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(1, mensagens)
             Assert.Equal("PICANHA NA CHAPA", itens.Rows(0)("descricao_produto").ToString)
             Assert.Equal(1.0, CDbl(itens.Rows(0)("quantidade")))
             Assert.Empty(vigia.Abertas)
@@ -93,17 +82,7 @@ Public Class TecladoBalcaoTests
         Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
             Dim tela = AmbienteEspeciais.AbreTeclado(ambiente, Loja, NumeroCaixa, "BalcãoTeclado", mensagens)
             Assert.Contains("VerificaProdutoComPizzaHabilitado", AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
-            Using pizza As New OperaJanela(Of frm_pizza_lancamento_touch)(
-                Sub(f)
-                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
-                    f.FinalizaPedido(True)
-                End Sub)
-                AmbienteEspeciais.Digita(tela.txtCodigoProduto, "701")
-                AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
-                AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
-                Assert.True(pizza.Executou, "a montagem não abriu: " & mensagens.ToString)
-                If pizza.Erro IsNot Nothing Then Throw pizza.Erro
-            End Using
+            Assert.True(LancaPizzaPeloCodigo(tela), "a montagem não abriu: " & mensagens.ToString)
             Assert.True(mensagens.Disse("Você confirma a finalização deste produto?"), mensagens.ToString)
             Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
             Assert.Equal({701, 702}, itens.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("codigo_produto"))).OrderBy(Function(c) c).ToArray())

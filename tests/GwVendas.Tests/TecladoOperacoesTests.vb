@@ -16,10 +16,8 @@ Public Class TecladoOperacoesTests
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
         AmbienteGwVendas.InsereDireito(ambiente, Loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.ConcederDescontoComercial)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502)
+        InsereProdutos("BEBIDAS", 1, (501, "SUCO DE LARANJA", 8.5D))
+        InsereProdutos("PRATOS", 2, (502, "PICANHA NA CHAPA", 80D))
     End Sub
 
     ''' <summary>The counter keyboard screen as the program reaches it, with the items (code, quantity) posted by typing.</summary>
@@ -56,28 +54,28 @@ Public Class TecladoOperacoesTests
         End Using
     End Sub
 
+    ''' <summary>The item codigo chosen in the cart and the delete button pressed.</summary>
+    Private Shared Sub ExcluiOEscolhido(tela As frm_mesa_cartao_balcao_teclado, codigo As Integer)
+        Dim linha = Enumerable.Range(0, tela.grdViewProdutos.RowCount).First(Function(i) CInt(tela.grdViewProdutos.GetRowCellValue(i, "codigo_produto")) = codigo)
+        tela.grdViewProdutos.ClearSelection()
+        tela.grdViewProdutos.FocusedRowHandle = linha
+        tela.grdViewProdutos.SelectRow(linha)
+        tela.btnDeletarProduto.PerformClick()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>The delete button asks "Confirma a exclusão deste(s) produto(s)"; No keeps the item, Yes deletes the chosen one.</summary>
     <Fact>
     Public Sub Balcao_ExcluirPerguntaEExcluiOEscolhido()
         Using mensagens As New RespondeMensagens(DialogResult.No), vigia As New Vigia(60)
             Dim tela = AbreComItens(mensagens, 501, 1, 502, 1)
-            Dim linha = Enumerable.Range(0, tela.grdViewProdutos.RowCount).First(Function(i) CInt(tela.grdViewProdutos.GetRowCellValue(i, "codigo_produto")) = 502)
-            tela.grdViewProdutos.ClearSelection()
-            tela.grdViewProdutos.FocusedRowHandle = linha
-            tela.grdViewProdutos.SelectRow(linha)
-            tela.btnDeletarProduto.PerformClick()
-            Application.DoEvents()
+            ExcluiOEscolhido(tela, 502)
             Assert.True(mensagens.Disse("Confirma a exclusão deste(s) produto(s)"), mensagens.ToString)
             Assert.Equal(0, Excluidos().Rows.Count)
         End Using
         Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
             Dim tela = mdl_formularios.form_mesa_cartao_balcao_teclado
-            Dim linha = Enumerable.Range(0, tela.grdViewProdutos.RowCount).First(Function(i) CInt(tela.grdViewProdutos.GetRowCellValue(i, "codigo_produto")) = 502)
-            tela.grdViewProdutos.ClearSelection()
-            tela.grdViewProdutos.FocusedRowHandle = linha
-            tela.grdViewProdutos.SelectRow(linha)
-            tela.btnDeletarProduto.PerformClick()
-            Application.DoEvents()
+            ExcluiOEscolhido(tela, 502)
             Dim excluidos = Me.Excluidos()
             Assert.True(excluidos.Rows.Count = 1, "excluídos: " & excluidos.Rows.Count & " " & mensagens.ToString)
             Assert.Equal(502, CInt(excluidos.Rows(0)("codigo_produto")))
@@ -159,26 +157,10 @@ Public Class TecladoOperacoesTests
     ''' </summary>
     <Fact>
     Public Sub Balcao_F11EditaPizzaRelêALicenca()
-        ambiente.InsereProduto(Loja, 701, "PIZZA CALABRESA", 40D)
-        ambiente.InsereProduto(Loja, 702, "PIZZA MUSSARELA", 50D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PIZZAS", 3, "COZINHA", 701, 702)
-        For Each codigo In {701, 702}
-            AmbienteEspeciais.Especial(ambiente, Loja, codigo, pizza:=True, montagem:="PIZZA GRANDE")
-            AmbienteEspeciais.SaborPizza(ambiente, Loja, "PIZZA GRANDE", codigo, codigo - 700, 2)
-        Next
-        AmbienteEspeciais.Fracionado(ambiente, Loja, 701, 702)
+        InserePizzas()
         Using mensagens As New RespondeMensagens(DialogResult.Yes), vigia As New Vigia(60)
             Dim tela = AbreComItens(mensagens)
-            Using pizza As New OperaJanela(Of frm_pizza_lancamento_touch)(
-                Sub(f)
-                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
-                    f.FinalizaPedido(True)
-                End Sub)
-                AmbienteEspeciais.Digita(tela.txtCodigoProduto, "701")
-                AmbienteEspeciais.Tecla(tela.txtCodigoProduto, Keys.Enter)
-                AmbienteEspeciais.Tecla(tela.txtQtd, Keys.Enter)
-                If pizza.Erro IsNot Nothing Then Throw pizza.Erro
-            End Using
+            LancaPizzaPeloCodigo(tela)
             Dim antes = AmbienteEspeciais.Itens(ambiente, Loja)
             Assert.True(antes.Rows.Count = 2, "pizza não lançada: " & mensagens.ToString)
             Dim linha = Enumerable.Range(0, tela.grdViewProdutos.RowCount).First(Function(i) CDbl(tela.grdViewProdutos.GetRowCellValue(i, "principal_id")) > 0)

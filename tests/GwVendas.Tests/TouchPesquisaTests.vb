@@ -13,11 +13,8 @@ Public Class TouchPesquisaTests
 
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        ambiente.InsereProduto(Loja, 503, "PICANHA ACEBOLADA", 85D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 1, "COZINHA", 501)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 2, "COZINHA", 502, 503)
+        InsereProdutos("BEBIDAS", 1, (501, "SUCO DE LARANJA", 8.5D))
+        InsereProdutos("PRATOS", 2, (502, "PICANHA NA CHAPA", 80D), (503, "PICANHA ACEBOLADA", 85D))
     End Sub
 
     ''' <summary>"PICANHA" typed in the search box: the two picanhas are the product tiles; the touched one is posted on the counter.</summary>
@@ -33,8 +30,7 @@ Public Class TouchPesquisaTests
             Assert.All(listados, Sub(t) Assert.StartsWith("PICANHA", t, StringComparison.OrdinalIgnoreCase))
             AmbienteEspeciais.Toca(tiles.tcProdutos, "PICANHA ACEBOLADA")
 
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(1, mensagens)
             Assert.Equal(503, CInt(itens.Rows(0)("codigo_produto")))
             Assert.Equal(85.0, CDbl(itens.Rows(0)("total")), 2)
             Assert.Equal(1, tela.ltViewProdutos.RowCount)

@@ -14,8 +14,7 @@ Public Class TouchQuantidadeTests
 
     Public Sub New()
         MyBase.New(Loja, NumeroCaixa)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 1, "COZINHA", 502)
+        InsereProdutos("PRATOS", 1, (502, "PICANHA NA CHAPA", 80D))
     End Sub
 
     ''' <summary>The operator touches the default quantity (the label's Click).</summary>
@@ -51,8 +50,7 @@ Public Class TouchQuantidadeTests
             AmbienteEspeciais.Toca(tiles.tcSubGrupos, "PRATOS")
             AmbienteEspeciais.Toca(tiles.tcProdutos, "PICANHA NA CHAPA")
 
-            Dim itens = AmbienteEspeciais.Itens(ambiente, Loja)
-            Assert.True(itens.Rows.Count = 1, "itens: " & itens.Rows.Count & " " & mensagens.ToString)
+            Dim itens = Lancados(1, mensagens)
             Assert.Equal(3.0, CDbl(itens.Rows(0)("quantidade")))
             Assert.Equal(240.0, CDbl(itens.Rows(0)("total")), 2)
             Assert.Equal("BALCAO", itens.Rows(0)("modulo").ToString)

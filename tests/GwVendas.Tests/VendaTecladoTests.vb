@@ -6,27 +6,17 @@ Imports Xunit
 ''' form lists the matching products and confirming one hands its code back to the sales screen. Store 9720, till 3.
 ''' </summary>
 Public Class VendaTecladoTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9720
     Private Const NumeroCaixa As Integer = 3
     Private Const Operador As Integer = 7
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
-        ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
-        AmbienteGwVendas.CadastraCaixaSemEmissor(ambiente, Loja, NumeroCaixa)
-        ambiente.InsereOperador(Loja, Operador, "ANA", "SOUZA")
+        MyBase.New(Loja, NumeroCaixa)
         ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
         ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
         ambiente.InsereProduto(Loja, 503, "SUCO DE UVA", 9D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteGwVendas.DescartaFormularios()
-        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
-        ambiente.Dispose()
     End Sub
 
     ''' <summary>Typing "SUCO" lists the two juices; confirming the focused one gives its code and hides the form.</summary>
@@ -53,22 +43,6 @@ Public Class VendaTecladoTests
             Assert.Contains(codigo, {501.0, 503.0})
             Assert.False(pesquisa.Visible)
             pesquisa.Dispose()
-            Assert.Empty(vigia.Abertas)
-        End Using
-    End Sub
-
-    ''' <summary>The touch screen's search box: a part of a name gives one product tile a match.</summary>
-    <Fact>
-    Public Sub PesquisaTouch_ParteDoNomeDaOsTiles()
-        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
-            ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 0D)
-            AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
-            AmbienteGwVendas.EntraComo(ambiente, Operador)
-            Dim tiles As New frm_touch_subgrupos_produtos_obs
-            tiles.txtBtnPesquisa.Text = "SUCO"
-            tiles.ConsultaProdutoPesquisa()
-            Dim textos = tiles.tcProdutos.Groups.Cast(Of DevExpress.XtraEditors.TileGroup).SelectMany(Function(g) g.Items.Cast(Of DevExpress.XtraEditors.TileItem)).Select(Function(i) i.Text).ToList()
-            Assert.True(textos.Count = 2, "tiles: " & String.Join(" / ", textos) & " / " & String.Join(" / ", mensagens.Textos))
             Assert.Empty(vigia.Abertas)
         End Using
     End Sub

@@ -9,31 +9,17 @@ Imports Xunit
 ''' screen. Store 9714, till 3; the kitchen's printer is a printer of the Windows spooler (its stand-in writes spool_impressao.txt).
 ''' </summary>
 Public Class VendaTouchTests
-    Implements IDisposable
+    Inherits TestesEspeciais
 
     Private Const Loja As Integer = 9714
     Private Const NumeroCaixa As Integer = 3
     Private Const Operador As Integer = 7
-    Private ReadOnly ambiente As New AmbienteVendas()
 
     Public Sub New()
-        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
-        ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
-        AmbienteGwVendas.CadastraCaixaSemEmissor(ambiente, Loja, NumeroCaixa)
-        ambiente.InsereOperador(Loja, Operador, "ANA", "SOUZA")
-        AmbienteGwVendas.InsereDireito(ambiente, Loja, "CAIXA", GwOffice.EnumGw.DescricaoPerfilEnum.CAIXA_ABERTURA)
-        ambiente.InsereProduto(Loja, 501, "SUCO DE LARANJA", 8.5D)
-        ambiente.InsereProduto(Loja, 502, "PICANHA NA CHAPA", 80D)
-        ambiente.InsereProduto(Loja, 503, "AGUA SEM GAS", 4D)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "PRATOS", 1, "COZINHA", 502)
-        AmbienteGwVendas.InsereSubGrupo(ambiente, Loja, "BEBIDAS", 2, "COZINHA", 501, 503)
+        MyBase.New(Loja, NumeroCaixa)
+        InsereProdutos("PRATOS", 1, (502, "PICANHA NA CHAPA", 80D))
+        InsereProdutos("BEBIDAS", 2, (501, "SUCO DE LARANJA", 8.5D), (503, "AGUA SEM GAS", 4D))
         AmbienteGwVendas.CadastraImpressoraSetor(ambiente, Loja, NumeroCaixa, "COZINHA", "IMPRESSORA_COZINHA")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        AmbienteGwVendas.DescartaFormularios()
-        AmbienteGwVendas.LimpaLoja(ambiente, Loja)
-        ambiente.Dispose()
     End Sub
 
     ''' <summary>The module's screen as the program reaches it: tile chosen, fiscal check, open till, sales screen shown.</summary>
