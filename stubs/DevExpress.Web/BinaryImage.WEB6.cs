@@ -174,7 +174,6 @@ namespace DevExpress.Web {
             writer.AddAttribute(HtmlTextWriterAttribute.Id, ClientID);
             if(!string.IsNullOrEmpty(CssClass)) writer.AddAttribute(HtmlTextWriterAttribute.Class, CssClass);
         }
-        protected virtual void PrepareControlHierarchy() { }
         protected override void Render(HtmlTextWriter writer) {
             EnsureChildControls();
             PrepareControlHierarchy();

@@ -59,7 +59,6 @@ namespace DevExpress.Web {
         public bool IsAccessibilityCompliantRender() { return AccessibilityCompliant; }
         public string GetText() { return EncodeHtml ? System.Web.HttpUtility.HtmlEncode(Text) : Text; }
         public string GetValue() { return Value; }
-        protected virtual void PrepareControlHierarchy() { }
         protected bool IsScriptEnabled() { return HasFunctionalityScripts() || ClientVisible; }
         protected override HtmlTextWriterTag TagKey { get { return IsLink() ? HtmlTextWriterTag.A : HtmlTextWriterTag.Input; } }
         protected override void CreateChildControls() { base.CreateChildControls(); }

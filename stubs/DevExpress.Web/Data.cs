@@ -125,8 +125,6 @@ namespace DevExpress.Web {
         public CalendarProperties(IPropertiesOwner owner) : base(owner) { }
         public virtual bool ShowClearButton { get { return GetBoolProperty("ShowClearButton", true); } set { SetBoolProperty("ShowClearButton", true, value); } }
         public virtual string ClearButtonText { get { return GetStringProperty("ClearButtonText", string.Empty); } set { SetStringProperty("ClearButtonText", string.Empty, value); } }
-        public virtual string CssFilePath { get { return GetStringProperty("CssFilePath", string.Empty); } set { SetStringProperty("CssFilePath", string.Empty, value); } }
-        public virtual string CssPostfix { get { return GetStringProperty("CssPostfix", string.Empty); } set { SetStringProperty("CssPostfix", string.Empty, value); } }
         public CalendarClientSideEvents ClientSideEvents { get; } = new CalendarClientSideEvents();
         public string ClientInstanceName { get { return GetStringProperty("ClientInstanceName", string.Empty); } set { SetStringProperty("ClientInstanceName", string.Empty, value); } }
         public bool ConvertEmptyStringToNull { get { return GetBoolProperty("ConvertEmptyStringToNull", true); } set { SetBoolProperty("ConvertEmptyStringToNull", true, value); } }
@@ -143,7 +141,7 @@ namespace DevExpress.Web {
         public event EventHandler VisibleMonthChanged;
         public ASPxCalendar() { base.Properties = CreateProperties(); }
         public new CalendarProperties Properties { get { return (CalendarProperties)base.Properties; } }
-        protected virtual EditPropertiesBase CreateProperties() { return new CalendarProperties(this); }
+        protected override EditPropertiesBase CreateProperties() { return new CalendarProperties(this); }
         protected virtual bool AllowClientSideRendering() { return false; }
         public virtual void RegisterEditorIncludeScripts() { }
         protected internal virtual DateTime GetActualTodayDate() { return DateTime.Today; }

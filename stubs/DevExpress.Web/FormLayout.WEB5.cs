@@ -177,7 +177,7 @@ namespace DevExpress.Web {
         /// <summary>Tells the form layout that its structure changed.</summary>
         protected internal void LayoutChanged() {
             ASPxFormLayout layout = FormLayout;
-            if(layout != null) layout.LayoutChanged();
+            if(layout != null) ((IWebControlObject)layout).LayoutChanged();
         }
         public override void Assign(CollectionItem source) {
             base.Assign(source);
@@ -502,8 +502,6 @@ namespace DevExpress.Web {
         protected virtual Hashtable GetClientObjectState() { return ClientObjectState; }
         protected virtual bool CanLoadPostDataOnCreateControls() { return false; }
         protected internal virtual NestedControlSearchMode GetNestedControlForCaptionSearchMode() { return NestedControlSearchMode.FirstEditor; }
-        /// <summary>The items changed: the controls are made again before the next render.</summary>
-        protected internal void LayoutChanged() { ChildControlsCreated = false; }
         protected override IStateManager[] GetStateManagedObjects() { return new IStateManager[] { Properties }; }
     }
 

@@ -528,8 +528,8 @@ namespace DevExpress.Web {
         }
         public GridViewDataColumn Column { get; private set; }
         public int CellIndex { get; private set; }
-        public int ColumnSpan { get; private set; }
-        public int RowSpan { get; private set; }
+        public override int ColumnSpan { get; set; }
+        public override int RowSpan { get; set; }
         public ASPxColumnCaptionLocation CaptionLocation { get; private set; }
         public bool IsEmpty { get { return Column == null; } }
     }

@@ -113,8 +113,12 @@ namespace DevExpress.Web.Internal {
         }
         /// <summary>The color as html text ("#RRGGBB" or its name); an empty color gives an empty text.</summary>
         public static object ToHtml(System.Drawing.Color arg0) { return arg0.IsEmpty ? string.Empty : System.Drawing.ColorTranslator.ToHtml(arg0); }
-        public static IDictionary FromJSON<T>(string parameters) { return default(IDictionary); }
-        public static IDictionary FromJSON(string parameters) { return default(IDictionary); }
+        /// <summary>The JSON object as a dictionary (its nested objects as dictionaries, arrays as object arrays); an empty text gives null.</summary>
+        public static IDictionary FromJSON<T>(string parameters) { return FromJSON(parameters); }
+        public static IDictionary FromJSON(string parameters) {
+            if(string.IsNullOrWhiteSpace(parameters)) return null;
+            return (IDictionary)new System.Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(parameters);
+        }
         /// <summary>The value's text with html's special characters encoded (null stays null).</summary>
         public static string EncodeHtml(object errorMessage) { return errorMessage == null ? null : System.Web.HttpUtility.HtmlEncode(Convert.ToString(errorMessage, CultureInfo.InvariantCulture)); }
     }

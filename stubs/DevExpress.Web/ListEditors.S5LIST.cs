@@ -389,7 +389,7 @@ namespace DevExpress.Web {
 		public bool IsFilteringControlRequired() { return FilteringSettings.ShowSearchUI && string.IsNullOrEmpty(FilteringSettings.CustomEditorID); }
 		/// <summary>Items are rendered a page at a time on the client only in callback mode.</summary>
 		public bool IsItemsVirtualRenderingEnabled() { return false; }
-		public bool IsCallBacksEnabled() { return EnableCallbackMode; }
+		protected internal override bool IsCallBacksEnabled() { return EnableCallbackMode; }
 		protected virtual bool HasLoadingPanel() { return IsCallBacksEnabled(); }
 		protected virtual bool HasLoadingDiv() { return HasLoadingPanel() && SettingsLoadingPanel.Enabled; }
 		public ListBoxRenderHelper RenderHelper { get { return renderHelper ?? (renderHelper = new ListBoxRenderHelper(this)); } }

@@ -37,8 +37,6 @@ namespace DevExpress.Web {
     /// <summary>A control that a library control builds inside itself: the parts are made (CreateControlHierarchy), then styled
     /// (PrepareControlHierarchy) right before rendering.</summary>
     public partial class ASPxInternalWebControl : ASPxWebControl {
-        protected virtual void ClearControlFields() { }
-        protected virtual void PrepareControlHierarchy() { }
         protected virtual void PrepareResourcesListBox() { }
         bool hierarchyCreated;
         /// <summary>Builds the control's children; on its first build a control keeps the children its parent gave it before (a container filled from outside).</summary>

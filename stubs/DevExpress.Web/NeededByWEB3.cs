@@ -17,8 +17,6 @@ namespace DevExpress.Web {
         protected bool Native { get; set; }
         protected virtual bool HasLoadingPanel() { return true; }
         protected virtual bool HasClientInitialization() { return false; }
-        /// <summary>Sets the built parts' styles right before rendering.</summary>
-        protected virtual void PrepareControlHierarchy() { }
         /// <summary>The data the client object gets on creation; added only when the control has client initialization.</summary>
         protected virtual void GetCreateClientObjectData(IDictionary properties) { }
         protected override void GetCreateClientObjectProperties(IDictionary properties) {

@@ -39,7 +39,6 @@ namespace DevExpress.Web {
 	public partial class ASPxCardViewSummaryItem : ASPxSummaryItemBase { }
 	public partial class ASPxCardViewTextSettings : ASPxGridTextSettings { public ASPxCardViewTextSettings() { } public ASPxCardViewTextSettings(IPropertiesOwner owner) : base(owner) { } }
 	public partial class ASPxCheckBox : ASPxEdit {
-		protected virtual string GetStartupScript() { return default(string); }
 	}
 	public partial class ASPxCheckListBase : ASPxListEdit { }
 	public enum ASPxColumnCaptionLocation { Default }
@@ -91,7 +90,6 @@ namespace DevExpress.Web {
 	public partial class ASPxPagerBase : ASPxWebControl { }
 	public partial class ASPxProgressBar : ASPxEditBase { }
 	public partial class ASPxRadioButton : ASPxCheckBox {
-		protected virtual string GetStartupScript() { return default(string); }
 	}
 	public partial class ASPxSchedulerAppointmentDragToolTipControl { }
 	public partial class ASPxSchedulerAppointmentToolTipControl { }

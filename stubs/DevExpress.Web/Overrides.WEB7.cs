@@ -67,11 +67,11 @@ namespace DevExpress.Web {
 		protected virtual void SetPageSizeInternal(int newPageSize) { SettingsPager.PageSize = newPageSize; }
 	}
 	public partial class ASPxCardViewCommandButtonSettings {
-		protected virtual GridCommandButtonSettings CreateButtonSettings() { return default(GridCommandButtonSettings); }
-		protected virtual GridCommandButtonSettings CreateSearchPanelButtonSettings() { return default(GridCommandButtonSettings); }
+		protected virtual GridCommandButtonSettings CreateButtonSettings() { return new GridCommandButtonSettings(Grid); }
+		protected virtual GridCommandButtonSettings CreateSearchPanelButtonSettings() { return new GridCommandButtonSettings(Grid); }
 	}
 	public partial class ASPxCardViewPagerSettings {
-		protected virtual CardViewFlowLayoutSettings CreateFlowLayoutSettings() { return default(CardViewFlowLayoutSettings); }
+		protected virtual CardViewFlowLayoutSettings CreateFlowLayoutSettings() { return new CardViewFlowLayoutSettings(Grid); }
 		protected internal virtual int PageSize { get { return SettingsFlowLayout.ItemsPerPage; } set { SettingsFlowLayout.ItemsPerPage = value; } }
 	}
 	public partial class ASPxCheckBox {
@@ -83,8 +83,9 @@ namespace DevExpress.Web {
 		public virtual EditorDecorationStyle CheckBoxFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle CheckBoxStyle { get; set; }
 		public virtual void RegisterEditorIncludeScripts() { }
-		protected internal virtual string GetInputName() { return default(string); }
-		protected internal virtual string GetAssociatedControlIDSuffix() { return default(string); }
+		protected internal virtual string GetInputName() { return UniqueID; }
+		/// <summary>The check box's input element: its id is the control's id with "_I" (see GetAssociatedControlID).</summary>
+		protected internal virtual string GetAssociatedControlIDSuffix() { return "I"; }
 	}
 	public partial class ASPxComboBox {
 		public virtual DisabledStyle DisabledStyle { get; set; }
@@ -95,7 +96,7 @@ namespace DevExpress.Web {
 		protected internal virtual ASPxListBox ListBox { get; set; }
 		protected virtual ASPxListBox CreateListBoxControlCore() { return new ASPxListBox(); }
 		protected virtual void PrepareDropDownControlHierarchy() { }
-		protected virtual Control GetLoadDropDownOnDemandControl() { return default(Control); }
+		protected virtual Control GetLoadDropDownOnDemandControl() { return ListBox; }
 	}
 	public partial class ASPxDateEdit {
 		public virtual DisabledStyle DisabledStyle { get; set; }
@@ -105,7 +106,8 @@ namespace DevExpress.Web {
 		public virtual void RegisterEditorIncludeScripts() { }
 		protected virtual void ClearDropDownControlFields() { }
 		protected virtual void PrepareDropDownControlHierarchy() { }
-		protected virtual ASPxCalendar GetCalendar() { return default(ASPxCalendar); }
+		/// <summary>The plain date editor builds no drop-down calendar of its own (none; CreateChildControls skips it); a derived editor gives its calendar.</summary>
+		protected virtual ASPxCalendar GetCalendar() { return null; }
 	}
 	public partial class ASPxDropDownEdit {
 		public virtual DisabledStyle DisabledStyle { get; set; }
@@ -118,41 +120,45 @@ namespace DevExpress.Web {
 	}
 	public partial class ASPxGridView {
 		protected internal virtual GridCustomColumnSortEventArgs CreateCustomColumnSortEventArgs(IWebGridDataColumn column, object value1, object value2, DevExpress.Data.ColumnSortOrder sortOrder) { return new GridCustomColumnSortEventArgs(); }
-		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { }
+		protected virtual void RaiseCustomUnboundColumnData(ASPxGridColumnDataEventArgs e) { Delegate handler = Events[EventCustomUnboundColumnData]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected virtual ASPxGridColumnDataEventArgs CreateColumnDataEventArgs(IWebGridDataColumn column, int listSourceRowIndex, object value, bool isGetAction) { return new ASPxGridColumnDataEventArgs(); }
-		protected internal virtual void RaiseHeaderFilterFillItems(ASPxGridHeaderFilterEventArgs e) { }
+		protected internal virtual void RaiseHeaderFilterFillItems(ASPxGridHeaderFilterEventArgs e) { Delegate handler = Events[EventHeaderFilterFillItems]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected internal virtual ASPxGridHeaderFilterEventArgs CreateHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column, GridHeaderFilterValues values) { return new ASPxGridHeaderFilterEventArgs(); }
-		protected internal virtual void RaiseEditorInitialize(ASPxGridEditorEventArgs e) { }
-		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return default(ASPxGridEditorEventArgs); }
-		protected internal virtual void RaiseCommandButtonInitialize(ASPxGridCommandButtonEventArgs e) { }
-		protected internal virtual void RaiseCustomButtonInitialize(ASPxGridCustomCommandButtonEventArgs e) { }
-		protected internal virtual void RaiseCustomGroupDisplayText(ASPxGridViewColumnDisplayTextEventArgs e) { }
-		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { }
+		protected internal virtual void RaiseEditorInitialize(ASPxGridEditorEventArgs e) { Delegate handler = Events[EventCellEditorInitialize]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual ASPxGridEditorEventArgs CreateCellEditorInitializeEventArgs(IWebGridDataColumn column, int visibleIndex, ASPxEditBase editor, object keyValue, object value) { return new ASPxGridViewEditorEventArgs(column as GridViewDataColumn, visibleIndex, editor, keyValue, value); }
+		protected internal virtual void RaiseCommandButtonInitialize(ASPxGridCommandButtonEventArgs e) { Delegate handler = Events[EventCommandButtonInitialize]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseCustomButtonInitialize(ASPxGridCustomCommandButtonEventArgs e) { Delegate handler = Events[EventCustomButtonInitialize]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseCustomGroupDisplayText(ASPxGridViewColumnDisplayTextEventArgs e) { Delegate handler = Events[EventCustomGroupDisplayText]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseCustomColumnDisplayText(ASPxGridColumnDisplayTextEventArgs e) { Delegate handler = Events[EventCustomColumnDisplayText]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected internal virtual ASPxGridColumnDisplayTextEventArgs CreateColumnDisplayTextEventArgs(IWebGridDataColumn column, int visibleIndex, IValueProvider provider, object value) { return new ASPxGridColumnDisplayTextEventArgs(); }
-		protected internal virtual void RaiseHtmlFooterCellPrepared(GridViewColumn column, int visibleIndex, TableCell cell) { }
+		protected internal virtual void RaiseHtmlFooterCellPrepared(GridViewColumn column, int visibleIndex, TableCell cell) { Delegate handler = Events[EventHtmlFooterCellPrepared]; if(handler != null) handler.DynamicInvoke(this, new ASPxGridViewTableFooterCellEventArgs(this, column, visibleIndex, cell)); }
 		protected virtual ASPxGridToolbarItemClickEventArgs CreateToolbarItemClickEventArgs(GridToolbarItem item) { return new ASPxGridToolbarItemClickEventArgs(); }
-		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { }
+		protected virtual void RaiseToolbarItemClick(ASPxGridToolbarItemClickEventArgs e) { Delegate handler = Events[EventToolbarItemClick]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected virtual ASPxGridViewCustomCellMergeEventArgs CreateCustomCellMergeEventArgs(IWebGridDataColumn column, int prevVisibleIndex, int visibleIndex) { return new ASPxGridViewCustomCellMergeEventArgs(); }
-		protected virtual void RaiseCustomCellMerge(EventArgs e) { }
-		protected internal virtual void RaiseProcessColumnAutoFilter(ASPxGridViewAutoFilterEventArgs e) { }
-		protected internal virtual void RaiseAutoFilterEditorCreate(ASPxGridViewEditorCreateEventArgs e) { }
-		protected internal virtual void RaiseAutoFilterEditorInitialize(ASPxGridViewEditorEventArgs e) { }
-		protected virtual bool HasClientInitialization() { return default(bool); }
-		protected internal virtual string GetPostponedStartupScript() { return default(string); }
-		protected internal virtual bool IsSwipeGesturesEnabled() { return default(bool); }
-		protected internal virtual bool IsSwipeGesturesDisabled() { return default(bool); }
-		protected internal virtual bool IsAdaptivityEnabled() { return default(bool); }
-		protected virtual string GetContainerRenderResult() { return default(string); }
+		protected virtual void RaiseCustomCellMerge(EventArgs e) { Delegate handler = Events[EventCustomCellMerge]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseProcessColumnAutoFilter(ASPxGridViewAutoFilterEventArgs e) { Delegate handler = Events[EventProcessColumnAutoFilter]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseAutoFilterEditorCreate(ASPxGridViewEditorCreateEventArgs e) { Delegate handler = Events[EventAutoFilterCellEditorCreate]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseAutoFilterEditorInitialize(ASPxGridViewEditorEventArgs e) { Delegate handler = Events[EventAutoFilterCellEditorInitialize]; if(handler != null) handler.DynamicInvoke(this, e); }
+		/// <summary>The grid makes its client object when the page starts.</summary>
+		protected virtual bool HasClientInitialization() { return true; }
+		/// <summary>No script runs after the client object is made unless a derived grid gives one.</summary>
+		protected internal virtual string GetPostponedStartupScript() { return string.Empty; }
+		protected internal virtual bool IsSwipeGesturesEnabled() { return EnablePagingGestures == AutoBoolean.True; }
+		protected internal virtual bool IsSwipeGesturesDisabled() { return EnablePagingGestures == AutoBoolean.False; }
+		protected internal virtual bool IsAdaptivityEnabled() { return IsAdaptivityEnabledCore(); }
+		/// <summary>What a callback sends back: the grid's children as markup.</summary>
+		protected virtual string GetContainerRenderResult() { return RenderUtils.GetControlChildrenRenderResult(this); }
 		protected override GridRenderHelper CreateRenderHelper() { return new DevExpress.Web.Rendering.GridViewRenderHelper(this); }
-		protected virtual bool NeedRenderStylesInStartupScript() { return default(bool); }
-		protected virtual object FBFilterPopup(string[] args) { return default(object); }
+		protected virtual bool NeedRenderStylesInStartupScript() { return true; }
+		/// <summary>The plain grid draws no header filter popup (no result); a derived grid renders one.</summary>
+		protected virtual object FBFilterPopup(string[] args) { return null; }
 		protected virtual GridBatchEditHelper CreateBatchEditHelper() { return new GridBatchEditHelper(); }
 		protected virtual void AssignColumnEditFormSettingsToLayoutItem(ColumnLayoutItem layoutItem, GridViewEditFormLayoutItem item, int colCount) { }
 		public virtual AutoBoolean EnablePagingGestures { get; set; }
 		public virtual int FixedColumnCount { get; set; }
 		public virtual string SummaryText { get; set; }
 		protected virtual GridColumnCollection CreateColumnCollection() { return new GridColumnCollection(); }
-		protected virtual IWebGridDataColumn CreateEditColumn(Type dataType) { return default(IWebGridDataColumn); }
+		protected virtual IWebGridDataColumn CreateEditColumn(Type dataType) { return new GridViewDataColumn(); }
 		protected virtual GridToolbarCollection CreateToolbars() { return new GridToolbarCollection(); }
 		protected virtual GridViewTemplates CreateTemplates() { return new GridViewTemplates(this); }
 		protected virtual ASPxGridViewAdaptivitySettings CreateAdaptivitySettings() { return new ASPxGridViewAdaptivitySettings(this); }
@@ -162,25 +168,26 @@ namespace DevExpress.Web {
 		protected virtual ASPxGridCommandButtonSettings CreateCommandButtonSettings() { return new ASPxGridCommandButtonSettings(this); }
 		protected virtual GridFormLayoutProperties CreateEditFormLayoutProperties() { return new GridFormLayoutProperties(this); }
 		protected virtual ASPxGridPagerSettings CreateSettingsPager() { return new ASPxGridPagerSettings(this); }
-		protected virtual List<List<GridViewEditFormLayoutItem>> CreateLayout() { return default(List<List<GridViewEditFormLayoutItem>>); }
+		protected virtual List<List<GridViewEditFormLayoutItem>> CreateLayout() { return new GridViewEditFormLayout(this).Layout; }
 		protected virtual ASPxGridDataSecuritySettings CreateDataSecuritySettings() { return new ASPxGridDataSecuritySettings(this); }
 		protected virtual GridViewFormLayoutProperties CreateDefaultLayoutProperties() { return new GridViewFormLayoutProperties(this); }
 		protected virtual GridViewFormLayoutProperties CreateDefaultAdaptiveLayoutProperties() { return new GridViewFormLayoutProperties(this); }
 		protected virtual GridViewColumnLayoutItem CreateDefaultLayoutItem(GridViewColumn column, GridUniqueColumnInfo info) { return new GridViewColumnLayoutItem(); }
 		protected virtual EditModeCommandLayoutItem CreateDefaultEditModeCommandLayoutItem(int colCount, Unit width) { return new EditModeCommandLayoutItem(); }
-		protected internal virtual void RaiseBeforeColumnSortingGrouping(ASPxGridBeforeColumnGroupingSortingEventArgs e) { }
+		protected internal virtual void RaiseBeforeColumnSortingGrouping(ASPxGridBeforeColumnGroupingSortingEventArgs e) { Delegate handler = Events[EventBeforeColumnSortingGrouping]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected internal virtual ASPxGridBeforeColumnGroupingSortingEventArgs CreateBeforeColumnSortingGroupingEventArgs(IWebGridDataColumn column, DevExpress.Data.ColumnSortOrder sortOrder, int sortIndex, int groupIndex) { return new ASPxGridBeforeColumnGroupingSortingEventArgs(); }
-		protected internal virtual void RaiseBeforeHeaderFilterFillItems(ASPxGridBeforeHeaderFilterFillItemsEventArgs e) { }
+		protected internal virtual void RaiseBeforeHeaderFilterFillItems(ASPxGridBeforeHeaderFilterFillItemsEventArgs e) { Delegate handler = Events[EventBeforeHeaderFilterFillItems]; if(handler != null) handler.DynamicInvoke(this, e); }
 		protected internal virtual ASPxGridBeforeHeaderFilterFillItemsEventArgs CreateBeforeHeaderFilterFillItemsEventArgs(IWebGridDataColumnBase column) { return new ASPxGridBeforeHeaderFilterFillItemsEventArgs(); }
-		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { }
-		protected internal virtual void RaiseCustomColumnGroup(GridCustomColumnSortEventArgs e) { }
+		protected internal virtual void RaiseCustomColumnSort(GridCustomColumnSortEventArgs e) { Delegate handler = Events[EventCustomColumnSort]; if(handler != null) handler.DynamicInvoke(this, e); }
+		protected internal virtual void RaiseCustomColumnGroup(GridCustomColumnSortEventArgs e) { Delegate handler = Events[EventCustomColumnGroup]; if(handler != null) handler.DynamicInvoke(this, e); }
 	}
 	public partial class ASPxGridViewAdaptivitySettings {
-		protected virtual GridViewFormLayoutProperties CreateEditFormLayoutProperties() { return default(GridViewFormLayoutProperties); }
+		protected virtual GridViewFormLayoutProperties CreateEditFormLayoutProperties() { return new GridViewFormLayoutProperties(Owner); }
 	}
 	public partial class ASPxGridViewEditingSettings {
 		public virtual int EditFormColumnCount { get; set; }
-		protected virtual int GetDefaultEditFormColumnCount() { return default(int); }
+		/// <summary>Two columns of editors when EditFormColumnCount is not set (the edit form layout's own fallback).</summary>
+		protected virtual int GetDefaultEditFormColumnCount() { return 2; }
 		protected virtual GridBatchEditSettings CreateBatchEditSettings() { return new GridBatchEditSettings(); }
 	}
 	public partial class ASPxGridViewPagerSettings : ASPxGridPagerSettings {
@@ -202,7 +209,8 @@ namespace DevExpress.Web {
 		protected virtual ListBoxProperties CreatePropertiesCore() { return new ListBoxProperties(); }
 		public virtual void RegisterEditorIncludeScripts() { }
 		protected virtual void GetCreateClientObjectStateStyleProperties(IDictionary properties) { }
-		protected virtual bool GetClientSyncEnabledDefaultValue() { return default(bool); }
+		/// <summary>The list box keeps its client state in step with the server unless a derived list box says not.</summary>
+		protected virtual bool GetClientSyncEnabledDefaultValue() { return true; }
 	}
 	public partial class ASPxNavBar {
 		protected virtual NavBarItems CreateNavBarItems() { return new NavBarItems(); }
@@ -217,15 +225,17 @@ namespace DevExpress.Web {
 		protected virtual void OnGroupDataBound(NavBarGroupEventArgs e) { }
 		protected virtual NavBarGroupDataFields CreateGroupDataFields() { return new NavBarGroupDataFields(); }
 		protected virtual void DataBindGroupProperties(NavBarGroup group, object groupObject) { }
-		protected virtual NavBarItemDataFields GreateItemDataFields() { return default(NavBarItemDataFields); }
+		protected virtual NavBarItemDataFields GreateItemDataFields() { return new NavBarItemDataFields(this); }
 		protected virtual void DataBindItemProperties(NavBarItem item, object itemObject) { }
 		protected virtual NavBarItem CreateNavBarItem() { return new NavBarItem(); }
 		protected virtual NavBarGroup CreateNavBarGroup() { return new NavBarGroup(); }
 		public virtual bool EnableAnimation { get; set; }
 	}
 	public partial class ASPxPopupControl {
-		protected virtual bool NeedCreateHierarchyOnInit() { return default(bool); }
-		protected virtual bool BindContainersOnCreate() { return default(bool); }
+		/// <summary>The popup builds its content when the page initializes (a derived popup may wait).</summary>
+		protected virtual bool NeedCreateHierarchyOnInit() { return true; }
+		/// <summary>The popup binds its content containers as it makes them (a derived popup may bind later).</summary>
+		protected virtual bool BindContainersOnCreate() { return true; }
 	}
 	public partial class ASPxRadioButton {
 	}
@@ -235,7 +245,7 @@ namespace DevExpress.Web {
 		public virtual DisabledStyle DisabledStyle { get; set; }
 		public virtual void RegisterEditorIncludeScripts() { }
 		protected virtual ASPxCheckBox CreateItemControlCore(int index, ListEditItem item) { return new ASPxCheckBox(); }
-		protected virtual DevExpress.Web.Internal.ItemsControl<ListEditItem> GetCreateControl() { return default(DevExpress.Web.Internal.ItemsControl<ListEditItem>); }
+		protected virtual DevExpress.Web.Internal.ItemsControl<ListEditItem> GetCreateControl() { return new DevExpress.Web.Internal.ItemsControl<ListEditItem>(GetItemsList(), RepeatColumns, RepeatDirection, RepeatLayout); }
 	}
 	public partial class ASPxSpinEdit {
 		public virtual DisabledStyle DisabledStyle { get; set; }
@@ -286,11 +296,13 @@ namespace DevExpress.Web {
 	}
 	public partial class CardViewColumn {
 		public virtual CardViewHeaderStyle HeaderStyle { get; set; }
-		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return default(Func<GridDataColumnAdapter, GridDataColumnSettings>); }
-		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return default(Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings>); }
+		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return a => new CardViewDataColumnSettings(a); }
+		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return a => new CardViewDataColumnHeaderFilterSettings(a); }
 		protected virtual EditPropertiesBase CreateEditProperties() { return new EditPropertiesBase(this); }
-		protected virtual IList GetDesignTimeItems() { return default(IList); }
-		protected virtual Type GetXlsExportDataType() { return default(Type); }
+		/// <summary>No design surface runs here: the column offers no design-time items (none).</summary>
+		protected virtual IList GetDesignTimeItems() { return null; }
+		/// <summary>A plain column exports its values as they are: no fixed export type (none); an edit column names its own.</summary>
+		protected virtual Type GetXlsExportDataType() { return null; }
 		public virtual EditPropertiesBase PropertiesEdit { get; set; }
 	}
 	public partial class CardViewColumnDateRangeCalendarSettings {
@@ -312,10 +324,13 @@ namespace DevExpress.Web {
 	public partial class CardViewRenderHelper {
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
-		protected virtual string CreateHighlightHTMLFormat() { return default(string); }
+		/// <summary>Found search text is shown in HTML's highlight element ({0}: the text).</summary>
+		protected virtual string CreateHighlightHTMLFormat() { return "<mark>{0}</mark>"; }
 		public virtual void ApplyEditorSettings(ASPxEditBase baseEditor, IWebGridDataColumn column) { }
-		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return default(bool); }
-		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return default(bool); }
+		/// <summary>An editor fills its cell's height when the cell spans more than one row.</summary>
+		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return parentRowSpan > 1; }
+		/// <summary>An editor fills its cell's width inside a form layout.</summary>
+		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return insideFormLayout; }
 		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return new ASPxWebControlBase(); }
 		protected virtual System.Web.UI.Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return new System.Web.UI.LiteralControl(GetDisplayText(column, visibleIndex, row)); }
 	}
@@ -379,8 +394,7 @@ namespace DevExpress.Web {
 		protected virtual GridToolbarHelperBase ToolbarHelper { get; set; }
 	}
 	public partial class GridViewBandColumn {
-		public virtual void Assign(CollectionItem source) { }
-		protected virtual GridViewColumnCollection CreateColumnCollection() { return default(GridViewColumnCollection); }
+		protected virtual GridViewColumnCollection CreateColumnCollection() { return new GridViewColumnCollection(this); }
 		public virtual GridViewHeaderStyle HeaderStyle { get; set; }
 		public virtual GridViewCellStyle CellStyle { get; set; }
 		public virtual GridViewExportAppearance ExportCellStyle { get; set; }
@@ -401,19 +415,20 @@ namespace DevExpress.Web {
 		public virtual GridViewCellStyle CellStyle { get; set; }
 		public virtual GridViewExportAppearance ExportCellStyle { get; set; }
 		protected virtual GridColumnEditFormSettings CreateEditFormSettings() { return new GridColumnEditFormSettings(this); }
-		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return default(Func<GridDataColumnAdapter, GridDataColumnSettings>); }
-		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return default(Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings>); }
+		protected virtual Func<GridDataColumnAdapter, GridDataColumnSettings> CreateSettings() { return a => new GridViewDataColumnSettings(a); }
+		protected virtual Func<GridDataColumnAdapter, GridDataColumnHeaderFilterSettings> CreateSettingsHeaderFilter() { return a => new GridViewDataColumnHeaderFilterSettings(a); }
 		protected virtual GridViewColumnCollection CreateColumnCollection() { return new GridViewColumnCollection(this); }
 		protected virtual EditPropertiesBase CreateEditProperties() { return new EditPropertiesBase(this); }
 	}
 	public partial class GridViewEditFormLayout {
-		protected virtual int GetColSpan(GridViewDataColumn column) { return default(int); }
+		/// <summary>The layout columns a column's editor takes: its edit form ColumnSpan, else one.</summary>
+		protected virtual int GetColSpan(GridViewDataColumn column) { return column.EditFormSettings.ColumnSpan > 0 ? column.EditFormSettings.ColumnSpan : 1; }
 		public virtual void BuildLayout() { }
 	}
 	public partial class GridViewFilterHelper {
 		protected internal virtual void SetAccessibilityEditorDescription(AutoFilterCondition condition, ASPxEditBase editor, string columnHeaderCaption) { }
-		protected virtual ASPxGridEditorCreateEventArgs CreateEditorCreateArgs(IWebGridDataColumnBase column, EditPropertiesBase prop, object value) { return default(ASPxGridEditorCreateEventArgs); }
-		protected virtual ASPxGridEditorEventArgs CreateEditorEventArgs(IWebGridDataColumnBase column, ASPxEditBase editor, object value) { return default(ASPxGridEditorEventArgs); }
+		protected virtual ASPxGridEditorCreateEventArgs CreateEditorCreateArgs(IWebGridDataColumnBase column, EditPropertiesBase prop, object value) { return new ASPxGridEditorCreateEventArgs(prop, value); }
+		protected virtual ASPxGridEditorEventArgs CreateEditorEventArgs(IWebGridDataColumnBase column, ASPxEditBase editor, object value) { return new ASPxGridEditorEventArgs(editor, value); }
 	}
 	public partial class GridViewFormLayoutProperties {
 		public virtual bool AlignItemCaptions { get; set; }
@@ -428,16 +443,32 @@ namespace DevExpress.Web {
 	}
 	public partial class ListBoxItemsSerializingHelper {
 		protected virtual void AdjustItemsRange(ListEditItemCollection items, ref int beginIndex, ref int endIndex) { }
-		protected virtual IDictionary GetItemClientProperties(ListEditItem item, bool needSelection, bool isNative, bool hasColumns, bool imageColumnExists, bool isItemTextCellPreparedAssigned, bool isAnyColumnHasTemplate, ITemplate itemTemplate, bool isItemRowPreparedAssigned, List<ListBoxColumn> ensuredColumns, Page page) { return default(IDictionary); }
+		/// <summary>What the client gets of an item: its value, its text (or one text per column), its image, whether it is selected, and its template's markup.</summary>
+		protected virtual IDictionary GetItemClientProperties(ListEditItem item, bool needSelection, bool isNative, bool hasColumns, bool imageColumnExists, bool isItemTextCellPreparedAssigned, bool isAnyColumnHasTemplate, ITemplate itemTemplate, bool isItemRowPreparedAssigned, List<ListBoxColumn> ensuredColumns, Page page) {
+			var properties = new Dictionary<string, object>();
+			properties["value"] = item.Value;
+			if(hasColumns && ensuredColumns != null) {
+				var texts = new List<string>();
+				foreach(ListBoxColumn column in ensuredColumns)
+					texts.Add(ListEditRenderUtils.PrepareItemText(item.GetFieldValue(column.FieldName), false));
+				properties["texts"] = texts;
+			}
+			else
+				properties["text"] = item.Text;
+			if(imageColumnExists && !isNative) properties["image"] = item.ImageUrl;
+			if(needSelection && item.Selected) properties["selected"] = true;
+			if(itemTemplate != null) properties["template"] = GetItemTemplateRenderResult(item, itemTemplate);
+			return properties;
+		}
 		protected virtual ListEditItem CreateListItem() { return new ListEditItem(); }
-		protected virtual string GetItemTemplateRenderResult(ListEditItem item) { return default(string); }
+		protected virtual string GetItemTemplateRenderResult(ListEditItem item) { return GetItemTemplateRenderResult(item, item != null ? item.TextTemplate : null); }
 	}
 	public partial class ListBoxProperties {
 		protected virtual ListEditItemCollection CreateListEditItemCollection(bool withOwner) { return new ListEditItemCollection(); }
-		protected virtual ListBoxColumnCollection CreateColumns() { return default(ListBoxColumnCollection); }
+		protected virtual ListBoxColumnCollection CreateColumns() { return new ListBoxColumnCollection(this); }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		internal virtual ListBoxItemsSerializingHelper CreateSerializingHelper() { return new ListBoxItemsSerializingHelper(this); }
-		protected virtual DataSecurityMode GetDefaultDataSecurityMode() { return default(DataSecurityMode); }
+		protected virtual DataSecurityMode GetDefaultDataSecurityMode() { return DataSecurityMode.Default; }
 		protected virtual void CheckRowsValue(int value) { }
 		public virtual bool EnableFocusedStyle { get; set; }
 		public virtual EditorDecorationStyle FocusedStyle { get; set; }
@@ -481,7 +512,6 @@ namespace DevExpress.Web {
 		protected virtual SpinButtons CreateSpinButtons() { return new SpinButtons(); }
 	}
 	public partial class TokenBoxClientSideEvents {
-		protected virtual void AddEventNames(List<string> names) { }
 	}
 	public partial class TokenBoxProperties {
 		public override Unit DisplayImageSpacing { get; set; }
@@ -507,10 +537,10 @@ namespace DevExpress.Web {
 	}
 	public partial class TreeViewNodeCollection {
 		protected virtual TreeViewNode CreateNewNode(string text, string name, string iconCssClass, string navigateUrl, string target) { return new TreeViewNode(); }
-		protected virtual Type[] GetKnownTypes() { return default(Type[]); }
+		protected virtual Type[] GetKnownTypes() { return new[] { typeof(TreeViewNode) }; }
 	}
 	public partial class TreeViewVirtualModeCreateChildrenEventArgs {
-		protected internal virtual IList<TreeViewNode> GetChildren() { return default(IList<TreeViewNode>); }
+		protected internal virtual IList<TreeViewNode> GetChildren() { return Children; }
 	}
 	public partial class VirtualModeTreeViewDataMediator {
 		protected virtual TreeViewNode CreateRootNode() { return new TreeViewNode(); }
@@ -529,10 +559,25 @@ namespace DevExpress.Web.Internal {
 		protected virtual Control CreateInternalCheckboxControl() { return new Control(); }
 	}
 	public partial class ItemsControl<T> {
-		protected override bool HasRootTag() { return default(bool); }
+		/// <summary>The items sit in one root element (TagKey).</summary>
+		protected override bool HasRootTag() { return true; }
 		protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
-		protected override void CreateControlHierarchy() { }
-		protected override void PrepareControlHierarchy() { }
+		/// <summary>One control per item (CreateItemControl), kept by index.</summary>
+		protected override void CreateControlHierarchy() {
+			ItemControls = new Dictionary<int, Control>();
+			for(int i = 0; i < Items.Count; i++) {
+				Control control = CreateItemControl(i, Items[i]);
+				if(control == null) continue;
+				ItemControls[i] = control;
+				Controls.Add(control);
+			}
+		}
+		protected override void PrepareControlHierarchy() {
+			if(ItemControls == null) return;
+			foreach(KeyValuePair<int, Control> pair in ItemControls)
+				PrepareItemControl(pair.Value, pair.Key, Items[pair.Key]);
+		}
+		/// <summary>An item control needs no preparing beyond its own; a derived control styles it.</summary>
 		protected virtual void PrepareItemControl(Control control, int index, T item) { }
 	}
 }
@@ -546,19 +591,23 @@ namespace DevExpress.Web.Rendering {
 	using DevExpress.Web;
 	using DevExpress.Web.Internal;
 	public partial class GridViewRenderHelper {
-		public virtual List<object> GetCustDialogCheckBoxProperties() { return default(List<object>); }
+		/// <summary>The plain customization dialog gives its check boxes no extra client properties (none); a derived helper may.</summary>
+		public virtual List<object> GetCustDialogCheckBoxProperties() { return null; }
 		protected virtual EditorsFactory CreateEditorsFactory() { return new EditorsFactory(); }
 		protected internal virtual bool NeedWrapHiglightTextInSpan { get; set; }
 		public virtual bool RequireRenderContextMenu { get; set; }
 		protected virtual TableCell CreateContentCell(System.Web.UI.WebControls.TableRow row, GridViewColumn column, int index, int visibleRowIndex) { return new TableCell(); }
 		protected virtual TableCell CreateInlineEditorCell(GridViewColumn column, int index, int visibleRowIndex) { return new TableCell(); }
 		public virtual void ApplyEditorSettings(ASPxEditBase baseEditor, IWebGridDataColumn column) { }
-		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return default(bool); }
-		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return default(bool); }
+		/// <summary>An editor fills its cell's height when the cell spans more than one row.</summary>
+		protected virtual bool RequireFullEditorHeight(ASPxEditBase editor, int parentRowSpan) { return parentRowSpan > 1; }
+		/// <summary>An editor fills its cell's width inside a form layout.</summary>
+		protected virtual bool RequireFullEditorWidth(ASPxEditBase editor, bool insideFormLayout) { return insideFormLayout; }
 		public virtual ASPxWebControlBase CreateHeaderFilterContainer(IWebGridDataColumn column, bool includeFilteredOut) { return new ASPxWebControlBase(); }
 		protected virtual TableCell CreateGridTableCell(bool removeLeftBorder, bool removeRightBorder) { return new TableCell(); }
 		protected virtual TableCell CreateTemplateCell(System.Web.UI.WebControls.TableRow row, int spanCount) { return new TableCell(); }
-		protected virtual string CreateHighlightHTMLFormat() { return default(string); }
+		/// <summary>Found search text is shown in HTML's highlight element ({0}: the text).</summary>
+		protected virtual string CreateHighlightHTMLFormat() { return "<mark>{0}</mark>"; }
 		protected internal virtual EditPropertiesBase CreatePropertiesByDataType(Type type) { return new EditPropertiesBase(); }
 		protected internal virtual EditPropertiesBase CreateProperties(string editType) { return new EditPropertiesBase(); }
 		protected virtual Control CreateDataCellDisplayControl(IWebGridDataColumn column, int visibleIndex, IValueProvider row) { return new Control(); }

@@ -205,7 +205,6 @@ namespace DevExpress.Web {
             return style;
         }
         protected override string GetClientObjectClassName() { return "ASPxClientUploadControl"; }
-        protected virtual void ClearControlFields() { }
         /// <summary>The control's client script is emitted everywhere but on a designer's surface.</summary>
         protected bool IsScriptEnabled() { return !DesignMode; }
         protected override void CreateChildControls() { ClearControlFields(); base.CreateChildControls(); }
