@@ -407,7 +407,8 @@ namespace DevExpress.Web {
 		protected virtual GridViewColumnCollection CreateColumnCollection() { return new GridViewColumnCollection(this); }
 	}
 	public partial class GridViewCommandColumnCustomButton {
-		protected internal virtual string GetText() { return default(string); }
+		/// <summary>The button's text, or its id when it has no text.</summary>
+		protected internal virtual string GetText() { return string.IsNullOrEmpty(Text) ? ID : Text; }
 	}
 	public partial class GridViewDataColumn {
 		public virtual EditPropertiesBase PropertiesEdit { get; set; }
