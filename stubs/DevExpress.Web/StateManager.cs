@@ -259,7 +259,6 @@ namespace DevExpress.Web {
         IEnumerator<T> IEnumerable<T>.GetEnumerator() {
             foreach(CollectionItem item in InnerList) yield return (T)item;
         }
-        public void RemoveAll(object arg0) { }
     }
 
 }
