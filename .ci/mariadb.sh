@@ -6,7 +6,7 @@ start_mariadb() {
   if mariadb-admin --no-defaults -h127.0.0.1 -P3306 -uroot "-p$GW_DB_PASSWORD" ping >/dev/null 2>&1; then
     return 0   # one already runs on this machine (a developer's): use it
   fi
-  MARIADB_DIR=$dir
+  MARIADB_DIR=$dir; mkdir -p "$dir"
   if [ ! -d "$dir/data/mysql" ]; then
     mariadb-install-db --no-defaults --datadir="$dir/data" --user=root --auth-root-authentication-method=normal >"$dir/install.log" 2>&1
   fi

@@ -1,5 +1,4 @@
 Imports System.Collections.Generic
-Imports GwDllMonitorPedido.AnotaAi
 
 ''' <summary>
 ''' Order as received from the platform; payments, items and discounts stay Nothing until assigned,
