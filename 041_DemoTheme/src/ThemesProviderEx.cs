@@ -17,6 +17,9 @@ namespace DemoTheme {
         /// </summary>
         public static List<String> Themes = new List<String>(new String[] { "MaterialCompactOrange" });
         public static void Register() {
+            foreach(string theme in Themes) {
+                if(!CustomThemes.Contains(theme)) CustomThemes.Add(theme);
+            }
         }
     }
 }

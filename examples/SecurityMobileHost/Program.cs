@@ -4,6 +4,8 @@ using System.Collections.Generic;
 using System.Linq;
 using DevExpress.ExpressApp;
 using DevExpress.ExpressApp.DC;
+using DevExpress.ExpressApp.Model;
+using DevExpress.ExpressApp.Model.Core;
 using DevExpress.ExpressApp.Security;
 using DevExpress.ExpressApp.Security.Adapters;
 using DevExpress.ExpressApp.Security.Strategy;
@@ -35,6 +37,22 @@ namespace SecurityMobileHost {
         public IEnumerable<IPermissionPolicyRole> Roles { get { return RoleList; } }
         public bool ComparePassword(string password) { return SecurityUserBase.ComparePassword(StoredPassword, password); }
     }
+
+    /// <summary>A document with an attached file (the example's input for 006's property editor).</summary>
+    public class Document : XPObject {
+        public Document(Session session) : base(session) { }
+        public string Title { get; set; }
+        public AttachedFile File { get; set; }
+    }
+    public class AttachedFile : DevExpress.Persistent.Base.IFileData {
+        byte[] content = new byte[0];
+        public string FileName { get; set; }
+        public int Size { get { return content.Length; } }
+        public void LoadFromStream(string fileName, System.IO.Stream stream) { FileName = fileName; var copy = new System.IO.MemoryStream(); stream.CopyTo(copy); content = copy.ToArray(); }
+        public void SaveToStream(System.IO.Stream stream) { stream.Write(content, 0, content.Length); }
+        public void Clear() { FileName = null; content = new byte[0]; }
+    }
+    public enum OrderStatus { Open, Paid, Cancelled }
 
     static class Program {
         static void Title(string text) { Console.WriteLine(); Console.WriteLine("== " + text); }
@@ -122,9 +140,27 @@ namespace SecurityMobileHost {
                 Title("028 DiagnosticTool for Delete on an order");
                 Console.WriteLine(DiagnosticTool.GetDiagnosticInfo(objectSpace, typeof(Order), SecurityOperations.Delete, null, objectSpace.GetObjects<Order>().First()));
             }
+            AdapterRequest(policySecurity, layer);
             MobileClientModel();
             MobileApplicationModel();
             return 0;
+        }
+        /// <summary>017: the registered provider that handles an object space on a simple object layer makes its adapter, which decides a write request on each order.</summary>
+        static void AdapterRequest(SecurityStrategyComplex security, IObjectLayer layer) {
+            Title("017 adapter deciding requests (the provider that handles the object space)");
+            // The security system's object space (the kind 017's providers look for) over the same layer.
+            using(IObjectSpace objectSpace = new DevExpress.ExpressApp.Security.Xpo.XPObjectSpace(XafTypesInfo.Instance, XpoTypesInfoHelper.GetXpoTypeInfoSource(), () => new UnitOfWork(layer))) {
+                ISecurityAdapterProvider provider = IsGrantedAdapter.GetAllAdapterProviders().First(p => p.CanHandle(objectSpace));
+                ISecurityAdapter adapter = provider.CreateSecurityAdapter();
+                ((ISupportPermissions)adapter).PermissionDictionary = ((ISupportCreatePermissions)provider).CreatePermissionDictionary(objectSpace, security.UserType, security.UserId);
+                Console.WriteLine("  " + provider.GetType().Name + " -> " + adapter.GetType().Name);
+                IRequestSecurity requestSecurity = security.CreateSelectDataSecurity(objectSpace);
+                foreach(Order order in objectSpace.GetObjects<Order>()) {
+                    bool handled;
+                    bool granted = adapter.IsGranted(requestSecurity, objectSpace, typeof(Order), order, "Amount", SecurityOperations.Write, out handled);
+                    Console.WriteLine("  Write Order (" + order.Number + ", " + order.Amount + ").Amount: " + (granted ? "allowed" : "denied") + (handled ? "" : " (not handled)"));
+                }
+            }
         }
         /// <summary>The mobile application itself: 054's MobileApplication is set up with the mobile system module and builds its client application model.</summary>
         static void MobileApplicationModel() {
@@ -132,12 +168,46 @@ namespace SecurityMobileHost {
             var application = new HostMobileApplication();
             application.Setup();
             Console.WriteLine("  modules: " + string.Join(", ", application.Modules.Select(m => m.GetType().Name)));
+            // While the client model is built, 005's localization controller turns values into keys; the module collects their texts.
+            application.CustomizeApplicationConfig += (sender, e) => {
+                var localization = application.MainWindow.GetController<DevExpress.ExpressApp.Localization.Mobile.Controllers.LocalizationController>();
+                var status = new DevExpress.ExpressApp.Mobile.Localization.LocalizeEnumValueEventArgs(typeof(OrderStatus), OrderStatus.Paid, "Paid");
+                localization.ApplyItemLocalization(status);
+                Console.WriteLine("  005: OrderStatus.Paid shown as " + status.LocalizedValue);
+                localization.RegisterCustomLocalizedValueDelegate("##Greeting##", () => "Bem-vindo, " + application.ApplicationName);
+            };
             var config = application.GetClientApplicationModel("http://127.0.0.1/odata");
             Console.WriteLine(DevExpress.ExpressApp.Mobile.Services.JsonSerializationHelper.Serialize(config));
+            Title("006 file attachment (FileAttachmentsMobileModule's editor for IFileData members)");
+            var file = new AttachedFile();
+            file.LoadFromStream("invoice-A-1.pdf", new System.IO.MemoryStream(System.Text.Encoding.ASCII.GetBytes("%PDF-1.4 invoice A-1")));
+            var document = new Document(new Session(new SimpleObjectLayer())) { Title = "Invoice A-1", File = file };
+            Type editorType = application.EditorDescriptors.FindPropertyEditorType(typeof(AttachedFile));
+            var editor = (DevExpress.ExpressApp.Mobile.Editors.MobilePropertyEditor)Activator.CreateInstance(editorType, typeof(Document), FileItem(application));
+            editor.Setup(new DevExpress.ExpressApp.Mobile.ClientModelManager("Document_DetailView"));
+            editor.CreateControl();
+            Console.WriteLine("  " + document.Title + ": " + document.File.FileName + " (" + document.File.Size + " bytes) shown by " + editorType.Name + ", editable: " + editor.AllowEdit.ResultValue);
+            Console.WriteLine("  " + DevExpress.ExpressApp.Mobile.Services.JsonSerializationHelper.Serialize(new object[] { editor.Control, editor.ClientModelManager.Properties.Values }));
+            Console.WriteLine("  phone plugins: " + string.Join(" ", application.AdditionalPhoneGapPlugins.Where(p => p.Contains("cordova-plugin-file"))));
+        }
+        /// <summary>The model item of the document's File member, as a detail view of the mobile application holds it.</summary>
+        static IModelPropertyEditor FileItem(XafApplication application) {
+            var modelView = (IModelDetailView)application.FindModelView("Document_DetailView");
+            var item = (IModelPropertyEditor)modelView.Items["File"] ?? ((ModelNode)modelView.Items).AddNode<IModelPropertyEditor>("File");
+            item.PropertyName = "File";
+            return item;
         }
         class HostMobileApplication : DevExpress.ExpressApp.Mobile.MobileApplication {
             public HostMobileApplication() { ApplicationName = "OrdersMobile"; }
-            protected override void AddModules(ModuleList modules) { modules.Add(new DevExpress.ExpressApp.Mobile.SystemModule.SystemMobileModule()); }
+            protected override void AddModules(ModuleList modules) {
+                modules.Add(new DevExpress.ExpressApp.Mobile.SystemModule.SystemMobileModule());
+                modules.Add(new DevExpress.ExpressApp.Localization.Mobile.LocalizationMobileModule());
+                modules.Add(new DevExpress.ExpressApp.FileAttachments.Mobile.FileAttachmentsMobileModule());
+                modules.Add(new DocumentsModule());
+            }
+        }
+        class DocumentsModule : ModuleBase {
+            protected override IEnumerable<Type> GetDeclaredExportedTypes() { return new[] { typeof(Document) }; }
         }
         /// <summary>The mobile half so far: 054's view model manager declares a view's properties and data source and serializes its components.</summary>
         static void MobileClientModel() {

@@ -105,7 +105,9 @@ namespace WebControlsHost {
         static int Main() {
             // 041: the themes provider
             DemoTheme.ThemesProviderEx.Register();
-            Console.WriteLine("== 041 DemoTheme: ThemesProviderEx.Themes = " + string.Join(", ", DemoTheme.ThemesProviderEx.Themes));
+            Console.WriteLine("== 041 DemoTheme: registered themes = " + string.Join(", ", DevExpress.Web.ThemesProvider.CustomThemes));
+            var themed = new DevExpress.Web.ASPxButton { ID = "themed", Text = "OK", Theme = DevExpress.Web.ThemesProvider.CustomThemes[0] };
+            Console.WriteLine("   a button in theme " + themed.Theme);
 
             // 008: the dashboard control on a page, rendered through the page's life cycle
             string folder = Path.Combine(Path.GetTempPath(), "WebControlsHost-dashboards");
