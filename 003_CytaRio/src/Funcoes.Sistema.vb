@@ -351,6 +351,8 @@ Partial Public Class Funcoes
             Dim valor As Object = linha(p.Name)
             If IsDBNull(valor) Then Continue For
             Dim destino As Type = If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)
+            ' A date kept as text is blank where none was given (a customer saved without a birthday): it stays unset.
+            If destino Is GetType(Date) AndAlso TypeOf valor Is String AndAlso String.IsNullOrWhiteSpace(CStr(valor)) Then Continue For
             If destino.IsEnum Then
                 valor = If(TypeOf valor Is String, [Enum].Parse(destino, CStr(valor), True), [Enum].ToObject(destino, valor))
             ElseIf destino Is GetType(Boolean) Then

@@ -241,14 +241,14 @@ Public Class frm_controle_pendura
                 If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
                     vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Balcao
                 End If
-                tbProdutos = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.Lancamento, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.Todos, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Movimento, "AND numero_pedido='" & vendasFuncoes.Movimento.NumeroPedido & "'", False, False, 0, True, True)
+                tbProdutos = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.Lancamento, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.Todos, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "AND numero_pedido='" & vendasFuncoes.Movimento.NumeroPedido & "'", False, False, 0, True, True)
             Catch ex As Exception
 
             End Try
             ' Items are looked up in the movement table first and in the history table only when
             ' that gives no rows.
             If tbProdutos.Rows.Count <= 0 Then
-                tbProdutos = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.Lancamento, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.Todos, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.Historico, "AND numero_pedido='" & vendasFuncoes.Movimento.NumeroPedido & "'", False, False, 0, True, True)
+                tbProdutos = vendasFuncoes.CarregaVendaRealizadaListagem(True, False, TorvaBex.OrdenacaoProdutosVendidos.Lancamento, False, False, True, False, True, False, TorvaBex.opcaoAgrupamentoProdutosVendidos.SemAgrupamento, False, False, True, TorvaBex.OpcaoSmsProdutoVendidos.Todos, "", False, TorvaBex.OpcaoTabelaProdutosVendidosEnum.GW_VENDAS_ACUMULADO, "AND numero_pedido='" & vendasFuncoes.Movimento.NumeroPedido & "'", False, False, 0, True, True)
             End If
 
             grdControlProdutos.DataSource = tbProdutos

@@ -136,8 +136,6 @@ Public Enum OpcaoTabelaProdutosVendidosEnum
     ' Members that 019 (GwVendas) names, appended at the end
     Atual
     Automatico
-    Historico
-    Movimento
     Ordem
     PADRAO
     PESQUISA_HISTORICO

@@ -14,6 +14,7 @@ Public Class PenduraTests
 
     Public Overrides Sub Dispose()
         ambiente.ExcluiCliente(cliente)
+        ambiente.Consulta("DELETE FROM gw_vendas_acumulado WHERE idloja=@p0", AmbienteMesas.Loja)
         MyBase.Dispose()
     End Sub
 
@@ -66,5 +67,42 @@ Public Class PenduraTests
         Dim mensagens = Lanca(OperacaoPedura.DEBITO, "25,00", " ")
         Assert.Contains(mensagens.Textos, Function(t) t.Contains("Necessário informar o motivo"))
         Assert.Equal(0, Penduras().Rows.Count)
+    End Sub
+    ''' <summary>
+    ''' A house-account entry of a counter sale of a closed till: choosing it lists that sale's items, read from the sales
+    ''' history (gw_vendas_acumulado) when the open till's sales (gw_vendas) hold none of them.
+    ''' </summary>
+    <Fact>
+    Public Sub Lancamento_ListaOsItensDaVenda()
+        ambiente.Consulta("INSERT INTO gw_penduras(idloja,numero_caixa,numero_abertura,cod_cliente,nome_cliente,tipo_operacao,valor_pendura,saldo,numero_pedido,modulo,datahora,data_base,excluido,motivo) " &
+                          "VALUES(@p0,@p1,1,@p2,'BETO LIMA','VENDA',17,-17,88001,'BALCAO',NOW(),CURDATE(),0,'')", AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa, cliente)
+        ambiente.Consulta("INSERT INTO gw_vendas_acumulado(idloja,numero_caixa,numero_pedido,codigo_produto,descricao_produto,quantidade,valor_unitario,subtotal,total,total_com_servico,baixa,excluido,modulo,datahora_pedido,codigo_cliente) " &
+                          "VALUES(@p0,@p1,88001,@p2,'SUCO DE LARANJA',2,8.5,17,17,17,1,0,'BALCAO',NOW(),@p3)", AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa, AmbienteMesas.Produto, cliente)
+        CType(AmbienteMesas.Global_("cadastro"), GwCadastro.Operacoes).Cliente.CodigoCliente = cliente
+        Dim itens As DataTable
+        Using tela As New frm_controle_pendura(), mensagens As New RespondeMensagens()
+            tela.CarregaHistoricoPendura()
+            tela.CarregaListagemProdutos()
+            itens = CType(tela.grdControlProdutos.DataSource, DataTable)
+            Assert.True(itens IsNot Nothing, mensagens.ToString() & ambiente.LogErros())
+        End Using
+        Assert.Equal({"SUCO DE LARANJA"}, itens.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("descricao_produto"))))
+    End Sub
+
+    ''' <summary>
+    ''' The prepaid cards of a customer saved without a birthday (the customer screen leaves data_aniversario blank): his data
+    ''' are read into the customer model and the cards screen (GwDllNFC.frm_vinculacao) opens for him.
+    ''' </summary>
+    <Fact>
+    Public Sub CartoesPrePago_AbreParaOCliente()
+        ambiente.Consulta("UPDATE gw_clientes SET data_aniversario='', data_aniversarionew='' WHERE id=@p0", cliente)
+        CType(AmbienteMesas.Global_("cadastro"), GwCadastro.Operacoes).Cliente.CodigoCliente = cliente
+        Dim titulo = ""
+        Using tela As New frm_controle_pendura(), mensagens As New RespondeMensagens(),
+              janela As New OperaJanela(Of GwDllNFC.frm_vinculacao)(Sub(f) titulo = f.Text)
+            tela.AbreGerenciadorCartoesPrepago()
+            Assert.True(janela.Executou, mensagens.ToString() & ambiente.LogErros())
+        End Using
+        Assert.Equal("Cartões pré-pagos - BETO LIMA", titulo)
     End Sub
 End Class
