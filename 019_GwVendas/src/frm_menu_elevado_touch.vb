@@ -111,10 +111,37 @@ Public Class frm_menu_elevado_touch
                      If IsNothing(form_gerar_codigo_validacao) Then form_gerar_codigo_validacao = New frm_gerar_codigo_validacao
                      form_gerar_codigo_validacao.ShowDialog()
                  End Sub)
-        Adiciona("Prévia de Movimento", DescricaoPerfilEnum.PERFIL_81_PREVIA_MOVIMENTO,
-                 Sub() TelaVendas().RelatoriosCadastros(DescricaoPerfilEnum.PERFIL_81_PREVIA_MOVIMENTO, opcaoAberturaSistema), False)
-        Adiciona("Resumo de Comissões", DescricaoPerfilEnum.PERFIL_71_RELATORIO_RESUMO_COMISSOES_TEF_ORIGEM,
-                 Sub() TelaVendas().RelatoriosCadastros(DescricaoPerfilEnum.PERFIL_71_RELATORIO_RESUMO_COMISSOES_TEF_ORIGEM, opcaoAberturaSistema), False)
+        AdicionaRelatorio(DescricaoPerfilEnum.PERFIL_81_PREVIA_MOVIMENTO, "Prévia de Movimento")
+        AdicionaRelatorio(DescricaoPerfilEnum.PERFIL_71_RELATORIO_RESUMO_COMISSOES_TEF_ORIGEM, "Resumo de Comissões")
+        For Each relatorio In {DescricaoPerfilEnum.TelaFaturamento, DescricaoPerfilEnum.TelaCuponsVinculados, DescricaoPerfilEnum.TelaRelatorioVendaProduto,
+                               DescricaoPerfilEnum.TelaCMV, DescricaoPerfilEnum.TelaProdutosInsumos, DescricaoPerfilEnum.TelaDescontos,
+                               DescricaoPerfilEnum.TelaProdutosExcluidos, DescricaoPerfilEnum.TelaCouvert, DescricaoPerfilEnum.TelaCortesias,
+                               DescricaoPerfilEnum.TelaPendura, DescricaoPerfilEnum.TelaTrocoExtra, DescricaoPerfilEnum.TelaPagamentoRetirada,
+                               DescricaoPerfilEnum.TelaComissoes, DescricaoPerfilEnum.TelaPenduraAgrupados, DescricaoPerfilEnum.TelaRelatorioTransferenciaMesa,
+                               DescricaoPerfilEnum.TelaRelatorioBloqueios, DescricaoPerfilEnum.TelaCalculoParcial, DescricaoPerfilEnum.TelaMapaSalaoConfig,
+                               DescricaoPerfilEnum.TelaControleEstacionamento, DescricaoPerfilEnum.TelaCadastroDesconto, DescricaoPerfilEnum.TelaCadastroObservacao,
+                               DescricaoPerfilEnum.TelaRelCadastroProduto, DescricaoPerfilEnum.TelaCadastroGrupoSubGrupo, DescricaoPerfilEnum.TelaCadastroOperadores,
+                               DescricaoPerfilEnum.TelaCadastroPerfil, DescricaoPerfilEnum.TelaCadastroSetorImpressao, DescricaoPerfilEnum.TelaCadastroUnidades,
+                               DescricaoPerfilEnum.TelaCadastroFormasRecebimento}
+            AdicionaRelatorio(relatorio, utilitarios.GetDescricaoEnum(relatorio))
+        Next
+        ' The registrations: the permission check of the sector opens its screen (its Case in VerificaNivelAcessoUsuario).
+        For Each setor In {DescricaoPerfilEnum.CADASTRO_CLIENTES_INSERIR, DescricaoPerfilEnum.NOVO_DESCONTO, DescricaoPerfilEnum.NOVA_OBSERVACAO,
+                           DescricaoPerfilEnum.EMITIR_CFOP, DescricaoPerfilEnum.EMITIR_CODIGO_CEST, DescricaoPerfilEnum.EMITIR_CODIGO_NCM,
+                           DescricaoPerfilEnum.CADASTRO_PRODUTO_NOVO, DescricaoPerfilEnum.CADASTRO_GRUPO_FISCAL, DescricaoPerfilEnum.IMPRESSORA_DPTO_SETOR_CADASTRO,
+                           DescricaoPerfilEnum.GRUPO_SUBGRUPO_CADASTRO, DescricaoPerfilEnum.UNIDADE_MEDIDA_CADASTRO, DescricaoPerfilEnum.CADASTRO_OPERADOR_NOVO,
+                           DescricaoPerfilEnum.CADASTRO_OPERADOR_PERFIL, DescricaoPerfilEnum.CADASTRO_FORMAS_RECEBIMENTO}
+            Adiciona(utilitarios.GetDescricaoEnum(setor), setor, Sub() funcoesLocais.VerificaNivelAcessoUsuario(setor), False)
+        Next
+    End Sub
+
+    ''' <summary>A report family: set as the selected report, then opened by RelatoriosCadastros, as the keyboard screen's menu does.</summary>
+    Private Sub AdicionaRelatorio(ByVal relatorio As DescricaoPerfilEnum, ByVal texto As String)
+        Adiciona(texto, relatorio,
+                 Sub()
+                     relatorioSelecionado = relatorio
+                     TelaVendas().RelatoriosCadastros(relatorio, opcaoAberturaSistema)
+                 End Sub, False)
     End Sub
 
     ''' <summary>The touch sales screen holds the shared openers of the registrations and reports.</summary>

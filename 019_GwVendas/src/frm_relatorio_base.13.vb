@@ -47,8 +47,8 @@ Partial Public Class frm_relatorio_base
       End If
 
       ' A register filter reloads the receipts per order and payment form, replacing the table chosen
-      ' above for every status.
-      If cboSelecaoRelatorio.Text <> "TODOS" Then
+      ' above for the statuses that list payments.
+      If cboSelecaoRelatorio.Text <> "TODOS" And cboStatus.Text <> "VENDA PENDENTE" Then
         DtbRecebimentos = vendasFuncoes.Relatorios.Recebimentos.CarregaRecebimentos(OpcaoConsultaRelatorioVendas.RESUMO_GERAL_CAIXA, OpcaoAgrupamentoReccebimentosEnum.NUMERO_PEDIDO_DESCRICAO_FORMA, False, False)
         Dim arrResultadoRecebimentos() As System.Data.DataRow
         If DtbRecebimentos.Rows.Count > 0 Then
@@ -66,13 +66,14 @@ Partial Public Class frm_relatorio_base
                                    Group By numcx = CType(dr("numero_pedido"), Long) Into Group
                                    Select numcx).ToArray
 
-              ' Merges the register's rows by payment description. Percentages and values are
-              ' summed, and numero_pedido comes only from the first row of each group. Example:
-              ' two "DINHEIRO" rows worth 10.0 and 15.5 become one row worth 25.5.
+              ' Merges the register's rows by payment description. Values are summed, each form's
+              ' share is of the register's total, and numero_pedido comes only from the first row
+              ' of each group. Example: two "DINHEIRO" rows worth 10.0 and 15.5 become one row worth 25.5.
+              Dim totalCaixa As Double = arrResultadoRecebimentos.Sum(Function(v) CType(v("valor"), Double))
               Dim grupoRecebimentos = From dr As DataRow In arrResultadoRecebimentos
                                     Group By descricao = dr("descricao") Into Group
                                     Select New Object() {descricao, Group.ElementAtOrDefault(0)("numero_pedido"),
-                                           Group.Sum(Function(p) CType(p("porcentagem"), Double)), Group.Sum(Function(v) CType(v("valor"), Double))}
+                                           Math.Round(Group.Sum(Function(v) CType(v("valor"), Double)) / totalCaixa * 100, 2) / 100, Group.Sum(Function(v) CType(v("valor"), Double))}
 
               ' The column order must match the element order of the Object arrays built above,
               ' because rows are added by position.
@@ -105,12 +106,13 @@ Partial Public Class frm_relatorio_base
 
           Dim listadr As New List(Of DataRow)
 
-          ' If no order numbers were collected, listadr stays empty.
+          ' The orders paid at the register, and the unpaid sales of the register (they have no payment yet).
           If DtbProdutos.Rows.Count > 0 Then
             For Each v In arrVendasDeletadas
               Dim arrResultadoProdutos() As DataRow = DtbProdutos.Select("numero_pedido=" & v)
               listadr.AddRange(arrResultadoProdutos)
             Next
+            listadr.AddRange(DtbProdutos.AsEnumerable().Where(Function(r) Not CBool(r("baixa")) AndAlso CStr(r("numero_caixa")) = cboSelecaoRelatorio.Text).Except(listadr).ToList())
           End If
 
           ' CopyToDataTable throws on an empty sequence, which is why the count is checked. In

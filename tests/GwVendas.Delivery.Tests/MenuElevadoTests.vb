@@ -71,6 +71,43 @@ Public Class MenuElevadoTests
         Assert.False(abriu)
     End Sub
 
+    ''' <summary>
+    ''' A report family chosen in the menu (opened at start-up) is the family the report screen opens, past the profile's
+    ''' right on it: its title and its own layouts.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcaoDeRelatorio_AbreAFamilia()
+        Permite(DescricaoPerfilEnum.TelaPagamentoRetirada, True)
+        mdl_formularios.relatorioSelecionado = 0
+        Dim titulo = ""
+        Dim opcoes As New List(Of String)
+        Using menu As New frm_menu_elevado_touch With {.opcaoAberturaSistema = OpcaoAberturaMenuEnum.ABERTURA_SISTEMA},
+              janela As New OperaJanela(Of frm_relatorio_base)(Sub(f)
+                                                                   titulo = f.lciGrid.Text
+                                                                   opcoes.AddRange(f.cboSelecaoRelatorio.Properties.Items.Cast(Of Object).Select(Function(i) CStr(i)))
+                                                               End Sub)
+            Escolhe(menu, New CytaRio.Funcoes().GetDescricaoEnum(DescricaoPerfilEnum.TelaPagamentoRetirada))
+            Assert.True(janela.Executou, String.Join(" || ", mensagens.Textos) & ambiente.ErrosGravados())
+        End Using
+        Assert.Equal("Pagamentos Listagem", titulo)
+        Assert.Contains("Retiradas Listagem", opcoes)
+    End Sub
+
+    ''' <summary>
+    ''' A registration chosen in the menu reaches the permission check with its sector, whose Case opens the discount
+    ''' registration of GwCadastro: its form reads the licence file as it is made and stops there with the code's message.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcaoDeCadastro_VerificaOSetorEAbreATela()
+        Permite(DescricaoPerfilEnum.NOVO_DESCONTO, True)
+        Using menu As New frm_menu_elevado_touch
+            Escolhe(menu, New CytaRio.Funcoes().GetDescricaoEnum(DescricaoPerfilEnum.NOVO_DESCONTO))
+        End Using
+        Assert.Equal(DescricaoPerfilEnum.NOVO_DESCONTO, mdl_formularios.cadastro.Operadores.SetorPermissao)
+        Assert.Equal(Operador, mdl_formularios.vendasFuncoes.Abertura.CodigoGerente)
+        Assert.Contains("GwVendas.cls_funcoes_locais.VerificaNivelAcessoUsuario | interno: " & SemLicenca, ambiente.ErrosGravados())
+    End Sub
+
     ''' <summary>The company logo: saved to the store's settings (its download address); removed, the setting is cleared.</summary>
     <Fact>
     Public Sub LogoDaEmpresa_GravaERemove()

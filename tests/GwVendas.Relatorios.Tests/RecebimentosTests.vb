@@ -79,16 +79,24 @@ Public Class RecebimentosTests
         Assert.Equal(If(pagamentos = "", {}, pagamentos.Split(";"c)), recebidos)
     End Sub
 
-    ''' <summary>The preview of one till (its number picked in the list): only the orders paid at that till, their payments summed by form.</summary>
-    <Fact>
-    Public Sub PreviaDeMovimento_DeUmCaixa()
+    ''' <summary>
+    ''' The preview of one till (its number picked in the list): the orders paid at that till with their payments summed by
+    ''' form (its whole share), its unpaid sale (205, a juice 6) as pending; till 2's order 203 is left out.
+    ''' </summary>
+    <Theory>
+    <InlineData("BAIXA REALIZADA", "HAMBURGUER", "DINHEIRO=40=1")>
+    <InlineData("VENDA PENDENTE", "SUCO", "")>
+    <InlineData("TODAS", "HAMBURGUER;SUCO", "DINHEIRO=40=1")>
+    Public Sub PreviaDeMovimento_DeUmCaixa(status As String, produtos As String, pagamentos As String)
         ambiente.InsereItem(201, 30, "HAMBURGUER", "LANCHES", "BURGERS", 2, 20, Now, tabela:="gw_vendas")
         ambiente.InsereItem(203, 40, "REFRIGERANTE", "BEBIDAS", "REFRI", 1, 5, Now, tabela:="gw_vendas", caixaNumero:=2)
+        ambiente.InsereItem(205, 50, "SUCO", "BEBIDAS", "SUCOS", 1, 6, Now, tabela:="gw_vendas", baixa:=0)
         ambiente.InserePagamento(201, "DINHEIRO", 30D, Now, tabela:="gw_caixa_detalha")
         ambiente.InserePagamento(201, "DINHEIRO", 10D, Now, tabela:="gw_caixa_detalha")
         ambiente.InserePagamento(203, "CARTAO CREDITO", 5D, Now, caixaNumero:=2, tabela:="gw_caixa_detalha")
-        Dim base = ambiente.Gera(DescricaoPerfilEnum.TelaPrevisaoMovimento, "1", Sub(f) f.cboStatus.Text = "BAIXA REALIZADA")
-        Assert.Equal({"HAMBURGUER"}, base.DataSet.Tables("Produtos Vendidos").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("descricao_produto"))))
-        Assert.Equal({"DINHEIRO=40"}, base.DataSet.Tables("Recebimentos").Rows.Cast(Of DataRow).Select(Function(r) r("descricao") & "=" & CDbl(r("valor"))))
+        Dim base = ambiente.Gera(DescricaoPerfilEnum.TelaPrevisaoMovimento, "1", Sub(f) f.cboStatus.Text = status)
+        Assert.Equal(produtos.Split(";"c), base.DataSet.Tables("Produtos Vendidos").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("descricao_produto"))).OrderBy(Function(d) d))
+        Dim recebidos = base.DataSet.Tables("Recebimentos").Rows.Cast(Of DataRow).Select(Function(r) r("descricao") & "=" & CDbl(r("valor")) & "=" & CDbl(r("porcentagem")))
+        Assert.Equal(If(pagamentos = "", {}, pagamentos.Split(";"c)), recebidos)
     End Sub
 End Class
