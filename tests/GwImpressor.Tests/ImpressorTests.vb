@@ -140,6 +140,22 @@ Public Class ImpressorTests
         Assert.False(impressor.PreConta(False, False))
     End Sub
 
+    ''' <summary>
+    ''' The pre-bill's Total line ends at the column the others end at: its value is printed in the expanded font (&lt;e&gt;),
+    ''' two columns a character (the printer's QtdColunasFonteAlta is half its columns), as 045's closing lays its totals.
+    ''' </summary>
+    <Fact>
+    Public Sub PreConta_TotalAlinhadoComAsOutrasLinhas()
+        Item(7006, "35", "FILE A PARMEGIANA", 60D)
+        Dim impressor = NovoImpressor()
+        impressor.DadosPesquisa = New cls_dados_consulta_impressora With {.NumeroControle = "35"}
+        Assert.True(impressor.PreConta(False, False))
+        Dim colunas = Function(linha As String) Text.RegularExpressions.Regex.Replace(linha.Replace("<e>", "").Replace("</e>", ""), "</?[a-z_]+>", "").Length +
+                                                Text.RegularExpressions.Regex.Matches(linha, "<e>(.*?)</e>").Cast(Of Text.RegularExpressions.Match).Sum(Function(m) m.Groups(1).Length)
+        Dim linhas = impressor.ConteudoImpressao.Split({vbNewLine}, StringSplitOptions.None)
+        Assert.Equal(colunas(linhas.First(Function(l) l.StartsWith("Subtotal"))), colunas(linhas.First(Function(l) l.StartsWith("Total"))))
+    End Sub
+
     <Fact>
     Public Sub NFCe_ImprimeOCupomComAChaveDeAcesso()
         Item(7005, "", "PIZZA GRANDE", 55D, baixa:=1)
