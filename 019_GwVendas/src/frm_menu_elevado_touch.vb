@@ -67,7 +67,7 @@ Public Class frm_menu_elevado_touch
         pnlOpcoes.Controls.Add(btn)
     End Sub
 
-    ''' <summary>The options; the report ones check their permission inside RelatoriosCadastros/CadastroGeral.</summary>
+    ''' <summary>The options; the report ones check their permission inside RelatoriosCadastros/CadastroGeral, the registrations in VerificaNivelAcessoUsuario.</summary>
     Private Sub CriaOpcoes()
         Adiciona("Subprodutos", DescricaoPerfilEnum.Gw_Formulario_FFood_Subprodutos,
                  Sub() TelaVendas().CadastroGeral(DescricaoPerfilEnum.Gw_Formulario_FFood_Subprodutos), False)
