@@ -1,7 +1,7 @@
 // Stand-in for two outside web services of the sales program: the store's web server (the club member search
 // GwFuncoes/Gw/gw.php?acao=PROCURA CLIENTES CLUBE answered from the members put into it; files PUT under GwFuncoes/ kept and
-// served back by api/util/download/?arquivo=), and the provider's SMS gateway (api/sistema/EnviarSms), which keeps every
-// message it is sent instead of delivering it.
+// served back by api/util/download/?arquivo=; the PDV API's app notification GwApiPdv/api/mensagempdv/enviarmensagem, kept),
+// and the provider's SMS gateway (api/sistema/EnviarSms), which keeps every message it is sent instead of delivering it.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -31,10 +31,22 @@ namespace ServidorClubeSms
         public string NomeOperador { get; set; }
     }
 
+    /// <summary>An app notification as the PDV API received it (the JSON fields of GwEnum.Model.msgNotificacao).</summary>
+    public sealed class Notificacao
+    {
+        public string Room { get; set; }
+        public string User { get; set; }
+        public string User_id { get; set; }
+        public string Msg { get; set; }
+        public string Data { get; set; }
+        public string Comanda { get; set; }
+    }
+
     public sealed class Servidor : ServidorHttpLocal
     {
         private readonly List<Socio> _socios = new List<Socio>();
         private readonly List<SmsRecebido> _sms = new List<SmsRecebido>();
+        private readonly List<Notificacao> _notificacoes = new List<Notificacao>();
         private readonly Dictionary<string, byte[]> _arquivos = new Dictionary<string, byte[]>(StringComparer.OrdinalIgnoreCase);
 
         public Servidor(int porta = 0) : base(porta) { }
@@ -45,6 +57,8 @@ namespace ServidorClubeSms
         public void AdicionaSocio(Socio socio) { lock (_socios) _socios.Add(socio); }
 
         public IList<SmsRecebido> Sms { get { lock (_sms) return _sms.ToList(); } }
+
+        public IList<Notificacao> Notificacoes { get { lock (_notificacoes) return _notificacoes.ToList(); } }
 
         /// <summary>A file kept by the web server, by its path under GwFuncoes/ (e.g. imagens/logo/1.jpg); null when none.</summary>
         public byte[] Arquivo(string caminho) { lock (_arquivos) return _arquivos.TryGetValue(Normaliza(caminho), out byte[] d) ? d : null; }
@@ -58,6 +72,8 @@ namespace ServidorClubeSms
                 if (pedido.Metodo != "POST") return Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")));
                 return Json(200, RecebeSms(pedido.Corpo));
             }
+            if (pedido.Rota.EndsWith("/GwApiPdv/api/mensagempdv/enviarmensagem", StringComparison.OrdinalIgnoreCase))
+                return pedido.Metodo != "POST" ? Json(405, new JObject(new JProperty("Message", "Método inválido"))) : RecebeNotificacao(pedido.Corpo);
             if (pedido.Rota.EndsWith("/api/util/download/", StringComparison.OrdinalIgnoreCase) || pedido.Rota.EndsWith("/api/util/download", StringComparison.OrdinalIgnoreCase))
             {
                 byte[] dados = Arquivo(Parametro(pedido.Consulta, "arquivo") ?? "");
@@ -139,6 +155,20 @@ namespace ServidorClubeSms
             return new JObject(new JProperty("status", 1), new JProperty("retorno", "success"), new JProperty("msg", "Sms enviado para " + numero));
         }
 
+        /// <summary>A notice for the app's room: kept and answered 200; a 500 with the API's error (ExceptionMessage) otherwise.</summary>
+        private RespostaHttp RecebeNotificacao(string corpo)
+        {
+            Notificacao n;
+            try { n = JsonConvert.DeserializeObject<Notificacao>(corpo); }
+            catch (JsonException) { n = null; }
+            string erro = n == null ? "Conteúdo inválido" : string.IsNullOrWhiteSpace(n.Msg) ? "Mensagem vazia" :
+                          string.IsNullOrWhiteSpace(n.Room) ? "Sala não informada" : null;
+            if (erro != null)
+                return Json(500, new JObject(new JProperty("Message", "An error has occurred."), new JProperty("ExceptionMessage", erro)));
+            lock (_notificacoes) _notificacoes.Add(n);
+            return Json(200, new JObject(new JProperty("status", 1), new JProperty("msg", "Mensagem enviada para " + n.Room)));
+        }
+
         private static JArray Erro(string mensagem) =>
             new JArray(new JObject(new JProperty("retorno", "error"), new JProperty("msgerror", mensagem)));
 
@@ -163,8 +193,9 @@ namespace ServidorClubeSms
 namespace ServidorClubeSms
 {
     /// <summary>
-    /// mono ServidorClubeSms.exe [port=0] [code;name;title;document ...]: serves on 127.0.0.1 until its input ends, printing the
-    /// settings that point the program at it and each SMS it receives.
+    /// mono ServidorClubeSms.exe [port=0] [code;name;title;document ...]: serves on 127.0.0.1 until it is stopped (or its
+    /// console input ends, when it has one), printing the settings that point the program at it and each SMS and app notice
+    /// it receives.
     /// </summary>
     public static class Programa
     {
@@ -180,16 +211,16 @@ namespace ServidorClubeSms
                 }
                 Console.WriteLine("[SERVIDOR] PORTAWAMP=" + servidor.Porta);
                 Console.WriteLine("[URLS] PROVEDOR=" + servidor.UrlProvedor);
-                int vistos = 0;
-                var leitura = new System.Threading.Thread(() => { while (Console.In.ReadLine() != null) { } }) { IsBackground = true };
-                leitura.Start();
-                while (leitura.IsAlive)
+                int vistos = 0, avisos = 0;
+                ServidorHttpLocal.EsperaAteParar(() =>
                 {
                     var sms = servidor.Sms;
                     for (; vistos < sms.Count; vistos++)
                         Console.WriteLine("SMS " + sms[vistos].Ddd + " " + sms[vistos].Telefone + ": " + sms[vistos].Mensagem.Replace("\r\n", " / "));
-                    leitura.Join(500);
-                }
+                    var notificacoes = servidor.Notificacoes;
+                    for (; avisos < notificacoes.Count; avisos++)
+                        Console.WriteLine("NOTIFICACAO " + notificacoes[avisos].Room + " " + notificacoes[avisos].User + ": " + notificacoes[avisos].Msg);
+                });
             }
         }
     }

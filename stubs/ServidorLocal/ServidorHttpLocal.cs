@@ -150,6 +150,21 @@ namespace ServidorLocal
             }
         }
 
+        /// <summary>
+        /// Blocks until the console input ends, or for good where the server has none (started in the background with its input
+        /// closed, "&lt;/dev/null &amp;"), running aCada every half second meanwhile.
+        /// </summary>
+        public static void EsperaAteParar(Action aCada = null)
+        {
+            var leitura = new Thread(() =>
+            {
+                if (Console.IsInputRedirected) Thread.Sleep(Timeout.Infinite);
+                while (Console.In.ReadLine() != null) { }
+            }) { IsBackground = true };
+            leitura.Start();
+            while (!leitura.Join(500)) aCada?.Invoke();
+        }
+
         public virtual void Dispose()
         {
             _parar = true;

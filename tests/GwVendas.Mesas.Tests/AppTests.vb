@@ -120,19 +120,39 @@ Public Class AppTests
     <Fact>
     Public Sub Notificacao_SemApiNoServidor_MostraOErro()
         Using tela As New frm_notificacao_app()
-            Teclas.Campo(Of Control)(tela, "txtMensagem").Text = "Mesa 4 pediu a conta"
-            Using mensagens As New RespondeMensagens(DialogResult.Yes)
-                tela.Gravar()
-                Dim limite = Date.Now.AddSeconds(20)
-                While Not mensagens.Disse("Ocorreu um erro no sistema") AndAlso Date.Now < limite
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(50)
-                End While
-                Assert.True(mensagens.Disse("Você confirma o envio desta mensagem?"), mensagens.ToString())
-                Assert.True(mensagens.Disse("Ocorreu um erro no sistema"), mensagens.ToString())
-                Assert.False(mensagens.Disse("Operação concluída com sucesso!"), mensagens.ToString())
-            End Using
+            Dim mensagens = EnviaNotificacao(tela, "Mesa 4 pediu a conta", "Ocorreu um erro no sistema")
+            Assert.True(mensagens.Disse("Você confirma o envio desta mensagem?"), mensagens.ToString())
+            Assert.False(mensagens.Disse("Operação concluída com sucesso!"), mensagens.ToString())
             Assert.True(tela.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>Types texto on the notice screen, sends it (confirmed) and waits for the box that says fim; returns the boxes.</summary>
+    Private Function EnviaNotificacao(tela As frm_notificacao_app, texto As String, fim As String) As RespondeMensagens
+        Teclas.Campo(Of Control)(tela, "txtMensagem").Text = texto
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            tela.Gravar()
+            Dim limite = Date.Now.AddSeconds(20)
+            While Not mensagens.Disse(fim) AndAlso Date.Now < limite
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
+            Assert.True(mensagens.Disse(fim), mensagens.ToString() & ambiente.LogErros())
+            Return mensagens
+        End Using
+    End Function
+
+    ''' <summary>The same notice with the store's web server there (stubs/ServidorClubeSms on port 80): it takes and keeps it.</summary>
+    <Fact>
+    Public Sub Notificacao_ChegaAoServidorDaLoja()
+        Using servidor As New ServidorClubeSms.Servidor(80)
+            Using tela As New frm_notificacao_app()
+                EnviaNotificacao(tela, "Cozinha fechada", "Operação concluída com sucesso!")
+            End Using
+            Dim aviso = servidor.Notificacoes.Single()
+            Assert.Equal("notificacoes", aviso.Room)
+            Assert.Equal("COZINHA FECHADA", aviso.Msg.ToUpperInvariant())
+            Assert.Equal(CStr(AmbienteMesas.NumeroCaixa), aviso.Comanda)
         End Using
     End Sub
 
