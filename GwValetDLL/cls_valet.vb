@@ -4,8 +4,8 @@ Imports GwValetDLL.Models
 ''' <summary>
 ''' Parking tickets charged with a sale. Tickets, payments and deletions are kept in
 ''' gw_estacionamento and logged in gw_estacionamento_log. Fees, agreements and the vehicle
-''' request come from the parking operator's system, which the store configures apart: without it
-''' those calls fail and say so in valet.Json.
+''' request come from the parking operator's system at [URLS] ESTACIONAMENTO of Gwconfig.ini:
+''' without it those calls fail and say so in valet.Json.
 ''' </summary>
 Public Class cls_valet
 
@@ -17,6 +17,11 @@ Public Class cls_valet
 
     Private Function Consulta(sql As String, ParamArray parametros() As MySqlParameter) As DataTable
         Return utilitarios.ExecutaConsulta(sql, parametros)
+    End Function
+
+    ''' <summary>Calls rota of the parking operator's system; its JSON answer fills resposta and its status is returned.</summary>
+    Private Function Sistema(rota As String, resposta As Object, parametros As Object) As Integer
+        Return CInt(utilitarios.ChamarApi(GwEnum.Urls.UrlEstacionamento & rota, resposta, parametros)("StatusCode"))
     End Function
 
     Private Sub GravaLog(operacao As String, ticketPlaca As String, numeroPedido As Long, mensagemErro As String)
@@ -114,7 +119,15 @@ Public Class cls_valet
         Dim ticket As New GwOffice.Models.gw_estacionamento With {
             .ticket_placa = valet.TicketPlaca, .numero_pedido = valet.NumeroPedido, .mesa_cartao = valet.MesaCartao,
             .nome_convenio = valet.NomeConvenio, .calculado = 0, .json = SemSistemaEstacionamento}
-        Falha("CALCULO", valet.TicketPlaca, valet.NumeroPedido, SemSistemaEstacionamento)
+        Try
+            If GwEnum.Urls.UrlEstacionamento <> "" Then
+                Sistema("/tickets/calculo", ticket, New With {.ticket_placa = valet.TicketPlaca, .nome_convenio = valet.NomeConvenio,
+                        .numero_pedido = valet.NumeroPedido, .mesa_cartao = valet.MesaCartao, .cpf_cnpj = valet.CpfCnpj, .email = valet.EmailCliente})
+            End If
+        Catch ex As Exception
+            ticket.calculado = 0 : ticket.json = ex.Message
+        End Try
+        If ticket.calculado = 0 Then Falha("CALCULO", valet.TicketPlaca, valet.NumeroPedido, ticket.json) Else GravaLog("CALCULO", ticket.ticket_placa, valet.NumeroPedido, "")
         Return New List(Of GwOffice.Models.gw_estacionamento) From {ticket}
     End Function
 
@@ -125,9 +138,9 @@ Public Class cls_valet
         If ticket Is Nothing Then Return False
         Try
             Consulta("INSERT INTO gw_estacionamento (idloja, caixa, codigo_operador, nome_operador, operacao, numero_pedido, mesa_cartao, modulo, codigo_cliente, " &
-                     "nome_cliente_completo, cpf_cnpj, email, ticket_placa, solicitar_veiculo, nome_convenio, datahora_entrada, datahora, valor_total, calculado, finalizado, excluido) " &
+                     "nome_cliente_completo, cpf_cnpj, email, ticket_placa, solicitar_veiculo, nome_convenio, datahora_entrada, datahora, permanencia_minutos, valor_subtotal, desconto, valor_total, calculado, finalizado, excluido) " &
                      "VALUES (@idloja, @caixa, @codigo, @nome, 'LANCAMENTO', @pedido, @mesa, @modulo, @cliente, @nomeCliente, @cpf, @email, @ticket, @solicitar, @convenio, " &
-                     "@entrada, NOW(), @valor, @calculado, 0, 0)",
+                     "@entrada, NOW(), @permanencia, @subtotal, @desconto, @valor, @calculado, 0, 0)",
                      New MySqlParameter("@idloja", valet.IdLoja), New MySqlParameter("@caixa", valet.Caixa),
                      New MySqlParameter("@codigo", valet.CodigoOperador), New MySqlParameter("@nome", If(valet.NomeOperador, "")),
                      New MySqlParameter("@pedido", ticket.numero_pedido), New MySqlParameter("@mesa", ticket.mesa_cartao),
@@ -136,7 +149,8 @@ Public Class cls_valet
                      New MySqlParameter("@email", If(valet.EmailCliente, "")), New MySqlParameter("@ticket", If(ticket.ticket_placa, "")),
                      New MySqlParameter("@solicitar", ticket.solicitar_veiculo), New MySqlParameter("@convenio", If(ticket.nome_convenio, "")),
                      New MySqlParameter("@entrada", If(ticket.datahora_entrada = Date.MinValue, CObj(DBNull.Value), ticket.datahora_entrada)),
-                     New MySqlParameter("@valor", ticket.valor_total), New MySqlParameter("@calculado", ticket.calculado))
+                     New MySqlParameter("@permanencia", ticket.permanencia_minutos), New MySqlParameter("@subtotal", ticket.valor_subtotal),
+                     New MySqlParameter("@desconto", ticket.desconto), New MySqlParameter("@valor", ticket.valor_total), New MySqlParameter("@calculado", ticket.calculado))
             GravaLog("LANCAMENTO", ticket.ticket_placa, ticket.numero_pedido, "")
             Return True
         Catch ex As Exception
@@ -188,14 +202,41 @@ Public Class cls_valet
     ''' Asks the parking operator's system to bring the vehicle of the ticket.
     ''' </summary>
     Public Function SolicitarVeiculo(ticketPlaca As String) As Boolean
-        Return Falha("SOLICITAR VEICULO", ticketPlaca, valet.NumeroPedido, SemSistemaEstacionamento)
+        If GwEnum.Urls.UrlEstacionamento = "" Then Return Falha("SOLICITAR VEICULO", ticketPlaca, valet.NumeroPedido, SemSistemaEstacionamento)
+        Try
+            Dim resposta As New GwOffice.Models.gw_estacionamento
+            If Sistema("/tickets/solicitacao", resposta, New With {.ticket_placa = ticketPlaca, .numero_pedido = valet.NumeroPedido, .caixa = valet.Caixa,
+                       .codigo_operador = valet.CodigoOperador, .nome_operador = valet.NomeOperador}) <> 200 Then
+                Return Falha("SOLICITAR VEICULO", ticketPlaca, valet.NumeroPedido, resposta.json)
+            End If
+            GravaLog("SOLICITAR VEICULO", ticketPlaca, valet.NumeroPedido, "")
+            Return True
+        Catch ex As Exception
+            Return Falha("SOLICITAR VEICULO", ticketPlaca, valet.NumeroPedido, ex.Message)
+        End Try
     End Function
 
     ''' <summary>
     ''' Downloads the agreements from the parking operator's system into gw_estacionamento_convenios.
     ''' </summary>
     Public Function AtualizarConvenios() As Boolean
-        Return Falha("CONVENIOS", "", 0, SemSistemaEstacionamento)
+        If GwEnum.Urls.UrlEstacionamento = "" Then Return Falha("CONVENIOS", "", 0, SemSistemaEstacionamento)
+        Try
+            Dim convenios = utilitarios.ChamarApi(GwEnum.Urls.UrlEstacionamento & "/convenios", Nothing, Nothing, "GET")("convenios")
+            Consulta("UPDATE gw_estacionamento_convenios SET excluido=1, datahora_excluido=NOW() WHERE excluido=0")
+            For Each c In convenios
+                Consulta("INSERT INTO gw_estacionamento_convenios (idloja, codigo_operador, nome_operador, id_convenio, nome, tipo, porcentagem, tolerancia, datahora, excluido) " &
+                         "VALUES (@idloja, @codigo, @nome, @id, @convenio, @tipo, @porcentagem, @tolerancia, NOW(), 0)",
+                         New MySqlParameter("@idloja", valet.IdLoja), New MySqlParameter("@codigo", valet.CodigoOperador),
+                         New MySqlParameter("@nome", If(valet.NomeOperador, "")), New MySqlParameter("@id", CStr(c("id_convenio"))),
+                         New MySqlParameter("@convenio", CStr(c("nome"))), New MySqlParameter("@tipo", CStr(c("tipo"))),
+                         New MySqlParameter("@porcentagem", CDec(c("porcentagem"))), New MySqlParameter("@tolerancia", CStr(c("tolerancia"))))
+            Next
+            GravaLog("CONVENIOS", "", 0, "")
+            Return True
+        Catch ex As Exception
+            Return Falha("CONVENIOS", "", 0, ex.Message)
+        End Try
     End Function
 
 End Class

@@ -7,6 +7,9 @@ Namespace Models
         Public Property ticket_placa As String
         Public Property numero_pedido As String
         Public Property valor_total As Decimal
+        Public Property valor_subtotal As Decimal
+        Public Property desconto As Decimal
+        Public Property permanencia_minutos As Integer
         Public Property mesa_cartao As String
         Public Property nome_convenio As String
         Public Property solicitar_veiculo As String

@@ -18,7 +18,8 @@ Public Class AmbienteMesas
     Public ReadOnly TabelasMesas As String() = {"gw_vendas_bloqueio", "gw_mesa_bloqueio", "gw_vendas_mapa", "gw_penduras", "gw_pagamento_caixa",
                                                 "gw_mesa_restricao", "gw_produto_bloqueio", "gw_portaria_cadastro", "gw_portaria_produto",
                                                 "gw_android_aut", "gw_android_aut_excluidos", "gw_android_msg", "gw_sms_config",
-                                                "gw_auto_atendimento_senha", "gw_perfil_novo", "gw_vendas", "gw_caixa_detalha"}
+                                                "gw_auto_atendimento_senha", "gw_perfil_novo", "gw_vendas", "gw_caixa_detalha", "gw_estacionamento",
+                                                "gw_estacionamento_convenios"}
     Private Shared ReadOnly Modulo As Type = GetType(GwVendas.frm_transferncia).Assembly.GetType("GwVendas.mdl_formularios")
 
     Public Sub New()

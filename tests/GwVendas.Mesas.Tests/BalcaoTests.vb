@@ -3,8 +3,9 @@ Imports Xunit
 
 ''' <summary>
 ''' Parking tickets (frm_estacionamento): a ticket is checked (ticket or plate, e-mail) before it is priced; the pricing
-''' belongs to the outside parking system, whose stand-in (GwValetDLL.cls_valet) has none: the screen shows the code's own
-''' "could not process" message and lists nothing. (The counter's order-ready SMS is in ClubeSmsTests.)
+''' belongs to the parking operator's system ([URLS] ESTACIONAMENTO, played by stubs/EstacionamentoServidor): without one
+''' the screen shows the code's own "could not process" message and lists nothing. (The counter's order-ready SMS is in
+''' ClubeSmsTests.)
 ''' </summary>
 Public Class BalcaoTests
     Inherits TestesMesas
@@ -46,6 +47,52 @@ Public Class BalcaoTests
                 Assert.Empty(tela.tickets)
                 Assert.True(tela.Enabled)
             End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A ticket parked 95 minutes, priced by the operator's system at its 10,00 an hour (two started hours) less its
+    ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the screen, posted on the
+    ''' order as the receipt posts it, and charged with the sale's payment (RecebimentoEstacionamento).
+    ''' </summary>
+    <Fact>
+    Public Sub Estacionamento_TicketPrecificadoPelaEntradaECobradoNaVenda()
+        Dim utilitarios As New CytaRio.Funcoes
+        Using servidor As New EstacionamentoServidor.Servidor(0, 10D, 15)
+            servidor.Entrada("ABC1D23", Date.Now.AddMinutes(-95))
+            servidor.AdicionaConvenio(New EstacionamentoServidor.Convenio With {.Id = "7", .Nome = "CINEMA", .Porcentagem = 25D})
+            utilitarios.GravaArquivoINI("", "URLS", "ESTACIONAMENTO", servidor.Url)
+            Try
+                Dim valet As New GwValetDLL.cls_valet
+                valet.valet.IdLoja = AmbienteMesas.Loja
+                Assert.True(valet.AtualizarConvenios(), valet.valet.Json)
+                Dim tickets As List(Of GwOffice.Models.gw_estacionamento)
+                Using mensagens As New RespondeMensagens()
+                    Using tela As New frm_estacionamento()
+                        tela.estacionamento.valet.NumeroPedido = 4401
+                        Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
+                        Teclas.Campo(Of Control)(tela, "cboConvenios").Text = "CINEMA"
+                        tela.CalcularTicket()
+                        tela.Receber()
+                        tickets = tela.tickets
+                    End Using
+                    Assert.Empty(mensagens.Textos)
+                End Using
+                Dim ticket = tickets.Single()
+                Assert.InRange(ticket.permanencia_minutos, 95, 96)
+                Assert.Equal({20D, 5D, 15D}, {ticket.valor_subtotal, ticket.desconto, ticket.valor_total})
+                valet.VerificarExcluirTicketLancando(ticket.ticket_placa, 4401, AmbienteMesas.Loja, True)
+                Assert.True(valet.GravarTickets(ticket), valet.valet.Json)
+                Using recebimento As New frm_recebimento_venda
+                    recebimento.RecebimentoEstacionamento(4401, "ESPECIE")
+                End Using
+                Dim cobrado = ambiente.Consulta("SELECT valor_total, finalizado, forma_pagamento FROM gw_estacionamento WHERE idloja=@p0 AND excluido=0", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Single()
+                Assert.Equal(15D, CDec(cobrado("valor_total")))
+                Assert.Equal(1, CInt(cobrado("finalizado")))
+                Assert.Equal("ESPECIE", CStr(cobrado("forma_pagamento")))
+            Finally
+                utilitarios.GravaArquivoINI("", "URLS", "ESTACIONAMENTO", "")
+            End Try
         End Using
     End Sub
 End Class
