@@ -6,7 +6,7 @@ Public Enum OpcaoConsultaFormaRecebimentoEnum
     ID
     IFOOD
     CODIGO_APP_EXTERNO
-    ' Members that 019 (GwVendas) names, appended at the end
-    PorId
+    ' Members that 019 (GwVendas) names, appended at the end; PorId is the ID search under 019's name
     UmRegistro
+    PorId = ID
 End Enum

@@ -6,9 +6,9 @@ Namespace Classes
     ''' <summary>
     ''' The loyalty program of a store. Settings come from mirevel, points are kept in gw_fidelidade
     ''' (credits wait there with envio_pendente=1 to be sent to the loyalty app) and customers are
-    ''' found in gw_clientes. Registering customers and redeeming vouchers happen in the loyalty
-    ''' app, which the store configures apart: without it those calls fail and say so in
-    ''' gwResponseJson.mensagem.
+    ''' found in gw_clientes. Registering customers, crediting points and redeeming vouchers happen
+    ''' in the loyalty app at [URLS] FIDELIDADE of Gwconfig.ini: without it those calls fail and say
+    ''' so in gwResponseJson.mensagem (credits stay pending).
     ''' </summary>
     Public Class Cls_fidelidade
 
@@ -27,6 +27,29 @@ Namespace Classes
             gwResponseJson = New GwResponseJson With {.mensagem = mensagem}
             Return False
         End Function
+
+        ''' <summary>Posts dados to rota of the loyalty app; its answer fills gwResponseJson. False when it refuses.</summary>
+        Private Function App(rota As String, dados As Object) As Boolean
+            If GwEnum.Urls.UrlFidelidade = "" Then Return Falha(SemAppFidelidade)
+            Try
+                gwResponseJson = New GwResponseJson
+                Return CInt(utilitarios.ChamarApi(GwEnum.Urls.UrlFidelidade & rota, gwResponseJson, dados)("StatusCode")) = 200
+            Catch ex As Exception
+                Return Falha(ex.Message)
+            End Try
+        End Function
+
+        ''' <summary>Sends the credits waiting in gw_fidelidade to the loyalty app; each one taken keeps the points it gave.</summary>
+        Private Sub EnviaCreditosPendentes()
+            If GwEnum.Urls.UrlFidelidade = "" Then Return
+            For Each c As DataRow In Consulta("SELECT id, idloja, cpf_cnpj_cliente, valor_compra, numero_pedido FROM gw_fidelidade " &
+                                              "WHERE envio_pendente=1 AND excluido=0 AND tipo_operacao='CREDITO'").Rows
+                If App("/creditos", New With {.idLoja = c("idloja"), .CpfCnpj = c("cpf_cnpj_cliente"), .ValorCompra = c("valor_compra"), .NumeroNotaFiscal = c("numero_pedido")}) Then
+                    Consulta("UPDATE gw_fidelidade SET envio_pendente=0, pontos_cashback_credito=@pontos WHERE id=@id",
+                             New MySqlParameter("@pontos", gwResponseJson.pontos), New MySqlParameter("@id", c("id")))
+                End If
+            Next
+        End Sub
 
         ''' <summary>Loads the settings of the store (the first store when idLoja is 0).</summary>
         Public Sub ObterConfigFidelidade(Optional idLoja As Long = 0)
@@ -80,15 +103,34 @@ Namespace Classes
 
         ''' <summary>Registers the customer in the loyalty app.</summary>
         Public Function CadastrarCliente(cliente As GwClienteModel, atualizar As Boolean) As Boolean
-            Return Falha(SemAppFidelidade)
+            If cliente Is Nothing Then Return Falha("Cliente não informado!")
+            Return App("/clientes", New With {cliente.idLoja, cliente.CpfCnpj, cliente.NomeCliente, cliente.DDD, cliente.Telefone, cliente.Email,
+                                              cliente.Endereco, cliente.Cep, cliente.Bairro, cliente.Cidade, cliente.Estado, .Atualizar = atualizar})
         End Function
 
-        ''' <summary>Redeems a voucher of the loyalty app on the sale.</summary>
+        ''' <summary>Redeems a voucher of the loyalty app on the sale; its value (gwResponseJson.pontos) is kept as a debit of the voucher.</summary>
         Public Function ValidarVoucher(cliente As GwClienteModel, venda As GwOffice.Models.gw_fidelidade) As Boolean
-            Return Falha(SemAppFidelidade)
+            If cliente Is Nothing OrElse String.IsNullOrWhiteSpace(cliente.NumVoucher) Then Return Falha("Voucher não informado!")
+            If venda Is Nothing Then Return Falha("Venda não informada!")
+            If Not App("/vouchers/resgate", New With {.NumVoucher = cliente.NumVoucher.Trim(), .idLoja = venda.idloja, .NumeroPedido = venda.numero_pedido}) Then Return False
+            Try
+                Consulta("INSERT INTO gw_fidelidade (idloja, nome_fantasia, razao_social, codigo_cliente, nome_completo_cliente, cpf_cnpj_cliente, valor_compra, tipo_operacao, " &
+                         "pontos_cashback_debito, numero_voucher, numero_pedido, data_base, datahora_pedido, codigo_atendente, nome_atendente, finalizado, excluido, envio_pendente) " &
+                         "VALUES (@idloja, @fantasia, @razao, @cliente, @completo, @cpf, @valor, 'DEBITO', @pontos, @voucher, @pedido, @database, NOW(), @atendente, @nomeAtendente, 1, 0, 0)",
+                         New MySqlParameter("@idloja", venda.idloja), New MySqlParameter("@fantasia", If(venda.nome_fantasia, "")),
+                         New MySqlParameter("@razao", If(venda.razao_social, "")), New MySqlParameter("@cliente", venda.codigo_cliente),
+                         New MySqlParameter("@completo", If(venda.nome_completo_cliente, "")), New MySqlParameter("@cpf", If(venda.cpf_cnpj_cliente, "")),
+                         New MySqlParameter("@valor", venda.valor_compra), New MySqlParameter("@pontos", gwResponseJson.pontos),
+                         New MySqlParameter("@voucher", cliente.NumVoucher.Trim()), New MySqlParameter("@pedido", venda.numero_pedido),
+                         New MySqlParameter("@database", If(venda.data_base = Date.MinValue, CObj(DBNull.Value), venda.data_base)),
+                         New MySqlParameter("@atendente", venda.codigo_atendente), New MySqlParameter("@nomeAtendente", If(venda.nome_atendente, "")))
+                Return True
+            Catch ex As Exception
+                Return Falha(ex.Message)
+            End Try
         End Function
 
-        ''' <summary>Records the credit of a sale, pending to be sent to the loyalty app.</summary>
+        ''' <summary>Records the credit of a sale, pending, and sends the pending credits to the loyalty app.</summary>
         Public Function AdicionarCredito(cliente As GwClienteModel, venda As GwOffice.Models.gw_fidelidade) As Boolean
             Try
                 If venda Is Nothing Then Return Falha("Venda não informada!")
@@ -106,6 +148,7 @@ Namespace Classes
                          New MySqlParameter("@database", If(venda.data_base = Date.MinValue, CObj(DBNull.Value), venda.data_base)),
                          New MySqlParameter("@atendente", venda.codigo_atendente), New MySqlParameter("@nomeAtendente", If(venda.nome_atendente, "")))
                 gwResponseJson = New GwResponseJson With {.mensagem = "Crédito registrado.", .pontos = venda.pontos_cashback_credito, .CpfCnpj = venda.cpf_cnpj_cliente}
+                EnviaCreditosPendentes()
                 Return True
             Catch ex As Exception
                 Return Falha(ex.Message)

@@ -284,6 +284,47 @@ Public Class DeliveryPedidosTests
         ambiente.SemErros()
     End Sub
 
+    ''' <summary>
+    ''' Loyalty, with the loyalty app played by stubs/FidelidadeServidor ([URLS] FIDELIDADE): the delivery customer registered
+    ''' as the registration screen sends him (its save of the customer re-reads the licence file before that step), a purchase
+    ''' of 150,00 credited at the app's 10 %, a voucher of 10,00 he takes from his points redeemed on the finish screen as a
+    ''' payment; the same voucher again is refused by the app and records nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub Fidelidade_ClienteCadastradoEVoucherResgatadoUmaVez()
+        Dim utilitarios As New CytaRio.Funcoes
+        Using app As New FidelidadeServidor.Servidor(0, 10D)
+            utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", app.Url)
+            Try
+                Dim fidelidade As New GwFidelidadeDll.Classes.Cls_fidelidade
+                Assert.True(fidelidade.CadastrarCliente(New GwFidelidadeDll.Models.GwClienteModel With {.idLoja = Loja, .NomeCliente = "MARIA SOUZA", .CpfCnpj = "529.982.247-25",
+                                                        .DDD = "21", .Telefone = "988887777", .Endereco = "RUA DAS FLORES, 10, "}, True), fidelidade.gwResponseJson.mensagem)
+                Assert.True(fidelidade.AdicionarCredito(New GwFidelidadeDll.Models.GwClienteModel, New GwOffice.Models.gw_fidelidade With {
+                                                        .idloja = Loja, .cpf_cnpj_cliente = "52998224725", .valor_compra = 150D, .numero_pedido = 7004}))
+                Assert.Equal(15D, app.Cliente("52998224725").Pontos)
+                Assert.Equal(15D, CDec(Coluna("SELECT pontos_cashback_credito FROM gw_fidelidade WHERE idloja=@p0 AND envio_pendente=0", Loja)))
+                Dim voucher = app.EmiteVoucher("52998224725", 10D)
+                Dim form = TelaFinalizacao(0D)
+                ' The voucher payment form as the registration screen saves it.
+                ambiente.Banco.Consulta("UPDATE gw_formas_recebimento SET plano1='',plano2='',plano3='',plano4='',banco='',portal='0',pagamento_oline='0',gravar_ecf='0' WHERE idloja=@p0", Loja)
+                form.tvPagamentos.FocusedRowHandle = 1
+                For vez = 1 To 2
+                    form.txtVoucher.Text = voucher.NumVoucher
+                    form.ValidarVoucher()
+                Next
+                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Voucher já utilizado no pedido 7005!"))
+                Dim pagos = ambiente.Banco.Consulta("SELECT descricao, valor FROM gw_caixa_detalha WHERE idloja=@p0 AND numero_pedido=7005 AND excluido=0", Loja)
+                Assert.Equal("VOUCHER APP (PAGO)", CStr(pagos.Rows.Cast(Of DataRow).Single()("descricao")))
+                Assert.Equal(10D, CDec(pagos.Rows(0)("valor")))
+                Assert.Equal("-35,00", form.lblTroco.Text)
+                ambiente.SemErros()
+            Finally
+                utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", "")
+                ambiente.Banco.Consulta("DELETE FROM gw_fidelidade WHERE idloja=@p0", Loja)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Finish of an order not paid: the amount still owed is shown and the code's own "Lançamento pendente!"; nothing is asked or finished.</summary>
     <Fact>
     Public Sub FinalizacaoSemPagamento_DaLancamentoPendente()
