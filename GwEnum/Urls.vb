@@ -69,6 +69,20 @@ Public Class Urls
         End Get
     End Property
 
+    ''' <summary>The parking operator's system that GwValetDLL calls, key ESTACIONAMENTO; empty (not configured) when absent.</summary>
+    Public Shared ReadOnly Property UrlEstacionamento As String
+        Get
+            Return Le("ESTACIONAMENTO", "")
+        End Get
+    End Property
+
+    ''' <summary>The loyalty app that GwFidelidadeDll calls, key FIDELIDADE; empty (not configured) when absent.</summary>
+    Public Shared ReadOnly Property UrlFidelidade As String
+        Get
+            Return Le("FIDELIDADE", "")
+        End Get
+    End Property
+
     ''' <summary>The value of chave in [URLS] of Gwconfig.ini, without a trailing slash where padrao has none.</summary>
     Public Shared Function Le(chave As String, padrao As String) As String
         If Not File.Exists(ArquivoConfiguracao) Then Return padrao
