@@ -53,7 +53,7 @@ Public Class BalcaoTests
     ''' <summary>
     ''' A ticket parked 95 minutes, priced by the operator's system at its 10,00 an hour (two started hours) less its
     ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the screen, posted on the
-    ''' order as the receipt posts it, and charged with the sale's payment (RecebimentoEstacionamento).
+    ''' order as the receipt posts it, and charged with the sale's payment (RecebimentoEstacionamento); its vehicle requested.
     ''' </summary>
     <Fact>
     Public Sub Estacionamento_TicketPrecificadoPelaEntradaECobradoNaVenda()
@@ -90,6 +90,9 @@ Public Class BalcaoTests
                 Assert.Equal(15D, CDec(cobrado("valor_total")))
                 Assert.Equal(1, CInt(cobrado("finalizado")))
                 Assert.Equal("ESPECIE", CStr(cobrado("forma_pagamento")))
+                ' The report screen's vehicle request for the ticket reaches the operator's system.
+                Assert.True(ambiente.VendasFuncoes.SolicitarManobrista("ABC1D23", 4401))
+                Assert.Equal(4401L, servidor.Solicitacoes.Single(Function(s) s.TicketPlaca = "ABC1D23").NumeroPedido)
             Finally
                 utilitarios.GravaArquivoINI("", "URLS", "ESTACIONAMENTO", "")
             End Try
