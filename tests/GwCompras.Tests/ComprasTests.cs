@@ -6,13 +6,14 @@ using Xunit;
 
 namespace GwCompras.Tests
 {
-    // Tests of GwCompras.GwCompras against the MariaDB that .ci/run starts (127.0.0.1:3306, root, database evrafen, the
+    // Tests of GwCompras.GwCompras against the MariaDB that .ci/run starts (127.0.0.1:3306 or GW_TESTE_PORTA, root, database evrafen, the
     // one the code names), reached through the Gwconfig.ini that the fixture writes in the working folder, as the
     // programs do. 043 creates gw_compras_entrada without the columns these queries read, and no gw_compras_produto
     // columns: the fixture adds the ones the code uses when they are missing.
     public class ComprasBancoFixture
     {
         public const string Senha = "<senha_do_banco>";
+        static readonly string Porta = Environment.GetEnvironmentVariable("GW_TESTE_PORTA") ?? "3306";
 
         static readonly string[][] Tabelas =
         {
@@ -24,7 +25,7 @@ namespace GwCompras.Tests
 
         public ComprasBancoFixture()
         {
-            File.WriteAllText(@"C:\EvraFen\Gwconfig.ini", "[SERVIDOR]\r\nSERVER=127.0.0.1\r\nPORTA=3306\r\n");
+            File.WriteAllText(@"C:\EvraFen\Gwconfig.ini", "[SERVIDOR]\r\nSERVER=127.0.0.1\r\nPORTA=" + Porta + "\r\n");
             Executa("CREATE DATABASE IF NOT EXISTS evrafen", "");
             foreach (var t in Tabelas)
             {
@@ -36,7 +37,7 @@ namespace GwCompras.Tests
 
         public static DataTable Executa(string sql, string banco, params object[] parametros)
         {
-            using (var c = new MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=" + Senha + ";SslMode=None" + (banco == "" ? "" : ";database=" + banco)))
+            using (var c = new MySqlConnection("server=127.0.0.1;port=" + Porta + ";user id=root;password=" + Senha + ";SslMode=None" + (banco == "" ? "" : ";database=" + banco)))
             {
                 c.Open();
                 using (var cmd = new MySqlCommand(sql, c))
