@@ -308,8 +308,8 @@ Public Class cls_microterminais
     End Function
 
     ''' <summary>
-    ''' Returns False and leaves every field untouched when the store has no such terminal. The
-    ''' consulta fields, MtIp and MtProtocolo are never read here and keep their current values.
+    ''' Returns False and leaves every field untouched when the store has no such terminal. MtIp
+    ''' and MtProtocolo (kept in gw_config_cx) are not read here and keep their current values.
     ''' </summary>
     Public Function CarregaConfiguracao(ByVal numeroTerminal As Integer) As Boolean
         Try
@@ -335,6 +335,9 @@ Public Class cls_microterminais
                 _imprimirResumoGeralVenda = tb1.Rows(0)("imprimir_resumo_venda")
                 _terminalValidacaoComanda = tb1.Rows(0)("terminal_validacao")
                 _imprimirResumoItensLancados = tb1.Rows(0)("imprimir_itens_lancados")
+                _consulta_tempo_exibir = tb1.Rows(0)("consulta_tempo_exibir")
+                _consulta_linha1 = tb1.Rows(0)("consulta_linha1").ToString
+                _consulta_linha2 = tb1.Rows(0)("consulta_linha2").ToString
                 Return True
             Else
                 Return False

@@ -322,7 +322,7 @@ Namespace Enuns
 
     Public Enum MapaEmpresa
         GoogleMaps
-        Google
+        Google = GoogleMaps
         OpenStreet
     End Enum
 
@@ -435,8 +435,8 @@ Namespace Enuns
     End Enum
 
     Public Enum MicroTerminalProtocolo
-        GERTEC
         VT100
+        GERTEC
     End Enum
 
     Public Enum ErpSoftware
@@ -588,10 +588,7 @@ Namespace Enuns
         Desativado
         Ano_Ativo
         Mes_Ativo
-        Por_ano
-        Por_dia
         Por_Dias
-        Por_mes
     End Enum
 
     Public Enum SetorFinanceiro

@@ -99,6 +99,12 @@ Public Class ConfiguracaoTests
 
         configuracao.GravarLogo("/GwApiPdv/api/util/download/?arquivo=imagens/logo/" & Loja & ".jpg", Loja)
 
+        ' frm_financeiro's lock model (047's names) and frm_delivery_mapa's map option (019 names Google Maps "Google").
+        configuracao.Geral.FinanceiroTravaModelo = FinanceiroTravaLancamento.Mes_Ativo
+        configuracao.GravarGeral(Loja)
+        configuracao.Geral.MapaOpcao = MapaEmpresa.Google
+        configuracao.GravaChaveGoogleMaps()
+
         Dim releitura = ambiente.NovaConfiguracao(NumeroCaixa, Loja)
         Assert.True(releitura.ObterConfiguracao())
         Assert.True(releitura.Caixa.Etiquetadora)
@@ -117,6 +123,8 @@ Public Class ConfiguracaoTests
         Assert.Equal(150L, CLng(releitura.Geral.NfeNumero))
         Assert.Equal(2L, CLng(releitura.Geral.NfeSerie))
         Assert.Equal("/GwApiPdv/api/util/download/?arquivo=imagens/logo/" & Loja & ".jpg", releitura.Geral.LogoEmpresa)
+        Assert.Equal(FinanceiroTravaLancamento.Mes_Ativo, releitura.Geral.FinanceiroTravaModelo)
+        Assert.Equal(MapaEmpresa.Google, releitura.Geral.MapaOpcao)
     End Sub
 
     <Fact>

@@ -275,14 +275,14 @@ Namespace Configuracao
                     Case "DESATIVADO"
                         Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Desativado
 
-                    Case "POR_MES"
-                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Por_mes
+                    Case "POR_MES", "Mes_Ativo"
+                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Mes_Ativo
 
-                    Case "POR_ANO"
-                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Por_ano
+                    Case "POR_ANO", "Ano_Ativo"
+                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Ano_Ativo
 
-                    Case "POR_DIA"
-                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Por_dia
+                    Case "POR_DIA", "Por_Dias"
+                        Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Por_Dias
 
                     Case Else
                         Me.Geral.FinanceiroTravaModelo = Enuns.FinanceiroTravaLancamento.Desativado

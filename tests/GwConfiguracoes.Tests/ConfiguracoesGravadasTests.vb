@@ -1,0 +1,69 @@
+Imports GwConfiguracoes
+Imports Xunit
+
+''' <summary>
+''' Settings that the configuration screens save and read back through their own layer (cls_configuracao's classes and
+''' MireVel's settings), behind the licence check (AmbienteAposLicenca): what a screen's save sets comes back as the
+''' screen reads it. The screens themselves read the licence file when they load and save.
+''' </summary>
+Public Class ConfiguracoesGravadasTests
+    Implements IClassFixture(Of AmbienteAposLicenca)
+
+    Private ReadOnly ambiente As AmbienteAposLicenca
+
+    Public Sub New(a As AmbienteAposLicenca)
+        ambiente = a
+    End Sub
+
+    ''' <summary>
+    ''' A micro terminal as frm_microterminais.GravaConfiguracao saves it (cls_microterminais.GravaConfiguracao, then GravaIp
+    ''' with the PC's address and protocol): CarregaConfiguracao, which fills the screen when the terminal's number is chosen,
+    ''' gives back its price-check lines and display time, and the settings (ObterConfiguracao, as CarregaDadosPadrao reads
+    ''' them) the protocol.
+    ''' </summary>
+    <Fact>
+    Public Sub Microterminal_ReleituraDevolveLinhasTempoEProtocolo()
+        Dim microterminais = AmbienteAposLicenca.NovaConfiguracao().Microterminais
+        microterminais.MtProtocolo = GwEnum.Enuns.MicroTerminalProtocolo.VT100
+        microterminais.ModeloTerminal = "GERTEC TC506"
+        microterminais.NumeroTerminal = 4
+        microterminais.Modulo = "CONSULTA"
+        microterminais.EnderecoIp = "150"
+        microterminais.ModeloBalanca = ""
+        microterminais.ConsultaTempoExibir = 8
+        microterminais.ConsultaLinha1 = "CONSULTE O PREÇO"
+        microterminais.ConsultaLinha2 = "PASSE O PRODUTO"
+        microterminais.GravaConfiguracao()
+        microterminais.MtIp = "127.0.0.1"
+        microterminais.GravaIp(9501)
+
+        Dim releitura = AmbienteAposLicenca.NovaConfiguracao().Microterminais
+        Assert.True(releitura.CarregaConfiguracao(4))
+        Assert.Equal("CONSULTE O PRECO", releitura.ConsultaLinha1)
+        Assert.Equal("PASSE O PRODUTO", releitura.ConsultaLinha2)
+        Assert.Equal(8, releitura.ConsultaTempoExibir)
+        Dim configuracao = AmbienteAposLicenca.NovaConfiguracaoDll()
+        configuracao.ObterConfiguracao(0)
+        Assert.Equal(GwEnum.Enuns.MicroTerminalProtocolo.VT100, configuracao.Caixa.MicroTerminalProtocolo)
+        Assert.Equal("127.0.0.1", configuracao.Caixa.MicroTerminalIp)
+    End Sub
+
+    ''' <summary>
+    ''' Two commission sectors as frm_controle_vendas_geral.SalvaComissaoGrid saves them (its grid's "SIM" saved as 1):
+    ''' CarregaGridListagem, which fills the screen's grid, lists the waiter sector as "SIM" and the other as "NÃO".
+    ''' </summary>
+    <Fact>
+    Public Sub ComissaoPorSetor_SetorGarcomVoltaMarcado()
+        Dim geral = AmbienteAposLicenca.NovaConfiguracao().ControleVendasGeral
+        For Each setor In {("GARCOM", 60.0, "SIM"), ("COZINHA", 40.0, "NÃO")}
+            geral.DescricaoComissionamento = setor.Item1
+            geral.ValorComissao = setor.Item2
+            geral.SetorBelnonex = IIf(setor.Item3 = "SIM", 1, 0)
+            geral.GravaComissao()
+        Next
+
+        Dim listagem = geral.CarregaGridListagem().Rows.Cast(Of DataRow).ToDictionary(Function(r) r("descricao").ToString, Function(r) r("setor_belnonex").ToString)
+        Assert.Equal("SIM", listagem("GARCOM"))
+        Assert.Equal("NÃO", listagem("COZINHA"))
+    End Sub
+End Class
