@@ -77,12 +77,6 @@ Public NotInheritable Class AmbienteAposLicenca
         Return tela
     End Function
 
-    ''' <summary>Runs a private method of the form (the steps its handlers run), as its code calls it.</summary>
-    Public Shared Sub Executa(tela As Form, metodo As String, ParamArray argumentos As Object())
-        Dim m = tela.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        m.Invoke(tela, If(argumentos.Length = 0, Nothing, argumentos))
-    End Sub
-
     ''' <summary>Raises a control's event as WinForms does (its protected On* method).</summary>
     Public Shared Sub Dispara(controle As Object, evento As String, argumento As EventArgs)
         Dim tipo = controle.GetType()
