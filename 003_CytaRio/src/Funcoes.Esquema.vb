@@ -61,8 +61,10 @@ Partial Public Class Funcoes
             Case "data", "tpdate", "tcdata", "tdata", "datasimples", "date", "datas", "gwdata", "tctdate"
                 definicao = "DATE NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
             Case "datahora", "datetime", "tcdatetime", "tpdatetime", "tctdatetime", "gwdatahora", "tdatahora", "data_horario", "data_hora",
-                 "datahoralog", "campodatahora", "time"
+                 "datahoralog", "campodatahora"
                 definicao = "DATETIME NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
+            Case "time"
+                definicao = "TIME NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
             Case "tcblob"
                 definicao = "LONGBLOB NULL"
             Case Else

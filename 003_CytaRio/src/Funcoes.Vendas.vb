@@ -121,7 +121,7 @@ Partial Public Class Funcoes
             {"chave_nfe_nfce", If(chave, "").Replace("NFe", "")},
             {"caminho_servidor", If(caminhoServidor, "").Replace("\", "/")},
             {"numero_protocolo", TextoOuVazio(protocolo)},
-            {"digval", TextoOuVazio(digitoValidacao)},
+            {"dig_val", TextoOuVazio(digitoValidacao)},
             {"ambiente", TextoOuVazio(ambiente)},
             {"motivo", If(motivo, "")},
             {"modulo", modulo.ToString().ToUpperInvariant()},

@@ -111,6 +111,8 @@ Partial Public Class cls_database
             superQuery += utilitarios.CriaQueryProcedure(tabela, "produto_servico", GwEnum.Enuns.TipoCampoTabela.tcBoolean, 1, 0)
             superQuery += utilitarios.CriaQueryProcedure(tabela, "estacionamento_ticket_placa", GwEnum.Enuns.TipoCampoTabela.tcString)
             superQuery += utilitarios.CriaQueryProcedure(tabela, "numero_pedido_fast", GwEnum.Enuns.TipoCampoTabela.tcInteiro, 20, 0)
+            ' Set by 038's trigger (Funcoes.AddTrigger) on each update of a sale, as pendente_exportacao marks the registrations.
+            superQuery += utilitarios.CriaQueryProcedure(tabela, "pendente_exportacao", GwEnum.Enuns.TipoCampoTabela.tcBoolean, 1, 0)
 
             ' The tcBinario entries come after all column entries. Several of them name columns
             ' declared above, such as produto_servico, observacao and token_cliente, while

@@ -95,9 +95,9 @@ Partial Public Class cls_database
         'acrescentado em 21/10/2022
         superQuery += CriaQueryProcedure("mirevel", "delivery_nao_despachar_mktplace", Enuns.TipoCampoTabela.checkbox, 1)
         'acrescentado em 01/05/2023
-        superQuery += CriaQueryProcedure("mirevel", "backup_hora_inicial", Enuns.TipoCampoTabela.time, 0, "2011-01-01 08:00:00")
+        superQuery += CriaQueryProcedure("mirevel", "backup_hora_inicial", Enuns.TipoCampoTabela.datahora, 0, "2011-01-01 08:00:00")
         ' Both backup time columns get the same date-time literal as their default.
-        superQuery += CriaQueryProcedure("mirevel", "backup_ultimo", Enuns.TipoCampoTabela.time, 0, "2011-01-01 08:00:00")
+        superQuery += CriaQueryProcedure("mirevel", "backup_ultimo", Enuns.TipoCampoTabela.datahora, 0, "2011-01-01 08:00:00")
         superQuery += CriaQueryProcedure("mirevel", "backup_copia", Enuns.TipoCampoTabela.mediumtext, 200)
         superQuery += CriaQueryProcedure("mirevel", "backup_provedor_ativa", Enuns.TipoCampoTabela.checkbox, 1)
         superQuery += CriaQueryProcedure("mirevel", "backup_provedor", Enuns.TipoCampoTabela.mediumtext, 100, "GOOGLE DRIVER")

@@ -847,6 +847,7 @@ Partial Public Class cls_database
 
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "excluido", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "finalizado", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_destinatario", "numero_nota", TipoCampoTabela.tpBigInt, 20)
@@ -867,6 +868,7 @@ Partial Public Class cls_database
 
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "excluido", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "finalizado", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_emitente", "numero_nota", TipoCampoTabela.tpBigInt, 20)
@@ -904,6 +906,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "data_vencimento", TipoCampoTabela.DATA)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "excluido", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "finalizado", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_faturamento", "numero_nota", TipoCampoTabela.tpBigInt, 20)
@@ -925,6 +928,7 @@ Partial Public Class cls_database
 
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "excluido", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "finalizado", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_frete", "numero_nota", TipoCampoTabela.tpBigInt, 20)
@@ -1041,6 +1045,7 @@ Partial Public Class cls_database
 
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "", TipoCampoTabela.pk)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "excluido", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "finalizado", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_totais", "numero_nota", TipoCampoTabela.tpBigInt, 20)
@@ -1195,6 +1200,7 @@ Partial Public Class cls_database
         _statusTexto = "Tabela gw_penduras_credito..."
 
         superQuery += utilitarios.CriaQueryProcedure("gw_penduras_credito", "", TipoCampoTabela.pk)
+        superQuery += utilitarios.CriaQueryProcedure("gw_penduras_credito", "cod_cliente", TipoCampoTabela.VARCHAR, 100)
         superQuery += utilitarios.CriaQueryProcedure("gw_penduras_credito", "credito", TipoCampoTabela.Decimal)
         superQuery += utilitarios.CriaQueryProcedure("gw_penduras_credito", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_penduras_credito", "numero_abertura", TipoCampoTabela.tpBigInt, 20)
@@ -1337,6 +1343,9 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "numero_caixa", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "numero_geracao", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "qtd", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "total", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "und", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "valor_unitario", TipoCampoTabela.Decimal)
 
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "idloja", TipoCampoTabela.Indice)
         superQuery += utilitarios.CriaQueryProcedure("gw_portaria_produto", "numero_caixa", TipoCampoTabela.Indice)
