@@ -119,7 +119,7 @@ Public Class IfoodEnums2Tests
     ''' An object of tipo as its construction leaves it after a valid licence: the constructor runs on a blank object up to the
     ''' point where it reads the licence file (absent here), and the members it leaves unset are made the same way.
     ''' </summary>
-    Private Shared Function AposLicenca(tipo As Type, Optional nivel As Integer = 0) As Object
+    Friend Shared Function AposLicenca(tipo As Type, Optional nivel As Integer = 0) As Object
         Dim obj = FormatterServices.GetUninitializedObject(tipo)
         Try
             tipo.GetConstructor(Type.EmptyTypes).Invoke(obj, Nothing)
@@ -139,7 +139,7 @@ Public Class IfoodEnums2Tests
     End Function
 
     ''' <summary>Fills the Cliente list of every licence object reachable from obj with this store and till.</summary>
-    Private Shared Sub PreencheLicencas(obj As Object, vistos As HashSet(Of Object))
+    Friend Shared Sub PreencheLicencas(obj As Object, vistos As HashSet(Of Object))
         If obj Is Nothing OrElse Not DoProjeto(obj.GetType()) OrElse vistos.Contains(obj) Then Return
         vistos.Add(obj)
         Dim licenca = TryCast(obj, GwLicenca.Gw.Licenca)
