@@ -103,7 +103,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     form_teclado_lancamento.ShowDialog()
 
                     If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
-                        vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.VENDA
+                        vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO
 
                     End If
                     Call CarregaListagemProdutosVendidos(False)

@@ -159,10 +159,13 @@ namespace DevExpress.XtraBars.Navigation
             if (page == selectedPage) { selectedPage = null; if (Pages.Count > 0 && initCount == 0) SelectedPage = Pages[0]; }
         }
 
-        /// <summary>Shows the selected page (asking QueryControl for content of an empty page once) and hides the rest.</summary>
+        /// <summary>
+        /// Shows the selected page and hides the rest; an empty page is asked of QueryControl once, when it is about to be displayed
+        /// (the frame made on screen), not while the form that holds the frame is still being built.
+        /// </summary>
         protected virtual void ShowSelected()
         {
-            if (initCount == 0 && selectedPage != null && selectedPage.Controls.Count == 0 && !queried.Contains(selectedPage) && QueryControl != null)
+            if (initCount == 0 && IsHandleCreated && selectedPage != null && selectedPage.Controls.Count == 0 && !queried.Contains(selectedPage) && QueryControl != null)
             {
                 queried.Add(selectedPage);
                 var e = new QueryControlEventArgs(selectedPage);

@@ -44,6 +44,24 @@ Public Class VendaTouchTests
     End Function
 
     ''' <summary>
+    ''' Each touch screen opens as the module's tile opens it (table, card, counter; the table's and card's keypad closed with no
+    ''' number) with no error box: the embedded tiles form sets the cart's up/down buttons (PosicaoScrollCarrinho) once the
+    ''' screen is there, and the screen lists its sale in a module the engine handles. The one box left is the code's own: the
+    ''' favourite sub-groups (CardapioFavorito.CarregaListagemFavorito) re-read the licence file.
+    ''' </summary>
+    <Theory>
+    <InlineData("MesaTouch")>
+    <InlineData("CartãoTouch")>
+    <InlineData("BalcãoTouch")>
+    Public Sub TelaTouchAbreSemCaixaDeErro(modulo As String)
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(60)
+            AbreTela(modulo, mensagens)
+            Assert.True(mensagens.Textos.All(Function(t) t.Contains("Arquivo de licença não foi encontrado!")), mensagens.ToString)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A table: the screen's keypad takes the table number, but confirming it re-reads the licence file itself
     ''' (Vendas.MesaVerificaMesaCartaoFechada), so on this PC it stops with the code's licence message and keeps no table.
     ''' </summary>
@@ -115,31 +133,29 @@ Public Class VendaTouchTests
     End Sub
 
     ''' <summary>
-    ''' Finishing a table's order: the table's pending items (the rows a post leaves on table 12: the post itself re-reads the
-    ''' licence, see above) are listed on the screen; the screen's finish (Vendas.MesaFinalizaPedido) marks the order finished and
-    ''' then stops on the licence file as it releases the table; its next step, the kitchen order (MesaAcionaImpressor, as it
-    ''' calls it), goes to the print queue (gw_impressor) and comes out of the kitchen's printer.
+    ''' Finishing a table's order with the screen's finish button (btnFinalizar, RealizaRecebimento): the table's two pending
+    ''' items (the rows a post leaves on table 12: the post itself re-reads the licence, see above) are listed; the finish
+    ''' (Vendas.MesaFinalizaPedido) marks them finished, queues the kitchen order (gw_impressor) and asks for the bill (No);
+    ''' the print service's pass (VerificaPendenciaImpressor, as 050's ChecagemImpressao runs it) prints it on the kitchen's
+    ''' printer. This store keeps no table status (Gwconfig.ini DESABILITAR_CONTROLE_STATUS=1): with it, releasing the table
+    ''' re-reads the licence file and stops there.
     ''' </summary>
     <Fact>
-    Public Sub Mesa_FinalizarMandaOPedidoParaAImpressoraDaCozinha()
+    Public Sub Mesa_BotaoFinalizarMandaOPedidoParaAImpressoraDaCozinha()
+        Call New CytaRio.Funcoes().GravaArquivoINI("", "SERVIDOR", "DESABILITAR_CONTROLE_STATUS", "1")
         Using mensagens As New RespondeMensagens(DialogResult.No), vigia As New Vigia(60)
             Dim tela = AbreTela("MesaTouch", mensagens)
             ItemPendenteNaMesa(12, 502, "PICANHA NA CHAPA", 1, 80D)
             ItemPendenteNaMesa(12, 501, "SUCO DE LARANJA", 2, 17D)
             AmbienteGwVendas.AposTecladoMesaCartao(CytaRio.ModuloSistema.MESA, 12)
             Assert.Equal(2, tela.ltViewProdutos.RowCount)
-            Assert.True(mdl_formularios.funcoesLocais.VerificaVendaAberta(False))
 
-            ' The finish marks the order finished, then releases the table, which re-reads the licence file.
-            Dim erro = Assert.ThrowsAny(Of Exception)(Function() mdl_formularios.vendasFuncoes.MesaFinalizaPedido(True))
-            Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+            ' Raised as a tap raises it: under Mono the forms a dialog disabled come back only when it closes, and the keypad hides.
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela.btnFinalizar, {EventArgs.Empty})
+            Assert.True(mensagens.Disse("Necessário realizar o fechamento da conta"), mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
             Assert.True(Itens().Rows.Cast(Of DataRow).All(Function(r) r("pedido_finalizado").ToString = "1"))
-            ' Its next step, the kitchen order, as MesaFinalizaPedido asks for it.
-            Assert.True(mdl_formularios.vendasFuncoes.MesaAcionaImpressor(MireVel.SetorOperacaoImpressaoEnum.COZINHA, CytaRio.ModuloVendaEnum.MESA, MireVel.OperacaoSolicitadaImpressaoEnum.I_COMPLETA,
-                                                                          False, 12, MireVel.SetorSolicitacaoImpressaoEnum.CAIXA, 0, "", 0D))
-            Dim fila = ambiente.Consulta("SELECT * FROM gw_impressor WHERE idloja=@p0", Loja)
-            Assert.Equal(1, fila.Rows.Count)
-            ' The print service takes it off the queue: the table's items come out of the kitchen's printer.
+            Assert.Equal(1, ambiente.Consulta("SELECT * FROM gw_impressor WHERE idloja=@p0", Loja).Rows.Count)
+
             mdl_formularios.impressor.VerificaPendenciaImpressor()
             Dim impresso = IO.File.ReadAllText(IO.Path.Combine(ambiente.Pasta, "spool_impressao.txt"))
             Assert.Contains("=== IMPRESSORA_COZINHA", impresso)
