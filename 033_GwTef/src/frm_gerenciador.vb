@@ -282,7 +282,7 @@ Public Class frm_gerenciador
         End If
     End Sub
 
-    Private Sub btnFechar_Click(sender As Object, e As EventArgs)
+    Private Sub btnFechar_Click(sender As Object, e As EventArgs) Handles btnFechar.Click
         Fechar()
 
     End Sub

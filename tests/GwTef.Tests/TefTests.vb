@@ -70,3 +70,24 @@ Public Class TefTests
         TerminalNaoFoiChamado()
     End Sub
 End Class
+
+''' <summary>
+''' The TEF dialog (frm_gerenciador, shown by Vendas.TefCRT/TefADM and kept in mdl_forms for reuse): its steps end on the
+''' missing licence and hide it; shown again (Shown comes once), its close button, enabled as Contagem enables it after 15 s,
+''' hides it so that its ShowDialog returns.
+''' </summary>
+Public Class GerenciadorTests
+    <Fact>
+    Public Sub DialogoFechaNoBotao()
+        Using dialogo As New GwTef.frm_gerenciador
+            dialogo.Show()
+            Assert.False(dialogo.Visible)
+            dialogo.Show()
+            Assert.True(dialogo.Visible)
+            Dim fechar = CType(GetType(GwTef.frm_gerenciador).GetProperty("btnFechar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dialogo), Button)
+            fechar.Enabled = True
+            fechar.PerformClick()
+            Assert.False(dialogo.Visible)
+        End Using
+    End Sub
+End Class
