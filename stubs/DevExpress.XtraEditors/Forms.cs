@@ -14,6 +14,19 @@ namespace DevExpress.XtraEditors
     public partial class XtraForm : Form
     {
         public XtraForm() { Appearance.Changed += (s, e) => ApplyAppearance(); }
+
+        /// <summary>
+        /// Shown modal; when it ends the forms it disabled are enabled again, whether it was closed or hidden (the programs hide
+        /// their dialogs to show them again): Mono's Form gives them back only when the dialog closes.
+        /// </summary>
+        public new DialogResult ShowDialog() { return ShowDialog(null); }
+        public new DialogResult ShowDialog(IWin32Window owner)
+        {
+            var ativos = new List<Form>();
+            foreach (Form f in Application.OpenForms) if (f != this && f.Enabled) ativos.Add(f);
+            try { return base.ShowDialog(owner); }
+            finally { foreach (var f in ativos) if (!f.IsDisposed) f.Enabled = true; }
+        }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public FormBorderEffect FormBorderEffect { get; set; }

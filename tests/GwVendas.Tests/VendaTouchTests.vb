@@ -150,8 +150,7 @@ Public Class VendaTouchTests
             AmbienteGwVendas.AposTecladoMesaCartao(CytaRio.ModuloSistema.MESA, 12)
             Assert.Equal(2, tela.ltViewProdutos.RowCount)
 
-            ' Raised as a tap raises it: under Mono the forms a dialog disabled come back only when it closes, and the keypad hides.
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela.btnFinalizar, {EventArgs.Empty})
+            tela.btnFinalizar.PerformClick()
             Assert.True(mensagens.Disse("Necessário realizar o fechamento da conta"), mensagens.ToString & AmbienteGwVendas.Impresso("C:\EvraFen\GwErros.log"))
             Assert.True(Itens().Rows.Cast(Of DataRow).All(Function(r) r("pedido_finalizado").ToString = "1"))
             Assert.Equal(1, ambiente.Consulta("SELECT * FROM gw_impressor WHERE idloja=@p0", Loja).Rows.Count)
