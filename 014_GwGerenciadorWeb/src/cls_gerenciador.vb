@@ -871,8 +871,8 @@ Public Class cls_gerenciador
             idFechamento = vendas.FechamentoCaixa.BaixaMovimentoPendente
 
             Try
-
-
+                _statusOperacao = "Verificando Fechamento Versão Anterior..."
+                ImportacaoFechamentoVersaoAnterior()
             Catch exa As Exception
 
             End Try
@@ -886,7 +886,7 @@ Public Class cls_gerenciador
 
     Public Sub EnviaFechamentoGuardiao()
         Try
-
+            ProcessaEnvioFechamentoCaixa()
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -1349,7 +1349,30 @@ Public Class cls_gerenciador
 
     Public Sub ArquivosFiscais()
         Try
+            Dim caminhoTemp As String = "C:\EvraFen\Temp\Fiscal\"
+            Dim nomeArquivoZipado As String = "FISCAL" & licenca.Cliente(0).DadosFiscais.IdLoja & "_" & Format(Now, "yyyyMMddHHmmss") & ".zip"
+            Dim dt As DataTable = utilitarios.ExecutaConsulta("select * from gw_fiscal where idloja=@idloja and exportado=0 order by id asc", {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja)})
 
+            Directory.CreateDirectory(caminhoTemp)
+            Using zip As New ZipFile()
+                For Each dr As DataRow In dt.Select()
+                    Dim nomeArquivo As String = Mid(dr("caminho_servidor").ToString, InStrRev(dr("caminho_servidor").ToString, "/") + 1)
+                    If CopiaDoArquivoFiscal(dr("caminho_servidor").ToString, nomeArquivo) Then
+                        zip.AddEntry(nomeArquivo, File.ReadAllBytes(caminhoTemp & nomeArquivo))
+                    Else
+                        EditaOcorrenciaArquivoFiscal(dr("id"))
+                        dt.Rows.Remove(dr)
+                    End If
+                Next
+                If dt.Rows.Count = 0 Then Exit Sub
+                zip.Save(caminhoTemp & nomeArquivoZipado)
+            End Using
+
+            EnviaArquivoProvedor(JsonConvert.SerializeObject(dt), nomeArquivoZipado)
+            EditaNomeArquivoFiscal(dt, nomeArquivoZipado)
+            For Each dr As DataRow In dt.Rows
+                FiscalEditaComoExportado(dr("id"))
+            Next
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

@@ -144,6 +144,9 @@ namespace ProvedorServidor
             // The closings' endpoints (…/fechamentos/): the file upload answers in JSON, the closing's registration in XML.
             if (rota.EndsWith("/fechamentos/fechamento.php", StringComparison.OrdinalIgnoreCase))
                 return recebido.NomeArquivo != null ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
+            // The fiscal files (funcoesgw/gw.php?acao=SALVA ARQUIVO FISCAL): the zip and the records' JSON, answered as the closings' upload.
+            if (rota.EndsWith("/funcoesgw/gw.php", StringComparison.OrdinalIgnoreCase))
+                return recebido.NomeArquivo != null && texto.Contains("dadosFiscalJson") ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
             tipo = "text/plain";
             if (rota.EndsWith("/fechamentos/gravanumerofechamento.php", StringComparison.OrdinalIgnoreCase)) return "<resp>OK</resp>";
             return "OK";

@@ -58,7 +58,8 @@ Public Class FechamentoProvedorTests
         File.WriteAllBytes(arquivo, conteudo)
         ambiente.Consulta("INSERT INTO gw_exportacao_fechamento(nome_xml,numero_caixa,numero_fechamento,xml_pendente,enviado_pendente) VALUES(@p0,@p1,7,1,0)", nome, Caixa)
 
-        NovoGerenciador().ProcessaEnvioFechamentoCaixa()
+        ' What OperacoesGerenciador's "Fechamento Guardião" step does.
+        NovoGerenciador().EnviaFechamentoGuardiao()
 
         Dim envio = provedor.Recebidos.Single(Function(r) r.Caminho.EndsWith("/fechamentos/fechamento.php"))
         Assert.Equal(nome, envio.NomeArquivo)

@@ -22,7 +22,7 @@ Public Class GerenciadorTests
         Dim utilitarios As New CytaRio.Funcoes
         utilitarios.GravaArquivoINI("", "URLS", "PROVEDOR", provedor.Url)
         ambiente.LimpaLoja(Loja)
-        For Each tabela In {"gw_exportacao_solicitacao", "gw_perfil_novo"}
+        For Each tabela In {"gw_exportacao_solicitacao", "gw_perfil_novo", "gw_fiscal"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
         ambiente.CadastraConfiguracao(Loja, Caixa)
@@ -55,6 +55,7 @@ Public Class GerenciadorTests
         Dim utilitarios = CType(campo("utilitarios").GetValue(g), CytaRio.Funcoes)
         utilitarios.ObterConfigServidor()
         CType(campo("configuracao").GetValue(g), MireVel.Configuracao.Funcoes).ObterConfiguracao()
+        g.CaminhoProvedorArquivosFiscais = GwEnum.Urls.UrlProvedorBase & "/funcoesgw/"
         Return g
     End Function
 
@@ -165,6 +166,37 @@ Public Class GerenciadorTests
         Finally
             File.Delete(programa)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The manager's fiscal-files pass (OperacoesGerenciador's ArquivosFiscais): each pending record's file, copied from the
+    ''' local server's content folder, goes zipped with the records to the provider and is marked exported; a record whose file
+    ''' is missing is marked with the error (exportado=2) and sent no more.
+    ''' </summary>
+    <Fact>
+    Public Sub ArquivoFiscalPendenteEEnviadoAoProvedorEMarcadoExportado()
+        Dim conteudo = "<nfeProc>35 NFC-e 77</nfeProc>"
+        File.WriteAllText("C:\EvraFen\GwServer\Publish\Content\Fiscal\" & Loja & "\nfce77.xml", conteudo)
+        ambiente.Consulta("INSERT INTO gw_fiscal(idloja,numero_pedido,emissor,status,exportado,caminho_servidor) VALUES" &
+                          "(@p0,77,'NFCE','EMITIDO',0,@p1),(@p0,78,'NFCE','EMITIDO',0,@p2)", Loja,
+                          "/GwApiPdv/api/util/download/?arquivo=Fiscal/" & Loja & "/nfce77.xml", "/GwApiPdv/api/util/download/?arquivo=Fiscal/" & Loja & "/nfce78.xml")
+
+        NovoGerenciador().OperacoesGerenciador()
+
+        Dim envio = provedor.Recebidos.SingleOrDefault(Function(r) Uri.UnescapeDataString(r.Caminho).Contains("/funcoesgw/gw.php?idloja=" & Loja & "&acao=SALVA ARQUIVO FISCAL"))
+        Assert.True(envio IsNot Nothing, Erros())
+        Assert.Contains("numero_pedido", Uri.UnescapeDataString(envio.Corpo))
+        Using zip = Ionic.Zip.ZipFile.Read(New MemoryStream(envio.Arquivo))
+            Dim xml As New MemoryStream()
+            zip("nfce77.xml").Extract(xml)
+            Assert.Equal(conteudo, Text.Encoding.UTF8.GetString(xml.ToArray()))
+            Assert.Equal(1, zip.Count)
+        End Using
+        Dim fiscal = ambiente.Consulta("SELECT exportado,arquivo_zipado,ocorrencia FROM gw_fiscal WHERE idloja=@p0 ORDER BY numero_pedido", Loja)
+        Assert.Equal(1, CInt(fiscal.Rows(0)("exportado")))
+        Assert.Equal(envio.NomeArquivo, CStr(fiscal.Rows(0)("arquivo_zipado")))
+        Assert.Equal(2, CInt(fiscal.Rows(1)("exportado")))
+        Assert.StartsWith("Arquivo nao encontrado", CStr(fiscal.Rows(1)("ocorrencia")))
     End Sub
 
     <Fact>
