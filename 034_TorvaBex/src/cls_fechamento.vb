@@ -619,7 +619,8 @@ Public Class cls_fechamento
 
     Public Sub GerenteVirtual()
         Try
-
+            'ATUALIZANDO OS REGISTROS DO GERENTE VIRTUAL SEM NUMERO DE FECHAMENTO COM O ATUAL
+            utilitarios.ExecutaConsulta("update gw_vendas_gerente set numero_abertura_caixa=@fechamento where idloja=@idloja and numero_abertura_caixa=0", {New MySql.Data.MySqlClient.MySqlParameter("@fechamento", _numeroFechamento), New MySql.Data.MySqlClient.MySqlParameter("@idloja", _idLoja)}, "", "evrafen")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -644,7 +645,8 @@ Public Class cls_fechamento
 
     Private Sub EstoquePerdas()
         Try
-
+            'AS PERDAS JA BAIXADAS NO ESTOQUE NO LANCAMENTO FICAM FINALIZADAS COM O FECHAMENTO
+            utilitarios.ExecutaConsulta("update gw_estoque_perdas set finalizado=1 where excluido=0 and idloja=@idloja and numero_fechamento=@fechamento", {New MySql.Data.MySqlClient.MySqlParameter("@idloja", _idLoja), New MySql.Data.MySqlClient.MySqlParameter("@fechamento", _numeroFechamento)}, "", "evrafen")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -822,7 +824,10 @@ Public Class cls_fechamento
 
     Private Sub BaixaRecebimento()
         Try
+            Dim campos As String = "idloja,numero_caixa,numero_abertura,numero_pedido,modulo,periodo,data_base,datahora,codigo_operador,nome_operador,codigo_cliente,nome_cliente,cpf,dinheiro,cheque,cartao,ticket,pendura,cortesia,troco,total_produto,total_produto_bruto,desconto,servico,liquido,excluido"
 
+            utilitarios.ExecutaConsulta("delete from gw_recebimento_mov where idloja=@idloja and numero_abertura=@fechamento;" &
+                                        "insert into gw_recebimento_mov (" & campos & ") select " & campos & " from gw_recebimento_caixa where idloja=@idloja and numero_abertura=@fechamento", {New MySql.Data.MySqlClient.MySqlParameter("@idloja", _idLoja), New MySql.Data.MySqlClient.MySqlParameter("@fechamento", _numeroFechamento)}, "", "evrafen")
         Catch ex As Exception
             Throw ex
         End Try
