@@ -206,6 +206,15 @@ Public Class cls_update
 
     Sub ServiceStartStop(start As Boolean)
         Try
+            ''Serviços instalados pelo GeradorBd
+            For Each servico As String In {"GwImpressor.exe", "GwGerenciadorWeb.exe", "GwSat.exe"}
+                Try
+                    If start Then ServiceStart(servico) Else ServiceStop(servico)
+                Catch exServico As Exception
+                    ''Não envia o erro para continuar a atualização
+                    _statusTexto = exServico.Message
+                End Try
+            Next
         Catch ex As Exception
             Throw ex
         End Try
@@ -213,6 +222,7 @@ Public Class cls_update
 
     Sub ServiceStop(servicename As String)
         Try
+            Call New Ultilitarios().ServiceStop(servicename)
         Catch ex As Exception
             Throw ex
         End Try
@@ -220,6 +230,7 @@ Public Class cls_update
 
     Sub ServiceStart(servicename As String)
         Try
+            Call New Ultilitarios().ServiceStart(servicename)
         Catch ex As Exception
             Throw ex
         End Try
@@ -234,6 +245,15 @@ Public Class cls_update
 
     Sub AcionaNGen()
         Try
+            ''Gera as imagens nativas dos programas atualizados
+            For Each item In listaArquivo.Where(Function(a) a.arquivo.EndsWith(".exe"))
+                Try
+                    Process.Start(Path.Combine(Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory(), "ngen.exe"), "install """ & CaminhoSistema(item.arquivo) & """")
+                Catch exNgen As Exception
+                    ''Não envia o erro para continuar a atualização
+                    _statusTexto = exNgen.Message
+                End Try
+            Next
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

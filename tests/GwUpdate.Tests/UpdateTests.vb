@@ -75,18 +75,24 @@ Public Class UpdateTests
 
     ''' <summary>
     ''' The automatic update (GwUpdate.ini [COMANDO] AUTOMATICO=OK, as GwVendas leaves it): the zip is downloaded from
-    ''' the provider at once, the program files are replaced, the flag is cleared and the GwGeradorBd.exe that the zip
-    ''' brought is started.
+    ''' the provider at once, the services are stopped (through nssm.exe) while the program files are replaced and started
+    ''' again, the flag is cleared and the GwGeradorBd.exe that the zip brought is started.
     ''' </summary>
     <Fact>
     Public Sub AtualizacaoAutomaticaBaixaDoProvedorSubstituiEIniciaOGerador()
         File.WriteAllText(Path.Combine(_pasta, "GwTesteUpdate.txt"), "versão antiga")
         _servidor.ArquivoZip = CriaZip(("GwGeradorBd.exe", CriaGerador()), ("GwTesteUpdate.txt", Text.Encoding.UTF8.GetBytes("versão nova")))
         File.WriteAllLines(Path.Combine(_pasta, "C:\EvraFen\GwUpdate.ini"), {"[COMANDO]", "AUTOMATICO=OK"})
+        ' The service manager (nssm.exe of the program folder): a script that notes each call.
+        File.WriteAllText(Path.Combine(_pasta, "nssm.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & Path.Combine(_pasta, "nssm.txt") & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(_pasta, "nssm.exe") & """").WaitForExit()
 
         ExecutaUpdate()
 
         ConfereAtualizacao()
+        Dim servicos = File.ReadAllLines(Path.Combine(_pasta, "nssm.txt"))
+        Assert.Equal({"stop GwGerenciadorWeb", "stop GwImpressor", "stop GwSat"}, servicos.Take(3).OrderBy(Function(c) c))
+        Assert.Equal({"start GwGerenciadorWeb", "start GwImpressor", "start GwSat"}, servicos.Skip(3).OrderBy(Function(c) c))
         Assert.DoesNotContain("AUTOMATICO=OK", File.ReadAllText(Path.Combine(_pasta, "C:\EvraFen\GwUpdate.ini")))
     End Sub
 
