@@ -62,6 +62,14 @@ Partial Public Class cls_clientes
 	End Sub
 	Private Sub GravarLog(ByVal descricaoLog As String, ByVal operacao As OperacoesFormularioEnum, Optional CodigoReferencia As Integer = 0, Optional ByVal codigoTransacao As Integer = 0)
 		Try
+			log.Idloja = _idLoja
+			log.CodigoOperador = _codigoOperador
+			log.NomeOperador = _nomeOperador
+			log.SetorOperacao = SetorOperacaoLogEnum.CADASTRO_CLIENTES
+			log.Acao = operacao
+			log.DescricaoOperacao = descricaoLog
+			log.CodigoReferencia = CodigoReferencia
+			log.GravaLogSistema(codigoTransacao)
 		Catch ex As Exception
 		Throw New Exception(ex.Message)
 		End Try

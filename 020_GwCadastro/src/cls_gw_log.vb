@@ -72,8 +72,11 @@ Public Class cls_gw_log
     End Property
     Public Sub GravaLogSistema(Optional ByVal codigoTransacao As Integer = 0)
         Try
-
-
+            utilitarios.ExecutaConsulta("INSERT INTO gw_log (idloja,id_transacao,codigo_referencia,setor_operacao,acao,log,codigo_operador,nome_operador,datahora) " &
+                                        "VALUES (@idloja,@transacao,@referencia,@setor,@acao,@log,@codigo,@nome,NOW())",
+                                        {New MySql.Data.MySqlClient.MySqlParameter("@idloja", _idLoja), New MySql.Data.MySqlClient.MySqlParameter("@transacao", codigoTransacao), New MySql.Data.MySqlClient.MySqlParameter("@referencia", _codigoReferencia),
+                                         New MySql.Data.MySqlClient.MySqlParameter("@setor", _setorOperacao.ToString), New MySql.Data.MySqlClient.MySqlParameter("@acao", _acao.ToString), New MySql.Data.MySqlClient.MySqlParameter("@log", _descricaoOperacao),
+                                         New MySql.Data.MySqlClient.MySqlParameter("@codigo", _codigoOperador), New MySql.Data.MySqlClient.MySqlParameter("@nome", _nomeOperador)}, "", "evrafen")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

@@ -2536,7 +2536,9 @@ Public Class cls_operadores
 
     Public Async Sub GravaLogSistemaSyncrona(operacao As String, Optional acao As OperacoesFormularioEnum = OperacoesFormularioEnum.INSERIR, Optional setorOperacao As SetorOperacaoLogEnum = SetorOperacaoLogEnum.OUTROS, Optional codigoReferencia As Integer = 0, Optional codigoTransacao As Integer = 0)
         Try
-
+            Dim log As New cls_gw_log With {.Idloja = _idLoja, .CodigoOperador = _codigoOperador, .NomeOperador = _nomeCompleto, .SetorOperacao = setorOperacao,
+                                            .Acao = acao, .DescricaoOperacao = operacao, .CodigoReferencia = codigoReferencia}
+            log.GravaLogSistema(codigoTransacao)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

@@ -646,6 +646,10 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_log", "id_transacao", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_log", "idloja", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_log", "setor_operacao", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_log", "acao", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("gw_log", "log", TipoCampoTabela.texto)
+        superQuery += utilitarios.CriaQueryProcedure("gw_log", "codigo_operador", TipoCampoTabela.tpBigInt, 20)
+        superQuery += utilitarios.CriaQueryProcedure("gw_log", "nome_operador", TipoCampoTabela.VARCHAR, 100)
 
         superQuery += utilitarios.CriaQueryProcedure("gw_log", "idloja", TipoCampoTabela.Indice)
 

@@ -19,7 +19,7 @@ Public Class CaixaTests
 
     Public Sub New()
         ambiente.LimpaLoja(Loja)
-        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_estoque_perdas", "gw_recebimento_caixa", "gw_recebimento_mov"}
+        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_estoque_perdas", "gw_recebimento_caixa", "gw_recebimento_mov", "gw_log"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
         ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
@@ -66,6 +66,17 @@ Public Class CaixaTests
         Assert.Equal(18.0, CDbl(item("total")), 2)
         Assert.Equal("DESCONTO", CStr(item("desconto_acrescimo")))
         Assert.Equal(Operador, CInt(item("desconto_codigo_operador")))
+    End Sub
+
+    ''' <summary>Each item posted is written to the system log (cls_operadores.GravaLogSistemaSyncrona) with the order's number.</summary>
+    <Fact>
+    Public Sub VendaNoBalcao_GravaOItemNoLogDoSistema()
+        VendaNoBalcao(2)
+        Dim log = ambiente.Consulta("SELECT setor_operacao,acao,log FROM gw_log WHERE idloja=@p0", Loja)
+        Assert.Equal(1, log.Rows.Count)
+        Assert.Equal("KDS", CStr(log.Rows(0)("setor_operacao")))
+        Assert.Equal("VENDAS", CStr(log.Rows(0)("acao")))
+        Assert.Contains("AGUA MINERAL Quantidade: 2 Nº Pedido: " & CStr(ItemVendido()("numero_pedido")), CStr(log.Rows(0)("log")))
     End Sub
 
     ''' <summary>Finishing an order is for a table or a card: a counter sale (no table) is refused and stays open.</summary>
