@@ -137,6 +137,13 @@ Public Module UrlsMarketplaces
         End Get
     End Property
 
+    ''' <summary>The GW Mobile order service (…/mobile/api/), key GW_MOBILE.</summary>
+    Public ReadOnly Property UrlGwMobile As String
+        Get
+            Return Urls.Le("GW_MOBILE", "http://pedidos-mobile.example")
+        End Get
+    End Property
+
     ''' <summary>The Neemo integration API (…/api/integration/v1/order), key NEEMO.</summary>
     Public ReadOnly Property UrlNeemo As String
         Get

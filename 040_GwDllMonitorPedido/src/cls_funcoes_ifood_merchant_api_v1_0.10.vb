@@ -34,7 +34,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             Await ObterToken()
 
-            Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/accept", New JArray, raiz, Method.POST, "application/json", Nothing)
+            Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/accept", New JObject, raiz, Method.POST, "application/json", Nothing)
         Catch ex As Exception
             Throw ex
         End Try
@@ -63,7 +63,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         End If
 
         Await ObterToken()
-        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/reject", New JArray, raiz, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/reject", New JObject, raiz, Method.POST, "application/json", Nothing)
     End Function
     ''' <summary>
     ''' Answers a platform proposal by offering extra time in minutes. Only ADDITIONAL_TIME
@@ -88,7 +88,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         obj = New Dictionary(Of String, Object) From {{"content", obj}}
         Await ObterToken()
 
-        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JArray, obj, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JObject, obj, Method.POST, "application/json", Nothing)
     End Function
     ''' <summary>
     ''' Answers a BENEFIT or REFUND proposal with an amount. Any other type is refused before the
@@ -118,7 +118,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         obj = New Dictionary(Of String, Object) From {{"content", obj}}
         Await ObterToken()
 
-        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", Nothing, obj, Method.POST, "application/json", Nothing)
+        Return Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/order/v1.0/disputes/{Disputa.disputeId}/alternatives/{idProposta}", New JObject, obj, Method.POST, "application/json", Nothing)
     End Function
 
 End Class

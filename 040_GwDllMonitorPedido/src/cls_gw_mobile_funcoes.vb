@@ -83,7 +83,7 @@ Public Class cls_gw_mobile_funcoes
 
         Try
 
-            Dim Cliente As New RestClient("http://pedidos-mobile.example")
+            Dim Cliente As New RestClient(GwEnum.UrlGwMobile)
             Dim Request As New RestRequest("/mobile/api/", Method.POST)
             Dim retorno As IRestResponse
             Dim identificacao As New identificacao
@@ -200,7 +200,7 @@ Public Class cls_gw_mobile_funcoes
 
     Public Function ConfirmaImportacao(numeroPedido As Integer) As Boolean
         Try
-            Dim Cliente As New RestClient("http://pedidos-mobile.example")
+            Dim Cliente As New RestClient(GwEnum.UrlGwMobile)
             Dim Request As New RestRequest("/mobile/api/", Method.POST)
             Dim retorno As IRestResponse
             Dim identificador As New identificacao

@@ -1,7 +1,8 @@
 // Stand-in for the delivery marketplaces (iFood merchant API, older iFood POS API): a small HTTP server on 127.0.0.1.
-// It issues tokens only for the client credentials it was given, holds the orders a test places, answers polling with
-// their unacknowledged events, and records acknowledgements, order actions, dispute answers, store pauses and product
-// status changes, which change what it answers next.
+// It issues tokens only for the client credentials it was given, holds the orders a test or a run places (POST /pedidos/ifood),
+// answers polling with their unacknowledged events, and records acknowledgements, order actions, dispute answers (each
+// settled with an event whose id and status it answers), store pauses and product status changes, which change what it
+// answers next. Aplicativos.cs adds the other delivery apps.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -23,7 +24,7 @@ namespace Marketplaces
         public override string ToString() => Metodo + " " + Caminho;
     }
 
-    public sealed class MarketplacesServico : ServidorHttpLocal
+    public sealed partial class MarketplacesServico : ServidorHttpLocal
     {
         private readonly object _trava = new object();
         private readonly string _clientId, _clientSecret;
@@ -36,6 +37,7 @@ namespace Marketplaces
         private readonly List<JObject> _eventos = new List<JObject>();
         private readonly Dictionary<string, string> _disputas = new Dictionary<string, string>();
         private readonly Dictionary<string, JArray> _alternativas = new Dictionary<string, JArray>();
+        private readonly Dictionary<string, string> _pedidosDisputas = new Dictionary<string, string>();
         private readonly Dictionary<string, List<JObject>> _interrupcoes = new Dictionary<string, List<JObject>>();
         private readonly Dictionary<string, string> _statusProdutos = new Dictionary<string, string>();
         private readonly List<Chamada> _chamadas = new List<Chamada>();
@@ -78,6 +80,7 @@ namespace Marketplaces
                 if (!_pedidos.ContainsKey(orderId)) throw new ArgumentException("pedido desconhecido: " + orderId);
                 string id = Guid.NewGuid().ToString();
                 _disputas[id] = "OPEN";
+                _pedidosDisputas[id] = orderId;
                 var alts = new JArray();
                 foreach (var a in alternativas ?? new Dictionary<string, string>())
                     alts.Add(new JObject { ["id"] = a.Key, ["type"] = a.Value });
@@ -129,6 +132,7 @@ namespace Marketplaces
 
         private string Responder(string metodo, string caminho, string consulta, Dictionary<string, string> cab, string corpo, out int status)
         {
+            if (ResponderAplicativo(metodo, caminho, consulta, cab, corpo, out status, out var doAplicativo)) return doAplicativo;
             if (metodo == "POST" && (caminho == "/authentication/v1.0/oauth/token" || caminho == "/oauth/token"))
                 return Token(corpo, out status);
 
@@ -185,7 +189,12 @@ namespace Marketplaces
                     _disputas[p[3]] = "ALTERNATIVE " + p[5];
                 }
                 else { status = 404; return Erro("NotFound", caminho); }
-                status = 202; return "";
+                // The answer is settled with an event of the order (the accepted one also cancels it): its id and the status.
+                string pedidoDisputa = _pedidosDisputas[p[3]];
+                NovoEvento("HSS", "HANDSHAKE_SETTLEMENT", pedidoDisputa, new JObject { ["disputeId"] = p[3], ["status"] = _disputas[p[3]] });
+                string evento = (string)_eventos.Last()["id"];
+                if (p[4] == "accept") NovoEvento("CAN", "CANCELLED", pedidoDisputa, null);
+                status = 200; return new JObject { ["id"] = evento, ["status"] = _disputas[p[3]] }.ToString(Formatting.None);
             }
             if (p.Length >= 3 && p[0] == "merchant" && p[1] == "v1.0" && p[2] == "merchants")
                 return Loja(metodo, p, corpo, out status);
@@ -310,7 +319,10 @@ namespace Marketplaces
 
     public static class Programa
     {
-        /// <summary>Marketplaces.exe [porta] [clientId] [clientSecret]: answers until Enter or the process ends (default 8089).</summary>
+        /// <summary>
+        /// Marketplaces.exe [porta] [clientId] [clientSecret]: answers until Enter or the process ends (default 8089); a run
+        /// places an order with POST /pedidos/{app}[?loja=key] (app: ifood, anotaai, rappi, neemo, opendelivery, gwmobile).
+        /// </summary>
         public static void Main(string[] args)
         {
             int porta = args.Length > 0 ? int.Parse(args[0]) : 8089;

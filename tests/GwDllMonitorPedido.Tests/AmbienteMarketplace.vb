@@ -3,9 +3,6 @@ Imports System.Runtime.Serialization
 Imports Newtonsoft.Json
 Imports Xunit
 
-' The tests change the working folder and share the database: they run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The shared working folder, Gwconfig.ini and schema (tests/Comum/Ambiente.vb), the Gwconfig.ini's marketplace [URLS]
 ''' pointing at the stand-in (stubs/Marketplaces) started here. The merchant API class reads the licence file in its
@@ -25,11 +22,39 @@ Public NotInheritable Class AmbienteMarketplace
 
     Public Sub New()
         MyBase.New("GwDllMonitorPedido.Tests")
-        Marketplace = New Marketplaces.MarketplacesServico(ClientId, ClientSecret)
-        Marketplace.AutorizarCodigo(Verificador, CodigoAutorizacao)
+        Marketplace = NovoMarketplace()
+    End Sub
+
+    ''' <summary>
+    ''' The stand-in on a free port, authorising the merchant's code, with the working folder's Gwconfig.ini [URLS] of every
+    ''' marketplace (iFood, Anota AI, Rappi, Neemo, GW Mobile) pointing at it.
+    ''' </summary>
+    Public Shared Function NovoMarketplace() As Marketplaces.MarketplacesServico
+        Dim marketplace = New Marketplaces.MarketplacesServico(ClientId, ClientSecret)
+        marketplace.AutorizarCodigo(Verificador, CodigoAutorizacao)
         Dim utilitarios As New CytaRio.Funcoes
-        utilitarios.GravaArquivoINI("", "URLS", "IFOOD_MERCHANT", Marketplace.Url)
-        utilitarios.GravaArquivoINI("", "URLS", "IFOOD_POS", Marketplace.Url)
+        For Each chave In {"IFOOD_MERCHANT", "IFOOD_POS", "ANOTA_AI", "RAPPI", "NEEMO", "GW_MOBILE"}
+            utilitarios.GravaArquivoINI("", "URLS", chave, marketplace.Url)
+        Next
+        Return marketplace
+    End Function
+
+    ''' <summary>
+    ''' An object of T whose constructor (with the arguments given) has run up to the point where it stops on the missing
+    ''' licence file; the caller does the rest of its construction as its source does.
+    ''' </summary>
+    Public Shared Function AteALicenca(Of T)(ParamArray argumentos As Object()) As T
+        Dim obj = FormatterServices.GetUninitializedObject(GetType(T))
+        Try
+            GetType(T).GetConstructor(argumentos.Select(Function(a) a.GetType()).ToArray()).Invoke(obj, argumentos)
+        Catch ex As TargetInvocationException When ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.StartsWith("Arquivo de licença não foi encontrado!")
+        End Try
+        Return CType(obj, T)
+    End Function
+
+    ''' <summary>Sets a field of obj (any access level) by name.</summary>
+    Public Shared Sub DefineCampo(obj As Object, nome As String, valor As Object)
+        Campo(obj.GetType(), nome).SetValue(obj, valor)
     End Sub
 
     ''' <summary>

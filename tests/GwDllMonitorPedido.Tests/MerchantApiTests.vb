@@ -123,8 +123,11 @@ Public Class MerchantApiTests
             Dim d2 = ambiente.Marketplace.AbrirDisputa("ped-6", "Mudei de ideia")
             Dim api = ambiente.NovaApiMerchant()
 
-            api.AceitarCancelamento(New HandshakeDispute With {.disputeId = d1}).Wait()
+            ' 044's dispute screen takes the accept as done when the answer's content has its "status".
+            Dim resposta = api.AceitarCancelamento(New HandshakeDispute With {.disputeId = d1}).Result
+            Assert.Equal("ACCEPTED", CStr(resposta("content")("status")))
             Assert.Equal("ACCEPTED", ambiente.Marketplace.StatusDisputa(d1))
+            Assert.Equal("CANCELLED", ambiente.Marketplace.StatusPedido("ped-5"))
             ' Refusing needs a reason: without one nothing is sent.
             Assert.ThrowsAny(Of Exception)(Sub() api.RecusarCancelamento(New HandshakeDispute With {.disputeId = d2}).Wait())
             Assert.Equal("OPEN", ambiente.Marketplace.StatusDisputa(d2))
