@@ -88,7 +88,7 @@ namespace Marketplaces
                 var meta = new JObject
                 {
                     ["disputeId"] = id, ["parentOrderId"] = orderId, ["action"] = "CANCELLATION", ["message"] = motivo,
-                    ["handshakeType"] = "AFTER_START_PREPARATION", ["handshakeGroup"] = "ORDER_CANCELLATION",
+                    ["handshakeType"] = "PREPARATION_TIME", ["handshakeGroup"] = "CUSTOMER_ORDER_SUPPORT",
                     ["createdAt"] = DateTime.UtcNow, ["expiresAt"] = DateTime.UtcNow.AddMinutes(5), ["timeoutAction"] = "ACCEPT_CANCELLATION",
                     ["alternatives"] = alts
                 };
@@ -190,11 +190,15 @@ namespace Marketplaces
                 }
                 else { status = 404; return Erro("NotFound", caminho); }
                 // The answer is settled with an event of the order (the accepted one also cancels it): its id and the status.
-                string pedidoDisputa = _pedidosDisputas[p[3]];
-                NovoEvento("HSS", "HANDSHAKE_SETTLEMENT", pedidoDisputa, new JObject { ["disputeId"] = p[3], ["status"] = _disputas[p[3]] });
+                string pedidoDisputa = _pedidosDisputas[p[3]], situacao = p[4] == "accept" ? "ACCEPTED" : p[4] == "reject" ? "REJECTED" : "ALTERNATIVE_REPLIED";
+                NovoEvento("HSS", "HANDSHAKE_SETTLEMENT", pedidoDisputa, new JObject
+                {
+                    ["id"] = Guid.NewGuid().ToString(), ["disputeId"] = p[3], ["status"] = situacao,
+                    ["selectedDisputeAlternative"] = p.Length == 6 ? new JObject { ["id"] = p[5] } : null
+                });
                 string evento = (string)_eventos.Last()["id"];
                 if (p[4] == "accept") NovoEvento("CAN", "CANCELLED", pedidoDisputa, null);
-                status = 200; return new JObject { ["id"] = evento, ["status"] = _disputas[p[3]] }.ToString(Formatting.None);
+                status = 200; return new JObject { ["id"] = evento, ["status"] = situacao }.ToString(Formatting.None);
             }
             if (p.Length >= 3 && p[0] == "merchant" && p[1] == "v1.0" && p[2] == "merchants")
                 return Loja(metodo, p, corpo, out status);

@@ -61,7 +61,7 @@ Public NotInheritable Class AmbienteMarketplace
     ''' A cls_funcoes_ifood_merchant_api_v1_0 as its constructor leaves it after a valid licence: credentials read from the
     ''' ini, the licence list holding this store, the settings holding the merchant's authorization code (no token yet).
     ''' </summary>
-    Public Function NovaApiMerchant(Optional merchantId As String = "") As GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0
+    Public Shared Function NovaApiMerchant(Optional merchantId As String = "") As GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0
         Dim tipo = GetType(GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
         Dim api = CType(FormatterServices.GetUninitializedObject(tipo), GwDllMonitorPedido.cls_funcoes_ifood_merchant_api_v1_0)
         Dim licenca As New GwLicenca.Gw.Licenca()

@@ -206,7 +206,7 @@ Partial Public Class Funcoes
                     ' This checks the whole list rather than n, so the status change repeats once
                     ' for every entry while any entry is a consumer cancellation request.
                     If pedidoGw.CancelamentoIfood.Any(Function(v)
-                                                          Return v.Evento.fullCode = StatusPollingEnum.CONSUMER_CANCELLATION_REQUESTED
+                                                          Return v.Evento.fullCode = StatusPollingEnum.CONSUMER_CANCELLATION_REQUESTED.ToString()
                                                       End Function) Then
                         AlterarStatusPedido(StatusPollingEnum.CONSUMER_CANCELLATION_REQUESTED, n.Evento.orderId)
                     End If

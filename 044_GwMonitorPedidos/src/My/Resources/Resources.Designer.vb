@@ -47,12 +47,19 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  The project's images are missing from the tree: each image not found gives this blank (transparent) placeholder.
+        '''</summary>
+        Private Function ImagemEmBranco() As System.Drawing.Bitmap
+            Return New System.Drawing.Bitmap(16, 16)
+        End Function
+        
+        '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property Bloquear() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Bloquear", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -62,7 +69,7 @@ Namespace My.Resources
         Friend ReadOnly Property confirmacao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("confirmacao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -72,7 +79,7 @@ Namespace My.Resources
         Friend ReadOnly Property confirmacao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("confirmacao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -91,7 +98,7 @@ Namespace My.Resources
         Friend ReadOnly Property Finalizar() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Finalizar", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -101,7 +108,7 @@ Namespace My.Resources
         Friend ReadOnly Property impressao40Col40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("impressao40Col40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -111,7 +118,7 @@ Namespace My.Resources
         Friend ReadOnly Property loja_status_aviso() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("loja_status_aviso", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -121,7 +128,7 @@ Namespace My.Resources
         Friend ReadOnly Property loja_status_error() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("loja_status_error", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -131,7 +138,7 @@ Namespace My.Resources
         Friend ReadOnly Property loja_status_fechado() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("loja_status_fechado", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -141,7 +148,7 @@ Namespace My.Resources
         Friend ReadOnly Property loja_status_ok() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("loja_status_ok", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -151,7 +158,7 @@ Namespace My.Resources
         Friend ReadOnly Property loja_virtual() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("loja_virtual", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -161,7 +168,7 @@ Namespace My.Resources
         Friend ReadOnly Property moto() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("moto", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -171,7 +178,7 @@ Namespace My.Resources
         Friend ReadOnly Property wifi16x16SemConexao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("wifi16x16SemConexao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -181,7 +188,7 @@ Namespace My.Resources
         Friend ReadOnly Property wifi40x40SemConexao() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("wifi40x40SemConexao", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -191,7 +198,7 @@ Namespace My.Resources
         Friend ReadOnly Property wifiConexao16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("wifiConexao16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
         
@@ -201,7 +208,7 @@ Namespace My.Resources
         Friend ReadOnly Property wifiConexao40x40() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("wifiConexao40x40", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj,System.Drawing.Bitmap), ImagemEmBranco())
             End Get
         End Property
     End Module
