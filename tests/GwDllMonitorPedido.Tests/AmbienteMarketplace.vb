@@ -1,3 +1,4 @@
+Imports GwDllMonitorPedido
 Imports System.Reflection
 Imports System.Runtime.Serialization
 Imports Newtonsoft.Json
@@ -50,6 +51,65 @@ Public NotInheritable Class AmbienteMarketplace
         Catch ex As TargetInvocationException When ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.StartsWith("Arquivo de licença não foi encontrado!")
         End Try
         Return CType(obj, T)
+    End Function
+
+    ''' <summary>Per 040 class that stops on the licence file while it is made: the members its construction sets after that point.</summary>
+    Private Shared ReadOnly RestoDaConstrucao As New Dictionary(Of Type, String()) From {
+        {GetType(FuncoesApp.Funcoes), {"cadastros", "vendas", "utilitarios", "impressor", "listaPedidos", "CadastroApp", "ifood", "gwMobile", "evraFenApp", "kds"}},
+        {GetType(FuncoesPedidosIFOOD), {"cadastros", "vendas", "impressor", "licenca", "configuracao", "fiscal", "eventoPolling", "listaPedidos",
+                                        "utilitariosLocal", "_pedidosGwMobile", "pedidos"}},
+        {GetType(cls_gw_mobile_funcoes), {"vendas", "listaPedidos", "utilitarios", "licenca", "ifood", "cadastroDll"}},
+        {GetType(cls_pedido_evrafen), {"cadastro", "urls", "licenca", "utilitarios", "ifood", "config"}},
+        {GetType(cls_cadastro_geral), {"vendas", "ifood", "configuracao", "licenca"}},
+        {GetType(cls_utilitarios_local), {}}}
+
+    ''' <summary>An object of tipo as the program holds it after the licence check (040's classes per RestoDaConstrucao; the others as AmbienteVendas makes them).</summary>
+    Public Shared Function AposLicenca(tipo As Type, loja As Integer) As Object
+        If Not RestoDaConstrucao.ContainsKey(tipo) Then
+            Dim outro = AmbienteVendas.AposLicenca(tipo, loja)
+            AmbienteVendas.PreencheLicencas(outro, loja, 1)
+            Return outro
+        End If
+        Dim obj = FormatterServices.GetUninitializedObject(tipo)
+        Try
+            tipo.GetConstructor(Type.EmptyTypes).Invoke(obj, Nothing)
+        Catch ex As TargetInvocationException When ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.StartsWith("Arquivo de licença não foi encontrado!")
+        End Try
+        For Each nome In RestoDaConstrucao(tipo)
+            Dim f = tipo.GetField(nome, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If f.GetValue(obj) Is Nothing Then f.SetValue(obj, AposLicenca(f.FieldType, loja))
+        Next
+        PreencheLicencasDe(obj, loja)
+        ' The constructor's statements after its fields: settings loaded, the licence data read (here in memory).
+        Select Case tipo
+            Case GetType(FuncoesApp.Funcoes)
+                CType(ValorCampo(obj, "configuracao"), MireVel.Configuracao.Funcoes).ObterConfiguracao(0)
+            Case GetType(FuncoesPedidosIFOOD)
+                CType(ValorCampo(obj, "configuracao"), MireVel.Configuracao.Funcoes).ObterConfiguracao(0)
+                tipo.GetMethod("ObterCredenciaisIFood", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, Nothing)
+            Case GetType(cls_cadastro_geral)
+                CType(ValorCampo(obj, "configuracao"), MireVel.Configuracao.Funcoes).ObterConfiguracaoAsync().GetAwaiter().GetResult()
+            Case GetType(cls_gw_mobile_funcoes)
+                CType(ValorCampo(obj, "cadastroDll"), GwCadastro.Operacoes).Produtos.IdLoja = loja
+            Case GetType(cls_pedido_evrafen)
+                CType(ValorCampo(obj, "config"), MireVel.Configuracao.Funcoes).ObterConfiguracao(0)
+                CType(ValorCampo(obj, "cadastro"), GwCadastro.Operacoes).Produtos.IdLoja = loja
+        End Select
+        Return obj
+    End Function
+
+    ''' <summary>The licence objects and settings held by obj's own fields, filled with this store as after a valid file.</summary>
+    Public Shared Sub PreencheLicencasDe(obj As Object, loja As Integer)
+        For Each f In obj.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If f.FieldType Is GetType(GwLicenca.Gw.Licenca) AndAlso f.GetValue(obj) Is Nothing Then f.SetValue(obj, New GwLicenca.Gw.Licenca)
+            If f.FieldType Is GetType(GwLicenca.Gw.Licenca) OrElse f.FieldType Is GetType(MireVel.Configuracao.Funcoes) Then
+                AmbienteVendas.PreencheLicencas(f.GetValue(obj), loja, 1)
+            End If
+        Next
+    End Sub
+
+    Public Shared Function ValorCampo(obj As Object, nome As String) As Object
+        Return obj.GetType().GetField(nome, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
     End Function
 
     ''' <summary>Sets a field of obj (any access level) by name.</summary>

@@ -122,7 +122,7 @@ Public Class MonitorTests
             Dim evento = Task.Run(Function() AmbienteMarketplace.NovaApiMerchant().GetPolling(Nothing)).Result.Single(Function(e) e.fullCode.ToString() = "HANDSHAKE_DISPUTE")
             Dim pedido As New cls_pedido_geral With {.CancelamentoIfood = New List(Of RenegociacaoViewModel) From {
                 New RenegociacaoViewModel With {.Evento = evento, .Handsahke = JsonConvert.DeserializeObject(Of HandshakeDispute)(JsonConvert.SerializeObject(evento.metadata))}}}
-            CType(AmbienteMonitor.Campo(monitor, "funcaoPronto"), FuncoesApp.Funcoes).TratarPedidoCancelamento(pedido)
+            CType(AmbienteMarketplace.ValorCampo(monitor, "funcaoPronto"), FuncoesApp.Funcoes).TratarPedidoCancelamento(pedido)
             Dim chamadas = ambiente.Marketplace.Chamadas.Count
 
             Dim mensagemCliente As String = Nothing
