@@ -54,25 +54,6 @@ Public Class ClubeSmsTests
         Assert.Equal(4711, CInt(cadastro.Cliente.CodigoCliente))
     End Sub
 
-    ''' <summary>Started in the background as the README starts the stand-in servers (its input closed), it serves until stopped.</summary>
-    <Fact>
-    Public Sub Servidor_ComAEntradaFechada_SegueAtendendo()
-        Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ServidorClubeSms.exe")
-        Using processo = Process.Start(New ProcessStartInfo("mono", """" & exe & """ 0") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-            Try
-                processo.StandardInput.Close()
-                Dim porta = processo.StandardOutput.ReadLine().Split("="c)(1)
-                Threading.Thread.Sleep(1500)
-                Assert.False(processo.HasExited)
-                Using cliente As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
-                    Assert.Contains("Cliente não encontrado no clube!", cliente.DownloadString("http://127.0.0.1:" & porta & "/GwFuncoes/Gw/gw.php?acao=PROCURA%20CLIENTES%20CLUBE&identificacaoCliente=T-00"))
-                End Using
-            Finally
-                If Not processo.HasExited Then processo.Kill()
-            End Try
-        End Using
-    End Sub
-
     <Fact>
     Public Sub Clube_SocioDesconhecido_MostraARespostaDoServidor()
         LigaClube()

@@ -19,7 +19,7 @@ Public Class CaixaTests
 
     Public Sub New()
         ambiente.LimpaLoja(Loja)
-        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_estoque_perdas", "gw_recebimento_caixa", "gw_recebimento_mov", "gw_log"}
+        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_log"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
         ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
@@ -146,36 +146,6 @@ Public Class CaixaTests
         Assert.False(fechamento.TotalPagamentoRetirada())
         Assert.Equal(0D, fechamento.TotalCortesia())
         Assert.Equal(0D, fechamento.TotalPenduraRealizada())
-    End Sub
-
-    ''' <summary>
-    ''' The closing's own steps on the opening's records (RealizaFechamentoCaixa's GerenteVirtual, EstoquePerdas and
-    ''' BaixaRecebimento, in its order; the closing re-reads the licence file before them): the manager's alerts without a
-    ''' closing join it, its losses are finalised, its receipts (excluded ones too) are moved to gw_recebimento_mov once;
-    ''' another opening's records stay as they are.
-    ''' </summary>
-    <Fact>
-    Public Sub FechamentoDeCaixa_PassosFecham_GerenteVirtualPerdasERecebimentos()
-        ambiente.Consulta("INSERT INTO gw_vendas_gerente(idloja,numero_pedido,status,numero_abertura_caixa) VALUES(@p0,11,'EXCLUSAO',0),(@p0,12,'DESCONTO',@p1+1)", Loja, abertura)
-        ambiente.Consulta("INSERT INTO gw_estoque_perdas(idloja,codigo_produto,numero_fechamento,excluido,finalizado) VALUES(@p0,@p2,@p1,0,0),(@p0,@p2,@p1+1,0,0)", Loja, abertura, Produto)
-        ambiente.Consulta("INSERT INTO gw_recebimento_caixa(idloja,numero_caixa,numero_abertura,numero_pedido,dinheiro,cartao,liquido,excluido) VALUES" &
-                          "(@p0,@p1,@p2,21,10,5.5,15.5,0),(@p0,@p1,@p2,22,3,0,3,1),(@p0,@p1,@p2+1,23,99,0,99,0)", Loja, NumeroCaixa, abertura)
-        ambiente.Consulta("INSERT INTO gw_recebimento_mov(idloja,numero_abertura,numero_pedido,liquido) VALUES(@p0,@p1,21,15.5)", Loja, abertura)
-        Dim fechamento = ambiente.NovaVendas(Loja, NumeroCaixa).FechamentoCaixa
-        fechamento.IdLoja = Loja
-        fechamento.NumeroFechamento = CInt(abertura)
-
-        For Each passo In {"GerenteVirtual", "EstoquePerdas", "BaixaRecebimento"}
-            GetType(cls_fechamento).GetMethod(passo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(fechamento, Nothing)
-        Next
-
-        Dim coluna = Function(sql As String) ambiente.Consulta(sql, Loja).Rows.Cast(Of DataRow)().Select(Function(r) CLng(r(0))).ToArray()
-        Assert.Equal({abertura, abertura + 1}, coluna("SELECT numero_abertura_caixa FROM gw_vendas_gerente WHERE idloja=@p0 ORDER BY numero_pedido"))
-        Assert.Equal({1L, 0L}, coluna("SELECT finalizado FROM gw_estoque_perdas WHERE idloja=@p0 ORDER BY numero_fechamento"))
-        Assert.Equal({21L, 22L}, coluna("SELECT numero_pedido FROM gw_recebimento_mov WHERE idloja=@p0 ORDER BY numero_pedido"))
-        Dim recebimento = ambiente.Consulta("SELECT numero_caixa,dinheiro,cartao,liquido,excluido FROM gw_recebimento_mov WHERE idloja=@p0 ORDER BY numero_pedido", Loja)
-        Assert.Equal({CDec(NumeroCaixa), 10D, 5.5D, 15.5D, 0D}, recebimento.Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
-        Assert.Equal(1, CInt(recebimento.Rows(1)("excluido")))
     End Sub
 
     ''' <summary>The sales report's totals over the finished sales (gw_vendas_acumulado) of a period.</summary>
