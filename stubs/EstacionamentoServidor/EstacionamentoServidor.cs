@@ -25,8 +25,6 @@ namespace EstacionamentoServidor
     {
         public string TicketPlaca { get; set; }
         public long NumeroPedido { get; set; }
-        public string NomeOperador { get; set; }
-        public DateTime DataHora { get; set; }
     }
 
     public sealed class Servidor : ServidorHttpLocal
@@ -85,7 +83,7 @@ namespace EstacionamentoServidor
             if (rota.EndsWith("/tickets/solicitacao", StringComparison.OrdinalIgnoreCase))
             {
                 lock (_solicitacoes)
-                    _solicitacoes.Add(new Solicitacao { TicketPlaca = ticket, NumeroPedido = long.TryParse((string)corpo["numero_pedido"], out long numero) ? numero : 0, NomeOperador = (string)corpo["nome_operador"], DataHora = DateTime.Now });
+                    _solicitacoes.Add(new Solicitacao { TicketPlaca = ticket, NumeroPedido = long.TryParse((string)corpo["numero_pedido"], out long numero) ? numero : 0 });
                 return Json(200, new JObject(new JProperty("ticket_placa", ticket), new JProperty("json", "Veículo solicitado")));
             }
             return Json(404, new JObject(new JProperty("json", "Rota desconhecida: " + pedido.Rota)));

@@ -17,20 +17,16 @@ namespace FidelidadeServidor
     {
         public string CpfCnpj { get; set; }
         public string NomeCliente { get; set; }
-        public string DDD { get; set; }
-        public string Telefone { get; set; }
-        public string Email { get; set; }
         public decimal Pontos { get; set; }
     }
 
-    /// <summary>A voucher: its number, owner, value and, once redeemed, the store and order that took it.</summary>
+    /// <summary>A voucher: its number, owner, value and, once redeemed, the order that took it.</summary>
     public sealed class Voucher
     {
         public string NumVoucher { get; set; }
         public string CpfCnpj { get; set; }
         public decimal Valor { get; set; }
         public bool Resgatado { get; set; }
-        public long IdLoja { get; set; }
         public long NumeroPedido { get; set; }
     }
 
@@ -48,8 +44,6 @@ namespace FidelidadeServidor
         public string Url => "http://127.0.0.1:" + Porta;
 
         public Cliente Cliente(string cpfCnpj) { lock (_trava) return _clientes.TryGetValue(Digitos(cpfCnpj), out Cliente c) ? c : null; }
-
-        public Voucher Voucher(string numero) { lock (_trava) return _vouchers.TryGetValue(numero ?? "", out Voucher v) ? v : null; }
 
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
@@ -71,9 +65,6 @@ namespace FidelidadeServidor
                     string mensagem = cliente == null ? "Cliente cadastrado no fidelidade!" : "Cliente atualizado no fidelidade!";
                     if (cliente == null) _clientes[cpf] = cliente = new Cliente { CpfCnpj = cpf };
                     cliente.NomeCliente = (string)d["NomeCliente"];
-                    cliente.DDD = (string)d["DDD"];
-                    cliente.Telefone = (string)d["Telefone"];
-                    cliente.Email = (string)d["Email"];
                     return Resposta(200, mensagem, cliente);
                 }
                 if (cliente == null) return Resposta(404, "Cliente não cadastrado no fidelidade!");
@@ -119,7 +110,6 @@ namespace FidelidadeServidor
             if (voucher.Resgatado)
                 return Resposta(400, "Voucher já utilizado no pedido " + voucher.NumeroPedido + "!", dono);
             voucher.Resgatado = true;
-            voucher.IdLoja = long.TryParse((string)d["idLoja"], out long loja) ? loja : 0;
             voucher.NumeroPedido = long.TryParse((string)d["NumeroPedido"], out long numeroPedido) ? numeroPedido : 0;
             return Resposta(200, "Voucher resgatado.", dono, voucher.Valor);
         }
