@@ -31,14 +31,12 @@ namespace ServidorClubeSms
         public string NomeOperador { get; set; }
     }
 
-    /// <summary>An app notification as the PDV API received it (the JSON fields of GwEnum.Model.msgNotificacao).</summary>
+    /// <summary>An app notification as the PDV API received it (the fields of GwEnum.Model.msgNotificacao that are read).</summary>
     public sealed class Notificacao
     {
         public string Room { get; set; }
         public string User { get; set; }
-        public string User_id { get; set; }
         public string Msg { get; set; }
-        public string Data { get; set; }
         public string Comanda { get; set; }
     }
 
