@@ -397,25 +397,35 @@ Partial Public Class Funcoes
         Return nome
     End Function
 
-    ''' <summary>Copies a table of evrafen into the database nomeBd (created when missing), replacing its rows.</summary>
+    ''' <summary>
+    ''' Imports the rows of tabela of the database nomeBd (the folder IndexacaoBd made available) into evrafen's table of that
+    ''' name (made like the source when evrafen has none), under evrafen's own ids: the columns both have, id aside.
+    ''' </summary>
     Public Function CopiaTb(tabela As String, nomeBd As String) As Boolean
         Dim t As String = "`" & tabela.Replace("`", "``") & "`"
-        Dim b As String = "`" & nomeBd.Replace("`", "``") & "`"
-        RealizaConecaoMysqlDataTable("CREATE DATABASE IF NOT EXISTS " & b & "; CREATE TABLE IF NOT EXISTS " & b & "." & t & " LIKE " & t & "; DELETE FROM " & b & "." & t & "; INSERT INTO " & b & "." & t & " SELECT * FROM " & t & ";")
+        Dim origem As String = "`" & nomeBd.Replace("`", "``") & "`." & t
+        RealizaConecaoMysqlDataTable("CREATE TABLE IF NOT EXISTS " & t & " LIKE " & origem)
+        Dim colunasOrigem = ObterColunas(tabela, "", nomeBd)
+        Dim campos As String = String.Join(",", ObterColunas(tabela, "", BancoPadrao).Where(Function(c) Not c.Equals("id", StringComparison.OrdinalIgnoreCase) AndAlso colunasOrigem.Contains(c)).Select(Function(c) "`" & c.Replace("`", "``") & "`"))
+        RealizaConecaoMysqlDataTable("INSERT INTO " & t & " (" & campos & ") SELECT " & campos & " FROM " & origem)
         Return True
     End Function
 
-    ''' <summary>Writes the index definitions (SHOW CREATE TABLE) of each table of nomeBd to pasta\nomeBd_indices.sql.</summary>
+    ''' <summary>
+    ''' Makes the tables of a database folder (another installation's data\evrafen, say) available as the database nomeBd:
+    ''' its files are copied into the server's data folder under that name, which frm_copia_bd lists, imports from and
+    ''' removes afterwards. Returns that folder.
+    ''' </summary>
     Public Function IndexacaoBd(pasta As String, nomeBd As String) As String
-        Dim arquivo As String = Path.Combine(pasta, nomeBd & "_indices.sql")
-        Dim sb As New Text.StringBuilder
-        Dim tabelas As DataTable = ExecutaConsulta("SELECT TABLE_NAME FROM information_schema.TABLES WHERE TABLE_SCHEMA=@b", {New MySqlParameter("@b", nomeBd)})
-        For Each r As DataRow In tabelas.Rows
-            Dim criar As DataTable = RealizaConecaoMysqlDataTable("SHOW CREATE TABLE `" & nomeBd.Replace("`", "``") & "`.`" & r(0).ToString().Replace("`", "``") & "`")
-            If criar.Rows.Count > 0 Then sb.AppendLine(criar.Rows(0)(1).ToString() & ";")
+        Dim servidor As DataRow = RealizaConecaoMysqlDataTable("SELECT @@datadir, @@lower_case_table_names").Rows(0)
+        ' A server that keeps names in lower case looks for the database's folder by its lower-case name.
+        Dim destino As String = Path.Combine(servidor(0).ToString(), If(CInt(servidor(1)) = 1, nomeBd.ToLowerInvariant(), nomeBd))
+        Directory.CreateDirectory(destino)
+        For Each arquivo In Directory.GetFiles(pasta)
+            File.Copy(arquivo, Path.Combine(destino, Path.GetFileName(arquivo)), True)
         Next
-        File.WriteAllText(arquivo, sb.ToString())
-        Return arquivo
+        RealizaConecaoMysqlDataTable("FLUSH TABLES")
+        Return destino
     End Function
 
     ''' <summary>Deletes a store's rows of tabela older than the date given (as yyyy-MM-dd) in campoData.</summary>

@@ -192,8 +192,8 @@ Public Class frm_imp_empresas
 
                             ' IndicadorIE is "1" when the row has an IE and "9" when it is empty
                             ' or Nothing.
+                            vGwFornecedores.InscricaoEstadual = Linha.ie
                             If Not String.IsNullOrEmpty(Linha.ie) Then
-                                vGwFornecedores.InscricaoEstadual = Linha.ie
                                 vGwFornecedores.IndicadorIE = "1"
                             Else
                                 vGwFornecedores.IndicadorIE = "9"

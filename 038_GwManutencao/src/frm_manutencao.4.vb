@@ -107,7 +107,7 @@ Partial Public Class frm_manutencao
     End Sub
 
     Private Sub btnIntegracaoVersaoAtual_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnIntegracaoVersaoAtual.ItemClick
-
+        IntegracaoVersaoAtual()
     End Sub
 
     Private Sub btnAtualizaDashBoard_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAtualizaDashBoard.ItemClick

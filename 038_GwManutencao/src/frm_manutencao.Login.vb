@@ -21,6 +21,7 @@ Partial Public Class frm_manutencao
             cadastro.Operadores.AbreTelaLogin()
 
             If cadastro.Operadores.ConfirmacaoSenha AndAlso cadastro.Operadores.UsuarioMasterAtivo Then
+                RepassaOperador()
                 Me.Visible = True
                 Me.Enabled = True
                 Exit Sub
@@ -33,6 +34,17 @@ Partial Public Class frm_manutencao
             utilitarios.GravaErroGeral(ex, ModuloSistema.Manutencao, True)
         End Try
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Hands the operator the login confirmed on to the registrations the jobs save through (the product import's products
+    ''' and their group/subgroup), as the other programs' logins copy theirs into their engines.
+    ''' </summary>
+    Public Sub RepassaOperador()
+        cadastro.Produtos.CodigoOperadorLogado = cadastro.Operadores.CodigoOperador
+        cadastro.Produtos.NomeOperadorLogado = cadastro.Operadores.NomeCompleto
+        cadastro.Produtos.GrupoSubgrupo.CodigoOperador = cadastro.Operadores.CodigoOperador
+        cadastro.Produtos.GrupoSubgrupo.NomeCompleto = cadastro.Operadores.NomeCompleto
     End Sub
 
 End Class

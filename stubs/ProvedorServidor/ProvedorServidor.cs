@@ -141,6 +141,9 @@ namespace ProvedorServidor
                     File.WriteAllBytes(Path.Combine(_pasta, Regex.Replace(recebido.NomeArquivo, "[^A-Za-z0-9._-]", "_")), recebido.Arquivo);
             }
             if (rota.EndsWith("/api/SetDadosGerenciador", StringComparison.OrdinalIgnoreCase)) return "{\"status\":0,\"msg\":\"\"}";
+            // Closings to send again (api/SetHabilitaFechamento, gw_abertura_caixa with their numbers): the provider's usual return object.
+            if (rota.EndsWith("/api/SetHabilitaFechamento", StringComparison.OrdinalIgnoreCase))
+                return texto.Contains("\"numero_fechamento\"") ? "{\"status\":0,\"msg\":\"\"}" : "{\"status\":1,\"msg\":\"Nenhum fechamento informado!\"}";
             // The closings' endpoints (…/fechamentos/): the file upload answers in JSON, the closing's registration in XML.
             if (rota.EndsWith("/fechamentos/fechamento.php", StringComparison.OrdinalIgnoreCase))
                 return recebido.NomeArquivo != null ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";

@@ -146,4 +146,168 @@ Public Class ManutencaoTests
         Assert.Equal("BALCAO", CStr(planos.Rows(0)("plano2")))
         Assert.Equal("APP", CStr(planos.Rows(1)("plano3")))
     End Sub
+    ''' <summary>
+    ''' A form of the tool as the program makes it after the licence check: its constructor runs on a blank form up to where
+    ''' it reads the licence file (refused here); resto does what the rest of its construction gives it.
+    ''' </summary>
+    Private Shared Function TelaAposLicenca(Of T As Form)(Optional resto As Action(Of T) = Nothing) As T
+        Dim tela = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(T)), T)
+        Dim erro = Assert.Throws(Of TargetInvocationException)(Sub() GetType(T).GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.InnerException.Message)
+        If resto IsNot Nothing Then resto(tela)
+        Return tela
+    End Function
+
+    ''' <summary>
+    ''' The product import: the operator that the login confirmed (the day's master operator, as AbreTelaLogin leaves it) is
+    ''' handed on as LoginAcesso does; then three rows in the model's columns (the sheet saved as CSV) pass the operator
+    ''' checks of GravarProduto and each stops where it reads the licence file again, with the code's own refusal.
+    ''' </summary>
+    <Fact>
+    Public Sub ProdutosImportadosComOOperadorDoLoginAteOArquivoDeLicenca()
+        Dim cadastro = CType(Modulo.GetField("cadastro").GetValue(Nothing), GwCadastro.Operacoes)
+        cadastro.Operadores.CodigoOperador = 9999
+        cadastro.Operadores.NomeCompleto = "USUARIO MASTER"
+        CType(Modulo.GetField("form_manutencao").GetValue(Nothing), GwManutencao.frm_manutencao).RepassaOperador()
+        Dim csv = Path.Combine(ambiente.Pasta, "produtos.csv")
+        Dim linhas = {"Importação de produtos", "Referência;Código;Descrição;Unidade de compra;Fator;Unidade de venda;Preço de compra;Preço de venda",
+                      "7891;101;SUCO DE UVA;UN;1;UN;2,50;6,00;;;;;;;;;;;;0;BEBIDAS;SUCOS", "7892;102;AGUA MINERAL;CX;12;UN;12,00;3,00;;;;;;;;;;;;0;BEBIDAS;AGUAS",
+                      "7893;103;PAO DE QUEIJO;KG;1;KG;20,00;45,00;;;;;;;;;;;;0;SALGADOS;ASSADOS"}
+        File.WriteAllText(csv, String.Join(vbCrLf, linhas) & vbCrLf, Text.Encoding.Default)
+        Dim f = TelaAposLicenca(Of GwManutencao.frm_importacao_produtos)()
+        f.Show()
+        Application.DoEvents()
+        Teclas.Campo(Of DevExpress.XtraGrid.GridControl)(f, "grdControlProdutos").DataSource = cadastro.Produtos.TrataArquivoCSV(csv)
+        Teclas.Campo(Of DevExpress.XtraEditors.LookUpEdit)(f, "cboEmpresa").EditValue = Loja
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            f.ImportaProdutos()
+            Assert.True(mensagens.Disse("Operação concluída com erros!"), mensagens.ToString())
+        End Using
+        Dim ocorrencia = Teclas.Campo(Of Control)(f, "txtOcorrencia").Text
+        f.Close()
+        Assert.DoesNotContain("operador", ocorrencia)
+        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(ocorrencia, "Arquivo de licença não foi encontrado!").Count)
+    End Sub
+
+    ''' <summary>The supplier import: a row without a state registration keeps its own (none), not the previous row's.</summary>
+    <Fact>
+    Public Sub FornecedoresImportadosComSuaPropriaInscricao()
+        ambiente.Consulta("DELETE FROM gw_fornecedores WHERE cnpj IN ('11222333000181','44555666000172')")
+        Dim csv = Path.Combine(ambiente.Pasta, "fornecedores.csv")
+        File.WriteAllText(csv, "Cadastro de fornecedores" & vbCrLf & "Razão;Fantasia;CNPJ;IE" & vbCrLf &
+                          "DISTRIBUIDORA UM LTDA;DIST UM;11.222.333/0001-81;86123456" & vbCrLf & "ATACADO DOIS LTDA;;44.555.666/0001-72;" & vbCrLf, Text.Encoding.Default)
+        Dim f As New GwManutencao.frm_imp_empresas
+        f.Show()
+        Application.DoEvents()
+        Teclas.Campo(Of DevExpress.XtraGrid.GridControl)(f, "grdControlEmpresa").DataSource = New SyvonexWeb.cls_cadastro_fornecedor().TrataArquivoCSVFornecedores(csv)
+        Using mensagens As New RespondeMensagens(DialogResult.OK)
+            f.Importa()
+            Assert.True(mensagens.Disse("Cadastros concluído com sucesso!"), mensagens.ToString())
+        End Using
+        f.Close()
+        Dim gravados = ambiente.Consulta("SELECT cnpj,ie,indicador_ie FROM gw_fornecedores WHERE cnpj IN ('11222333000181','44555666000172') ORDER BY cnpj")
+        Assert.Equal({"86123456", "1", "", "9"}, {gravados.Rows(0)("ie"), gravados.Rows(0)("indicador_ie"), gravados.Rows(1)("ie"), gravados.Rows(1)("indicador_ie")}.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The database copy: a folder holding another database's tables (made here from a database of this server, whose files
+    ''' are copied out before it is dropped) is indexed as AbreDiretorioBd does with the folder picked, its tables are listed,
+    ''' and the chosen one is imported into evrafen's, under new ids; the table not chosen is left alone.
+    ''' </summary>
+    <Fact>
+    Public Sub PastaDeOutroBancoEImportadaNasTabelasEscolhidas()
+        Const origem = "origem_copia_bd"
+        Dim nomeBd = "BdTemp" & Loja
+        For Each comando In {"DROP DATABASE IF EXISTS " & origem, "DROP DATABASE IF EXISTS " & nomeBd, "CREATE DATABASE " & origem,
+                         "CREATE TABLE " & origem & ".gw_grupo LIKE gw_grupo", "CREATE TABLE " & origem & ".gw_produto LIKE gw_produto",
+                         "CREATE TABLE " & origem & ".gw_financeiro_contas LIKE gw_financeiro_contas", "CREATE TABLE " & origem & ".gw_compras_entrada LIKE gw_compras_entrada",
+                         "INSERT INTO " & origem & ".gw_grupo(id,idloja,grupo,subgrupo,excluido) VALUES(1,@p0,'BEBIDAS','SUCOS',0),(2,@p0,'BEBIDAS','AGUAS',0)",
+                         "INSERT INTO " & origem & ".gw_produto(codigo,idloja,descricao) VALUES(1,@p0,'PRODUTO NAO ESCOLHIDO')", "FLUSH TABLES"}
+            ambiente.Consulta(comando, Loja)
+        Next
+        ambiente.Consulta("DELETE FROM gw_grupo WHERE idloja=@p0", Loja)
+        Dim pasta = Path.Combine(ambiente.Pasta, "bd_origem")
+        Directory.CreateDirectory(pasta)
+        For Each arquivo In Directory.GetFiles(Path.Combine(CStr(ambiente.Consulta("SELECT @@datadir").Rows(0)(0)), origem))
+            File.Copy(arquivo, Path.Combine(pasta, Path.GetFileName(arquivo)))
+        Next
+        ambiente.Consulta("DROP DATABASE " & origem)
+        Try
+            Using mensagens As New RespondeMensagens(DialogResult.OK)
+                Dim f As New GwManutencao.frm_copia_bd
+                f.Show()
+                Application.DoEvents()
+                GetType(GwManutencao.frm_copia_bd).GetField("nomeBd", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, nomeBd)
+                CType(GetType(GwManutencao.frm_copia_bd).GetField("utilitarios", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), CytaRio.Funcoes).IndexacaoBd(pasta, nomeBd)
+                f.CarregaListaTb()
+                Dim vista = Teclas.Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "grdViewTb")
+                Dim tabelas = Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "tabela"))).ToList()
+                Assert.Equal({"gw_compras_entrada", "gw_financeiro_contas", "gw_grupo", "gw_produto"}, tabelas.OrderBy(Function(t) t).ToArray())
+                vista.SelectRow(tabelas.IndexOf("gw_grupo"))
+                f.Importacao()
+                Assert.True(mensagens.Disse("Importação concluída com sucesso!"), mensagens.ToString())
+                f.Close()
+            End Using
+            Dim grupos = ambiente.Consulta("SELECT id,subgrupo FROM gw_grupo WHERE idloja=@p0 ORDER BY subgrupo", Loja)
+            Assert.Equal({"AGUAS", "SUCOS"}, grupos.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("subgrupo"))).ToArray())
+            Assert.Empty(ambiente.Consulta("SELECT id FROM gw_produto WHERE idloja=@p0", Loja).Rows)
+        Finally
+            ambiente.Consulta("DROP DATABASE IF EXISTS " & nomeBd)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The closings' resend: the closings found for the store and dates, two of them ticked, are posted to the provider (the
+    ''' stand-in, through the provider setting) and marked to be integrated again; the one not ticked stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub FechamentosEscolhidosSaoReenviadosEMarcados()
+        Using provedor As New ProvedorServidor.ServidorProvedor()
+            Dim utilitarios As New CytaRio.Funcoes
+            utilitarios.GravaArquivoINI("", "URLS", "PROVEDOR", provedor.Url)
+            Dim fechamentos = Enumerable.Range(0, 3).Select(Function(i) ambiente.InsereAbertura(Loja, 1, 21, "JOAO", 50D)).ToArray()
+            ambiente.Consulta("UPDATE gw_abertura_caixa SET integracao='1' WHERE idloja=@p0", Loja)
+            Dim f = TelaAposLicenca(Of GwManutencao.frm_fechamento_reenvio)(
+                Sub(t)
+                    GetType(GwManutencao.frm_fechamento_reenvio).GetField("vendas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(t, ambiente.NovaVendas(Loja, 1))
+                    GetType(GwManutencao.frm_fechamento_reenvio).GetMethod("InitializeComponent", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, Nothing)
+                    t.CriaGrid()
+                End Sub)
+            Using mensagens As New RespondeMensagens(DialogResult.Yes)
+                ' Showing the screen lists the licence's stores, which re-reads the licence file and is refused here.
+                f.Show()
+                Application.DoEvents()
+                Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+                ' The refusal skips the new search that sets today's dates: the operator starts one (F3).
+                f.NovaConsulta()
+                Teclas.Campo(Of DevExpress.XtraEditors.LookUpEdit)(f, "cboEmpresa").EditValue = Loja
+                f.PesquisaFechamentos()
+                Dim vista = Teclas.Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "grdViewFechamentos")
+                Assert.Equal(3, vista.RowCount)
+                vista.SelectRow(0)
+                vista.SelectRow(2)
+                f.ReenviarFechamentos()
+                Assert.True(mensagens.Disse("Operação concluída com sucesso!"), mensagens.ToString() & Erros())
+            End Using
+            f.Close()
+            Dim envio = provedor.Recebidos.Single(Function(r) r.Caminho.EndsWith("/api/SetHabilitaFechamento"))
+            Assert.Equal(CLng(Loja), envio.IdLoja)
+            Dim marcados = ambiente.Consulta("SELECT numero_fechamento FROM gw_abertura_caixa WHERE idloja=@p0 AND integracao='0' ORDER BY numero_fechamento", Loja)
+            Assert.Equal({fechamentos(0), fechamentos(2)}, marcados.Rows.Cast(Of DataRow)().Select(Function(r) CLng(r(0))).ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>The ribbon's integration button runs the integration to the current version (clients' full names filled).</summary>
+    <Fact>
+    Public Sub BotaoDeIntegracaoExecutaAIntegracao()
+        ambiente.Consulta("DELETE FROM gw_clientes WHERE idloja=@p0", Loja)
+        ambiente.Consulta("INSERT INTO gw_clientes(idloja,nome,sobrenome,nome_completo,excluido) VALUES(@p0,'ANA','SOUZA','',0)", Loja)
+        Dim f As New GwManutencao.frm_manutencao
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            Teclas.Campo(Of DevExpress.XtraBars.BarButtonItem)(f, "btnIntegracaoVersaoAtual").PerformClick()
+            Assert.True(mensagens.Disse("Você confirma a integração para a versão atual?"), mensagens.ToString())
+        End Using
+        f.Dispose()
+        Assert.Equal("ANA SOUZA", CStr(ambiente.Consulta("SELECT nome_completo FROM gw_clientes WHERE idloja=@p0", Loja).Rows(0)(0)))
+    End Sub
 End Class
