@@ -399,14 +399,14 @@ Partial Public Class Funcoes
 
     ''' <summary>
     ''' Imports the rows of tabela of the database nomeBd (the folder IndexacaoBd made available) into evrafen's table of that
-    ''' name (made like the source when evrafen has none), under evrafen's own ids: the columns both have, id aside.
+    ''' name (made like the source when evrafen has none) as they are, ids included: the columns both tables have.
     ''' </summary>
     Public Function CopiaTb(tabela As String, nomeBd As String) As Boolean
         Dim t As String = "`" & tabela.Replace("`", "``") & "`"
         Dim origem As String = "`" & nomeBd.Replace("`", "``") & "`." & t
         RealizaConecaoMysqlDataTable("CREATE TABLE IF NOT EXISTS " & t & " LIKE " & origem)
         Dim colunasOrigem = ObterColunas(tabela, "", nomeBd)
-        Dim campos As String = String.Join(",", ObterColunas(tabela, "", BancoPadrao).Where(Function(c) Not c.Equals("id", StringComparison.OrdinalIgnoreCase) AndAlso colunasOrigem.Contains(c)).Select(Function(c) "`" & c.Replace("`", "``") & "`"))
+        Dim campos As String = String.Join(",", ObterColunas(tabela, "", BancoPadrao).Where(Function(c) colunasOrigem.Contains(c)).Select(Function(c) "`" & c.Replace("`", "``") & "`"))
         RealizaConecaoMysqlDataTable("INSERT INTO " & t & " (" & campos & ") SELECT " & campos & " FROM " & origem)
         Return True
     End Function

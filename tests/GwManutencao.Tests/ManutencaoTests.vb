@@ -212,20 +212,21 @@ Public Class ManutencaoTests
     ''' <summary>
     ''' The database copy: a folder holding another database's tables (made here from a database of this server, whose files
     ''' are copied out before it is dropped) is indexed as AbreDiretorioBd does with the folder picked, its tables are listed,
-    ''' and the chosen one is imported into evrafen's, under new ids; the table not chosen is left alone.
+    ''' and the chosen one is imported into evrafen's as it is (ids kept); the table not chosen is left alone.
     ''' </summary>
     <Fact>
     Public Sub PastaDeOutroBancoEImportadaNasTabelasEscolhidas()
         Const origem = "origem_copia_bd"
         Dim nomeBd = "BdTemp" & Loja
+        ambiente.Consulta("DELETE FROM gw_grupo WHERE idloja=@p0", Loja)
+        Dim id = CLng(ambiente.Consulta("SELECT IFNULL(MAX(id),0)+1 FROM gw_grupo").Rows(0)(0))
         For Each comando In {"DROP DATABASE IF EXISTS " & origem, "DROP DATABASE IF EXISTS " & nomeBd, "CREATE DATABASE " & origem,
                          "CREATE TABLE " & origem & ".gw_grupo LIKE gw_grupo", "CREATE TABLE " & origem & ".gw_produto LIKE gw_produto",
                          "CREATE TABLE " & origem & ".gw_financeiro_contas LIKE gw_financeiro_contas", "CREATE TABLE " & origem & ".gw_compras_entrada LIKE gw_compras_entrada",
-                         "INSERT INTO " & origem & ".gw_grupo(id,idloja,grupo,subgrupo,excluido) VALUES(1,@p0,'BEBIDAS','SUCOS',0),(2,@p0,'BEBIDAS','AGUAS',0)",
+                         "INSERT INTO " & origem & ".gw_grupo(id,idloja,grupo,subgrupo,excluido) VALUES(@p1,@p0,'BEBIDAS','SUCOS',0),(@p1+1,@p0,'BEBIDAS','AGUAS',0)",
                          "INSERT INTO " & origem & ".gw_produto(codigo,idloja,descricao) VALUES(1,@p0,'PRODUTO NAO ESCOLHIDO')", "FLUSH TABLES"}
-            ambiente.Consulta(comando, Loja)
+            ambiente.Consulta(comando, Loja, id)
         Next
-        ambiente.Consulta("DELETE FROM gw_grupo WHERE idloja=@p0", Loja)
         Dim pasta = Path.Combine(ambiente.Pasta, "bd_origem")
         Directory.CreateDirectory(pasta)
         For Each arquivo In Directory.GetFiles(Path.Combine(CStr(ambiente.Consulta("SELECT @@datadir").Rows(0)(0)), origem))
@@ -249,7 +250,7 @@ Public Class ManutencaoTests
                 f.Close()
             End Using
             Dim grupos = ambiente.Consulta("SELECT id,subgrupo FROM gw_grupo WHERE idloja=@p0 ORDER BY subgrupo", Loja)
-            Assert.Equal({"AGUAS", "SUCOS"}, grupos.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("subgrupo"))).ToArray())
+            Assert.Equal({"AGUAS " & (id + 1), "SUCOS " & id}, grupos.Rows.Cast(Of DataRow)().Select(Function(r) r("subgrupo") & " " & r("id")).ToArray())
             Assert.Empty(ambiente.Consulta("SELECT id FROM gw_produto WHERE idloja=@p0", Loja).Rows)
         Finally
             ambiente.Consulta("DROP DATABASE IF EXISTS " & nomeBd)
