@@ -160,9 +160,14 @@ Partial Public Class Funcoes
         Return ""
     End Function
 
-    ''' <summary>Downloads origem (http(s)/ftp address, or a file path) to destino. False when it fails.</summary>
+    ''' <summary>
+    ''' Downloads origem (http(s)/ftp address, or a file path) to destino. False when it fails. An address on the vendor's
+    ''' site (evrafen.com.br) goes to [URLS] SITE of Gwconfig.ini where that key is set.
+    ''' </summary>
     Public Function DownLoadArquivo(origem As String, destino As String) As Boolean
         Try
+            Dim site As RegularExpressions.Match = RegularExpressions.Regex.Match(origem, "^https?://(www\.)?evrafen\.com\.br", RegularExpressions.RegexOptions.IgnoreCase)
+            If site.Success Then origem = GwEnum.Urls.Le("SITE", site.Value) & origem.Substring(site.Length)
             Dim pasta As String = Path.GetDirectoryName(destino)
             If Not String.IsNullOrEmpty(pasta) AndAlso Not Directory.Exists(pasta) Then Directory.CreateDirectory(pasta)
             If origem.StartsWith("http", StringComparison.OrdinalIgnoreCase) OrElse origem.StartsWith("ftp", StringComparison.OrdinalIgnoreCase) Then

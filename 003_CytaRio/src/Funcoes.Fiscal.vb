@@ -34,11 +34,14 @@ Partial Public Class Funcoes
         Return ""
     End Function
 
-    ''' <summary>The 7-digit IBGE code of a town from the table gw_codigos_municipios (municipio, uf, codigo); "" when absent.</summary>
+    ''' <summary>
+    ''' The 7-digit IBGE code of a town (the state as sigla or name) from mivilio_municipio (uf, codigo, municipio), the table
+    ''' that GwCadastro's cls_codigos_municipios fills; "" when absent.
+    ''' </summary>
     Public Function ObterCodigoMunicipio7Digitos(cidade As Object, estado As Object) As String
-        Dim dt As DataTable = ExecutaConsulta("SELECT codigo FROM gw_codigos_municipios WHERE municipio=@m AND uf=@u LIMIT 1",
+        Dim dt As DataTable = ExecutaConsulta("SELECT codigo FROM mivilio_municipio WHERE municipio=@m AND uf=@u LIMIT 1",
                                               {New MySql.Data.MySqlClient.MySqlParameter("@m", RemoveAcentuacao(If(cidade, "").ToString()).Trim().ToUpperInvariant()),
-                                               New MySql.Data.MySqlClient.MySqlParameter("@u", If(estado, "").ToString().Trim().ToUpperInvariant())})
+                                               New MySql.Data.MySqlClient.MySqlParameter("@u", ObterSiglaEstadoPeloCodigo(ObterCodigoEstado2Digitos(estado)))})
         If dt.Rows.Count = 0 Then Return ""
         Return dt.Rows(0)(0).ToString()
     End Function

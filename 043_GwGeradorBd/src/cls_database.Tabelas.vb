@@ -20,7 +20,7 @@ Partial Public Class cls_database
                 New funcao(AddressOf gw_cartaonumero),
                 New funcao(AddressOf gw_checkout_config),
                 New funcao(AddressOf gw_checkout_cupom),
-                New funcao(AddressOf gw_codigos_municipios),
+                New funcao(AddressOf mivilio_municipio),
                 New funcao(AddressOf gw_comissao_setor),
                 New funcao(AddressOf gw_compras_duplicatas),
                 New funcao(AddressOf gw_config_bina),
@@ -249,17 +249,17 @@ Partial Public Class cls_database
         superQuery = ""
     End Sub
 
-    Public Sub gw_codigos_municipios()
+    Public Sub mivilio_municipio()
         On Error Resume Next
 
-        _statusTexto = "Tabela gw_codigos_municipios..."
+        _statusTexto = "Tabela mivilio_municipio..."
 
-        superQuery += utilitarios.CriaQueryProcedure("gw_codigos_municipios", "", TipoCampoTabela.pk)
-        superQuery += utilitarios.CriaQueryProcedure("gw_codigos_municipios", "codigo", TipoCampoTabela.VARCHAR, 100)
-        superQuery += utilitarios.CriaQueryProcedure("gw_codigos_municipios", "municipio", TipoCampoTabela.VARCHAR, 100)
-        superQuery += utilitarios.CriaQueryProcedure("gw_codigos_municipios", "uf", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("mivilio_municipio", "", TipoCampoTabela.pk)
+        superQuery += utilitarios.CriaQueryProcedure("mivilio_municipio", "codigo", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("mivilio_municipio", "municipio", TipoCampoTabela.VARCHAR, 100)
+        superQuery += utilitarios.CriaQueryProcedure("mivilio_municipio", "uf", TipoCampoTabela.VARCHAR, 100)
 
-        superQuery += utilitarios.CriaQueryProcedure("gw_codigos_municipios", "codigo", TipoCampoTabela.Indice)
+        superQuery += utilitarios.CriaQueryProcedure("mivilio_municipio", "codigo", TipoCampoTabela.Indice)
 
         utilitarios.RealizaConecaoMysqlDataTable(superQuery, localConexao, _idLojaBd, mdl_geral.GwTabelas.Evrafen)
         superQuery = ""

@@ -3,6 +3,8 @@
 // whose multipart file it also keeps by name; fechamentos/fechamento.php and gravanumerofechamento.php answered as 014 reads them),
 // serves the scheduled registrations (api/GetCadastrosAgendado, confirmed by api/SetCadastroAgendamento) and the external
 // commands (api/GetComandoGerenciador) that were put into it, and refuses every licence call (api/sistema/...).
+// As the vendor's site ([URLS] SITE) it serves the tables that GwCadastro downloads: download/codigoMunicipio.csv (a few
+// municipalities of its own, in the IBGE layout, Latin-1) and download/cfop.csv.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -69,8 +71,36 @@ namespace ProvedorServidor
             }
         }
 
+        // The municipalities: state code, state, (regions left empty), municipality, its full IBGE code, name.
+        private static readonly string[] Municipios =
+        {
+            "35;São Paulo;;;;;50308;3550308;São Paulo", "35;São Paulo;;;;;09502;3509502;Campinas",
+            "35;São Paulo;;;;;48708;3548708;São Bernardo do Campo", "33;Rio de Janeiro;;;;;04557;3304557;Rio de Janeiro",
+            "33;Rio de Janeiro;;;;;03302;3303302;Niterói", "31;Minas Gerais;;;;;06200;3106200;Belo Horizonte",
+            "41;Paraná;;;;;06902;4106902;Curitiba", "53;Distrito Federal;;;;;00108;5300108;Brasília",
+        };
+
+        private static readonly string[] Cfops =
+        {
+            "1.102;Compra para comercializacao", "5.102;Venda de mercadoria adquirida ou recebida de terceiros",
+            "5.405;Venda de mercadoria sujeita ao regime de substituicao tributaria", "6.102;Venda de mercadoria adquirida ou recebida de terceiros",
+        };
+
+        /// <summary>A table of the site's download/ folder as the vendor's files come (header line, CR LF); null for any other address.</summary>
+        private static string Planilha(string rota)
+        {
+            if (rota.EndsWith("/download/codigoMunicipio.csv", StringComparison.OrdinalIgnoreCase))
+                return "UF;Nome_UF;Regiao Geografica Intermediaria;Nome Regiao Geografica Intermediaria;Regiao Geografica Imediata;" +
+                       "Nome Regiao Geografica Imediata;Municipio;Codigo Municipio Completo;Nome_Municipio\r\n" + string.Join("\r\n", Municipios) + "\r\n";
+            if (rota.EndsWith("/download/cfop.csv", StringComparison.OrdinalIgnoreCase))
+                return "CFOP;DESCRICAO\r\n" + string.Join("\r\n", Cfops) + "\r\n";
+            return null;
+        }
+
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
+            string planilha = pedido.Metodo == "GET" ? Planilha(pedido.Caminho.Split('?')[0]) : null;
+            if (planilha != null) return new RespostaHttp(200, "text/csv; charset=iso-8859-1", Encoding.GetEncoding("ISO-8859-1").GetBytes(planilha));
             string resposta = Responder(pedido.Metodo, pedido.Caminho, pedido.Dados, out int status, out string tipo);
             return new RespostaHttp(status, tipo + "; charset=utf-8", resposta);
         }

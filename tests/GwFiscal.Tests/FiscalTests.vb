@@ -61,6 +61,24 @@ Public Class FiscalTests
         Assert.Equal("MARIA DA SILVA", nota.Destinatario.xNome)
     End Sub
 
+    ''' <summary>The NFC-e's issuer, a store in São Paulo, takes its municipality code from the table that 043's post-update loads.</summary>
+    <Fact>
+    Public Sub DocEmitenteNfce_LojaEmSaoPaulo_CodigoDoMunicipio()
+        ambiente.Consulta("DELETE FROM mivilio_municipio WHERE codigo=@p0", "3550308")
+        ' The row as cls_codigos_municipios.AtualizaTabelaCfopOnline writes it from the site's codigoMunicipio.csv.
+        ambiente.Consulta("INSERT INTO mivilio_municipio (uf, codigo, municipio) VALUES ('SP', @p0, 'Sao Paulo')", "3550308")
+        ambiente.GravaVenda(505)
+        Dim fiscal = ambiente.NovoEmissor()
+        fiscal.Inicializar()
+        Dim nota As New ACBrLib.NFe.NotaFiscal
+        Dim emitente = GetType(GwFiscal.Emissor.Funcoes).GetMethod("DocEmitente", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        emitente.Invoke(fiscal, {nota, Parametro(TipoEmissorSistema.NFCE, 505)})
+
+        Assert.Equal(3550308L, nota.Emitente.cMun)
+        Assert.Equal("SP", nota.Emitente.UF)
+    End Sub
+
     <Fact>
     Public Sub EmitirCupomNfce_PedidoSemItens_RecusadoSemGravarCupom()
         Dim fiscal = ambiente.NovoEmissor()

@@ -5,18 +5,26 @@ Imports Xunit
 
 ''' <summary>
 ''' Runs GwGeradorBd's cls_database.CriaBancoDados once on a server without evrafen (the MariaDB of Gwconfig.ini,
-''' 127.0.0.1:3306, or the port in GW_TESTE_PORTA), as frm_gerador does, and keeps what the run reported.
+''' 127.0.0.1:3306, or the port in GW_TESTE_PORTA), as frm_gerador does, and keeps what the run reported. The vendor's
+''' site of its post-update downloads ([URLS] SITE) is the provider stand-in.
 ''' </summary>
 Public Class BancoGerado
+    Implements IDisposable
 
     Public Shared ReadOnly Porta As String = If(Environment.GetEnvironmentVariable("GW_TESTE_PORTA"), "3306")
     Public Shared ReadOnly Conexao As String = "server=127.0.0.1;port=" & Porta & ";user=root;password=<senha_do_banco>;SslMode=None;AllowPublicKeyRetrieval=true"
     Public ReadOnly Status As New List(Of String)
+    Public ReadOnly Site As New ProvedorServidor.ServidorProvedor()
 
     Public Sub New()
-        File.WriteAllText("C:\EvraFen\Gwconfig.ini", "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "PORTA=" & Porta & vbCrLf)
+        File.WriteAllText("C:\EvraFen\Gwconfig.ini", "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "PORTA=" & Porta & vbCrLf &
+                          "[URLS]" & vbCrLf & "SITE=" & Site.Url & vbCrLf)
         Executa("DROP DATABASE IF EXISTS evrafen")
         Gera("")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Site.Dispose()
     End Sub
 
     ''' <summary>One run for the store id (empty: the main database), as frm_gerador.AcionaThread does.</summary>
