@@ -14,8 +14,8 @@ Partial Public Class Funcoes
     End Property
 
     ''' <summary>
-    ''' Encrypts or decrypts texto with ChaveCriptografia. Without a key the part's class gives Nothing, as it
-    ''' does for any failure.
+    ''' Encrypts or decrypts texto with ChaveCriptografia (the part's class fits a short or empty key to the
+    ''' algorithm's smallest size); Nothing for any failure.
     ''' </summary>
     Public Function Criptografia(texto As Object, operacao As CytaRio.Criptografia.Operacao) As String
         Dim valor As String = If(texto Is Nothing OrElse IsDBNull(texto), "", texto.ToString())

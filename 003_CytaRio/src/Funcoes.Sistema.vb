@@ -75,10 +75,10 @@ Partial Public Class Funcoes
         Return r.Content
     End Function
 
-    ''' <summary>A short link through the TinyURL service; the link itself when the service fails.</summary>
+    ''' <summary>A short link through the TinyURL service ([URLS] ENCURTADOR of Gwconfig.ini); the link itself when the service fails.</summary>
     Public Function GeraLinkCurtoTiny(link As String) As String
         Try
-            Dim r As IRestResponse = WebService("https://tinyurl.com/api-create.php?url=" & Uri.EscapeDataString(link), New RestRequest(Method.GET), 10000)
+            Dim r As IRestResponse = WebService(GwEnum.Urls.Le("ENCURTADOR", "https://tinyurl.com/api-create.php") & "?url=" & Uri.EscapeDataString(link), New RestRequest(Method.GET), 10000)
             If r.IsSuccessful AndAlso Not String.IsNullOrEmpty(r.Content) AndAlso r.Content.StartsWith("http") Then Return r.Content.Trim()
         Catch ex As Exception
             _ocorrencia = ex.Message
@@ -86,10 +86,10 @@ Partial Public Class Funcoes
         Return link
     End Function
 
-    ''' <summary>True when an outside host answers over HTTP.</summary>
+    ''' <summary>True when an outside host ([URLS] INTERNET of Gwconfig.ini) answers over HTTP.</summary>
     Public Function ValidaConexaoInternet() As Boolean
         Try
-            Dim req As HttpWebRequest = CType(WebRequest.Create("http://www.google.com"), HttpWebRequest)
+            Dim req As HttpWebRequest = CType(WebRequest.Create(GwEnum.Urls.Le("INTERNET", "http://www.google.com")), HttpWebRequest)
             req.Timeout = 5000
             Using resp = req.GetResponse()
             End Using

@@ -390,10 +390,22 @@ Partial Public Class Funcoes
         Return _ocorrencia = "OK"
     End Function
 
-    ''' <summary>Copies a table into tabela_bkp_yyyyMMddHHmmss (structure and rows) before a bulk change; returns its name.</summary>
-    Public Function BackupIndividualTabela(tabela As String, Optional idLoja As Object = "") As String
+    ''' <summary>
+    ''' Copies a table into tabela_bkp_yyyyMMddHHmmss (structure and rows) before a bulk change; returns its name. The backup's
+    ''' folder that callers name (e.g. "Backup Manual\Backup gw_produto_mov…") also receives the rows, with their schema, in
+    ''' PastaSistema\Backup\nomeBackup\tabela.xml (DataTable.ReadXml reads them back).
+    ''' </summary>
+    Public Function BackupIndividualTabela(tabela As String, Optional nomeBackup As String = "") As String
         Dim nome As String = tabela & "_bkp_" & Date.Now.ToString("yyyyMMddHHmmss")
         RealizaConecaoMysqlDataTable("CREATE TABLE `" & nome.Replace("`", "``") & "` LIKE `" & tabela.Replace("`", "``") & "`; INSERT INTO `" & nome.Replace("`", "``") & "` SELECT * FROM `" & tabela.Replace("`", "``") & "`;")
+        If Not String.IsNullOrEmpty(nomeBackup) Then
+            Dim arquivo As String = PastaSistema & "Backup\" & nomeBackup & "\" & tabela & ".xml"
+            Dim pasta As String = Path.GetDirectoryName(arquivo)
+            If Not String.IsNullOrEmpty(pasta) AndAlso Not Directory.Exists(pasta) Then Directory.CreateDirectory(pasta)
+            Dim dados As DataTable = RealizaConecaoMysqlDataTable("SELECT * FROM `" & nome.Replace("`", "``") & "`")
+            dados.TableName = tabela
+            dados.WriteXml(arquivo, XmlWriteMode.WriteSchema)
+        End If
         Return nome
     End Function
 
@@ -418,11 +430,10 @@ Partial Public Class Funcoes
         Return arquivo
     End Function
 
-    ''' <summary>Deletes a store's rows of tabela older than the date given (as yyyy-MM-dd) in campoData.</summary>
-    Public Function DeletarRegistroAntigos(tabela As String, idLoja As String, campoData As String, Optional dataLimite As Object = Nothing) As Integer
-        Dim limite As Date = If(dataLimite Is Nothing, Date.Today.AddYears(-1), CDate(dataLimite))
-        Dim dt As DataTable = ExecutaConsulta("DELETE FROM `" & tabela.Replace("`", "``") & "` WHERE idloja=@loja AND `" & campoData.Replace("`", "``") & "`<@limite; SELECT ROW_COUNT();",
-                                              {New MySqlParameter("@loja", idLoja), New MySqlParameter("@limite", limite)})
+    ''' <summary>Deletes a store's rows of tabela that the caller's condition selects (e.g. "data_base>='…' and data_base<='…'").</summary>
+    Public Function DeletarRegistroAntigos(tabela As String, idLoja As String, condicao As String) As Integer
+        Dim dt As DataTable = ExecutaConsulta("DELETE FROM `" & tabela.Replace("`", "``") & "` WHERE idloja=@loja AND (" & condicao & "); SELECT ROW_COUNT();",
+                                              {New MySqlParameter("@loja", idLoja)})
         If dt.Rows.Count > 0 Then Return CInt(dt.Rows(0)(0))
         Return 0
     End Function

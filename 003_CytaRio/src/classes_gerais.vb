@@ -94,7 +94,6 @@ Partial Public Class Criptografia
                 Dim validSize As Integer = 0
                 If currentProposedKeySize > diff Then
                     validSize = diff + CInt(Math.Ceiling((currentProposedKeySize - diff) / skipLength)) * skipLength
-                    keyLength = validSize \ 8
 
                 Else
                     validSize = diff
@@ -102,6 +101,7 @@ Partial Public Class Criptografia
                 End If
 
                 If currentProposedKeySize < validSize Then
+                    keyLength = validSize \ 8
                 End If
             End If
         End If

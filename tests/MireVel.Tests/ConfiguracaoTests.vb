@@ -144,7 +144,7 @@ Public Class ConfiguracaoTests
     End Sub
 
     <Fact>
-    Public Sub GravarFiscal_GuardaASenhaDoCertificadoCifradaComAChaveDoCodigo()
+    Public Sub GravarFiscal_GuardaASenhaDoCertificadoCifradaEAConfiguracaoALeDeVolta()
         CadastraCaixaEGeral(Loja)
         Dim configuracao = ambiente.NovaConfiguracao(NumeroCaixa, Loja)
         configuracao.GravarFiscal(Loja, NumeroCaixa, True, "CHAVE", Filial, "FANTASIA", "RAZAO", "11222333000181", "123", "456", "1", "CSC",
@@ -157,6 +157,11 @@ Public Class ConfiguracaoTests
         Assert.Equal("Rio de Janeiro", linha("municipio_mult").ToString())
         Assert.Equal("33", linha("cuf_mult").ToString())
         Assert.Equal(Filial.ToString(), linha("id_loja_nfce_mult").ToString())
+        ' The key of the code is shorter than Rijndael's smallest (16 characters): it is fitted, the password is kept.
+        Assert.NotEqual("", linha("senha_certificado_mult").ToString())
+        Dim releitura = ambiente.NovaConfiguracao(NumeroCaixa, Loja)
+        Assert.True(releitura.ObterConfiguracao())
+        Assert.Equal("senha-do-pfx", releitura.Caixa.NFCeSenhaCertificadoMult)
     End Sub
 
     <Fact>

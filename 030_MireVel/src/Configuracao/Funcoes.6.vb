@@ -43,9 +43,9 @@ Partial Public Class Funcoes
             Caixa.NFCeCodigoSegurancaMult = dt.Rows(0)("codigo_seg_nfce_mult")
             ' Backslashes become forward slashes, so "C:\cert\a.pfx" is stored as "C:/cert/a.pfx".
             Caixa.NFCeCertificadoMult = dt.Rows(0)("caminho_certificado_mult").ToString().Replace("\", "/")
-            ' The certificate password is stored encrypted and is only decrypted here at load
-            ' time.
-            Caixa.NFCeSenhaCertificadoMult = utilitarios.Descriptografa(dt.Rows(0)("senha_certificado_mult"), "CHAVE_CRIPTOGRAFIA")
+            ' The certificate password is stored encrypted (GravarFiscal, with the same key) and is
+            ' only decrypted here at load time.
+            Caixa.NFCeSenhaCertificadoMult = utilitarios.Descriptografa(dt.Rows(0)("senha_certificado_mult"), "xxxxxxxx")
             Caixa.NFCeEmitenteCepMult = dt.Rows(0)("cep_mult")
             Caixa.NFCeCrtMult = dt.Rows(0)("crt_mult")
             Caixa.NFCeCUFMult = dt.Rows(0)("cuf_mult")
