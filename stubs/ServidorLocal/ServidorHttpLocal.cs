@@ -151,8 +151,8 @@ namespace ServidorLocal
         }
 
         /// <summary>
-        /// Blocks until the console input ends, or for good where the server has none (started in the background with its input
-        /// closed, "&lt;/dev/null &amp;"), running aCada every half second meanwhile.
+        /// Blocks until the input typed at a terminal ends, or for good where the input is redirected (a pipe, or closed when
+        /// started in the background: "&lt;/dev/null &amp;"), running aCada every half second meanwhile.
         /// </summary>
         public static void EsperaAteParar(Action aCada = null)
         {
