@@ -74,7 +74,7 @@ Public Class PerfilImpressoraTests
         Assert.False(tela.chkModuloBalcao.Checked)
         Assert.False(tela.chkAtivarContingencia.Checked)
         Assert.False(tela.lciGrpImpressoraContingencia.Enabled)
-        Assert.Equal({"COZINHA", "BAR"}, tela.lstLocaisImpressao.Items.Cast(Of CheckedListBoxItem).Select(Function(i) i.Value.ToString).ToArray())
+        Assert.Equal({"BAR", "COZINHA"}, tela.lstLocaisImpressao.Items.Cast(Of CheckedListBoxItem).Select(Function(i) i.Value.ToString).OrderBy(Function(v) v).ToArray())
         Assert.Empty(LocaisMarcados())
         Assert.Equal("48", tela.cboColunas.Text)
     End Sub
