@@ -478,7 +478,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Me.GerarToken()
 
             request.Parameters.Clear()
-            request.AddHeader("Authorization", "bearer" & Me._token.Access_token)
+            request.AddHeader("Authorization", "bearer " & Me._token.Access_token)
             request.AddHeader("cache-control", "no-cache")
             request.AddHeader("accept", "application/json")
             request.AddHeader("Content-Type", "application/json")

@@ -124,12 +124,27 @@ namespace Marketplaces
                 return true;
             }
 
+            // A run opens a cancellation dispute on a placed iFood order: POST /disputas/{orderId}, body {"motivo": ...,
+            // "alternativas": {id: type}} (optional).
+            if (metodo == "POST" && p.Length == 2 && p[0] == "disputas")
+            {
+                try
+                {
+                    var c = Json(corpo);
+                    var alts = c["alternativas"]?.ToObject<Dictionary<string, string>>();
+                    resposta = JsonConvert.SerializeObject(new { id = AbrirDisputa(p[1], (string)c["motivo"] ?? "", alts) });
+                }
+                catch (Exception ex) when (ex is ArgumentException || ex is JsonException) { status = 400; resposta = Erro("BadRequest", ex.Message); }
+                return true;
+            }
+
             if (p[0] == "partnerauth") { resposta = AnotaAi(metodo, p, consulta, cab, corpo, out status); return true; }
             if (caminho == "/restaurants/auth/oauth/token" || caminho.StartsWith("/api/v2/restaurants-integrations-public-api/"))
             { resposta = Rappi(metodo, p, caminho, cab, corpo, out status); return true; }
-            if (caminho.StartsWith("/api/integration/v1/order")) { resposta = Neemo(metodo, p, corpo, out status); return true; }
+            if (caminho == "/api/integration/v1/order" && metodo == "POST" || p.Length == 5 && caminho.StartsWith("/api/integration/v1/order/") && (metodo == "POST" || metodo == "PUT"))
+            { resposta = Neemo(metodo, p, corpo, out status); return true; }
             if (p[0] == "opendelivery") { resposta = OpenDelivery(metodo, p, cab, corpo, out status); return true; }
-            if (p[0] == "mobile" && metodo == "POST") { resposta = GwMobile(corpo, out status); return true; }
+            if (caminho == "/mobile/api/" && metodo == "POST") { resposta = GwMobile(corpo, out status); return true; }
             return false;
         }
 
@@ -184,9 +199,9 @@ namespace Marketplaces
             string token = aut != null && aut.StartsWith("bearer ", StringComparison.OrdinalIgnoreCase) ? aut.Substring(7).Trim() : null;
             if (token == null || !_tokens.Contains(token)) { status = 401; return Erro("Unauthorized", "token inválido ou ausente"); }
             _chamadas.Add(new Chamada { Metodo = metodo, Caminho = caminho, Corpo = corpo });
-            if (metodo == "GET" && p.Length == 4)
+            if (metodo == "GET" && p.Length == 4 && p[3] == "orders")
                 return new JArray(_pedidosApps.Where(x => x.App == "rappi" && (string)x.Dados["state"] == "SENT").Select(x => x.Dados)).ToString(Formatting.None);
-            var pedido = p.Length == 6 ? PedidoDe("rappi", p[4]) : null;
+            var pedido = p.Length == 6 && p[3] == "orders" ? PedidoDe("rappi", p[4]) : null;
             if (pedido == null) { status = 404; return Erro("NotFound", "pedido não encontrado"); }
             if (metodo == "PUT" && p[5] == "take")
             {

@@ -1,8 +1,11 @@
 // Stand-in for the delivery marketplaces (iFood merchant API, older iFood POS API): a small HTTP server on 127.0.0.1.
-// It issues tokens only for the client credentials it was given, holds the orders a test or a run places (POST /pedidos/ifood),
+// It issues tokens only for the client credentials it was given, holds the orders a test or a run places (POST /pedidos/ifood)
+// and the disputes a run opens on them (POST /disputas/{orderId}),
 // answers polling with their unacknowledged events, and records acknowledgements, order actions, dispute answers (each
 // settled with an event whose id and status it answers), store pauses and product status changes, which change what it
-// answers next. Aplicativos.cs adds the other delivery apps.
+// answers next; it gives a store's user code for linking (POST /authentication/v1.0/oauth/userCode) and, as the merchant's
+// portal at the code's address (GET /autorizacao/{userCode}), the authorization code the merchant grants. PosIfood.cs adds the
+// older POS API's routes, Aplicativos.cs the other delivery apps.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -32,6 +35,7 @@ namespace Marketplaces
         private readonly HashSet<string> _refreshTokens = new HashSet<string>();
         private readonly Dictionary<string, string> _codigosAutorizacao = new Dictionary<string, string>();
         private readonly Dictionary<string, string> _usuariosPos = new Dictionary<string, string>();
+        private readonly Dictionary<string, string> _usuariosCodigo = new Dictionary<string, string>();
         private readonly Dictionary<string, JObject> _pedidos = new Dictionary<string, JObject>();
         private readonly Dictionary<string, string> _statusPedidos = new Dictionary<string, string>();
         private readonly List<JObject> _eventos = new List<JObject>();
@@ -135,6 +139,26 @@ namespace Marketplaces
             if (ResponderAplicativo(metodo, caminho, consulta, cab, corpo, out status, out var doAplicativo)) return doAplicativo;
             if (metodo == "POST" && (caminho == "/authentication/v1.0/oauth/token" || caminho == "/oauth/token"))
                 return Token(corpo, out status);
+            if (metodo == "POST" && caminho == "/authentication/v1.0/oauth/userCode")
+            {
+                _chamadas.Add(new Chamada { Metodo = metodo, Caminho = caminho, Corpo = corpo });
+                if (Formulario(corpo, "clientId") == "") { status = 400; return Erro("BadRequest", "clientId ausente"); }
+                string codigo = Guid.NewGuid().ToString("N").Substring(0, 8).ToUpperInvariant(), verificador = Guid.NewGuid().ToString("N");
+                _usuariosCodigo[codigo] = verificador;
+                status = 200;
+                return JsonConvert.SerializeObject(new
+                {
+                    userCode = codigo, authorizationCodeVerifier = verificador, verificationUrl = Url + "/autorizacao/",
+                    verificationUrlComplete = Url + "/autorizacao/" + codigo, expiresIn = 600
+                });
+            }
+            // The merchant's portal: the merchant who opens the user code's address grants it and is shown the authorization code.
+            if (metodo == "GET" && caminho.StartsWith("/autorizacao/") && _usuariosCodigo.TryGetValue(caminho.Substring(13), out var verif))
+            {
+                string codigo = Guid.NewGuid().ToString("N").Substring(0, 10);
+                _codigosAutorizacao[verif] = codigo;
+                status = 200; return JsonConvert.SerializeObject(new { authorizationCode = codigo });
+            }
 
             cab.TryGetValue("Authorization", out var aut);
             string token = aut != null && aut.StartsWith("bearer ", StringComparison.OrdinalIgnoreCase) ? aut.Substring(7).Trim() : null;
@@ -142,6 +166,7 @@ namespace Marketplaces
 
             _chamadas.Add(new Chamada { Metodo = metodo, Caminho = caminho, Corpo = corpo });
             string[] p = caminho.Trim('/').Split('/');
+            if (ResponderPos(metodo, p, caminho, cab, corpo, out status, out var pos)) return pos;
 
             // Older POS API: PATCH /v1.0/merchants/{id}/skus/{sku} {"status": ...}
             if (metodo == "PATCH" && p.Length == 5 && p[0] == "v1.0" && p[1] == "merchants" && p[3] == "skus")
