@@ -35,19 +35,20 @@ Partial Public Class Funcoes
     End Function
 
     ''' <summary>
-    ''' Posts (or gets) parametros as a form to url and returns the JSON answer turned into a dictionary;
-    ''' resposta is an object of the answer's shape, filled too when given.
+    ''' Posts (or gets) parametros to url, a dictionary as a form unless tipoConteudo is JSON, and returns the JSON answer's
+    ''' keys and its StatusCode; on success also "header" (the answer's headers, names in lower case) and "content" (the answer
+    ''' as resposta's type, resposta filled). The iFood merchant API's address goes to [URLS] IFOOD_MERCHANT.
     ''' </summary>
-    Public Function ChamarApi(url As String, resposta As Object, parametros As Object, Optional metodo As String = "POST", Optional token As String = "", Optional cabecalhos As Dictionary(Of String, String) = Nothing) As Dictionary(Of String, Object)
+    Public Function ChamarApi(url As String, resposta As Object, parametros As Object, Optional metodo As String = "POST", Optional tipoConteudo As String = "", Optional cabecalhos As Dictionary(Of String, String) = Nothing) As Dictionary(Of String, Object)
+        url = url.Replace("https://merchant-api.ifood.com.br", GwEnum.UrlIfoodMerchant)
         Dim req As New RestRequest(If(String.Equals(metodo, "GET", StringComparison.OrdinalIgnoreCase), Method.GET, Method.POST))
-        If TypeOf parametros Is IDictionary Then
+        If TypeOf parametros Is IDictionary AndAlso tipoConteudo <> "application/json" Then
             For Each k As DictionaryEntry In CType(parametros, IDictionary)
                 req.AddParameter(k.Key.ToString(), If(k.Value, "").ToString())
             Next
         ElseIf parametros IsNot Nothing Then
             req.AddJsonBody(parametros)
         End If
-        If Not String.IsNullOrEmpty(token) Then req.AddHeader("Authorization", "Bearer " & token)
         If cabecalhos IsNot Nothing Then
             For Each c In cabecalhos
                 req.AddHeader(c.Key, c.Value)
@@ -55,15 +56,24 @@ Partial Public Class Funcoes
         End If
         Dim r As IRestResponse = WebService(url, req)
         If r.ErrorException IsNot Nothing Then Throw r.ErrorException
-        Dim dic As Dictionary(Of String, Object) = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, Object))(If(r.Content, "{}"))
-        If resposta IsNot Nothing AndAlso Not String.IsNullOrEmpty(r.Content) Then Newtonsoft.Json.JsonConvert.PopulateObject(r.Content, resposta)
+        Dim corpo As String = If(r.Content, "").Trim()
+        Dim dic As Dictionary(Of String, Object) = If(corpo.StartsWith("{"), Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, Object))(corpo), Nothing)
         If dic Is Nothing Then dic = New Dictionary(Of String, Object)
         dic("StatusCode") = CInt(r.StatusCode)
+        If resposta IsNot Nothing AndAlso corpo <> "" AndAlso corpo.StartsWith("[") = TypeOf resposta Is IList Then Newtonsoft.Json.JsonConvert.PopulateObject(corpo, resposta)
+        If r.IsSuccessful Then
+            Dim cabecalhosResposta As New Dictionary(Of String, Object)
+            For Each h In r.Headers
+                cabecalhosResposta(h.Name.ToLower()) = h.Value
+            Next
+            dic("header") = cabecalhosResposta
+            If resposta IsNot Nothing AndAlso corpo <> "" Then dic("content") = resposta
+        End If
         Return dic
     End Function
 
-    Public Function ChamarApiAsync(url As String, resposta As Object, parametros As Object, Optional metodo As String = "POST", Optional token As String = "", Optional cabecalhos As Dictionary(Of String, String) = Nothing) As Task(Of Dictionary(Of String, Object))
-        Return Task.Run(Function() ChamarApi(url, resposta, parametros, metodo, token, cabecalhos))
+    Public Function ChamarApiAsync(url As String, resposta As Object, parametros As Object, Optional metodo As String = "POST", Optional tipoConteudo As String = "", Optional cabecalhos As Dictionary(Of String, String) = Nothing) As Task(Of Dictionary(Of String, Object))
+        Return Task.Run(Function() ChamarApi(url, resposta, parametros, metodo, tipoConteudo, cabecalhos))
     End Function
 
     ''' <summary>Calls the provider's address (POST or GET) and returns the body text; errors reach the caller.</summary>
