@@ -349,7 +349,8 @@ namespace Marketplaces
     public static class Programa
     {
         /// <summary>
-        /// Marketplaces.exe [porta] [clientId] [clientSecret]: answers until Enter or the process ends (default 8089); a run
+        /// Marketplaces.exe [porta] [clientId] [clientSecret] [usuario:senha ...] (the stores' POS API logins): answers until
+        /// Enter or the process ends (default 8089); a run
         /// places an order with POST /pedidos/{app}[?loja=key] (app: ifood, anotaai, rappi, neemo, opendelivery, gwmobile).
         /// </summary>
         public static void Main(string[] args)
@@ -357,6 +358,7 @@ namespace Marketplaces
             int porta = args.Length > 0 ? int.Parse(args[0]) : 8089;
             using (var s = new MarketplacesServico(args.Length > 1 ? args[1] : "<IFOOD_CLIENT_ID>", args.Length > 2 ? args[2] : "<IFOOD_CLIENT_SECRET>", porta))
             {
+                foreach (var login in args.Skip(3).Select(a => a.Split(new[] { ':' }, 2)).Where(a => a.Length == 2)) s.CadastrarUsuarioPos(login[0], login[1]);
                 Console.WriteLine("Marketplaces em " + s.Url);
                 if (Console.IsInputRedirected) Thread.Sleep(Timeout.Infinite);
                 Console.ReadLine();
