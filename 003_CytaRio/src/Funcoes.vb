@@ -259,10 +259,10 @@ Partial Public Class Funcoes
     Private _dataHoraServidor As Date
 
     ''' <summary>
-    ''' Reads the server's clock (SELECT NOW()) into DataHoraServidor (only its date when somenteData) and tells whether the
-    ''' server answered; when it does not, DataHoraServidor holds the local clock.
+    ''' Reads the server's clock (SELECT NOW()) into DataHoraServidor and tells whether the server answered; when it does
+    ''' not, DataHoraServidor holds the local clock and, with avisarOperador (callers that don't check the answer), says so.
     ''' </summary>
-    Public Function ObterDataHoraServidor(Optional somenteData As Boolean = False) As Boolean
+    Public Function ObterDataHoraServidor(Optional avisarOperador As Boolean = False) As Boolean
         Dim agora As Date
         Dim respondeu As Boolean = True
         Try
@@ -271,7 +271,8 @@ Partial Public Class Funcoes
             agora = Date.Now
             respondeu = False
         End Try
-        _dataHoraServidor = If(somenteData, agora.Date, agora)
+        _dataHoraServidor = agora
+        If avisarOperador AndAlso Not respondeu Then MessageBox.Show("Não foi possível obter a data e hora do servidor, trabalhando com a data local!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Return respondeu
     End Function
 
