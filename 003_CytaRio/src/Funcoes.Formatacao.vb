@@ -45,9 +45,9 @@ Partial Public Class Funcoes
         Return numero.ToString("F" & casasDecimais, CultureInfo.InvariantCulture)
     End Function
 
-    ''' <summary>A tax value with only its digits and two decimals ("12.5" gives "1250").</summary>
+    ''' <summary>A tax rate in percent as the CF-e's decimal rate with four places (0.65 gives "0.0065", 3 gives "0.0300").</summary>
     Public Function FormataValorImpostoSomenteNumero(valor As Object) As String
-        Return FormataMoedaMysql(valor, 2, True).Replace(".", "")
+        Return FormataMoedaMysql(ConverteNumero(valor) / 100D, 4, True)
     End Function
 
     ''' <summary>Cents as money: 1234 gives 12.34.</summary>
@@ -166,13 +166,13 @@ Partial Public Class Funcoes
 
     ''' <summary>
     ''' The text without accents. maiusculo: upper case; removerAspas: without ' and "; tamanhoMaximo: cut to
-    ''' that length (0 = whole); removerCaracteresEspeciais: only letters, digits, space and .,-/; somenteLetras:
-    ''' only letters and spaces; removerQuebras: line breaks and tabs become spaces; removerEspacosDuplos;
+    ''' that length (0 = whole); removerCaracteresEspeciais: only letters, digits, space and .,-/; aparar: without
+    ''' spaces at its ends (digits stay); removerQuebras: line breaks and tabs become spaces; removerEspacosDuplos;
     ''' minusculo: lower case.
     ''' </summary>
     Public Function RemoveAcentuacao(texto As Object, Optional maiusculo As Boolean = False, Optional removerAspas As Boolean = True,
                                      Optional tamanhoMaximo As Long = 0, Optional removerCaracteresEspeciais As Boolean = False,
-                                     Optional somenteLetras As Boolean = False, Optional removerQuebras As Boolean = False,
+                                     Optional aparar As Boolean = False, Optional removerQuebras As Boolean = False,
                                      Optional removerEspacosDuplos As Boolean = False, Optional minusculo As Boolean = False) As String
         If texto Is Nothing OrElse IsDBNull(texto) Then Return ""
         Dim decomposto As String = texto.ToString().Normalize(NormalizationForm.FormD)
@@ -183,7 +183,6 @@ Partial Public Class Funcoes
             If c = "ª"c Then c = "a"c
             If removerAspas AndAlso (c = "'"c OrElse c = """"c OrElse c = "´"c OrElse c = "`"c) Then Continue For
             If removerQuebras AndAlso (c = vbCr OrElse c = vbLf OrElse c = vbTab) Then c = " "c
-            If somenteLetras AndAlso Not (Char.IsLetter(c) OrElse c = " "c) Then Continue For
             If removerCaracteresEspeciais AndAlso Not (Char.IsLetterOrDigit(c) OrElse " .,-/".IndexOf(c) >= 0) Then Continue For
             sb.Append(c)
         Next
@@ -193,6 +192,7 @@ Partial Public Class Funcoes
                 resultado = resultado.Replace("  ", " ")
             End While
         End If
+        If aparar Then resultado = resultado.Trim()
         If maiusculo Then resultado = resultado.ToUpperInvariant()
         If minusculo Then resultado = resultado.ToLowerInvariant()
         If tamanhoMaximo > 0 AndAlso resultado.Length > tamanhoMaximo Then resultado = resultado.Substring(0, CInt(tamanhoMaximo))
@@ -227,24 +227,18 @@ Partial Public Class Funcoes
     End Function
 
     ''' <summary>
-    ''' A print line of largura columns: textoEsquerda at the left and textoDireita at the right, the gap
-    ''' filled with preenchimento; a text too long is cut.
+    ''' textoEsquerda (the text built so far) followed by textoDireita indented by recuo: with novaLinha on a line of its
+    ''' own; with alinharDireita at the right of the last line of largura columns, the gap filled with preenchimento.
     ''' </summary>
     Public Function AdicionarTextoEmLinha(textoEsquerda As String, textoDireita As String, preenchimento As String, largura As Integer,
-                                          Optional recuo As Integer = 0, Optional cortar As Boolean = True, Optional centralizar As Boolean = False,
+                                          Optional recuo As Integer = 0, Optional novaLinha As Boolean = True, Optional alinharDireita As Boolean = False,
                                           Optional quantidade As Integer = 1) As String
-        Dim esquerda As String = Space(Math.Max(0, recuo)) & If(textoEsquerda, "")
-        Dim direita As String = If(textoDireita, "")
+        Dim texto As String = If(textoEsquerda, "")
+        Dim direita As String = Space(Math.Max(0, recuo)) & If(textoDireita, "")
         Dim c As Char = If(String.IsNullOrEmpty(preenchimento), " "c, preenchimento(0))
-        If centralizar Then Return PreencheValorComCaracter(esquerda & direita, c, largura, 0).PadRight(largura, c)
-        Dim espaco As Integer = largura - esquerda.Length - direita.Length
-        If espaco < 1 Then
-            If Not cortar Then Return esquerda & " " & direita
-            esquerda = esquerda.Substring(0, Math.Max(0, largura - direita.Length - 1))
-            espaco = largura - esquerda.Length - direita.Length
-        End If
-        Dim linha As String = esquerda & New String(c, Math.Max(espaco, 0)) & direita
-        Return String.Concat(Enumerable.Repeat(linha, Math.Max(1, quantidade)))
+        If novaLinha AndAlso texto <> "" AndAlso Not texto.EndsWith(vbLf) Then texto &= vbNewLine
+        If alinharDireita Then texto &= New String(c, Math.Max(1, largura - (texto.Length - texto.LastIndexOf(vbLf) - 1) - direita.Length))
+        Return texto & direita
     End Function
 
     ''' <summary>True when palavra occurs in texto, ignoring case and accents.</summary>
@@ -265,7 +259,7 @@ Partial Public Class Funcoes
         Return Text.RegularExpressions.Regex.IsMatch(email.ToString().Trim(), "^[^@\s;,]+@[^@\s;,]+\.[^@\s;,]+$")
     End Function
 
-    ''' <summary>The check digit (modulo 10, weights 3 and 1 from the right, as in EAN) of a digit string.</summary>
+    ''' <summary>The digit string followed by its check digit (modulo 10, weights 3 and 1 from the right, as in EAN).</summary>
     Public Function CalculaDigitoVerificador(codigo As String) As String
         Dim soma As Integer = 0, peso As Integer = 3
         For i As Integer = codigo.Length - 1 To 0 Step -1
@@ -273,7 +267,7 @@ Partial Public Class Funcoes
             soma += (AscW(codigo(i)) - 48) * peso
             peso = If(peso = 3, 1, 3)
         Next
-        Return ((10 - (soma Mod 10)) Mod 10).ToString()
+        Return codigo & ((10 - (soma Mod 10)) Mod 10).ToString()
     End Function
 
 #End Region
