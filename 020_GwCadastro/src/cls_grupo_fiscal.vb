@@ -252,7 +252,7 @@ Public Class cls_grupo_fiscal
             If TypeOf atual Is Boolean Then
                 CallByName(Me, campo, CallType.Let, CBool(dr(campo)))
             ElseIf TypeOf atual Is Double Then
-                CallByName(Me, campo, CallType.Let, CDbl(dr(campo)))
+                CallByName(Me, campo, CallType.Let, CDbl(Funcoes.ConverteNumero(dr(campo))))
             Else
                 CallByName(Me, campo, CallType.Let, dr(campo).ToString)
             End If
