@@ -105,10 +105,11 @@ Public Class cls_valet
     End Function
 
     ''' <summary>
-    ''' The parking agreements (column nome) not deleted.
+    ''' The parking agreements (column nome) of the store valet.IdLoja not deleted.
     ''' </summary>
     Public Function CarregarConvenio() As DataTable
-        Return Consulta("SELECT id, id_convenio, nome, tipo, porcentagem, tolerancia FROM gw_estacionamento_convenios WHERE excluido=0 ORDER BY nome")
+        Return Consulta("SELECT id, id_convenio, nome, tipo, porcentagem, tolerancia FROM gw_estacionamento_convenios WHERE excluido=0 AND idloja=@idloja ORDER BY nome",
+                        New MySqlParameter("@idloja", valet.IdLoja))
     End Function
 
     ''' <summary>
@@ -217,13 +218,14 @@ Public Class cls_valet
     End Function
 
     ''' <summary>
-    ''' Downloads the agreements from the parking operator's system into gw_estacionamento_convenios.
+    ''' Downloads the agreements from the parking operator's system into gw_estacionamento_convenios, in place of the
+    ''' store valet.IdLoja's.
     ''' </summary>
     Public Function AtualizarConvenios() As Boolean
         If GwEnum.Urls.UrlEstacionamento = "" Then Return Falha("CONVENIOS", "", 0, SemSistemaEstacionamento)
         Try
             Dim convenios = utilitarios.ChamarApi(GwEnum.Urls.UrlEstacionamento & "/convenios", Nothing, Nothing, "GET")("convenios")
-            Consulta("UPDATE gw_estacionamento_convenios SET excluido=1, datahora_excluido=NOW() WHERE excluido=0")
+            Consulta("UPDATE gw_estacionamento_convenios SET excluido=1, datahora_excluido=NOW() WHERE excluido=0 AND idloja=@idloja", New MySqlParameter("@idloja", valet.IdLoja))
             For Each c In convenios
                 Consulta("INSERT INTO gw_estacionamento_convenios (idloja, codigo_operador, nome_operador, id_convenio, nome, tipo, porcentagem, tolerancia, datahora, excluido) " &
                          "VALUES (@idloja, @codigo, @nome, @id, @convenio, @tipo, @porcentagem, @tolerancia, NOW(), 0)",

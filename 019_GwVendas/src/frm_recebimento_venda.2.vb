@@ -241,6 +241,7 @@ Partial Public Class frm_recebimento_venda
             frmEstacionamento.estacionamento.valet.Caixa = vendasFuncoes.LancamentoDados.NumeroTerminalLancamento
             frmEstacionamento.estacionamento.valet.CodigoOperador = vendasFuncoes.Abertura.CodigoOperadorAbertura
             frmEstacionamento.estacionamento.valet.NomeOperador = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura
+            frmEstacionamento.estacionamento.valet.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
             frmEstacionamento.ShowDialog()
 
             Dim tickets As List(Of GwOffice.Models.gw_estacionamento) : Dim valet As GwValetDLL.cls_valet

@@ -371,6 +371,7 @@ Partial Public Class frm_integracao
             Dim valetDll As New GwValetDLL.cls_valet
             Me.Enabled = False
             valetDll.valet.NomeOperador = Usuario.NomeCompleto
+            valetDll.valet.IdLoja = DadosEmpresa.IdLoja
             valetDll.valet.CodigoOperador = CInt(Usuario.Codigo)
             If valetDll.AtualizarConvenios() Then
                 MessageBox.Show("Convênios atualizados com sucesso!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -69,6 +69,9 @@ Public Class BalcaoTests
                 Dim tickets As List(Of GwOffice.Models.gw_estacionamento)
                 Using mensagens As New RespondeMensagens()
                     Using tela As New frm_estacionamento()
+                        ' The store as the receipt sets it before the screen's Load lists the agreements again.
+                        tela.estacionamento.valet.IdLoja = AmbienteMesas.Loja
+                        tela.CarregarConvenios()
                         tela.estacionamento.valet.NumeroPedido = 4401
                         Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
                         Teclas.Campo(Of Control)(tela, "cboConvenios").Text = "CINEMA"
