@@ -142,16 +142,16 @@ Public Class AppTests
         End Using
     End Function
 
-    ''' <summary>The same notice with the store's web server there (stubs/ServidorClubeSms on port 80): it takes and keeps it.</summary>
+    ''' <summary>The same notice with the store's web server there (stubs/ServidorClubeSms on port 80): it takes and keeps it, digits too.</summary>
     <Fact>
     Public Sub Notificacao_ChegaAoServidorDaLoja()
         Using servidor As New ServidorClubeSms.Servidor(80)
             Using tela As New frm_notificacao_app()
-                EnviaNotificacao(tela, "Cozinha fechada", "Operação concluída com sucesso!")
+                EnviaNotificacao(tela, "Mesa 4 pediu a conta", "Operação concluída com sucesso!")
             End Using
             Dim aviso = servidor.Notificacoes.Single()
             Assert.Equal("notificacoes", aviso.Room)
-            Assert.Equal("COZINHA FECHADA", aviso.Msg.ToUpperInvariant())
+            Assert.Equal("Mesa 4 pediu a conta", aviso.Msg)
             Assert.Equal(CStr(AmbienteMesas.NumeroCaixa), aviso.Comanda)
         End Using
     End Sub
