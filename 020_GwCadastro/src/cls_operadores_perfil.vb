@@ -657,6 +657,8 @@ Public Class cls_operadores_perfil
                 If Not System.Enum.TryParse(x, _perfil) Then
                     Continue For
                 End If
+                ' Names that share a value are one sector: it is listed once, under the name the value gives.
+                If x <> _perfil.ToString() Then Continue For
                 If PularPermissao(_perfil) = True Then
                     Continue For
                 End If

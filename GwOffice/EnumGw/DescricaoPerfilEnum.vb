@@ -6,12 +6,15 @@ Namespace EnumGw
     ''' The permissions an operator profile grants. The description is what gw_perfil_novo.descricao_perfil holds
     ''' and what the profile screens show; the name is stored in gw_perfil_novo.perfil_enum.
     ''' The report screen (019 frm_relatorio_base) compares the report values with fixed numbers (CType(144, ...)), so those values stay as they are.
+    ''' Names that callers use for one sector (the till keys of the sale screens, which pass plain numbers too, and 71 and 81)
+    ''' share its number and its description: VerificaNivelAcessoUsuario opens the screen of the number's Case member, and the
+    ''' profile check finds the right however the runtime names the value.
     ''' </summary>
     Public Enum DescricaoPerfilEnum
-        <Description("Abrir Gaveta Dinheiro")> ABRIR_GAVETA_DINHEIRO = 1
-        <Description("Abrir Gaveta")> AbrirGaveta = 2
+        <Description("Permitir Abrir Gaveta de Dinheiro")> ABRIR_GAVETA_DINHEIRO = 83
+        <Description("Permitir Abrir Gaveta de Dinheiro")> AbrirGaveta = 83
         <Description("Cadastro Happy Hour")> CADASTRO_HAPPY_HOUR = 3
-        <Description("Abrir Gaveta Dinheiro (AbrirGavetaDinheiro)")> AbrirGavetaDinheiro = 4
+        <Description("Permitir Abrir Gaveta de Dinheiro")> AbrirGavetaDinheiro = 83
         <Description("Emitir Codigo Cest")> EMITIR_CODIGO_CEST = 5
         <Description("Adicionar Servico Balcao")> Adicionar_servico_balcao = 6
         <Description("Alterar Senha")> ALTERAR_SENHA = 7
@@ -32,13 +35,13 @@ Namespace EnumGw
         <Description("Tela Cadastro Setor Impressao")> TelaCadastroSetorImpressao = 130
         <Description("Caixa Controle Operadoras Cartao")> CAIXA_CONTROLE_OPERADORAS_CARTAO = 23
         <Description("Tela Cadastro Unidades")> TelaCadastroUnidades = 129
-        <Description("Caixa Fechamento")> CAIXA_FECHAMENTO = 25
+        <Description("Permitir Fechamento de Caixa")> CAIXA_FECHAMENTO = 60
         <Description("Caixa Lancamentos Movimentacoes")> CAIXA_LANCAMENTOS_MOVIMENTACOES = 26
         <Description("Caixa Lancamentos Sangrias")> CAIXA_LANCAMENTOS_SANGRIAS = 27
         <Description("Caixa Lancamentos Suprimentos")> CAIXA_LANCAMENTOS_SUPRIMENTOS = 28
         <Description("Cancela Produto Venda")> CANCELA_PRODUTO_VENDA = 29
         <Description("Cancelar Produto")> Cancelar_Produto = 30
-        <Description("Cancelar Cupons")> CancelarCupons = 31
+        <Description("Permitir Visualizar Cupons")> CancelarCupons = 80
         <Description("Cancelar Vendas Produtos Lancados")> CancelarVendasProdutosLancados = 32
         <Description("Cancela Venda")> CancelaVenda = 33
         <Description("Chamada Remota")> ChamadaRemota = 34
@@ -50,7 +53,7 @@ Namespace EnumGw
         <Description("Cupons")> Cupons = 40
         <Description("Cadastro Grupo Fiscal")> CADASTRO_GRUPO_FISCAL = 41
         <Description("Delivery")> Delivery = 42
-        <Description("Emitir Tef Adm")> EMITIR_TEF_ADM = 43
+        <Description("Permitir Acesso a Area Administrativa TEF")> EMITIR_TEF_ADM = 63
         <Description("Empresa Bairros")> EMPRESA_BAIRROS = 44
         <Description("Empresa Cidades")> EMPRESA_CIDADES = 45
         <Description("Empresa Credito Tributario")> EMPRESA_CREDITO_TRIBUTARIO = 46
@@ -66,20 +69,20 @@ Namespace EnumGw
         <Description("Excluir Produto Lancado Em Aberto")> ExcluirProdutoLancadoEmAberto = 56
         <Description("Faturamento")> Faturamento = 57
         <Description("Fechamento Fechamento De Mesa Sem Servico")> FECHAMENTO_FECHAMENTO_DE_MESA_SEM_SERVICO = 58
-        <Description("Fechamento Caixa Visualizar Produtos")> FechamentoCaixaVisualizarProdutos = 59
-        <Description("Fechamento Conta")> FechamentoConta = 60
-        <Description("Fechar Caixa")> FECHAR_CAIXA = 61
-        <Description("Fechar Comprovante")> FECHAR_COMPROVANTE = 62
-        <Description("Fidelidade")> Fidelidade = 63
+        <Description("Permitir Fechamento de Caixa")> FechamentoCaixaVisualizarProdutos = 60
+        <Description("Fechamento Conta")> FechamentoConta = 237
+        <Description("Permitir Fechamento de Caixa")> FECHAR_CAIXA = 60
+        <Description("Fechar Comprovante")> FECHAR_COMPROVANTE = 72
+        <Description("Fidelidade")> Fidelidade = 238
         <Description("Formas De Pagamento")> Formas_de_Pagamento = 64
         <Description("Gera Cartao Portaria")> GeraCartaoPortaria = 65
-        <Description("Gerar Cupons Promocionais")> GerarCuponsPromocionais = 66
+        <Description("Reimprimir Cuponom Url")> GerarCuponsPromocionais = 232
         <Description("Gerenciamento Operadores")> GERENCIAMENTO_OPERADORES = 67
         <Description("Gerente")> Gerente = 68
         <Description("Grade Internacional")> GRADE_INTERNACIONAL = 69
         <Description("Grupo Subgrupo Cadastro")> GRUPO_SUBGRUPO_CADASTRO = 70
         <Description("Gw Formulario Ffood Subprodutos")> Gw_Formulario_FFood_Subprodutos = 215
-        <Description("Gw Formulario Frm Mesa Altera Quantidade")> Gw_Formulario_Frm_Mesa_AlteraQuantidade = 72
+        <Description("Gw Formulario Frm Mesa Altera Quantidade")> Gw_Formulario_Frm_Mesa_AlteraQuantidade = 239
         <Description("Gw Live")> Gw_Live = 73
         <Description("Gw Tabela De Localidades")> GW_TABELA_DE_LOCALIDADES = 74
         <Description("Imposto")> Imposto = 75
@@ -87,10 +90,10 @@ Namespace EnumGw
         <Description("Imprimir Arquivo Digital")> IMPRIMIR_ARQUIVO_DIGITAL = 77
         <Description("Inventario")> Inventario = 78
         <Description("Liberar Desconto Pedido")> LIBERAR_DESCONTO_PEDIDO = 79
-        <Description("Mapa De Vendas")> Mapa_de_Vendas = 80
-        <Description("Mesa Solicitar Conta")> MESA_SOLICITAR_CONTA = 216
+        <Description("Mapa De Vendas")> Mapa_de_Vendas = 240
+        <Description("Permitir Incluir Troco")> MESA_SOLICITAR_CONTA = 61
         <Description("Mesacartao Reabertura")> mesacartao_reabertura = 82
-        <Description("Modulo Mesa Cartao Agrupamento")> ModuloMesaCartaoAgrupamento = 83
+        <Description("Modulo Mesa Cartao Agrupamento")> ModuloMesaCartaoAgrupamento = 241
         <Description("Modulo Mesa Cartao Bloqueio")> ModuloMesaCartaoBloqueio = 84
         <Description("Modulo Mesa Cartao Desbloqueio")> ModuloMesaCartaoDesbloqueio = 85
         <Description("Modulo Mesa Cartao Resumo")> ModuloMesaCartaoResumo = 86
@@ -101,16 +104,16 @@ Namespace EnumGw
         <Description("Outras Despesas")> OutrasDespesas = 217
         <Description("Outros Tipos De Cofins")> OUTROS_TIPOS_DE_COFINS = 218
         <Description("Outros Tipos De Pis")> OUTROS_TIPOS_DE_PIS = 219
-        <Description("Pagar Retirada")> PAGAR_RETIRADA = 220
+        <Description("Pagar Retirada")> PAGAR_RETIRADA = 66
         <Description("Painel Expedicao Pedidos")> PainelExpedicaoPedidos = 95
         <Description("Pedido Desconto")> PedidoDesconto = 221
         <Description("Pendura")> Pendura = 222
-        <Description("Perfil 60 Fechamento")> PERFIL_60_FECHAMENTO = 223
-        <Description("Perfil 61 Troco Extra")> PERFIL_61_TROCO_EXTRA = 99
-        <Description("Perfil 63 Tef")> PERFIL_63_TEF = 224
-        <Description("Perfil 66 Pagto Retirada")> PERFIL_66_PAGTO_RETIRADA = 101
+        <Description("Permitir Fechamento de Caixa")> PERFIL_60_FECHAMENTO = 60
+        <Description("Permitir Incluir Troco")> PERFIL_61_TROCO_EXTRA = 61
+        <Description("Permitir Acesso a Area Administrativa TEF")> PERFIL_63_TEF = 63
+        <Description("Pagar Retirada")> PERFIL_66_PAGTO_RETIRADA = 66
         <Description("Perfil 71 Relatorio Resumo Comissoes Tef Origem")> PERFIL_71_RELATORIO_RESUMO_COMISSOES_TEF_ORIGEM = 71
-        <Description("Perfil 72 Reimprimir Relatorio")> PERFIL_72_REIMPRIMIR_RELATORIO = 103
+        <Description("Fechar Comprovante")> PERFIL_72_REIMPRIMIR_RELATORIO = 72
         <Description("Perfil 74 Desagrupar")> PERFIL_74_DESAGRUPAR = 104
         <Description("Perfil 81 Previa Movimento")> PERFIL_81_PREVIA_MOVIMENTO = 81
         <Description("Perfil Operador Gravar")> PERFIL_OPERADOR_GRAVAR = 225
@@ -122,19 +125,19 @@ Namespace EnumGw
         <Description("Portaria Permitir Criar Cartao Com Ou Sem Dados Pre Cadastro")> PortariaPermitirCriarCartaoComOuSemDadosPreCadastro = 112
         <Description("Portaria Validacao")> PortariaValidacao = 113
         <Description("Portaria Validacao Permitir Incluir Cliente Sem Preencher Cpf")> PortariaValidacaoPermitirIncluirClienteSemPreencherCpf = 228
-        <Description("Preview Movimento")> Preview_Movimento = 81
+        <Description("Perfil 81 Previa Movimento")> Preview_Movimento = 81
         <Description("Produto")> Produto = 229
         <Description("Produto Cancelamento")> produto_cancelamento = 230
         <Description("Quantidade De Pessoas")> Quantidade_de_Pessoas = 231
         <Description("Realiza Desconto")> RealizaDesconto = 119
         <Description("Recebimento Vendas Abre Cadastro Cliente")> Recebimento_vendas_abre_cadastro_cliente = 120
-        <Description("Reimpressao Fechamento")> ReimpressaoFechamento = 121
-        <Description("Reimprimir Cuponom")> REIMPRIMIR_CUPONOM = 122
+        <Description("Fechar Comprovante")> ReimpressaoFechamento = 72
+        <Description("Permitir Visualizar Cupons")> REIMPRIMIR_CUPONOM = 80
         <Description("Reimprimir Cuponom Url")> REIMPRIMIR_CUPONOM_URL = 232
         <Description("Resumo Mapa Saloao Touch")> ResumoMapaSaloaoTouch = 233
-        <Description("Retirada Caixa")> RetiradaCaixa = 234
+        <Description("Pagar Retirada")> RetiradaCaixa = 66
         <Description("Salvar Arquivo Digital")> SALVAR_ARQUIVO_DIGITAL = 235
-        <Description("Tef Adm")> TefAdm = 236
+        <Description("Permitir Acesso a Area Administrativa TEF")> TefAdm = 63
         <Description("Tela Cadastro Desconto")> TelaCadastroDesconto = 131
         <Description("Tela Cadastro Formas Recebimento")> TelaCadastroFormasRecebimento = 125
         <Description("Tela Cadastro Grupo Sub Grupo")> TelaCadastroGrupoSubGrupo = 126
@@ -142,7 +145,7 @@ Namespace EnumGw
         <Description("Tela Cadastro Perfil")> TelaCadastroPerfil = 128
         <Description("Tela Calculo Parcial")> TelaCalculoParcial = 93
         <Description("Tela Cmv")> TelaCMV = 91
-        <Description("Tela Comissao Imprimir")> TelaComissaoImprimir = 71
+        <Description("Perfil 71 Relatorio Resumo Comissoes Tef Origem")> TelaComissaoImprimir = 71
         <Description("Tela Comissoes")> TelaComissoes = 116
         <Description("Tela Controle Estacionamento")> TelaControleEstacionamento = 137
         <Description("Tela Cortesias")> TelaCortesias = 106
@@ -154,7 +157,7 @@ Namespace EnumGw
         <Description("Tela Pagamento Retirada")> TelaPagamentoRetirada = 100
         <Description("Tela Pendura")> TelaPendura = 96
         <Description("Tela Pendura Agrupados")> TelaPenduraAgrupados = 115
-        <Description("Tela Previsao Movimento")> TelaPrevisaoMovimento = 81
+        <Description("Perfil 81 Previa Movimento")> TelaPrevisaoMovimento = 81
         <Description("Tela Produtos Excluidos")> TelaProdutosExcluidos = 114
         <Description("Tela Produtos Insumos")> TelaProdutosInsumos = 92
         <Description("Tela Relatorio Bloqueios")> TelaRelatorioBloqueios = 118
@@ -162,7 +165,7 @@ Namespace EnumGw
         <Description("Tela Relatorio Venda Produto")> TelaRelatorioVendaProduto = 110
         <Description("Tela Rel Cadastro Produto")> TelaRelCadastroProduto = 127
         <Description("Tela Troco Extra")> TelaTrocoExtra = 109
-        <Description("Troco Extra")> TrocoExtra = 155
+        <Description("Permitir Incluir Troco")> TrocoExtra = 61
         <Description("Unidade Medida Cadastro")> UNIDADE_MEDIDA_CADASTRO = 156
         <Description("Valida Cartao Portaria")> ValidaCartaoPortaria = 157
         <Description("Vendas Acesso Desconto")> vendas_acesso_desconto = 158
@@ -171,7 +174,7 @@ Namespace EnumGw
         <Description("Vendas Sngpc")> VENDAS_SNGPC = 161
         <Description("Vendas Tabela De Preco")> VENDAS_TABELA_DE_PRECO = 162
         <Description("Visualizar Arquivo Digital")> VISUALIZAR_ARQUIVO_DIGITAL = 163
-        <Description("Visualizar Cupons Do Dia")> VisualizarCuponsDoDia = 164
+        <Description("Permitir Visualizar Cupons")> VisualizarCuponsDoDia = 80
         <Description("Emitir Cfop")> EMITIR_CFOP = 213
         <Description("Emitir Codigo Ncm")> EMITIR_CODIGO_NCM = 214
     End Enum
