@@ -185,19 +185,20 @@ Partial Public Class Funcoes
         End Try
     End Function
 
-    ''' <summary>Sends a file to the server's web folder (CaminhoCompletoServidorWamp) under pasta by HTTP PUT.</summary>
+    ''' <summary>
+    ''' Sends a file to the server's web folder under pasta, through the PDV API's upload (api/util/UpLoadFile/?diretorio=),
+    ''' which api/util/download/?arquivo= and /GwFuncoes/ serve back.
+    ''' </summary>
     Public Function SalvaArquivoParaServidor(pasta As String, arquivo As String) As Boolean
-        Return UpLoadArquivo(CaminhoCompletoServidorWamp & pasta.Replace("\", "/"), arquivo)
+        Return UpLoadArquivo(CaminhoCompletoServidorWamp & "/GwApiPdv/api/util/UpLoadFile/?diretorio=" & pasta.Replace("\", "/"), arquivo)
     End Function
 
-    ''' <summary>Sends a file by HTTP PUT to destino (a folder address ending in '/' gets the file's name, after its last '\' or '/').</summary>
+    ''' <summary>Sends a file to the script at destino as a form POST (multipart/form-data, field "file", the file's name).</summary>
     Public Function UpLoadArquivo(destino As String, arquivo As String) As Boolean
         Try
             If Not File.Exists(arquivo) Then Return False
-            Dim url As String = destino.Replace("\", "/")
-            If url.EndsWith("/") Then url &= Path.GetFileName(arquivo.Replace("\", "/"))
             Using cliente As New WebClient()
-                cliente.UploadFile(url, "PUT", arquivo)
+                cliente.UploadFile(destino.Replace("\", "/"), "POST", arquivo)
             End Using
             Return True
         Catch ex As Exception
@@ -233,7 +234,7 @@ Partial Public Class Funcoes
     ''' <summary>Creates a folder under the server's web folder (GwFuncoes) by an HTTP MKCOL; False when refused.</summary>
     Public Function CriaDiretorioServidorPastaRaizGwFuncoes(pasta As String) As Boolean
         Try
-            Dim req As HttpWebRequest = CType(WebRequest.Create(CaminhoCompletoServidorWamp & pasta.Replace("\", "/")), HttpWebRequest)
+            Dim req As HttpWebRequest = CType(WebRequest.Create(CaminhoCompletoServidorWamp & "/GwFuncoes/" & pasta.Replace("\", "/")), HttpWebRequest)
             req.Method = "MKCOL"
             Using resp = req.GetResponse()
             End Using

@@ -57,7 +57,7 @@ Partial Public Class Funcoes
             Dim arquivo As String = Path.Combine(pasta, Convert.ToString(idLoja) & ".jpg")
             If Not File.Exists(arquivo) AndAlso CaminhoCompletoServidorWamp <> "" Then
                 Directory.CreateDirectory(pasta)
-                DownLoadArquivo(CaminhoCompletoServidorWamp & "imagens/logo/" & Convert.ToString(idLoja) & ".jpg", arquivo)
+                DownLoadArquivo(CaminhoCompletoServidorWamp & "/GwFuncoes/imagens/logo/" & Convert.ToString(idLoja) & ".jpg", arquivo)
             End If
             If Not File.Exists(arquivo) Then Return Nothing
             Using original As New Bitmap(arquivo)

@@ -74,11 +74,11 @@ Partial Public Class Funcoes
         End Set
     End Property
 
-    ''' <summary>The server's web folder (WAMP): http://SERVER:PORTAWAMP/GwFuncoes/</summary>
+    ''' <summary>The server's web root (WAMP): http://SERVER:PORTAWAMP, to which callers add a path from the root (/GwFuncoes/..., /GwApiPdv/...).</summary>
     Public ReadOnly Property CaminhoCompletoServidorWamp As String
         Get
             If NomeServidor = "" Then Return ""
-            Return "http://" & NomeServidor & ":" & _portaWamp & "/GwFuncoes/"
+            Return "http://" & NomeServidor & ":" & _portaWamp
         End Get
     End Property
 

@@ -1,10 +1,20 @@
-// Stand-in for the vendor's server (the provider API of GwGerenciadorWeb): a small HTTP server on 127.0.0.1 that keeps
-// every upload it receives (api/SetDadosGerenciador with the registrations and closings, any other POST such as a file,
-// whose multipart file it also keeps by name; fechamentos/fechamento.php and gravanumerofechamento.php answered as 014 reads them),
-// serves the scheduled registrations (api/GetCadastrosAgendado, confirmed by api/SetCadastroAgendamento) and the external
-// commands (api/GetComandoGerenciador) that were put into it, and refuses every licence call (api/sistema/...).
-// As the vendor's site ([URLS] SITE) it serves the tables that GwCadastro downloads: download/codigoMunicipio.csv (a few
-// municipalities of its own, in the IBGE layout, Latin-1) and download/cfop.csv.
+// Stand-in for the vendor's server (the provider API of GwGerenciadorWeb): a small HTTP server on 127.0.0.1. Its API
+// answers at the address [URLS] PROVEDOR names, the server's root or its /office/ (the code's own default address), only
+// these routes, each by POST, and refuses the rest (404 for another path, 405 for another method):
+//   api/SetDadosGerenciador                the registrations and closings, kept
+//   api/GetCadastrosAgendado               the registrations scheduled for the body's store (put into it by AgendaCadastros)
+//   api/SetCadastroAgendamento             confirms them (a store is required)
+//   api/GetComandoGerenciador              the external commands queued for the store (AgendaComando), each handed out once
+//   api/SetHabilitaFechamento              closings to send again
+//   fechamentos/fechamento.php             a closing's file (form POST), kept by its name
+//   fechamentos/gravanumerofechamento.php  registers a closing file (?arquivo=) that fechamento.php received
+//   fechamentos/salvararquivo.php          a file (form POST) kept under ?caminho=
+//   fechamentos/gravacadastrospadrao.php   loads a file of registrations (?arquivo=)
+//   funcoesgw/gw.php                       the fiscal files (?acao=SALVA ARQUIVO FISCAL: the zip and dadosFiscalJson)
+// and refuses every licence call: api/sistema/GetLicenca, SetAutenticar, GetAllFranquias (403) and the key look-up
+// funcoes/classe/operacoes.php by POST, api/sistema/ChaveSat/{store} and GetClientesRevenda/{store} by GET.
+// As the vendor's site ([URLS] SITE, the server's root) it serves by GET the tables that GwCadastro downloads:
+// download/codigoMunicipio.csv (a few municipalities of its own, in the IBGE layout, Latin-1) and download/cfop.csv.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -37,6 +47,8 @@ namespace ProvedorServidor
         private readonly Dictionary<long, string> _cadastros = new Dictionary<long, string>();
         private readonly Dictionary<long, Queue<string>> _comandos = new Dictionary<long, Queue<string>>();
         private readonly List<long> _confirmados = new List<long>();
+        // The files of the closings' folder (fechamentos/), by their names under it.
+        private readonly HashSet<string> _fechamentos = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         private readonly string _pasta;
 
         /// <summary>porta 0 takes a free port; pasta, when given, also receives each upload as a file.</summary>
@@ -89,19 +101,33 @@ namespace ProvedorServidor
         /// <summary>A table of the site's download/ folder as the vendor's files come (header line, CR LF); null for any other address.</summary>
         private static string Planilha(string rota)
         {
-            if (rota.EndsWith("/download/codigoMunicipio.csv", StringComparison.OrdinalIgnoreCase))
+            if (rota.Equals("/download/codigoMunicipio.csv", StringComparison.OrdinalIgnoreCase))
                 return "UF;Nome_UF;Regiao Geografica Intermediaria;Nome Regiao Geografica Intermediaria;Regiao Geografica Imediata;" +
                        "Nome Regiao Geografica Imediata;Municipio;Codigo Municipio Completo;Nome_Municipio\r\n" + string.Join("\r\n", Municipios) + "\r\n";
-            if (rota.EndsWith("/download/cfop.csv", StringComparison.OrdinalIgnoreCase))
+            if (rota.Equals("/download/cfop.csv", StringComparison.OrdinalIgnoreCase))
                 return "CFOP;DESCRICAO\r\n" + string.Join("\r\n", Cfops) + "\r\n";
             return null;
         }
 
+        /// <summary>The API's routes (under the address that [URLS] PROVEDOR names), each taken by POST.</summary>
+        private static readonly HashSet<string> Rotas = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+        {
+            "/api/SetDadosGerenciador", "/api/GetCadastrosAgendado", "/api/SetCadastroAgendamento", "/api/GetComandoGerenciador",
+            "/api/SetHabilitaFechamento", "/fechamentos/fechamento.php", "/fechamentos/gravanumerofechamento.php",
+            "/fechamentos/salvararquivo.php", "/fechamentos/gravacadastrospadrao.php", "/funcoesgw/gw.php",
+            "/api/sistema/GetLicenca", "/api/sistema/SetAutenticar", "/api/sistema/GetAllFranquias", "/funcoes/classe/operacoes.php",
+        };
+
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            string planilha = pedido.Metodo == "GET" ? Planilha(pedido.Caminho.Split('?')[0]) : null;
-            if (planilha != null) return new RespostaHttp(200, "text/csv; charset=iso-8859-1", Encoding.GetEncoding("ISO-8859-1").GetBytes(planilha));
-            string resposta = Responder(pedido.Metodo, pedido.Caminho, pedido.Dados, out int status, out string tipo);
+            string rota = pedido.Caminho.Split('?')[0];
+            string planilha = Planilha(rota);
+            if (planilha != null && pedido.Metodo == "GET") return new RespostaHttp(200, "text/csv; charset=iso-8859-1", Encoding.GetEncoding("ISO-8859-1").GetBytes(planilha));
+            if (rota.StartsWith("/office/", StringComparison.OrdinalIgnoreCase)) rota = rota.Substring("/office".Length);
+            bool porGet = Regex.IsMatch(rota, "^/api/sistema/(ChaveSat|GetClientesRevenda)/\\d+$", RegexOptions.IgnoreCase);
+            if (planilha == null && !porGet && !Rotas.Contains(rota)) return new RespostaHttp(404, "text/plain; charset=utf-8", "Rota desconhecida: " + pedido.Caminho);
+            if (planilha != null || pedido.Metodo != (porGet ? "GET" : "POST")) return new RespostaHttp(405, "text/plain; charset=utf-8", "Método inválido: " + pedido.Metodo);
+            string resposta = Responder(pedido.Metodo, rota, pedido.Caminho, pedido.Dados, out int status, out string tipo);
             return new RespostaHttp(status, tipo + "; charset=utf-8", resposta);
         }
 
@@ -116,50 +142,43 @@ namespace ProvedorServidor
         private static string Retorno(int status, string msg) =>
             "{\"retorno\":{\"status\":" + status + ",\"msg\":\"" + msg.Replace("\\", "\\\\").Replace("\"", "\\\"") + "\"}}";
 
-        private string Responder(string metodo, string caminho, byte[] corpo, out int status, out string tipo)
+        /// <summary>The answer of a route of Rotas (rota without /office), taken by its method.</summary>
+        private string Responder(string metodo, string rota, string caminho, byte[] corpo, out int status, out string tipo)
         {
             status = 200;
             tipo = "application/json";
             string texto = Encoding.UTF8.GetString(corpo);
             long idLoja = IdLojaDe(caminho, texto);
-            string rota = caminho.Split('?')[0];
 
-            if (rota.IndexOf("/api/sistema/", StringComparison.OrdinalIgnoreCase) >= 0 || rota.EndsWith("operacoes.php", StringComparison.OrdinalIgnoreCase))
+            switch (rota.ToLowerInvariant())
             {
-                if (rota.EndsWith("GetAllFranquias", StringComparison.OrdinalIgnoreCase)) status = 403;
-                if (rota.EndsWith("operacoes.php", StringComparison.OrdinalIgnoreCase)) { tipo = "text/html"; return "Licenca nao encontrada!"; }
-                return Retorno(1, MensagemRecusaLicenca);
+                case "/funcoes/classe/operacoes.php":
+                    tipo = "text/html";
+                    return "Licenca nao encontrada!";
+                case "/api/sistema/getallfranquias":
+                    status = 403;
+                    return Retorno(1, MensagemRecusaLicenca);
+                case "/api/getcadastrosagendado":
+                    lock (_trava)
+                        if (_cadastros.TryGetValue(idLoja, out string agendado)) return agendado;
+                    return "{\"setores\":[]," + Retorno(0, "").Substring(1);
+                case "/api/setcadastroagendamento":
+                    if (idLoja == 0) return Retorno(1, "Loja não informada!");
+                    lock (_trava)
+                    {
+                        _cadastros.Remove(idLoja);
+                        _confirmados.Add(idLoja);
+                    }
+                    return Retorno(0, "OK");
+                case "/api/getcomandogerenciador":
+                    string comando = "";
+                    lock (_trava)
+                        if (_comandos.TryGetValue(idLoja, out var fila) && fila.Count > 0) comando = fila.Dequeue();
+                    return Retorno(0, comando);
             }
-            if (rota.EndsWith("/api/GetCadastrosAgendado", StringComparison.OrdinalIgnoreCase))
-            {
-                lock (_trava)
-                    if (_cadastros.TryGetValue(idLoja, out string agendado)) return agendado;
-                return "{\"setores\":[]," + Retorno(0, "").Substring(1);
-            }
-            if (rota.EndsWith("/api/SetCadastroAgendamento", StringComparison.OrdinalIgnoreCase))
-            {
-                lock (_trava)
-                {
-                    _cadastros.Remove(idLoja);
-                    _confirmados.Add(idLoja);
-                }
-                return Retorno(0, "OK");
-            }
-            if (rota.EndsWith("/api/GetComandoGerenciador", StringComparison.OrdinalIgnoreCase))
-            {
-                string comando = "";
-                lock (_trava)
-                    if (_comandos.TryGetValue(idLoja, out var fila) && fila.Count > 0) comando = fila.Dequeue();
-                return Retorno(0, comando);
-            }
-            if (!metodo.Equals("POST", StringComparison.OrdinalIgnoreCase))
-            {
-                status = 404;
-                tipo = "text/plain";
-                return "";
-            }
+            if (rota.StartsWith("/api/sistema/", StringComparison.OrdinalIgnoreCase)) return Retorno(1, MensagemRecusaLicenca);
 
-            // An upload: registrations or closings (api/SetDadosGerenciador), or a file posted to any other address.
+            // An upload: registrations or closings (api/SetDadosGerenciador), or a file posted to one of the scripts.
             var recebido = new Recebido { Metodo = metodo, Caminho = caminho, Dados = corpo, IdLoja = idLoja };
             ArquivoDe(recebido);
             lock (_trava)
@@ -170,19 +189,35 @@ namespace ProvedorServidor
                 if (_pasta != null && recebido.NomeArquivo != null)
                     File.WriteAllBytes(Path.Combine(_pasta, Regex.Replace(recebido.NomeArquivo, "[^A-Za-z0-9._-]", "_")), recebido.Arquivo);
             }
-            if (rota.EndsWith("/api/SetDadosGerenciador", StringComparison.OrdinalIgnoreCase)) return "{\"status\":0,\"msg\":\"\"}";
-            // Closings to send again (api/SetHabilitaFechamento, gw_abertura_caixa with their numbers): the provider's usual return object.
-            if (rota.EndsWith("/api/SetHabilitaFechamento", StringComparison.OrdinalIgnoreCase))
-                return texto.Contains("\"numero_fechamento\"") ? "{\"status\":0,\"msg\":\"\"}" : "{\"status\":1,\"msg\":\"Nenhum fechamento informado!\"}";
-            // The closings' endpoints (…/fechamentos/): the file upload answers in JSON, the closing's registration in XML.
-            if (rota.EndsWith("/fechamentos/fechamento.php", StringComparison.OrdinalIgnoreCase))
-                return recebido.NomeArquivo != null ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
-            // The fiscal files (funcoesgw/gw.php?acao=SALVA ARQUIVO FISCAL): the zip and the records' JSON, answered as the closings' upload.
-            if (rota.EndsWith("/funcoesgw/gw.php", StringComparison.OrdinalIgnoreCase))
-                return recebido.NomeArquivo != null && texto.Contains("dadosFiscalJson") ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
-            tipo = "text/plain";
-            if (rota.EndsWith("/fechamentos/gravanumerofechamento.php", StringComparison.OrdinalIgnoreCase)) return "<resp>OK</resp>";
-            return "OK";
+            switch (rota.ToLowerInvariant())
+            {
+                case "/api/setdadosgerenciador":
+                    return "{\"status\":0,\"msg\":\"\"}";
+                // Closings to send again (gw_abertura_caixa with their numbers): the provider's usual return object.
+                case "/api/sethabilitafechamento":
+                    return texto.Contains("\"numero_fechamento\"") ? "{\"status\":0,\"msg\":\"\"}" : "{\"status\":1,\"msg\":\"Nenhum fechamento informado!\"}";
+                // The closings' scripts (fechamentos/): the file upload answers in JSON, the closing's registration in XML.
+                case "/fechamentos/fechamento.php":
+                    if (recebido.NomeArquivo == null) return "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
+                    lock (_trava) _fechamentos.Add(recebido.NomeArquivo);
+                    return "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}";
+                // The fiscal files (funcoesgw/gw.php?acao=SALVA ARQUIVO FISCAL): the zip and the records' JSON, answered as the closings' upload.
+                case "/funcoesgw/gw.php":
+                    return recebido.NomeArquivo != null && texto.Contains("dadosFiscalJson") ? "{\"retorno\":\"sucesso\",\"msgerror\":\"\"}" : "{\"retorno\":\"erro\",\"msgerror\":\"arquivo não recebido\"}";
+                case "/fechamentos/gravanumerofechamento.php":
+                    tipo = "text/html";
+                    string arquivo = Regex.Match(caminho, "[?&]arquivo=([^&]*)").Groups[1].Value;
+                    lock (_trava)
+                        return _fechamentos.Contains(arquivo) ? "<resp>OK</resp>" : "<resp>Arquivo " + arquivo + " não recebido</resp>";
+                case "/fechamentos/salvararquivo.php":
+                    tipo = "text/plain";
+                    if (recebido.NomeArquivo == null) return "Arquivo não recebido";
+                    lock (_trava) _fechamentos.Add(Regex.Match(caminho, "[?&]caminho=([^&]*)").Groups[1].Value + recebido.NomeArquivo);
+                    return "OK";
+                default:
+                    tipo = "text/plain";
+                    return "OK";
+            }
         }
 
         /// <summary>Takes the first file part of a multipart/form-data body (its boundary is the body's first line).</summary>

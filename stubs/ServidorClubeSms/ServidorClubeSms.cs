@@ -1,7 +1,14 @@
-// Stand-in for two outside web services of the sales program: the store's web server (the club member search
-// GwFuncoes/Gw/gw.php?acao=PROCURA CLIENTES CLUBE answered from the members put into it; files PUT under GwFuncoes/ kept and
-// served back by api/util/download/?arquivo=; the PDV API's app notification GwApiPdv/api/mensagempdv/enviarmensagem, kept),
-// and the provider's SMS gateway (api/sistema/EnviarSms), which keeps every message it is sent instead of delivering it.
+// Stand-in for two outside web services of the sales program: the store's web server (its root is [SERVIDOR]
+// SERVER:PORTAWAMP) and the provider's SMS gateway. It answers only these routes, each with its own method, and refuses the
+// rest (404 for another path, 405 for another method):
+//   POST /GwFuncoes/Gw/gw.php?acao=PROCURA CLIENTES CLUBE&identificacaoCliente=  the club member search, from the members put in
+//   POST /GwApiPdv/api/util/UpLoadFile/?diretorio=D       a form's file kept as D/<file's name> of the web folder
+//   POST /GwFuncoes/sat/salvaraquivo.php?caminho=C       a form's file kept as sat/C<file's name>
+//   GET  /GwApiPdv/api/util/download/?arquivo=F          a kept file, F from the web folder (GwFuncoes)
+//   GET  /GwFuncoes/F                                    the same file, as the web server serves its folder
+//   POST /GwApiPdv/api/mensagempdv/enviarmensagem        the PDV API's app notification, kept
+//   POST /office/api/sistema/EnviarSms                   the SMS gateway, which keeps every message instead of delivering it
+// Paths are matched whole, without regard to case, as the Windows server does.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -61,50 +68,64 @@ namespace ServidorClubeSms
         /// <summary>A file kept by the web server, by its path under GwFuncoes/ (e.g. imagens/logo/1.jpg); null when none.</summary>
         public byte[] Arquivo(string caminho) { lock (_arquivos) return _arquivos.TryGetValue(Normaliza(caminho), out byte[] d) ? d : null; }
 
+        /// <summary>The routes of the header, each with its method; any other path under /GwFuncoes/ is a file of the web folder (GET).</summary>
+        private static readonly Dictionary<string, string> Rotas = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase)
+        {
+            { "/GwFuncoes/Gw/gw.php", "POST" }, { "/GwApiPdv/api/util/UpLoadFile/", "POST" }, { "/GwApiPdv/api/util/UpLoadFile", "POST" },
+            { "/GwFuncoes/sat/salvaraquivo.php", "POST" }, { "/GwApiPdv/api/util/download/", "GET" }, { "/GwApiPdv/api/util/download", "GET" },
+            { "/GwApiPdv/api/mensagempdv/enviarmensagem", "POST" }, { "/office/api/sistema/EnviarSms", "POST" },
+        };
+
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
-            if (pedido.Rota.EndsWith("/Gw/gw.php", StringComparison.OrdinalIgnoreCase))
-                return Json(200, ProcuraSocios(Parametro(pedido.Consulta, "acao"), Parametro(pedido.Consulta, "identificacaoCliente")));
-            if (pedido.Rota.EndsWith("/api/sistema/EnviarSms", StringComparison.OrdinalIgnoreCase))
+            bool pastaWeb = pedido.Rota.StartsWith("/GwFuncoes/", StringComparison.OrdinalIgnoreCase);
+            if (!Rotas.TryGetValue(pedido.Rota, out string metodo))
             {
-                if (pedido.Metodo != "POST") return Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")));
-                return Json(200, RecebeSms(pedido.Corpo));
+                if (!pastaWeb) return Json(404, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Rota desconhecida: " + pedido.Rota)));
+                metodo = "GET";
             }
-            if (pedido.Rota.EndsWith("/GwApiPdv/api/mensagempdv/enviarmensagem", StringComparison.OrdinalIgnoreCase))
-                return pedido.Metodo != "POST" ? Json(405, new JObject(new JProperty("Message", "Método inválido"))) : RecebeNotificacao(pedido.Corpo);
-            if (pedido.Rota.EndsWith("/api/util/download/", StringComparison.OrdinalIgnoreCase) || pedido.Rota.EndsWith("/api/util/download", StringComparison.OrdinalIgnoreCase))
+            if (pedido.Metodo != metodo) return Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")));
+            switch (pedido.Rota.TrimEnd('/').ToLowerInvariant())
             {
-                byte[] dados = Arquivo(Parametro(pedido.Consulta, "arquivo") ?? "");
-                return dados == null ? new RespostaHttp(404, "text/plain", "Arquivo não encontrado") : new RespostaHttp(200, "application/octet-stream", dados);
+                case "/gwfuncoes/gw/gw.php":
+                    return Json(200, ProcuraSocios(Parametro(pedido.Consulta, "acao"), Parametro(pedido.Consulta, "identificacaoCliente")));
+                case "/office/api/sistema/enviarsms":
+                    return Json(200, RecebeSms(pedido.Corpo));
+                case "/gwapipdv/api/mensagempdv/enviarmensagem":
+                    return RecebeNotificacao(pedido.Corpo);
+                case "/gwapipdv/api/util/uploadfile":
+                    return Guarda(pedido, (Parametro(pedido.Consulta, "diretorio") ?? "") + "/");
+                case "/gwfuncoes/sat/salvaraquivo.php":
+                    return Guarda(pedido, "sat/" + Parametro(pedido.Consulta, "caminho"));
             }
-            int raiz = pedido.Rota.IndexOf("/GwFuncoes/", StringComparison.OrdinalIgnoreCase);
-            if (pedido.Metodo == "PUT" && raiz >= 0)
-            {
-                string caminho = Normaliza(pedido.Rota.Substring(raiz + "/GwFuncoes/".Length));
-                if (caminho == "" || caminho.EndsWith("/")) return new RespostaHttp(400, "text/plain", "Arquivo sem nome");
-                lock (_arquivos) _arquivos[caminho] = ConteudoDoArquivo(pedido);
-                return new RespostaHttp(200, "text/plain", caminho);
-            }
-            if (pedido.Metodo == "GET" && raiz >= 0)
-            {
-                byte[] dados = Arquivo(pedido.Rota.Substring(raiz + "/GwFuncoes/".Length));
-                if (dados != null) return new RespostaHttp(200, "application/octet-stream", dados);
-            }
-            return Json(404, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Rota desconhecida: " + pedido.Rota)));
+            byte[] dados = Arquivo(pastaWeb ? pedido.Rota.Substring("/GwFuncoes/".Length) : Parametro(pedido.Consulta, "arquivo") ?? "");
+            return dados == null ? new RespostaHttp(404, "text/plain", "Arquivo não encontrado") : new RespostaHttp(200, "application/octet-stream", dados);
         }
 
-        /// <summary>The file's bytes: the body, or the first part of a multipart/form-data body (as WebClient.UploadFile sends it).</summary>
-        private static byte[] ConteudoDoArquivo(PedidoHttp pedido)
+        /// <summary>Keeps the form's file as pasta followed by its name (without the sender's folders); 400 when the form holds none.</summary>
+        private RespostaHttp Guarda(PedidoHttp pedido, string pasta)
         {
+            byte[] dados = ConteudoDoArquivo(pedido, out string nome);
+            if (dados == null || nome == "") return new RespostaHttp(400, "text/plain", "Arquivo não recebido");
+            string caminho = Normaliza(pasta + nome);
+            lock (_arquivos) _arquivos[caminho] = dados;
+            return Json(200, new JObject(new JProperty("retorno", "0"), new JProperty("chave", caminho)));
+        }
+
+        /// <summary>The first file of a multipart/form-data body and its name without the sender's folders; null when the body holds none.</summary>
+        private static byte[] ConteudoDoArquivo(PedidoHttp pedido, out string nome)
+        {
+            nome = "";
             pedido.Cabecalhos.TryGetValue("Content-Type", out string tipo);
             int b = (tipo ?? "").IndexOf("boundary=", StringComparison.OrdinalIgnoreCase);
-            if (b < 0) return pedido.Dados;
-            byte[] fim = System.Text.Encoding.ASCII.GetBytes("\r\n--" + tipo.Substring(b + 9).Trim('"'));
-            int inicio = Procura(pedido.Dados, System.Text.Encoding.ASCII.GetBytes("\r\n\r\n"), 0);
-            if (inicio < 0) return pedido.Dados;
-            inicio += 4;
-            int final = Procura(pedido.Dados, fim, inicio);
-            if (final < 0) final = pedido.Dados.Length;
+            if (b < 0) return null;
+            var latin1 = System.Text.Encoding.GetEncoding("ISO-8859-1");
+            var parte = System.Text.RegularExpressions.Regex.Match(latin1.GetString(pedido.Dados), "filename=\"([^\"]*)\"[^\r]*\r\n(?:[^\r]+\r\n)*\r\n");
+            if (!parte.Success) return null;
+            nome = parte.Groups[1].Value.Substring(parte.Groups[1].Value.LastIndexOfAny(new[] { '/', '\\' }) + 1);
+            int inicio = parte.Index + parte.Length;
+            int final = Procura(pedido.Dados, latin1.GetBytes("\r\n--" + tipo.Substring(b + 9).Trim('"')), inicio);
+            if (final < 0) return null;
             var dados = new byte[final - inicio];
             Array.Copy(pedido.Dados, inicio, dados, 0, dados.Length);
             return dados;
