@@ -68,7 +68,7 @@ namespace ServidorClubeSms
         /// <summary>A file kept by the web server, by its path under GwFuncoes/ (e.g. imagens/logo/1.jpg); null when none.</summary>
         public byte[] Arquivo(string caminho) { lock (_arquivos) return _arquivos.TryGetValue(Normaliza(caminho), out byte[] d) ? d : null; }
 
-        /// <summary>The routes of the header, each with its method; any other path under /GwFuncoes/ is a file of the web folder (GET).</summary>
+        /// <summary>The routes of the header, each with its method; any other path under /GwFuncoes/ is a kept file of the web folder (GET).</summary>
         private static readonly Dictionary<string, string> Rotas = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase)
         {
             { "/GwFuncoes/Gw/gw.php", "POST" }, { "/GwApiPdv/api/util/UpLoadFile/", "POST" }, { "/GwApiPdv/api/util/UpLoadFile", "POST" },
@@ -81,7 +81,8 @@ namespace ServidorClubeSms
             bool pastaWeb = pedido.Rota.StartsWith("/GwFuncoes/", StringComparison.OrdinalIgnoreCase);
             if (!Rotas.TryGetValue(pedido.Rota, out string metodo))
             {
-                if (!pastaWeb) return Json(404, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Rota desconhecida: " + pedido.Rota)));
+                if (!pastaWeb || Arquivo(pedido.Rota.Substring("/GwFuncoes/".Length)) == null)
+                    return Json(404, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Rota desconhecida: " + pedido.Rota)));
                 metodo = "GET";
             }
             if (pedido.Metodo != metodo) return Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")));
