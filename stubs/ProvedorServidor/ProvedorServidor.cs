@@ -7,8 +7,8 @@
 //   api/GetComandoGerenciador              the external commands queued for the store (AgendaComando), each handed out once
 //   api/SetHabilitaFechamento              closings to send again
 //   fechamentos/fechamento.php             a closing's file (form POST), kept by its name
-//   fechamentos/gravanumerofechamento.php  registers a closing file (?arquivo=) that fechamento.php received
-//   fechamentos/salvararquivo.php          a file (form POST) kept under ?caminho=
+//   fechamentos/gravanumerofechamento.php  registers a closing file (?arquivo=) that the closings' folder holds
+//   fechamentos/salvararquivo.php          a file (form POST) kept in that folder under ?caminho=
 //   fechamentos/gravacadastrospadrao.php   loads a file of registrations (?arquivo=)
 //   funcoesgw/gw.php                       the fiscal files (?acao=SALVA ARQUIVO FISCAL: the zip and dadosFiscalJson)
 // and refuses every licence call: api/sistema/GetLicenca, SetAutenticar, GetAllFranquias (403) and the key look-up
