@@ -164,7 +164,7 @@ Partial Public Class Funcoes
 
     ''' <summary>Nova when the program folder holds the new version's service (GwServer\GwApiPdv), otherwise Antiga.</summary>
     Public Function VerificaVersaoNovaAntiga() As GwEnum.Enuns.VersaoSistemaEnum
-        Return ValorEnumPorNome(Of GwEnum.Enuns.VersaoSistemaEnum)(If(IO.Directory.Exists(Application.StartupPath & "\GwServer\GwApiPdv"), "Nova", "Antiga"))
+        Return If(IO.Directory.Exists(Application.StartupPath & "\GwServer\GwApiPdv"), GwEnum.Enuns.VersaoSistemaEnum.NOVA, GwEnum.Enuns.VersaoSistemaEnum.ANTIGA)
     End Function
 
     ''' <summary>The member of T named nome (any case); the first member when T has no such name.</summary>

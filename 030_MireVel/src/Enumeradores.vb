@@ -157,38 +157,44 @@ Public Enum DeliveryOpcaoTaxaConfig
     PORCENTAGEM
     VALOR_FIXO
     SEM_TAXA
-    POR_CONFIGURACAO
-    POR_BAIRRO
-    POR_KILOMETRAGEM
+    ' Names that no loaded option gives (no setting of theirs is read).
     POR_PONTO_ENTREGA
     POR_LINHA_RETA
-    POR_DISTANCIA
-    POR_PERCENTUAL_SUBTOTAL
-    PORCENTAGEM_MODULO
-    FIXO_TOTAL_PEDIDO
-    APP
-    Bairro
-    Kilometragem
-    Radio
     PlanilhaAtendimento
-    Nenhum
-    NaoCobrar
-    TaxaPorBairro
-    TaxaPorDistancia
-    ValorFixoTaxaCaixa
-    PercentualFixoTaxaCaixa
+    Bairro
     InformarTaxaManualmente
     EscolherTaxaExistente
-    Percentual_Valor_Pedido
     Perguntar_Cobrar_Taxa_No_Pedido
     Sempre_Cobrar_Taxa_Entrega
     Sempre_Nao_Cobrar_Taxa_Entrega
+    ' Zone: the fee of the customer's area, kept on the customer and charged as the order's fee.
     TaxaPorArea = ZONEAMENTO
+    POR_CONFIGURACAO = ZONEAMENTO
+    APP = ZONEAMENTO
+    Radio = ZONEAMENTO
+    TaxaPorBairro = ZONEAMENTO
+    ' Km: the customer's fee from his distance.
     TaxaPorKm = KM
+    POR_KILOMETRAGEM = KM
+    POR_DISTANCIA = KM
+    Kilometragem = KM
+    TaxaPorDistancia = KM
+    ' Percentage of the order's items (valor_taxa is the percentage).
     TaxaPorcentagem = PORCENTAGEM
     TAXA_POR_PORCENTAGEM = PORCENTAGEM
+    POR_PERCENTUAL_SUBTOTAL = PORCENTAGEM
+    PORCENTAGEM_MODULO = PORCENTAGEM
+    PercentualFixoTaxaCaixa = PORCENTAGEM
+    Percentual_Valor_Pedido = PORCENTAGEM
+    ' Fixed fee: valor_taxa is the standard fee, which the customer's registration may lower.
     TaxaValorFixo = VALOR_FIXO
+    POR_BAIRRO = VALOR_FIXO
+    FIXO_TOTAL_PEDIDO = VALOR_FIXO
+    ValorFixoTaxaCaixa = VALOR_FIXO
+    ' No fee.
     SemTaxa = SEM_TAXA
+    Nenhum = SEM_TAXA
+    NaoCobrar = SEM_TAXA
 End Enum
 
 ''' <summary>Rounding rule of money values (base_calculo: ARREDONDAR or TRUNCA).</summary>

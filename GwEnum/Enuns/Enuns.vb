@@ -161,24 +161,24 @@ Namespace Enuns
         app
         Balcao
         Desktop
-        DLL
         EstoquePerdas
         MODO_1_3_1
-        NOVO
         Restaurante
         Restaurante_VersaoAntiga
         Restaurante_VersaoAntiga_Movimento
-        VELHA
         VENDAS
-        VersaoSelecioneNovoAntigo
         web
         Acai
         Perdas = EstoquePerdas
         Acumulado = NOVA
-        ' The panels' and the sales engine's names for the two versions that VerificaVersaoNovaAntiga tells apart.
+        ' The programs' names for the two versions that VerificaVersaoNovaAntiga tells apart.
         FULL = ANTIGA
         STANDARD = NOVA
         Versao_Antiga = ANTIGA
+        VELHA = ANTIGA
+        NOVO = NOVA
+        DLL = ANTIGA
+        VersaoSelecioneNovoAntigo = NOVA
     End Enum
 
     Public Enum AplicativosGw
@@ -471,11 +471,12 @@ Namespace Enuns
         Pendente
     End Enum
 
+    ' area_controle_painel: 'LOJA' reads as Loja, any other text (047 saves 'COZINHA') as Fabrica, the kitchen.
     Public Enum PainelAreaControle
-        COZINHA
-        Fabrica
         Loja
-        Uni
+        Fabrica
+        COZINHA = Fabrica
+        Uni = Loja
     End Enum
 
     Public Enum PainelTela
