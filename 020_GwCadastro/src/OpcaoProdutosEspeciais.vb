@@ -14,10 +14,11 @@ Public Enum OpcaoProdutosEspeciais
     HAMBURGER
     MONTAR_COMBO
     NOTEBOOK
-    NaoFAZNADA
     PRODUTO_COMBO
     PRODUTO_HAMBURGUER
     ROTISSERIE
     SEMELHANTES
     TODOS
+    ' A product that is none of the special kinds: its own mandatory and add-on items load as INTEIRO's.
+    NaoFAZNADA = INTEIRO
 End Enum
