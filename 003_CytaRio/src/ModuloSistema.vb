@@ -14,7 +14,13 @@ Public Enum ModuloSistema
     AutoAtendimento
     Babilonia
     Balc
-    BALCAO
+    ' The counter sale, which the engine handles as BALCAO, under the names 019 (GwVendas) also writes for it. Under Mono
+    ' ToString of a value with several names gives the one that a binary search over the sorted values meets first: with
+    ' the members as they stand, the second of these, BALCAO (the module text a counter sale keeps).
+    Balcão
+    BALCAO = Balcão
+    SMS = Balcão
+    Venda = Balcão
     BALCAO_ENTREGA
     Bar
     Belnonex
@@ -121,7 +127,6 @@ Public Enum ModuloSistema
     SISTEMA_MODULO_RESTAURANTE
     SISTEMA_MODULO_SUPERMERCADO
     Site
-    SMS
     Supermercado_Consumidor
     SVC
     Tele
@@ -132,13 +137,10 @@ Public Enum ModuloSistema
     Troca
     UTILITARIOS
     VAZIO
-    Venda
     VendaControle
     VendaRapida
     VENDAS_DELIVERY
     VENDAS_RESTAURANTE
     VendasPos
     Voucher
-    ' Name that 019 (GwVendas) writes for BALCAO, appended at the end
-    Balcão = BALCAO
 End Enum

@@ -108,7 +108,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                 Case ModuloSistema.BALCAO
 
-                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Lancamento, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.Padrao, "", True, False, 0L, True, True)
+                    vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.Lancamento, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.Nenhum, False, False, True, OpcaoSmsProdutoVendidos.Nenhum, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0L, True, True)
 
                 Case ModuloSistema.MESA, ModuloSistema.CARTAO
                     'VERIFICA SE EXISTE ALGUMA VENDA ABERTA

@@ -14,6 +14,8 @@ Imports TorvaBex
 Partial Public Class frm_mesa_cartao_balcao_touch
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private tbMenu As TileBar
+
     ''' <summary>
     ''' Resets the screen for the next sale. It repeats until the list is empty, or until a VENDA
     ''' sale with no items is reached.
@@ -103,7 +105,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     form_teclado_lancamento.ShowDialog()
 
                     If vendasFuncoes.LancamentoDados.MesaCartao <= 0 Then
-                        vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.BALCAO
+                        vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.VENDA
 
                     End If
                     Call CarregaListagemProdutosVendidos(False)
@@ -172,8 +174,29 @@ Partial Public Class frm_mesa_cartao_balcao_touch
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The screen's tile bar, across its top: the groups OPERAÇÕES and CAIXA, each opening a drop-down of the functions that
+    ''' eventoMenuTile handles, grouped as the keyboard screen groups their buttons (its till closing, TEF and reprint under CAIXA,
+    ''' its fiscal and elevated menus under OPERAÇÕES). Built again on each NovoForm.
+    ''' </summary>
     Public Sub CriaMenuFuncoes()
         Try
+            If IsNothing(tbMenu) Then
+                tbMenu = New TileBar With {.Dock = DockStyle.Top, .Orientation = Orientation.Horizontal, .AllowDrag = False}
+                Me.Controls.Add(tbMenu)
+            End If
+            tbMenu.Groups.Clear()
+            Dim funcoes = {New String() {"CONTROLE PENDURA", "PAGAMENTO/RETIRADA", "TROCO EXTRA", "CUPONS", "MENU FISCAL", "MENU ELEVADO"},
+                           New String() {"NOVA VENDA", "RECEBER", "DESCONTO", "CONTROLE DE ESPERA", "TEF ADM", "FECHAMENTO DE CAIXA", "REIMPRESSÃO FECHAMENTO"}}
+            Dim grupos = {"OPERAÇÕES", "CAIXA"}
+            For g As Integer = 0 To grupos.Length - 1
+                Dim ddContainer As New TileBarDropDownContainer
+                Dim innerBar As New TileBar
+                TileAdicionaGrupo(grupos(g), grupos(g), ddContainer)
+                For i As Integer = 0 To funcoes(g).Length - 1
+                    TileAdicionaItensNoGrupo(funcoes(g)(i), funcoes(g)(i), i, innerBar, ddContainer)
+                Next
+            Next
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, False)
         End Try
@@ -185,7 +208,14 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                                  Optional itemShadow As Boolean = True)
 
         Try
-
+            ' One group of the tile bar with one item, whose tag eventoMenuTile routes (a group's tag opens its drop-down).
+            Dim grupo As New TileBarGroup
+            tbMenu.Groups.Add(grupo)
+            Dim itemGrupo As New TileBarItem With {.Text = textoGrupo, .Tag = tagGrupo, .ItemSize = tamanho}
+            itemGrupo.ShowItemShadow = If(itemShadow, DevExpress.Utils.DefaultBoolean.True, DevExpress.Utils.DefaultBoolean.False)
+            If Not IsNothing(ddContainer) Then itemGrupo.DropDownControl = ddContainer
+            grupo.Items.Add(itemGrupo)
+            AddHandler itemGrupo.ItemClick, AddressOf eventoMenuTile
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, False)
         End Try
@@ -423,7 +453,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                                                                                                        "", True, somenteProdutosNaoFinalizados, 0, True, True)
                     End If
 
-                Case ModuloSistema.VENDA, ModuloSistema.BALCAO
+                Case ModuloSistema.VENDA
                     ' Counter sales are attributed to the operator who opened the cash register.
                     vendasFuncoes.LancamentoDados.CodigoAtendente = vendasFuncoes.Abertura.CodigoOperadorAbertura
                     vendasFuncoes.LancamentoDados.NomeAtendente = vendasFuncoes.Abertura.NomeCompletoOperadorAbertura

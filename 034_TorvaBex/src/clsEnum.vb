@@ -137,7 +137,6 @@ Public Enum OpcaoTabelaProdutosVendidosEnum
     Atual
     Automatico
     Ordem
-    PADRAO
     PESQUISA_HISTORICO
     ProdutosVendidos
     TABELA_PADRAO
