@@ -175,10 +175,11 @@ Namespace Enuns
         FULL = ANTIGA
         STANDARD = NOVA
         Versao_Antiga = ANTIGA
-        VELHA = ANTIGA
-        NOVO = NOVA
-        DLL = ANTIGA
         VersaoSelecioneNovoAntigo = NOVA
+        DLL = ANTIGA
+        VELHA = ANTIGA
+        ' In this order Mono names the two values NOVO and Versao_Antiga: 044's label shows their first letters, (N) and (V).
+        NOVO = NOVA
     End Enum
 
     Public Enum AplicativosGw
