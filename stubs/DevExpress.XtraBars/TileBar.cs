@@ -73,10 +73,10 @@ namespace DevExpress.XtraBars.Navigation
         }
     }
 
-    /// <summary>A tile control laid out as a bar of tiles.</summary>
+    /// <summary>A tile control laid out as a bar of tiles, 60 pixels high unless the form sets ItemSize.</summary>
     public partial class TileBar : TileControl
     {
-        public TileBar() { Height = 110; }
+        public TileBar() { Height = 110; ItemSize = 60; }
 
         protected override TileControlViewInfo CreateViewInfo() { return new TileBarViewInfo(this); }
 

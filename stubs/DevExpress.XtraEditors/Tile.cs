@@ -254,6 +254,7 @@ namespace DevExpress.XtraEditors
         private TileItem hot, pressed;
         private bool layoutDirty = true;
         private int initCount;
+        private readonly ToolTip tip = new ToolTip();
 
         public TileControl()
         {
@@ -442,9 +443,14 @@ namespace DevExpress.XtraEditors
             base.OnMouseMove(e);
             var hi = CalcHitInfo(e.Location);
             var h = hi.InItem ? hi.Item : null;
-            if (h != hot) { hot = h; Invalidate(); }
+            // The hovered tile's SuperTip, as the other controls show theirs.
+            if (h == hot) return;
+            hot = h;
+            if (h?.SuperTip != null) tip.Show(h.SuperTip.ToString(), this, e.X, e.Y + 20, 5000); else tip.Hide(this);
+            Invalidate();
         }
         protected override void OnMouseLeave(EventArgs e) { base.OnMouseLeave(e); hot = null; Invalidate(); }
+        protected override void Dispose(bool disposing) { if (disposing) tip.Dispose(); base.Dispose(disposing); }
         protected override void OnMouseWheel(MouseEventArgs e) { base.OnMouseWheel(e); Position -= e.Delta / 2; }
 
         private AppearanceObject Pick(TileItemAppearances own, TileItemAppearances def, TileItem item, Func<AppearanceObject, bool> has)
@@ -505,7 +511,9 @@ namespace DevExpress.XtraEditors
                 var color = ea != null && !ea.ForeColor.IsEmpty ? ea.ForeColor : foreApp?.ForeColor ?? Color.White;
                 var align = el.TextAlignment == TileItemContentAlignment.Default ? (item.TextAlignment == TileItemContentAlignment.Default ? (i == 0 ? TileItemContentAlignment.BottomLeft : TileItemContentAlignment.TopLeft) : item.TextAlignment) : el.TextAlignment;
                 var box = align == TileItemContentAlignment.Manual ? new Rectangle(inner.X + el.TextLocation.X, inner.Y + el.TextLocation.Y, inner.Width - el.TextLocation.X, inner.Height - el.TextLocation.Y) : inner;
-                TextRenderer.DrawText(g, el.Text, font, box, color, ToFlags(align) | TextFormatFlags.WordBreak | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+                // An HTML-enabled tile (AllowHtmlText not False) breaks its text at each <br>.
+                var text = item.AllowHtmlText == DefaultBoolean.False ? el.Text : System.Text.RegularExpressions.Regex.Replace(el.Text, @"<br\s*/?>", "\n", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+                TextRenderer.DrawText(g, text, font, box, color, ToFlags(align) | TextFormatFlags.WordBreak | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
             }
         }
 
