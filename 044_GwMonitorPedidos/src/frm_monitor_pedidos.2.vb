@@ -175,8 +175,17 @@ Partial Public Class frm_monitor_pedidos
                     ' IFOOD_2 or EVRAFEN.
                     If configuracao.Geral.DtAppTerceiros.Rows(laco)("empresa") = "IFOOD" Or configuracao.Geral.DtAppTerceiros.Rows(laco)("empresa") = "IFOOD_2" Or configuracao.Geral.DtAppTerceiros.Rows(laco)("empresa") = "EVRAFEN" Then
                         nbcMenu.Visible = True
+                        NavBarGroup1.Visible = True
                         Exit For
                     End If
+                Next
+                ' One pause item per iFood store of the merchant API (IFOOD_2): its name, its merchant id as Tag.
+                For Each loja As DataRow In configuracao.Geral.DtAppTerceiros.Select("empresa='IFOOD_2'")
+                    nbcMenuItem = nbcMenu.Items.Add()
+                    nbcMenuItem.Caption = Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, Object))(loja("nome_loja"))("nome")
+                    nbcMenuItem.Tag = loja("merchant_id")
+                    AddHandler nbcMenuItem.LinkClicked, AddressOf PausarLojaIfood2
+                    NavBarGroup1.ItemLinks.Add(nbcMenuItem)
                 Next
             End If
         Catch ex As Exception

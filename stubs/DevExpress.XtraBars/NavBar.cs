@@ -327,7 +327,9 @@ namespace DevExpress.XtraNavBar
                 var header = new Button { Text = collapsed ? "" : g.Caption, Dock = DockStyle.Top, Height = 28, FlatStyle = FlatStyle.Flat, TextAlign = ContentAlignment.MiddleLeft, Image = g.ImageOptions.SmallImage };
                 header.Click += (s, e) =>
                 {
-                    if (PaintStyleKind == NavBarViewKind.NavigationPane) ActiveGroup = group;
+                    // a collapsed pane opens on its group's header, showing the group's items
+                    if (OptionsNavPane.NavPaneState == NavPaneState.Collapsed) { ActiveGroup = group; OptionsNavPane.NavPaneState = NavPaneState.Expanded; }
+                    else if (PaintStyleKind == NavBarViewKind.NavigationPane) ActiveGroup = group;
                     else group.Expanded = !group.Expanded;
                 };
                 stack.Add(header);
