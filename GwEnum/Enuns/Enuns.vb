@@ -382,15 +382,16 @@ Namespace Enuns
         SEFAZ
     End Enum
 
+    ' 047 saves LAYOUT1..4 under the descriptive names, 030 reads and writes them as Layout1..4 and 047 shows 0..2 as LAYOUT1..3.
     Public Enum ModeloImpressaoPedido
         LayoutPadrao
-        Layout1
-        Layout2
-        Layout3
-        Layout4
-        LayoutAlternativoComUnidade
+        Layout1 = LayoutPadrao
         LayoutAlternativoSimples
+        Layout2 = LayoutAlternativoSimples
         LayoutComUnidade
+        Layout3 = LayoutComUnidade
+        LayoutAlternativoComUnidade
+        Layout4 = LayoutAlternativoComUnidade
     End Enum
 
     Public Enum TipoRetornoApi
@@ -409,13 +410,15 @@ Namespace Enuns
         Pedido
     End Enum
 
+    ' 030 reads the counter's "TELEFONE" as Telefone and any other option as Marcador; 047 shows them as comTelefone/semTelefone,
+    ' 019 shows the phone fields for CELULAR.
     Public Enum BalcaoIdentificacaoOpcao
         CELULAR
-        comTelefone
+        comTelefone = CELULAR
+        Telefone = CELULAR
         Cpf
         Marcador
-        semTelefone
-        Telefone
+        semTelefone = Marcador
     End Enum
 
     Public Enum FiltroRepique
@@ -478,14 +481,16 @@ Namespace Enuns
         Uni
     End Enum
 
+    ' Two modes under 047's, 030's and 011's names; 047 saves and shows the mode by ToString, which looks the value up by a
+    ' binary search over the names sorted by value (declaration order within a value): this order gives FULL and NORMAL.
     Public Enum PainelTela
-        NORMAL
-        Full
-        fullscreen
-        PainelSemBorda
-        TelaCheia
-        TelaMetade
         windowed
+        NORMAL = windowed
+        TelaMetade = windowed
+        FULL
+        fullscreen = FULL
+        TelaCheia = FULL
+        PainelSemBorda = FULL
     End Enum
 
     Public Enum AgrupamentoPerdas
