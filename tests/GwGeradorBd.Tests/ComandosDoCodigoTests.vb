@@ -80,7 +80,7 @@ Public Class ComandosDoCodigoTests
     ''' sql =, stg =), its operands joined by &amp; or + up to its end; a literal gives its text, String.Format its format with
     ''' each {n} a 0, an operand named in valores that value, any other operand a 0.
     ''' </summary>
-    Private Shared Function Comando(arquivo As String, trecho As String, Optional valores As Dictionary(Of String, String) = Nothing) As String
+    Friend Shared Function Comando(arquivo As String, trecho As String, Optional valores As Dictionary(Of String, String) = Nothing) As String
         Dim codigo As String = Texto(arquivo).Replace(vbCr, "")
         Dim posicao As Integer = codigo.IndexOf(trecho, StringComparison.Ordinal)
         Assert.True(posicao >= 0, trecho & " not found in " & arquivo)

@@ -1,0 +1,53 @@
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+''' <summary>
+''' An app order's payment in the old version (034 Vendas.35.vb DeliveryGravaPagamentoVersaoAntiga, which 040 calls for each
+''' imported order) writes the card's holder, number, TID, authorisation code and status as text into gw_pagamento_delivery_local.
+''' Its statement, read from the file with those values (ComandosDoCodigoTests.Comando), runs as the code runs it (CytaRio's session
+''' mode) on a database that an earlier 043 made with those columns DECIMAL and the product's montagem as text with '' rows, after
+''' 043 runs again on it.
+''' </summary>
+<Collection("BancoGerado")>
+Public Class PedidoAppGuardaCartaoTests
+
+    Private ReadOnly _banco As BancoGerado
+
+    Public Sub New(banco As BancoGerado)
+        _banco = banco
+    End Sub
+
+    <Fact>
+    Public Sub DadosDoCartaoFicamNoPagamentoDoPedido()
+        BancoGerado.Executa("ALTER TABLE evrafen.gw_pagamento_delivery_local MODIFY cartao_nome DECIMAL(18,4) NOT NULL DEFAULT '0', MODIFY cartao_tid DECIMAL(18,4) NOT NULL DEFAULT '0'")
+        BancoGerado.Executa("ALTER TABLE evrafen.gw_produto MODIFY montagem VARCHAR(100) NULL DEFAULT ''")
+        BancoGerado.Executa("DELETE FROM evrafen.gw_produto WHERE idloja=@p0", 966)
+        BancoGerado.Executa("INSERT INTO evrafen.gw_produto (idloja, codigo) VALUES (@p0, '1')", 966)
+        _banco.Gera("")
+        Assert.Equal(Of Object)(0, BancoGerado.Executa("SELECT montagem FROM evrafen.gw_produto WHERE idloja=@p0", 966).Rows(0)(0))
+
+        BancoGerado.Executa("DELETE FROM evrafen.gw_pagamento_delivery_local WHERE idloja=@p0", 966)
+        BancoGerado.Executa("INSERT INTO evrafen.gw_pagamento_delivery_local (idloja,numero_pedido) VALUES (@p0, 4410)", 966)
+        Dim id = BancoGerado.Executa("SELECT id FROM evrafen.gw_pagamento_delivery_local WHERE idloja=@p0", 966).Rows(0)(0).ToString()
+        Dim cartao As New Dictionary(Of String, String) From {
+            {"id", id},
+            {"recebimento.DadosCartaoCredito.cartao_nome", "MARIA S OLIVEIRA"},
+            {"recebimento.DadosCartaoCredito.cartao_numero", "516292******4417"},
+            {"recebimento.DadosCartaoCredito.cartao_Tid", "10069930690009F1A2B3"},
+            {"recebimento.DadosCartaoCredito.cartao_AuthorizationCode", "A7C31F"},
+            {"recebimento.DadosCartaoCredito.cartao_Status", "Authorized"}}
+        Using c As New MySqlConnection(BancoGerado.Conexao & ";database=evrafen")
+            c.Open()
+            For Each comando In {"SET SESSION sql_mode='NO_ENGINE_SUBSTITUTION'",
+                             ComandosDoCodigoTests.Comando("034_TorvaBex/src/Vendas.35.vb", """cartao_Status='""", cartao)}
+                Using cmd As New MySqlCommand(comando, c)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+
+        Dim linha = BancoGerado.Executa("SELECT cartao_nome, cartao_numero, cartao_tid, cartao_authorizationcode, cartao_status FROM evrafen.gw_pagamento_delivery_local WHERE id=@p0", id).Rows(0)
+        Assert.Equal({"MARIA S OLIVEIRA", "516292******4417", "10069930690009F1A2B3", "A7C31F", "Authorized"}, linha.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+End Class
