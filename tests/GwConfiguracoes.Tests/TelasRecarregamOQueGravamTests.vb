@@ -160,6 +160,19 @@ Public Class TelasRecarregamOQueGravamTests
         Assert.Equal(2, CInt(lido.Geral.LayoutImpressaoPedido))  ' PreencheLayoutImpressaoPedido: Case 2, "LAYOUT3"
     End Sub
 
+    ''' <summary>frm_delivery_bina: two caller-ID devices on COM3 and COM4 are both kept and listed by their ports.</summary>
+    <Fact>
+    Public Sub BinaPorPorta()
+        ambiente.LimpaLoja(AmbienteAposLicenca.Loja, "gw_config_bina")
+        For Each porta In {"COM3", "COM4"}
+            Dim bina = Nova().DeliveryBina
+            bina.PortaBina = porta
+            bina.GravaBina()
+        Next
+        Dim portas = Nova().DeliveryBina.CarregaListagemBina().Rows.Cast(Of DataRow).Select(Function(r) r("porta").ToString & " " & r("modelo").ToString)
+        Assert.Equal({"COM3 IDENTECH IC-BOX", "COM4 IDENTECH IC-BOX"}, portas.ToArray())
+    End Sub
+
     ''' <summary>
     ''' 020's product save reads the licence file before it writes anything (its refusal first). The row it makes, its INSERT of
     ''' code and store, then the description, price, time and flags of its UPDATE (which never writes montagem), is found by the sale screens'
