@@ -994,7 +994,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "gerada", TipoCampoTabela.checkbox, 1)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "grupo_ipi", TipoCampoTabela.VARCHAR, 100)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "idloja", TipoCampoTabela.tpBigInt, 20)
-        superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "indescala", TipoCampoTabela.checkbox, 1)
+        superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "indescala", TipoCampoTabela.VARCHAR, 100, "", True)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "numero_controle", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "numero_nota", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_nota_produto", "numero_serie", TipoCampoTabela.tpBigInt, 20)

@@ -10,8 +10,8 @@ Partial Public Class frm_impressora_producao
             ' PreencheCombos sets this combo to LAYOUT1, so this must run after it or the stored
             ' layout is overwritten.
             configuracaoDll.ObterConfiguracao(0)
-            ' Only stored values 0, 1 and 2 map to list entries. Any other value is shown as its
-            ' number rather than a layout name.
+            ' Stored values 0, 1 and 2 map to list entries; any other value is shown by its enum
+            ' name (the fourth layout's is LAYOUT4).
             Select Case configuracaoDll.Geral.LayoutImpressaoPedido
                 Case 0
                     Me.cboLayoutImpressao.Text = "LAYOUT1"

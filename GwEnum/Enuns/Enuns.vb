@@ -382,7 +382,8 @@ Namespace Enuns
         SEFAZ
     End Enum
 
-    ' 047 saves LAYOUT1..4 under the descriptive names, 030 reads and writes them as Layout1..4 and 047 shows 0..2 as LAYOUT1..3.
+    ' 047 saves LAYOUT1..4 under the descriptive names, 030 reads and writes them as Layout1..4 and 047 shows 0..2 as LAYOUT1..3;
+    ' the fourth is saved and shown by ToString, which gives LAYOUT4 (the first name of its value, see PainelTela).
     Public Enum ModeloImpressaoPedido
         LayoutPadrao
         Layout1 = LayoutPadrao
@@ -390,8 +391,8 @@ Namespace Enuns
         Layout2 = LayoutAlternativoSimples
         LayoutComUnidade
         Layout3 = LayoutComUnidade
-        LayoutAlternativoComUnidade
-        Layout4 = LayoutAlternativoComUnidade
+        LAYOUT4
+        LayoutAlternativoComUnidade = LAYOUT4
     End Enum
 
     Public Enum TipoRetornoApi

@@ -147,7 +147,7 @@ Public Class TelasRecarregamOQueGravamTests
         Assert.Equal(BalcaoIdentificacaoOpcao.semTelefone, dll.Geral.balcaoIdentificacaoOpcao)  ' the load's Case: "SEM TELEFONE"
     End Sub
 
-    ''' <summary>frm_impressora_producao: LAYOUT3, saved as the screen saves it, is read back as the third layout (shown as LAYOUT3).</summary>
+    ''' <summary>frm_impressora_producao: LAYOUT3 and LAYOUT4, saved as the screen saves them, come back as the screen's items.</summary>
     <Fact>
     Public Sub ImpressoraProducaoLayout3()
         Dim dll = AmbienteAposLicenca.NovaConfiguracaoDll()
@@ -158,6 +158,12 @@ Public Class TelasRecarregamOQueGravamTests
         Dim lido = AmbienteAposLicenca.NovaConfiguracaoDll()
         lido.ObterConfiguracao(0)
         Assert.Equal(2, CInt(lido.Geral.LayoutImpressaoPedido))  ' PreencheLayoutImpressaoPedido: Case 2, "LAYOUT3"
+
+        lido.Geral.LayoutImpressaoPedido = ModeloImpressaoPedido.LayoutAlternativoComUnidade  ' "LAYOUT4": 030 saves its name
+        lido.GravaLayoutImpressaoPedido()
+        Dim quarto = AmbienteAposLicenca.NovaConfiguracaoDll()
+        quarto.ObterConfiguracao(0)
+        Assert.Equal("LAYOUT4", quarto.Geral.LayoutImpressaoPedido.ToString())  ' the screen's Case Else shows the name
     End Sub
 
     ''' <summary>frm_delivery_bina: two caller-ID devices on COM3 and COM4 are both kept and listed by their ports.</summary>

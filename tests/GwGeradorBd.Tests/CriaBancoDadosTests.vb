@@ -64,7 +64,7 @@ Public Class CriaBancoDadosTests
         ' Text that the sale and fiscal code write and compare as text: no blob (tcBinario indexes), no number.
         For Each par In {"gw_vendas.setor_lancamento", "gw_vendas.integracao_guid", "gw_vendas.ecf_iptt", "gw_vendas.desconto_acrescimo",
                          "gw_produto.ecf_iptt", "gw_caixa_detalha.integracao_guid", "gw_nota_inutilizacao.modelo", "mirevel.base_calculo",
-                         "gw_produto.indescala", "gw_produto.codigo_departamento", "mirevel_app.merchant_id", "gw_portaria_cadastro.ocorrencia",
+                         "gw_produto.indescala", "gw_nota_produto.indescala", "gw_produto.codigo_departamento", "mirevel_app.merchant_id", "gw_portaria_cadastro.ocorrencia",
                          "gw_checkout_config.modelo", "gw_checkout_config.estoque", "gw_tef_operacao.finalizacao", "gw_tef_operacao.numero_transacao"}
             Dim nome = par.Split("."c)
             Assert.StartsWith("varchar", BancoGerado.Colunas("evrafen", nome(0))(nome(1)))
