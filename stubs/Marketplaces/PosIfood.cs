@@ -18,15 +18,9 @@ namespace Marketplaces
     public sealed partial class MarketplacesServico
     {
         private static readonly string[] CodigosPos = { "PLACED", "CONFIRMED", "INTEGRATED", "CANCELLED", "DISPATCHED", "DELIVERED", "CONCLUDED" };
-        private readonly Dictionary<string, JObject> _statusLojas = new Dictionary<string, JObject>();
-        private readonly Dictionary<string, string> _precos = new Dictionary<string, string>();
         private readonly Dictionary<string, JObject> _categorias = new Dictionary<string, JObject>();
         private readonly Dictionary<string, JObject> _skus = new Dictionary<string, JObject>();
         private readonly Dictionary<string, JObject> _gruposOpcao = new Dictionary<string, JObject>();
-
-        /// <summary>The store's status set through the POS API (AVAILABLE, UNAVAILABLE...), null while none was set.</summary>
-        public string StatusLoja(string merchantId) { lock (_trava) return _statusLojas.TryGetValue(merchantId, out var s) ? (string)s["status"] : null; }
-        public string PrecoSku(string codigo) { lock (_trava) return _precos.TryGetValue(codigo, out var p) ? p : null; }
 
         /// <summary>The POS API's routes (token already checked); false when the path is none of them.</summary>
         private bool ResponderPos(string metodo, string[] p, string caminho, Dictionary<string, string> cab, string corpo, out int status, out string resposta)
@@ -73,16 +67,10 @@ namespace Marketplaces
             }
             if (metodo == "PUT" && p.Length == 4 && p[0] == "v1.0" && p[1] == "merchants" && p[3] == "statuses")
             {
-                var s = JObject.Parse(corpo);
-                if (string.IsNullOrEmpty((string)s["status"])) { status = 400; resposta = Erro("BadRequest", "status ausente"); }
-                else _statusLojas[p[2]] = s;
+                if (string.IsNullOrEmpty((string)JObject.Parse(corpo)["status"])) { status = 400; resposta = Erro("BadRequest", "status ausente"); }
                 return true;
             }
-            if (metodo == "PATCH" && p.Length == 4 && p[0] == "v1.0" && p[1] == "skus" && p[3] == "prices")
-            {
-                _precos[p[2]] = (string)JObject.Parse(corpo)["price"];
-                return true;
-            }
+            if (metodo == "PATCH" && p.Length == 4 && p[0] == "v1.0" && p[1] == "skus" && p[3] == "prices") return true;
             if (metodo == "GET" && p.Length >= 5 && p.Length <= 6 && p[0] == "v1.0" && p[1] == "merchants" && p[3] == "menus" && p[4] == "categories")
             {
                 var daLoja = _categorias.Values.Where(c => (string)c["merchantId"] == p[2]).Select(Categoria);
