@@ -35,6 +35,8 @@ namespace Marketplaces
         private readonly HashSet<string> _refreshTokens = new HashSet<string>();
         private readonly Dictionary<string, string> _codigosAutorizacao = new Dictionary<string, string>();
         private readonly Dictionary<string, string> _usuariosPos = new Dictionary<string, string>();
+        private readonly Dictionary<string, string> _lojasPos = new Dictionary<string, string>();
+        private readonly Dictionary<string, string> _lojasTokens = new Dictionary<string, string>();
         private readonly Dictionary<string, string> _usuariosCodigo = new Dictionary<string, string>();
         private readonly Dictionary<string, JObject> _pedidos = new Dictionary<string, JObject>();
         private readonly Dictionary<string, string> _statusPedidos = new Dictionary<string, string>();
@@ -58,8 +60,11 @@ namespace Marketplaces
         /// <summary>An authorization code the merchant granted (the pair the code sends in the authorization_code grant).</summary>
         public void AutorizarCodigo(string codigoVerificador, string codigo) { lock (_trava) _codigosAutorizacao[codigoVerificador] = codigo; }
 
-        /// <summary>A store login of the older POS API (password grant).</summary>
-        public void CadastrarUsuarioPos(string usuario, string senha) { lock (_trava) _usuariosPos[usuario] = senha; }
+        /// <summary>A store login of the older POS API (password grant); its token answers for that store's (merchant id's) orders only.</summary>
+        public void CadastrarUsuarioPos(string usuario, string senha, string loja = null)
+        {
+            lock (_trava) { _usuariosPos[usuario] = senha; _lojasPos[usuario] = loja; }
+        }
 
         /// <summary>Places an order (the merchant API's order JSON, with its "id" and merchant.id): a PLACED event follows.</summary>
         public void ColocarPedido(string pedidoJson)
@@ -166,7 +171,7 @@ namespace Marketplaces
 
             _chamadas.Add(new Chamada { Metodo = metodo, Caminho = caminho, Corpo = corpo });
             string[] p = caminho.Trim('/').Split('/');
-            if (ResponderPos(metodo, p, caminho, cab, corpo, out status, out var pos)) return pos;
+            if (ResponderPos(metodo, p, caminho, cab, corpo, _lojasTokens.TryGetValue(token, out var lojaPos) ? lojaPos : null, out status, out var pos)) return pos;
 
             // Older POS API: PATCH /v1.0/merchants/{id}/skus/{sku} {"status": ...}
             if (metodo == "PATCH" && p.Length == 5 && p[0] == "v1.0" && p[1] == "merchants" && p[3] == "skus")
@@ -257,7 +262,10 @@ namespace Marketplaces
             _refreshTokens.Add(renovacao);
             status = 200;
             if (tipo == "password")
+            {
+                _lojasTokens[acesso] = _lojasPos[V("username")];
                 return JsonConvert.SerializeObject(new { access_token = acesso, token_type = "bearer", expires_in = 3600, scope = "merchant" });
+            }
             return JsonConvert.SerializeObject(new { accessToken = acesso, refreshToken = renovacao, type = "bearer", expiresIn = 21600 });
         }
 
@@ -349,7 +357,8 @@ namespace Marketplaces
     public static class Programa
     {
         /// <summary>
-        /// Marketplaces.exe [porta] [clientId] [clientSecret] [usuario:senha ...] (the stores' POS API logins): answers until
+        /// Marketplaces.exe [porta] [clientId] [clientSecret] [usuario:senha[:merchantId] ...] (the stores' POS API logins, each
+        /// answered for its store's orders; one without its store gets none): answers until
         /// Enter or the process ends (default 8089); a run
         /// places an order with POST /pedidos/{app}[?loja=key] (app: ifood, anotaai, rappi, neemo, opendelivery, gwmobile).
         /// </summary>
@@ -358,7 +367,7 @@ namespace Marketplaces
             int porta = args.Length > 0 ? int.Parse(args[0]) : 8089;
             using (var s = new MarketplacesServico(args.Length > 1 ? args[1] : "<IFOOD_CLIENT_ID>", args.Length > 2 ? args[2] : "<IFOOD_CLIENT_SECRET>", porta))
             {
-                foreach (var login in args.Skip(3).Select(a => a.Split(new[] { ':' }, 2)).Where(a => a.Length == 2)) s.CadastrarUsuarioPos(login[0], login[1]);
+                foreach (var login in args.Skip(3).Select(a => a.Split(new[] { ':' }, 3)).Where(a => a.Length >= 2)) s.CadastrarUsuarioPos(login[0], login[1], login.ElementAtOrDefault(2));
                 Console.WriteLine("Marketplaces em " + s.Url);
                 if (Console.IsInputRedirected) Thread.Sleep(Timeout.Infinite);
                 Console.ReadLine();

@@ -1,6 +1,8 @@
 // Stand-in for the older iFood POS API (GwEnum.UrlIfoodPos, [URLS] IFOOD_POS) that 040's FuncoesPedidosIFOOD calls for an
-// app row IFOOD, on the same listener and orders as the merchant API: events polled (GET /v1.0/events:polling) and
-// acknowledged by event or order id (POST /v1.0/events/acknowledgment), an order's details as placed (GET /v3.0/orders/{id}),
+// app row IFOOD, on the same listener and orders as the merchant API, a store login (its token) answered for the orders of
+// its own store (the merchant id given with it; an order of a store with no POS login is the merchant API's): events polled
+// (GET /v1.0/events:polling) and acknowledged by event or order id (POST /v1.0/events/acknowledgment), an order's details as
+// placed (GET /v3.0/orders/{id}),
 // its status changes (POST /v1.0/orders/{id}/statuses/integration|confirmation|dispatch|rejection|delivery,
 // /v2.0/orders/{id}/statuses/readyToDeliver), each adding its event, the store's open/closed status
 // (PUT /v1.0/merchants/{id}/statuses), sku prices (PATCH /v1.0/skus/{code}/prices) and the menu: categories
@@ -23,13 +25,15 @@ namespace Marketplaces
         private readonly Dictionary<string, JObject> _gruposOpcao = new Dictionary<string, JObject>();
 
         /// <summary>The POS API's routes (token already checked); false when the path is none of them.</summary>
-        private bool ResponderPos(string metodo, string[] p, string caminho, Dictionary<string, string> cab, string corpo, out int status, out string resposta)
+        private bool ResponderPos(string metodo, string[] p, string caminho, Dictionary<string, string> cab, string corpo, string loja, out int status, out string resposta)
         {
             status = 200;
             resposta = "";
+            // A login answers for its own store's orders only (an order of a store with no POS login is the merchant API's).
+            bool DaLoja(string pedidoId) => loja != null && _pedidos.TryGetValue(pedidoId, out var x) && (string)x.SelectToken("merchant.id") == loja;
             if (metodo == "GET" && caminho == "/v1.0/events:polling")
             {
-                var pendentes = _eventos.Where(e => !(bool)e["_ack"] && CodigosPos.Contains((string)e["fullCode"]))
+                var pendentes = _eventos.Where(e => !(bool)e["_ack"] && CodigosPos.Contains((string)e["fullCode"]) && DaLoja((string)e["orderId"]))
                     .Select(e => new JObject { ["id"] = e["id"], ["code"] = e["fullCode"], ["correlationId"] = e["orderId"], ["createdAt"] = e["createdAt"] }).ToList();
                 if (pendentes.Count == 0) status = 404;
                 else resposta = new JArray(pendentes).ToString(Formatting.None);
@@ -38,12 +42,12 @@ namespace Marketplaces
             if (metodo == "POST" && caminho == "/v1.0/events/acknowledgment")
             {
                 foreach (var e in JArray.Parse(corpo))
-                    foreach (var ev in _eventos.Where(x => (string)x["id"] == (string)e["id"] || (string)x["orderId"] == (string)e["id"])) ev["_ack"] = true;
+                    foreach (var ev in _eventos.Where(x => ((string)x["id"] == (string)e["id"] || (string)x["orderId"] == (string)e["id"]) && DaLoja((string)x["orderId"]))) ev["_ack"] = true;
                 status = 202; return true;
             }
             if (metodo == "GET" && p.Length == 3 && p[0] == "v3.0" && p[1] == "orders")
             {
-                if (_pedidos.TryGetValue(p[2], out var pedido)) resposta = pedido.ToString(Formatting.None);
+                if (DaLoja(p[2])) resposta = _pedidos[p[2]].ToString(Formatting.None);
                 else { status = 404; resposta = Erro("NotFound", "pedido não encontrado"); }
                 return true;
             }
@@ -60,7 +64,7 @@ namespace Marketplaces
                     case "readyToDeliver": code = "RTD"; fullCode = "READY_TO_DELIVER"; break;
                     default: status = 404; resposta = Erro("NotFound", caminho); return true;
                 }
-                if (!_pedidos.ContainsKey(p[2])) { status = 404; resposta = Erro("NotFound", "pedido não encontrado"); }
+                if (!DaLoja(p[2])) { status = 404; resposta = Erro("NotFound", "pedido não encontrado"); }
                 else if (_statusPedidos[p[2]] == "CANCELLED") { status = 400; resposta = Erro("BadRequest", "pedido já cancelado"); }
                 else { NovoEvento(code, fullCode, p[2], null); status = 202; }
                 return true;
