@@ -59,7 +59,7 @@ namespace DevExpress.XtraBars.Navigation
             dropDown.Items.Add(host);
             var info = Control.ViewInfo.FindItem(this);
             var at = info != null ? new Point(0, info.Bounds.Bottom) : new Point(0, Control.Height);
-            dropDown.Closed += (s, e) => { dropDown.Items.Clear(); };
+            dropDown.Closed += (s, e) => { ((ToolStripDropDown)s).Items.Clear(); };
             dropDown.Show(Control, at);
         }
 

@@ -167,7 +167,8 @@ Public Class VendaBalcaoFuncoesTests
 
     ''' <summary>
     ''' The touch screen's tile bar holds OPERAÇÕES and CAIXA, each with the functions of its drop-down; touching CAIXA opens its
-    ''' drop-down, and touching CONTROLE DE ESPERA there opens the waiting orders.
+    ''' drop-down, and touching CONTROLE DE ESPERA there opens the waiting orders; with that screen closed (the drop-down still
+    ''' open), CAIXA touched again opens its drop-down once more, with no message, and the function runs again.
     ''' </summary>
     <Fact>
     Public Sub Touch_TilesDeFuncoesAbremAFuncao()
@@ -179,12 +180,15 @@ Public Class VendaBalcaoFuncoesTests
             Assert.Equal({"OPERAÇÕES", "CAIXA"}, grupos.Select(Function(g) g.Text).ToArray())
             Assert.Equal({"CONTROLE PENDURA", "PAGAMENTO/RETIRADA", "TROCO EXTRA", "CUPONS", "MENU FISCAL", "MENU ELEVADO"}, funcoes(grupos(0)))
             Assert.Equal({"NOVA VENDA", "RECEBER", "DESCONTO", "CONTROLE DE ESPERA", "TEF ADM", "FECHAMENTO DE CAIXA", "REIMPRESSÃO FECHAMENTO"}, funcoes(grupos(1)))
-            AmbienteEspeciais.Toca(barra, "CAIXA")
-            Assert.True(grupos(1).DropDownControl.Visible, "o menu CAIXA não abriu")
-            Using espera As New OperaJanela(Of frm_controle_espera)(Sub(f) f.Hide())
-                AmbienteEspeciais.Toca(CType(grupos(1).DropDownControl.Controls(0), TileBar), "CONTROLE DE ESPERA")
-                Assert.True(espera.Executou, "o controle de espera não abriu: " & mensagens.ToString)
-            End Using
+            For vez = 1 To 2
+                AmbienteEspeciais.Toca(barra, "CAIXA")
+                Assert.True(grupos(1).DropDownControl.Visible, "o menu CAIXA não abriu na vez " & vez & ": " & mensagens.ToString)
+                Using espera As New OperaJanela(Of frm_controle_espera)(Sub(f) f.Hide())
+                    AmbienteEspeciais.Toca(CType(grupos(1).DropDownControl.Controls(0), TileBar), "CONTROLE DE ESPERA")
+                    Assert.True(espera.Executou, "o controle de espera não abriu na vez " & vez & ": " & mensagens.ToString)
+                End Using
+            Next
+            Assert.False(mensagens.Disse("Cydarel"), mensagens.ToString)
             Assert.Empty(vigia.Abertas)
         End Using
     End Sub
