@@ -19,7 +19,7 @@ Partial Public Class Vendas
             Dim arquivoFonte As String = ""
             Dim caminho As String = ""
             Dim aux() As String = Nothing
-            url = "http://gestao-pdv.example/office"
+            url = GwEnum.Urls.Le("PORTAL", "http://gestao-pdv.example/office")
             ' The license is loaded only when no client is held yet. Cliente(0) is read on every
             ' product row, so at least one client must exist.
             If licenca.Cliente.Count <= 0 Then licenca.ObterDadosLicenca()
@@ -32,19 +32,17 @@ Partial Public Class Vendas
                     arquivoFonte = Application.StartupPath & "\TempImg\" & dtDados.Tables("gw_produto").Rows(i)("codigo") & licenca.Cliente(0).DadosFiscais.IdLoja & ".jpg"
                     caminho = dtDados.Tables("gw_produto").Rows(i)("caminho_img")
                     If versaoSistema = VersaoSistemaEnum.Nova Then
-                        ' In the new version the source path uses store id then product code. The
-                        ' download below still writes the local file as product code then store
-                        ' id.
+                        ' In the new version the image is read from GwFuncoes/imagens/produtos under
+                        ' product code then store id, the name the product's registration saves it by.
                         arquivoFonte = Application.StartupPath & "\TempImg\" & licenca.Cliente(0).DadosFiscais.IdLoja & dtDados.Tables("gw_produto").Rows(i)("codigo") & ".jpg"
-                        caminho = "imagens/produtos/" & licenca.Cliente(0).DadosFiscais.IdLoja & dtDados.Tables("gw_produto").Rows(i)("codigo") & ".jpg"
+                        caminho = "imagens/produtos/" & dtDados.Tables("gw_produto").Rows(i)("codigo") & licenca.Cliente(0).DadosFiscais.IdLoja & ".jpg"
                     End If
                     If File.Exists(arquivoFonte) Then File.Delete(arquivoFonte)
                     Try
                         ' The local target is always TempImg\<codigo><IdLoja>.jpg in both
                         ' versions, and the upload reads that same file.
                         If utilitarios.DownLoadArquivo(urlDestino & caminho, Application.StartupPath & "\TempImg\" & dtDados.Tables("gw_produto").Rows(i)("codigo") & licenca.Cliente(0).DadosFiscais.IdLoja & ".jpg") Then
-                            ' The new version uploads under product code then store id, so the
-                            ' portal name can differ from the server name read above.
+                            ' The new version uploads under product code then store id.
                             If versaoSistema = VersaoSistemaEnum.Nova Then caminho = "imagens/produtos/" & dtDados.Tables("gw_produto").Rows(i)("codigo") & licenca.Cliente(0).DadosFiscais.IdLoja & ".jpg"
                             ' Any "/GwFuncoes/" is removed and every "/" becomes "|", so the
                             ' directory travels as one value. For example,

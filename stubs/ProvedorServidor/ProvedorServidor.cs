@@ -1,5 +1,5 @@
 // Stand-in for the vendor's server (the provider API of GwGerenciadorWeb): a small HTTP server on 127.0.0.1. Its API
-// answers at the address [URLS] PROVEDOR names, the server's root or its /office/ (the code's own default address), only
+// answers at the address [URLS] PROVEDOR (or the portal's, PORTAL) names, the server's root or its /office/ (the code's own default), only
 // these routes, each by POST, and refuses the rest (404 for another path, 405 for another method):
 //   api/SetDadosGerenciador                the registrations and closings, kept
 //   api/GetCadastrosAgendado               the registrations scheduled for the body's store (put into it by AgendaCadastros)
@@ -11,6 +11,7 @@
 //   fechamentos/salvararquivo.php          a file (form POST) kept in that folder under ?caminho=
 //   fechamentos/gravacadastrospadrao.php   loads a file of registrations (?arquivo=)
 //   funcoesgw/gw.php                       the fiscal files (?acao=SALVA ARQUIVO FISCAL: the zip and dadosFiscalJson)
+//   api/util/UploadFile/diretorio=D        the portal's images: a form's file kept at the path D of the folder, '|' read as '/'
 // and refuses every licence call: api/sistema/GetLicenca, SetAutenticar, GetAllFranquias (403) and the key look-up
 // funcoes/classe/operacoes.php by POST, api/sistema/ChaveSat/{store} and GetClientesRevenda/{store} by GET.
 // As the vendor's site ([URLS] SITE, the server's root) it serves by GET the tables that GwCadastro downloads:
@@ -118,6 +119,8 @@ namespace ProvedorServidor
             "/api/sistema/GetLicenca", "/api/sistema/SetAutenticar", "/api/sistema/GetAllFranquias", "/funcoes/classe/operacoes.php",
         };
 
+        private const string RotaImagem = "/api/util/UploadFile/diretorio=";
+
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
             string rota = pedido.Caminho.Split('?')[0];
@@ -125,7 +128,8 @@ namespace ProvedorServidor
             if (planilha != null && pedido.Metodo == "GET") return new RespostaHttp(200, "text/csv; charset=iso-8859-1", Encoding.GetEncoding("ISO-8859-1").GetBytes(planilha));
             if (rota.StartsWith("/office/", StringComparison.OrdinalIgnoreCase)) rota = rota.Substring("/office".Length);
             bool porGet = Regex.IsMatch(rota, "^/api/sistema/(ChaveSat|GetClientesRevenda)/\\d+$", RegexOptions.IgnoreCase);
-            if (planilha == null && !porGet && !Rotas.Contains(rota)) return new RespostaHttp(404, "text/plain; charset=utf-8", "Rota desconhecida: " + pedido.Caminho);
+            bool imagem = rota.StartsWith(RotaImagem, StringComparison.OrdinalIgnoreCase);
+            if (planilha == null && !porGet && !imagem && !Rotas.Contains(rota)) return new RespostaHttp(404, "text/plain; charset=utf-8", "Rota desconhecida: " + pedido.Caminho);
             if (planilha != null || pedido.Metodo != (porGet ? "GET" : "POST")) return new RespostaHttp(405, "text/plain; charset=utf-8", "Método inválido: " + pedido.Metodo);
             string resposta = Responder(pedido.Metodo, rota, pedido.Caminho, pedido.Dados, out int status, out string tipo);
             return new RespostaHttp(status, tipo + "; charset=utf-8", resposta);
@@ -188,6 +192,19 @@ namespace ProvedorServidor
                     File.WriteAllBytes(Path.Combine(_pasta, _recebidos.Count.ToString("0000") + "_" + Regex.Replace(rota.Trim('/'), "[^A-Za-z0-9._-]", "_") + ".txt"), corpo);
                 if (_pasta != null && recebido.NomeArquivo != null)
                     File.WriteAllBytes(Path.Combine(_pasta, Regex.Replace(recebido.NomeArquivo, "[^A-Za-z0-9._-]", "_")), recebido.Arquivo);
+            }
+            if (rota.StartsWith(RotaImagem, StringComparison.OrdinalIgnoreCase))
+            {
+                tipo = "text/plain";
+                string destino = rota.Substring(RotaImagem.Length).Replace('|', '/').Trim('/');
+                if (recebido.NomeArquivo == null || destino == "" || Array.IndexOf(destino.Split('/'), "..") >= 0) { status = 400; return "Arquivo não recebido"; }
+                if (_pasta != null)
+                    lock (_trava)
+                    {
+                        Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(_pasta, destino)));
+                        File.WriteAllBytes(Path.Combine(_pasta, destino), recebido.Arquivo);
+                    }
+                return "OK";
             }
             switch (rota.ToLowerInvariant())
             {
