@@ -154,8 +154,9 @@ End Enum
 Public Enum DeliveryOpcaoTaxaConfig
     ZONEAMENTO
     KM
-    PORCENTAGEM
+    ' The fixed fee is 2: 034's DeliveryAlteraTaxaEntregaFixaAsync compares the option with 2.
     VALOR_FIXO
+    PORCENTAGEM
     SEM_TAXA
     ' Names that no loaded option gives (no setting of theirs is read).
     POR_PONTO_ENTREGA

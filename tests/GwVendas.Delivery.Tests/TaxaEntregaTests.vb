@@ -57,6 +57,37 @@ Public Class TaxaEntregaTests
     End Sub
 
     ''' <summary>
+    ''' The fee typed on the delivery screen for the open order (GravaTaxaEntrega, which hands it to
+    ''' DeliveryAlteraTaxaEntregaFixa) on a fixed-fee store: an order of the delivery sector Entrega takes it on its item;
+    ''' an order of the sector that the screen's own launch sets (Venda_Direta) keeps none.
+    ''' </summary>
+    <Theory>
+    <InlineData(TorvaBex.SetorLancamento.Entrega, 8)>
+    <InlineData(TorvaBex.SetorLancamento.Venda_Direta, 0)>
+    Public Sub TaxaFixaDigitada_SoNoPedidoDeEntrega(setor As TorvaBex.SetorLancamento, servico As Double)
+        ambiente.Banco.Consulta("UPDATE mirevel SET tipo_taxa='Valor Fixo', valor_taxa=10 WHERE idloja=@p0", Loja)
+        ambiente.PreparaPrograma()
+        Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 6D)
+        ambiente.InsereItemDelivery(7001, 11, id, "MARIA SOUZA", Date.Today.AddHours(20), 45)
+        Dim tela = ambiente.TelaDelivery()
+        tela.txtTelefone.Text = "988887777"
+        mdl_formularios.cadastro.Cliente.CodigoCliente = id
+        Assert.True(tela.CarregaDadosCliente(), ambiente.ErrosGravados())
+        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = mdl_formularios.vendasFuncoes.DeliveryObterNumeroPedidoPeloCodigoDoCliente(False)
+        Assert.True(tela.CarregaPedidoCliente(), ambiente.ErrosGravados())
+        mdl_formularios.vendasFuncoes.LancamentoDados.SetorLancamentoPedido = setor
+
+        ambiente.MarcaLog()
+        tela.txtTaxa.Text = "8,00"
+        tela.GravaTaxaEntrega()
+        Dim item = ambiente.Banco.Consulta("SELECT servico, total_com_servico FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001", Loja).Rows(0)
+        Assert.Equal(servico, CDbl(item("servico")), 2)
+        Assert.Equal(45 + servico, CDbl(item("total_com_servico")), 2)
+        ' Entrega: after the fee, the customer's save (the fee on his address) re-reads the licence file and refuses.
+        Assert.Equal(servico > 0, ambiente.ErrosGravados().Contains(SemLicenca))
+    End Sub
+
+    ''' <summary>
     ''' A discount on a percentage store's order: opening the discount (CarregaValoresDesconto) re-reads the licence file and
     ''' refuses; its next step, on the same order, undoes the earlier discount and works each item's fee out again from its
     ''' total (not the customer's registered fee), and the discount confirmed then gives each item the percentage of its
