@@ -14,13 +14,16 @@ Public Enum ModuloSistema
     AutoAtendimento
     Babilonia
     Balc
-    ' The counter sale, which the engine handles as BALCAO, under the names 019 (GwVendas) also writes for it. Under Mono
-    ' ToString of a value with several names gives the one that a binary search over the sorted values meets first: with
-    ' the members as they stand, the second of these, BALCAO (the module text a counter sale keeps).
+    ' The counter sale, which the engine handles as BALCAO, under the names 019 (GwVendas) also writes for it (its receipt
+    ' hands GwPedidoRestaurante's sale to 048 as the counter's). Under Mono ToString of a value with several names gives the
+    ' one that a binary search over the sorted values meets first: with the members as they stand, the last of these, BALCAO
+    ' (the module text a counter sale keeps); likewise DELIVERY and MESA below, each after its other name. Aliases stay
+    ' beside their value: one out of order makes Mono sort the values, and its sort mixes the names.
     Balcão
-    BALCAO = Balcão
     SMS = Balcão
     Venda = Balcão
+    GwPedidoRestaurante = Balcão
+    BALCAO = Balcão
     BALCAO_ENTREGA
     Bar
     Belnonex
@@ -40,7 +43,8 @@ Public Enum ModuloSistema
     Configuracoes
     ControleComanda
     ControlePagamentoRetirada
-    DELIVERY
+    GwPedidoDelivery
+    DELIVERY = GwPedidoDelivery
     DeliveryCartao
     DeliveryIfood
     DeliveryLanches
@@ -65,11 +69,8 @@ Public Enum ModuloSistema
     Gw
     GWCADASTRO
     GWManutencao
-    GwMesaRestaurante
     GwMonitorPedidos
     GWPDV_PRINCIPIO
-    GwPedidoDelivery
-    GwPedidoRestaurante
     GwPenduraRestaurante
     GwRecebimentoDeVenda
     GwRecebimentoMesa
@@ -85,6 +86,7 @@ Public Enum ModuloSistema
     Manutencao
     Manutencao_Reparar
     MESA
+    GwMesaRestaurante = MESA
     MESA_CARTAO
     MesaCartao
     MesaLancamento

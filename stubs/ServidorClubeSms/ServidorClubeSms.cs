@@ -6,6 +6,8 @@
 //   POST /GwFuncoes/sat/salvaraquivo.php?caminho=C       a form's file kept as sat/C<file's name>
 //   GET  /GwApiPdv/api/util/download/?arquivo=F          a kept file, F from the web folder (GwFuncoes)
 //   GET  /GwFuncoes/F                                    the same file, as the web server serves its folder
+//   GET  /GwApiPdv/api/util/criardiretorio/["a","b",...] makes the folder a/b/... of the web folder (048's fiscal XML
+//                                                        before its upload); {"retorno":"0","chave":"a/b/..."}
 //   POST /GwApiPdv/api/mensagempdv/enviarmensagem        the PDV API's app notification, kept
 //   POST /office/api/sistema/EnviarSms                   the SMS gateway, which keeps every message instead of delivering it
 // Paths are matched whole, without regard to case, as the Windows server does.
@@ -53,6 +55,7 @@ namespace ServidorClubeSms
         private readonly List<SmsRecebido> _sms = new List<SmsRecebido>();
         private readonly List<Notificacao> _notificacoes = new List<Notificacao>();
         private readonly Dictionary<string, byte[]> _arquivos = new Dictionary<string, byte[]>(StringComparer.OrdinalIgnoreCase);
+        private readonly HashSet<string> _pastas = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
 
         public Servidor(int porta = 0) : base(porta) { }
 
@@ -68,6 +71,9 @@ namespace ServidorClubeSms
         /// <summary>A file kept by the web server, by its path under GwFuncoes/ (e.g. imagens/logo/1.jpg); null when none.</summary>
         public byte[] Arquivo(string caminho) { lock (_arquivos) return _arquivos.TryGetValue(Normaliza(caminho), out byte[] d) ? d : null; }
 
+        /// <summary>The folders made by criardiretorio, as a/b/c.</summary>
+        public IList<string> Pastas { get { lock (_pastas) return _pastas.ToList(); } }
+
         /// <summary>The routes of the header, each with its method; any other path under /GwFuncoes/ is a kept file of the web folder (GET).</summary>
         private static readonly Dictionary<string, string> Rotas = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase)
         {
@@ -78,6 +84,10 @@ namespace ServidorClubeSms
 
         protected override RespostaHttp Responder(PedidoHttp pedido)
         {
+            const string criaPasta = "/GwApiPdv/api/util/criardiretorio/";
+            if (pedido.Rota.StartsWith(criaPasta, StringComparison.OrdinalIgnoreCase))
+                return pedido.Metodo != "GET" ? Json(405, new JObject(new JProperty("status", 0), new JProperty("msgerror", "Método inválido")))
+                                              : CriaPasta(pedido.Rota.Substring(criaPasta.Length));
             bool pastaWeb = pedido.Rota.StartsWith("/GwFuncoes/", StringComparison.OrdinalIgnoreCase);
             if (!Rotas.TryGetValue(pedido.Rota, out string metodo))
             {
@@ -101,6 +111,19 @@ namespace ServidorClubeSms
             }
             byte[] dados = Arquivo(pastaWeb ? pedido.Rota.Substring("/GwFuncoes/".Length) : Parametro(pedido.Consulta, "arquivo") ?? "");
             return dados == null ? new RespostaHttp(404, "text/plain", "Arquivo não encontrado") : new RespostaHttp(200, "application/octet-stream", dados);
+        }
+
+        /// <summary>Makes the folder whose parts the JSON array names (none empty, none "." or ".."); 400 with retorno 1 otherwise.</summary>
+        private RespostaHttp CriaPasta(string partes)
+        {
+            List<string> lista;
+            try { lista = JArray.Parse(partes).Select(p => (string)p).ToList(); }
+            catch (Exception e) when (e is JsonException || e is ArgumentException || e is InvalidCastException) { lista = null; }
+            if (lista == null || lista.Count == 0 || lista.Any(p => string.IsNullOrWhiteSpace(p) || p == "." || p == ".." || p.IndexOfAny(new[] { '/', '\\' }) >= 0))
+                return Json(400, new JObject(new JProperty("retorno", "1"), new JProperty("msgerror", "Diretório inválido: " + partes)));
+            string pasta = string.Join("/", lista);
+            lock (_pastas) _pastas.Add(pasta);
+            return Json(200, new JObject(new JProperty("retorno", "0"), new JProperty("chave", pasta)));
         }
 
         /// <summary>Keeps the form's file as pasta followed by its name (without the sender's folders); 400 when the form holds none.</summary>

@@ -184,6 +184,27 @@ Public Class SatCupomTests
         Return sat.TrataErroSat()
     End Function
 
+    ''' <summary>
+    ''' SalvaArquivoServidorLocal, the step after an accepted sale or cancellation: the coupon's XML in the three local folders
+    ''' (Sat\Emissao or Sat\Cancelamento) and, after the folder asked of the store's web server (the stand-in, at PORTAWAMP), on it.
+    ''' </summary>
+    Private Sub GuardaEConfere(sat As cls_fiscal_sat, operacao As StatusOperacao, id As String, data As Date)
+        Using servidor As New ServidorClubeSms.Servidor()
+            Dim utilitarios = CType(Campo("utilitarios").GetValue(sat), CytaRio.Funcoes)
+            utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", CStr(servidor.Porta))
+            utilitarios.ObterConfigServidor()
+            Assert.True(sat.SalvaArquivoServidorLocal(operacao))
+            Dim pasta = "GwFiscal/" & If(operacao = StatusOperacao.EMITIDO, "Emissao", "Cancelamento") & "/" & AmbienteFiscal.Loja & "/" & data.Year & "/" & data.Month
+            Assert.Equal({pasta}, servidor.Pastas)
+            Dim xml = Text.Encoding.UTF8.GetString(servidor.Arquivo(pasta & "/" & id & ".xml"))
+            Assert.Contains(id, xml)
+            For Each local In {sat.DiretorioLocalBase, sat.DiretorioLocalAcumulado, sat.DiretorioLocalAnoMesAcumulado}
+                Assert.Contains(id, IO.File.ReadAllText(local & "\" & id & ".xml"))
+            Next
+            Assert.Equal("", sat.Ocorrencia)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub VendaBalcao_VoltaDoSatComoCupomNumerado()
         GravaVendaPaga(601, 2, 20)
@@ -202,6 +223,7 @@ Public Class SatCupomTests
         Assert.Equal("13.00", cupom.total.vCFe)
         Assert.Equal(13.0, sat.XmlSat.informacao.total.valorCupom)
         Assert.Equal("PEDIDO: 601", cupom.infAdic.infCpl)
+        GuardaEConfere(sat, StatusOperacao.EMITIDO, cupom.Id, cupom.identificacao.dataEmissao)
 
         ' The next sale takes the next number.
         GravaVendaPaga(602, 1, 6.5D)
@@ -256,6 +278,7 @@ Public Class SatCupomTests
         Assert.Equal("000002", cancelamento.identificacao.nCFe)
         Assert.Equal("19.50", cancelamento.total.vCFe)
         Assert.Equal(19.5, cancelamento.total.valorCupom)
+        GuardaEConfere(sat, StatusOperacao.CANCELADO, cancelamento.Id, cancelamento.identificacao.dataEmissao)
 
         Assert.False(CancelaVenda(sat, chave, AmbienteFiscal.NumeroCaixa))
         Assert.Equal("07002", Split(sat.Resposta, "|")(1))
