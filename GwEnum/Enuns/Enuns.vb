@@ -522,7 +522,7 @@ Namespace Enuns
     End Enum
 
     Public Enum TipoNotaNfe
-        NfeComplementar
+        NfeComplementar = 2
     End Enum
 
     Public Enum PesquisaFornecedor

@@ -13,11 +13,17 @@ Public Class CupomFiscalTests
 
     Public Sub New()
         caixa.Ambiente.InsereProduto(caixa.Loja, 709, "ESFIHA", 4D)
+        ' The product's fiscal data and its group for NFC-e/SAT (document 1), as the registration saves them.
+        caixa.Ambiente.Consulta("UPDATE gw_produto SET texto_fiscal='ESFIHA DE CARNE', und_venda='UN', und_compra='UN', codigo_ncm='19059090', cfop_dentro='5102', grupo_fiscal='SALGADOS', origem_produto='0' WHERE idloja=@p0", caixa.Loja)
+        Dim grupo As New GwCadastro.cls_grupo_fiscal With {.IdLoja = caixa.Loja, .Categoria = "SALGADOS", .DocumentoFiscal = 1, .GrupoIcmsTexto = "00=Tributada integralmente",
+            .Icms00PICMS = 18, .GrupoPisTexto = "01=Operação Tributável", .Pis_pPIS = 0.65, .GrupoCofinsTexto = "01=Operação Tributável", .Cofins_pCOFINS = 3}
+        grupo.Gravar()
         caixa.AbreCaixa(50D)
         caixa.VendaNoBalcao(709, 5)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        caixa.Ambiente.Consulta("DELETE FROM gw_produto_imposto WHERE idloja=@p0", caixa.Loja)
         caixa.Ambiente.Consulta("DELETE FROM mivilio_municipio WHERE codigo='3304557'")
         caixa.Dispose()
     End Sub
@@ -33,7 +39,13 @@ Public Class CupomFiscalTests
     <InlineData(True, "DELIVERY")>
     Public Sub EmissaoDoCupom_ParaNaLicencaDentroDoEmissor(sat As Boolean, modulo As String)
         caixa.DefineEmissor(sat:=sat, nfce:=Not sat)
+        ' 048's NFC-e loads the product's group as document TipoDocumentoFiscal.Sat_Nfce (0), its SAT as document 1: until the two
+        ' meet (020's enum), the NFC-e's group is saved under the number it reads.
+        If Not sat Then caixa.Ambiente.Consulta("UPDATE gw_produto_imposto SET documento_fiscal=0 WHERE idloja=@p0", caixa.Loja)
         caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo=@p1, mesa=@p2, numero_mesa=@p2 WHERE idloja=@p0", caixa.Loja, modulo, If(modulo = "MESA", 15, 0))
+        ' The sale paid in cash (25,00 for 20,00) as the receipt records its payment before it issues the coupon.
+        caixa.Ambiente.Consulta("INSERT INTO gw_caixa_detalha (idloja, numero_pedido, mesa, tipo, total_venda, servico_bruto, valor_bruto, excluido, baixa) " &
+                                "SELECT idloja, numero_pedido, mesa, 'ESPECIE', 20, 0, 25, 0, 0 FROM gw_vendas WHERE idloja=@p0 LIMIT 1", caixa.Loja)
         caixa.Vendas.LancamentoDados.Modulo = CType([Enum].Parse(GetType(ModuloSistema), modulo), ModuloSistema)
         ' The till issues locally (not through the SAT manager), and 048's facade holds what the program built after the
         ' licence check: the registrations (their products' constructor reads the licence file) and the NFS-e object (likewise).
@@ -63,5 +75,82 @@ Public Class CupomFiscalTests
         End Using
         Assert.Equal(modulo, fiscal.Sat.Modulo.ToString())
         Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_fiscal WHERE idloja=@p0", caixa.Loja).Rows(0)(0)))
+
+        ' Behind the read, the emission's later steps on the same sale.
+        If sat Then EmiteSat(fiscal) Else EmiteNfce(fiscal)
+    End Sub
+
+    Private Shared Function Campo(obj As Object, nome As String) As Reflection.FieldInfo
+        Return obj.GetType().GetField(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+    End Function
+
+    Private Shared Function Chama(obj As Object, nome As String, ParamArray argumentos As Object()) As Object
+        Try
+            Return obj.GetType().GetMethod(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(obj, argumentos)
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' cls_fiscal_sat.EmissaoCupomFiscal from where its licence read ends, on the Sat that EmitirCupom filled: the registrations
+    ''' and the till's SAT settings as the program holds them (both read the licence file), the sale's rows loaded by its module
+    ''' as the code does, the layout's version as the device's status gives it, the sale's XML sent to the SAT stand-in
+    ''' (libgwsat), the answer handled and the coupon's XML kept locally and on the store's web server (the stand-in).
+    ''' </summary>
+    Private Sub EmiteSat(fiscal As GwFiscal.Emissor.Funcoes)
+        Dim sat = fiscal.Sat
+        IO.File.WriteAllText("sat_estado.ini", "[SAT]" & vbCrLf & "ATIVADO=1" & vbCrLf & "CODIGO_ATIVACAO=12345678" & vbCrLf & "UF=33" & vbCrLf)
+        Campo(sat, "cadastro").SetValue(sat, Campo(fiscal, "cadastro").GetValue(fiscal))
+        Campo(sat, "configuracao").SetValue(sat, New GwFiscal.cls_fiscal_configuracao With {.SatCodigoAtivacao = "12345678", .SatHomologacao = True,
+            .SatCnpjHomologacao = "16716114000172", .SatAssinaturaHomologacao = "SGR-SAT SISTEMA DE GESTAO E RETAGUARDA DO SAT",
+            .SatCnpjClienteHomologacao = "11222333000181", .SatIeHomologacao = "111111111111", .CnpjSoftwareCliente = "0000000000000011222333000181"})
+        Dim licenca = CType(Campo(sat, "licenca").GetValue(sat), GwLicenca.Gw.Licenca)
+        Dim utilitarios = CType(Campo(sat, "utilitarios").GetValue(sat), CytaRio.Funcoes)
+        Assert.True(licenca.AlteraDadosEmpresa(CInt(sat.IdLoja)))
+        utilitarios.ObterConfigServidor()
+        Select Case sat.Modulo
+            Case GwFiscal.ModuloVenda.CARTAO, GwFiscal.ModuloVenda.MESA
+                sat.DtDadosVendas = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_vendas where " & utilitarios.MesaMontaSqlMesaCartao(CytaRio.OpcaoConsultaVendasEnum.TODAS, licenca.Cliente(0).DadosFiscais.IdLoja, sat.MesaCartao, False, True) & " order by id desc", 0, "", "evrafen")
+            Case GwFiscal.ModuloVenda.BALCAO, GwFiscal.ModuloVenda.DELIVERY
+                sat.DtDadosVendas = caixa.Ambiente.Consulta("select * from gw_vendas where excluido=0 and baixa=0 and idloja=@p0 and numero_pedido=@p1 order by id desc", licenca.Cliente(0).DadosFiscais.IdLoja, sat.NumeroPedido)
+        End Select
+        sat.Modulo = sat.ObtemModuloVendaVariavel(sat.DtDadosVendas.Rows(0)("modulo"))
+        sat.InformacoesSat.VersaoXml = "0.07"
+        Dim venda = ""
+        For Each parte In {"XmlCabecalho", "XmlIdentificacao", "XmlEmitente", "XmlDestinatario", "XmlLocalEntrega", "XmlProdutos", "XmlTotalDescontoAcrescimo", "XmlFormaPagamento", "XmlInformacoesRodape"}
+            venda &= CStr(Chama(sat, parte))
+        Next
+        venda &= "</infCFe>" & vbCrLf & "</CFe>"
+        Dim dll = GetType(GwFiscal.cls_fiscal_sat).Assembly.GetType("GwFiscal.mdl_import_dll_sat", True)
+        sat.Resposta = Runtime.InteropServices.Marshal.PtrToStringAnsi(CType(dll.GetMethod("EnviarDadosVenda").Invoke(Nothing, {1001, "12345678", venda}), IntPtr))
+        Using servidor As New ServidorClubeSms.Servidor()
+            utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", CStr(servidor.Porta))
+            utilitarios.ObterConfigServidor()
+            Assert.True(sat.TrataErroSat() AndAlso sat.SalvaArquivoServidorLocal(GwFiscal.StatusOperacao.EMITIDO), sat.Resposta)
+            Dim cupom = sat.XmlSat.informacao
+            Assert.Equal("ESFIHA DE CARNE", cupom.detalhes.Single().produtos.xProd)
+            Assert.Equal("20.00", cupom.total.vCFe)
+            Dim pasta = "GwFiscal/Emissao/" & caixa.Loja & "/" & cupom.identificacao.dataEmissao.Year & "/" & cupom.identificacao.dataEmissao.Month
+            Assert.Contains(cupom.Id, Text.Encoding.UTF8.GetString(servidor.Arquivo(pasta & "/" & cupom.Id & ".xml")))
+            For Each local In {sat.DiretorioLocalBase, sat.DiretorioLocalAcumulado, sat.DiretorioLocalAnoMesAcumulado}
+                Assert.Contains(cupom.Id, IO.File.ReadAllText(local & "\" & cupom.Id & ".xml"))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' EmissaoDfe's note rebuilt behind the read (the note is a local of the emission) on the sale that EmitirCupom handed the
+    ''' NFC-e object: identification, issuer (the store's town as its IBGE code), products, totals, payment and notes.
+    ''' </summary>
+    Private Sub EmiteNfce(fiscal As GwFiscal.Emissor.Funcoes)
+        Dim parametro As New GwFiscal.cls_fiscal_parametro With {.IdLoja = caixa.Loja, .NumeroPedido = fiscal.NFCe.NumeroPedido, .MesaCartao = fiscal.NFCe.MesaCartao,
+            .Modulo = fiscal.NFCe.ModuloVendaCupom, .ModuloFiscal = fiscal.NFCe.TipoDocumento}
+        Dim nota As New ACBrLib.NFe.NotaFiscal
+        For Each parte In {"DocIdentificacao", "DocEmitente", "DocDestinatario", "DocTransportadora", "DocProdutos", "DocDivisaoNFCe", "DocTotal", "DocFaturamento", "DocInfComplementar", "DocAutorizacao"}
+            If parte = "DocTotal" Then Chama(fiscal, parte, nota) Else Chama(fiscal, parte, nota, parametro)
+        Next
+        Assert.Equal({"ESFIHA DE CARNE", "3304557"}, {nota.Produtos.Single().xProd, CStr(nota.Emitente.cMun)})
+        Assert.Equal(20D, CDec(nota.Total.vNF))
     End Sub
 End Class
