@@ -1,9 +1,10 @@
 ''' <summary>
-''' NFCE is 0, SAT is 1 and NFE is 2; unset fields hold NFCE. Sat_Nfce names the NFC-e/SAT fiscal groups (NFCE).
+''' The NFC-e/SAT fiscal groups are document 1 (048's SAT loads and writes them as 1), NF-e's are 2. Sat_Nfce names the
+''' NFC-e/SAT groups.
 ''' </summary>
 Public Enum TipoDocumentoFiscal
-    NFCE
-    SAT
-    NFE
+    NFCE = 1
+    SAT = NFCE
+    NFE = 2
     Sat_Nfce = NFCE
 End Enum

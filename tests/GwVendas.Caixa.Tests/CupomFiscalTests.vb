@@ -39,9 +39,6 @@ Public Class CupomFiscalTests
     <InlineData(True, "DELIVERY")>
     Public Sub EmissaoDoCupom_ParaNaLicencaDentroDoEmissor(sat As Boolean, modulo As String)
         caixa.DefineEmissor(sat:=sat, nfce:=Not sat)
-        ' 048's NFC-e loads the product's group as document TipoDocumentoFiscal.Sat_Nfce (0), its SAT as document 1: until the two
-        ' meet (020's enum), the NFC-e's group is saved under the number it reads.
-        If Not sat Then caixa.Ambiente.Consulta("UPDATE gw_produto_imposto SET documento_fiscal=0 WHERE idloja=@p0", caixa.Loja)
         caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo=@p1, mesa=@p2, numero_mesa=@p2 WHERE idloja=@p0", caixa.Loja, modulo, If(modulo = "MESA", 15, 0))
         ' The sale paid in cash (25,00 for 20,00) as the receipt records its payment before it issues the coupon.
         caixa.Ambiente.Consulta("INSERT INTO gw_caixa_detalha (idloja, numero_pedido, mesa, tipo, total_venda, servico_bruto, valor_bruto, excluido, baixa) " &
