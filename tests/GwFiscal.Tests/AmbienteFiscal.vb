@@ -80,47 +80,15 @@ Public NotInheritable Class AmbienteFiscal
         Return objeto.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
     End Function
 
-    ''' <summary>
-    ''' The NF-e/NFC-e component (cls_dfe_acbr) as the facade holds it after the licence check: the same licence object, and the
-    ''' store's configuration as MireVel reads it from the mirevel row written here: an A1 certificate of the tests' own (made
-    ''' with openssl under the code's path c:\EvraFen\Certificado\&lt;provedor&gt;, a file of that name in the working folder),
-    ''' NFC-e in homologation. The tax authority is the ACBrLib stand-in (its state in ACBrLib.sefaz.xml here).
-    ''' </summary>
+    ''' <summary>The NF-e/NFC-e component as the facade holds it after the licence check (DFeAcbr.vb).</summary>
     Public Sub InstalaDFe(emissor As GwFiscal.Emissor.Funcoes)
-        Dim provedor As String = "loja" & Loja & ".pfx"
-        CriaCertificado("c:\EvraFen\Certificado\" & provedor, "CERTIFICADO TESTE:11222333000181", "1234")
-        Consulta("INSERT INTO mirevel (idloja, certificado_tipo, certificado_provedor, caminho_certificado, certificado_senha, certificado_serial, certificado_container, nfce_homologacao) " &
-                 "VALUES (@p0, 'A1', @p1, @p2, '1234', '', '', 1)", Loja, provedor, "/arquivos/Certificados/" & provedor)
-        Dim licenca = Campo(emissor, "licenca").GetValue(emissor)
-        Dim configuracao As New MireVel.Configuracao.Funcoes
-        Campo(configuracao, "licenca").SetValue(configuracao, licenca)
-        configuracao.ObterConfiguracao(Loja)
-        Dim dfe As New GwFiscal.cls_dfe_acbr(Loja)
-        Campo(dfe, "_licenca").SetValue(dfe, licenca)
-        Campo(dfe, "_configuracao").SetValue(dfe, configuracao)
-        Campo(emissor, "DFe").SetValue(emissor, dfe)
+        Campo(emissor, "DFe").SetValue(emissor, DFeAcbr.Novo(Me, Loja, Campo(emissor, "licenca").GetValue(emissor)))
     End Sub
 
     ''' <summary>The component that InstalaDFe gave the facade.</summary>
     Public Function DFe(emissor As GwFiscal.Emissor.Funcoes) As GwFiscal.cls_dfe_acbr
         Return CType(Campo(emissor, "DFe").GetValue(emissor), GwFiscal.cls_dfe_acbr)
     End Function
-
-    ''' <summary>A self-signed PFX that Mono reads (3DES/SHA1), CN 'NAME:CNPJ', made with openssl.</summary>
-    Private Sub CriaCertificado(arquivo As String, nome As String, senha As String)
-        Dim chave = Path.Combine(Pasta, "chave.pem"), certificado = Path.Combine(Pasta, "certificado.pem")
-        Openssl("req -x509 -newkey rsa:2048 -nodes -days 30 -subj ""/CN=" & nome & """ -keyout """ & chave & """ -out """ & certificado & """")
-        Openssl("pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -in """ & certificado & """ -inkey """ & chave &
-                """ -out """ & Path.Combine(Pasta, arquivo) & """ -passout pass:" & senha)
-    End Sub
-
-    Private Shared Sub Openssl(argumentos As String)
-        Using processo = Process.Start(New ProcessStartInfo("openssl", argumentos) With {.UseShellExecute = False, .RedirectStandardError = True})
-            Dim erro = processo.StandardError.ReadToEnd()
-            processo.WaitForExit()
-            If processo.ExitCode <> 0 Then Throw New Exception("openssl " & argumentos & ": " & erro)
-        End Using
-    End Sub
 
     Public Overrides Sub Dispose()
         LimpaLojas()

@@ -25,6 +25,7 @@ Public Class CupomFiscalTests
     Public Sub Dispose() Implements IDisposable.Dispose
         caixa.Ambiente.Consulta("DELETE FROM gw_produto_imposto WHERE idloja=@p0", caixa.Loja)
         caixa.Ambiente.Consulta("DELETE FROM mivilio_municipio WHERE codigo='3304557'")
+        caixa.Ambiente.LimpaLoja(caixa.Loja, "gw_fiscal", "gw_nfce_numero", "gw_nfce_serie")
         caixa.Dispose()
     End Sub
 
@@ -52,10 +53,12 @@ Public Class CupomFiscalTests
         fiscal.GetType().GetField("cadastro", campos).SetValue(fiscal, AmbienteVendas.AposLicenca(GetType(GwCadastro.Operacoes), caixa.Loja))
         fiscal.NFSe = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(GwFiscal.cls_nfse)), GwFiscal.cls_nfse)
         AmbienteVendas.PreencheLicencas(fiscal, caixa.Loja, caixa.NumeroCaixa)
-        ' The store's town as a valid licence file carries it, and its IBGE code as 043's post-update loads it (the NFC-e's issuer).
-        With CType(fiscal.GetType().GetField("licenca", campos).GetValue(fiscal), GwLicenca.Gw.Licenca).Cliente(0).Endereco
-            .Cidade = "RIO DE JANEIRO"
-            .Estado = "RJ"
+        ' The store's town and CNPJ as a valid licence file carries them, and its IBGE code as 043's post-update loads it (the NFC-e's issuer).
+        With CType(fiscal.GetType().GetField("licenca", campos).GetValue(fiscal), GwLicenca.Gw.Licenca).Cliente(0)
+            .Endereco.Cidade = "RIO DE JANEIRO"
+            .Endereco.Estado = "RJ"
+            .DadosFiscais.Cnpj = "11222333000181"
+            .DadosFiscais.InscricaoEstadual = "111111111111"
         End With
         caixa.Ambiente.Consulta("DELETE FROM mivilio_municipio WHERE codigo='3304557'")
         caixa.Ambiente.Consulta("INSERT INTO mivilio_municipio (uf, codigo, municipio) VALUES ('RJ', '3304557', 'Rio de Janeiro')")
@@ -138,7 +141,8 @@ Public Class CupomFiscalTests
 
     ''' <summary>
     ''' EmissaoDfe's note rebuilt behind the read (the note is a local of the emission) on the sale that EmitirCupom handed the
-    ''' NFC-e object: identification, issuer (the store's town as its IBGE code), products, totals, payment and notes.
+    ''' NFC-e object: identification, issuer (the store's town as its IBGE code), products, totals, payment and notes; then its
+    ''' number and series, the ACBr component's emission to the tax authority (the ACBrLib stand-in), the XML kept and the row.
     ''' </summary>
     Private Sub EmiteNfce(fiscal As GwFiscal.Emissor.Funcoes)
         Dim parametro As New GwFiscal.cls_fiscal_parametro With {.IdLoja = caixa.Loja, .NumeroPedido = fiscal.NFCe.NumeroPedido, .MesaCartao = fiscal.NFCe.MesaCartao,
@@ -149,5 +153,19 @@ Public Class CupomFiscalTests
         Next
         Assert.Equal({"ESFIHA DE CARNE", "3304557"}, {nota.Produtos.Single().xProd, CStr(nota.Emitente.cMun)})
         Assert.Equal(20D, CDec(nota.Total.vNF))
+        ' The number and series: NFCeGeraNumero/NFCeGeraSerie's database steps (both read the licence file first).
+        Dim guid = System.Guid.NewGuid().ToString()
+        caixa.Ambiente.Consulta("INSERT INTO gw_nfce_numero (idloja, guid) VALUES (@p0, @p1)", caixa.Loja, guid)
+        nota.Identificacao.nNF = CInt(caixa.Ambiente.Consulta("SELECT id FROM gw_nfce_numero WHERE idloja=@p0 AND guid=@p1", caixa.Loja, guid).Rows(0)(0))
+        caixa.Ambiente.Consulta("INSERT INTO gw_nfce_serie (idloja) VALUES (@p0)", caixa.Loja)
+        nota.Identificacao.Serie = CInt(caixa.Ambiente.Consulta("SELECT id FROM gw_nfce_serie WHERE idloja=@p0", caixa.Loja).Rows(0)(0))
+        ' The ACBr component as EmissaoDfe makes it on the note (its licence and settings as after the check), sent to the stand-in.
+        Dim retorno = DFeAcbr.Novo(caixa.Ambiente, caixa.Loja, Campo(fiscal, "licenca").GetValue(fiscal), nota, parametro).Emissao(False)
+        Dim chave = retorno.resposta.Envio.ItemResposta.chDFe
+        Assert.Contains("<xProd>ESFIHA DE CARNE</xProd>", IO.File.ReadAllText(retorno.caminhoServidor))
+        ' Its gw_fiscal row as the emission writes it before sending (EmitirCupom marks it issued after EmissaoDfe returns).
+        Dim registro = caixa.Ambiente.Consulta("SELECT emissor, modulo, numero_pedido, status, valor FROM gw_fiscal WHERE idloja=@p0 AND chave_nfe_nfce=@p1", caixa.Loja, chave).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"NFCE", "BALCAO", CStr(parametro.NumeroPedido), "PENDENTE"}, registro.ItemArray.Take(4).Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal(20D, CDec(registro("valor")))
     End Sub
 End Class
