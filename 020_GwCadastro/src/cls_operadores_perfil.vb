@@ -748,6 +748,9 @@ Public Class cls_operadores_perfil
                     ' Values without a description give an empty name and are left out of the
                     ' template.
                     If nomePerfilTexto <> "" Then
+                        ' Values that name one right (a screen's number beside its report value, the members that guard it on
+                        ' several screens) share its text: it is listed once, under the first.
+                        If dtbPerfil.Select("descricao_perfil='" & nomePerfilTexto & "'").Length > 0 Then Continue For
                         dtbPerfil.Rows.Add(ObterNomePerfil(), grupoPerfilTexto, 0, 0, 0, 0)
                     End If
                 End If

@@ -9,6 +9,11 @@ Namespace EnumGw
     ''' Names that callers use for one sector (the till keys of the sale screens, which pass plain numbers too, and 71 and 81)
     ''' share its number and its description: VerificaNivelAcessoUsuario opens the screen of the number's Case member, and the
     ''' profile check finds the right however the runtime names the value.
+    ''' The texts that 020 names for a right (the profile screen's presets and locked columns, the app operators' flags, the
+    ''' rights hidden from a store that is not a reseller master) are the descriptions of the members that mean them; members
+    ''' that guard one right on several screens share its text. The numbers 24, 22 and 15 that 020's product screen passes for
+    ''' its units, print-sector and observation screens are names of their own beside those screens' report values (129, 130,
+    ''' 123) and share their descriptions: the profile screen lists a text once.
     ''' </summary>
     Public Enum DescricaoPerfilEnum
         <Description("Permitir Abrir Gaveta de Dinheiro")> ABRIR_GAVETA_DINHEIRO = 83
@@ -25,15 +30,18 @@ Namespace EnumGw
         <Description("Cadastro Clientes Inserir")> CADASTRO_CLIENTES_INSERIR = 12
         <Description("Cadastro Formas Recebimento")> CADASTRO_FORMAS_RECEBIMENTO = 13
         <Description("Cadastro Grupo Subgrupo Selecao")> CADASTRO_GRUPO_SUBGRUPO_SELECAO = 14
+        <Description("Tela Cadastro Observacao")> ProdutoCadastroObservacao = 15
         <Description("Tela Cadastro Observacao")> TelaCadastroObservacao = 123
         <Description("Cadastro Operador Novo")> CADASTRO_OPERADOR_NOVO = 16
-        <Description("Cadastro Operador Perfil")> CADASTRO_OPERADOR_PERFIL = 17
+        <Description("Cadastro de Perfis")> CADASTRO_OPERADOR_PERFIL = 17
         <Description("Cadastro Produto Novo")> CADASTRO_PRODUTO_NOVO = 18
         <Description("Produtos")> Produtos = 19
-        <Description("Cadastro Revendas")> CADASTRO_REVENDAS = 20
-        <Description("Caixa Abertura")> CAIXA_ABERTURA = 21
+        <Description("Cadastro de Revenda")> CADASTRO_REVENDAS = 20
+        <Description("Permitir Abertura de Caixas")> CAIXA_ABERTURA = 21
+        <Description("Tela Cadastro Setor Impressao")> ProdutoCadastroSetorImpressao = 22
         <Description("Tela Cadastro Setor Impressao")> TelaCadastroSetorImpressao = 130
         <Description("Caixa Controle Operadoras Cartao")> CAIXA_CONTROLE_OPERADORAS_CARTAO = 23
+        <Description("Tela Cadastro Unidades")> ProdutoCadastroUnidades = 24
         <Description("Tela Cadastro Unidades")> TelaCadastroUnidades = 129
         <Description("Permitir Fechamento de Caixa")> CAIXA_FECHAMENTO = 60
         <Description("Caixa Lancamentos Movimentacoes")> CAIXA_LANCAMENTOS_MOVIMENTACOES = 26
@@ -43,16 +51,16 @@ Namespace EnumGw
         <Description("Cancelar Produto")> Cancelar_Produto = 30
         <Description("Permitir Visualizar Cupons")> CancelarCupons = 80
         <Description("Cancelar Vendas Produtos Lancados")> CancelarVendasProdutosLancados = 32
-        <Description("Cancela Venda")> CancelaVenda = 33
+        <Description("Permitir Cancelar Ultimo Cupom")> CancelaVenda = 33
         <Description("Chamada Remota")> ChamadaRemota = 34
         <Description("Classificacaofiscal")> CLASSIFICACAOFISCAL = 35
         <Description("Cliente New Controls")> ClienteNewControls = 36
-        <Description("Conceder Desconto Comercial")> ConcederDescontoComercial = 37
-        <Description("Configuracao Desktop")> Configuracao_Desktop = 38
+        <Description("Permitir Aplicar Descontos")> ConcederDescontoComercial = 37
+        <Description("Permitir Acesso as Configurações")> Configuracao_Desktop = 38
         <Description("Cortesia Gerente Aprova Para Restaurante")> CortesiaGerenteAprovaParaRestaurante = 39
         <Description("Cupons")> Cupons = 40
         <Description("Cadastro Grupo Fiscal")> CADASTRO_GRUPO_FISCAL = 41
-        <Description("Delivery")> Delivery = 42
+        <Description("Permitir Acesso ao Caixa Delivery")> Delivery = 42
         <Description("Permitir Acesso a Area Administrativa TEF")> EMITIR_TEF_ADM = 63
         <Description("Empresa Bairros")> EMPRESA_BAIRROS = 44
         <Description("Empresa Cidades")> EMPRESA_CIDADES = 45
@@ -66,11 +74,11 @@ Namespace EnumGw
         <Description("Estoque Entrada De Mercadorias")> ESTOQUE_ENTRADA_DE_MERCADORIAS = 53
         <Description("Estoque Saldo De Produtos")> ESTOQUE_SALDO_DE_PRODUTOS = 54
         <Description("Excluir Arquivo Digital")> EXCLUIR_ARQUIVO_DIGITAL = 55
-        <Description("Excluir Produto Lancado Em Aberto")> ExcluirProdutoLancadoEmAberto = 56
-        <Description("Faturamento")> Faturamento = 57
-        <Description("Fechamento Fechamento De Mesa Sem Servico")> FECHAMENTO_FECHAMENTO_DE_MESA_SEM_SERVICO = 58
+        <Description("Permitir Excluir Produtos")> ExcluirProdutoLancadoEmAberto = 56
+        <Description("Permitir Acesso a Faturamento")> Faturamento = 57
+        <Description("Permitir Fechamento Sem Serviço")> FECHAMENTO_FECHAMENTO_DE_MESA_SEM_SERVICO = 58
         <Description("Permitir Fechamento de Caixa")> FechamentoCaixaVisualizarProdutos = 60
-        <Description("Fechamento Conta")> FechamentoConta = 237
+        <Description("Permitir Fechamento de Conta")> FechamentoConta = 237
         <Description("Permitir Fechamento de Caixa")> FECHAR_CAIXA = 60
         <Description("Fechar Comprovante")> FECHAR_COMPROVANTE = 72
         <Description("Fidelidade")> Fidelidade = 238
@@ -78,11 +86,11 @@ Namespace EnumGw
         <Description("Gera Cartao Portaria")> GeraCartaoPortaria = 65
         <Description("Reimprimir Cuponom Url")> GerarCuponsPromocionais = 232
         <Description("Gerenciamento Operadores")> GERENCIAMENTO_OPERADORES = 67
-        <Description("Gerente")> Gerente = 68
+        <Description("Permitir Abrir Sistema Caixa")> Gerente = 68
         <Description("Grade Internacional")> GRADE_INTERNACIONAL = 69
         <Description("Grupo Subgrupo Cadastro")> GRUPO_SUBGRUPO_CADASTRO = 70
         <Description("Gw Formulario Ffood Subprodutos")> Gw_Formulario_FFood_Subprodutos = 215
-        <Description("Gw Formulario Frm Mesa Altera Quantidade")> Gw_Formulario_Frm_Mesa_AlteraQuantidade = 239
+        <Description("Permitir Alterar Quantidade")> Gw_Formulario_Frm_Mesa_AlteraQuantidade = 239
         <Description("Gw Live")> Gw_Live = 73
         <Description("Gw Tabela De Localidades")> GW_TABELA_DE_LOCALIDADES = 74
         <Description("Imposto")> Imposto = 75
@@ -92,12 +100,12 @@ Namespace EnumGw
         <Description("Liberar Desconto Pedido")> LIBERAR_DESCONTO_PEDIDO = 79
         <Description("Mapa De Vendas")> Mapa_de_Vendas = 240
         <Description("Permitir Incluir Troco")> MESA_SOLICITAR_CONTA = 61
-        <Description("Mesacartao Reabertura")> mesacartao_reabertura = 82
-        <Description("Modulo Mesa Cartao Agrupamento")> ModuloMesaCartaoAgrupamento = 241
-        <Description("Modulo Mesa Cartao Bloqueio")> ModuloMesaCartaoBloqueio = 84
-        <Description("Modulo Mesa Cartao Desbloqueio")> ModuloMesaCartaoDesbloqueio = 85
-        <Description("Modulo Mesa Cartao Resumo")> ModuloMesaCartaoResumo = 86
-        <Description("Modulo Mesa Cartao Transferencia")> ModuloMesaCartaoTransferencia = 87
+        <Description("Permitir Reabertura de Mesas")> mesacartao_reabertura = 82
+        <Description("Permitir Agrupar / Desagrupar Mesa ou Cartão")> ModuloMesaCartaoAgrupamento = 241
+        <Description("Permitir Bloquear/Desbloquear Cartões")> ModuloMesaCartaoBloqueio = 84
+        <Description("Permitir Liberar Mesa/Cartão Abertos")> ModuloMesaCartaoDesbloqueio = 85
+        <Description("Permitir Visualizar Mapa de Cartões")> ModuloMesaCartaoResumo = 86
+        <Description("Permitir Transferencias de Mesa")> ModuloMesaCartaoTransferencia = 87
         <Description("Movimentacao De Compras")> MOVIMENTACAO_DE_COMPRAS = 88
         <Description("Nova Observacao")> NOVA_OBSERVACAO = 89
         <Description("Novo Desconto")> NOVO_DESCONTO = 90
@@ -105,8 +113,8 @@ Namespace EnumGw
         <Description("Outros Tipos De Cofins")> OUTROS_TIPOS_DE_COFINS = 218
         <Description("Outros Tipos De Pis")> OUTROS_TIPOS_DE_PIS = 219
         <Description("Pagar Retirada")> PAGAR_RETIRADA = 66
-        <Description("Painel Expedicao Pedidos")> PainelExpedicaoPedidos = 95
-        <Description("Pedido Desconto")> PedidoDesconto = 221
+        <Description("Permitir Acesso a Central de Delivery")> PainelExpedicaoPedidos = 95
+        <Description("Permitir Aplicar Descontos")> PedidoDesconto = 221
         <Description("Pendura")> Pendura = 222
         <Description("Permitir Fechamento de Caixa")> PERFIL_60_FECHAMENTO = 60
         <Description("Permitir Incluir Troco")> PERFIL_61_TROCO_EXTRA = 61
@@ -114,7 +122,7 @@ Namespace EnumGw
         <Description("Pagar Retirada")> PERFIL_66_PAGTO_RETIRADA = 66
         <Description("Perfil 71 Relatorio Resumo Comissoes Tef Origem")> PERFIL_71_RELATORIO_RESUMO_COMISSOES_TEF_ORIGEM = 71
         <Description("Fechar Comprovante")> PERFIL_72_REIMPRIMIR_RELATORIO = 72
-        <Description("Perfil 74 Desagrupar")> PERFIL_74_DESAGRUPAR = 104
+        <Description("Permitir Agrupar / Desagrupar Mesa ou Cartão")> PERFIL_74_DESAGRUPAR = 104
         <Description("Perfil 81 Previa Movimento")> PERFIL_81_PREVIA_MOVIMENTO = 81
         <Description("Perfil Operador Gravar")> PERFIL_OPERADOR_GRAVAR = 225
         <Description("Perfil Operador Visualizar")> PERFIL_OPERADOR_VISUALIZAR = 107
@@ -129,12 +137,12 @@ Namespace EnumGw
         <Description("Produto")> Produto = 229
         <Description("Produto Cancelamento")> produto_cancelamento = 230
         <Description("Quantidade De Pessoas")> Quantidade_de_Pessoas = 231
-        <Description("Realiza Desconto")> RealizaDesconto = 119
+        <Description("Permitir Aplicar Descontos")> RealizaDesconto = 119
         <Description("Recebimento Vendas Abre Cadastro Cliente")> Recebimento_vendas_abre_cadastro_cliente = 120
         <Description("Fechar Comprovante")> ReimpressaoFechamento = 72
         <Description("Permitir Visualizar Cupons")> REIMPRIMIR_CUPONOM = 80
         <Description("Reimprimir Cuponom Url")> REIMPRIMIR_CUPONOM_URL = 232
-        <Description("Resumo Mapa Saloao Touch")> ResumoMapaSaloaoTouch = 233
+        <Description("Visualizar totais do Mapa Salão")> ResumoMapaSaloaoTouch = 233
         <Description("Pagar Retirada")> RetiradaCaixa = 66
         <Description("Salvar Arquivo Digital")> SALVAR_ARQUIVO_DIGITAL = 235
         <Description("Permitir Acesso a Area Administrativa TEF")> TefAdm = 63
@@ -168,9 +176,9 @@ Namespace EnumGw
         <Description("Permitir Incluir Troco")> TrocoExtra = 61
         <Description("Unidade Medida Cadastro")> UNIDADE_MEDIDA_CADASTRO = 156
         <Description("Valida Cartao Portaria")> ValidaCartaoPortaria = 157
-        <Description("Vendas Acesso Desconto")> vendas_acesso_desconto = 158
+        <Description("Permitir Aplicar Descontos")> vendas_acesso_desconto = 158
         <Description("Vendas Comissao Por Data")> VENDAS_COMISSAO_POR_DATA = 159
-        <Description("Vendas Mesa Reabrir Mesa Fechada")> Vendas_Mesa_Reabrir_Mesa_Fechada = 160
+        <Description("Permitir Reabertura de Mesas")> Vendas_Mesa_Reabrir_Mesa_Fechada = 160
         <Description("Vendas Sngpc")> VENDAS_SNGPC = 161
         <Description("Vendas Tabela De Preco")> VENDAS_TABELA_DE_PRECO = 162
         <Description("Visualizar Arquivo Digital")> VISUALIZAR_ARQUIVO_DIGITAL = 163

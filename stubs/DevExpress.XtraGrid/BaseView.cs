@@ -65,8 +65,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public ScrollVisibility HorzScrollVisibility { get; set; }
         public bool IsFocusedView => gridControl != null && gridControl.IsFocused;
         public bool IsLoading => lockUpdate > 0;
-        /// <summary>The data the view shows: its grid control's data source.</summary>
-        public object DataSource => gridControl?.DataSource;
+        /// <summary>The data the view shows: its grid control's data source, a list source (a DataTable) as its list (the DataView).</summary>
+        public object DataSource => gridControl?.DataSource is System.ComponentModel.IListSource lista ? lista.GetList() : gridControl?.DataSource;
         public DevExpress.Utils.Behaviors.BehaviorManager BehaviorManager { get; set; }
 
         /// <summary>Pixels scrolled from the top of the view's content.</summary>
