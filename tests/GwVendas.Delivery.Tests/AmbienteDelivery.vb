@@ -216,6 +216,25 @@ Public MustInherit Class TestesDelivery
         ambiente.MarcaLog()
     End Sub
 
+    ''' <summary>
+    ''' The screen with the customer's open order 7001 (one pizza, control 11) as the phone step leaves it for a customer with
+    ''' one pending order: the sale begun for delivery (NovaVenda), the customer loaded, the order's number taken
+    ''' (DeliveryObterNumeroPedidoPeloCodigoDoCliente) and the order loaded by the screen's own CarregaPedidoCliente. (The
+    ''' phone step itself stops earlier, on DeliveryVerificaQuantosPedidosTemPendente, which re-reads the licence file.)
+    ''' </summary>
+    Protected Function TelaComPedido() As frm_delivery
+        Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 7.5D)
+        ambiente.InsereItemDelivery(7001, 11, id, "MARIA SOUZA", Date.Today.AddHours(20), 45)
+        Dim tela = ambiente.TelaDelivery()
+        tela.txtTelefone.Text = "988887777"
+        mdl_formularios.cadastro.Cliente.CodigoCliente = id
+        Assert.True(tela.CarregaDadosCliente(), ambiente.ErrosGravados())
+        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = mdl_formularios.vendasFuncoes.DeliveryObterNumeroPedidoPeloCodigoDoCliente(False)
+        Assert.True(tela.CarregaPedidoCliente(), ambiente.ErrosGravados())
+        ambiente.MarcaLog()
+        Return tela
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         mensagens.Dispose()
     End Sub

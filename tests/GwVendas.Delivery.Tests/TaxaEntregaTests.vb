@@ -67,17 +67,8 @@ Public Class TaxaEntregaTests
     Public Sub TaxaFixaDigitada_SoNoPedidoDeEntrega(setor As TorvaBex.SetorLancamento, servico As Double)
         ambiente.Banco.Consulta("UPDATE mirevel SET tipo_taxa='Valor Fixo', valor_taxa=10 WHERE idloja=@p0", Loja)
         ambiente.PreparaPrograma()
-        Dim id = ambiente.InsereCliente("21", "988887777", "MARIA", "SOUZA", 6D)
-        ambiente.InsereItemDelivery(7001, 11, id, "MARIA SOUZA", Date.Today.AddHours(20), 45)
-        Dim tela = ambiente.TelaDelivery()
-        tela.txtTelefone.Text = "988887777"
-        mdl_formularios.cadastro.Cliente.CodigoCliente = id
-        Assert.True(tela.CarregaDadosCliente(), ambiente.ErrosGravados())
-        mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido = mdl_formularios.vendasFuncoes.DeliveryObterNumeroPedidoPeloCodigoDoCliente(False)
-        Assert.True(tela.CarregaPedidoCliente(), ambiente.ErrosGravados())
+        Dim tela = TelaComPedido()
         mdl_formularios.vendasFuncoes.LancamentoDados.SetorLancamentoPedido = setor
-
-        ambiente.MarcaLog()
         tela.txtTaxa.Text = "8,00"
         tela.GravaTaxaEntrega()
         Dim item = ambiente.Banco.Consulta("SELECT servico, total_com_servico FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001", Loja).Rows(0)
