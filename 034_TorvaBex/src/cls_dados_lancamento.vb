@@ -959,6 +959,14 @@ Public Class cls_dados_lancamento
                     Return "IFOOD"
                 Case SetorLancamento.DELIVERY_DIRETO
                     Return "DELIVERY_DIRETO"
+                Case SetorLancamento.DELIVERY
+                    Return "DELIVERY"
+                Case SetorLancamento.Venda_Direta
+                    Return "Venda_Direta"
+                Case SetorLancamento.SemSetor
+                    Return "SemSetor"
+                Case SetorLancamento.NAO_IDENTIFICADO
+                    Return "NAO_IDENTIFICADO"
                 Case Else
                     ' A SetorLancamento member with no case throws here. The outer Catch then
                     ' rethrows it as a plain Exception with the same message.
