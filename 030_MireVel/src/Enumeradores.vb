@@ -154,9 +154,8 @@ End Enum
 Public Enum DeliveryOpcaoTaxaConfig
     ZONEAMENTO
     KM
-    ' The fixed fee is 2: 034's DeliveryAlteraTaxaEntregaFixaAsync compares the option with 2.
-    VALOR_FIXO
     PORCENTAGEM
+    VALOR_FIXO
     SEM_TAXA
     ' Names that no loaded option gives (no setting of theirs is read).
     POR_PONTO_ENTREGA
