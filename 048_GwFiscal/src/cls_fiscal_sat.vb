@@ -903,6 +903,7 @@ Public Class cls_fiscal_sat
             response = request.GetResponse
             responseReader = New StreamReader(response.GetResponseStream)
             dadosServidor = responseReader.ReadToEnd()
+            response.Close()
             'Carrega os dados do servidor
             retornoApi = JsonConvert.DeserializeObject(Of ApiRetorno)(dadosServidor)
             If retornoApi.retorno <> "0" Then
@@ -2311,6 +2312,7 @@ ReGeraNumerosessao:
             response = request.GetResponse
             responseReader = New StreamReader(response.GetResponseStream)
             responseData = responseReader.ReadToEnd()
+            response.Close()
             'obtem a variavel de retorno
             Dim retornoApi As RespostaServidorFiscal
             retornoApi = JsonConvert.DeserializeObject(Of RespostaServidorFiscal)(responseData)
