@@ -669,8 +669,9 @@ const char *ConsultarStatusOperacional(int sessao, char *codigo)
         st_get("DH_ULTIMO_CFE", "", dhcfe, sizeof dhcfe);
         st_get("DATA_ATIVACAO", "", ativ, sizeof ativ);
         now_fmt(dh, sizeof dh, "%Y%m%d%H%M%S");
-        /* The certificate is valid for five years from the activation. */
-        snprintf(venc, sizeof venc, "%04d%.4s", atoi(ativ) / 10000 + 5, ativ + 4);
+        /* The certificate is valid for five years from the activation; without its date, neither date is known. */
+        if (strlen(ativ) >= 8) snprintf(venc, sizeof venc, "%04d%.4s", atoi(ativ) / 10000 + 5, ativ + 4);
+        else venc[0] = 0;
         /* Memory: the file system the device's files are kept on. */
         struct statvfs fs;
         unsigned long long total = 0, usada = 0;
