@@ -4,12 +4,13 @@ Imports Xunit
 
 ''' <summary>
 ''' Issuing the fiscal coupon from the receipt (frm_recebimento_venda.EmissaoCupomFiscal -> GwFiscal.Emissor.Funcoes.EmitirCupom,
-''' 048) with the SAT or the NFC-e as the till's emitter. Store 9509, till 12; a sale of 20,00 (counter, table 15 or delivery).
+''' 048) with the SAT or the NFC-e as the till's emitter. Store 9509, till 12; sales of 20,00 (counter, table 15, delivery).
 ''' </summary>
 Public Class CupomFiscalTests
     Implements IDisposable
 
     Private ReadOnly caixa As New AmbienteCaixa(9509, 12, 29, "KARINA", "ROCHA")
+    Private _sessao As Integer = 1000
 
     Public Sub New()
         caixa.Ambiente.InsereProduto(caixa.Loja, 709, "ESFIHA", 4D)
@@ -31,20 +32,15 @@ Public Class CupomFiscalTests
 
     ''' <summary>
     ''' The coupon goes into 048's issue as the sale's own module (the counter's, the table's or the delivery's: 048 loads the
-    ''' sale's rows by it), where the issue re-reads the licence file: no coupon, the screen says why.
+    ''' sale's rows by it), where the issue re-reads the licence file: no coupon, the screen says why. With the SAT, one running
+    ''' till with one store web server (the stand-in at one address) issues a counter sale's coupon, cancels it, then issues a
+    ''' table's and a delivery's, each behind the reads that stop it.
     ''' </summary>
     <Theory>
-    <InlineData(True, "BALCAO")>
-    <InlineData(False, "BALCAO")>
-    <InlineData(True, "MESA")>
-    <InlineData(True, "DELIVERY")>
-    Public Sub EmissaoDoCupom_ParaNaLicencaDentroDoEmissor(sat As Boolean, modulo As String)
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub EmissaoDoCupom_ParaNaLicencaDentroDoEmissor(sat As Boolean)
         caixa.DefineEmissor(sat:=sat, nfce:=Not sat)
-        caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo=@p1, mesa=@p2, numero_mesa=@p2 WHERE idloja=@p0", caixa.Loja, modulo, If(modulo = "MESA", 15, 0))
-        ' The sale paid in cash (25,00 for 20,00) as the receipt records its payment before it issues the coupon.
-        caixa.Ambiente.Consulta("INSERT INTO gw_caixa_detalha (idloja, numero_pedido, mesa, tipo, total_venda, servico_bruto, valor_bruto, excluido, baixa) " &
-                                "SELECT idloja, numero_pedido, mesa, 'ESPECIE', 20, 0, 25, 0, 0 FROM gw_vendas WHERE idloja=@p0 LIMIT 1", caixa.Loja)
-        caixa.Vendas.LancamentoDados.Modulo = CType([Enum].Parse(GetType(ModuloSistema), modulo), ModuloSistema)
         ' The till issues locally (not through the SAT manager), and 048's facade holds what the program built after the
         ' licence check: the registrations (their products' constructor reads the licence file) and the NFS-e object (likewise).
         caixa.Ambiente.Consulta("UPDATE gw_config_cx SET nao_trabalhar_gerenciador=1 WHERE idloja=@p0", caixa.Loja)
@@ -62,7 +58,39 @@ Public Class CupomFiscalTests
         End With
         caixa.Ambiente.Consulta("DELETE FROM mivilio_municipio WHERE codigo='3304557'")
         caixa.Ambiente.Consulta("INSERT INTO mivilio_municipio (uf, codigo, municipio) VALUES ('RJ', '3304557', 'Rio de Janeiro')")
+        If Not sat Then
+            Recebe(fiscal, "BALCAO")
+            EmiteNfce(fiscal)
+            Return
+        End If
+        IO.File.WriteAllText("sat_estado.ini", "[SAT]" & vbCrLf & "ATIVADO=1" & vbCrLf & "CODIGO_ATIVACAO=12345678" & vbCrLf & "UF=33" & vbCrLf)
+        Using servidor As New ServidorClubeSms.Servidor()
+            CType(AmbienteCaixa.Obtem("utilitarios"), CytaRio.Funcoes).GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", CStr(servidor.Porta))
+            Dim balcao = Recebe(fiscal, "BALCAO")
+            EmiteSat(fiscal, servidor)
+            CancelaSat(fiscal, servidor, balcao)
+            For Each modulo In {"MESA", "DELIVERY"}
+                ' The next sale, posted as a new one after the receipt.
+                caixa.Vendas.LancamentoDados.NumeroPedido = 0
+                caixa.VendaNoBalcao(709, 5)
+                Recebe(fiscal, modulo)
+                EmiteSat(fiscal, servidor)
+            Next
+            Dim registros = caixa.Ambiente.Consulta("SELECT modulo, status FROM gw_fiscal WHERE idloja=@p0 ORDER BY id", caixa.Loja).Rows.Cast(Of DataRow)()
+            Assert.Equal({"BALCAO CANCELADO", "MESA EMITIDO", "DELIVERY EMITIDO"}, registros.Select(Function(r) r("modulo") & " " & r("status")).ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The receipt of the till's current sale in module modulo (a table's is table 15), paid in cash (25,00 for 20,00) as the
+    ''' receipt records its payment before it issues the coupon; its issue stops at 048's licence read. Gives the order number.
+    ''' </summary>
+    Private Function Recebe(fiscal As GwFiscal.Emissor.Funcoes, modulo As String) As Long
         Dim pedido = caixa.Vendas.LancamentoDados.NumeroPedido
+        caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo=@p1, mesa=@p2, numero_mesa=@p2 WHERE idloja=@p0 AND numero_pedido=@p3", caixa.Loja, modulo, If(modulo = "MESA", 15, 0), pedido)
+        caixa.Ambiente.Consulta("INSERT INTO gw_caixa_detalha (idloja, numero_pedido, mesa, tipo, total_venda, servico_bruto, valor_bruto, excluido, baixa) " &
+                                "SELECT idloja, numero_pedido, mesa, 'ESPECIE', 20, 0, 25, 0, 0 FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=@p1 LIMIT 1", caixa.Loja, pedido)
+        caixa.Vendas.LancamentoDados.Modulo = CType([Enum].Parse(GetType(ModuloSistema), modulo), ModuloSistema)
         Using mensagens As New RespondeMensagens()
             Dim form As New GwVendas.frm_recebimento_venda
             form.NovoFormLoad()
@@ -74,11 +102,9 @@ Public Class CupomFiscalTests
             Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
         End Using
         Assert.Equal(modulo, fiscal.Sat.Modulo.ToString())
-        Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_fiscal WHERE idloja=@p0", caixa.Loja).Rows(0)(0)))
-
-        ' Behind the read, the emission's later steps on the same sale.
-        If sat Then EmiteSat(fiscal) Else EmiteNfce(fiscal)
-    End Sub
+        Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_fiscal WHERE idloja=@p0 AND numero_pedido=@p1", caixa.Loja, pedido).Rows(0)(0)))
+        Return pedido
+    End Function
 
     Private Shared Function Campo(obj As Object, nome As String) As Reflection.FieldInfo
         Return obj.GetType().GetField(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
@@ -96,11 +122,11 @@ Public Class CupomFiscalTests
     ''' cls_fiscal_sat.EmissaoCupomFiscal from where its licence read ends, on the Sat that EmitirCupom filled: the registrations
     ''' and the till's SAT settings as the program holds them (both read the licence file), the sale's rows loaded by its module
     ''' as the code does, the layout's version as the device's status gives it, the sale's XML sent to the SAT stand-in
-    ''' (libgwsat), the answer handled and the coupon's XML kept locally and on the store's web server (the stand-in).
+    ''' (libgwsat), the answer handled and the coupon's XML kept locally and on the store's web server (the stand-in). EmitirCupom
+    ''' then records the coupon (GravaDadosFiscal), which reads the licence file first: behind it, its gw_fiscal row.
     ''' </summary>
-    Private Sub EmiteSat(fiscal As GwFiscal.Emissor.Funcoes)
+    Private Sub EmiteSat(fiscal As GwFiscal.Emissor.Funcoes, servidor As ServidorClubeSms.Servidor)
         Dim sat = fiscal.Sat
-        IO.File.WriteAllText("sat_estado.ini", "[SAT]" & vbCrLf & "ATIVADO=1" & vbCrLf & "CODIGO_ATIVACAO=12345678" & vbCrLf & "UF=33" & vbCrLf)
         Campo(sat, "cadastro").SetValue(sat, Campo(fiscal, "cadastro").GetValue(fiscal))
         Campo(sat, "configuracao").SetValue(sat, New GwFiscal.cls_fiscal_configuracao With {.SatCodigoAtivacao = "12345678", .SatHomologacao = True,
             .SatCnpjHomologacao = "16716114000172", .SatAssinaturaHomologacao = "SGR-SAT SISTEMA DE GESTAO E RETAGUARDA DO SAT",
@@ -122,21 +148,66 @@ Public Class CupomFiscalTests
             venda &= CStr(Chama(sat, parte))
         Next
         venda &= "</infCFe>" & vbCrLf & "</CFe>"
+        sat.Resposta = ChamaSat("EnviarDadosVenda", "12345678", venda)
+        Assert.True(sat.TrataErroSat() AndAlso sat.SalvaArquivoServidorLocal(GwFiscal.StatusOperacao.EMITIDO), sat.Resposta)
+        Dim cupom = sat.XmlSat.informacao
+        Assert.Equal("ESFIHA DE CARNE", cupom.detalhes.Single().produtos.xProd)
+        Assert.Equal("20.00", cupom.total.vCFe)
+        ConfereArquivos(sat, servidor, "Emissao", cupom.Id, cupom.identificacao.dataEmissao)
+        Dim abertura = caixa.Vendas.Abertura
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() fiscal.GravaDadosFiscal(sat.IdLoja, 0, sat.NumeroPedido, 0, abertura.CodigoOperadorAbertura, abertura.NomeOperadorAbertura, cupom.identificacao.dataHoraEmissao, Date.Now.Date,
+            GwFiscal.TipoEmissorSistema.SAT, "", cupom.identificacao.nCFe, cupom.identificacao.nserieSAT, cupom.total.valorCupom, GwFiscal.StatusOperacao.EMITIDO, cupom.Id, sat.LinkDownloadServidor & sat.nomeArquivoFiscal, sat.Modulo, sat.MesaCartao))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        ' The row as GravaDadosFiscal writes it (EmitirCupom leaves the till number of its parameter unset: 0).
+        caixa.Ambiente.Consulta("INSERT INTO gw_fiscal (idloja, numero_pedido, numero_caixa_gerador, codigo_operador, nome_operador, datahora_emissor, data_emissor, data_base, emissor, numero_cupom, " &
+                                "numero_equipamento, valor, status, chave_nfe_nfce, caminho_servidor, mesa, modulo) VALUES (@p0, @p1, 0, @p2, @p3, @p4, @p4, CURDATE(), 'SAT', @p5, @p6, @p7, 'EMITIDO', @p8, @p9, @p10, @p11)",
+                                sat.IdLoja, sat.NumeroPedido, abertura.CodigoOperadorAbertura, abertura.NomeOperadorAbertura, cupom.identificacao.dataHoraEmissao, cupom.identificacao.nCFe,
+                                cupom.identificacao.nserieSAT, cupom.total.valorCupom, cupom.Id, sat.LinkDownloadServidor & sat.nomeArquivoFiscal, sat.MesaCartao, sat.Modulo.ToString())
+    End Sub
+
+    ''' <summary>
+    ''' cls_fiscal_sat.CancelamentoCupomFiscal of the counter's order, as the issued-coupons screen calls it with the SAT manager
+    ''' off; it reads the licence file first. Behind it, its steps on the same data: the order's gw_fiscal row as it selects it,
+    ''' the cancellation's XML as it writes it for a SAT in homologation, sent to the SAT stand-in, the answer handled, the
+    ''' cancellation's XML kept locally and on the web server, and the row marked cancelled.
+    ''' </summary>
+    Private Sub CancelaSat(fiscal As GwFiscal.Emissor.Funcoes, servidor As ServidorClubeSms.Servidor, pedido As Long)
+        Dim sat = fiscal.Sat
+        Dim erro = Assert.ThrowsAny(Of Exception)(Function() sat.CancelamentoCupomFiscal(CStr(pedido)))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        Dim configuracao = CType(Campo(sat, "configuracao").GetValue(sat), GwFiscal.cls_fiscal_configuracao)
+        Dim utilitarios = CType(Campo(sat, "utilitarios").GetValue(sat), CytaRio.Funcoes)
+        utilitarios.ObterConfigServidor()
+        Dim cupom = caixa.Ambiente.Consulta("select id,chave_nfe_nfce,numero_caixa_gerador,codigo_operador,nome_operador from gw_fiscal where excluido=0 and idloja=@p0 and numero_pedido=@p1 order by id desc", caixa.Loja, pedido).Rows(0)
+        Dim chave = CStr(cupom("chave_nfe_nfce"))
+        Dim xml = "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf & "<CFeCanc>" & vbCrLf & "<infCFe chCanc=""" & chave & """>" & vbCrLf & "<ide>" & vbCrLf &
+                  "<CNPJ>" & Mid(configuracao.SatCnpjHomologacao, 1, 14) & "</CNPJ>" & vbCrLf & "<signAC>" & configuracao.SatAssinaturaHomologacao & "</signAC>" & vbCrLf &
+                  "<numeroCaixa>" & utilitarios.PreencheValorComCaracter(cupom("numero_caixa_gerador"), "0", 3) & "</numeroCaixa>" & vbCrLf & "</ide>" & vbCrLf &
+                  "<emit></emit>" & vbCrLf & "<dest></dest>" & vbCrLf & "<total></total>" & vbCrLf & "</infCFe>" & vbCrLf & "</CFeCanc>"
+        sat.Resposta = ChamaSat("CancelarUltimaVenda", configuracao.SatCodigoAtivacao, chave, xml)
+        Assert.True(sat.TrataErroSat() AndAlso sat.SalvaArquivoServidorLocal(GwFiscal.StatusOperacao.CANCELADO), sat.Resposta)
+        Dim cancelamento = sat.XmlSatCancelamento.informacao
+        Assert.Equal(chave, cancelamento.chCanc)
+        ConfereArquivos(sat, servidor, "Cancelamento", cancelamento.Id, cancelamento.identificacao.dataEmissao)
+        caixa.Ambiente.Consulta("UPDATE gw_fiscal SET cancelamento_codigo_operador=@p1, cancelamento_nome_operador=@p2, cancelamento_datahora=@p3, cancelamento_data=@p3, cancelamento_motivo='', excluido=1, " &
+                                "cancelamento_nCFe=@p4, cancelamento_chCanc=@p5, cancelamento_caminho_servidor=@p6, status='CANCELADO' WHERE id=@p0", cupom("id"), cupom("codigo_operador"), cupom("nome_operador"),
+                                cancelamento.identificacao.dataHoraEmissao, cancelamento.identificacao.nCFe, cancelamento.Id, sat.LinkDownloadServidor & "\" & sat.nomeArquivoFiscal)
+    End Sub
+
+    ''' <summary>Calls one of sat.dll's functions (mdl_import_dll_sat, the stand-in libgwsat) with a new session number and reads its answer as the code does.</summary>
+    Private Function ChamaSat(funcao As String, ParamArray argumentos As Object()) As String
+        _sessao += 1
         Dim dll = GetType(GwFiscal.cls_fiscal_sat).Assembly.GetType("GwFiscal.mdl_import_dll_sat", True)
-        sat.Resposta = Runtime.InteropServices.Marshal.PtrToStringAnsi(CType(dll.GetMethod("EnviarDadosVenda").Invoke(Nothing, {1001, "12345678", venda}), IntPtr))
-        Using servidor As New ServidorClubeSms.Servidor()
-            utilitarios.GravaArquivoINI("", "SERVIDOR", "PORTAWAMP", CStr(servidor.Porta))
-            utilitarios.ObterConfigServidor()
-            Assert.True(sat.TrataErroSat() AndAlso sat.SalvaArquivoServidorLocal(GwFiscal.StatusOperacao.EMITIDO), sat.Resposta)
-            Dim cupom = sat.XmlSat.informacao
-            Assert.Equal("ESFIHA DE CARNE", cupom.detalhes.Single().produtos.xProd)
-            Assert.Equal("20.00", cupom.total.vCFe)
-            Dim pasta = "GwFiscal/Emissao/" & caixa.Loja & "/" & cupom.identificacao.dataEmissao.Year & "/" & cupom.identificacao.dataEmissao.Month
-            Assert.Contains(cupom.Id, Text.Encoding.UTF8.GetString(servidor.Arquivo(pasta & "/" & cupom.Id & ".xml")))
-            For Each local In {sat.DiretorioLocalBase, sat.DiretorioLocalAcumulado, sat.DiretorioLocalAnoMesAcumulado}
-                Assert.Contains(cupom.Id, IO.File.ReadAllText(local & "\" & cupom.Id & ".xml"))
-            Next
-        End Using
+        Return Runtime.InteropServices.Marshal.PtrToStringAnsi(CType(dll.GetMethod(funcao).Invoke(Nothing, {CObj(_sessao)}.Concat(argumentos).ToArray()), IntPtr))
+    End Function
+
+    ''' <summary>A coupon's XML as SalvaArquivoServidorLocal keeps it: in the three local folders and in its folder on the web server.</summary>
+    Private Sub ConfereArquivos(sat As GwFiscal.cls_fiscal_sat, servidor As ServidorClubeSms.Servidor, operacao As String, id As String, data As Date)
+        Dim pasta = "GwFiscal/" & operacao & "/" & caixa.Loja & "/" & data.Year & "/" & data.Month
+        Assert.Contains(id, Text.Encoding.UTF8.GetString(servidor.Arquivo(pasta & "/" & id & ".xml")))
+        For Each local In {sat.DiretorioLocalBase, sat.DiretorioLocalAcumulado, sat.DiretorioLocalAnoMesAcumulado}
+            Assert.Contains(id, IO.File.ReadAllText(local & "\" & id & ".xml"))
+        Next
     End Sub
 
     ''' <summary>
