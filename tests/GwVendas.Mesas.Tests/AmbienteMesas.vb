@@ -73,6 +73,20 @@ Public Class AmbienteMesas
         End Get
     End Property
 
+    ''' <summary>
+    ''' A card launch (Vendas.GravaProdutoVenda) behind its card checks, which re-read the licence file: its next steps on the
+    ''' data it already holds (product loaded): the order number if none, the sequence, the typed price of a manual launch,
+    ''' the quantity text and the item's row (its private GravaProduto).
+    ''' </summary>
+    Public Function LancaAposLicenca(setor As TorvaBex.SetorLancamento, valorUnitarioManual As Boolean) As Boolean
+        Dim v = VendasFuncoes
+        If v.LancamentoDados.NumeroPedido <= 0 Then v.GeraNumeroPedidoAsyncrona().GetAwaiter.GetResult()
+        If v.LancamentoDados.NumeroSequenciaPedido <= 0 Then v.GeraNumeroSequenciaPedidoAsyncronina(setor).GetAwaiter.GetResult()
+        If valorUnitarioManual Then v.cadastro.Produtos.DadosGerais.PrecoVenda = Convert.ToDouble(v.LancamentoDados.PrecoVenda)
+        If v.LancamentoDados.QuantidadeTexto = "" Then v.LancamentoDados.QuantidadeTexto = CStr(v.LancamentoDados.Quantidade)
+        Return CType(Chama(v, "GravaProduto", setor), Threading.Tasks.Task(Of Boolean)).GetAwaiter.GetResult()
+    End Function
+
     ''' <summary>Runs a form's own (private) handler or method.</summary>
     Public Shared Function Chama(form As Object, nome As String, ParamArray argumentos As Object()) As Object
         Return form.GetType().GetMethod(nome, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(form, argumentos)

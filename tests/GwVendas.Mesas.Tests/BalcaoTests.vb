@@ -52,12 +52,22 @@ Public Class BalcaoTests
 
     ''' <summary>
     ''' A ticket parked 95 minutes, priced by the operator's system at its 10,00 an hour (two started hours) less its
-    ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the screen, posted on the
-    ''' order as the receipt posts it, and charged with the sale's payment (RecebimentoEstacionamento); its vehicle requested.
+    ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the parking screen from the
+    ''' receipt of card 12 (AbrirEstacionamento) and posted on the card's order as product 9991 at its price: the receipt's
+    ''' load of the card and the launch's card checks re-read the licence file and refuse; behind each, the next steps on the
+    ''' same data post the item and keep the ticket, which the sale's payment then charges (RecebimentoEstacionamento); its
+    ''' vehicle requested.
     ''' </summary>
     <Fact>
-    Public Sub Estacionamento_TicketPrecificadoPelaEntradaECobradoNaVenda()
+    Public Sub Estacionamento_TicketPrecificadoPelaEntradaLancadoNoCartaoECobradoNaVenda()
         Dim utilitarios As New CytaRio.Funcoes
+        ambiente.Consulta("UPDATE mirevel SET estacionamento_habilitado=1 WHERE idloja=@p0", AmbienteMesas.Loja)
+        CType(AmbienteMesas.Global_("configuracao"), MireVel.Configuracao.Funcoes).ObterConfiguracao(0)
+        ambiente.Vendas.InsereProduto(AmbienteMesas.Loja, 9991, "ESTACIONAMENTO", 0D)
+        ' Card 12's open order 4401, as the card's launch leaves it.
+        ambiente.Consulta("INSERT INTO gw_vendas(idloja,numero_caixa,numero_pedido,mesa,modulo,pedido_finalizado,baixa,excluido,datahora_pedido,codigo_produto," &
+                          "descricao_produto,quantidade,valor_unitario,subtotal,total,total_com_servico) VALUES(@p0,@p1,4401,12,'CARTAO',1,0,0,NOW(),@p2,'SUCO DE LARANJA',1,8.5,8.5,8.5,8.5)",
+                          AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa, AmbienteMesas.Produto)
         Using servidor As New EstacionamentoServidor.Servidor(0, 10D, 15)
             servidor.Entrada("ABC1D23", Date.Now.AddMinutes(-95))
             servidor.AdicionaConvenio(New EstacionamentoServidor.Convenio With {.Id = "7", .Nome = "CINEMA", .Porcentagem = 25D})
@@ -66,26 +76,40 @@ Public Class BalcaoTests
                 Dim valet As New GwValetDLL.cls_valet
                 valet.valet.IdLoja = AmbienteMesas.Loja
                 Assert.True(valet.AtualizarConvenios(), valet.valet.Json)
-                Dim tickets As List(Of GwOffice.Models.gw_estacionamento)
-                Using mensagens As New RespondeMensagens()
-                    Using tela As New frm_estacionamento()
-                        ' The store as the receipt sets it before the screen's Load lists the agreements again.
-                        tela.estacionamento.valet.IdLoja = AmbienteMesas.Loja
-                        tela.CarregarConvenios()
-                        tela.estacionamento.valet.NumeroPedido = 4401
-                        Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
-                        Teclas.Campo(Of Control)(tela, "cboConvenios").Text = "CINEMA"
-                        tela.CalcularTicket()
-                        tela.Receber()
-                        tickets = tela.tickets
+                Dim v = ambiente.VendasFuncoes
+                ' The card's screen hands card 12 to its receipt.
+                v.LancamentoDados.Modulo = CytaRio.ModuloSistema.CARTAO
+                v.LancamentoDados.MesaCartao = 12
+                Dim tickets As List(Of GwOffice.Models.gw_estacionamento) = Nothing
+                Using mensagens As New RespondeMensagens(), recebimento As New frm_recebimento_venda
+                    recebimento.NovoFormLoad()
+                    Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
+                    ' Behind the card's lock check: its order, as the load's next step finds it.
+                    v.LancamentoDados.NumeroPedido = v.MesaObterNumeroPedidoPelaMesa(12)
+                    mensagens.Textos.Clear()
+                    Using janela As New OperaJanela(Of frm_estacionamento)(Sub(tela)
+                                                                                Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
+                                                                                Teclas.Campo(Of Control)(tela, "cboConvenios").Text = "CINEMA"
+                                                                                tela.CalcularTicket()
+                                                                                tela.Receber()
+                                                                                tickets = tela.tickets.ToList()
+                                                                            End Sub)
+                        recebimento.AbrirEstacionamento()
+                        Assert.Null(janela.Erro)
                     End Using
-                    Assert.Empty(mensagens.Textos)
+                    ' The launch of the ticket (GravaProdutoVenda, SemSetor) stops at its card checks.
+                    Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
                 End Using
                 Dim ticket = tickets.Single()
                 Assert.InRange(ticket.permanencia_minutos, 95, 96)
                 Assert.Equal({20D, 5D, 15D}, {ticket.valor_subtotal, ticket.desconto, ticket.valor_total})
-                valet.VerificarExcluirTicketLancando(ticket.ticket_placa, 4401, AmbienteMesas.Loja, True)
+                Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991", AmbienteMesas.Loja).Rows.Count)
+                ' Behind the launch's checks: the item, the order finished and the ticket kept, as the receipt goes on.
+                Assert.True(ambiente.LancaAposLicenca(TorvaBex.SetorLancamento.SemSetor, True))
+                v.MesaFinalizaPedido(True)
                 Assert.True(valet.GravarTickets(ticket), valet.valet.Json)
+                Dim item = ambiente.Consulta("SELECT numero_pedido, mesa, descricao_produto, total, estacionamento_ticket_placa FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991 AND excluido=0", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Single()
+                Assert.Equal({"4401", "12", "ESTACIONAMENTO", "15,00", "ABC1D23"}, {CStr(item(0)), CStr(item(1)), CStr(item(2)), CDec(item(3)).ToString("N2"), CStr(item(4))})
                 Using recebimento As New frm_recebimento_venda
                     recebimento.RecebimentoEstacionamento(4401, "ESPECIE")
                 End Using
