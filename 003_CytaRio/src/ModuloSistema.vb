@@ -17,8 +17,9 @@ Public Enum ModuloSistema
     ' The counter sale, which the engine handles as BALCAO, under the names 019 (GwVendas) also writes for it (its receipt
     ' hands GwPedidoRestaurante's sale to 048 as the counter's). Under Mono ToString of a value with several names gives the
     ' one that a binary search over the sorted values meets first: with the members as they stand, the last of these, BALCAO
-    ' (the module text a counter sale keeps); likewise DELIVERY and MESA below, each after its other name. Aliases stay
-    ' beside their value: one out of order makes Mono sort the values, and its sort mixes the names.
+    ' (the module text a counter sale keeps); likewise CARTAO, DELIVERY and MESA below in the order they stand (the entrance
+    ' desk's Portaria is the card it charges). Aliases stay beside their value: one out of order makes Mono sort the values,
+    ' and its sort mixes the names.
     Balcão
     SMS = Balcão
     Venda = Balcão
@@ -34,6 +35,7 @@ Public Enum ModuloSistema
     CADASTROS
     Caixa
     CARTAO
+    Portaria = CARTAO
     CartaoBalcao
     CartaoComanda
     Comanda
@@ -43,8 +45,8 @@ Public Enum ModuloSistema
     Configuracoes
     ControleComanda
     ControlePagamentoRetirada
-    GwPedidoDelivery
-    DELIVERY = GwPedidoDelivery
+    DELIVERY
+    GwPedidoDelivery = DELIVERY
     DeliveryCartao
     DeliveryIfood
     DeliveryLanches
@@ -85,8 +87,8 @@ Public Enum ModuloSistema
     Listagem
     Manutencao
     Manutencao_Reparar
-    MESA
-    GwMesaRestaurante = MESA
+    GwMesaRestaurante
+    MESA = GwMesaRestaurante
     MESA_CARTAO
     MesaCartao
     MesaLancamento
@@ -118,7 +120,6 @@ Public Enum ModuloSistema
     PENDURA
     PontoDeVenda
     PontoVenda
-    Portaria
     PortariaRecreacao
     Provedor
     Restaurante

@@ -87,18 +87,53 @@ Public Class PortariaTests
         Assert.Equal(CLng(AmbienteMesas.Operador), CLng(ambiente.VendasFuncoes.Abertura.CodigoGerente))
     End Sub
 
+    ''' <summary>
+    ''' F4 on a card with its entrance product (a service, ENTRADA 30,00): the screen's load (its list of validated cards) and
+    ''' then the card look-up (PortariaConsultaCartaoGeradoOuValidado) read the licence file and refuse, and the validation stops
+    ''' there. Behind it, the screen's charge of the entrance on the same card: the product looked up, the launch's data set as
+    ''' the screen sets them (the entrance desk's module, a card's), the customer's registration (PortariaValidaCartao) and the
+    ''' launch (GravaProdutoVenda, NAO_IDENTIFICADO) each re-read the file and refuse (no customer registered, the item carries
+    ''' none); behind the launch's card checks, its next steps post the entrance on the card's new order.
+    ''' </summary>
     <Fact>
-    Public Sub ValidarCartao_ParaNaLicenca()
-        Using tela As New frm_portaria_validacao()
+    Public Sub ValidarCartao_ParaNaLicencaELancaAEntradaNoCartao()
+        ambiente.Vendas.InsereProduto(AmbienteMesas.Loja, 733, "ENTRADA", 30D)
+        ambiente.Consulta("UPDATE gw_produto SET servico=1 WHERE idloja=@p0 AND codigo=733", AmbienteMesas.Loja)
+        Dim v = ambiente.VendasFuncoes
+        Using tela As New frm_portaria_validacao(), mensagens As New RespondeMensagens()
+            ' The screen's load (as it is shown): its list of validated cards reads the licence file too.
+            tela.NovoFormLoad()
+            Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
             Teclas.Campo(Of Object)(tela, "gwTxtCartao").txt.Text = "501"
             Teclas.Campo(Of Object)(tela, "gwTxtNome").txt.Text = "BETO"
-            Using mensagens As New RespondeMensagens()
-                Assert.False(tela.ValidaCartaoGerado())
-                Assert.True(mensagens.Disse("Erro na validação do cartão!"), mensagens.ToString())
-            End Using
+            Teclas.Campo(Of Object)(tela, "gwTxtDdd").txt.Text = "21"
+            Teclas.Campo(Of Object)(tela, "gwTxtTelefone").txt.Text = "988887777"
+            Teclas.Campo(Of Object)(tela, "gwTxtCodigo").txt.Text = "733"
+            Assert.False(tela.ValidaCartaoGerado(True))
+            Assert.True(mensagens.Disse("Erro na validação do cartão!"), mensagens.ToString())
+            ' The card look-up (PortariaConsultaCartaoGeradoOuValidado) read the licence file: its error is in the program's log.
+            Assert.Contains(SemLicenca, ambiente.LogErros())
+
+            ' Behind the read: the entrance charged as the screen's receipt branch does.
+            Assert.True(tela.ConsultaProduto())
+            Assert.Equal("30,00", Teclas.Campo(Of Control)(tela, "lblValorUnitario").Text)
         End Using
-        ' The card look-up (PortariaConsultaCartaoGeradoOuValidado) read the licence file: its error is in the program's log.
-        Assert.Contains(SemLicenca, ambiente.LogErros())
+        CType(AmbienteMesas.Global_("funcoesLocais"), cls_funcoes_locais).LimpaVariaveisVenda(True)
+        With v.LancamentoDados
+            .MesaCartao = 501
+            .CodigoAtendente = v.Abertura.CodigoOperadorAbertura
+            .NomeAtendente = v.Abertura.NomeOperadorAbertura
+            .Modulo = CytaRio.ModuloSistema.Portaria
+            .CodigoProduto = 733
+            .Quantidade = 1
+        End With
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() v.PortariaValidaCartao(501, "CPF", "", "21", "988887777", "BETO", "", Nothing, 733, 1D, 0, False)).Message)
+        v.LancamentoDados.CodigoCliente = v.cadastro.Cliente.CodigoCliente
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() v.GravaProdutoVenda(TorvaBex.SetorLancamento.NAO_IDENTIFICADO, False, False)).Message)
+        Assert.True(ambiente.LancaAposLicenca(TorvaBex.SetorLancamento.NAO_IDENTIFICADO, False))
+        Dim item = ambiente.Consulta("SELECT mesa, modulo, descricao_produto, total, numero_pedido FROM gw_vendas WHERE idloja=@p0 AND excluido=0", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"501", "CARTAO", "ENTRADA", "30,00"}, {CStr(item(0)), CStr(item(1)), CStr(item(2)), CDec(item(3)).ToString("N2")})
+        Assert.Equal(v.LancamentoDados.NumeroPedido, CLng(item(4)))
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
     End Sub
 
