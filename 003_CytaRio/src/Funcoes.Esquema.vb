@@ -60,9 +60,12 @@ Partial Public Class Funcoes
                 definicao = "DECIMAL(15,2)" & PadraoNumero(padrao)
             Case "data", "tpdate", "tcdata", "tdata", "datasimples", "date", "datas", "gwdata", "tctdate"
                 definicao = "DATE NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
-            Case "datahora", "datetime", "tcdatetime", "tpdatetime", "tctdatetime", "gwdatahora", "tdatahora", "data_horario", "data_hora",
+            Case "datahora", "datetime", "tpdatetime", "tctdatetime", "gwdatahora", "tdatahora", "data_horario", "data_hora",
                  "datahoralog", "campodatahora"
                 definicao = "DATETIME NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
+            Case "tcdatetime"
+                ' A row saved without it holds the zero date, which the connection (ConvertZeroDateTime) reads as Date.MinValue.
+                definicao = "DATETIME NULL DEFAULT '" & MySqlHelper.EscapeString(If(padrao = "", "0000-00-00 00:00:00", padrao)) & "'"
             Case "time"
                 definicao = "TIME NULL" & If(padrao = "", "", " DEFAULT '" & MySqlHelper.EscapeString(padrao) & "'")
             Case "tcblob"

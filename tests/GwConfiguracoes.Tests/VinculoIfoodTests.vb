@@ -43,7 +43,6 @@ Public Class VinculoIfoodTests
             Dim lista = mdl_formulario.UtilitariosDll.ChamarApiAsync("https://merchant-api.ifood.com.br/merchant/v1.0/merchants", New List(Of RespostaMerchants), Nothing,
                                                                      "GET", "application/x-www-form-urlencoded", New Dictionary(Of String, String) From {{"Authorization", "Bearer " & CStr(token("token"))}}).Result
             Assert.Equal({"loja-ifood-1"}, CType(lista("content"), List(Of RespostaMerchants)).Select(Function(m) m.id).ToArray())
-            ambiente.LimpaLoja(loja, "mirevel_app")  ' the pending row's token dates stay NULL: the other tests' settings loads read them
         End Using
     End Sub
 

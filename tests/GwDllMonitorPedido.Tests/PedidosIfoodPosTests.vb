@@ -6,7 +6,8 @@ Imports Xunit
 ''' the licence check polls the orders placed on the stand-in and reads the first until its import reads the licence file;
 ''' behind that read, the orders are acknowledged and the monitor's confirmation, dispatch and cancellation change their
 ''' status there and in gw_vendas_ifood. A second store's login (refused until the service knows it) polls, reads and changes
-''' only its own store's order, and neither store's sees the other's or a third store's merchant API (IFOOD_2) order.
+''' only its own store's order, and neither store's sees the other's or a third store's merchant API (IFOOD_2) order. The stores'
+''' rows are saved as 047's integration screen saves them (no token dates).
 ''' </summary>
 Public Class PedidosIfoodPosTests
 
@@ -33,10 +34,13 @@ Public Class PedidosIfoodPosTests
                 ambiente.LimpaLoja(idLoja)
                 ambiente.LimpaLoja(idLoja, "mirevel_app", "gw_vendas_ifood", "gw_market_place_token")
                 ambiente.CadastraConfiguracao(idLoja, 1)
-                ambiente.Consulta("INSERT INTO mirevel_app(idloja,empresa,user_name,password,merchant_id,ifood_token,ifood_data_expiracao_token,excluido," &
-                                  "app_importacao_automatica,app_imprimir_pedido,app_imprimir_expedicao,app_imprimir_cartao,app_baixa_automatica,app_imprimir_danfe," &
-                                  "app_enviar_email,nao_controlar_entrega) VALUES(@p0,'IFOOD',@p1,@p2,@p3,'',NOW(),0,0,0,0,0,0,0,0,0)",
-                                  idLoja, If(idLoja = Loja, Usuario, UsuarioB), Senha, If(idLoja = Loja, "pos-loja", "pos-loja-b"))
+                ' cls_integracao.GravaConfigApp's INSERT of a POS login that imports automatically (no token, no token dates).
+                ambiente.Consulta("INSERT INTO mirevel_app(idloja,empresa,codigo_operador,nome_operador,datahora,user_name,password,merchant_id,app_imprimir_pedido," &
+                                  "app_importacao_automatica,app_imprimir_expedicao,app_imprimir_cartao,app_baixa_automatica,app_imprimir_danfe,app_enviar_email," &
+                                  "nao_controlar_entrega,ifood_authorizationCode,ifood_userCode,ifood_authorizationCodeVerifier,ifood_refresh_token,ifood_token,obs,nome_loja) " &
+                                  "VALUES(@p0,'IFOOD',1,'OPERADOR',NOW(),@p1,@p2,@p3,'0','1','0','0','0','0','0',False,'','','','','','',@p4)",
+                                  idLoja, If(idLoja = Loja, Usuario, UsuarioB), Senha, If(idLoja = Loja, "pos-loja", "pos-loja-b"),
+                                  "{""id"":""" & If(idLoja = Loja, "pos-loja", "pos-loja-b") & """,""nome"":""Loja POS""}")
             Next
             marketplace.CadastrarUsuarioPos(Usuario, Senha, "pos-loja")
             marketplace.ColocarPedidoApp("ifood", PedidoPos("pos-1", "5101"))
