@@ -440,6 +440,7 @@ Public Enum opcaoMontagemSqlEnum
     VENDAS_BAIXA
     BLOQUEIO
     SOMENTE_AGRUPADOS_POR_VIRGULA
+    AgrupadosSomente = SOMENTE_AGRUPADOS_POR_VIRGULA
     CAIXA_DETALHA_BAIXA
     VENDAS_BAIXA_MESA_NUMERO_PEDIDO
     CAIXA_DETALHA_MESA_NUMERO_PEDIDO
@@ -448,7 +449,6 @@ Public Enum opcaoMontagemSqlEnum
     VENDAS_DELIVERY_EXPEDICAO_SEM_CAIXA
     CAIXA_DETALHA_BAIXA_NUMERO_PEDIDO_LISTAGEM
     ' Members that 019 (GwVendas) names, appended at the end
-    AgrupadosSomente
     Marcar
     MesaListarCartao
     OMS_LISTAR_CARTOES_AGRUPADOS
