@@ -5,15 +5,18 @@ Namespace Models
     ''' </summary>
     Public Class GwValetModel
 
-        ''' <summary>Where the ticket is charged (gw_estacionamento.modulo keeps the name).</summary>
+        ''' <summary>Where the ticket is charged (gw_estacionamento.modulo keeps the name). 019's receipt opens the parking
+        ''' screen for a card as Cartao, the screen's card (GwPdv), and for the counter's table as Balcao, its table
+        ''' (GwComanda). Under Mono ToString of each of these two values gives the name declared second (a binary search over
+        ''' the sorted values), so the rows keep GwPdv and GwComanda.</summary>
         Public Enum ModuloSistema
+            Cartao = 0
             GwPdv = 0
+            Balcao = 1
             GwComanda = 1
             GwBalcao = 2
             GwDelivery = 3
             Forma_Pagamento = 4
-            Cartao = 5
-            Balcao = 6
         End Enum
 
         Public Property Id As Long

@@ -80,14 +80,17 @@ Public Class BalcaoTests
                 ' The card's screen hands card 12 to its receipt.
                 v.LancamentoDados.Modulo = CytaRio.ModuloSistema.CARTAO
                 v.LancamentoDados.MesaCartao = 12
-                Dim tickets As List(Of GwOffice.Models.gw_estacionamento) = Nothing
+                Dim tickets As List(Of GwOffice.Models.gw_estacionamento) = Nothing, mostrado As String() = Nothing
                 Using mensagens As New RespondeMensagens(), recebimento As New frm_recebimento_venda
                     recebimento.NovoFormLoad()
                     Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
-                    ' Behind the card's lock check: its order, as the load's next step finds it.
+                    ' Behind the card's lock check: its order, as the load's next step finds it, and the card in the receipt's list.
                     v.LancamentoDados.NumeroPedido = v.MesaObterNumeroPedidoPelaMesa(12)
+                    recebimento.IncluiNaListagemMesas()
                     mensagens.Textos.Clear()
                     Using janela As New OperaJanela(Of frm_estacionamento)(Sub(tela)
+                                                                                mostrado = {Teclas.Campo(Of DevExpress.XtraLayout.LayoutControlItem)(tela, "lciMesaCartao").Text,
+                                                                                            Teclas.Campo(Of Control)(tela, "lblMesaCartao").Text, Teclas.Campo(Of Control)(tela, "lblNumeroPedido").Text}
                                                                                 Teclas.Campo(Of Control)(tela, "txtTicketPlaca").Text = "ABC1D23"
                                                                                 Teclas.Campo(Of Control)(tela, "cboConvenios").Text = "CINEMA"
                                                                                 tela.CalcularTicket()
@@ -97,6 +100,8 @@ Public Class BalcaoTests
                         recebimento.AbrirEstacionamento()
                         Assert.Null(janela.Erro)
                     End Using
+                    ' The screen shows the receipt's card and its order.
+                    Assert.Equal({"Cartão", "12", "4401"}, mostrado)
                     ' The launch of the ticket (GravaProdutoVenda, SemSetor) stops at its card checks.
                     Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
                 End Using
