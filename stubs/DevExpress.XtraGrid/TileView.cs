@@ -160,8 +160,11 @@ namespace DevExpress.XtraGrid.Views.Tile
         public TileViewItemBackgroundImageAlignment BackgroundImageAlignment { get; set; }
         public bool ImageVisible { get; set; } = true;
         internal ItemTemplate Template { get; set; }
-        /// <summary>The element of the given name.</summary>
-        public TileViewItemElement this[string name] => GetElementByName(name);
+        /// <summary>The element bound to the column of the given field name.</summary>
+        public TileViewItemElement this[string fieldName]
+        {
+            get { foreach (TileItemElement e in Elements) if (e is TileViewItemElement v && v.Column?.FieldName == fieldName) return v; return null; }
+        }
         public TileViewItemElement GetElementByName(string name)
         {
             foreach (TileItemElement e in Elements) if (e is TileViewItemElement v && v.Name == name) return v;

@@ -34,6 +34,18 @@ Public Class MonitorTests
             monitor.CarregaListagemPedido()
             Assert.Contains(Licenca, mdl_funcoes.textoErroSistema)
             Assert.Equal(0, monitor.tvPedidos.RowCount)
+
+            ' Behind it, the order as the import records it, drawn on the list: no error shown or logged, its texts drawn and its
+            ' values translated (the unscheduled order's "0" blanked, so no band on maroon).
+            mdl_funcoes.textoErroSistema = ""
+            ambiente.PedidoNaLista(monitor, "mon-1", "Pendente", "PLACED")
+            Using imagem As New Bitmap(monitor.grdControlPedidos.Width, monitor.grdControlPedidos.Height)
+                monitor.grdControlPedidos.DrawToBitmap(imagem, New Rectangle(Point.Empty, imagem.Size))
+                Assert.Equal("", mdl_funcoes.textoErroSistema)
+                Dim cores = Enumerable.Range(0, imagem.Width * imagem.Height).Select(Function(i) imagem.GetPixel(i Mod imagem.Width, i \ imagem.Width).ToArgb()).ToList()
+                Assert.Contains(Color.Black.ToArgb(), cores)
+                Assert.DoesNotContain(Color.Maroon.ToArgb(), cores)
+            End Using
         End Using
     End Sub
 
