@@ -55,6 +55,9 @@ Public Class AmbienteMesas
         Global_("cadastro") = cadastro
         Global_("vendasFuncoes") = vendasFuncoes
         Global_("funcoesLocais") = New GwVendas.cls_funcoes_locais
+        ' The shared reason form is made again by the first screen that uses it, as at the program's start (one made in an
+        ' earlier test, on another thread, was at times found disposed when shown).
+        Global_("form_motivo_cancelamento") = Nothing
     End Sub
 
     ''' <summary>A field of mdl_formularios (the module is Friend to the program).</summary>
