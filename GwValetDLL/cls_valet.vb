@@ -145,7 +145,7 @@ Public Class cls_valet
                      New MySqlParameter("@idloja", valet.IdLoja), New MySqlParameter("@caixa", valet.Caixa),
                      New MySqlParameter("@codigo", valet.CodigoOperador), New MySqlParameter("@nome", If(valet.NomeOperador, "")),
                      New MySqlParameter("@pedido", ticket.numero_pedido), New MySqlParameter("@mesa", ticket.mesa_cartao),
-                     New MySqlParameter("@modulo", valet.Modulo.ToString()), New MySqlParameter("@cliente", valet.CodigoCliente),
+                     New MySqlParameter("@modulo", If(valet.Modulo <= GwValetModel.ModuloSistema.GwDelivery, {"CARTAO", "MESA", "BALCAO", "DELIVERY"}(valet.Modulo), valet.Modulo.ToString())), New MySqlParameter("@cliente", valet.CodigoCliente),
                      New MySqlParameter("@nomeCliente", If(valet.NomeCompletoCliente, "")), New MySqlParameter("@cpf", If(valet.CpfCnpj, "")),
                      New MySqlParameter("@email", If(valet.EmailCliente, "")), New MySqlParameter("@ticket", If(ticket.ticket_placa, "")),
                      New MySqlParameter("@solicitar", ticket.solicitar_veiculo), New MySqlParameter("@convenio", If(ticket.nome_convenio, "")),

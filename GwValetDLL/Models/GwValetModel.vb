@@ -5,10 +5,10 @@ Namespace Models
     ''' </summary>
     Public Class GwValetModel
 
-        ''' <summary>Where the ticket is charged (gw_estacionamento.modulo keeps the name). 019's receipt opens the parking
-        ''' screen for a card as Cartao, the screen's card (GwPdv), and for the counter's table as Balcao, its table
-        ''' (GwComanda). Under Mono ToString of each of these two values gives the name declared second (a binary search over
-        ''' the sorted values), so the rows keep GwPdv and GwComanda.</summary>
+        ''' <summary>Where the ticket is charged: gw_estacionamento.modulo keeps the sale module it stands for (CARTAO, MESA,
+        ''' BALCAO, DELIVERY, as the parking report reads it) or, for Forma_Pagamento, the name. 019's receipt opens the
+        ''' parking screen for a card as Cartao, the screen's card (GwPdv), and for the counter's table as Balcao, its table
+        ''' (GwComanda).</summary>
         Public Enum ModuloSistema
             Cartao = 0
             GwPdv = 0

@@ -55,8 +55,8 @@ Public Class BalcaoTests
     ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the parking screen from the
     ''' receipt of card 12 (AbrirEstacionamento) and posted on the card's order as product 9991 at its price: the receipt's
     ''' load of the card and the launch's card checks re-read the licence file and refuse; behind each, the next steps on the
-    ''' same data post the item and keep the ticket, which the sale's payment then charges (RecebimentoEstacionamento); its
-    ''' vehicle requested.
+    ''' same data post the item and keep the ticket, which the parking report does not pay before the order is received
+    ''' and the sale's payment then charges (RecebimentoEstacionamento); its vehicle requested.
     ''' </summary>
     <Fact>
     Public Sub Estacionamento_TicketPrecificadoPelaEntradaLancadoNoCartaoECobradoNaVenda()
@@ -115,6 +115,21 @@ Public Class BalcaoTests
                 Assert.True(valet.GravarTickets(ticket), valet.valet.Json)
                 Dim item = ambiente.Consulta("SELECT numero_pedido, mesa, descricao_produto, total, estacionamento_ticket_placa FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991 AND excluido=0", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Single()
                 Assert.Equal({"4401", "12", "ESTACIONAMENTO", "15,00", "ABC1D23"}, {CStr(item(0)), CStr(item(1)), CStr(item(2)), CDec(item(3)).ToString("N2"), CStr(item(4))})
+                ' The parking report: its list stops at the licence read; behind it, the list's rows as its query reads them. Paying
+                ' the ticket from the report takes the card's module from the row and looks for the order's received items: the
+                ' order is not received yet, so the report refuses and the ticket stays unpaid.
+                mdl_formularios.relatorioSelecionado = GwOffice.EnumGw.DescricaoPerfilEnum.TelaControleEstacionamento
+                Using mensagens As New RespondeMensagens(), relatorio As New frm_relatorio_base(GwOffice.EnumGw.DescricaoPerfilEnum.TelaControleEstacionamento, OpcaoAberturaMenuEnum.ABERTURA_SISTEMA)
+                    relatorio.NovoFormLoad()
+                    Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
+                    Assert.Null(relatorio.grdControlRelatorio.DataSource)
+                    relatorio.grdControlRelatorio.DataSource = ambiente.Consulta("SELECT *, if(finalizado=0, 'NAO', 'SIM') AS recebido FROM gw_estacionamento WHERE idloja=@p0 AND excluido=0 order by numero_pedido", AmbienteMesas.Loja)
+                    mensagens.Textos.Clear()
+                    Dim pagar = relatorio.tcMenu.Groups(0).Items.Cast(Of DevExpress.XtraEditors.TileItem)().Single(Function(t) CStr(t.Tag) = "PAGAMENTO TICKET")
+                    AmbienteMesas.Chama(relatorio, "eventoMenuTile", pagar, New DevExpress.XtraEditors.TileItemEventArgs With {.Item = pagar})
+                    Assert.True(mensagens.Disse("Ticket não encontrado ou não recebido!"), mensagens.ToString())
+                End Using
+                Assert.Equal(0, CInt(ambiente.Consulta("SELECT finalizado FROM gw_estacionamento WHERE idloja=@p0 AND excluido=0", AmbienteMesas.Loja).Rows(0)(0)))
                 Using recebimento As New frm_recebimento_venda
                     recebimento.RecebimentoEstacionamento(4401, "ESPECIE")
                 End Using
