@@ -403,13 +403,15 @@ Namespace Enuns
         Falha
     End Enum
 
+    ' 034's virtual manager filters by period (Cadastro), order (Pedido) and control number (Controle); GerenteVirtualGetDados
+    ' names them DataEmissao, NumeroPedido and NumeroControle.
     Public Enum GerenteVirtualSetor
         Cadastro
+        DataEmissao = Cadastro
         Controle
-        DataEmissao
-        NumeroControle
+        NumeroControle = Controle
         NumeroPedido
-        Pedido
+        Pedido = NumeroPedido
     End Enum
 
     ' 030 reads the counter's "TELEFONE" as Telefone and any other option as Marcador; 047 shows them as comTelefone/semTelefone,
