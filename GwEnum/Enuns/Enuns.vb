@@ -183,28 +183,32 @@ Namespace Enuns
     End Enum
 
     Public Enum AplicativosGw
-        AUTO_ATENDIMENTO_CARTAO_INDVIDUAL
-        AUTO_ATENDIMENTO_COMANDA_INDIVIDUAL_INCLUSIVO
-        AUTO_ATENDIMENTO_VIDEO_JOGO
+        ' 020's QR-code screen lists its apps under one name of each pair (its caption in the comment), and
+        ' cls_evrafen_app_qrcode.Gravar builds the link under the other. Each pair stands in the order in which Mono's ToString
+        ' (the name its binary search over the sorted values meets first) gives the screen's name, the one the screen turns into
+        ' its location text (_ to space) and the rows of gw_mobile_qrcode keep as aplicativo.
         AUTOSERVICO
-        BALCAO_AUTO_ATENDIMENTO
-        CARDAPIO_DIGITAL
         CardapioDigital
-        Delivery
+        CARDAPIO_DIGITAL = CardapioDigital ' CARDÁPIO DIGITAL
+        LINK_DE_PEDIDOS ' LINK DE PEDIDOS
+        Delivery = LINK_DE_PEDIDOS
         EVRAFEN
-        EVRAFEN_APP
-        EvraFenApp
-        EvraFenAppComanda
+        EVRAFEN_APP ' GARÇOM WEB APP
+        EvraFenApp = EVRAFEN_APP
+        AUTO_ATENDIMENTO_CARTAO_INDVIDUAL ' AUTO ATENDIMENTO CARTÃO
+        EvraFenAppComanda = AUTO_ATENDIMENTO_CARTAO_INDVIDUAL
         EvraFenComanda
+        AUTO_ATENDIMENTO_VIDEO_JOGO = EvraFenComanda ' BALCAO
         GARCOMSISTEMA
-        LINK_DE_PEDIDOS
         MobileSoftBelnonex
-        MobileSoftBelnonexComanda
-        NUMERO_AVULSO
+        AUTO_ATENDIMENTO_COMANDA_INDIVIDUAL_INCLUSIVO = MobileSoftBelnonex ' AUTO ATENDIMENTO MESA
+        NUMERO_AVULSO ' NUMERO AVULSO
+        MobileSoftBelnonexComanda = NUMERO_AVULSO
         PDV
-        Portaria
-        PORTARIA_PRE_CADASTRO
-        PreCadastro
+        BALCAO_AUTO_ATENDIMENTO ' PORTARIA
+        Portaria = BALCAO_AUTO_ATENDIMENTO
+        PORTARIA_PRE_CADASTRO ' PORTARIA PRÉ-CADASTRO
+        PreCadastro = PORTARIA_PRE_CADASTRO
         SISTEMA_GW
         WEB_SOFT
     End Enum

@@ -56,7 +56,7 @@ Public NotInheritable Class TelasAposLicenca
         Return GetType(GwCadastro.Operacoes).Assembly.GetType("GwCadastro.mdl_formularios")
     End Function
 
-    Private Shared Function AteALicenca(tipo As Type) As Object
+    Public Shared Function AteALicenca(tipo As Type) As Object
         Dim obj = FormatterServices.GetUninitializedObject(tipo)
         Try
             tipo.GetConstructor(Type.EmptyTypes).Invoke(obj, Nothing)
