@@ -18,8 +18,8 @@ Public Enum ModuloSistema
     ' hands GwPedidoRestaurante's sale to 048 as the counter's). Under Mono ToString of a value with several names gives the
     ' one that a binary search over the sorted values meets first: with the members as they stand, the last of these, BALCAO
     ' (the module text a counter sale keeps); likewise CARTAO, DELIVERY and MESA below in the order they stand (the entrance
-    ' desk's Portaria is the card it charges, and 019's receipt names the card Comanda: of three names the last, CARTAO).
-    ' Aliases stay beside their value: one out of order makes Mono sort the values, and its sort mixes the names.
+    ' desk's Portaria is the card it charges). Aliases stay beside their value: one out of order makes Mono sort the values,
+    ' and its sort mixes the names.
     Balcão
     SMS = Balcão
     Venda = Balcão
@@ -34,11 +34,11 @@ Public Enum ModuloSistema
     CadastroDeNfce
     CADASTROS
     Caixa
-    Comanda
-    Portaria = Comanda
-    CARTAO = Comanda
+    CARTAO
+    Portaria = CARTAO
     CartaoBalcao
     CartaoComanda
+    Comanda
     ComandaEletronica
     communicate
     Configuracao

@@ -34,17 +34,17 @@ Partial Public Class frm_recebimento_venda
                         lblTotal.Text = utilitarios.FormataMoedaBrasil(vendasFuncoes.LancamentoDados.TotalComServico, True, 2)
                     End If
 
-                Case CytaRio.ModuloSistema.Comanda, CytaRio.ModuloSistema.Mesa
+                Case CytaRio.ModuloSistema.Cartao, CytaRio.ModuloSistema.Mesa
 
                     ' A non-numeric table field means the sale comes from tables listed in the
                     ' tile view. With no rows there, nothing is loaded and the labels keep their
                     ' previous values.
                     If Not IsNumeric(txtMesa.Text) Then
                         If tlvMesasCartoes.RowCount > 0 Then
-                            ' For Comanda, a numeric position narrows the loaded items to that
+                            ' For a card, a numeric position narrows the loaded items to that
                             ' position through the extra filter argument. Otherwise the whole
                             ' grouped set is loaded.
-                            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Comanda And IsNumeric(txtPosicaoMesa.Text) Then
+                            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao And IsNumeric(txtPosicaoMesa.Text) Then
                                 vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, " and posicao='" & txtPosicaoMesa.Text & "'", True, False, 0, True, True)
                             Else
                                 vendasFuncoes.CarregaVendaRealizadaListagem(False, False, OrdenacaoProdutosVendidos.IdItem, False, False, False, False, False, False, opcaoAgrupamentoProdutosVendidos.ItemAgrupadoSomente, False, False, True, OpcaoSmsProdutoVendidos.TODOS, "", False, OpcaoTabelaProdutosVendidosEnum.GW_VENDAS, "", True, False, 0, True, True)
@@ -203,7 +203,7 @@ Partial Public Class frm_recebimento_venda
                     txtCpf.Focus()
                     ' Counter sales default to one person when the setting asks for a head count.
                     If configuracao.Geral.BalcaoPedirNumeroPessoas Then txtNumeroPessoas.Text = "1"
-                Case CytaRio.ModuloSistema.Mesa, CytaRio.ModuloSistema.Comanda
+                Case CytaRio.ModuloSistema.Mesa, CytaRio.ModuloSistema.Cartao
                     ' The order number is reset so the next table or card loaded starts without
                     ' the previous one.
                     vendasFuncoes.LancamentoDados.NumeroPedido = 0
@@ -220,7 +220,7 @@ Partial Public Class frm_recebimento_venda
         'ao fechar, desfaz toda preparacao.
         Try
             Dim id As Integer
-            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Comanda Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa Then
+            If vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao Or vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Mesa Then
                 ' A single row means nothing is grouped, so ungrouping runs only for two or more
                 ' tables or cards.
                 If tlvMesasCartoes.RowCount > 1 Then

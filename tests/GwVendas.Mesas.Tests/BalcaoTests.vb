@@ -55,7 +55,8 @@ Public Class BalcaoTests
     ''' agreement's 25 % (the agreements brought in as the settings' button does), received by the parking screen from the
     ''' receipt of card 12 (AbrirEstacionamento) and posted on the card's order as product 9991 at its price: the receipt's
     ''' load of the card and the launch's card checks re-read the licence file and refuse; behind each, the next steps on the
-    ''' same data post the item and keep the ticket, which the parking report does not pay before the order is received
+    ''' same data post the item and keep the ticket (the receipt's reload shows the card's two items in its totals), which
+    ''' the parking report does not pay before the order is received
     ''' and the sale's payment then charges (RecebimentoEstacionamento); its vehicle requested.
     ''' </summary>
     <Fact>
@@ -104,15 +105,19 @@ Public Class BalcaoTests
                     Assert.Equal({"Cartão", "12", "4401"}, mostrado)
                     ' The launch of the ticket (GravaProdutoVenda, SemSetor) stops at its card checks.
                     Assert.True(mensagens.Disse(SemLicenca), mensagens.ToString())
+                    Dim ticket = tickets.Single()
+                    Assert.InRange(ticket.permanencia_minutos, 95, 96)
+                    Assert.Equal({20D, 5D, 15D}, {ticket.valor_subtotal, ticket.desconto, ticket.valor_total})
+                    Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991", AmbienteMesas.Loja).Rows.Count)
+                    ' Behind the launch's checks: the item, the order finished and the ticket kept, as the receipt goes on.
+                    Assert.True(ambiente.LancaAposLicenca(TorvaBex.SetorLancamento.SemSetor, True))
+                    v.MesaFinalizaPedido(True)
+                    Assert.True(valet.GravarTickets(ticket), valet.valet.Json)
+                    ' The receipt's reload of the card, past its lock check: the card in its list and both items' totals (the store charges no service).
+                    recebimento.IncluiNaListagemMesas()
+                    recebimento.CarregaValoresVendas()
+                    Assert.Equal({"23,50", "0,00", "23,50"}, {recebimento.lblSubTotal.Text, recebimento.lblServico.Text, recebimento.lblTotal.Text})
                 End Using
-                Dim ticket = tickets.Single()
-                Assert.InRange(ticket.permanencia_minutos, 95, 96)
-                Assert.Equal({20D, 5D, 15D}, {ticket.valor_subtotal, ticket.desconto, ticket.valor_total})
-                Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991", AmbienteMesas.Loja).Rows.Count)
-                ' Behind the launch's checks: the item, the order finished and the ticket kept, as the receipt goes on.
-                Assert.True(ambiente.LancaAposLicenca(TorvaBex.SetorLancamento.SemSetor, True))
-                v.MesaFinalizaPedido(True)
-                Assert.True(valet.GravarTickets(ticket), valet.valet.Json)
                 Dim item = ambiente.Consulta("SELECT numero_pedido, mesa, descricao_produto, total, estacionamento_ticket_placa FROM gw_vendas WHERE idloja=@p0 AND codigo_produto=9991 AND excluido=0", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Single()
                 Assert.Equal({"4401", "12", "ESTACIONAMENTO", "15,00", "ABC1D23"}, {CStr(item(0)), CStr(item(1)), CStr(item(2)), CDec(item(3)).ToString("N2"), CStr(item(4))})
                 ' The parking report: its list stops at the licence read; behind it, the list's rows as its query reads them. Paying
