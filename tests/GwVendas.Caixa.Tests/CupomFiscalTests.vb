@@ -34,7 +34,7 @@ Public Class CupomFiscalTests
     ''' The coupon goes into 048's issue as the sale's own module (the counter's, the table's or the delivery's: 048 loads the
     ''' sale's rows by it), where the issue re-reads the licence file: no coupon, the screen says why. With the SAT, one running
     ''' till with one store web server (the stand-in at one address) issues a counter sale's coupon, cancels it, then issues a
-    ''' table's and a delivery's, each behind the reads that stop it.
+    ''' table's (twice on its order: the first cancelled before the second) and a delivery's, each behind the reads that stop it.
     ''' </summary>
     <Theory>
     <InlineData(True)>
@@ -73,11 +73,23 @@ Public Class CupomFiscalTests
                 ' The next sale, posted as a new one after the receipt.
                 caixa.Vendas.LancamentoDados.NumeroPedido = 0
                 caixa.VendaNoBalcao(709, 5)
-                Recebe(fiscal, modulo)
+                Dim pedido = Recebe(fiscal, modulo)
+                EmiteSat(fiscal, servidor)
+                If modulo <> "MESA" Then Continue For
+                ' The same table's order issued again from its receipt, stopping at the same read; behind it 048 finds the
+                ' coupon just issued through the table's open order, cancels it and issues the new one.
+                Using mensagens As New RespondeMensagens()
+                    Dim form As New GwVendas.frm_recebimento_venda
+                    form.NovoFormLoad()
+                    caixa.Vendas.LancamentoDados.MesaCartao = 15
+                    caixa.Vendas.LancamentoDados.NumeroPedido = pedido
+                    Assert.False(form.EmissaoCupomFiscal())
+                    Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+                End Using
                 EmiteSat(fiscal, servidor)
             Next
             Dim registros = caixa.Ambiente.Consulta("SELECT modulo, status FROM gw_fiscal WHERE idloja=@p0 ORDER BY id", caixa.Loja).Rows.Cast(Of DataRow)()
-            Assert.Equal({"BALCAO CANCELADO", "MESA EMITIDO", "DELIVERY EMITIDO"}, registros.Select(Function(r) r("modulo") & " " & r("status")).ToArray())
+            Assert.Equal({"BALCAO CANCELADO", "MESA CANCELADO", "MESA EMITIDO", "DELIVERY EMITIDO"}, registros.Select(Function(r) r("modulo") & " " & r("status")).ToArray())
         End Using
     End Sub
 
@@ -121,9 +133,10 @@ Public Class CupomFiscalTests
     ''' <summary>
     ''' cls_fiscal_sat.EmissaoCupomFiscal from where its licence read ends, on the Sat that EmitirCupom filled: the registrations
     ''' and the till's SAT settings as the program holds them (both read the licence file), the sale's rows loaded by its module
-    ''' as the code does, the layout's version as the device's status gives it, the sale's XML sent to the SAT stand-in
-    ''' (libgwsat), the answer handled and the coupon's XML kept locally and on the store's web server (the stand-in). EmitirCupom
-    ''' then records the coupon (GravaDadosFiscal), which reads the licence file first: behind it, its gw_fiscal row.
+    ''' as the code does, the sale's earlier coupon found and cancelled, the layout's version as the device's status gives it,
+    ''' the sale's XML sent to the SAT stand-in (libgwsat), the answer handled and the coupon's XML kept locally and on the
+    ''' store's web server (the stand-in). EmitirCupom then records the coupon (GravaDadosFiscal), which reads the licence file
+    ''' first: behind it, its gw_fiscal row.
     ''' </summary>
     Private Sub EmiteSat(fiscal As GwFiscal.Emissor.Funcoes, servidor As ServidorClubeSms.Servidor)
         Dim sat = fiscal.Sat
@@ -142,6 +155,11 @@ Public Class CupomFiscalTests
                 sat.DtDadosVendas = caixa.Ambiente.Consulta("select * from gw_vendas where excluido=0 and baixa=0 and idloja=@p0 and numero_pedido=@p1 order by id desc", licenca.Cliente(0).DadosFiscais.IdLoja, sat.NumeroPedido)
         End Select
         sat.Modulo = sat.ObtemModuloVendaVariavel(sat.DtDadosVendas.Rows(0)("modulo"))
+        ' The sale's earlier coupon as the code looks for it (a table's or card's by its open order): cancelled first.
+        Dim anteriores = If(sat.Modulo = GwFiscal.ModuloVenda.MESA OrElse sat.Modulo = GwFiscal.ModuloVenda.CARTAO,
+            utilitarios.RealizaConecaoMysqlDataTable("select id,chave_nfe_nfce,numero_caixa_gerador,codigo_operador,nome_operador from gw_fiscal where " & utilitarios.MesaMontaSqlMesaCartao(CytaRio.OpcaoConsultaVendasEnum.CODIGO_CLIENTE_ATRIBUIDO, licenca.Cliente(0).DadosFiscais.IdLoja, sat.MesaCartao, False, True) & " order by id desc", 0, "", "evrafen"),
+            caixa.Ambiente.Consulta("select id from gw_fiscal where excluido=0 and idloja=@p0 and numero_pedido=@p1", licenca.Cliente(0).DadosFiscais.IdLoja, sat.NumeroPedido))
+        If anteriores.Rows.Count > 0 Then CancelaSat(fiscal, servidor, sat.NumeroPedido)
         sat.InformacoesSat.VersaoXml = "0.07"
         Dim venda = ""
         For Each parte In {"XmlCabecalho", "XmlIdentificacao", "XmlEmitente", "XmlDestinatario", "XmlLocalEntrega", "XmlProdutos", "XmlTotalDescontoAcrescimo", "XmlFormaPagamento", "XmlInformacoesRodape"}
@@ -166,10 +184,10 @@ Public Class CupomFiscalTests
     End Sub
 
     ''' <summary>
-    ''' cls_fiscal_sat.CancelamentoCupomFiscal of the counter's order, as the issued-coupons screen calls it with the SAT manager
-    ''' off; it reads the licence file first. Behind it, its steps on the same data: the order's gw_fiscal row as it selects it,
-    ''' the cancellation's XML as it writes it for a SAT in homologation, sent to the SAT stand-in, the answer handled, the
-    ''' cancellation's XML kept locally and on the web server, and the row marked cancelled.
+    ''' cls_fiscal_sat.CancelamentoCupomFiscal of an order, as the issued-coupons screen calls it with the SAT manager off (or
+    ''' the issue before a new coupon); it reads the licence file first. Behind it, its steps on the same data: the order's
+    ''' gw_fiscal row as it selects it, the cancellation's XML as it writes it for a SAT in homologation, sent to the SAT
+    ''' stand-in, the answer handled, the cancellation's XML kept locally and on the web server, and the row marked cancelled.
     ''' </summary>
     Private Sub CancelaSat(fiscal As GwFiscal.Emissor.Funcoes, servidor As ServidorClubeSms.Servidor, pedido As Long)
         Dim sat = fiscal.Sat
