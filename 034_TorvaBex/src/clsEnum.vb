@@ -440,7 +440,12 @@ Public Enum opcaoMontagemSqlEnum
     VENDAS_BAIXA
     BLOQUEIO
     SOMENTE_AGRUPADOS_POR_VIRGULA
+    ' 019's names for the card and those grouped with it; Mono's ToString of the value gives the fifth of these six names
+    Marcar = SOMENTE_AGRUPADOS_POR_VIRGULA
+    MesaListarCartao = SOMENTE_AGRUPADOS_POR_VIRGULA
+    OMS_LISTAR_CARTOES_AGRUPADOS = SOMENTE_AGRUPADOS_POR_VIRGULA
     AgrupadosSomente = SOMENTE_AGRUPADOS_POR_VIRGULA
+    statusMesaManual = SOMENTE_AGRUPADOS_POR_VIRGULA
     CAIXA_DETALHA_BAIXA
     VENDAS_BAIXA_MESA_NUMERO_PEDIDO
     CAIXA_DETALHA_MESA_NUMERO_PEDIDO
@@ -449,11 +454,7 @@ Public Enum opcaoMontagemSqlEnum
     VENDAS_DELIVERY_EXPEDICAO_SEM_CAIXA
     CAIXA_DETALHA_BAIXA_NUMERO_PEDIDO_LISTAGEM
     ' Members that 019 (GwVendas) names, appended at the end
-    Marcar
-    MesaListarCartao
-    OMS_LISTAR_CARTOES_AGRUPADOS
     Todos_Sem_Agrupamento
-    statusMesaManual
 End Enum
 
 ''' <Summary>

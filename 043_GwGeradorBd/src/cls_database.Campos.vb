@@ -548,7 +548,7 @@ Partial Public Class cls_database
         _statusTexto = "Tabela gw_cartaoagrupado..."
 
         superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "", TipoCampoTabela.pk)
-        superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "cartao", TipoCampoTabela.Decimal)
+        superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "cartao", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "codigo_operador", TipoCampoTabela.tpBigInt, 20)
         superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "datahora", TipoCampoTabela.datahora)
         superQuery += utilitarios.CriaQueryProcedure("gw_cartaoagrupado", "idloja", TipoCampoTabela.tpBigInt, 20)

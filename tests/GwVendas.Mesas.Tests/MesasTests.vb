@@ -24,14 +24,51 @@ Public Class MesasTests
         Return mensagens
     End Function
 
+    ''' <summary>
+    ''' The group as the screen's grouping writes it behind its licence reads: a number from gw_cartaonumero
+    ''' (MesaAgrupaGeraNumeroAgrupamento), then each card's row under it (MesaAgrupaCartaoMesa).
+    ''' </summary>
+    Private Sub Agrupa(cartoes As IEnumerable(Of Integer))
+        Dim numero = ambiente.Consulta("INSERT INTO gw_cartaonumero(numero_caixa) VALUES(@p0); SELECT LAST_INSERT_ID()", AmbienteMesas.NumeroCaixa).Rows(0)(0)
+        For Each cartao In cartoes
+            ambiente.Consulta("INSERT INTO gw_cartaoagrupado(numero,cartao,datahora,codigo_operador,nome_operador,idloja) VALUES(@p0,@p1,NOW(),@p2,'ANA SOUZA',@p3)",
+                              numero, cartao, AmbienteMesas.Operador, AmbienteMesas.Loja)
+        Next
+    End Sub
+
+    Private Function Agrupados() As Integer()
+        Return ambiente.Consulta("SELECT cartao FROM gw_cartaoagrupado WHERE idloja=@p0 ORDER BY cartao", AmbienteMesas.Loja).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Cards 30 and 31 added to the group screen's list and grouped: each addition stops at its closed-card check's licence
+    ''' read, the grouping at its group number's; behind each, the screen's next steps on the same data: the card's answer
+    ''' (MesaListarCartao) split on commas into the list, then the group's rows. Card 30 is then refused as already grouped.
+    ''' </summary>
     <Fact>
-    Public Sub AgruparMesa_ReleALicencaENaoEntraNaLista()
+    Public Sub AgruparMesa_ReleALicencaEAgrupaAtrasDela()
         Using tela As New frm_agrupar_mesa_cartao()
-            Texto(tela, "gwtxtMesaSalao").Text = "21"
-            Assert.True(Licenca(Responde(Sub() AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista"))))
+            tela.NovoFormaLoad()
+            Dim lista = Teclas.Campo(Of DataTable)(tela, "dtDadosLista")
+            For Each cartao In {"30", "31"}
+                Texto(tela, "gwtxtMesaSalao").Text = cartao
+                Assert.True(Licenca(Responde(Sub() AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista"))))
+                For Each numero In Split(ambiente.VendasFuncoes.MesaMontaSqlMesaCartao(TorvaBex.opcaoMontagemSqlEnum.MesaListarCartao, False, True, True, "", 0), ",")
+                    lista.Rows.Add(numero)
+                Next
+            Next
+            Assert.Equal({30, 31}, lista.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("mesa"))).ToArray())
+            Assert.True(Licenca(Responde(Sub() AmbienteMesas.Chama(tela, "AgruparCartaoMesa"))))
+            Assert.Empty(Agrupados())
+            Agrupa(lista.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("mesa"))))
+        End Using
+        Assert.Equal({30, 31}, Agrupados())
+        Using tela As New frm_agrupar_mesa_cartao()
+            tela.NovoFormaLoad()
+            Texto(tela, "gwtxtMesaSalao").Text = "30"
+            Assert.True(Responde(Sub() AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista")).Disse("Mesa\Cartão já agrupado!"))
             Assert.Equal(0, Teclas.Campo(Of DataTable)(tela, "dtDadosLista").Rows.Count)
         End Using
-        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_cartaoagrupado WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
     End Sub
 
     <Fact>
@@ -57,10 +94,29 @@ Public Class MesasTests
         Assert.True(Desagrupa("0", 0).Disse("O número da mesa ou cartão não pode ser 0!"))
     End Sub
 
+    ''' <summary>
+    ''' Card 30 grouped with 31: the ungroup screen lists both (locking them reads the licence file); the ungrouping stops at its
+    ''' licence read, and behind it each card of the first listed card's group leaves it (MesaAgrupaExcluir); card 30, no longer
+    ''' grouped, gets "Cartão não agrupado!".
+    ''' </summary>
     <Fact>
-    Public Sub DesagruparCartaoNaoAgrupado_Avisa()
+    Public Sub Desagrupar_ListaOGrupoEDesfazAtrasDaLicenca()
+        Agrupa({30, 31})
+        Using tela As New frm_desagrupar_mesa_cartao()
+            tela.NovoFormLoad()
+            Dim lista = Teclas.Campo(Of DataTable)(tela, "dtListaCartoes")
+            Texto(tela, "gwTxtMesaCartao").Text = "30"
+            Assert.True(Licenca(Responde(Sub() tela.AdicionaCartoesNaLista())))
+            Assert.Equal({30, 31}, lista.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("mesa"))).OrderBy(Function(c) c).ToArray())
+            Assert.True(Licenca(Responde(Sub() tela.DesagruparCartoes())))
+            Assert.Equal({30, 31}, Agrupados())
+            For Each linha As DataRow In ambiente.Consulta("SELECT cartao FROM gw_cartaoagrupado WHERE numero=(SELECT numero FROM gw_cartaoagrupado WHERE idloja=@p0 AND cartao=@p1)", AmbienteMesas.Loja, lista.Rows(0)("mesa")).Rows
+                ambiente.Consulta("DELETE FROM gw_cartaoagrupado WHERE idloja=@p0 AND cartao=@p1", AmbienteMesas.Loja, linha("cartao"))
+            Next
+        End Using
+        Assert.Empty(Agrupados())
         Dim naLista = -1
-        Assert.True(Desagrupa("41", naLista).Disse("Cartão não agrupado!"))
+        Assert.True(Desagrupa("30", naLista).Disse("Cartão não agrupado!"))
         Assert.Equal(0, naLista)
     End Sub
 
