@@ -43,7 +43,8 @@ Public Class MesasTests
     ''' <summary>
     ''' Cards 30 and 31 added to the group screen's list and grouped: each addition stops at its closed-card check's licence
     ''' read, the grouping at its group number's; behind each, the screen's next steps on the same data: the card's answer
-    ''' (MesaListarCartao) split on commas into the list, then the group's rows. Card 30 is then refused as already grouped.
+    ''' (MesaListarCartao) split on commas into the list, then the group's rows. Card 30 is then refused as already grouped, and
+    ''' its receipt, behind the load's lock check, sums both cards' open orders (8,50 and 17,00; the store charges no service).
     ''' </summary>
     <Fact>
     Public Sub AgruparMesa_ReleALicencaEAgrupaAtrasDela()
@@ -68,6 +69,16 @@ Public Class MesasTests
             Texto(tela, "gwtxtMesaSalao").Text = "30"
             Assert.True(Responde(Sub() AmbienteMesas.Chama(tela, "AdicionarCartaoNaLista")).Disse("Mesa\Cartão já agrupado!"))
             Assert.Equal(0, Teclas.Campo(Of DataTable)(tela, "dtDadosLista").Rows.Count)
+        End Using
+        ambiente.Consulta("INSERT INTO gw_vendas(idloja,numero_caixa,numero_pedido,mesa,modulo,pedido_finalizado,baixa,excluido,datahora_pedido,codigo_produto,descricao_produto,quantidade,valor_unitario,subtotal,total,total_com_servico) " &
+                          "VALUES(@p0,@p1,4501,30,'CARTAO',1,0,0,NOW(),@p2,'SUCO DE LARANJA',1,8.5,8.5,8.5,8.5),(@p0,@p1,4502,31,'CARTAO',1,0,0,NOW(),@p2,'SUCO DE LARANJA',2,8.5,17,17,17)",
+                          AmbienteMesas.Loja, AmbienteMesas.NumeroCaixa, AmbienteMesas.Produto)
+        ambiente.VendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.Cartao
+        ambiente.VendasFuncoes.LancamentoDados.MesaCartao = 30
+        Using recebimento As New frm_recebimento_venda
+            Assert.True(Licenca(Responde(Sub() recebimento.NovoFormLoad())))
+            recebimento.CarregaValoresVendas()
+            Assert.Equal({"25,50", "0,00", "25,50"}, {recebimento.lblSubTotal.Text, recebimento.lblServico.Text, recebimento.lblTotal.Text})
         End Using
     End Sub
 
