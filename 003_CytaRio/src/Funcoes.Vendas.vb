@@ -17,7 +17,8 @@ Partial Public Class Funcoes
     '''   camposConsultaAdicional; VENDAS_SEM_OS_ESPECIAIS leaves out the assembly, mandatory and extra items;
     ''' - gw_caixa_detalha / gw_fiscal rows (FechamentoCaixa, TOTAL_POR_MESA_CARTAO_PEDIDO, PRODUTOS_PAGOS,
     '''   CAIXA_DETALHA_*, FISCAL_MESA_NUMERO_PEDIDO, CODIGO_CLIENTE_ATRIBUIDO, SIMPLIFICADO): as above, also
-    '''   tied to each card's current order number; CODIGO_CLIENTE_ATRIBUIDO (gw_fiscal, which has no baixa) without baixa;
+    '''   tied to each card's current order number; CODIGO_CLIENTE_ATRIBUIDO and CAIXA_DETALHA_MESA_NUMERO_PEDIDO (their
+    '''   callers ask gw_fiscal, which has no baixa) without baixa;
     ''' - SOMENTE_AGRUPADOS_POR_VIRGULA: the card numbers, "12,13"; SOMENTO_NUMERO_PEDIDOS_POR_VIRGULA: the
     '''   open order numbers of those cards, "501,502".
     ''' </summary>
@@ -38,7 +39,8 @@ Partial Public Class Funcoes
 
         Dim excluido As String = If(somenteItemExcluido, "excluido=1", "excluido=0")
         Dim baixa As String = If(somenteBaixaPendente, " and baixa=0", " and baixa=1")
-        If opcao = OpcaoConsultaVendasEnum.NenhumaSituacao OrElse opcao = OpcaoConsultaVendasEnum.CODIGO_CLIENTE_ATRIBUIDO Then baixa = ""
+        If opcao = OpcaoConsultaVendasEnum.NenhumaSituacao OrElse opcao = OpcaoConsultaVendasEnum.CODIGO_CLIENTE_ATRIBUIDO OrElse
+           opcao = OpcaoConsultaVendasEnum.CAIXA_DETALHA_MESA_NUMERO_PEDIDO Then baixa = ""
         Dim fechada As String = If(verificarMesaFechada, " and fechada=1", "")
         Dim adicional As String = If(camposConsultaAdicional, "")
         If opcao = OpcaoConsultaVendasEnum.VENDAS_SEM_OS_ESPECIAIS Then adicional &= " and montagem_id=0 and obrigatorio_id=0 and adicionais_id=0"

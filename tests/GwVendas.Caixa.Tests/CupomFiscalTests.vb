@@ -87,6 +87,24 @@ Public Class CupomFiscalTests
                     Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
                 End Using
                 EmiteSat(fiscal, servidor)
+                ' The close that BaixaRecebimento goes on to after the coupon (its ConcluiBaixa): the order's first till row takes the
+                ' emitter and the SAT coupon that the table's open order has in gw_fiscal, then the close looks for the table's
+                ' customer, which re-reads the licence file. Behind it, its next steps: the table's till rows and items settled, the table free.
+                Using mensagens As New RespondeMensagens()
+                    Dim form As New GwVendas.frm_recebimento_venda
+                    form.NovoFormLoad()
+                    caixa.Vendas.LancamentoDados.MesaCartao = 15
+                    caixa.Vendas.LancamentoDados.NumeroPedido = pedido
+                    Assert.False(form.ConcluiBaixa())
+                    Assert.True(mensagens.Disse("Arquivo de licença não foi encontrado!"), mensagens.ToString())
+                End Using
+                Dim emitido = caixa.Ambiente.Consulta("SELECT numero_cupom, numero_equipamento, chave_nfe_nfce FROM gw_fiscal WHERE idloja=@p0 AND status='EMITIDO'", caixa.Loja).Rows(0)
+                Dim primeira = caixa.Ambiente.Consulta("SELECT emissor, emissor_cupom, emissor_serie_equipamento, emissor_chave FROM gw_caixa_detalha WHERE idloja=@p0 AND numero_pedido=@p1 AND excluido=0 ORDER BY id LIMIT 1", caixa.Loja, pedido).Rows(0)
+                Assert.Equal({"SAT", CStr(emitido("numero_cupom")), CStr(emitido("numero_equipamento")), Replace(CStr(emitido("chave_nfe_nfce")), "CFe", "")}, primeira.ItemArray.Select(Function(v) CStr(v)).ToArray())
+                caixa.Ambiente.Consulta("update gw_caixa_detalha set baixa=1 where " & caixa.Vendas.MesaMontaSqlMesaCartao(opcaoMontagemSqlEnum.CAIXA_DETALHA_BAIXA_NUMERO_PEDIDO_LISTAGEM))
+                caixa.Ambiente.Consulta("update gw_vendas set baixa=1,pedido_finalizado=1 where " & caixa.Vendas.MesaMontaSqlMesaCartao(opcaoMontagemSqlEnum.VENDAS_BAIXA))
+                Assert.Equal(0, caixa.Vendas.MesaObterNumeroPedidoPelaMesa(15))
+                Assert.Equal(0, CInt(caixa.Ambiente.Consulta("SELECT COUNT(*) FROM gw_caixa_detalha WHERE idloja=@p0 AND numero_pedido=@p1 AND baixa=0 AND excluido=0", caixa.Loja, pedido).Rows(0)(0)))
             Next
             Dim registros = caixa.Ambiente.Consulta("SELECT modulo, status FROM gw_fiscal WHERE idloja=@p0 ORDER BY id", caixa.Loja).Rows.Cast(Of DataRow)()
             Assert.Equal({"BALCAO CANCELADO", "MESA CANCELADO", "MESA EMITIDO", "DELIVERY EMITIDO"}, registros.Select(Function(r) r("modulo") & " " & r("status")).ToArray())
