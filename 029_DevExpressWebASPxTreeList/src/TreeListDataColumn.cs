@@ -24,13 +24,13 @@ namespace DevExpress.Web.ASPxTreeList {
 		TreeListFilterCellStyle batchEditModifiedCellStyle = null;
 
 		public TreeListDataColumn() {
+			ColumnAdapter = new TreeListColumnAdapter(this);
 			this.editFormSettings = new TreeListColumnEditFormSettings(this);
 			this.settingsHeaderFilter = new TreeListColumnSettingsHeaderFilter(ColumnAdapter);
 			this.editCellStyle = new TreeListCellStyle();
 			this.editFormCaptionStyle = new TreeListCellStyle();
 			this.filterCellStyle = new TreeListFilterCellStyle();
 			this.batchEditModifiedCellStyle = new TreeListFilterCellStyle();
-			ColumnAdapter = new TreeListColumnAdapter(this);
 		}
 		public TreeListDataColumn(string fieldName)
 			: this() {
@@ -176,7 +176,7 @@ namespace DevExpress.Web.ASPxTreeList {
 			get { return GetEnumProperty("UnboundType", UnboundColumnType.Bound); }
 			set {
 				if(UnboundType == value) return;
-				SetEnumProperty("UnboundType", UnboundColumnType.Bound, (int)value);
+				SetEnumProperty("UnboundType", UnboundColumnType.Bound, value);
 				OnColumnChanged();
 			}
 		}

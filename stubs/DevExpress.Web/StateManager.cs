@@ -52,8 +52,6 @@ namespace DevExpress.Web {
         protected internal T GetEnumProperty<T>(string key, T defaultValue) where T : struct, Enum { return (T)GetObjectProperty(key, defaultValue); }
         protected internal void SetEnumProperty(string key, Enum defaultValue, Enum value) { SetObjectProperty(key, defaultValue, value); }
         protected internal void SetEnumProperty(string key, object defaultValue, object value) { SetObjectProperty(key, defaultValue, value); }
-        /// <summary>Stores an enum given by its number, as the enum type of the default.</summary>
-        protected internal void SetEnumProperty(string key, Enum defaultValue, int value) { SetObjectProperty(key, defaultValue, Enum.ToObject(defaultValue.GetType(), value)); }
         protected internal DefaultBoolean GetDefaultBooleanProperty(string key, DefaultBoolean defaultValue) { return (DefaultBoolean)GetObjectProperty(key, defaultValue); }
         protected internal void SetDefaultBooleanProperty(string key, DefaultBoolean defaultValue, DefaultBoolean value) { SetObjectProperty(key, defaultValue, value); }
         protected internal System.Web.UI.WebControls.Unit GetUnitProperty(string key, System.Web.UI.WebControls.Unit defaultValue) { return (System.Web.UI.WebControls.Unit)GetObjectProperty(key, defaultValue); }
