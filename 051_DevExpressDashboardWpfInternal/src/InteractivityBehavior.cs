@@ -117,12 +117,13 @@ namespace DevExpress.DashboardWpf.Internal {
 					// The level equals the number of saved values, e.g. two saved values mean
 					// level 2.
 					drillDownLevel = drillDownValues.Count;
-					foreach(string axis in interactivityAxis) {
+					for(int i = 0; i < drillDownValues.Count; i++) {
 						List<AxisPoint> axisPoints = new List<AxisPoint>();
-						foreach(object drillDownValue in drillDownValues) {
-							// Values missing from the new data are skipped, so the tuple may hold
-							// fewer points than saved.
-							AxisPoint axisPoint = mDData.GetAxisPointByUniqueValues(axis, new object[] { drillDownValue });
+						object[] levelPath = drillDownValues.Take(i + 1).ToArray();
+						foreach(string axis in interactivityAxis) {
+							// Axes missing the value in the new data are skipped, so the tuple may
+							// hold fewer points than axes.
+							AxisPoint axisPoint = mDData.GetAxisPointByUniqueValues(axis, levelPath);
 							if(axisPoint != null)
 								axisPoints.Add(axisPoint);
 						}
