@@ -52,7 +52,7 @@ namespace DevExpress.Web.Bootstrap
 				}
 			}
 			if(Layout.ContainsGroupsWithoutDefaultPaddings()) {
-				RenderUtils.AppendDefaultDXClassName(MainElement, "dxflLTR");
+				RenderUtils.AppendDefaultDXClassName(MainElement, "dxflNoDefaultPaddings");
 			}
 			if(Layout.LayoutType == FormLayoutType.Horizontal) {
 				Internal.BootstrapRenderUtils.SetRenderElement(MainElement, Internal.BootstrapRenderElement.FormHorizontal);
