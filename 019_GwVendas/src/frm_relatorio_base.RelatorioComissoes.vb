@@ -26,7 +26,7 @@ Imports DevExpress.XtraPrinting
 Partial Public Class frm_relatorio_base
     Inherits DevExpress.XtraEditors.XtraForm
 
-#If DUPLICADO Then ' one copy is built: the controls in frm_relatorio_base.vb, the tables and views in frm_relatorio_base.2.vb
+#If DUPLICADO Then ' one copy is built: the controls in frm_relatorio_base.vb, the tables and views in frm_relatorio_base.Construtor.vb
     Friend WithEvents nbcFiltro As DevExpress.XtraNavBar.NavBarControl
     Friend WithEvents grdControlRelatorio As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdViewRelatorio As DevExpress.XtraGrid.Views.Grid.GridView
