@@ -9,7 +9,7 @@ Partial Public Class Vendas
     End Function
 
     ''' <summary>
-    ''' A column value as Double (the conversion the export lines of Vendas.4 name CDouble).
+    ''' A column value as Double (the conversion the export lines of Vendas.ExportacaoBi name CDouble).
     ''' </summary>
     Private Shared Function CDouble(ByVal valor As Object) As Double
         Return CDbl(valor)

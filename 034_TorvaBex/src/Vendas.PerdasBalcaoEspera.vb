@@ -14,7 +14,7 @@ Partial Public Class Vendas
     ''' Doubles backslashes and single quotes for use inside a single-quoted MySQL literal. Null or
     ''' empty text is returned unchanged.
     ''' </summary>
-#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.ComandasApp.vb
     Private Shared Function EscapaTextoSql(ByVal texto As String) As String
         If String.IsNullOrEmpty(texto) Then Return texto
         Return texto.Replace("\", "\\").Replace("'", "''")

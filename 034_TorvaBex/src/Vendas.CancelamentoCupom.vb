@@ -463,7 +463,7 @@ Partial Public Class Vendas
 
 #End Region
 
-#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.ComandasApp.vb
     Private Shared Function EscapaTextoSql(texto As String) As String
         ' Backslashes are doubled and single quotes doubled, so it's\ok becomes it''s\\ok inside a
         ' quoted SQL literal.

@@ -5,7 +5,7 @@ Partial Public Class Vendas
     ''' backslash inside a quoted literal as an escape. Single quotes are doubled so they stay
     ''' inside the literal.
     ''' </summary>
-#If DUPLICADO Then ' one copy is built: EscapaTextoSql(Object) in Vendas.13.vb
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(Object) in Vendas.DashboardBackup.vb
     Private Function EscapaTextoSql(valor As Object) As String
         If IsDBNull(valor) Then
             Return ""

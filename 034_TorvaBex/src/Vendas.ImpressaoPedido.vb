@@ -16,7 +16,7 @@ Partial Public Class Vendas
     ''' Doubles single quotes and escapes backslashes so text stays inside the quoted SQL literal,
     ''' for example D'agua becomes D''agua. Nothing becomes an empty string.
     ''' </summary>
-#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.ComandasApp.vb
     Private Function EscapaTextoSql(texto As String) As String
         If texto Is Nothing Then Return ""
         Return texto.Replace("\", "\\").Replace("'", "''")

@@ -77,7 +77,7 @@ Partial Public Class Vendas
     ''' literal. For example, O'Neil\ becomes O''Neil\\. Nothing is returned as Nothing, which &amp;
     ''' concatenation turns into empty text.
     ''' </summary>
-#If DUPLICADO Then ' one copy is built: EscapaAspasSql in Vendas.60.vb
+#If DUPLICADO Then ' one copy is built: EscapaAspasSql in Vendas.LancamentoProduto.vb
     Private Function EscapaAspasSql(texto As String) As String
         If texto Is Nothing Then Return texto
         Return texto.Replace("\", "\\").Replace("'", "''")

@@ -7,7 +7,7 @@ Partial Public Class Vendas
 
 #Region "Operacao Delivery"
 
-#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.19.vb
+#If DUPLICADO Then ' one copy is built: EscapaTextoSql(String) in Vendas.ComandasApp.vb
     Private Function EscapaTextoSql(ByVal texto As String) As String
         If String.IsNullOrEmpty(texto) Then Return texto
         ' Backslashes are doubled before quotes. Otherwise a backslash in the text would escape
