@@ -10,7 +10,7 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class frm_manutencao
     Inherits DevExpress.XtraEditors.XtraForm
 
-#If DUPLICADO Then ' one copy is built: WithEvents vendas in frm_manutencao.2.vb
+#If DUPLICADO Then ' one copy is built: WithEvents vendas in frm_manutencao.OperacoesGerais.vb
     ''' <summary>
     ''' Created on first use and shared by every sales migration on this form.
     ''' </summary>
