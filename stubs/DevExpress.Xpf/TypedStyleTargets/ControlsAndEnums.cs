@@ -1,4 +1,4 @@
-// Stand-in for the outside WPF controls library: controls and enums that 015's typed styles name in their own namespaces (written by hand from those styles; the property fields come from NeededByWPFMembers.cs).
+// Stand-in for the outside WPF controls library: controls and enums that 015's typed styles name in their own namespaces (written by hand from those styles; the property fields come from StyleTargetMembers.cs).
 namespace DevExpress.Xpf.Editors {
 	public enum EditorPlacement { }
 	public enum PopupCloseMode { }
