@@ -1,4 +1,4 @@
-// Stand-in for the Bootstrap library's list-editor pieces that fragment 053's list editors use but its fragment lacks (radio button list settings, the tag box's tag element, list-editor css-class lookups); compiled into 053 (S5LIST).
+// Stand-in for the Bootstrap library's list-editor pieces that fragment 053's list editors use but its fragment lacks (radio button list settings, the tag box's tag element, list-editor css-class lookups); compiled into 053.
 namespace DevExpress.Web.Bootstrap {
 	using System;
 	using System.Web.UI;

@@ -23,7 +23,7 @@ namespace DevExpress.Utils.Serializing {
 namespace DevExpress.Web {
     /// <summary>How an editor checks its value: the settings object that an edit-properties class exposes.</summary>
     public partial class ValidationSettings { }
-    // ListEditItem and ListEditItemCollection: see ListEdit.WEB6.cs (collection items, as fragment 053's list editors derive from them).
+    // ListEditItem and ListEditItemCollection: see ListEditItems.cs (collection items, as fragment 053's list editors derive from them).
     /// <summary>An editor that picks from a list of items; Value is the selected item's value.</summary>
     public partial class ASPxListEdit : ASPxEdit {
         public ListEditItemCollection Items { get { return ListEditProperties.Items; } }
@@ -32,7 +32,7 @@ namespace DevExpress.Web {
     public partial class ASPxComboBox : ASPxDropDownEditBase { }
     public partial class ASPxRadioButtonList : ASPxCheckListBase { }
     public class ASPxCheckBoxList : ASPxCheckListBase {
-        // RepeatColumns (how many items a row shows) is ASPxCheckListBase's (ListEditors.S5LIST.cs).
+        // RepeatColumns (how many items a row shows) is ASPxCheckListBase's (ListEditors.cs).
     }
     /// <summary>A control that a library control builds inside itself: the parts are made (CreateControlHierarchy), then styled
     /// (PrepareControlHierarchy) right before rendering.</summary>
@@ -111,7 +111,7 @@ namespace DevExpress.Web {
             base.RenderContents(writer);
         }
     }
-    // ASPxPopupMenu and MenuItem are in Menu.WEB5.cs (the menu stand-in).
+    // ASPxPopupMenu and MenuItem are in Menu.cs (the menu stand-in).
 }
 
 namespace DevExpress.Web.Internal {

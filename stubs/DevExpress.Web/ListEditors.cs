@@ -1,4 +1,4 @@
-// Stand-in for the web-controls library's list editors (list box, combo box, token box, radio button list, check box, radio button), their properties and helpers, written from 053's Bootstrap list editors (S5LIST).
+// Stand-in for the web-controls library's list editors (list box, combo box, token box, radio button list, check box, radio button), their properties and helpers, written from 053's Bootstrap list editors.
 namespace DevExpress.Web {
 	using System;
 	using System.Collections;

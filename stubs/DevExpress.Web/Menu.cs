@@ -1,7 +1,7 @@
 // Stand-in for the web controls' menu (menu items in a tree, the menu and popup-menu bases with their looks, data binding of items,
 // item events) and the menu-item contracts of the scheduler's menus, that fragment 053's Bootstrap menu, popup menu and toolbar
 // derive from and fragment 004's scheduler menus use (written from those callers; MenuItem and ASPxPopupMenu came here from
-// NeededByScheduler.cs so that one declaration serves both).
+// ListEditAndPopup.cs so that one declaration serves both).
 using System;
 using System.Collections;
 using System.Collections.Generic;

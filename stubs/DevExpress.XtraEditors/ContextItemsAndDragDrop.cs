@@ -1,4 +1,4 @@
-// Stand-in additions (helper DX2) to the editors' utility and layout types: the members that the grid views' callers use on them.
+// Stand-in additions to the editors' utility and layout types: the members that the grid views' callers use on them.
 using System.Drawing;
 using System.Windows.Forms;
 

@@ -1,4 +1,4 @@
-// Stand-in addition for 019's delivery screens (VENDAS_D): a transparent form colour, as the designer sets through Appearance, leaves the form's own colour.
+// Stand-in addition for 019's delivery screens: a transparent form colour, as the designer sets through Appearance, leaves the form's own colour.
 using System.Drawing;
 
 namespace DevExpress.XtraEditors

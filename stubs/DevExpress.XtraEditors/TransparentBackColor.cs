@@ -1,4 +1,4 @@
-// Stand-in addition for 019's sale screens (VENDAS_A): a layout control and a tile control take a transparent colour, as the designer sets it, and show their parent through it.
+// Stand-in addition for 019's sale screens: a layout control and a tile control take a transparent colour, as the designer sets it, and show their parent through it.
 using System.Drawing;
 using System.Windows.Forms;
 

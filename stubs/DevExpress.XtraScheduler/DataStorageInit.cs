@@ -1,4 +1,4 @@
-// Stand-in addition for 019's delivery orders screen (VENDAS_D): its designer brackets the storage's set-up with BeginInit/EndInit.
+// Stand-in addition for 019's delivery orders screen: its designer brackets the storage's set-up with BeginInit/EndInit.
 using System.ComponentModel;
 
 namespace DevExpress.XtraScheduler
