@@ -17,18 +17,18 @@ Public Class ComandosDoCodigoTests
 
     ''' <summary>(file, a piece of text inside the statement), the statement that the job runs.</summary>
     Private Shared ReadOnly Comandos As String(,) = {
-        {"034_TorvaBex/src/Vendas.23.vb", "bloqueado_datahora='"},             ' block/unblock an entrance card or a table
-        {"034_TorvaBex/src/Vendas.23.vb", "baixa_database='"},                 ' receiving with entrance cards
-        {"034_TorvaBex/src/Vendas.25.vb", "numero_inicial='"},                 ' generate entrance cards
-        {"034_TorvaBex/src/Vendas.25.vb", "valor_unitario='"},                 ' the generated cards' products
-        {"034_TorvaBex/src/Vendas.33.vb", "datahora_excluido='"},              ' cancel a till payment or withdrawal
-        {"034_TorvaBex/src/Vendas.11.vb", "update gw_financeiro_conciliacao"}, ' 038's openings migration
-        {"034_TorvaBex/src/Vendas.11.vb", "update gw_financeiro_preconciliacao"},
+        {"034_TorvaBex/src/Vendas.PortariaValidacao.vb", "bloqueado_datahora='"},             ' block/unblock an entrance card or a table
+        {"034_TorvaBex/src/Vendas.PortariaValidacao.vb", "baixa_database='"},                 ' receiving with entrance cards
+        {"034_TorvaBex/src/Vendas.PortariaGeracao.vb", "numero_inicial='"},                 ' generate entrance cards
+        {"034_TorvaBex/src/Vendas.PortariaGeracao.vb", "valor_unitario='"},                 ' the generated cards' products
+        {"034_TorvaBex/src/Vendas.RelatoriosAuxiliares.vb", "datahora_excluido='"},              ' cancel a till payment or withdrawal
+        {"034_TorvaBex/src/Vendas.ModulacaoCaixa.vb", "update gw_financeiro_conciliacao"}, ' 038's openings migration
+        {"034_TorvaBex/src/Vendas.ModulacaoCaixa.vb", "update gw_financeiro_preconciliacao"},
         {"034_TorvaBex/src/cls_fechamento.vb", "select * from gw_financeiro_conciliacao"}, ' alter closings, import earlier closings
         {"034_TorvaBex/src/cls_fechamento.vb", "update gw_financeiro_preconciliacao"},
-        {"034_TorvaBex/src/Vendas.10.vb", "select * from gw_penduras_credito"}, ' 038's house-account migration
-        {"034_TorvaBex/src/Vendas.35.vb", "id_combo='"},                       ' old-version delivery orders
-        {"040_GwDllMonitorPedido/src/FuncoesPedidosIFOOD.5.vb", ",troco_para='"}, ' iFood and Anota AI order import
+        {"034_TorvaBex/src/Vendas.ModulacaoPenduras.vb", "select * from gw_penduras_credito"}, ' 038's house-account migration
+        {"034_TorvaBex/src/Vendas.DeliveryVersaoAntiga.vb", "id_combo='"},                       ' old-version delivery orders
+        {"040_GwDllMonitorPedido/src/FuncoesPedidosIFOOD.PollingToken.vb", ",troco_para='"}, ' iFood and Anota AI order import
         {"047_GwConfiguracoes/src/cls_microterminais_impressoras.vb", "update gw_config_impressor_terminal set modelo_master"},
         {"047_GwConfiguracoes/src/DeliveryEcommerce.vb", "UPDATE gw_mobile_empresas_config SET "}, ' e-commerce opening hours
         {"048_GwFiscal/src/Emissor/Funcoes.vb", "and compensado=0"}}           ' maintenance-fee NFS-e

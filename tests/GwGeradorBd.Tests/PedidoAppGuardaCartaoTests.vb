@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Imports Xunit
 
 ''' <summary>
-''' An app order's payment in the old version (034 Vendas.35.vb DeliveryGravaPagamentoVersaoAntiga, which 040 calls for each
+''' An app order's payment in the old version (034 Vendas.DeliveryVersaoAntiga.vb DeliveryGravaPagamentoVersaoAntiga, which 040 calls for each
 ''' imported order) writes the card's holder, number, TID, authorisation code and status as text into gw_pagamento_delivery_local.
 ''' Its statement, read from the file with those values (ComandosDoCodigoTests.Comando), runs as the code runs it (CytaRio's session
 ''' mode) on a database that an earlier 043 made with those columns DECIMAL and the product's montagem as text with '' rows, after
@@ -39,7 +39,7 @@ Public Class PedidoAppGuardaCartaoTests
         Using c As New MySqlConnection(BancoGerado.Conexao & ";database=evrafen")
             c.Open()
             For Each comando In {"SET SESSION sql_mode='NO_ENGINE_SUBSTITUTION'",
-                             ComandosDoCodigoTests.Comando("034_TorvaBex/src/Vendas.35.vb", """cartao_Status='""", cartao)}
+                             ComandosDoCodigoTests.Comando("034_TorvaBex/src/Vendas.DeliveryVersaoAntiga.vb", """cartao_Status='""", cartao)}
                 Using cmd As New MySqlCommand(comando, c)
                     cmd.ExecuteNonQuery()
                 End Using
