@@ -1,3 +1,0 @@
-Partial Class FuncoesVendas
-
-End Class

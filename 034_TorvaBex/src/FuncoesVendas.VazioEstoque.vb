@@ -1,6 +1,0 @@
-Imports System.Data.SqlClient
-Imports GwEstoque
-Imports GwEstoque.Funcoes
-Partial Public Class FuncoesVendas
-
-End Class

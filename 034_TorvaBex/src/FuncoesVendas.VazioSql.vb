@@ -1,5 +1,0 @@
-Imports System.Data.SqlClient
-
-Partial Public Class FuncoesVendas
-
-End Class

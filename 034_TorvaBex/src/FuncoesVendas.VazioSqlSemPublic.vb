@@ -1,5 +1,0 @@
-Imports System.Data.SqlClient
-
-Partial Class FuncoesVendas
-
-End Class
