@@ -1,4 +1,0 @@
-Partial Class frm_mapa_salao
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
