@@ -53,6 +53,8 @@ namespace DevExpress.Web.ASPxScheduler.Commands.Dialogs {
 		}
 		protected internal override bool CanContinueExecute() {
 			Appointment apt = Control.GetEditedAppointment();
+			if (apt == null)
+				return false;
 			AppointmentOperationHelper helper = new AppointmentOperationHelper(Control.InnerControl);
 			switch ((RecurrentAppointmentAction)ViewModel.Action) {
 				case RecurrentAppointmentAction.Series:
