@@ -150,7 +150,8 @@ namespace DevExpress.Web.ASPxScheduler.Commands.Dialogs {
 		}
 		protected internal override void ParseParameters(string parameters) {
 			// Passes the parameters on, so the inner command parses them itself.
-			Command.ParseParameters(parameters);
+			if (Command != null)
+				Command.ParseParameters(parameters);
 		}
 		protected internal override void ExecuteCore() {
 			if (Command != null) {
