@@ -16,8 +16,8 @@ namespace DevExpress.Web.ASPxScheduler.Dialogs {
 		[SchedulerDialogFieldViewSettings(HelpTextStringId = ASPxSchedulerStringId.Caption_Days, ShowHelpTextInsideEditor = true)]
 		public int Periodicity { get; set; }
 		public override void Load(AppointmentFormController appointmentController) {
-			// The checkbox is set for any stored weekday set other than every day.
-			IsEveryWeekDay = GetWeekDays(appointmentController) != XtraScheduler.WeekDays.EveryDay;
+			// The checkbox is set only when the stored weekday set is work days.
+			IsEveryWeekDay = GetWeekDays(appointmentController) == XtraScheduler.WeekDays.WorkDays;
 			Periodicity = GetPeriodicity(appointmentController);
 		}
 		public override void Save(XtraScheduler.IRecurrenceInfo recurrenceInfo) {
