@@ -64,7 +64,7 @@ namespace DevExpress.Web.ASPxScheduler.Dialogs {
 			// combination itself, not an index.
 			SetDataItemsFor<WeekDays>(m => m.WeekDays, delegate(AddDataItemMethod<WeekDays> addDataItemDelegate) {
 				addDataItemDelegate(GetDayName(WeekDays.WorkDays), WeekDays.WorkDays);
-				addDataItemDelegate(GetDayName(WeekDays.Weekend),  WeekDays.Weekend);
+				addDataItemDelegate(GetDayName(WeekDays.WeekendDays),  WeekDays.WeekendDays);
 				addDataItemDelegate(GetDayName(WeekDays.EveryDay), WeekDays.EveryDay);
 				addDataItemDelegate(GetDayName(WeekDays.Saturday), WeekDays.Saturday);
 				addDataItemDelegate(GetDayName(WeekDays.Monday),   WeekDays.Monday);
