@@ -44,9 +44,9 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
 			return new CustomActionRemindersFormCallbackCommand(Control);
 		}
 		protected internal override void ParseParameters(string parameters) {
-			// Unlike the other members this has no null check, so a null inner command throws
-			// here.
-			this.Command.ParseParameters(parameters);
+			// Like the other members this checks for a null inner command first.
+			if (this.Command != null)
+				this.Command.ParseParameters(parameters);
 		}
 		protected internal override void ExecuteCore() {
 			if (this.Command != null)
