@@ -35,7 +35,7 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
         /// Returns bare members without enclosing braces; the caller wraps them in an object.
         /// </summary>
         public static string SerializeInterval(TimeInterval interval, TimeZoneHelper timeZoneEngine) {
-            string start = SchedulerWebUtils.ToJavaScriptDate(interval.Start);
+            string start = SchedulerWebUtils.ToJavaScriptDate(timeZoneEngine.ToClientTime(interval.Start));
             string duration = SchedulerWebUtils.ToJavaScriptDurationString(interval.Duration);
             return String.Format("'start':{0},'duration':{1}", start, duration);
         }
