@@ -115,6 +115,10 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
 		public override string Id { get { return "SNOOZE"; } }
 		protected TimeSpan SnoozeSpan { get; set; }
 		protected internal DateTime Now { get; private set; }
+		public override void Execute(string commandParameters) {
+			Now = DateTime.Now;
+			base.Execute(commandParameters);
+		}
 		/// <summary>
 		/// Format is "clientId:span". The part after the first ':' goes to ToTimeSpan.
 		/// </summary>
