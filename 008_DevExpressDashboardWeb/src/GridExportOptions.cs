@@ -519,13 +519,12 @@ namespace DevExpress.DashboardWeb
 			set
 			{
 				gdiCharSet = value;
-				if(PdfExportOptions != null) {
-					// GdiCharSet is forwarded through .Value, so assigning null while either
-					// target options object is attached throws InvalidOperationException after the
-					// local field has already been set to null.
+				if(PdfExportOptions != null && value.HasValue) {
+					// GdiCharSet is forwarded through .Value only when it has a value; a null
+					// charset is kept locally and not forwarded to the attached targets.
 					PdfExportOptions.FontInfo.GdiCharSet = value.Value;
 				}
-				if(ImageExportOptions != null) {
+				if(ImageExportOptions != null && value.HasValue) {
 					ImageExportOptions.FontInfo.GdiCharSet = value.Value;
 				}
 			}
