@@ -122,7 +122,7 @@ namespace DevExpress.Xpf.Scheduling {
                     if(ShowWorkTimeOnly)
                         selectedDate += ActualWorkTime.Start;
                     var limitIntervalCalculator = new DayLimitIntervalCalculator(this);
-                    VisibleIntervalsHelper.Update(this, days, limitIntervalCalculator.CreateShiftedSelectedInterval(days.First()));
+                    VisibleIntervalsHelper.Update(this, days, limitIntervalCalculator.CreateShiftedSelectedInterval(selectedDate));
                     UpdateVisibleIntervals();
                 }
             }
