@@ -21,6 +21,7 @@ namespace DevExpress.Xpf.Scheduling.Input {
         readonly OfficeScroller officeScroller;
         SchedulerMouseInputState state;
         AppointmentDragController cachedDragController;
+        DragDropKeyStates? cachedDragKeyStates;
         protected SchedulerMouseInputHandler (SchedulerControl scheduler) {
             this.scheduler = scheduler;
             this.officeScroller = new OfficeScroller ();
@@ -216,7 +217,8 @@ namespace DevExpress.Xpf.Scheduling.Input {
                 // is redone only if the pointer moved or the modifier keys changed (for example
                 // Ctrl toggling copy and move). Otherwise the effects computed last time are
                 // restored, so the cursor does not fall back to the default.
-                if (CurrentMousePosition != CurrentDragDropPosition || e.KeyStates != CurrentDragEventArgs.KeyStates) {
+                if (CurrentMousePosition != CurrentDragDropPosition || e.KeyStates != cachedDragKeyStates) {
+                    cachedDragKeyStates = e.KeyStates;
                     CacheCurrentDragPosition ();
                     CalculateCurrentHitInfos ();
                     HandleDragOverCore (CurrentDragEventArgs);
@@ -229,6 +231,7 @@ namespace DevExpress.Xpf.Scheduling.Input {
                 // Inside a hot zone the position and hit infos are always refreshed. When the
                 // scroller is active, the drag is continued from OnScrollChanged as the view
                 // scrolls rather than here.
+                cachedDragKeyStates = e.KeyStates;
                 CacheCurrentDragPosition ();
                 CalculateCurrentHitInfos ();
                 if (officeScroller.IsActive)
@@ -248,6 +251,7 @@ namespace DevExpress.Xpf.Scheduling.Input {
         }
         protected virtual void HandleDragEnter (DragEventArgs e) {
             StopOfficeScroller ();
+            cachedDragKeyStates = e.KeyStates;
             CacheCurrentDragPosition ();
             CalculateCurrentHitInfos ();
             state.OnDragEnter (e);
@@ -836,11 +840,13 @@ namespace DevExpress.Xpf.Scheduling.Input {
         }
         /// <summary>
         /// The subscription is added on every start and removed on every stop. Two starts in a row
-        /// without a stop leave a duplicate handler.
+        /// without a stop keep a single handler.
         /// </summary>
         void StartOfficeScroller () {
-            if (PrimaryScrollViewer != null)
+            if (PrimaryScrollViewer != null) {
+                UnSubscribeOfficeScrollChanged ();
                 SubscribeOfficeScrollChanged ();
+            }
             officeScroller.Start ();
         }
         private void OnScrollChanged (object sender, ScrollChangedEventArgs e) {
