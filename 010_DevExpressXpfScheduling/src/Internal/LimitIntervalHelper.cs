@@ -107,13 +107,14 @@ namespace DevExpress.Xpf.Scheduling.Internal {
 			if (day == start)
 				return DateTimeRange.Empty;
 			TimeSpan delta = day - start;
-			result = CreateActualLimitedRange(limitedRange).Intersect(new DateTimeRange(result.Start + delta, result.End + delta));
+			DateTimeRange moved = new DateTimeRange(result.Start + delta, result.End + delta);
+			result = CreateActualLimitedRange(limitedRange).Intersect(moved);
 			if (!result.IsEmpty)
 				return DaysHelper.CreateRoundedRange(scale, result);
 			DateTime limitedEnd = limitedRange.End;
 			// If the moved range falls outside the limit, it snaps to whichever limit edge it
 			// overran.
-			return DaysHelper.CreateRoundedRange(scale, result.Start >= limitedEnd ? limitedEnd : limitedRange.Start);
+			return DaysHelper.CreateRoundedRange(scale, moved.Start >= limitedEnd ? limitedEnd : limitedRange.Start);
 		}
 		internal static DateTimeRange CoerceMonthSelectedInterval(ITimeScale scale, DateTimeRange limitedRange, DateTimeRange selection) {
 			if (!selection.IsEmpty && selection.IsValid && limitedRange.Duration != TimeSpan.Zero) {
