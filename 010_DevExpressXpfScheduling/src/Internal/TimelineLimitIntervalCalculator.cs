@@ -62,11 +62,14 @@ namespace DevExpress.Xpf.Scheduling.Internal {
 			DateTime actualMaxEnd = GetActualEnd(maxEnd);
 			if(shiftedEnd <= actualMaxEnd)
 				return new DateTimeRange(shiftedStart, shiftedEnd);
-			if(shiftedStart >= actualMaxEnd)
-				return new DateTimeRange(shiftedStart, maxEnd);
-			// When the shifted selection straddles the limit end, the previous scale range before
-			// the shifted start is used instead.
-			return view.ScaleController.MainScaleInfo.Scale.GetPrevTimeRange(shiftedStart);
+			if(shiftedStart >= actualMaxEnd) {
+				// A shifted selection that starts past the limit end is replaced by the last
+				// scale range inside the limit.
+				bool dummy;
+				return view.ScaleController.MainScaleInfo.Scale.GetTimeRange(actualMaxEnd, out dummy);
+			}
+			// When the shifted selection straddles the limit end, its end is clamped to the limit end.
+			return new DateTimeRange(shiftedStart, maxEnd);
 		}
 		/// <summary>
 		/// When value is exactly a range boundary, this returns the last tick of the range before
