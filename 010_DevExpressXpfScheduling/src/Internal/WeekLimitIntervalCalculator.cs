@@ -21,8 +21,6 @@ namespace DevExpress.Xpf.Scheduling.Internal {
 			TimeSpan offset = DaysHelper.CreateWeekOffset(start, scheduler.VisibleIntervals[0].Start, scheduler.FirstDayOfWeek);
 			if(offset == TimeSpan.Zero)
 				return scheduler.SelectedInterval;
-			if(view.ShowWorkTimeOnly)
-				offset += view.ActualWorkTime.Start;
 			DateTimeRange selectedInterval = scheduler.SelectedInterval;
 			DateTime shiftedStart = selectedInterval.Start + offset;
 			DateTime shiftedEnd = selectedInterval.End + offset;
