@@ -319,8 +319,8 @@ namespace DevExpress.ExpressApp.Office.Win {
 				if(control == activeControl) {
 					return true;
 				}
-				else if(control.Controls.Count > 0) {
-					return ControlFromRibbon(control, activeControl);
+				else if(control.Controls.Count > 0 && ControlFromRibbon(control, activeControl)) {
+					return true;
 				}
 			}
 			return false;
