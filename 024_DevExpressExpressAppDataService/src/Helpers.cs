@@ -40,7 +40,7 @@ namespace DevExpress.ExpressApp.DataService {
 			// tolerated.
 			string[] basicAuthenticationHeaderParts = basicAuthenticationHeader.Split(' ');
 			byte[] bytes = Convert.FromBase64String(basicAuthenticationHeaderParts.Last());
-			string decodedHeader = Encoding.ASCII.GetString(bytes);
+			string decodedHeader = Encoding.UTF8.GetString(bytes);
 			// The split is limited to two parts, so the user name ends at the first colon and the
 			// password keeps any later colons. For example, "bob:a:b" gives "bob" and "a:b". With
 			// no colon, both outputs get the whole string.
