@@ -263,10 +263,10 @@ namespace DevExpress.ExpressApp.DataService {
 			ValueConverterAttribute valueConverter = (ValueConverterAttribute)((XPTypeInfo)memberInfo).FindAttributeInfo(typeof(ValueConverterAttribute));
 			if(valueConverter != null) {
 				// A converter type marked with DisableInDataServiceAttribute makes this return
-				// true; otherwise the base decides.
+				// false; otherwise the base decides.
 				DisableInDataServiceAttribute attribute = (DisableInDataServiceAttribute)Attribute.GetCustomAttribute(valueConverter.ConverterType, typeof(DisableInDataServiceAttribute));
 				if(attribute != null) {
-					return true;
+					return false;
 				}
 			}
 			return base.UseValueConverter(memberInfo);
