@@ -69,7 +69,9 @@ namespace DevExpress.ExpressApp.Security.ClientServer.Wcf {
         }
         public SerializableObjectLayerResult<object[]> LoadDelayedProperties(IClientInfo clientInfo, Dictionary<string, object> state, XPDictionaryStub dictionary, XPObjectStubCollection objects, string property) {
             Dictionary<string, object> resultState;
-            return Channel.LoadDelayedProperties(clientInfo, state, out resultState, dictionary, objects, property);
+            SerializableObjectLayerResult<object[]> result = Channel.LoadDelayedProperties(clientInfo, state, out resultState, dictionary, objects, property);
+            DictionaryHelper.AssignDictionaryItems(resultState, state);
+            return result;
         }
         public bool IsParentObjectToSave(IClientInfo clientInfo, XPDictionaryStub dictionary, XPObjectStub theObject) {
             return Channel.IsParentObjectToSave(clientInfo, dictionary, theObject);
