@@ -106,7 +106,7 @@ namespace DevExpress.ExpressApp.Security {
 	                // Even if parents deny, a granted descendant of itemPath in this role turns
 	                // the result into Allow, in line with IsGrantedAsParent.
 	                if (result != SecurityPermissionStateResult.Allow) {
-	                    if (allPermissions.Where(p => IsParentItem(itemPath, p.ItemPath)).Any(p => p.IsGranted)) {
+	                    if (allPermissions.Where(p => IsParentItem(itemPath, p.ItemPath)).Any(p => p.IsGranted && !allPermissions.Any(d => d.ItemPath == p.ItemPath && !d.IsGranted))) {
 	                        result = SecurityPermissionStateResult.Allow;
 	                    }
 	                }
