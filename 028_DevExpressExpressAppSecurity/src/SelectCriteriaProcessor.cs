@@ -422,8 +422,8 @@ namespace DevExpress.ExpressApp.Security {
                 // the opposite end.
                 return new MemberPermissionsContainer(memberType, permissionsContainer.TargetType, permissionsContainer.Operation, associatedMemberInfo.Name, permissionsContainer.Permissions);
             }
-            // Null comes back for non-associations and for one-sided associations; GetDenyCriteria
-            // then guards against the null.
+            // Null comes back for non-associations and for one-sided associations; the caller
+            // then skips the related-side filter.
             return null;
         }
         /// <summary>
@@ -461,7 +461,7 @@ namespace DevExpress.ExpressApp.Security {
             MemberPermissionsContainer associationPermissionsContainer = GetAssociationPermissionsContainer(memberInfo, permissionsContainer);
             // The member's own filter is combined with the filter the related type puts on its
             // side of the same association.
-            string denyCriteria = GetDenyCriteria(associationPermissionsContainer);
+            string denyCriteria = associationPermissionsContainer != null ? GetDenyCriteria(associationPermissionsContainer) : defaultCriteria;
             denyCriteria = UpdateAssociationCriteria(memberInfo, denyCriteria);
             // The null-owner relaxation is used only on the Delete/Create path, which passes true.
             if (needToUpdateAggregatedProperty) {
