@@ -550,7 +550,7 @@ namespace DevExpress.ExpressApp.Security {
             if(permissionsContainer.ObjectPermissionsInitialized) {
                 objectPermissions = permissionsContainer.ObjectPermissions;
             }
-            if(permissionsContainer.MemberPermissionsInitialized) {
+            if(permissionsContainer.MemberPermissionsInitialized && permissionsContainer.Operation == Operation) {
                 memberPermissions = permissionsContainer.MemberPermissions.Where(p => p.MemberName == MemberName);
             }
             if(permissionsContainer.MemberCriteriaPermissionsInitialized) {
