@@ -54,10 +54,12 @@ namespace DevExpress.Web.ASPxTreeList.Internal {
 			}
 		}
 		protected AppearanceStyleBase GetIndentStyle(TreeListRowIndentType indentType) {
-			// The base CSS class is set first. CopyFrom then merges in the tree line style without
-			// the alternate variant.
+			// The base CSS class is set first. CopyFrom then copies in the tree line style without
+			// the alternate variant, and the base CSS class is combined with its class.
 			var style = new AppearanceStyle { CssClass = "dxtl__IM" };
-			style.CopyFrom(RenderHelper.GetTreeLineCellStyle(indentType, false));
+			var treeLineStyle = RenderHelper.GetTreeLineCellStyle(indentType, false);
+			style.CopyFrom(treeLineStyle);
+			style.CssClass = string.IsNullOrEmpty(treeLineStyle.CssClass) ? "dxtl__IM" : "dxtl__IM " + treeLineStyle.CssClass;
 			return style;
 		}
 	}
