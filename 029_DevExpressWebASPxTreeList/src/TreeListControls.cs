@@ -350,7 +350,7 @@ namespace DevExpress.Web.ASPxTreeList {
 		}
 	}
 	public class TreeListCommandColumnApplyFilterButton : TreeListCommandColumnButton {
-		public TreeListCommandColumnApplyFilterButton(TreeListCommandColumn column) : base(column, TreeListCommandColumnButtonType.Cancel) {
+		public TreeListCommandColumnApplyFilterButton(TreeListCommandColumn column) : base(column, TreeListCommandColumnButtonType.ApplyFilter) {
 		}
 		[
 		NotifyParentProperty(true),
@@ -369,7 +369,7 @@ namespace DevExpress.Web.ASPxTreeList {
 		}
 	}
 	public class TreeListCommandColumnClearFilterButton : TreeListCommandColumnButton {
-		public TreeListCommandColumnClearFilterButton(TreeListCommandColumn column) : base(column, TreeListCommandColumnButtonType.Cancel) {
+		public TreeListCommandColumnClearFilterButton(TreeListCommandColumn column) : base(column, TreeListCommandColumnButtonType.ClearFilter) {
 		}
 		[
 		NotifyParentProperty(true),
