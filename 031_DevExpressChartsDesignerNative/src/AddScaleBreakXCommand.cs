@@ -137,6 +137,8 @@ namespace DevExpress.Charts.Designer.Native {
 			var diagram = (XYDiagram2D)PreviewChart.Diagram;
 			// Removal is by instance, so redo can add back the same ScaleBreak object.
 			diagram.AxisX.ScaleBreaks.Remove((ScaleBreak)historyItem.NewValue);
+			foreach(SecondaryAxisX2D secondaryAxis in diagram.SecondaryAxesX)
+				secondaryAxis.ScaleBreaks.Remove((ScaleBreak)historyItem.NewValue);
 			return ChartModel.Chart;
 		}
 		protected override object RuntimeRedo(HistoryItem historyItem) {
