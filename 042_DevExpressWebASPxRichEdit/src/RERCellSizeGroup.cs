@@ -11,14 +11,14 @@ namespace DevExpress.Web.ASPxRichEdit {
         }
         public RERCellSizeGroup(string text)
             : base(text) {
-            // This sets the launcher to true, while the designer default is false, so a false
-            // value set in markup is not persisted.
+            // This sets the launcher to true, matching the designer default, so a false
+            // value set in markup is persisted.
             ShowDialogBoxLauncher = true;
         }
         /// <summary>
-        /// The default of false does not match the state set in the constructor.
+        /// The default of true matches the state set in the constructor.
         /// </summary>
-        [DefaultValue(false)]
+        [DefaultValue(true)]
         public bool ShowDialogBoxLauncher {
             get { return base.ShowDialogBoxLauncher; }
             set { base.ShowDialogBoxLauncher = value; }
