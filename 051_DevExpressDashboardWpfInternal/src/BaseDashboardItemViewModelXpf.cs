@@ -71,7 +71,7 @@ namespace DevExpress.DashboardWpf.Internal {
 			get {
 				// In Single mode a value is always selected, so the item counts as having a
 				// selection even with an empty state.
-				if(MasterFilterMode == DashboardItemMasterFilterMode.Single)
+				if(interactivityController != null && MasterFilterMode == DashboardItemMasterFilterMode.Single)
 					return true;
 				DashboardItemState itemState = ItemState;
 				return itemState != null ? itemState.MasterFilterValues.Count > 0 || !itemState.RangeFilterState.IsEmpty : false;
