@@ -95,10 +95,9 @@ namespace DevExpress.DashboardWpf.Internal {
 					topPanel.VerticalAlignment = VerticalAlignment.Top;
 					Behavior.Grid.Children.Add(topPanel);
 					topPanel.SetValue(Grid.RowProperty, 0);
-					// Grid rows are added in creation order, not by band, so if bottom is created
-					// before center its row definition index differs from the Grid.Row value set;
-					// indexes 0 to 2 only line up once all three bands exist.
-					Behavior.Grid.RowDefinitions.Add(new RowDefinition());
+					// All three row definitions exist once any band does; a row without a band
+					// stays auto-sized, so it takes no space.
+					EnsureBandRow(0);
 				}
 				return topPanel;
 			}
@@ -108,7 +107,7 @@ namespace DevExpress.DashboardWpf.Internal {
 					centerPanel.VerticalAlignment = VerticalAlignment.Center;
 					Grid.Children.Add(centerPanel);
 					centerPanel.SetValue(Grid.RowProperty, 1);
-					Grid.RowDefinitions.Add(new RowDefinition());
+					EnsureBandRow(1);
 				}
 				return centerPanel;
 			}
@@ -116,10 +115,15 @@ namespace DevExpress.DashboardWpf.Internal {
 				bottomPanel = new StackPanel();
 				bottomPanel.VerticalAlignment = VerticalAlignment.Bottom;
 				bottomPanel.SetValue(Grid.RowProperty, 2);
-				Grid.RowDefinitions.Add(new RowDefinition());
+				EnsureBandRow(2);
 				Grid.Children.Add(bottomPanel);
 			}
 			return bottomPanel;
+		}
+		void EnsureBandRow(int index) {
+			while(Grid.RowDefinitions.Count < 3)
+				Grid.RowDefinitions.Add(new RowDefinition() { Height = GridLength.Auto });
+			Grid.RowDefinitions[index].Height = new GridLength(1, GridUnitType.Star);
 		}
 		FrameworkElement CreateContainer(RowElementViewModel element) {
 			return new ContentControl() { 
