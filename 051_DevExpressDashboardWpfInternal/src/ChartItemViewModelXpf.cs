@@ -748,6 +748,10 @@ namespace DevExpress.DashboardWpf.Internal {
 
         DateTimeMeasureUnit GetMeasureUnit() {
             switch(ChartViewModel.Argument.DateTimePresentationUnit) {
+                case DateTimePresentationUnit.Year:
+                    return DateTimeMeasureUnit.Year;
+                case DateTimePresentationUnit.Week:
+                    return DateTimeMeasureUnit.Week;
                 case DateTimePresentationUnit.Quarter:
                     return DateTimeMeasureUnit.Quarter;
                 case DateTimePresentationUnit.Month:
