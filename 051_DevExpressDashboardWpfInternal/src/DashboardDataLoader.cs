@@ -28,6 +28,7 @@ namespace DevExpress.DashboardWpf.Internal {
             List<string> itemsForLoad = itemToMasterGraph.Keys.ToList();
 
             BeginDataLoading(itemProvider, itemsForLoad);
+            try {
             while (itemsForLoad.Count > 0) {
                 // Throws if no remaining item has all masters finished, as with a cycle or a
                 // master that is not loaded, so loading stops there.
@@ -59,7 +60,9 @@ namespace DevExpress.DashboardWpf.Internal {
                 itemsForLoad.Remove(itemName);
                 loadedItems.Add(itemName);
             }
-            EndDataLoading();
+            } finally {
+                EndDataLoading();
+            }
             return loadedItems;
         }
         /// <summary>
