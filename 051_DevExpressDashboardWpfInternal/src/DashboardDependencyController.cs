@@ -113,9 +113,8 @@ namespace DevExpress.DashboardWpf.Internal {
         void FillMasterFilterItems(string itemName) {
             var items = new List<string>();
             foreach(var name in DevExpress.DashboardCommon.Native.DashboardExportModelConfigurator.GetMasterFilterItems(dashboard, itemName)) {
-                // The check is on itemName, not name, so all names are added or none, depending on
-                // whether this item is a master item.
-                if(itemProvider.GetMasterItem(itemName) != null)
+                // Only names the provider resolves as master items are added.
+                if(itemProvider.GetMasterItem(name) != null)
                     items.Add(name);
             }
             itemToMasterGraph.Add(itemName, items);
