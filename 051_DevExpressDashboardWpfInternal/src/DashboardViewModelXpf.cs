@@ -172,7 +172,7 @@ namespace DevExpress.DashboardWpf.Internal {
 					Type = DashboardPaneType.Panes,
 					Name = dashboardGroup.Name,
 					Panes = new List<DashboardPane>(),
-					Orientation = dashboardGroup.Orientation == Orientation.Vertical ? DashboardLayoutGroupOrientation.Horizontal : DashboardLayoutGroupOrientation.Vertical
+					Orientation = dashboardGroup.Orientation == Orientation.Vertical ? DashboardLayoutGroupOrientation.Vertical : DashboardLayoutGroupOrientation.Horizontal
 				};
 				foreach(var item in dashboardGroup.Items) {
 					pane.Panes.Add(GetDashboardLayout(item));
