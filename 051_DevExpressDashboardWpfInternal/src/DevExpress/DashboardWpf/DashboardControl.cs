@@ -440,6 +440,8 @@ namespace DevExpress.DashboardWpf {
 				if(DashboardWeakRef != null)
 					DashboardWeakRef.Dispose();
 			}
+			if (FullscreenDashboardViewModel != null)
+				ClearFullscreenItem();
 			// A null dashboard removes the view model entirely; no placeholder is installed here.
 			// Later calls that use DashboardViewModel without a null check, such as export, then
 			// fail.
@@ -451,8 +453,6 @@ namespace DevExpress.DashboardWpf {
 				// reloads all items that use them.
 				InvalidateAllDataSources(newValue);
 			}
-			if (FullscreenDashboardViewModel != null)
-				ClearFullscreenItem();
 			InvalidateDashboardModel();
 			InvalidateTitle();
 			// The flag is reset after each change. LoadDashboard and the Type branch of
@@ -1124,12 +1124,12 @@ namespace DevExpress.DashboardWpf {
 			int dimensionCount = dimensionIds.Length;
 			if (dimensionCount > 0) {
 				BaseDashboardItemViewModelXpf viewModelItem = GetItemModel(dashboardItemName);
-				// Only the first axis and the first dimension are read. Their first point's parent
+				// Only the first axis and its deepest dimension are read. Their first point's parent
 				// is the current drill-down level; a parent with a null UniqueValue, which is the
 				// root, means no drill-down is active.
 				string axisName = dashboardItem.GetAxisNames()[0];
 				DataAxis axis = viewModelItem.MultiDimensionalData.GetAxis(axisName);
-				DimensionDescriptor dimension = axis.Dimensions.Where(d => d.ID == dimensionIds[0]).First();
+				DimensionDescriptor dimension = axis.Dimensions.Where(d => d.ID == dimensionIds[dimensionCount - 1]).First();
 				var points = axis.GetPointsByDimension(dimension).ToList();
 				if (points.Count > 0) {
 					AxisPoint parent = points.First().Parent;
