@@ -107,12 +107,14 @@ namespace DevExpress.DashboardWpf.Internal {
 			if(saveDialog.ShowDialog()) {
 				T options = GetOptions();
 				// Size and file name are read on the calling thread; only ExportTo runs on the
-				// background task, and any exception it throws stays inside that task.
+				// background task, and any exception it throws is shown to the user on the calling thread.
 				Size size = ElementModel.GetExportSize();
 				string fileName = saveDialog.File.GetFullName();
 				Task.Factory.StartNew(() => {
 					ElementModel.ExportTo(ExportFormat, fileName, options, Title, size); 
-				});
+				}).ContinueWith(t => {
+					MessageBox.Show(t.Exception.GetBaseException().Message, Caption, MessageBoxButton.OK, MessageBoxImage.Error);
+				}, System.Threading.CancellationToken.None, TaskContinuationOptions.OnlyOnFaulted, TaskScheduler.FromCurrentSynchronizationContext());
 			}
 		}
 		public void Reset() {
