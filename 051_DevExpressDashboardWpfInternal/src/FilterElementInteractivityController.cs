@@ -60,7 +60,7 @@ namespace DevExpress.DashboardWpf.Internal {
 								}
 							}
 							if(axisPoints.Count > 0) {
-								masterFilterValues.Add(mDData.CreateTuple(axisPoints));
+								masterFilterValues.AddRange(axisPoints.Select(p => new AxisPointTuple(p)));
 							}
 						}
 					}
