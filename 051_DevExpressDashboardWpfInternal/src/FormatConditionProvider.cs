@@ -90,17 +90,21 @@ namespace DevExpress.DashboardWpf.Internal {
 					format.Background = new SolidColorBrush(ColorHelper.FromARGB(style.Color.Value));
 				if(style.FontSize > 0)
 					format.FontSize = style.FontSize;
-				// The enum value is compared by equality, not as flags, so a combined style such
-				// as Bold|Italic matches none of these branches and ends up Normal/Normal with no
-				// decoration.
+				// The enum value is tested as flags, so a combined style such as Bold|Italic
+				// applies each of its parts.
 				if(style.FontStyle != null) {
 					System.Drawing.FontStyle fontStyle = (System.Drawing.FontStyle)style.FontStyle.Value;
-					format.FontStyle = fontStyle == System.Drawing.FontStyle.Italic ? FontStyles.Italic : FontStyles.Normal;
-					format.FontWeight = fontStyle == System.Drawing.FontStyle.Bold ? FontWeights.Bold : FontWeights.Normal;
-					if(fontStyle == System.Drawing.FontStyle.Underline)
+					bool isUnderline = (fontStyle & System.Drawing.FontStyle.Underline) != 0;
+					format.FontStyle = (fontStyle & System.Drawing.FontStyle.Italic) != 0 ? FontStyles.Italic : FontStyles.Normal;
+					format.FontWeight = (fontStyle & System.Drawing.FontStyle.Bold) != 0 ? FontWeights.Bold : FontWeights.Normal;
+					if(isUnderline)
 						format.TextDecorations = System.Windows.TextDecorations.Underline;
-					if(fontStyle == System.Drawing.FontStyle.Strikeout)
-						format.TextDecorations = System.Windows.TextDecorations.Strikethrough;
+					if((fontStyle & System.Drawing.FontStyle.Strikeout) != 0) {
+						TextDecorationCollection decorations = new TextDecorationCollection(System.Windows.TextDecorations.Strikethrough);
+						if(isUnderline)
+							decorations.Add(System.Windows.TextDecorations.Underline);
+						format.TextDecorations = decorations;
+					}
 				}
 				if(!string.IsNullOrEmpty(style.FontFamily))
 					format.FontFamily = new FontFamily(style.FontFamily);
@@ -211,9 +215,8 @@ namespace DevExpress.DashboardWpf.Internal {
 				bool isEquals = x.FixedColors.Count == y.FixedColors.Count;
 				if(isEquals) {
 					foreach(var pair in x.FixedColors) {
-						// Indexing y by x's keys throws when the counts match but the key sets
-						// differ.
-						isEquals = pair.Value.Equals(y.FixedColors[pair.Key]);
+						// A key of x that is missing from y makes the conditions unequal.
+						isEquals = y.FixedColors.ContainsKey(pair.Key) && pair.Value.Equals(y.FixedColors[pair.Key]);
 						if(!isEquals)
 							return isEquals;
 					}
