@@ -105,7 +105,7 @@ namespace DevExpress.DashboardWpf.Internal {
 			// The pattern is chosen from the range bounds and the current thread culture, so
 			// labels follow the user's locale.
 			var nf =  DevExpress.DashboardCommon.Native.NumericFormatter.CreateInstance(System.Threading.Thread.CurrentThread.CurrentCulture, GaugeRangeModel.MinRangeValue, GaugeRangeModel.MaxRangeValue);
-			return string.Format("{{0:{0}}}", (object)nf.GetFormatPattern(GaugeRangeModel.MinRangeValue - GaugeRangeModel.MinRangeValue)); 
+			return string.Format("{{0:{0}}}", (object)nf.GetFormatPattern(GaugeRangeModel.MaxRangeValue - GaugeRangeModel.MinRangeValue)); 
 		}
 	}
 }
