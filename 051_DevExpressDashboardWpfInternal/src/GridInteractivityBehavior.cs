@@ -191,8 +191,11 @@ namespace DevExpress.DashboardWpf.Internal {
             selection.CollectionChanged -= OnSelectionChanged;
 
             selection = new ObservableCollectionCore<int>();
-            foreach(object[] values in ItemState.MasterFilterValues)
-                selection.Add(Controller.GetValueIndex(values));
+            foreach(object[] values in ItemState.MasterFilterValues) {
+                var index = Controller.GetValueIndex(values);
+                if(index != -1)
+                    selection.Add(index);
+            }
         }
 
         public override void EndUpdate() {
@@ -224,8 +227,8 @@ namespace DevExpress.DashboardWpf.Internal {
                     ItemState.MasterFilterValues.AddRange(GetValues(selection));
                     break;
                 case NotifyCollectionChangedAction.Replace:
-                    // Index-based edits assume MasterFilterValues lines up one-to-one with the
-                    // selection; an earlier -1 row that was skipped would shift them.
+                    // Index-based edits rely on MasterFilterValues lining up one-to-one with the
+                    // selection, which BeginUpdate keeps by adding no -1 row.
                     ItemState.MasterFilterValues.RemoveRange(e.OldStartingIndex, e.OldItems.Count);
                     ItemState.MasterFilterValues.InsertRange(e.NewStartingIndex, GetValues(e.NewItems));
                     break;
