@@ -434,9 +434,9 @@ namespace DevExpress.DashboardWpf.Internal {
         int IGridInteractivityClient.GetValueIndex(object[] value) {
             if(mdData != null && dataSource != null) {
                 // The value is looked up on the first target axis; the first matching row index is
-                // returned. It returns -1 only when data is not loaded.
+                // returned. It returns -1 when data is not loaded or no row matches.
                 AxisPoint point = mdData.GetAxisPointByUniqueValues(TargetAxis.First(), value);
-                return dataSource.GetRowIndices(new AxisPoint[] { point }).First();
+                return dataSource.GetRowIndices(new AxisPoint[] { point }).DefaultIfEmpty(-1).First();
             }
             return -1;
         }
