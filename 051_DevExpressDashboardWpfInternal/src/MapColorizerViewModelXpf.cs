@@ -52,10 +52,10 @@ namespace DevExpress.DashboardWpf.Internal {
 		public virtual DoubleCollection RangeStops { get; set; }
 		public virtual string AttributeName { get; set; }
 		/// <summary>
-		/// Three stops make two ranges, 0.5 to 1.5 and 1.5 to 2.5, which match the losing, equal
-		/// and winning colours that the delta indicator values fall into.
+		/// Four stops make three ranges, -0.5 to 0.5, 0.5 to 1.5 and 1.5 to 2.5, which match the
+		/// losing, equal and winning colours that the delta indicator values fall into.
 		/// </summary>
-		List<double> DeltaRangeStops = new List<double>() { 0.5, 1.5, 2.5 };
+		List<double> DeltaRangeStops = new List<double>() { -0.5, 0.5, 1.5, 2.5 };
 		public MapColorizerViewModelXpf(IMapResourceSearcher searcher) {
 			this.searcher = searcher;
 		}
