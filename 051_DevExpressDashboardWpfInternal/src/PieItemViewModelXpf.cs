@@ -243,8 +243,7 @@ namespace DevExpress.DashboardWpf.Internal {
 						// index 1 is the series, index 0 the argument.
 						if(value.AxisPoints.Count == 2) {
 							PieItem pieItem = pieCache[value.AxisPoints[1]];
-							PiePointItem piePointItem = null;
-							if(pointCache.TryGetValue(value.AxisPoints[0], out piePointItem)) {
+							foreach(PiePointItem piePointItem in pointCache.Values.Where(x => x.Pie == pieItem && value.AxisPoints[0].Equals(x.AxisPoint))) {
 								piePointItem.IsSelected = true;
 								selected.Add(piePointItem);
 							}
