@@ -36,6 +36,7 @@ namespace DevExpress.DashboardWpf.Internal {
 		/// Applies a default single selection each time data arrives.
 		/// </summary>
 		public override void OnDataLoaded(MultiDimensionalData mDData) {
+			base.OnDataLoaded(mDData);
 			SetDefaultSingleMasterFilter(mDData);
 		}
 
