@@ -92,12 +92,12 @@ namespace DevExpress.DashboardWpf.Internal
             get { return AxisPoint.Parent != null ? AxisPoint.DisplayText : DashboardLocalizer.GetString(DashboardStringId.FilterCtrlTreeView_AllItemsCaption); }
         }
         /// <summary>
-        /// The root item is given ID -2 and parentless items get ParentID -1, so the root never
-        /// matches another item's parent ID.
+        /// The root item is given ID -2 and ParentID -1; first-level items get ParentID -2, so they
+        /// sit beneath the root.
         /// </summary>
         public override int ID { get { return AxisPoint.Parent == null ? -2 : AxisPoint.Index; } }
 
-        public override int ParentID { get { return AxisPoint.Parent != null ? AxisPoint.Parent.Index : -1; } }
+        public override int ParentID { get { return AxisPoint.Parent != null ? (AxisPoint.Parent.Parent == null ? -2 : AxisPoint.Parent.Index) : -1; } }
         bool? isChecked = null;
         public override bool? IsChecked
         {
