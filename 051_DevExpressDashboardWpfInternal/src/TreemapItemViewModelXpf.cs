@@ -81,8 +81,8 @@ namespace DevExpress.DashboardWpf.Internal
                 {
                     ProcessMouseDoubleClick(eventArgs, axisPointTuple);
                     // Blocks the click handling of the following mouse-up, so a double-click that
-                    // drilled down does not also change the selection. Reset only on the next data
-                    // load.
+                    // drilled down does not also change the selection. Reset by that mouse-up or
+                    // by the next data load.
                     suppressInteractivity = true;
                 }
             }
@@ -96,6 +96,7 @@ namespace DevExpress.DashboardWpf.Internal
                 TreeMapControl treeMapControl = (TreeMapControl)args.Sender;
                 ProcessMouseClick(GetAxisPointTuples(treeMapControl, eventArgs.GetPosition(treeMapControl), false));
             }
+            suppressInteractivity = false;
             RaiseMouseUp(() => GetDataPointInfo(args));
         }
         public void OnTreeMapMouseMove(ItemMouseEventArgs args)
