@@ -70,16 +70,6 @@ namespace DevExpress.EasyTest.Framework {
                 foreach(string applicationName in applicationNames) {
                     if(isAborted)
                         throw new WarningException("Test(s) aborted");
-                    // ActionsMapCore is shared Options state rebuilt for each application while
-                    // threads are only created, not started, so after the loop it holds only the
-                    // entries for the last application.
-                    Options.ActionsMapCore.Clear();
-                    if(Options.ActionsMap.Count > 0) {
-                        foreach(var ac in Options.ActionsMap) {
-                            if(ac.AppName == applicationName)
-                                Options.ActionsMapCore.Add(ac.OldAction, ac);
-                        }
-                    }
                     // Copy of the loop variable for the inner lambda. Under C# 4 compilers a
                     // foreach variable is shared across iterations, so the lambda must read this
                     // copy to get its own application name; applicationName in the outer call is
@@ -88,6 +78,17 @@ namespace DevExpress.EasyTest.Framework {
                     var appThread = new Thread(delegate () {
                         ThreadExecutor(applicationName, () =>
                         {
+                            // ActionsMapCore is shared Options state, so it is rebuilt for this
+                            // application when its thread starts.
+                            lock(actionsMapLock) {
+                                Options.ActionsMapCore.Clear();
+                                if(Options.ActionsMap.Count > 0) {
+                                    foreach(var ac in Options.ActionsMap) {
+                                        if(ac.AppName == localApplicationName)
+                                            Options.ActionsMapCore.Add(ac.OldAction, ac);
+                                    }
+                                }
+                            }
                             TestState testState = RunApplicationTest(scriptFileName, workingDirectory, fileSource, localApplicationName);
                             // A test that ends in Warning is rerun once with a fresh log when
                             // RepeatWarningTest is set, unless the test was aborted meanwhile.
@@ -132,6 +133,7 @@ namespace DevExpress.EasyTest.Framework {
         }
 
         ConcurrentDictionary<string, Exception> threadExceptions = new System.Collections.Concurrent.ConcurrentDictionary<string, Exception>();
+        readonly object actionsMapLock = new object();
 
         void OnTestStarted(string testName, string scriptFileName) {
             if(TestStarted != null)
