@@ -167,9 +167,9 @@ namespace DevExpress.Web.Bootstrap {
 			set { SetObjectProperty("BarWidthInternal", null, value); }
 		}
 		/// <summary>
-		/// Copying goes through the public properties, so an unset source value arrives here as -1
-		/// and is stored explicitly. After Assign, the target writes barPadding and barWidth as -1
-		/// where the source wrote nothing.
+		/// Padding and width are copied through the nullable internal values, so an unset source
+		/// value stays unset in the target. After Assign, the target writes no barPadding or
+		/// barWidth where the source wrote nothing.
 		/// </summary>
 		public override void Assign(global::DevExpress.Web.CollectionItem source) {
 			base.Assign(source);
@@ -180,8 +180,8 @@ namespace DevExpress.Web.Bootstrap {
 				this.CornerRadius = s.CornerRadius;
 				this.MinBarSize = s.MinBarSize;
 				this.ValueField = s.ValueField;
-				this.BarPadding = s.BarPadding;
-				this.BarWidth = s.BarWidth;
+				this.BarPaddingInternal = s.BarPaddingInternal;
+				this.BarWidthInternal = s.BarWidthInternal;
 			}
 		}
 		public override void CollectCustomProperties(List<JsonPropertyInfo> jsonPropertiesInfo) {
