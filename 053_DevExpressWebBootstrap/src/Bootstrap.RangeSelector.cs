@@ -246,7 +246,7 @@ namespace DevExpress.Web.Bootstrap {
 	}
 
 	public class BootstrapRangeSelectorChart: JsonProperties, IDesignTimePropertiesOwner, IDataSourceViewSchemaAccessor {
-		internal const VizPalette DefaultPalette = VizPalette.Material;
+		internal const VizPalette DefaultPalette = VizPalette.Office;
 		internal static readonly decimal DefaultMinBarWidth = default(decimal);
 		internal static readonly decimal DefaultBottomIndent = default(decimal);
 		internal static readonly decimal DefaultTopIndent = 0.1M;
@@ -258,9 +258,8 @@ namespace DevExpress.Web.Bootstrap {
 		BootstrapRangeSelectorChartValueAxis valueAxisSettings;
 
 		/// <summary>
-		/// Sets Office right away, and Office differs from DefaultPalette (Material). A new chart
-		/// therefore reports Office and holds it as a stored value rather than falling back to the
-		/// declared default.
+		/// Sets Office right away, which matches DefaultPalette. A new chart therefore reports
+		/// Office, the same value as the declared default.
 		/// </summary>
 		public BootstrapRangeSelectorChart(IPropertiesOwner owner): base(owner) {
 			Palette = VizPalette.Office;
@@ -316,6 +315,15 @@ namespace DevExpress.Web.Bootstrap {
 		public VizPalette Palette {
 			get { return (VizPalette)GetEnumProperty("Palette", DefaultPalette); }
 			set { SetEnumProperty("Palette", DefaultPalette, value); }
+		}
+		/// <summary>
+		/// The client's own palette is Material, so palette is compared with Material, not with
+		/// DefaultPalette, and Office is still sent.
+		/// </summary>
+		public override void CollectCustomProperties(List<Internal.JsonPropertyInfo> jsonPropertiesInfo) {
+			base.CollectCustomProperties(jsonPropertiesInfo);
+			int paletteIndex = jsonPropertiesInfo.FindIndex(p => p.Name == "palette");
+			jsonPropertiesInfo[paletteIndex] = new Internal.JsonPropertyInfo("palette", () => Palette, VizPalette.Material);
 		}
 		/// <summary>
 		/// Serialized under the client option name "commonSeriesSettings" rather than the property
