@@ -258,7 +258,7 @@ namespace DevExpress.Web.Bootstrap {
         protected override void PopulateCssClassesList(List<string> list) {
             base.PopulateCssClassesList(list);
             list.AddRange(new List<string>{
-                "Content", "Card", "CardHeader", "CardFooter", "CommandItem", "SelectedCard", "FocusedCard",
+                "Content", "Card", "CardHeader", "CardFooter", "CommandItem", "SelectedCard", "FocusedCard", "ErrorCard",
                 "EditFormCard", "EmptyCard", "HeaderPanel", "Header", "SummaryPanel", "SummaryItem",
                 "CTShowSummaryPanel","CTShowHeaderPanel","CTShowCardHeader", "CTShowCardFooter"
             });
