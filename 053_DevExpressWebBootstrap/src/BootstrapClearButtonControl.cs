@@ -38,8 +38,8 @@ namespace DevExpress.Web.Bootstrap {
 			return false;
 		}
 		protected override bool HasIconControl() {
-			// A disabled clear button renders no icon at all, leaving an empty element.
-			return !IsDisabled && base.HasIconControl();
+			// A disabled clear button still renders its icon.
+			return base.HasIconControl();
 		}
 	}
 }
