@@ -444,7 +444,7 @@ namespace DevExpress.Web.Bootstrap {
 		[PersistenceMode(PersistenceMode.Attribute), Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), EditorBrowsable(EditorBrowsableState.Never)]
 		public new Margins PopupMargins {
 			get { return base.PopupMargins; }
-			set { PopupMargins = value; }
+			set { base.PopupMargins = value; }
 		}
 	}
 
