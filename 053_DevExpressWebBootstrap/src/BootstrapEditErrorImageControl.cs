@@ -40,7 +40,7 @@ namespace DevExpress.Web.Bootstrap {
 				bool showErrorFrame = (Edit.DesignMode && Edit.ShowErrorFrame) || !Edit.IsValid;
 				if(showErrorFrame) {
 					// An empty error text sets no title rather than an empty one.
-					if(Edit.ValidationSettings.ErrorText != "") Attributes["title"] = Edit.HtmlEncode(Edit.ValidationSettings.ErrorText);
+					if(Edit.ValidationSettings.ErrorText != "") Attributes["title"] = Edit.ValidationSettings.ErrorText;
 				} else
 					BootstrapRenderUtils.SetRenderState(this, BootstrapRenderState.Hidden);
 			}
