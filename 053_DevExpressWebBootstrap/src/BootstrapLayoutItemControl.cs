@@ -171,6 +171,7 @@ namespace DevExpress.Web.Bootstrap {
         /// </summary>
         protected void CreateNestedControlCellContent(WebControl parent) {
             BootstrapLayoutItemNestedControlsContainer nestedControlsContainer = new BootstrapLayoutItemNestedControlsContainer(LayoutItem);
+            NestedControlCell = nestedControlsContainer as WebControl;
             parent.Controls.Add(nestedControlsContainer);
 
             nestedControlsContainer.Controls.Add(LayoutItem.NestedControlContainer);
@@ -273,8 +274,7 @@ namespace DevExpress.Web.Bootstrap {
             if (IsHelpTextExists()) {
                 PrepareInternalNestedControlTable();
             }
-            // NestedControlCell is never assigned in this class and stays null after
-            // ClearControlFields.
+            // NestedControlCell is the wrapper created in CreateNestedControlCellContent.
             if(LayoutItem.AllowEllipsisInText) {
                 RenderUtils.AllowEllipsisInText(NestedControlCell, true);
             }
