@@ -154,7 +154,7 @@ namespace DevExpress.Web.Bootstrap {
                     RenderUtils.SetVisibility(CaptionControl, isVisible, true);
                 RenderUtils.SetVisibility(ListContainer ?? ListControl, isVisible, true);
             }
-            RenderUtils.AppendDefaultDXClassName(ListContainer ?? ListControl, ListBox.CssClasses.GetListBoxCssClass());
+            RenderUtils.AppendDefaultDXClassName(isStandAloneControlNeeded ? this as WebControl : ListContainer ?? ListControl, ListBox.CssClasses.GetListBoxCssClass());
         }
         protected void PrepareFocusableControl() {
             short tabIndex = ListBox.TabIndex;
