@@ -58,6 +58,7 @@ namespace DevExpress.Web.Bootstrap {
         public static void PrepareControl(Control control, Type dataType) {
             // Only enum types fill a combo box, with one entry per value, its name as text and the
             // value itself.
+            if(dataType != null) dataType = Nullable.GetUnderlyingType(dataType) ?? dataType;
             if(control is ASPxComboBox && dataType != null && dataType.IsEnum)
                 PrepareComboBox((ASPxComboBox)control, dataType);
         }
