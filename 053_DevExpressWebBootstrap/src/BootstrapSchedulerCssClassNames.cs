@@ -212,10 +212,10 @@ namespace DevExpress.Web.Bootstrap {
         }
 
         protected internal string GetTokenCssClassForRender() {
-            // The Token class goes through the icon render path, like the Icon* keys below and
-            // unlike the other non-icon parts of this class. Keep that in mind before changing how
+            // The Token class goes through the plain render path, like the other non-icon parts of
+            // this class and unlike the Icon* keys below. Keep that in mind before changing how
             // tokens are rendered.
-            return GetIconCssClassForRender(TokenKey);
+            return GetCssClassForRender(TokenKey);
         }
 
         protected internal string GetIconShowPopupCssClassForRender() {
