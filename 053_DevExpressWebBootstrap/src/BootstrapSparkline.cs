@@ -460,8 +460,8 @@ namespace DevExpress.Web.Bootstrap {
 				// System classes are appended before the author's CssClass, so the page author's
 				// class comes last in the class list.
 				RenderUtils.AppendDefaultDXClassName(this, SparklineSystemCssClass);
-				// The disabled class is added only when this inner control itself is disabled.
-				if(!Enabled) 
+				// The disabled class is added when the owning sparkline is disabled.
+				if(!sparkline.Enabled) 
 					RenderUtils.AppendDefaultDXClassName(this, DXCssClasses.Disabled);
 				RenderUtils.AppendDefaultDXClassName(this, BootstrapTouchUICssClasses.WidgetContainer);
 				RenderUtils.AppendDefaultDXClassName(this, sparkline.CssClass);
