@@ -71,7 +71,7 @@ namespace DevExpress.Web.Bootstrap {
 		}
 		
 		protected override void CreateControlHierarchy() {
-			if(!string.IsNullOrEmpty(SpinEditBase.Caption))
+			if(!string.IsNullOrEmpty(Caption))
 				CaptionControl = new BootstrapEditCaptionControl(SpinEditBase.HtmlEncode(Caption), SpinEditBase.GetAssociatedControlID(), HiddenCaption, SpinEditBase.HtmlEncode(RequiredMark), SpinEditBase.HtmlEncode(OptionalMark));
 
 			bool captionBefore = CaptionPosition == BootstrapCaptionPosition.Before;
