@@ -101,9 +101,9 @@ namespace DevExpress.Web.Bootstrap.Internal {
 				// client-side when the control asks for it or when the tab is hidden, so it can be
 				// shown again later.
 				RenderUtils.SetVisibility(GetTabControl(iterator, false), tabItem.IsActive ? false : isVisible, this.TabControl.UseClientSideVisibility(tabItem) || !isVisible);
-				// The active item shows only for an active, enabled, visible tab. When a disabled
-				// active tab is visible, neither of its two items is shown.
-				RenderUtils.SetVisibility(GetTabControl(iterator, true), tabItem.IsActive && tabItem.ClientEnabled && isVisible, this.TabControl.UseClientSideVisibility(tabItem) || (tabItem.IsActive && !isVisible));
+				// The active item shows only for an active, visible tab, whether it is enabled
+				// or not.
+				RenderUtils.SetVisibility(GetTabControl(iterator, true), tabItem.IsActive && isVisible, this.TabControl.UseClientSideVisibility(tabItem) || (tabItem.IsActive && !isVisible));
 			}
 			BootstrapRenderUtils.SetRenderElement(this, BootstrapRenderElement.Nav, BootstrapRenderElement.NavTabs);
 			if(this.TabControl.TabAlign == TabAlign.Justify) {
