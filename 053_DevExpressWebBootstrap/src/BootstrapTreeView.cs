@@ -362,7 +362,7 @@ namespace DevExpress.Web.Bootstrap {
         }
         /// <summary>
         /// Fresh Bootstrap arguments are built only when a handler exists. The handler gets a new
-        /// args object, so changes it makes do not reach the caller's original instance.
+        /// args object; only a Cancel it sets is copied back to the caller's instance.
         /// </summary>
         protected internal override void OnNodeClick(TreeViewNodeEventArgs e) {
             BootstrapTreeViewNodeEventHandler handler = (BootstrapTreeViewNodeEventHandler)Events[EventNodeClick];
@@ -375,10 +375,11 @@ namespace DevExpress.Web.Bootstrap {
             BootstrapTreeViewNodeCancelEventHandler handler = (BootstrapTreeViewNodeCancelEventHandler)Events[EventExpandedChanging];
             if(handler != null) {
                 // The cancel args are cast to the node event args to reach Node. A Cancel set by
-                // the handler stays on the new object, and the caller's reference never sees it
-                // because e is not passed by ref.
+                // the handler is copied back to the caller's args after the handler runs.
+                TreeViewNodeCancelEventArgs originalArgs = e;
                 e = new BootstrapTreeViewNodeCancelEventArgs((BootstrapTreeViewNode)((TreeViewNodeEventArgs)e).Node);
                 handler(this, (BootstrapTreeViewNodeCancelEventArgs)e);
+                originalArgs.Cancel = e.Cancel;
             }
         }
         protected internal override void OnExpandedChanged(TreeViewNodeEventArgs e) {
