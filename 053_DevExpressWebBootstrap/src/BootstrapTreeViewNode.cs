@@ -200,9 +200,9 @@ namespace DevExpress.Web.Bootstrap {
 		protected internal override int Depth {
 			get {
 				// A top-level node of a lazily populated batch has no Parent yet but carries its
-				// parent's index path, so it reports depth 1.
+				// parent's index path, so it reports the number of segments in that path.
 				if(Parent == null && !String.IsNullOrEmpty(ParentIndexPath))
-					return 1;
+					return ParentIndexPath.Split('_').Length;
 				return base.Depth;
 			}
 		}
