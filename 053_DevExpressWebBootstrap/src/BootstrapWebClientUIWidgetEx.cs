@@ -19,18 +19,17 @@ namespace DevExpress.Web.Bootstrap {
 		internal const PaletteExtensionMode DefaultPaletteExtensionMode = PaletteExtensionMode.Blend;
 		BootstrapUIWidgetExportSettings exportSettings;
 		public BootstrapWebClientUIWidgetEx() {
-			// Office differs from DefaultPalette, so this assignment is stored in state rather
-			// than falling back to the default.
+			// Office is the property's own default, so this assignment stores nothing in state.
 			Palette = VizPalette.Office;
 		}
 		#region Properties
 		[
 		AutoFormatDisable, Category("Appearance"),
-		DefaultValue(DefaultPalette),
+		DefaultValue(VizPalette.Office),
 		Description("")
 ]		public virtual VizPalette Palette {
-			get { return (VizPalette)GetEnumProperty("Palette", DefaultPalette); }
-			set { SetEnumProperty("Palette", DefaultPalette, value); }
+			get { return (VizPalette)GetEnumProperty("Palette", VizPalette.Office); }
+			set { SetEnumProperty("Palette", VizPalette.Office, value); }
 		}
 		[
 		AutoFormatDisable, Category("Appearance"),
