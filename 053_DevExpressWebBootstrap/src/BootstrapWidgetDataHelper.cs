@@ -225,7 +225,9 @@ namespace DevExpress.Web.Bootstrap.Internal {
 	using DevExpress.Utils;
 	using DevExpress.Web.Internal;
 	public class JsonNestedProperties: IJsonCompositeProperty, IJSONCustomObject {
-		public JsonNestedProperties() { }
+		public JsonNestedProperties() {
+			PropertiesInfo = new List<JsonPropertyInfo>();
+		}
 		public JsonNestedProperties(List<JsonPropertyInfo> collection) {
 			PropertiesInfo = new List<JsonPropertyInfo>(collection);
 		}
@@ -345,11 +347,12 @@ namespace DevExpress.Web.Bootstrap.Internal {
 				if(property.ValueGetter != null) {
 					object value = property.ValueGetter();
 					object defaultValue = property.DefaultValue;
-					// Script values are compared by script text. The cast assumes the default is
-					// also a JSONScriptValue.
+					// Script values are compared by script text. The default is unwrapped only
+					// when it is also a JSONScriptValue.
 					if(value is JSONScriptValue) {
 						value = ((JSONScriptValue)value).JSScript;
-						defaultValue = ((JSONScriptValue)defaultValue).JSScript;
+						if(defaultValue is JSONScriptValue)
+							defaultValue = ((JSONScriptValue)defaultValue).JSScript;
 					}
 					if(object.Equals(value, defaultValue) || IsEmptyCollection(value))
 						propertiesInfo.RemoveAt(i);
