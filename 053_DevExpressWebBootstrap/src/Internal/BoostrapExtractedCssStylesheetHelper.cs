@@ -12,7 +12,7 @@ namespace DevExpress.Web.Bootstrap.Internal {
         /// </summary>
         public static Hashtable GetLabelsForeColorCssRules(BootstrapSchedulerStorage storage) {
             return GetCollectionColorCssRules(storage.Appointments.Labels, "alc",
-                l => Color.Black,
+                l => l.GetColor(),
                 c => {
                     Hashtable table = new Hashtable();
                     table.Add("c", Web.Internal.ColorUtils.ToHexColor(c));
