@@ -14,10 +14,10 @@ namespace DevExpress.Web.Bootstrap.Internal {
 			get { return !this.Menu.IsMainMenu(ParentItem); }
 		}
 		protected string AppearanceCssClass {
-			// Drop-down separators use the divider class; main-menu separators use the active
+			// Drop-down separators use the divider class; main-menu separators use the disabled
 			// state class.
 			get { return IsDropDownMenuSeparator ? BootstrapRenderUtils.RenderElementCssClasses[BootstrapRenderElement.Divider].ToString()
-					: BootstrapRenderUtils.RenderStateCssClasses[BootstrapRenderState.Active].ToString(); }
+					: BootstrapRenderUtils.RenderStateCssClasses[BootstrapRenderState.Disabled].ToString(); }
 		}
 		protected override bool HasRootTag() {
 			return true;
