@@ -56,7 +56,7 @@ namespace DevExpress.ExpressApp.Mobile.Editors {
                     // script receives a real object literal; dataSourceUrl is inserted unquoted
                     // because it is already a client expression.
                     button.OnClick = string.Format("DevExpress.ExpressApp.Mobile.navigateToView({{ viewId: '{0}', dataSourceUrl: {1}, listViewCaption: '{2}', actionId: '{3}', actionParameter: null, $model:$model, $global:$global, $functions:$functions }});",
-                        window.Id, dataSourceUrl, e.LocalizedValue, ActionId);
+                        window.Id, dataSourceUrl, (e.LocalizedValue ?? "").Replace("\\", "\\\\").Replace("'", "\\'"), ActionId);
                 }
                 StackPanel panel = new StackPanel();
                 panel.Components = new List<Component>() { button };
