@@ -78,9 +78,12 @@ namespace DevExpress.ExpressApp.Mobile.Editors {
             // wraps the row in an items array to make the same path valid.
             foreach (CalculatedField field in groupItem.ClientModelManager.Properties.Values) {
                 if (field.Getter != null) {
-                    // Because the prefix is prepended in place, calling this twice on the same
-                    // fields would prepend it twice.
-                    field.Getter = "$data = { items: [$data] };" + field.Getter;
+                    // Because the prefix is prepended in place, it is added only when the getter
+                    // does not already start with it.
+                    const string wrapPrefix = "$data = { items: [$data] };";
+                    if (!field.Getter.StartsWith(wrapPrefix, StringComparison.Ordinal)) {
+                        field.Getter = wrapPrefix + field.Getter;
+                    }
                     modelDataSource.CalculatedFields.Add(field);
                 }
             }
