@@ -41,7 +41,7 @@ namespace DevExpress.ExpressApp.Mobile.Editors {
 			foreach(LookupItem item in DataSource) {
 				// Builds a client switch from stored type name to title, e.g. case 'My.Type':
 				// return { text:'My Type'};
-				cases.Add(String.Format(@"case {0}: return {{ text:'{1}'}};", item != null ? "'" + item.Value + "'" : "null", item.Title));
+				cases.Add(String.Format(@"case {0}: return {{ text:'{1}'}};", item != null ? "'" + item.Value + "'" : "null", item.Title?.Replace("\\", "\\\\").Replace("'", "\\'")));
 			}
 			return string.Format(@"switch({0}) {{ {1} }}", BindToCurrentObjectPropertyCheckForNull(), string.Concat(cases));
 		}
