@@ -52,6 +52,14 @@ namespace DevExpress.ExpressApp.Mobile {
 			}
 			return store;
 		}
+		IDictionary<string, object> FindDerivedObjectStore(string keyMemberName, object keyValue, Type declaredType) {
+			foreach(IDictionary<string, object> item in this.store) {
+				if(declaredType.IsAssignableFrom(DeserializeType(item[ObjectTypeKey])) && object.Equals(item[keyMemberName], keyValue)) {
+					return item;
+				}
+			}
+			return null;
+		}
 		IMemberInfo GetMemberInfo(string propertyName, ITypeInfo loadedObjectTypeInfo) {
 			IMemberInfo memberInfo = loadedObjectTypeInfo.FindMember(propertyName);
 			if(memberInfo == null) {
@@ -122,7 +130,7 @@ ExceptionId.UnableToPerformTheRequestedOperationEntityMemberIsMissed, propertyNa
 				// that object's own store entry.
 				if(keyValue.Value != null && typeof(IXPSimpleObject).IsAssignableFrom(memberInfo.MemberType)) {
 					IMemberInfo keyMemberInfo = memberInfo.MemberTypeInfo.KeyMember;
-					IDictionary<string, object> childObjectPreviousStateData = FindObjectStore(keyMemberInfo.Name, keyValue.Value, memberInfo.MemberType);
+					IDictionary<string, object> childObjectPreviousStateData = FindObjectStore(keyMemberInfo.Name, keyValue.Value, memberInfo.MemberType) ?? FindDerivedObjectStore(keyMemberInfo.Name, keyValue.Value, memberInfo.MemberType);
 					object childObject = LoadObject(childObjectPreviousStateData, os);
 					RestoreValue(memberInfo, targetObject, childObject, ref isObjectChanged);
 				}
