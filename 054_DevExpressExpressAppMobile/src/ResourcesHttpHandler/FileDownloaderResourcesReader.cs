@@ -52,7 +52,7 @@ namespace DevExpress.ExpressApp.Mobile.ResourcesHttpHandler {
 						return true;
 					}
 					if(!TryReadResourceFromCache(resourceName, out contents)) {
-						if(hasPermissionsToDownloadData && HasPermissionsToWriteDataToCache()) {
+						if(hasPermissionsToDownloadData) {
 							bool modeWorked = false;
 							String urlWebRegistrationServer = path.Replace(urlPath, String.Empty);
 							// Underscores in the resource name become path separators in the
@@ -72,7 +72,7 @@ namespace DevExpress.ExpressApp.Mobile.ResourcesHttpHandler {
 							catch {
 								contents = CreateEmptyContent(urlPath);
 							}
-							if(modeWorked) {
+							if(modeWorked && HasPermissionsToWriteDataToCache()) {
 								SaveResourceToCache(resourceName, contents);	
 							}
 						}
