@@ -30,7 +30,7 @@ namespace DevExpress.ExpressApp.Mobile.ResourcesHttpHandler {
 					FileInfo fileInfo = new FileInfo(possibleFile);
 					// The prefix check keeps paths that leave the configured folder, for example
 					// through "..", from being read.
-					if (fileInfo.Exists && fileInfo.FullName.StartsWith(additionalStaticDirectoryFullPath)) {
+					if (fileInfo.Exists && fileInfo.FullName.StartsWith(additionalStaticDirectoryFullPath.TrimEnd(Path.DirectorySeparatorChar) + Path.DirectorySeparatorChar)) {
 						contents = File.ReadAllBytes(possibleFile);
 						return true;
 					}
