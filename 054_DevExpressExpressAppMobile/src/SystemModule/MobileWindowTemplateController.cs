@@ -34,7 +34,7 @@ namespace DevExpress.ExpressApp.Mobile.SystemModule {
                     listViewCaption.DefaultValue = null;
                     ModelProperty captionProperty = viewModelManager.RegisterProperty("ListViewCaptionData");
                     captionProperty.Getter =
-                        $@"if($model.ListViewCaption != null) {{ return $model.ListViewCaption; }} return '{args.LocalizedValue}' ";
+                        $@"if($model.ListViewCaption != null) {{ return $model.ListViewCaption; }} return '{EscapeScriptString(args.LocalizedValue)}' ";
                     caption = viewModelManager.BindToModel(captionProperty.Name);
                 }
                 if(view is DetailView) {
@@ -52,7 +52,7 @@ namespace DevExpress.ExpressApp.Mobile.SystemModule {
                         ModelProperty captionProperty = viewModelManager.RegisterProperty("CaptionView");
                         // With no current object, or an empty formatted caption, the localized
                         // view caption is shown.
-                        captionProperty.Getter = $@"if($model.CurrentObject) {{ var result = '{objectFormatter}'; if(result) return result; }} return '{args.LocalizedValue}' ";
+                        captionProperty.Getter = $@"if($model.CurrentObject) {{ var result = '{objectFormatter}'; if(result) return result; }} return '{EscapeScriptString(args.LocalizedValue)}' ";
                         caption = viewModelManager.BindToModel(captionProperty.Name);
                     }
                     else {
@@ -65,6 +65,9 @@ namespace DevExpress.ExpressApp.Mobile.SystemModule {
             }
             // Windows without a view use the base caption.
             return base.GetWindowCaption(formText);
+        }
+        private static string EscapeScriptString(string value) {
+            return value == null ? value : value.Replace("\\", "\\\\").Replace("'", "\\'");
         }
         protected virtual void OnCustomizeLocalizedValue(LocalizeValueEventArgs args) {
             if(CustomizeLocalizedValue != null) {
