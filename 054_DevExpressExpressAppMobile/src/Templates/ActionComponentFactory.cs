@@ -143,7 +143,7 @@ namespace DevExpress.ExpressApp.Mobile.Templates {
                 if(!string.IsNullOrEmpty(script)) {
                     var localizeActionPropertyEventArgs = new LocalizeActionPropertyEventArgs("Caption", action.Caption, action);
                     OnCustomizeLocalization(localizeActionPropertyEventArgs);
-                    script = string.Format("$functions.ShowConfirmDialog({{ yesNext: function() {{ {0} }}, message: {1}, title: '{2}', yesText: DevExpress.localization.message.format('Yes'), noText: DevExpress.localization.message.format('No') }})", script, worksWith, localizeActionPropertyEventArgs.LocalizedValue);
+                    script = string.Format("$functions.ShowConfirmDialog({{ yesNext: function() {{ {0} }}, message: {1}, title: '{2}', yesText: DevExpress.localization.message.format('Yes'), noText: DevExpress.localization.message.format('No') }})", script, worksWith, HttpUtility.JavaScriptStringEncode(localizeActionPropertyEventArgs.LocalizedValue));
                 }
             }
             return script;
@@ -310,9 +310,12 @@ namespace DevExpress.ExpressApp.Mobile.Templates {
                 var localizeChoiceActionItemPropertyEventArgs = new LocalizeChoiceActionItemPropertyEventArgs("Caption", item.Caption, action, item);
                 OnCustomizeLocalization(localizeChoiceActionItemPropertyEventArgs);
                 if(item.Items.Count > 0) {
-                    // First() takes the child level's first sheet; when that level has deeper
-                    // nested items, this is a nested sheet rather than the child's own root sheet.
-                    var actionSheet = CreateActionSheets(action, item.Items, localizeChoiceActionItemPropertyEventArgs.LocalizedValue).First();
+                    // Last() takes the child level's own root sheet; that level's deeper nested
+                    // sheets are kept and added before it.
+                    var childSheets = CreateActionSheets(action, item.Items, localizeChoiceActionItemPropertyEventArgs.LocalizedValue);
+                    var actionSheet = childSheets.Last();
+                    childSheets.Remove(actionSheet);
+                    actionSheets.AddRange(childSheets);
                     actionSheet.Id = dataSourceItem.Id + "ActionSheet";
                     var visibilityModelProperty = clientModel.RegisterProperty(dataSourceItem.Id + "ActionSheetVisibleItem");
                     // Nested sheets start hidden; the item-click script shows them by setting
@@ -351,12 +354,12 @@ namespace DevExpress.ExpressApp.Mobile.Templates {
             return clientModel.BindToModel("ActionsActivity." + actionActiveProperty, action.Active.ResultValue && action.Enabled.ResultValue);
         }
         /// <summary>
-        /// Each condition overwrites result, so only the last condition decides the returned value.
+        /// Any condition that holds sets result to false; otherwise the returned value stays true.
         /// </summary>
         private static string GetVisibleGetter(IEnumerable<string> hideConditions) {
-            string script = "var result;";
+            string script = "var result = true;";
             foreach(string condition in hideConditions) {
-                script += string.Format("if({0}) {{ result = false; }} else {{ result = true; }} ", condition);
+                script += string.Format("if({0}) {{ result = false; }} ", condition);
             }
             script += "return result;";
             return script;
