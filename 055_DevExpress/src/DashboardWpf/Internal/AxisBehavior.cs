@@ -14,8 +14,10 @@ namespace DevExpress.DashboardWpf.Internal {
 		}
 		void AssociatedObject_DataContextChanged(object sender, DependencyPropertyChangedEventArgs e) {
 			// The new DataContext must implement IChartAxisGridSpacing. Any other value, including
-			// null, makes this handler throw.
-			IChartAxisGridSpacing itemViewModel = (IChartAxisGridSpacing)AssociatedObject.DataContext;
+			// null, is ignored.
+			IChartAxisGridSpacing itemViewModel = AssociatedObject.DataContext as IChartAxisGridSpacing;
+			if(itemViewModel == null)
+				return;
 			DashboardsAccessor.SetAxisCustomGridSpacingFactor(AssociatedObject, itemViewModel.GridSpacing);
 		}
 	}
