@@ -24,11 +24,11 @@ namespace DevExpress.DashboardWpf.Internal {
 			DependencyPropertyRegistrator<DeltaValuePresenter> registrator = DependencyPropertyRegistrator<DeltaValuePresenter>.New()
 				.OverrideDefaultStyleKey()
 				.OverrideMetadata<Brush>(Control.ForegroundProperty, (DeltaValuePresenter d, Brush oldValue, Brush newValue) => { d.OnForegroundChanged(oldValue, newValue); });
-			// ActualForeground is recomputed only from the brush and IndicatorType callbacks.
+			// ActualForeground is recomputed only from the brush, IsGood and IndicatorType callbacks.
 			// Value and ShowValue take no part in it.
 			registrator.Register(x => x.Value, out ValueProperty, null)
 				.Register(x => x.ShowValue, out ShowValueProperty, true)
-				.Register(x => x.IsGood, out IsGoodProperty, false)
+				.Register(x => x.IsGood, out IsGoodProperty, false, (DeltaValuePresenter d, bool oldValue, bool newValue) => { d.UpdateActualForeground(); })
 				.Register(x => x.IndicatorType, out IndicatorTypeProperty, IndicatorType.None,(DeltaValuePresenter d, IndicatorType oldValue, IndicatorType newValue) => { d.OnIndicatorTypeChanged(oldValue, newValue); })
 				.RegisterReadOnly(x => x.ActualForeground, out ActualForegroundPropertyKey, out ActualForegroundProperty, null)
 				.Register(x => x.GoodForeground, out GoodForegroundProperty, null, (DeltaValuePresenter d, Brush oldValue, Brush newValue) => { d.OnForegroundChanged(oldValue, newValue); })
