@@ -1,3 +1,4 @@
+using System;
 using System.Windows;
 using DevExpress.Mvvm.UI.Native;
 using DevExpress.Xpf.Core;
@@ -43,9 +44,8 @@ namespace DevExpress.DashboardWpf.Internal {
 				case GaugeViewType.LinearVertical: subWidth = 120; break;
 			}
 			// For circular-full and any other view type not listed, nothing is subtracted. A
-			// constraint smaller than the subtracted amount gives a negative size, which the Size
-			// constructor rejects with an exception.
-			constraint = new Size(constraint.Width - subWidth, constraint.Height - subHeight);
+			// constraint smaller than the subtracted amount is reduced to zero in that dimension.
+			constraint = new Size(Math.Max(0, constraint.Width - subWidth), Math.Max(0, constraint.Height - subHeight));
 			return base.MeasureOverride(constraint);
 		}
 	}
