@@ -6,8 +6,10 @@ using System.Windows.Controls;
 
 namespace DevExpress.DashboardWpf.Internal {
     public class ParametersControl : ContentControl {
-        public ParametersControl() {
+        static ParametersControl() {
             DependencyPropertyRegistrator<ParametersControl>.New().OverrideDefaultStyleKey();
+        }
+        public ParametersControl() {
         }
     }
 
