@@ -30,7 +30,7 @@ namespace DevExpress.DashboardWpf.Internal {
 
         bool cellSizeCalculated;
         /// <summary>
-        /// Cached until a collection Reset, so add and remove notifications leave a stale count.
+        /// Cached until a collection Add, Remove or Reset.
         /// </summary>
         int? itemsCount;
         Hashtable visibleIndices;
@@ -91,6 +91,7 @@ namespace DevExpress.DashboardWpf.Internal {
             if(rectangle.IsEmpty || visual == null ||
                 visual == this || !this.IsAncestorOf(visual))
                 return Rect.Empty;
+            rectangle = visual.TransformToAncestor(this).TransformBounds(rectangle);
             Rect frontPanelRect = new Rect(HorizontalOffset, VerticalOffset, ViewportWidth, ViewportHeight);
             // Moves the rectangle from viewport coordinates into panel coordinates before the new
             // offsets are computed.
@@ -300,11 +301,12 @@ namespace DevExpress.DashboardWpf.Internal {
         }
 
         /// <summary>
-        /// Only Reset clears the cached count and cell size.
+        /// Add, Remove and Reset clear the cached count and cell size.
         /// </summary>
         protected override void OnItemsChanged(object sender, ItemsChangedEventArgs args) {
             base.OnItemsChanged(sender, args);
-            if(args.Action == NotifyCollectionChangedAction.Reset) {
+            if(args.Action == NotifyCollectionChangedAction.Reset || args.Action == NotifyCollectionChangedAction.Add
+                || args.Action == NotifyCollectionChangedAction.Remove) {
                 ResetCaches();
             }
         }
