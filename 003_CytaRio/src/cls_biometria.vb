@@ -161,11 +161,11 @@ Public Class cls_biometria
         Try
             Dim NomeArquivo As String
 
-            ' Day, month, year, hour, minute, second and millisecond are joined with no padding or
+            ' Day, month, year, hour, minute, second and millisecond are joined zero-padded with no
             ' separators.
-            NomeArquivo = (Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Hour & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond) & ".tpl"
+            NomeArquivo = Date.Now.ToString("ddMMyyyyHHmmssfff", System.Globalization.CultureInfo.InvariantCulture) & ".tpl"
 
-            Dim ptrData As IntPtr = Marshal.AllocHGlobal(669)
+            Dim ptrData As IntPtr = IntPtr.Zero
             ' The SDK returns the template pointer and sets errorNumber by reference.
             ptrData = CIS_SDK_Biometrico_LerDigital_RetornoPonteiro(errorNumber)
 
@@ -208,7 +208,7 @@ Public Class cls_biometria
 
     Public Function ObterVersao() As String
         Try
-            Dim ptrData As IntPtr = Marshal.AllocHGlobal(20)
+            Dim ptrData As IntPtr = IntPtr.Zero
             ptrData = CIS_SDK_Versao()
             ' Reads an ANSI string up to the first NUL at the pointer the SDK returned.
             Return Marshal.PtrToStringAnsi(ptrData)
