@@ -366,7 +366,8 @@ Partial Public Class frm_contador_notas
 
     Sub ConfirmaImpressaoContador()
         Try
-            ' Only the columns are reset here. The row list is left as it is.
+            ' The rows and the columns are both reset here.
+            dtDados.Rows.Clear()
             dtDados.Columns.Clear()
             'ADICIONANDO COLUNAS ( NOME DA COLUNA, TIPO DA COLUNA)
             dtDados.Columns.Add("Operador", GetType(String))
