@@ -159,8 +159,8 @@ Public Class frm_update
             If arquivos.ShowDialog() = DialogResult.OK Then
                 arquivoCaminho = arquivos.FileName
                 info = My.Computer.FileSystem.GetFileInfo(arquivoCaminho)
-                ' This comparison is case-sensitive, so a file ending in ".ZIP" is rejected.
-                If Not info.Extension = ".zip" Then
+                ' This comparison ignores case, so a file ending in ".ZIP" is accepted.
+                If Not String.Equals(info.Extension, ".zip", StringComparison.OrdinalIgnoreCase) Then
                     MessageBox.Show("Arquivo inválido somente zip!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
