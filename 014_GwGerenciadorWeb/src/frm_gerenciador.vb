@@ -188,6 +188,7 @@ L001:       Try
 
             Catch ex As Exception
                 vendasErp = Nothing
+                GravaErro(ex)
             End Try
 
             Threading.Thread.Sleep(3600000)
@@ -550,26 +551,25 @@ L001:       Try
                     If Not String.IsNullOrEmpty(gerenciadorFechamento.vendas.Ocorrencia) Then
                         txtLog.Text = gerenciadorFechamento.vendas.Ocorrencia & vbNewLine & txtLog.Text
                     End If
+                    gerenciadorFechamento.StatusOperacao = ""
 
                 End If
             End If
             If Not gerenciador.StatusOperacao = "" Then
                 txtLog.Text = gerenciador.StatusOperacao & vbNewLine & txtLog.Text
+                gerenciador.StatusOperacao = ""
             End If
             Me.lblRodape.Text = utilitarios.VersaoSistemaCompleto & " " & Me.theadGerenciador.ThreadState.ToString & " " & Now
             If Not gerenciador.ErrorGeral = "" Then
                 txtErro.Text = gerenciador.ErrorGeral & vbNewLine & txtErro.Text
+                gerenciador.ErrorGeral = ""
             End If
 
             ' WaitSleepJoin means the manager thread is in its 5-minute sleep. Stopped means its
             ' loop has ended. Any other state means a pass is running and the idle counter goes
             ' back to zero.
             Select Case Me.theadGerenciador.ThreadState
-                Case Threading.ThreadState.WaitSleepJoin
-                    Application.DoEvents()
-                    Me.tmrMonitoraThread.Enabled = True
-                    Exit Sub
-                Case Threading.ThreadState.Stopped
+                Case Threading.ThreadState.WaitSleepJoin, Threading.ThreadState.Stopped
                     contadorTempo += 1
 
                     ' STATUS=1 in the INI file is used once and then reset to 0. It sets the
@@ -608,8 +608,8 @@ L001:       Try
 
             contadorProvedor += 1
             Try
-                ' Only ticks in the Stopped case get this far, so at 1000 ms per tick this is
-                ' about 5 minutes of stopped time between VerificaComandoProvedor calls.
+                ' Only ticks in the idle case get this far, so at 1000 ms per tick this is
+                ' about 5 minutes of idle time between VerificaComandoProvedor calls.
                 If contadorProvedor >= 300 Then
                     contadorProvedor = 0
                     gerenciador.VerificaComandoProvedor()
