@@ -25,6 +25,7 @@ Public Class ImpressoraGeral
             clsBematechMetodos.ComandoTX(bufConfiguraGateway1, Len(bufConfiguraGateway1))
             Return "OK"
         Catch ex As Exception
+            Return ex.Message
         End Try
     End Function
     Private Function PosicaoDireitaImpressora() As Boolean
