@@ -8,6 +8,7 @@ Partial Public Class frm_delivery_finaliza_pedido
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Funçoes"
+    Private voucherEstornado As Boolean
     Public Sub LimpaCamposLancamentoPagamento()
         Try
             txtValor.Text = ""
@@ -31,6 +32,7 @@ Partial Public Class frm_delivery_finaliza_pedido
             ' row is removed and the list reloaded.
             If dr("tipo").ToString = "VOUCHER" Then
                 ExcluirPagamentoVoucher(dr("id").ToString)
+                If Not voucherEstornado Then Exit Sub
             End If
             vendasFuncoes.ExcluiFormaPagamentoLancada(CInt(dr("id").ToString))
             CarregaPagamentoJaLancado()
@@ -47,6 +49,7 @@ Partial Public Class frm_delivery_finaliza_pedido
         End Try
     End Sub
     Public Sub ExcluirPagamentoVoucher(ByVal idPag As String)
+        voucherEstornado = False
         Try
             Dim voucher_fidelidade As New GwFidelidadeDll.Classes.Cls_fidelidade
             Dim cliente As New GwFidelidadeDll.Models.GwClienteModel
@@ -69,6 +72,7 @@ Partial Public Class frm_delivery_finaliza_pedido
 
             If voucher_fidelidade.DeletarCreditos(cliente, fidelidade) Then
                 MessageBox.Show(voucher_fidelidade.gwResponseJson.mensagem, "GW", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                voucherEstornado = True
             Else
                 MessageBox.Show(voucher_fidelidade.gwResponseJson.mensagem, "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
@@ -91,10 +95,14 @@ Partial Public Class frm_delivery_finaliza_pedido
                 If cadastro.Operadores.ConfirmacaoSenha = False Then Exit Sub
             End If
 
-            ' Every entered payment is removed before the discount opens, so the order must be
-            ' paid again against the new total. The list is not reloaded inside the loop, so the
-            ' row indexes stay stable.
+            ' Every entered payment is removed before the discount opens (a voucher only once the
+            ' loyalty service reverses it), so the order must be paid again against the new total.
+            ' The list is not reloaded inside the loop, so the row indexes stay stable.
             For i As Integer = 0 To tvLancados.RowCount - 1
+                If tvLancados.GetRowCellValue(i, "tipo").ToString = "VOUCHER" Then
+                    ExcluirPagamentoVoucher(tvLancados.GetRowCellValue(i, "id").ToString)
+                    If Not voucherEstornado Then Continue For
+                End If
                 vendasFuncoes.ExcluiFormaPagamentoLancada(CInt(tvLancados.GetRowCellValue(i, "id").ToString))
             Next
 
