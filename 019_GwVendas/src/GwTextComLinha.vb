@@ -25,6 +25,7 @@ Public Class GwTextComLinha
 
     Private Sub txt_LostFocus(sender As Object, e As EventArgs) Handles txt.LostFocus
         pcBase.BackgroundImage = My.Resources.fundoTextBase202
+        MyBase.OnLostFocus(e)
     End Sub
 
 
