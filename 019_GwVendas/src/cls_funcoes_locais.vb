@@ -515,6 +515,7 @@ Public Class cls_funcoes_locais
                 ' changing the one on screen.
                 grafPrint = New ChartControl
                 grafico.SaveToStream(ms)
+                ms.Position = 0
                 grafPrint.LoadFromStream(ms)
                 'Força o diagrama para 600x250 apenar para a impressão
                 If modoPaisagem Then
@@ -554,6 +555,7 @@ Public Class cls_funcoes_locais
 
                 Dim myCallBack As Image.GetThumbnailImageAbort = AddressOf ThumbnailCallback
                 Dim mysmallImage As Image = imgLogoCliente.GetThumbnailImage(100, 60, myCallBack, IntPtr.Zero)
+                imgLogoCliente.Dispose()
                 ' This must be the first image added, because the header refers to it as "[Image
                 ' 0]".
                 cpsLink.Images.Add(mysmallImage)
@@ -1619,7 +1621,6 @@ Relogar:
 
             vendasFuncoes.LancamentoDados.CodigoGerente = cadastro.Operadores.CodigoOperador
             vendasFuncoes.LancamentoDados.NomeGerente = cadastro.Operadores.NomeCompleto
-            vendasFuncoes.LancamentoDados.NomeCompletoCliente = cadastro.Operadores.NomeCompleto
             Select Case setorAcesso
 
                 Case GwOffice.EnumGw.DescricaoPerfilEnum.PERFIL_OPERADOR_GRAVAR 'verifica se pode faze realateraçoes etc...so segue pro resto
