@@ -619,6 +619,7 @@ Public Class cls_funcoes_teclado
                     Me.TratamentoGeralTeclado(cmp, True, btn.Tag, False, True)
                 Case SetorTecladoDigitado.PENDURA_ACERTO_VALOR
                     cmp = form_pendura_acerto_debito.txtValorNew.txt
+                    Dim valorTecla As String = btn.Tag
 
                     If Not IsNumeric(btn.Tag) Then
                         ' Only digits, comma and the back/confirm tags reach the value field. Any
@@ -627,12 +628,13 @@ Public Class cls_funcoes_teclado
 
                         Else
 
-                            btn.Tag = ""
+                            valorTecla = ""
                         End If
                     End If
-                    Me.TratamentoGeralTeclado(cmp, True, btn.Tag, False, True)
+                    Me.TratamentoGeralTeclado(cmp, True, valorTecla, False, True)
                 Case SetorTecladoDigitado.CONTROLE_PAGAMENTO_RETIRADA_VALOR
                     cmp = form_controle_pagamento_retirada.txtValor.txt
+                    Dim valorTecla As String = btn.Tag
 
                     If Not IsNumeric(btn.Tag) Then
                         ' Same filter as the pending-debt value: digits, comma and back/confirm
@@ -641,11 +643,11 @@ Public Class cls_funcoes_teclado
 
                         Else
 
-                            btn.Tag = ""
+                            valorTecla = ""
                         End If
                     End If
 
-                    Me.TratamentoGeralTeclado(cmp, True, btn.Tag, False, True)
+                    Me.TratamentoGeralTeclado(cmp, True, valorTecla, False, True)
                 Case SetorTecladoDigitado.CONTROLE_PAGAMENTO_RETIRADA_OPCAO
                     ' This option field takes no typed text. Only confirm acts, moving focus to
                     ' the value field.
@@ -1710,7 +1712,7 @@ Public Class cls_funcoes_teclado
                 ' The key is appended to the cell's current value as text. Example: "2" and "5"
                 ' become "25".
                 form_pagamento_parcial.grdViewProdutos.SetRowCellValue(form_pagamento_parcial.grdViewProdutos.FocusedRowHandle, "qtdConsumo", form_pagamento_parcial.grdViewProdutos.GetRowCellValue(form_pagamento_parcial.grdViewProdutos.FocusedRowHandle, "qtdConsumo") & valorTeclado)
-                form_pagamento_parcial.CalculaQtdInformada(valorTeclado)
+                form_pagamento_parcial.CalculaQtdInformada(form_pagamento_parcial.grdViewProdutos.GetRowCellValue(form_pagamento_parcial.grdViewProdutos.FocusedRowHandle, "qtdConsumo").ToString)
 
             End If
 
