@@ -391,19 +391,17 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
     End Sub
 
     Private Sub cmbObservacoes_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbObservacoes.KeyDown
-        If e.KeyCode = Keys.Multiply And IsNumeric(txtCodigoAtendente.Text) Then
-            cmbObservacoes.Text = funcoesLocais.ObservacaoAbreTelaEdicao(CLng(txtCodigoAtendente.Text), 0, cmbObservacoes.Text.TrimEnd)
+        If e.KeyCode = Keys.Multiply And IsNumeric(txtCodigoProduto.Text) Then
+            cmbObservacoes.Text = funcoesLocais.ObservacaoAbreTelaEdicao(CLng(txtCodigoProduto.Text), 0, cmbObservacoes.Text.TrimEnd)
         End If
     End Sub
 
     Private Sub txtCodigoProduto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodigoProduto.KeyPress
-        If e.KeyChar < Chr(48) And e.KeyChar < Chr(57) And Not e.KeyChar = Chr(8) Then
-            If e.KeyChar < Chr(65) And e.KeyChar > Chr(90) And Not e.KeyChar = Chr(8) Then
-                If e.KeyChar < Chr(97) And e.KeyChar > Chr(122) And Not e.KeyChar = Chr(8) Then
+        If (e.KeyChar < Chr(48) Or e.KeyChar > Chr(57)) And Not e.KeyChar = Chr(8) Then
+            If e.KeyChar < Chr(65) Or e.KeyChar > Chr(90) Then
+                If (e.KeyChar < Chr(97) Or e.KeyChar > Chr(122)) And Not Char.IsLetter(e.KeyChar) Then
                     e.Handled = True
                 End If
-            Else
-                e.Handled = True
             End If
         End If
     End Sub
@@ -418,8 +416,10 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         End If
     End Sub
 
+    Private Shared ReadOnly fonteLinhaProduto As New Font("Roboto", 20, FontStyle.Regular)
+
     Private Sub grdViewProdutos_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles grdViewProdutos.RowStyle
-        e.Appearance.Font = New Font("Roboto", 20, FontStyle.Regular)
+        e.Appearance.Font = fonteLinhaProduto
         ' Rows whose pedido_finalizado is 0 are drawn red, all others black. HideSelectionRow
         ' belongs to the whole view, not to one row, so its colour ends up set by whichever row
         ' was styled last.
