@@ -418,11 +418,11 @@ Public Class frm_abertura_caixa
     Public Sub AbreMenuOperacoes()
         Try
             ' A new menu form is created on each call, unlike the calculator and coin counter.
-            Dim frmMenu As New frm_menu_elevado_touch
-            funcoesLocais.CarregaCadastrosPadroes()
-            frmMenu.opcaoAberturaSistema = OpcaoAberturaMenuEnum.ABERTURA_SISTEMA
-            frmMenu.ShowDialog()
-            frmMenu = Nothing
+            Using frmMenu As New frm_menu_elevado_touch
+                funcoesLocais.CarregaCadastrosPadroes()
+                frmMenu.opcaoAberturaSistema = OpcaoAberturaMenuEnum.ABERTURA_SISTEMA
+                frmMenu.ShowDialog()
+            End Using
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
