@@ -194,7 +194,7 @@ Public Class frm_agrupar_mesa_cartao
 
             For k As Integer = 0 To dtDadosLista.Rows.Count - 1
                 If removerTodos = True Then
-                    vendasFuncoes.LancamentoDados.MesaCartao = CInt(dtDadosLista(k).Item("mesa").ToString)
+                    vendasFuncoes.LancamentoDados.MesaCartao = CInt(dtDadosLista.Rows(k).Item("mesa").ToString)
                     vendasFuncoes.MesaBloqueiaMesaCartao(False, False, False)
                 Else
                     If CInt(dtDadosLista.Rows(k).Item("mesa")) = CInt(rowDoGrid.Item("Mesa").ToString) Then
@@ -253,10 +253,10 @@ Public Class frm_agrupar_mesa_cartao
             ' One new group number is generated and shared by all entries.
             mesaCartaoAgrupamento = vendasFuncoes.MesaAgrupaGeraNumeroAgrupamento()
             For k As Integer = 0 To dtDadosLista.Rows.Count - 1
-                executou = vendasFuncoes.MesaAgrupaCartaoMesa(CInt(dtDadosLista.Rows(k).Item("mesa").ToString), mesaCartaoAgrupamento)
+                executou = vendasFuncoes.MesaAgrupaCartaoMesa(CInt(dtDadosLista.Rows(k).Item("mesa").ToString), mesaCartaoAgrupamento) AndAlso (k = 0 OrElse executou)
             Next
 
-            ' Only the result of the last MesaAgrupaCartaoMesa call is tested here.
+            ' Success here requires every MesaAgrupaCartaoMesa call to have succeeded.
             If executou = True Then
                 ' NovoAgrupar unlocks and clears the list, so the following Fechar finds no
                 ' focused row and unlocks nothing again.
