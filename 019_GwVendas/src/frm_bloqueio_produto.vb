@@ -119,7 +119,7 @@ Public Class frm_bloqueio_produto
             If IsNumeric(txtCodigo.Text) = True Then
 
                 ' Zero or negative codes clear the fields just like an unknown code.
-                If CInt(txtCodigo.Text) > 0 Then
+                If CLng(txtCodigo.Text) > 0 Then
 
                     cadastro.Produtos.DadosGerais.CodigoProduto = CDbl(txtCodigo.Text)
 
