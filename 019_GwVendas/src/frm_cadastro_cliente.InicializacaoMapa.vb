@@ -209,6 +209,7 @@ Partial Public Class frm_cadastro_cliente
 
             If dtPoligonos.Rows.Count > 0 Then
                 For cont As Integer = 0 To dtPoligonos.Rows.Count - 1
+                    points = Nothing
                     ' Each "area" value holds vertices split by "@", each written as "lat|lng".
                     ' For example "a|b@c|d" gives two vertices. A piece without a "|" is skipped.
                     pontos = Split(CStr(dtPoligonos.Rows(cont)("area")), "@")
@@ -247,9 +248,8 @@ Partial Public Class frm_cadastro_cliente
 
                         If Not IsNothing(extents) Then
 
-                            ' Each coordinate goes through text with "." swapped for "," before
-                            ' CDbl, which reads it using the current culture's decimal separator.
-                            mapCallout.Location = New GeoPoint(CDbl(Replace(CStr(extents.Latitude), ".", ",")), CDbl(Replace(CStr(extents.Longitude), ".", ",")))
+                            ' Each coordinate is taken directly from the path center.
+                            mapCallout.Location = New GeoPoint(extents.Latitude, extents.Longitude)
                             mapCallout.Text = String.Concat("R$", taxa)
 
                             points = New MapItem() {caminho, mapCallout}
@@ -273,7 +273,7 @@ Partial Public Class frm_cadastro_cliente
             End If
 
         Catch ex As Exception
-
+            funcoesLocais.GravaErroGeral(ex, True)
         End Try
 
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class frm_cadastro_cliente
             End If
 
         Catch ex As Exception
-
+            funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
 
