@@ -298,7 +298,7 @@ Partial Public Class frm_cadastro_cliente
             ' An empty label gives 0. Otherwise the unit suffix is dropped and the dot becomes a
             ' comma: "3.5 km" turns into "3,5", which CDbl reads as 3.5 under a comma-decimal
             ' culture. The same conversion is repeated for the address entry below.
-            cadastro.Cliente.EnderecoAtivoDistancia = CDbl(IIf(lblDistancia.Text <> "", Replace(Replace(lblDistancia.Text.Replace(" m", ""), " km", ""), ".", ","), 0))
+            cadastro.Cliente.EnderecoAtivoDistancia = CDbl(IIf(lblDistancia.Text <> "", Replace(Replace(lblDistancia.Text.Replace(" m", ""), " km", ""), ".", ","), 0)) / If(lblDistancia.Text.EndsWith(" m"), 1000, 1)
             cadastro.Cliente.EnderecoAtivoDistanciaTexto = lblDistancia.Text
 
             ' The address list is replaced by one active entry. It takes the text as typed, with
@@ -313,7 +313,7 @@ Partial Public Class frm_cadastro_cliente
                     .Cidade = txtCidade.Text,
                     .CodigoMunicipio = lblIbge.Text,
                     .Complemento = txtComplemento.Text,
-                    .Distancia = CDbl(IIf(lblDistancia.Text <> "", Replace(Replace(lblDistancia.Text.Replace(" m", ""), " km", ""), ".", ","), 0)),
+                    .Distancia = CDbl(IIf(lblDistancia.Text <> "", Replace(Replace(lblDistancia.Text.Replace(" m", ""), " km", ""), ".", ","), 0)) / If(lblDistancia.Text.EndsWith(" m"), 1000, 1),
                     .DistanciaTexto = lblDistancia.Text,
                     .Endereco = txtEndereco.Text,
                     .Estado = licenca.Cliente(0).Endereco.Estado,
