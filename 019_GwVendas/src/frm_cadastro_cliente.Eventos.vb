@@ -51,6 +51,8 @@ Partial Class frm_cadastro_cliente
             ' Periods become commas before the implicit conversion to Decimal, which follows the
             ' current culture. With a comma-decimal culture, "3.2" becomes "3,2" and then 3.2.
             memkm = distancia.Replace(".", ",")
+            ' A distance given in metres (e.g. "850 m") is converted to kilometres.
+            If Trim(lblDistancia.Text).ToLower.EndsWith("m") AndAlso Not Trim(lblDistancia.Text).ToLower.EndsWith("km") Then memkm = memkm / 1000
             ' This picks the lowest id among active bands of this store whose km_final is at or
             ' above the distance. The nearest band wins only if band ids rise with km_final.
             dt = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_config_delivery_km " _
