@@ -391,6 +391,7 @@ Public Class frm_calculadora
                     resultado -= valorCalculo
 
                     If linhaValores = "" Then
+                        resultado = valorCalculo
                         linhaValores = valorCalculo
                     Else
                         If valorCalculo > 0 Then
@@ -411,12 +412,12 @@ Public Class frm_calculadora
             valorCalculo = 0
 
             strValorInformado = resultado
-            ' Up to four decimals with group separators, then cut to the same 12-character limit
-            ' as typed input.
+            ' Up to four decimals with group separators, then checked against the same
+            ' 12-character limit as typed input.
             strValorInformado = resultado.ToString("#,##0.####")
             strValorInformado = Mid(strValorInformado, 1, 12)
 
-            If Len(strValorInformado) > 12 Then
+            If Len(resultado.ToString("#,##0.####")) > 12 Then
                 NovoCalculo()
                 lblResultado.Text = "Err"
             Else
