@@ -41,7 +41,7 @@ Partial Public Class frm_combo_lancamento
             ' the fallback even when it has no rows.
             If cadastro.Produtos.DtProdutosMontagem.Rows.Count > 0 Then
                 navFrame.SelectedPage = pagMontagem
-            ElseIf cadastro.Produtos.DtProdutosObrigatorios.Rows.Count > 0 Then
+            ElseIf Not IsNothing(cadastro.Produtos.DtProdutosObrigatorios) AndAlso cadastro.Produtos.DtProdutosObrigatorios.Rows.Count > 0 Then
                 navFrame.SelectedPage = pagObrigatorio
             Else
                 navFrame.SelectedPage = pagAdicionais
@@ -131,11 +131,7 @@ Partial Public Class frm_combo_lancamento
                 tbMenu.SelectedItem = tbMenu.Groups(0).Items(0)
             Else
                 If tbMenu.Groups(1).Items(0).Visible = True Then
-                    If tbMenu.Groups(0).Items.Count > 1 Then
-                        tbMenu.SelectedItem = tbMenu.Groups(0).Items(1)
-                    Else
-                        tbMenu.SelectedItem = tbMenu.Groups(0).Items(0)
-                    End If
+                    tbMenu.SelectedItem = tbMenu.Groups(1).Items(0)
                 Else
                     If tbMenu.Groups(2).Items(0).Visible = True Then
                         tbMenu.SelectedItem = tbMenu.Groups(2).Items(0)
@@ -243,11 +239,11 @@ Partial Public Class frm_combo_lancamento
             'obtém quantidade opcões máxima do produto
             cadastro.Produtos.DadosGerais.CodigoProduto = codigoProdutoPrincipal
             qtdMaximaAdicional = cadastro.Produtos.ObterQtdMaximaAdicional(vendasFuncoes.LancamentoDados.CodigoProduto, cadastro.Produtos.DadosGerais.GrupoAdicional)
-            If qtdMaximaAdicional > 0 Then
+            If qtdMaximaAdicional > 0 AndAlso setorLancamento = "ADICIONAL" AndAlso Not IsNothing(vendasFuncoes.LancamentoDados.ListagemLancamento) Then
                 ' The limit counts every launched item whose description contains "Ad:", which is
                 ' the prefix given to ADICIONAL items below, so changing that prefix silently
-                ' disables the limit. The check runs before the sector is known, so once the limit
-                ' is reached it also blocks MONTAGEM, BASE and obligatory items.
+                ' disables the limit. The check applies only to ADICIONAL items, and an empty
+                ' list has nothing to count.
                 If vendasFuncoes.LancamentoDados.ListagemLancamento.FindAll(Function(i) i.Descricao.Contains("Ad:")).Count >= qtdMaximaAdicional Then
                     MsgBox("Quantidade máxima de ítens atingida! São permitidas apenas " & qtdMaximaAdicional & " opções.", MsgBoxStyle.Critical, "Cydarel")
                     Exit Sub
