@@ -220,12 +220,12 @@ Partial Public Class frm_combo_lancamento
                 txtCodigo.txt.Focus()
                 Exit Sub
             End If
-            Dim qtdMaximaAdicional As Integer = cadastro.Produtos.ObterQtdMaximaAdicional(txtCodigo.txt.Text, cadastro.Produtos.DadosGerais.GrupoAdicional)
+            Dim qtdMaximaAdicional As Integer = cadastro.Produtos.ObterQtdMaximaAdicional(txtCodigo.txt.Text, grupoAdicional)
             If qtdMaximaAdicional > 0 Then
                 ' Additionals are counted by "Ad:" in the description across the whole order.
-                ' Entry is refused once that count equals the limit.
+                ' Entry is refused once that count reaches the limit.
                 Dim qtdAdicionaisLancados = vendasFuncoes.LancamentoDados.ListagemLancamento.FindAll(Function(i) i.Descricao.Contains("Ad:"))
-                If qtdAdicionaisLancados.Count = qtdMaximaAdicional Then
+                If qtdAdicionaisLancados.Count >= qtdMaximaAdicional Then
                     MsgBox("Quantidade máxima de ítens atingida! São permitidas apenas " & qtdMaximaAdicional & " opções.", vbCritical, "Cydarel")
                     Exit Sub
                 End If
