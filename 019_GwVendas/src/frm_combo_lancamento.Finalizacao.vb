@@ -486,6 +486,7 @@ Partial Public Class frm_combo_lancamento
                     FecharForm(False)
                 Case "MONTAGEM"
                     Me.pagMontagem.Controls.Clear()
+                    If IsNothing(form_combo_montagem_touch) = False Then form_combo_montagem_touch.Dispose()
                     ' The montagem form is rebuilt on every visit, so each visit starts a fresh
                     ' view.
                     form_combo_montagem_touch = New frm_combo_montagem
@@ -509,6 +510,7 @@ Partial Public Class frm_combo_lancamento
 
                 Case "OBRIGATÓRIO"
                     Me.pagObrigatorio.Controls.Clear()
+                    If IsNothing(form_pizza_obrigatorio_touch) = False Then form_pizza_obrigatorio_touch.Dispose()
                     Me.navFrame.SelectedPage = Me.pagObrigatorio
                     form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
                     form_pizza_obrigatorio_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
@@ -529,6 +531,7 @@ Partial Public Class frm_combo_lancamento
                     ' Unlike montagem and obrigatorio, the add-on form is created once and then
                     ' reused across visits.
                     If IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
+                    form_pizza_adicionais_touch.TopLevel = False
                     form_pizza_adicionais_touch.Dock = DockStyle.Fill
                     form_pizza_adicionais_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
 
