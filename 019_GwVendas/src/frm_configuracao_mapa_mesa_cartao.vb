@@ -169,6 +169,7 @@ Public Class frm_configuracao_mapa_mesa_cartao
 
             MessageBox.Show("Operação concluída com sucesso!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            Me.Enabled = True
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
