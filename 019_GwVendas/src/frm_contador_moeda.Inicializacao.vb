@@ -48,6 +48,9 @@ Partial Public Class frm_contador_moeda
             qwe.TopLevel = False
             ' Clearing first means a repeated call replaces the keypad instead of stacking a
             ' second one in the panel.
+            For i As Integer = Me.pcTeclado.Controls.Count - 1 To 0 Step -1
+                Me.pcTeclado.Controls(i).Dispose()
+            Next
             Me.pcTeclado.Controls.Clear()
             Me.pcTeclado.Controls.Add(qwe)
             ' A child form stays hidden until Show is called, even once it is inside the panel.
