@@ -50,6 +50,7 @@ Public Class frm_controle_clube
         End Try
     End Sub
     Sub Fechar()
+        NovaConsulta()
         Me.Hide()
     End Sub
     Sub ProcuraCliente()
@@ -131,8 +132,14 @@ Public Class frm_controle_clube
                 Dim httpsReq As HttpWebRequest = CType(WebRequest.Create(Urldaimagem), HttpWebRequest)
                 ' Nothing means the request skips the default proxy.
                 httpsReq.Proxy = Nothing
-                Dim httpsResp As HttpWebResponse = CType(httpsReq.GetResponse(), HttpWebResponse)
-                Dim img = New Bitmap(httpsResp.GetResponseStream())
+                Dim img As Bitmap
+                Using httpsResp As HttpWebResponse = CType(httpsReq.GetResponse(), HttpWebResponse)
+                    Using respStream = httpsResp.GetResponseStream()
+                        Using origem As Image = Image.FromStream(respStream)
+                            img = New Bitmap(origem)
+                        End Using
+                    End Using
+                End Using
                 e.Item("imagem").Image = img
                 e.Item("imagem").ImageOptions.ImageScaleMode = TileItemImageScaleMode.ZoomOutside
                 httpsReq.Abort()
