@@ -124,7 +124,7 @@ Partial Class frm_controle_espera
         '
         'quantidade
         '
-        Me.quantidade.DisplayFormat.FormatString = "{0:c2}"
+        Me.quantidade.DisplayFormat.FormatString = "{0:n2}"
         Me.quantidade.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.quantidade.FieldName = "quantidade"
         Me.quantidade.Name = "quantidade"
