@@ -186,13 +186,16 @@ Public Class frm_controle_pendura
     ''' carrega produtos da venda
     ''' </summary>
     Public Sub CarregaListagemProdutos()
+        ' Saved so the shared module can be put back once the products grid is bound, and the
+        ' module, order number and customer code put back if loading fails.
+        Dim modulo = vendasFuncoes.LancamentoDados.Modulo
+        Dim numeroPedidoMovimento = vendasFuncoes.Movimento.NumeroPedido
+        Dim numeroPedidoLancamento = vendasFuncoes.LancamentoDados.NumeroPedido
+        Dim codigoClienteLancamento = vendasFuncoes.LancamentoDados.CodigoCliente
         Try
 
             Dim rwListagemPendura As DataRow
             Dim tbProdutos As New DataTable
-
-            ' Saved so the shared module can be put back once the products grid is bound.
-            Dim modulo = vendasFuncoes.LancamentoDados.Modulo
 
             grdControlProdutos.DataSource = Nothing
 
@@ -254,6 +257,10 @@ Public Class frm_controle_pendura
             grdControlProdutos.DataSource = tbProdutos
             vendasFuncoes.LancamentoDados.Modulo = modulo
         Catch ex As Exception
+            vendasFuncoes.LancamentoDados.Modulo = modulo
+            vendasFuncoes.Movimento.NumeroPedido = numeroPedidoMovimento
+            vendasFuncoes.LancamentoDados.NumeroPedido = numeroPedidoLancamento
+            vendasFuncoes.LancamentoDados.CodigoCliente = codigoClienteLancamento
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
@@ -405,6 +412,9 @@ Public Class frm_controle_pendura
             ' An empty result throws on objCliente(0), and the handler below logs it.
             Dim objCliente As List(Of GwOffice.Models.gw_clientes) = cadastro.Cliente.ObterClientesModel(GwCadastro.OpcaoPesquisaCliente.Codigo)
 
+            If Not IsNothing(form_prepago_cartoes) Then
+                form_prepago_cartoes.Dispose()
+            End If
             form_prepago_cartoes = New GwDllNFC.frm_vinculacao(objCliente(0), vendasFuncoes.Abertura.CodigoOperadorAbertura, vendasFuncoes.Abertura.NomeOperadorAbertura)
             form_prepago_cartoes.Owner = Me
             form_prepago_cartoes.ShowDialog()
@@ -621,10 +631,9 @@ Public Class frm_controle_pendura
             End If
 
             Dim frmPai As Form = sender.txt.FindForm
-            ' The keyboard goes to the text box Location plus its form's Location. Location is
-            ' relative to the box's parent, so a box at (20, 40) on a form at (100, 50) puts the
-            ' keyboard at (120, 90).
-            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(sender.txt, New Point(sender.txt.Location.X + frmPai.Location.X, sender.txt.Location.Y + frmPai.Location.Y), False)
+            ' The keyboard goes to the text box's position on the screen, which takes its
+            ' containers and the form's title bar into account.
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(sender.txt, sender.txt.PointToScreen(Point.Empty), False)
 
         End If
     End Sub
