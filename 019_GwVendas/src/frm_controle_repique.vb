@@ -146,6 +146,12 @@ Public Class frm_controle_repique
                 Exit Sub
             End If
 
+            If lblNome.Text.Trim = "" Then
+                MsgBox("Atendente não encontrado!", MsgBoxStyle.Critical, "Cydarel")
+                txtCodigoNew.Focus()
+                Exit Sub
+            End If
+
             ' DefaultButton2 makes No the default answer. Enter in the code field starts a save,
             ' so a second Enter here cancels it instead of confirming.
             If MsgBox("Você confirma a gravação deste repique?" & vbNewLine & "Atendente: " & lblNome.Text & vbNewLine &
