@@ -6,7 +6,11 @@ Partial Public Class frm_cupons_emitidos
             OcultaCampos()
             CarregaCombos()
 
-            CarregaListagemCupons(GwComboComLinha1.cbo.Text)
+            If String.IsNullOrEmpty(GwComboComLinha1.cbo.Text) Then
+                CarregaListagemCupons()
+            Else
+                CarregaListagemCupons(GwComboComLinha1.cbo.Text)
+            End If
             ' This must run before CarregaFormaPagamento. When the receipts grid has rows, it
             ' creates vendasPos, and CarregaFormaPagamento writes to vendasPos.LancamentoDados
             ' before its own null check.
