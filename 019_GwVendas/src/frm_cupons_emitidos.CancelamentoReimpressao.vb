@@ -190,7 +190,8 @@ Partial Public Class frm_cupons_emitidos
 
                 End If
             Catch ex As Exception
-
+                erros = True
+                msgErro = msgErro & ex.Message
             End Try
 
             Try
