@@ -220,7 +220,7 @@ Partial Class frm_delivery
         'lciSaldoFidelidade
         '
         Me.lciSaldoFidelidade.AppearanceItemCaption.Font = New System.Drawing.Font("Roboto", 9.75!)
-        Me.lciSaldoFidelidade.AppearanceItemCaption.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
+        Me.lciSaldoFidelidade.AppearanceItemCaption.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
         Me.lciSaldoFidelidade.AppearanceItemCaption.Options.UseFont = True
         Me.lciSaldoFidelidade.AppearanceItemCaption.Options.UseForeColor = True
         Me.lciSaldoFidelidade.Control = Me.lblSaldoFidelidade
