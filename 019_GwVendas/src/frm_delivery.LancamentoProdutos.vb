@@ -28,8 +28,8 @@ Partial Public Class frm_delivery
         Try
             ' The current order number is kept here because NumeroPedido is overwritten below with
             ' the history order's number and restored afterwards. CInt rounds the Double and
-            ' throws OverflowException beyond the Int32 range. If the query throws, the restore is
-            ' skipped.
+            ' throws OverflowException beyond the Int32 range. If the query throws, the restore
+            ' still runs.
             Dim numeroPedidoAtual As Integer = CInt(vendasFuncoes.LancamentoDados.NumeroPedido)
             Dim objRowView As DataRow
             grdControlHistoricoProdutos.DataSource = Nothing
@@ -51,10 +51,12 @@ Partial Public Class frm_delivery
             ' NumeroPedido temporarily holds the focused history order's number while its products
             ' are loaded.
             vendasFuncoes.LancamentoDados.NumeroPedido = CDbl(objRowView("numero_pedido").ToString)
-            grdControlHistoricoProdutos.DataSource = vendasFuncoes.DeliveryCarregaProdutosHistorico(CInt(objRowView("numero_pedido").ToString), CDate(objRowView("data_base_abertura").ToString))
-            grdViewHistoricoProdutos.BestFitColumns()
-
-            vendasFuncoes.LancamentoDados.NumeroPedido = numeroPedidoAtual
+            Try
+                grdControlHistoricoProdutos.DataSource = vendasFuncoes.DeliveryCarregaProdutosHistorico(CInt(objRowView("numero_pedido").ToString), CDate(objRowView("data_base_abertura").ToString))
+                grdViewHistoricoProdutos.BestFitColumns()
+            Finally
+                vendasFuncoes.LancamentoDados.NumeroPedido = numeroPedidoAtual
+            End Try
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
@@ -449,6 +451,12 @@ Partial Public Class frm_delivery
                 vendasFuncoes.cadastro.Cliente.CarregaVariavelCliente(GwCadastro.OpcaoPesquisaCliente.CODIGO)
                 vendasFuncoes.ImprimeComprovanteCancelamento(CInt(vendasFuncoes.LancamentoDados.NumeroPedido))
                 vendasFuncoes.ImprimirCancelamentoProducao(CInt(vendasFuncoes.LancamentoDados.NumeroPedido))
+            Else
+                dtCancelamento = grdControlProdutos.DataSource
+
+                If dtCancelamento.Rows.Count > 0 Then
+                    rowIntegraMarket = dtCancelamento.Select("integracao_numero_pedido <> '' ")
+                End If
             End If
 
             Enabled = True
