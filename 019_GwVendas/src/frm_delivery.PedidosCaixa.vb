@@ -452,6 +452,8 @@ Partial Public Class frm_delivery
         Try
             If lciBtnReceber.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then Exit Sub
 
+            If funcoesLocais.VerificaVendaAberta(True) Then Exit Sub
+
             If IsNothing(form_mesa_cartao_balcao_touch) Then form_mesa_cartao_balcao_touch = New frm_mesa_cartao_balcao_touch
             ' relatorioSelecionado holds the same report code passed to RelatoriosCadastros.
             relatorioSelecionado = 71 'Comissões
