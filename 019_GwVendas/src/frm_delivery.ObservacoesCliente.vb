@@ -156,6 +156,16 @@ Partial Public Class frm_delivery
                     lciLblServidor.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 End If
 
+            ElseIf lciLblCaixa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then
+
+                ' Connection is back: the caixa item and the server label return to their normal state.
+                lciLblCaixa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                lciLblServidor.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                lblServidor.Text = StrConv(mdl_formularios.utilitarios.NomeServidor, vbProperCase)
+                lblServidor.Appearance.BackColor = Color.FromArgb(132, 138, 143)
+                lblServidor.Appearance.ForeColor = Color.White
+                lciLblServidor.ControlMaxSize = New Size(132, 0)
+
             End If
 
             tmrHoraSistema.Enabled = True
