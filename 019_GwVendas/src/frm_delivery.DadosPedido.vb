@@ -132,7 +132,7 @@ Partial Public Class frm_delivery
                     servicoModulo = cadastro.Cliente.ValorTaxaEntrega
                     If servicoModulo > 0 Then
                         'Atualiza Taxa automaticamente após exclusão do item com taxa indevido
-                        Call vendasFuncoes.DeliveryAlteraTaxaEntregaFixaAsync(servicoModulo, "", True).ConfigureAwait(False)
+                        Call vendasFuncoes.DeliveryAlteraTaxaEntregaFixa(servicoModulo, "", True)
                     End If
                 End If
                 ' Reset so the next pass sums the service of the reloaded rows from zero.
