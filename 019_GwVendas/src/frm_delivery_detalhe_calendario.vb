@@ -211,6 +211,8 @@ Public Class frm_delivery_detalhe_calendario
             End If
 
         Catch ex As Exception
+            grdControlProdutos.DataSource = Nothing
+            funcoesLocais.GravaErroGeral(ex, False)
         End Try
     End Sub
 
