@@ -277,7 +277,7 @@ Public Class frm_delivery_expedicao
     Public Sub ExpedicaoAppExterno(drLinha As DataRow)
         Try
 
-            If configuracao.Geral.DeliveryNaoDespacharNoMktplace = False Then Exit Sub
+            If configuracao.Geral.DeliveryNaoDespacharNoMktplace = True Then Exit Sub
 
             If IsNothing(drLinha) Then Exit Sub
 
