@@ -77,6 +77,8 @@ Partial Public Class frm_delivery_finaliza_pedido
         Try
             If tvLancados.RowCount <= 0 Then
                 NovaFinalizacao()
+                CarregaDadosPedido()
+                CarregaPagamentoJaLancado()
                 Exit Sub
             End If
 
@@ -99,6 +101,7 @@ Partial Public Class frm_delivery_finaliza_pedido
             Me.Enabled = True
 
             NovaFinalizacao()
+            CarregaDadosPedido()
             CarregaPagamentoJaLancado()
 
         Catch ex As Exception
