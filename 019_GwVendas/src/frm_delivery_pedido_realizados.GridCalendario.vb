@@ -115,7 +115,7 @@ Partial Public Class frm_delivery_pedido_realizados
             utilitarios.CriaColunaGridAtivo(New cls_configuracao_grid With {.grdControl = grdControlPedidosLyt2, .grdView = grdViewPedidos,
                                                                             .nomeCampoTabela = "data_chegada", .captionDaColuna = "Chegada",
                                                                             .permitirOrdenacaoDaColuna = False, .criaCampoMemo = True,
-                                                                            .tipoColuna = FormatType.DateTime, .formatacaoDoCampo = "N2",
+                                                                            .tipoColuna = FormatType.DateTime,
                                                                             .configuracaoFonteCabecalhoColuna = New cls_configuracao_grid_cabecalho() With {.alinhamentoHorizontal = HorzAlignment.Far},
                                                                             .configuracaoFonteLinha = New cls_configuracao_grid_linha() With {.tamanhoFonte = tamanhoFonte, .alturaLinhas = alturaLinha, .alinhamento = HorzAlignment.Center}})
 
