@@ -241,6 +241,8 @@ Partial Public Class frm_delivery_pedido_realizados
     Public Sub CarregaPedidos()
         Try
             dtPedidos = vendasPedidos.DeliveryCarregaPedidos("", True, StatusDeliveryEnum.Todos)
+        Catch ex As System.Threading.ThreadAbortException
+            ' Closing the form aborts the load on purpose; nothing to report.
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
@@ -387,8 +389,10 @@ Partial Public Class frm_delivery_pedido_realizados
 
             form_recebimento.ShowDialog()
 
-            ' This reloads synchronously on the UI thread. The grid keeps showing the previous
-            ' table until the next CarregaListagemPedidos.
+            ' This reloads synchronously on the UI thread, after any background load has
+            ' finished. The grid keeps showing the previous table until the next
+            ' CarregaListagemPedidos.
+            If threadPedidos IsNot Nothing AndAlso threadPedidos.IsAlive Then threadPedidos.Join()
             CarregaPedidos()
 
         Catch ex As Exception
