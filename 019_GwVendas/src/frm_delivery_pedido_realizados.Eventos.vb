@@ -75,7 +75,7 @@ Partial Public Class frm_delivery_pedido_realizados
 
                         End If
                     Else
-                        e.Item.AppearanceItem.Normal.ForeColor = Me.lblPrevisao.ForeColor
+                        e.Item.AppearanceItem.Normal.BackColor = Me.lblPrevisao.BackColor
 
                         Dim cont_data As Integer
 
