@@ -48,7 +48,7 @@ Public Class frm_desagrupar_mesa_cartao
                 End If
             Else
                 ' DefaultButton2 makes No the default, so a stray Enter does not split the group.
-                If MsgBox("Atenção!" & vbNewLine & "Este procedimento irá desagrupar todos os cartões." & vbNewLine & "Deseja continuar?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Cydarel") = MsgBoxResult.No Then
+                If MsgBox("Atenção!" & vbNewLine & "Este procedimento irá desagrupar todos os cartões." & vbNewLine & "Deseja continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Cydarel") = MsgBoxResult.No Then
                     Exit Sub
                 End If
                 ' A group is split only when two or more cards are listed, and the first row's
@@ -137,10 +137,17 @@ Public Class frm_desagrupar_mesa_cartao
             ' One element means the card is in no group. Splitting an empty string also yields one
             ' element. Example: "12,15,20" adds three rows and then locks them.
             If vet.Length > 1 Then
-                For int1 As Integer = 0 To vet.Length - 1
-                    dtListaCartoes.Rows.Add(vet(int1))
-                Next
-                vendasFuncoes.MesaBloqueiaMesaCartao(True, True, False)
+                If dtListaCartoes.Rows.Count > 0 Then
+                    ' The listed group is already complete; a card of another group is not added.
+                    If dtListaCartoes.Select("mesa = " & intCartaoAgrupado).Length = 0 Then
+                        MsgBox("Erro!" & vbNewLine & "Mesa/Cartão pertence a outro grupo!", MsgBoxStyle.Critical, "Cydarel")
+                    End If
+                Else
+                    For int1 As Integer = 0 To vet.Length - 1
+                        dtListaCartoes.Rows.Add(vet(int1))
+                    Next
+                    vendasFuncoes.MesaBloqueiaMesaCartao(True, True, False)
+                End If
             Else
                 MsgBox("Cartão não agrupado!", MsgBoxStyle.Information, "Cydarel")
                 ' Unlocks any cards already listed and empties the grid.
