@@ -431,7 +431,7 @@ Public Class frm_divisao_comissao
 
             ' The tip list is filtered by the form's codigoAtendente.
             grdControlPedidos.DataSource = vendas.RepiqueCarregaListagem(GwEnum.Enuns.FiltroRepique.SemFiltro, codigoAtendente)
-            grdViewAtendente.BestFitColumns()
+            grdViewPedidos.BestFitColumns()
 
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.ModuloCadastro, True)
@@ -539,7 +539,7 @@ Public Class frm_divisao_comissao
             ' The launched total and the pending value both include the amount still in txtValor,
             ' so the labels preview the split before the row is added.
             lblTotalLancado.Text = utilitarios.FormataMoedaBrasil(totalLancados + valorAtual, True, 2)
-            lblTotalPendente.Text = utilitarios.FormataMoedaBrasil(totalLancados + valorAtual - totalPedidoComissao, True, 2)
+            lblTotalPendente.Text = utilitarios.FormataMoedaBrasil(totalPeidente, True, 2)
 
             Return True
         Catch ex As Exception
