@@ -81,7 +81,7 @@ Public Class frm_estacionamento
             lblSubtotal.Text = "0,00"
             cboConvenios.Text = ""
 
-            chkChamaVeiculo.Checked = False
+            chkChamaVeiculo.Checked = Not IsNothing(configuracao) AndAlso configuracao.Geral.EstacionamentoSolicitarVeiculo = "SEMPRE SOLICITAR"
             ' Id holds the ticket selected in the grid. Zero means none is selected.
             estacionamento.valet.Id = 0
 
