@@ -238,7 +238,7 @@ Public Class frm_favoritos_cardapio
                     ' the lookup does not find get no tile.
                     If cadastro.Produtos.PesquisaProdutoVendaPeloCodigoProduto(TipoConexaoBancoDados.LOCAL, True, True, False, False, "", False) Then
                         funcoesLocais.TileAdicionaGrupoItem(dt.Rows(i)("nome_produto"), dt.Rows(i)("codigo_produto"), Nothing, tileGroup, i, SetorTileEvento.PRODUTOS, cadastro.Produtos.DadosGerais.CorDeFundo, cadastro.Produtos.DadosGerais.CorDaFonte, TileItemSize.Wide)
-                        AddHandler tileGroup.Items(i).ItemClick, AddressOf eventoProdutosFavorito
+                        AddHandler tileGroup.Items(tileGroup.Items.Count - 1).ItemClick, AddressOf eventoProdutosFavorito
                     End If
                 Next
             End If
