@@ -380,10 +380,10 @@ Public Class frm_fechamento_caixa
 
                     funcoesLocais.BarraStatus(Me, 3, 3, "Enviando Sms")
 
-                    ' For emitters other than RIOSOFT_LIVRE, the document is generated here with
-                    ' 48 and 24 columns. The totals below are read from impressor.Fechamento after
-                    ' this call.
-                    If Not configuracao.Caixa.EmissorAtivo = ModeloEmissor.RIOSOFT_LIVRE Then
+                    ' For emitters other than RIOSOFT_LIVRE, or when no slip was built above, the
+                    ' document is generated here with 48 and 24 columns. The totals below are read
+                    ' from impressor.Fechamento after this call.
+                    If Not configuracao.Caixa.EmissorAtivo = ModeloEmissor.RIOSOFT_LIVRE OrElse conteudoImpressao = "" Then
                         impressor.Fechamento.IdLoja = CInt(licenca.Cliente(0).DadosFiscais.IdLoja)
                         impressor.Fechamento.NumeroFechamento = vendasFuncoes.Abertura.NumeroFechamento
                         conteudoImpressao = impressor.Fechamento.GerarDocumentoFechamento(48, 24)
