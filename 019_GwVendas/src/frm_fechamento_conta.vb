@@ -339,30 +339,6 @@ Public Class frm_fechamento_conta
                 Return False
             End If
 
-            ' Closing an already closed table again needs a Yes. The table is reopened before it
-            ' is validated and locked below.
-            If vendasFuncoes.MesaVerificaMesaCartaoFechada() Then
-
-                If MsgBox("Mesa\Cartão já fechada você deseja fecha-la novamente?", MsgBoxStyle.YesNo, "Cydarel") = vbNo Then
-                    Me.Enabled = True
-                    Return False
-                Else
-                    vendasFuncoes.MesaReabreMesaFechada()
-                End If
-
-            End If
-
-            ' A validation or lock failure arrives as an exception. Its message is shown to the
-            ' user and the form is re-enabled.
-            Try
-                vendasFuncoes.MesaValidaMesaCartao()
-                vendasFuncoes.MesaBloqueiaMesaCartao(False, False, False)
-            Catch ex As Exception
-                Me.Enabled = True
-                MessageBox.Show(ex.Message, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Return False
-            End Try
-
             ' Only a positive seat is checked against the table. 0 (no seat) and -9999 (set when
             ' "Todas Posições" is ticked) both skip this check.
             If vendasFuncoes.LancamentoDados.PosicaoMesa > 0 Then
@@ -387,6 +363,30 @@ Public Class frm_fechamento_conta
                     cadastro.Operadores.GravaLogSistema("Fechando a Mesa\Cartão sem serviço: " & txtMesa.Text, OperacoesFormularioEnum.FECHAR_MESA_CARTAO, SetorOperacaoLogEnum.SETOR_FECHAMENTO_DE_CONTA, 0, 0)
                 End If
             End If
+
+            ' Closing an already closed table again needs a Yes. The table is reopened before it
+            ' is validated and locked below.
+            If vendasFuncoes.MesaVerificaMesaCartaoFechada() Then
+
+                If MsgBox("Mesa\Cartão já fechada você deseja fecha-la novamente?", MsgBoxStyle.YesNo, "Cydarel") = vbNo Then
+                    Me.Enabled = True
+                    Return False
+                Else
+                    vendasFuncoes.MesaReabreMesaFechada()
+                End If
+
+            End If
+
+            ' A validation or lock failure arrives as an exception. Its message is shown to the
+            ' user and the form is re-enabled.
+            Try
+                vendasFuncoes.MesaValidaMesaCartao()
+                vendasFuncoes.MesaBloqueiaMesaCartao(False, False, False)
+            Catch ex As Exception
+                Me.Enabled = True
+                MessageBox.Show(ex.Message, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End Try
 
             ' Reassigned from the boxes after all checks. The people count may have changed at 973
             ' and the attendant at 963.
@@ -504,7 +504,8 @@ Public Class frm_fechamento_conta
         ' attendant is shown, the bill is closed with service.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
             CarregaQtdPessoasAtendente()
-            If lciNumeroPessoas.Visibility = LayoutVisibility.Always Then
+            If txtPosicao.ContainsFocus Then
+            ElseIf lciNumeroPessoas.Visibility = LayoutVisibility.Always Then
                 txtQtdPessoas.Focus()
             ElseIf lciCodigoAtendente.Visibility = LayoutVisibility.Always Then
                 txtCodigoAtendente.Focus()
