@@ -169,6 +169,7 @@ Public Class frm_gerar_codigo_validacao
                     ' labels take 3 steps.
                     form_barra_progresso.prbStatus.Properties.Maximum = m
                     form_barra_progresso.prbStatus.Properties.Minimum = 0
+                    form_barra_progresso.prbStatus.Position = 0
                     form_barra_progresso.Show()
 
                     For i As Integer = 0 To m - 1
@@ -190,6 +191,8 @@ Public Class frm_gerar_codigo_validacao
                 MessageBox.Show("Informe uma quantidade válida!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
+            form_barra_progresso.Hide()
+            Me.Enabled = True
             MessageBox.Show(ex.Message, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
