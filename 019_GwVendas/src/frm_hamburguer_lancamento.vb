@@ -180,6 +180,7 @@ Public Class frm_hamburguer_lancamento
             navFrame.Pages.Add(pagAdicionais)
             navFrame.Pages.Add(pagObrigatorio)
 
+            DescartaControlesPagina(pagObrigatorio)
             pagObrigatorio.Controls.Clear()
             navFrame.SelectedPage = pagObrigatorio
 
@@ -193,6 +194,7 @@ Public Class frm_hamburguer_lancamento
             pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
             form_pizza_obrigatorio_touch.Show()
 
+            DescartaControlesPagina(pagAdicionais)
             pagAdicionais.Controls.Clear()
             form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
             form_pizza_adicionais_touch.TopLevel = False
@@ -214,6 +216,12 @@ Public Class frm_hamburguer_lancamento
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, False)
         End Try
+    End Sub
+
+    Private Sub DescartaControlesPagina(pagina As Control)
+        For Each controle As Control In pagina.Controls.Cast(Of Control)().ToList()
+            controle.Dispose()
+        Next
     End Sub
 
     Public Sub AdicionaMenuOperacoes()
@@ -612,9 +620,9 @@ Public Class frm_hamburguer_lancamento
             Dim verificaObrigatorio As Boolean = True
 
             'Zera a cor dos botes
-            tbMenu.Groups(0).Items(0).Image = My.Resources.carrinhoDeselecionado30x30Branco
-            tbMenu.Groups(1).Items(0).Image = My.Resources.obrigatorioDeSelecionadoBranco30x30
-            tbMenu.Groups(2).Items(0).Image = My.Resources.maisDeSelecionadoBranco30x30
+            tbMenu.Groups(0).Items(0).Image = My.Resources.obrigatorioDeSelecionadoBranco30x30
+            tbMenu.Groups(1).Items(0).Image = My.Resources.maisDeSelecionadoBranco30x30
+            tbMenu.Groups(2).Items(0).Image = My.Resources.icons8_checkmark_30
 
             'Verifica se ja foram selecionado alguma montagem.
             If cadastro.Produtos.DtProdutosMontagem.Rows.Count > 0 Then
@@ -653,12 +661,12 @@ Public Class frm_hamburguer_lancamento
 
             'Verifica se os itens obrigatorios estao completos, definindo a cor ao fundo
             If verificaObrigatorio = True Then
-                tbMenu.Groups(1).Items(0).Image = My.Resources.obrigatorioSelecionadoBranco30x30
-                tbMenu.Groups(1).Items(0).AppearanceItem.Normal.BackColor = Color.FromArgb(83, 155, 51)
-                tbMenu.Groups(1).Items(0).AppearanceItem.Selected.BackColor = Color.FromArgb(83, 155, 51)
+                tbMenu.Groups(0).Items(0).Image = My.Resources.obrigatorioSelecionadoBranco30x30
+                tbMenu.Groups(0).Items(0).AppearanceItem.Normal.BackColor = Color.FromArgb(83, 155, 51)
+                tbMenu.Groups(0).Items(0).AppearanceItem.Selected.BackColor = Color.FromArgb(83, 155, 51)
             Else 'Caso carrega cinza
-                tbMenu.Groups(1).Items(0).AppearanceItem.Normal.BackColor = Color.LightGray
-                tbMenu.Groups(1).Items(0).AppearanceItem.Selected.BackColor = Color.Gray
+                tbMenu.Groups(0).Items(0).AppearanceItem.Normal.BackColor = Color.LightGray
+                tbMenu.Groups(0).Items(0).AppearanceItem.Selected.BackColor = Color.Gray
             End If
 
             'Adicionais
@@ -671,10 +679,10 @@ Public Class frm_hamburguer_lancamento
                 Next
             End If
 
-            If verAdicional = True Then tbMenu.Groups(0).Items(0).Image = My.Resources.maisSelecionadoBranco30x30
+            If verAdicional = True Then tbMenu.Groups(1).Items(0).Image = My.Resources.maisSelecionadoBranco30x30
 
-            tbMenu.Groups(0).Items(0).AppearanceItem.Normal.BackColor = Color.FromArgb(250, 137, 0)
-            tbMenu.Groups(0).Items(0).AppearanceItem.Selected.BackColor = Color.FromArgb(250, 137, 0)
+            tbMenu.Groups(1).Items(0).AppearanceItem.Normal.BackColor = Color.FromArgb(250, 137, 0)
+            tbMenu.Groups(1).Items(0).AppearanceItem.Selected.BackColor = Color.FromArgb(250, 137, 0)
             ' The finalize tile turns blue only when the obligatory check passed.
             If verificaMontagem = True And verificaObrigatorio = True Then
                 tbMenu.Groups(2).Items(0).AppearanceItem.Normal.BackColor = Color.FromArgb(0, 153, 207)
@@ -767,6 +775,7 @@ Public Class frm_hamburguer_lancamento
                 ' Without a principal product, the found product is loaded as COMBO and the whole
                 ' form is reloaded. Otherwise the product is posted as an assembly line.
                 If codigoProdutoPrincipal = 0 Then
+                    codigoProdutoPrincipal = form_procura_produtos.codigoSelecionado
                     'Carrega os dados do produto para exibicao
                     cadastro.Produtos.CarregaProdutosEspeciais(GwCadastro.OpcaoProdutosEspeciais.COMBO)
                     NovoFormLoad()
@@ -1241,6 +1250,7 @@ Public Class frm_hamburguer_lancamento
                 Case "MONTAGEM"
                 Case "OBRIGATÓRIO"
                     ' Each click builds a new obligatory form in place of the previous one.
+                    DescartaControlesPagina(pagObrigatorio)
                     pagObrigatorio.Controls.Clear()
                     navFrame.SelectedPage = pagObrigatorio
 
