@@ -136,6 +136,7 @@ Public Class frm_impressor_spool
             ' mid-loop does not leave the screen locked.
             Call mdl_formularios.funcoesLocais.BarraFechar()
             MyBase.Enabled = True
+            CarregaSpoolPendente()
             Call mdl_formularios.funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
