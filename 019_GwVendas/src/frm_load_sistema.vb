@@ -79,7 +79,7 @@ Public Class frm_load_sistema
                 ' Zera conteúdo da pasta Temp
                 utilitarios.ZeraPastaTemp()
 
-                bolNaoConsultaBase = True
+                bolNaoConsultaBase = System.Diagnostics.Debugger.IsAttached
                 If bolNaoConsultaBase = False Then
                     ' abre as tabelas Banco padrão
                     utilitarios.AbreSistemasPadroes()
