@@ -28,7 +28,7 @@ Partial Public Class frm_mapa_salao
                 vendasMapaSalaoProdutos = Nothing
             End If
         Catch ex As Exception
-
+            funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
 
@@ -89,8 +89,8 @@ Partial Public Class frm_mapa_salao
             End If
 
             ' numeroMesaSelecionada is a field that is not reset here. It can still hold an
-            ' earlier table when no tile is focused.
-            If numeroMesaSelecionada > 0 Then
+            ' earlier table when no tile is focused, so a focused row is required as well.
+            If numeroMesaSelecionada > 0 AndAlso Not IsNothing(dr) Then
                 Select Case setorDeChamada
                     Case SetorChamadaMapaSalao.TELA_LANCAMENTO
                         ' Occupied tables cannot be opened for order entry. Exiting here skips
@@ -207,7 +207,7 @@ Partial Public Class frm_mapa_salao
                     ' Outside the entrance-check mode the filter stays empty, so every tile is
                     ' shown.
                     If setorDeChamada = SetorChamadaMapaSalao.TELA_PORTARIA_VALIDACAO Then
-                        stFiltro = "[ocupada] = 0"
+                        stFiltro = "[ocupada] = 1"
                     End If
                 Case Else
                     stFiltro = "[fechada] = 0 AND [bloqueio] = 0"
@@ -340,9 +340,11 @@ Partial Public Class frm_mapa_salao
         RotinaBotoesFiltro(sender, e)
     End Sub
 
+    Private Shared ReadOnly fonteCabecalhoProdutos As New Font("Roboto", 14, FontStyle.Regular)
+
     Private Sub grdViewProdutos_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles grdViewProdutos.CustomDrawColumnHeader
         e.Appearance.BackColor = Color.FromArgb(132, 138, 143)
-        e.Appearance.Font = New Font("Roboto", 14, FontStyle.Regular)
+        e.Appearance.Font = fonteCabecalhoProdutos
     End Sub
 
     ''' <summary>
