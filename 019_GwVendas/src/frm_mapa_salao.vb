@@ -269,7 +269,7 @@ Partial Public Class frm_mapa_salao
 
     Sub MapaSalaoProcessamento()
         Try
-            ' Any error in the query is swallowed and dtDadosMapa keeps its previous table, so the
+            ' Any error in the query is logged and dtDadosMapa keeps its previous table, so the
             ' next listing redraws the last successful result. A setorDeChamada not listed below
             ' also leaves it unchanged.
             vendasMapaSalao = New TorvaBex.Vendas
@@ -284,8 +284,10 @@ Partial Public Class frm_mapa_salao
             End Select
 
             vendasMapaSalao = Nothing
+        Catch ex As System.Threading.ThreadAbortException
+            ' Closing the map aborts the load on purpose (FechaTheared); nothing to report.
         Catch ex As Exception
-
+            funcoesLocais.GravaErroGeral(ex)
         End Try
     End Sub
 #End Region
@@ -342,8 +344,8 @@ Partial Public Class frm_mapa_salao
                 If dtDadosMapa.Rows(i)("agrupado") > 0 Then MesaAgrupada += 1
 
                 If setorDeChamada = SetorChamadaMapaSalao.TELA_PORTARIA_VALIDACAO Then
-                    ' For portaria, rows with ocupada = 0 are counted into OcupadasMapa.
-                    If dtDadosMapa.Rows(i)("ocupada") = 0 Then OcupadasMapa += 1
+                    ' For portaria, rows with ocupada other than 0 are counted into OcupadasMapa.
+                    If dtDadosMapa.Rows(i)("ocupada") <> 0 Then OcupadasMapa += 1
                 End If
 
                 TotalMapa = TotalMapa + CDec(dtDadosMapa.Rows(i)("total_com_servico"))
