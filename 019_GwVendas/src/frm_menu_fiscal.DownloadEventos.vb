@@ -49,6 +49,7 @@ Partial Public Class frm_menu_fiscal
                 Dim idLojaLista = ""
                 Dim nomeFantasiaLoja = ""
                 Dim TemLojaFixa = False
+                Dim contadorArquivo As Integer = 0
 
                 For Each idCodigolJoa As Integer In lstLojas
                     objzipNormal = New ZipFile
@@ -90,7 +91,8 @@ Partial Public Class frm_menu_fiscal
                     For Each Arquivo In Resultados
                         caminhoServidor = Arquivo.Item("caminho_servidor").ToString
                         chaveAcesso = Arquivo.Item("chave_nfe_nfce").ToString & ".xml"
-                        funcoesLocais.BarraStatus(Me, (Arquivo.RowState + 1), grdViewFiscal.RowCount, "Download arquivo: " & chaveAcesso)
+                        contadorArquivo += 1
+                        funcoesLocais.BarraStatus(Me, contadorArquivo, grdViewFiscal.RowCount, "Download arquivo: " & chaveAcesso)
                         ' A row with no server path is only logged as an error. No emitted,
                         ' cancellation or voiding file is attempted for it.
                         If caminhoServidor = "" Then
@@ -200,6 +202,8 @@ Partial Public Class frm_menu_fiscal
                 funcoesLocais.GravaErroGeral(New Exception("Ocorreram erros na operação:" & vbNewLine & ErrosOcorridos), True)
             End If
         Catch ex As Exception
+            funcoesLocais.BarraFechar()
+            Me.Enabled = True
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
     End Sub
