@@ -167,6 +167,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
         ' The header text comes from descricao_mesa, so for CartaoBalcao this column has no header
         ' text.
         utilitarios.CriaColunaGridGeral(grdViewProdutos, grdControlProdutos, False, "mesa", descricao_mesa, DevExpress.Utils.FormatType.Numeric, False, False, "", False, False, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0, False)
+        If Not Visible Then grdViewProdutos.Columns("mesa").Visible = False
 
         utilitarios.CriaColunaGridGeral(grdViewProdutos, grdControlProdutos, False, "nome_atendente", "Atendente", DevExpress.Utils.FormatType.None, False, False, "", False, False, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0, False)
         utilitarios.CriaColunaGridGeral(grdViewProdutos, grdControlProdutos, False, "datahora_pedido", "Data", DevExpress.Utils.FormatType.Custom, False, False, "", False, False, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, DevExpress.Data.SummaryItemType.Sum, False, True, 0, False)
