@@ -196,7 +196,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
             If grdViewProdutos.RowCount > 0 Then
                 Dim linhasSelecionadas() As Integer = grdViewProdutos.GetSelectedRows()
-                Dim rowIndex? As Integer = linhasSelecionadas.FirstOrDefault(Function(idx) grdViewProdutos.IsValidRowHandle(idx))
+                Dim rowIndex? As Integer = linhasSelecionadas.Where(Function(idx) grdViewProdutos.IsValidRowHandle(idx)).Cast(Of Integer?).FirstOrDefault()
 
                 If IsNothing(rowIndex) Then
                     Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                         Case ModuloSistema.MESA, ModuloSistema.CARTAO
                             'SE EXISTIR ERU PRODUTO FINALIZADO VERIFICA SE EXIGE SENHA PARA CANCELAMENTO
-                            If Convert.ToInt64(drLinha.Item("pedido_finalizado")) = 1 Or configuracao.Geral.Senha_produto_nao_finalizado_mesa_cartao Then
+                            If linhasSelecionadas.Any(Function(idx) grdViewProdutos.IsValidRowHandle(idx) AndAlso Convert.ToInt64(grdViewProdutos.GetRowCellValue(idx, "pedido_finalizado")) = 1) Or configuracao.Geral.Senha_produto_nao_finalizado_mesa_cartao Then
                                 exclusaoProdutoFinalizado = True
                                 If Not funcoesLocais.VerificaNivelAcessoUsuario(GwOffice.EnumGw.DescricaoPerfilEnum.CancelarVendasProdutosLancados) Then
                                     Exit Sub
