@@ -294,9 +294,11 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
             form_menu_elevado.opcaoAberturaSistema = OpcaoAberturaMenuEnum.CAIXA_ABERTO_TECLADO
             form_menu_elevado.ShowDialog()
+            form_menu_elevado.Dispose()
             form_menu_elevado = Nothing
             txtCodigoProduto.Focus()
         Catch ex As Exception
+            If Not IsNothing(form_menu_elevado) Then form_menu_elevado.Dispose()
             form_menu_elevado = Nothing
             funcoesLocais.GravaErroGeral(ex, True)
         End Try
@@ -416,10 +418,11 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                                         'setar como CANCELADO pelo sistema
 
                                         Try
-                                            ' A failure to record this status is ignored, so the
+                                            ' A failure to record this status is logged, and the
                                             ' turnstile and the new order still run.
                                             vendasFuncoes.Impressao.GravaStatusImpressao(vendasFuncoes.LancamentoDados.NumeroSequenciaPedido, 2, "CANCELADO PELO OPERADOR " & vendasFuncoes.Abertura.NomeCompletoOperadorAbertura)
                                         Catch inEx As Exception
+                                            funcoesLocais.GravaErroGeral(inEx, True)
                                         End Try
 
                                     End If
