@@ -434,7 +434,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
             Else
 
-                pnlPai.BackgroundImage = My.Resources.fundoTextBase202
+                If Not pnlPai Is Nothing Then pnlPai.BackgroundImage = My.Resources.fundoTextBase202
 
             End If
 
@@ -580,7 +580,11 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                 ' The picture is cleared first, so a product without a loadable image never keeps
                 ' showing the previous product's picture.
+                Dim imgAnterior As Image = pctImagemProduto.Image
+
                 pctImagemProduto.Image = Nothing
+
+                If Not imgAnterior Is Nothing Then imgAnterior.Dispose()
 
                 'Carrega a imagem do produto
                 Dim arrImagem() As String
@@ -607,7 +611,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
 
                     If IO.File.Exists(Application.StartupPath & "\Temp\" & strNomeArquivo) Then
 
-                        pctImagemProduto.Image = Image.FromFile(Application.StartupPath & "\Temp\" & strNomeArquivo)
+                        Using imgArquivo As Image = Image.FromFile(Application.StartupPath & "\Temp\" & strNomeArquivo)
+                            pctImagemProduto.Image = New Bitmap(imgArquivo)
+                        End Using
 
                     End If
 
@@ -643,7 +649,7 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             ' Sale details open only when the sale grid has at least one product.
             If Not grdViewProdutos.RowCount > 0 Then Exit Sub
 
-            If IsNothing(form_resumo_venda) Then form_resumo_venda = New frm_resumo_venda
+            If Not IsNothing(form_resumo_venda) Then form_resumo_venda.Dispose()
 
             form_resumo_venda = New frm_resumo_venda
 
