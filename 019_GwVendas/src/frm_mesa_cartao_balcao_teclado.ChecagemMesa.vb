@@ -259,7 +259,7 @@ Inicio:
                 NovaVenda()
                 txtMesa.Text = ""
                 txtMesa.Focus()
-
+                Return False
             End Try
 
 
