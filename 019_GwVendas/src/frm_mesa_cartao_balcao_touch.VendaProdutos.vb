@@ -286,7 +286,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                         Dim totalLinhas As Integer = Me.ltViewProdutos.RowCount - 1
                         For i As Integer = 0 To totalLinhas Step +1
                             If Me.ltViewProdutos.GetRowCellValue(i, Me.columnExcluido).ToString = "1" Then
-                                If CDbl(rowView.Item("principal_id")) > 0 Then
+                                If CDbl(Me.ltViewProdutos.GetRowCellValue(i, Me.columnPrincipalId)) > 0 Then
                                     vendasFuncoes.CancelaLancamentoProdutoEspecial(Me.ltViewProdutos.GetRowCellValue(i,
                                                                                                                      Me.columnPrincipalId), "EXCLUSÃO NO LANÇAMENTO DO PRODUTO")
                                 Else
@@ -323,6 +323,7 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                                 pedidoFinalizado = True
                             End If
                         Else
+                            linhasItensDoPedidoExcluido = New Integer() {Me.ltViewProdutos.FocusedRowHandle}
                             If rowView.Item("pedido_finalizado").ToString = "1" Then
                                 pedidoFinalizado = True
                             End If
