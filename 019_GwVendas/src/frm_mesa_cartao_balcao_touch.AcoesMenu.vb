@@ -303,9 +303,9 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             ' The timer is off while this runs and is turned back on in both the normal and the
             ' error path, so ticks cannot overlap.
             tmrHora.Enabled = False
-            ' The offline-coupon warning is used only with a SAT emitter and offline NFC-e
+            ' The offline-coupon warning is used only with the NFC-e emitter and offline NFC-e
             ' enabled. Otherwise the label keeps whatever it showed before.
-            If configuracao.Caixa.EmissorAtivo = MireVel.ModeloEmissor.SAT And configuracao.Caixa.NfceOffLine Then
+            If configuracao.Caixa.EmissorAtivo = MireVel.ModeloEmissor.NFCE And configuracao.Caixa.NfceOffLine Then
                 If funcoesLocais.NfceCupomOffLine > 0 Then
                     lblFantasia.Text = funcoesLocais.NfceCupomOffLine & " Cupon(s) não TRANSMITIDOS"
                     lblFantasia.BackColor = Color.DarkRed
