@@ -530,8 +530,8 @@ Partial Public Class frm_mesa_cartao_balcao_touch
             CarregaListagemProdutosVendidos(False)
 
             ' After the list is reloaded, focus goes back to the clicked card only while the grid
-            ' still has at least that many rows.
-            If ltViewProdutos.RowCount >= linhaSelecionadaGrid Then
+            ' still has a row at that handle.
+            If ltViewProdutos.RowCount > linhaSelecionadaGrid Then
                 ltViewProdutos.FocusedRowHandle = linhaSelecionadaGrid
             End If
 
