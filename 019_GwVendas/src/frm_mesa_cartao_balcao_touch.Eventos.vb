@@ -179,12 +179,18 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     form_relatorio_base.opcaoAcessoFormulario = opcaoAcessoformulacao
                     form_relatorio_base.WindowState = FormWindowState.Maximized
                     form_relatorio_base.ShowDialog()
+                    form_relatorio_base.Dispose()
                     form_relatorio_base = Nothing
                 Case OpcaoAberturaMenuEnum.CAIXA_ABERTO
                     funcoesLocais.OcultaCamposFormVendas(True)
                     ' Clearing first removes any earlier embedded report, so Controls(0) below is
                     ' the form just added.
+                    Dim relatoriosAnteriores(pagRelatorios.Controls.Count - 1) As Control
+                    pagRelatorios.Controls.CopyTo(relatoriosAnteriores, 0)
                     pagRelatorios.Controls.Clear()
+                    For Each anterior As Control In relatoriosAnteriores
+                        If TypeOf anterior Is frm_relatorio_base Then anterior.Dispose()
+                    Next
 
                     form_relatorio_base = New frm_relatorio_base
                     form_relatorio_base.Dock = DockStyle.Fill
