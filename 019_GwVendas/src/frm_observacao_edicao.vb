@@ -149,7 +149,7 @@ Public Class frm_observacao_edicao
         If Clipboard.ContainsText Then
             ' Text is appended at the end, not at the caret. Bare line feeds become CR LF so the
             ' memo breaks lines, so "a" LF "b" becomes "a" CR LF "b".
-            txtObservacao.Text += Clipboard.GetText.Replace(Chr(10), Chr(13) & Chr(10))
+            txtObservacao.Text += Clipboard.GetText.Replace(Chr(13) & Chr(10), Chr(10)).Replace(Chr(10), Chr(13) & Chr(10))
             txtObservacao.SelectionStart = txtObservacao.Text.Length + 1
         End If
     End Sub
@@ -223,6 +223,7 @@ Public Class frm_observacao_edicao
         If e.KeyCode = Keys.V AndAlso e.Modifiers = Keys.Control Then
             ' Unlike the memo, this replaces the box's text instead of appending to it.
             Me.gwTxtObservacao.Text = Clipboard.GetText.Replace(Chr(10), Chr(13) & Chr(10))
+            e.SuppressKeyPress = True
         End If
     End Sub
 
@@ -240,6 +241,7 @@ Public Class frm_observacao_edicao
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' The menu is rebuilt on each right click and offers only Colar, which goes through
             ' ColarTexto.
+            If txtObservacao.ContextMenuStrip IsNot Nothing Then txtObservacao.ContextMenuStrip.Dispose()
             txtObservacao.ContextMenuStrip = New ContextMenuStrip()
             Dim contextMenu = New ToolStripMenuItem("Colar", Nothing, Sub() ColarTexto())
             txtObservacao.ContextMenuStrip.Items.Add(contextMenu)
