@@ -193,7 +193,7 @@ Partial Public Class frm_pagamento_parcial
                         ' A previous share count is reused only when product, total, table and
                         ' customer name all match.
                         Dim ultProcessado = Dados.Where(Function(d) d.id_produto = drProduto("id") AndAlso
-                                                            d.total = drProduto("total_com_servico") AndAlso
+                                                            d.valor_unitario = drProduto("total_com_servico") AndAlso
                                                             d.mesa = gwTxtMesa.txt.Text AndAlso
                                                             d.nome = gwTxtNome.txt.Text).FirstOrDefault()
 
@@ -416,14 +416,14 @@ Partial Public Class frm_pagamento_parcial
                     Dim diferenca As Double
                     Dim difString As String
 
-                    ' Rounding correction: the shortfall is the product total minus the share
+                    ' Rounding correction: the shortfall is the remaining value minus the share
                     ' times the number of shares.
-                    diferenca = (Processados.valor_unitario - (Processados.total * CInt(dr("qtdConsumo"))))
+                    diferenca = (CDbl(dr("valor_restante")) - (Processados.total * CInt(dr("qtdConsumo"))))
 
                     ' The sign is stripped, so the correction is always added to the share, never
                     ' subtracted. The period is swapped for a comma so CDbl reads the value under
                     ' a comma-decimal culture.
-                    difString = diferenca.ToString("R", System.Globalization.CultureInfo.InvariantCulture).Replace("-", "")
+                    difString = Math.Abs(diferenca).ToString("R", System.Globalization.CultureInfo.InvariantCulture)
                     diferenca = Math.Round(CDbl(difString.Replace(".", ",")), 3)
 
                     Processados.total += CDbl(difString.Replace(".", ","))
