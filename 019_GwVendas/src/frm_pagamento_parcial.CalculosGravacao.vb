@@ -88,7 +88,7 @@ Partial Public Class frm_pagamento_parcial
 
             For i As Integer = 0 To dtPagamentoLancados.Rows.Count - 1
                 ' Only the first payment with a matching id is marked for deletion.
-                If CInt(linha.Item("id").ToString) = CInt(dtPagamentoLancados.Rows(i).Item("id")) Then
+                If dtPagamentoLancados.Rows(i).RowState <> DataRowState.Deleted AndAlso CInt(linha.Item("id").ToString) = CInt(dtPagamentoLancados.Rows(i).Item("id")) Then
                     dtPagamentoLancados.Rows(i).Delete()
                     Exit For
                 End If
@@ -127,7 +127,7 @@ Partial Public Class frm_pagamento_parcial
                     If grdViewProdutos.IsValidRowHandle(Index) Then
                         dr = grdViewProdutos.GetDataRow(Index)
                         If Not IsNothing(dr) Then
-                            If CDbl(dr.Item("valor_restante")) > 0 Then
+                            If CDbl(dr.Item("valor_restante")) > 0 AndAlso troco > 0 Then
                                 produtoPagLista = New TorvaBex.cls_calculo_parcial
                                 produtoPagLista.id_produto = dr.Item("id")
                                 produtoPagLista.qtd_vendida = dr.Item("quantidade")
@@ -154,6 +154,7 @@ Partial Public Class frm_pagamento_parcial
 
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Sub Gravar()
@@ -232,11 +233,12 @@ Partial Public Class frm_pagamento_parcial
             valorEmAberto = ValorPago - Convert.ToDouble(TotalConsumo)
 
             ' While the payments are below the consumption, each item takes what it can from the
-            ' remaining paid amount, and the returned value carries on to the next item. The final
-            ' ValorPago is the figure recorded with the payment methods below.
+            ' remaining paid amount, and the returned value carries on to the next item. ValorPago
+            ' itself stays the full paid amount, which is recorded with the payment methods below.
+            Sobra = ValorPago
             For i As Integer = 0 To Dados.Count - 1
-                If ValorPago < TotalConsumo Then
-                    ValorPago = Dados(i).CalcularPorValorPago(ValorPago)
+                If Sobra < TotalConsumo Then
+                    Sobra = Dados(i).CalcularPorValorPago(Sobra)
                 End If
                 Call Dados(i).Gravar()
             Next
