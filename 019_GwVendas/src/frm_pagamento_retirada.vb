@@ -202,18 +202,19 @@ Public Class frm_pagamento_retirada
                 End If
 
                 ' The module is switched to ControlePagamentoRetirada only around the save call
-                ' and put back right after it. If PagamentoRetiradaGravacao throws, the catch
-                ' below skips the restore and the module stays switched.
+                ' and put back right after it, also when PagamentoRetiradaGravacao throws.
                 vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.ControlePagamentoRetirada
-                ' Any operation text other than exactly "PAGAMENTO" is saved as RETIRADA.
-                vendasFuncoes.PagamentoRetiradaGravacao(cadastro.FormasRecebimento.Descricao,
-                                                        cadastro.FormasRecebimento.Tipo,
-                                                        IIf(cboOperacao.cbo.Text = "PAGAMENTO", PagamentoRetiradaOpcao.PAGAMENTO, PagamentoRetiradaOpcao.RETIRADA),
-                                                        txtValor.txt.Text,
-                                                        txtMotivo.txt.Text
-                 )
-
-                vendasFuncoes.LancamentoDados.Modulo = moduloAux
+                Try
+                    ' Any operation text other than exactly "PAGAMENTO" is saved as RETIRADA.
+                    vendasFuncoes.PagamentoRetiradaGravacao(cadastro.FormasRecebimento.Descricao,
+                                                            cadastro.FormasRecebimento.Tipo,
+                                                            IIf(cboOperacao.cbo.Text = "PAGAMENTO", PagamentoRetiradaOpcao.PAGAMENTO, PagamentoRetiradaOpcao.RETIRADA),
+                                                            txtValor.txt.Text,
+                                                            txtMotivo.txt.Text
+                     )
+                Finally
+                    vendasFuncoes.LancamentoDados.Modulo = moduloAux
+                End Try
 
                 ' The listing is reloaded before printing. Imprimir prints whichever row is
                 ' focused in the refreshed grid.
