@@ -123,7 +123,7 @@ Public Class frm_pendura_debito_acerto
         Hide()
     End Sub
 
-    Sub GravaHistorico()
+    Async Sub GravaHistorico()
         Dim Modulo As ModuloSistema
         Try
             ' The current module is saved here because it is switched to PENDURA for the save. It
@@ -174,7 +174,7 @@ Public Class frm_pendura_debito_acerto
 
             vendasFuncoes.Pendura.MotivoDebitoAcerto = txtMotivoNew.txt.Text
 
-            vendasFuncoes.Pendura.GravaOperacaoPorEmpresaAsync()
+            Await vendasFuncoes.Pendura.GravaOperacaoPorEmpresaAsync()
             vendasFuncoes.ImprimirPendura(vendasFuncoes.LancamentoDados.NumeroPedido, False, 42)
             ' Clearing the number and the reason keeps the next operation from reusing them.
             vendasFuncoes.LancamentoDados.NumeroPedido = 0

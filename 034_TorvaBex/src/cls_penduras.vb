@@ -468,7 +468,7 @@ Public Class cls_penduras
     ''' Spreads Valor over the customers linked to this company. _codigoCliente, _valor and
     ''' _opcaoPendura are overwritten for each GravaPendura call.
     ''' </summary>
-    Async Sub GravaOperacaoPorEmpresaAsync()
+    Async Function GravaOperacaoPorEmpresaAsync() As Task
 
         Try
 
@@ -659,7 +659,7 @@ Public Class cls_penduras
             Throw New Exception(ex.Message)
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Linked customers are the distinct cod_cliente values among live rows carrying this company
