@@ -142,7 +142,7 @@ Public Class frm_pesquisa_cliente
         If e.KeyCode = Keys.F9 Then : ConfirmaCliente() : End If
         If e.KeyCode = Keys.Escape Then : Fechar() : End If
     End Sub
-    Private Sub frm_pesquisa_cliente_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub frm_pesquisa_cliente_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown, MyBase.VisibleChanged
         If Me.Visible = True Then
             NovaPesquisa()
         End If
