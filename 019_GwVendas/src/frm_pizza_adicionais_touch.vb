@@ -49,6 +49,7 @@ Public Class frm_pizza_adicionais_touch
         Try
 
 
+            If formObs IsNot Nothing Then formObs.Dispose()
             formObs = Nothing
             ' If the box held text, clearing it raises EditValueChanged, which reloads the full
             ' tile list before NovoFormLoad loads it again.
