@@ -591,24 +591,8 @@ Public Class cls_funcoes_teclado
 
                 Case SetorTecladoDigitado.MENU_FISCAL_REDUCAO_INICIAL
 
-                    If btn.Tag = "VOLTAR" Or btn.Tag = "<<" Or btn.Tag = "CONFIRMAR" Or btn.Tag = "ENTER" Then
-
-                    Else
-                        If Not IsNumeric(btn.Tag) Then
-                            btn.Tag = ""
-                        End If
-                    End If
-
 
                 Case SetorTecladoDigitado.MENU_FISCAL_REDUCAO_FINAL
-                    If btn.Tag = "VOLTAR" Or btn.Tag = "<<" Or btn.Tag = "CONFIRMAR" Or btn.Tag = "ENTER" Then
-
-                    Else
-
-                        If Not IsNumeric(btn.Tag) Then
-                            btn.Tag = ""
-                        End If
-                    End If
 
                 Case SetorTecladoDigitado.CANCELAMENTO_MOTIVO
                     cmp = form_motivo_cancelamento.txtMotivo
