@@ -244,7 +244,7 @@ Partial Public Class frm_cupons_emitidos
 
             CarregaListagemPos()
 
-            CarregaListagemCupons(CLng(GwComboComLinha1.cbo.Text))
+            CarregaListagemCupons(If(IsNumeric(GwComboComLinha1.cbo.Text), CLng(GwComboComLinha1.cbo.Text), 0))
             CarregaListagemCuponsExcluidos(0)
             CarregaFormaPagamento()
             CarregaFormaPagamentoExcluidos()
