@@ -86,6 +86,32 @@ Public Class MovimentoCaixaTests
     End Sub
 
     ''' <summary>
+    ''' The payment screen's touch keyboard, which every field of the screen shares: a letter pressed while the value has the
+    ''' focus types nothing there, and the same key then types in the reason.
+    ''' </summary>
+    <Fact>
+    Public Sub PagamentoRetirada_LetraNoValorNaoDesligaATeclaDoTeclado()
+        Using New RespondeMensagens()
+            Dim form As New frm_pagamento_retirada
+            AmbienteCaixa.Define("form_controle_pagamento_retirada", form)
+            form.Show()
+            Dim teclado = Teclas.Campo(Of Form)(form, "formTecla")
+            Foca(form.txtValor)
+            Teclas.Pressiona(teclado, "A")
+            Assert.Equal("", form.txtValor.txt.Text)
+            Foca(form.txtMotivo)
+            Teclas.Pressiona(teclado, "A")
+            Assert.Equal("A", form.txtMotivo.txt.Text)
+            form.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>The field takes the focus as its editor reports it (GotFocus), which points the screen's keyboard at it.</summary>
+    Private Shared Sub Foca(campo As GwContoles.GwTextComLinha)
+        GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(campo.txt, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' A manual tip: the attendant's code shows the name; value and attendant are checked; the confirmed tip stops at
     ''' GravaRepique's licence re-read and nothing is recorded.
     ''' </summary>
