@@ -191,6 +191,24 @@ Public Class DeliveryPedidosTests
         Assert.Equal(0, CInt(Coluna("SELECT delivery_expedido FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7001", Loja)))
     End Sub
 
+    ''' <summary>
+    ''' An iFood order dispatched while the store's "don't dispatch the order on the marketplace" setting is off: the dispatch goes on
+    ''' to the marketplace, through the order monitor's objects, which read the licence file as they are made (the code's own message).
+    ''' </summary>
+    <Fact>
+    Public Sub ExpedicaoDePedidoIfood_DespachaNoMarketplace()
+        ambiente.InserePedidoFinalizado(7005, 15, 5, "LUIZ PRADO", Date.Now.AddMinutes(40), 35)
+        ambiente.Banco.Consulta("UPDATE gw_vendas SET setor_lancamento='IFOOD', integracao_guid='6f1c2a90-5b7e-4d3a-9c1e-2b8f0d4e7a11' WHERE idloja=@p0 AND numero_pedido=7005", Loja)
+        ambiente.Banco.Consulta("UPDATE mirevel SET delivery_nao_despachar_mktplace=0 WHERE idloja=@p0", Loja)
+        mdl_formularios.configuracao.ObterConfiguracao(0)
+        Using form = TelaExpedicao(7005)
+            ambiente.MarcaLog()
+            form.ExpedicaoAppExterno(form.tvPedido.GetFocusedDataRow())
+        End Using
+        Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+        Assert.Contains("GwLicenca.Gw.Licenca.ObterDadosLicenca", ambiente.ErrosGravados())
+    End Sub
+
     ''' <summary>The label button of the dispatch screen (label printer on): the focused order's label goes to the label printer, as many copies as set.</summary>
     <Fact>
     Public Sub EtiquetaDaExpedicao_SaiNaEtiquetadora()
