@@ -543,10 +543,10 @@ Partial Public Class frm_recebimento_venda
                     End If
                 End If
 
-                ' The loyalty voucher is cancelled before the payment row is deleted. The deletion
-                ' goes ahead whatever that cancellation returns.
+                ' The loyalty voucher is cancelled before the payment row is deleted. If the
+                ' cancellation fails, the row stays entered.
                 If rowSel.Item("tipo") = "VOUCHER" Then
-                    ExcluirPagamentoVoucher(rowSel.Item("id"))
+                    If Not ExcluirPagamentoVoucher(rowSel.Item("id")) Then Exit Sub
                 End If
 
 
@@ -560,7 +560,7 @@ Partial Public Class frm_recebimento_venda
     End Sub
 
 
-    Public Sub ExcluirPagamentoVoucher(ByVal idPag As String)
+    Public Function ExcluirPagamentoVoucher(ByVal idPag As String) As Boolean
         Try
             Dim fidelidade As New Classes.Cls_fidelidade
             Dim clienteFid As New Models.GwClienteModel
@@ -601,14 +601,16 @@ Partial Public Class frm_recebimento_venda
 
             If fidelidade.DeletarCreditos(clienteFid, gw_f) Then
                 MessageBox.Show(fidelidade.gwResponseJson.mensagem, "GW", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Return True
             Else
                 MessageBox.Show(fidelidade.gwResponseJson.mensagem, "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
+                Return False
             End If
 
         Catch ex As Exception
             funcoesLocais.GravaErroGeral(ex, True)
+            Return False
         End Try
-    End Sub
+    End Function
 
 End Class
