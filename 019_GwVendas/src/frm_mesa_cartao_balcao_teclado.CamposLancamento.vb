@@ -326,7 +326,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
             lblValorUnitario.Text = ""
             lblUnidade.Text = ""
             txtQtd.Text = ""
+            Dim imgAnterior As Image = pctImagemProduto.Image
             pctImagemProduto.Image = Nothing
+            If Not imgAnterior Is Nothing Then imgAnterior.Dispose()
             Try
                 If configuracao.Geral.LogoEmpresa <> "" Then
                     ' The logo is cached as Temp\<IdLoja>.jpg, for example Temp\12.jpg for store
@@ -335,7 +337,9 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                         utilitarios.DownLoadArquivo(utilitarios.CaminhoCompletoServidorWamp + configuracao.Geral.LogoEmpresa, Application.StartupPath + "\Temp\" & licenca.Cliente.Item(0).DadosFiscais.IdLoja & ".jpg")
                     End If
                     If File.Exists(Application.StartupPath + "\Temp\" & licenca.Cliente.Item(0).DadosFiscais.IdLoja & ".jpg") Then
-                        pctImagemProduto.Image = Image.FromFile(Application.StartupPath + "\Temp\" & licenca.Cliente.Item(0).DadosFiscais.IdLoja & ".jpg")
+                        Using imgArquivo As Image = Image.FromFile(Application.StartupPath + "\Temp\" & licenca.Cliente.Item(0).DadosFiscais.IdLoja & ".jpg")
+                            pctImagemProduto.Image = New Bitmap(imgArquivo)
+                        End Using
                     End If
 
                 End If
