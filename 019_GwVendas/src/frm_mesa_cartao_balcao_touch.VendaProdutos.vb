@@ -394,10 +394,10 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                 End Select
 
                 ' The reload rebinds the grid and resets focus, so the earlier row is refocused
-                ' only when the new list is long enough.
+                ' only when the new list still has a row at that handle.
                 Call CarregaListagemProdutosVendidos(False)
 
-                If Not Me.ltViewProdutos.RowCount < Me.linhaSelecionadaGrid Then
+                If Me.ltViewProdutos.RowCount > Me.linhaSelecionadaGrid Then
                     Me.ltViewProdutos.FocusedRowHandle = Me.linhaSelecionadaGrid
                 End If
             End If
