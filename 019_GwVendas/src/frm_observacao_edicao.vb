@@ -222,7 +222,7 @@ Public Class frm_observacao_edicao
         End If
         If e.KeyCode = Keys.V AndAlso e.Modifiers = Keys.Control Then
             ' Unlike the memo, this replaces the box's text instead of appending to it.
-            Me.gwTxtObservacao.Text = Clipboard.GetText.Replace(Chr(10), Chr(13) & Chr(10))
+            Me.gwTxtObservacao.Text = Clipboard.GetText.Replace(Chr(13) & Chr(10), Chr(10)).Replace(Chr(10), Chr(13) & Chr(10))
             e.SuppressKeyPress = True
         End If
     End Sub
