@@ -354,4 +354,26 @@ Public Class DeliveryPedidosTests
         ambiente.SemErros()
         Assert.Equal(0, CInt(Coluna("SELECT pedido_finalizado FROM gw_vendas WHERE idloja=@p0 AND numero_pedido=7005", Loja)))
     End Sub
+
+    ''' <summary>
+    ''' Novo (F3) pressed on the finish screen before any payment, then the order paid in cash (45,00) and finished: the
+    ''' screen shows the order's amounts again, and the finish records them with the payment, not zeros.
+    ''' </summary>
+    <Fact>
+    Public Sub NovoSemPagamentoDepoisPago_FinalizaComOsValoresDoPedido()
+        Dim form = TelaFinalizacao(0D)
+        form.CancelaPagamentoLancado()
+        Assert.Equal({"45,00", "45,00", "0,00", "-45,00"}, {form.lblSubTotal.Text, form.lblTotal.Text, form.lblLancado.Text, form.lblTroco.Text})
+        ' The cash payment form as the registration screen saves it.
+        ambiente.Banco.Consulta("UPDATE gw_formas_recebimento SET plano1='',plano2='',plano3='',plano4='',banco='',portal='0',pagamento_oline='0',gravar_ecf='0' WHERE idloja=@p0", Loja)
+        form.tvPagamentos.FocusedRowHandle = 0
+        form.txtValor.Text = "45,00"
+        form.GravaFormaPagamento()
+        Assert.Equal("0,00", form.lblTroco.Text)
+        form.FinalizaPedido()
+        Assert.True(form.pedidoFinalizado)
+        Dim pago = ambiente.Banco.Consulta("SELECT subtotal_venda, total_venda, total_com_servico FROM gw_caixa_detalha WHERE idloja=@p0 AND numero_pedido=7005 AND excluido=0", Loja)
+        Assert.Equal(1, pago.Rows.Count)
+        Assert.Equal({45D, 45D, 45D}, {CDec(pago.Rows(0)("subtotal_venda")), CDec(pago.Rows(0)("total_venda")), CDec(pago.Rows(0)("total_com_servico"))})
+    End Sub
 End Class
