@@ -131,6 +131,21 @@ Public Class MesasTests
         Assert.Equal(0, naLista)
     End Sub
 
+    ''' <summary>Card 30 grouped with 31: the ungroup screen lists the group once, also when card 31 is typed after card 30.</summary>
+    <Fact>
+    Public Sub Desagrupar_OutroCartaoDoMesmoGrupoNaoRepeteALista()
+        Agrupa({30, 31})
+        Using tela As New frm_desagrupar_mesa_cartao()
+            tela.NovoFormLoad()
+            Dim lista = Teclas.Campo(Of DataTable)(tela, "dtListaCartoes")
+            For Each cartao In {"30", "31"}
+                Texto(tela, "gwTxtMesaCartao").Text = cartao
+                Responde(Sub() tela.AdicionaCartoesNaLista())
+            Next
+            Assert.Equal({30, 31}, lista.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("mesa"))).OrderBy(Function(c) c).ToArray())
+        End Using
+    End Sub
+
     ''' <summary>Moves seat 2 of table 5 to the table destino; returns what the screen said (TransferePosicao is False each time).</summary>
     Private Shared Function TransferePosicao(destino As String) As RespondeMensagens
         Using tela As New frm_transferencia_posicao_mesa()
