@@ -66,6 +66,8 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
 		}
 		protected internal override bool CanContinueExecute() {
 			Appointment apt = Control.GetEditedAppointment();
+			if (apt == null)
+				return false;
 			AppointmentOperationHelper helper = new AppointmentOperationHelper(Control.InnerControl);
 			switch (Action) {
 				case RecurrentAppointmentAction.Occurrence:
