@@ -532,9 +532,9 @@ namespace DevExpress.ExpressApp.Security {
             MemberName = memberName;
         }
         /// <summary>
-        /// Reuses whatever the type-level container already computed, so the rules are not merged
-        /// again for every member. Member lists are narrowed to this member. Results not yet
-        /// computed there are computed lazily here.
+        /// Reuses whatever the type-level container already computed for the same operation, so the
+        /// rules are not merged again for every member. Member lists are narrowed to this member.
+        /// Results not yet computed there, or computed for Create or Delete, are computed lazily here.
         /// </summary>
         public MemberPermissionsContainer(ObjectPermissionsContainer permissionsContainer, string memberName)
             : this(permissionsContainer.TargetType, permissionsContainer.AssociatedType, permissionsContainer.Operation, memberName, permissionsContainer.Permissions) {
@@ -543,23 +543,23 @@ namespace DevExpress.ExpressApp.Security {
                 // false.
                 isTypeGrantedByPolicy = permissionsContainer.IsTypeGrantedByPolicy;
             }
-            if(permissionsContainer.IsTypePermissionInitialized) {
+            if(permissionsContainer.IsTypePermissionInitialized && permissionsContainer.Operation == Operation) {
                 typePermission = permissionsContainer.TypePermission;
                 IsTypePermissionInitialized = true;
             }
-            if(permissionsContainer.ObjectPermissionsInitialized) {
+            if(permissionsContainer.ObjectPermissionsInitialized && permissionsContainer.Operation == Operation) {
                 objectPermissions = permissionsContainer.ObjectPermissions;
             }
             if(permissionsContainer.MemberPermissionsInitialized && permissionsContainer.Operation == Operation) {
                 memberPermissions = permissionsContainer.MemberPermissions.Where(p => p.MemberName == MemberName);
             }
-            if(permissionsContainer.MemberCriteriaPermissionsInitialized) {
+            if(permissionsContainer.MemberCriteriaPermissionsInitialized && permissionsContainer.Operation == Operation) {
                 memberCriteriaPermissions = permissionsContainer.MemberCriteriaPermissions.Where(p => p.MemberName == MemberName);
             }
-            if(permissionsContainer.AllowObjectCriteriaInitialized) {
+            if(permissionsContainer.AllowObjectCriteriaInitialized && permissionsContainer.Operation == Operation) {
                 allowObjectCriteria = permissionsContainer.AllowObjectCriteria;
             }
-            if(permissionsContainer.DenyObjectCriteriaInitialized) {
+            if(permissionsContainer.DenyObjectCriteriaInitialized && permissionsContainer.Operation == Operation) {
                 denyObjectCriteria = permissionsContainer.DenyObjectCriteria;
             }
         }
