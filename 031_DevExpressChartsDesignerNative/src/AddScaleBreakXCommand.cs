@@ -217,6 +217,8 @@ namespace DevExpress.Charts.Designer.Native {
 		protected override object RuntimeUndo(HistoryItem historyItem) {
 			var diagram = (XYDiagram2D)PreviewChart.Diagram;
 			diagram.AxisY.ScaleBreaks.Remove((ScaleBreak)historyItem.NewValue);
+			foreach(SecondaryAxisY2D secondaryAxis in diagram.SecondaryAxesY)
+				secondaryAxis.ScaleBreaks.Remove((ScaleBreak)historyItem.NewValue);
 			return ChartModel.Chart;
 		}
 		protected override object RuntimeRedo(HistoryItem historyItem) {
