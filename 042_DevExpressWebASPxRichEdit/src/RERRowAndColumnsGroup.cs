@@ -11,15 +11,14 @@ namespace DevExpress.Web.ASPxRichEdit {
         }
         public RERRowAndColumnsGroup(string text)
             : base(text) {
-            // This sets the launcher to true, while the designer default says false, so a designer
-            // never writes false back to markup and a page cannot turn the launcher off through
-            // markup.
+            // This sets the launcher to true, matching the designer default, so a false value set
+            // in markup is persisted.
             ShowDialogBoxLauncher = true;
         }
         /// <summary>
-        /// The default of false does not match the true value set in the constructor.
+        /// The default of true matches the true value set in the constructor.
         /// </summary>
-        [DefaultValue(false)]
+        [DefaultValue(true)]
         public bool ShowDialogBoxLauncher {
             get { return base.ShowDialogBoxLauncher; }
             set { base.ShowDialogBoxLauncher = value; }
