@@ -180,11 +180,11 @@ namespace DevExpress.DashboardWpf.Internal {
 					x.FontSize = model.FontSize.Value * pointToPixel;
 				if(model.FontFamily != null)
 					x.FontFamily = new FontFamily(model.FontFamily);
-				// The byte is cast as a flags value, but only exact Italic or exact Bold match, so
-				// Bold|Italic renders normal in both style and weight.
+				// The byte is cast as a flags value and tested as flags, so Bold|Italic renders
+				// both bold and italic.
 				System.Drawing.FontStyle fontStyle = GetFontStyle(model.FontStyle);
-				x.FontStyle = fontStyle == System.Drawing.FontStyle.Italic ? FontStyles.Italic : FontStyles.Normal;
-				x.FontWeight = fontStyle == System.Drawing.FontStyle.Bold ? FontWeights.Bold : FontWeights.Normal;
+				x.FontStyle = (fontStyle & System.Drawing.FontStyle.Italic) != 0 ? FontStyles.Italic : FontStyles.Normal;
+				x.FontWeight = (fontStyle & System.Drawing.FontStyle.Bold) != 0 ? FontWeights.Bold : FontWeights.Normal;
 				// Looked up by element id; a missing tuple would fail here as well as in
 				// SelectData.
 				var tuple = this.Data.GetCardElementTuple(model.Id);
