@@ -69,9 +69,8 @@ namespace DevExpress.DashboardWpf.Internal {
         }
         public static Typeface ToTypeface(this Font f) {
             var family = new System.Windows.Media.FontFamily(f.Name);
-            // Only an exact Italic or exact Bold style is recognized; a combined Bold|Italic style
-            // matches neither and gives a normal face.
-            var typeFace = new Typeface(family, f.Style == System.Drawing.FontStyle.Italic ? FontStyles.Italic : FontStyles.Normal, f.Style == System.Drawing.FontStyle.Bold ? FontWeights.Bold : FontWeights.Normal, FontStretches.Normal);
+            // Italic and Bold are read as flags, so a combined Bold|Italic style gives a bold italic face.
+            var typeFace = new Typeface(family, f.Italic ? FontStyles.Italic : FontStyles.Normal, f.Bold ? FontWeights.Bold : FontWeights.Normal, FontStretches.Normal);
             return typeFace;
         }
         public static double ToFontSize(this Font font) {
