@@ -149,7 +149,7 @@ namespace DevExpress.DashboardWpf.Internal {
 								axisPoints.Add(axisPoint);
 						}
 						if(axisPoints.Count > 0)
-							masterFilterValues.Add(mDData.CreateTuple(axisPoints));
+							masterFilterValues.AddRange(axisPoints.Select(p => new AxisPointTuple(p)));
 					}
 				}
 			}
