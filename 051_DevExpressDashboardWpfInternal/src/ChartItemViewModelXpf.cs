@@ -154,8 +154,8 @@ namespace DevExpress.DashboardWpf.Internal {
         FormatterBase formatter;
         string[] targetAxis;
         /// <summary>
-        /// Set after a double-click that hit an element, and cleared only at the end of
-        /// OnDataLoaded. Until then mouse-ups make no selection.
+        /// Set after a double-click that hit an element, so the mouse-up that follows makes no
+        /// selection; that mouse-up or the end of OnDataLoaded clears it.
         /// </summary>
         bool suppressInteractivity;
 
@@ -228,13 +228,14 @@ namespace DevExpress.DashboardWpf.Internal {
         }
         public void OnChartMouseUp(ItemEventArgsBase<MouseButtonEventArgs> args) {
             ChartControl sender = args.Sender as ChartControl;
-            // A double-click that led to an action blocks selection here until the next data load.
+            // A double-click that led to an action blocks selection on the mouse-up that follows.
             if(!suppressInteractivity && CheckMouseButtonEventArgs(args.OriginalEvent)) {
                 Point point = args.OriginalEvent.GetPosition(sender);
                 var axisPointTuple = GetAxisPointTuple(sender, ViewModel.SelectionMode, point);
                 if(axisPointTuple != null)
                     ProcessMouseClick(new List<AxisPointTuple>{ axisPointTuple });
             }
+            suppressInteractivity = false;
             // Listeners are notified on every mouse-up, including those that made no selection.
             // The point info is computed lazily.
             RaiseMouseUp(() => GetDataPointInfo(sender, args.OriginalEvent));
