@@ -69,7 +69,7 @@ namespace DevExpress.DashboardWpf.Internal {
 		readonly List<IKpiInteractivityElement> highlighted = new List<IKpiInteractivityElement>();
 		/// <summary>
 		/// Set after a double click acts on a point. It blocks the following mouse-up from also
-		/// filtering on that point, and stays set until the next data load clears it.
+		/// filtering on that point; that mouse-up or the next data load clears it.
 		/// </summary>
 		bool suppressInteractivity;
 		protected KpiItemViewModelXpf(object parent, string itemName)
@@ -114,6 +114,7 @@ namespace DevExpress.DashboardWpf.Internal {
 				if(axisPoints != null)
 					ProcessMouseClick(new List<AxisPointTuple>() { axisPoints });
 			}
+			suppressInteractivity = false;
 			// The data point details are built lazily, so GetDataPointInfo runs only if a
 			// subscriber asks for them.
 			RaiseMouseUp(() => GetDataPointInfo(sender, args));
