@@ -206,9 +206,9 @@ namespace DevExpress.Web.Bootstrap {
 				OnClientCustomizeTooltip = src.OnClientCustomizeTooltip;
 				Enabled = src.Enabled;
 				ZIndex = src.ZIndex;
-				// Copying the public property writes true into the backing value even when the
-				// source never set it, so afterwards this instance always emits the option.
-				ShowChartTitleInTooltip = src.ShowChartTitleInTooltip;
+				// The nullable backing value is copied, so an option the source never set stays
+				// unset here too.
+				ShowChartTitleInTooltipInternal = src.ShowChartTitleInTooltipInternal;
 			}
 		}
 		public override void CollectCustomProperties(List<JsonPropertyInfo> jsonPropertiesInfo) {
