@@ -73,7 +73,7 @@ namespace DevExpress.Web.Bootstrap {
 			base.Assign(source);
 			BootstrapCoordinateSystemChartSeries src = source as BootstrapCoordinateSystemChartSeries;
 			if(src != null) {
-				this.IgnoreEmptyPoints = src.IgnoreEmptyPoints;
+				this.IgnoreEmptyPointsInternal = src.IgnoreEmptyPointsInternal;
 				this.ShowInLegend = src.ShowInLegend;
 				this.Visible = src.Visible;
 				this.LegendMarkerCssClass = src.LegendMarkerCssClass;
