@@ -687,8 +687,11 @@ L001:       Try
                     Me.tmrImportacaoCadastros.Enabled = False
                 Case Else
                     ' This is only for a running thread; the monitor is turned back on so
-                    ' Ocorrencia is shown every second.
-                    Me.txtLog.Text = gerenciadorImportacao.Ocorrencia & vbNewLine & Me.txtLog.Text
+                    ' each new Ocorrencia is shown once.
+                    If Not String.IsNullOrEmpty(gerenciadorImportacao.Ocorrencia) Then
+                        Me.txtLog.Text = gerenciadorImportacao.Ocorrencia & vbNewLine & Me.txtLog.Text
+                        gerenciadorImportacao.Ocorrencia = ""
+                    End If
                     Me.tmrMonitorImportacao.Enabled = True
             End Select
 
