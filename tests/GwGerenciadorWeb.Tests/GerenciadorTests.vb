@@ -199,6 +199,55 @@ Public Class GerenciadorTests
         Assert.StartsWith("Arquivo nao encontrado", CStr(fiscal.Rows(1)("ocorrencia")))
     End Sub
 
+    ''' <summary>
+    ''' The monitor's tick (frm_gerenciador.MonitorThread, every second) while the manager's thread sleeps between its passes,
+    ''' as it does all but the pass's few seconds: the command that GwGerenciadorWeb.ini's [OPERACOES] COMANDO names is run
+    ''' and cleared. The form as the program holds it: its constructor stops at the licence read of its first field's
+    ''' cls_gerenciador, so the fields the tick uses and InitializeComponent are done here as its source does.
+    ''' </summary>
+    <Fact>
+    Public Sub ComandoDoIniRodaEnquantoOGerenciadorAguarda()
+        Dim tipo = GetType(frm_gerenciador)
+        Dim tela = CType(FormatterServices.GetUninitializedObject(tipo), frm_gerenciador)
+        Dim recusa = Assert.Throws(Of TargetInvocationException)(Function() tipo.GetConstructor(Type.EmptyTypes).Invoke(tela, Nothing))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", recusa.InnerException.Message)
+        Const todos = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        tipo.GetField("gerenciador", todos).SetValue(tela, NovoGerenciador())
+        tipo.GetField("utilitarios", todos).SetValue(tela, New CytaRio.Funcoes)
+        tipo.GetMethod("InitializeComponent", todos).Invoke(tela, Nothing)
+        Dim programa = Path.Combine(Application.StartupPath, "GwGeradorBd.exe")
+        Dim marca = Path.Combine(ambiente.Pasta, "geradorbd_ini.txt")
+        File.WriteAllText(programa, "#!/bin/sh" & vbLf & "echo aberto > '" & marca & "'" & vbLf)
+        ' The manager's thread as NovoFormLoad starts it: a pass, then its 5-minute sleep.
+        Dim thread As New Threading.Thread(AddressOf tela.OperacoesGerenciador)
+        tipo.GetField("theadGerenciador", todos).SetValue(tela, thread)
+        Dim utilitarios As New CytaRio.Funcoes
+        Try
+            Process.Start("chmod", "+x """ & programa & """").WaitForExit()
+            thread.Start()
+            Dim limite = Now.AddSeconds(60)
+            While thread.ThreadState <> Threading.ThreadState.WaitSleepJoin AndAlso Now < limite
+                Threading.Thread.Sleep(100)
+            End While
+            utilitarios.GravaArquivoINI("GwGerenciadorWeb.ini", "OPERACOES", "COMANDO", "ABRIR_GERADORBD")
+
+            tela.MonitorThread()
+
+            limite = Now.AddSeconds(10)
+            While Not File.Exists(marca) AndAlso Now < limite
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.True(File.Exists(marca), Erros())
+            Assert.Equal("", utilitarios.LeArquivoINI("GwGerenciadorWeb.ini", "OPERACOES", "COMANDO", ""))
+        Finally
+            thread.Interrupt()
+            thread.Join()
+            utilitarios.GravaArquivoINI("GwGerenciadorWeb.ini", "OPERACOES", "COMANDO", "")
+            File.Delete(programa)
+            tela.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ComandoDesconhecidoNaoAbreNada()
         provedor.AgendaComando(Loja, "FORMATAR_DISCO")
