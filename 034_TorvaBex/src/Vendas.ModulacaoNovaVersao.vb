@@ -78,7 +78,7 @@ Partial Public Class Vendas
     Public Sub ModulacaoNovaVersao()
         Try
             Inicializar()
-            Dim backupModulacao As String = "Backup Automatico Clientes " & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Hour & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond
+            Dim backupModulacao As String = "Backup Automatico Clientes " & Date.Now.ToString("ddMMyyyyHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
 
             If VerificaModulacaoRealizada() Then
                 Throw New Exception("Modulação já foi realizada!")
