@@ -25,7 +25,7 @@ Partial Public Class Vendas
             Dim saldo_anterior As Decimal = 0.00
             Dim saldo As Decimal = 0.00
 
-            Dim caminho_backup As String = "Backup Automatico Penduras " & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Hour & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond
+            Dim caminho_backup As String = "Backup Automatico Penduras " & Date.Now.ToString("ddMMyyyyHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
 
             ' A manual run skips the already-done check. gw_penduras_credito is not cleared here,
             ' so each run appends its credits again as new entries.
