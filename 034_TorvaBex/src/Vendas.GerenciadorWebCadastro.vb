@@ -260,10 +260,9 @@ Partial Public Class Vendas
     ''' disabled or no sectors are given.
     ''' </summary>
     Public Function EnvioCadastroVersaoAntiga(idlojaEnvio As Long, setorEnvio As List(Of GwEnum.Requisicoes.SetoresExportacaoCardapio)) As Boolean
-        ' Store id, day, month, year, minute, second and millisecond are joined unpadded with no
+        ' Store id, then day, month, year, minute, second and millisecond zero-padded, with no
         ' separators. The hour is not part of the name.
-        Dim NomeArquivo As String = idlojaEnvio & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Minute &
-            Date.Now.Second & Date.Now.Millisecond & ".xml"
+        Dim NomeArquivo As String = idlojaEnvio & Date.Now.ToString("ddMMyyyymmssfff", System.Globalization.CultureInfo.InvariantCulture) & ".xml"
         ' Keeps the .xml name, because NomeArquivo gets ".zip" appended later and the cleanup
         ' needs both names.
         Dim NomeArquivoSemExt As String = NomeArquivo
