@@ -80,7 +80,7 @@ Public Class cls_gerenciador
         Try
 
 
-            Dim _nomePastaBackup = "Importacao de Produto " & DateTime.Now.Day & "-" & DateTime.Now.Month & "-" & DateTime.Now.Year() & " lote " & DateTime.Now.Second & DateTime.Now.Millisecond
+            Dim _nomePastaBackup = "Importacao de Produto " & DateTime.Now.Day & "-" & DateTime.Now.Month & "-" & DateTime.Now.Year() & " lote " & DateTime.Now.ToString("ssfff", System.Globalization.CultureInfo.InvariantCulture)
 
             Dim dt As New DataTable
             Dim reqv As New cls_requisicao
