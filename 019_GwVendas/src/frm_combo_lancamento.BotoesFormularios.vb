@@ -255,6 +255,7 @@ Partial Public Class frm_combo_lancamento
                 ' With no main product yet, the chosen product starts a new combo and the form is
                 ' loaded again. Otherwise it is recorded as an assembly item.
                 If codigoProdutoPrincipal = 0 Then
+                    codigoProdutoPrincipal = form_procura_produtos.codigoSelecionado
                     cadastro.Produtos.CarregaProdutosEspeciais(OpcaoProdutosEspeciais.Combo)
                     NovoFormLoad()
                 Else
