@@ -672,7 +672,7 @@ Partial Public Class frm_delivery
         'verifica se tem algum item no clipboard
         If Clipboard.ContainsText() = True Then
             'adiciona o item do clipboard no combo
-            cboObservacao.Text += Clipboard.GetText.Replace(vbLf, vbCrLf)
+            cboObservacao.Text += Clipboard.GetText.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             'coloca a seleção do texto em sua ultima posição
             cboObservacao.SelectionStart = cboObservacao.Text.Length + 1
         End If
@@ -681,6 +681,7 @@ Partial Public Class frm_delivery
     Private Sub cboObservacao_MouseDown(sender As Object, e As MouseEventArgs) Handles cboObservacao.MouseDown
         'verifica se o botao direito do mouse foi precionado
         If e.Button = MouseButtons.Right Then
+            If cboObservacao.ContextMenuStrip IsNot Nothing Then cboObservacao.ContextMenuStrip.Dispose()
             'cria o menu
             cboObservacao.ContextMenuStrip = New ContextMenuStrip
             ' The "Colar" item runs the same paste used by Ctrl+V. A new menu is built on every
