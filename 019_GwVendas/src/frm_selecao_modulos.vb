@@ -199,7 +199,7 @@ Public Class frm_selecao_modulos
             frmMenuElevado.opcaoAberturaSistema = OpcaoAberturaMenuEnum.ABERTURA_SISTEMA
             ' Blocks until the menu closes. This form stays visible under it.
             frmMenuElevado.ShowDialog()
-            frmMenuElevado = Nothing
+            frmMenuElevado.Dispose()
 
 
         Catch ex As Exception
