@@ -292,6 +292,14 @@ Partial Public Class frm_mesa_cartao_balcao_teclado
                 Else
                     lciServidor.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 End If
+            ElseIf lciNumeroCaixa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then
+                ' Connection is back: the box number and the server label return to their normal state.
+                lciNumeroCaixa.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                lciServidor.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                lblServidor.Text = utilitarios.NomeServidor
+                lblServidor.Appearance.BackColor = Color.FromArgb(132, 138, 143)
+                lblServidor.Appearance.ForeColor = Color.White
+                lciServidor.MaxSize = New Size(128, 25)
             End If
             tmrHoraAtual.Enabled = True
         Catch ex As Exception
