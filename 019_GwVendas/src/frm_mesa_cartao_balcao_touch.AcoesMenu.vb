@@ -336,6 +336,14 @@ Partial Public Class frm_mesa_cartao_balcao_touch
                     LayoutControlItem7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
                 End If
+            ElseIf LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then
+                ' Connection is back: the box number and the server label return to their normal state.
+                LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                LayoutControlItem7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                lblNomeServidor.Text = utilitarios.NomeServidor
+                lblNomeServidor.Appearance.BackColor = Color.Transparent
+                lblNomeServidor.Appearance.ForeColor = Color.FromArgb(128, 134, 139)
+                Me.LayoutControlItem7.MaxSize = New System.Drawing.Size(130, 0)
             End If
             tmrHora.Enabled = True
         Catch ex As Exception
