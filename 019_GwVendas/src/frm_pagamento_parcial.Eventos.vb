@@ -130,7 +130,7 @@ Partial Public Class frm_pagamento_parcial
 
     Private Sub gwTxtMesa_Click(sender As Object, e As EventArgs) Handles gwTxtMesa.Click
         If vendasFuncoes.Abertura.ETelaTouch Then
-            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtMesa.txt, gwTxtMesa.Location, True)
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtMesa.txt, gwTxtMesa.PointToScreen(Point.Empty), True)
         End If
     End Sub
 
@@ -148,14 +148,14 @@ Partial Public Class frm_pagamento_parcial
 
     Private Sub gwTxtNome_Click(sender As Object, e As EventArgs) Handles gwTxtNome.Click
         If vendasFuncoes.Abertura.ETelaTouch Then
-            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.Location, False)
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.PointToScreen(Point.Empty), False)
         End If
     End Sub
 
     Private Sub gwTxtValor_Click(sender As Object, e As EventArgs) Handles gwTxtValor.Click
         If vendasFuncoes.Abertura.ETelaTouch Then
             ' The keyboard is placed at the payment combo's location, not at this field's.
-            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtValor.txt, cboPagamento.Location, True)
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtValor.txt, cboPagamento.PointToScreen(Point.Empty), True)
         End If
     End Sub
 
@@ -167,7 +167,7 @@ Partial Public Class frm_pagamento_parcial
 
     Private Sub gwTxtQtdPessoas_Click(sender As Object, e As EventArgs) Handles gwTxtQtdPessoas.Click
         If vendasFuncoes.Abertura.ETelaTouch Then
-            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtQtdPessoas.txt, cboPagamento.Location, True)
+            funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtQtdPessoas.txt, cboPagamento.PointToScreen(Point.Empty), True)
         End If
     End Sub
 
