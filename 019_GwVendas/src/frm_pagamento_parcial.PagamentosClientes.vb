@@ -226,7 +226,7 @@ Partial Public Class frm_pagamento_parcial
             gwTxtMesa.Enabled = False
             gwTxtNome.Focus()
 
-            If vendasFuncoes.Abertura.ETelaTouch Then funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.Location, False)
+            If vendasFuncoes.Abertura.ETelaTouch Then funcoesLocais.Teclado.AbrirTecladoAlfaNumericoAvulso(gwTxtNome.txt, gwTxtNome.PointToScreen(Point.Empty), False)
 
             'Retorno de mesa vazia
             If grdViewProdutos.RowCount <= 0 Then
