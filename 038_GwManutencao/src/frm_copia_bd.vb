@@ -224,7 +224,7 @@ Public Class frm_copia_bd
                 '
                 Me.Enabled = False
                 '
-                nomeBd = "BdTemp" & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Hour & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond
+                nomeBd = "BdTemp" & Date.Now.ToString("ddMMyyyyHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
                 '
                 Me.Text = "Indexando banco de dados aguarde... nome: " & nomeBd
                 '
