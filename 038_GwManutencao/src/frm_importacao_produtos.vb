@@ -212,9 +212,9 @@ Public Class frm_importacao_produtos
 
             Dim lista As New List(Of gw_produto)
 
-            ' The date and time parts are joined with no padding or separators. For example, day 1
-            ' and month 12 give "112". The text labels the backup taken below.
-            Dim pid As String = "Importacao de Planilha " & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Hour & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond
+            ' The date and time parts are joined zero-padded with no separators. The text labels the
+            ' backup taken below.
+            Dim pid As String = "Importacao de Planilha " & Date.Now.ToString("ddMMyyyyHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
             Dim x As Long = 0
             ' Validation writes its findings into Ocorrência. The text is cleared again after
             ' confirmation, so it then shows import failures only.
