@@ -264,14 +264,14 @@ Public Class frm_deletar_fechamento
         Try
             PrgLoad("REALIZANDO BACKUP", True)
             Application.DoEvents()
-            ' Day, month, year, hour and minute are joined with no padding or separators.
-            utilitarios.BackupIndividualTabela("gw_abertura_caixa", "Backup Manual\Backup gw_abertura_caixa Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_caixa_detalha", "Backup Manual\Backup gw_caixa_detalha Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_vendas_acumulado", "Backup Manual\Backup gw_vendas_acumulado Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_penduras", "Backup Manual\Backup gw_penduras Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_numeropessoas", "Backup Manual\Backup gw_numeropessoas Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_historico_estoque", "Backup Manual\Backup gw_historico_estoque Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
-            utilitarios.BackupIndividualTabela("gw_produto_mov_insumos", "Backup Manual\Backup gw_produto_mov_insumos Delete Fechamento" & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
+            ' Day, month and year, then hour and minute, are joined zero-padded.
+            utilitarios.BackupIndividualTabela("gw_abertura_caixa", "Backup Manual\Backup gw_abertura_caixa Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_caixa_detalha", "Backup Manual\Backup gw_caixa_detalha Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_vendas_acumulado", "Backup Manual\Backup gw_vendas_acumulado Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_penduras", "Backup Manual\Backup gw_penduras Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_numeropessoas", "Backup Manual\Backup gw_numeropessoas Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_historico_estoque", "Backup Manual\Backup gw_historico_estoque Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_produto_mov_insumos", "Backup Manual\Backup gw_produto_mov_insumos Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
         Catch ex As Exception
             util.GravaErroGeral(ex, ModuloSistema.manutencao, True)
         End Try
