@@ -64,9 +64,9 @@ Public Class frm_deletar_registro_antigos
             For index = 0 To L 'backup de segurança padrão dos sistema
                 lcbBackup.Items.Add("Backup da tabela " + tabelas(index, 0) + "...")
                 Application.DoEvents()
-                ' The suffix joins day, month, year, hour and minute without zero padding. For
-                ' example, day 5, month 3, hour 9 and minute 7 give "53<year> 97".
-                utilitarios.BackupIndividualTabela(tabelas(index, 0), tabelas(index, 1) & Date.Now.Day & Date.Now.Month & Date.Now.Year & " " & Date.Now.Hour & Date.Now.Minute)
+                ' The suffix joins day, month, year, hour and minute zero-padded. For example, day 5,
+                ' month 3, hour 9 and minute 7 give "0503<year> 0907".
+                utilitarios.BackupIndividualTabela(tabelas(index, 0), tabelas(index, 1) & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
             Next
         Catch ex As Exception
             funcoesLocais.GravaErros(ex)
