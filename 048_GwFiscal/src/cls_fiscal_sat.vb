@@ -655,7 +655,7 @@ Public Class cls_fiscal_sat
             Dim serializer As XmlSerializer
             Dim arquivoStream As FileStream
             Dim arquivoTemporario As String
-            arquivoTemporario = Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Minute & Date.Now.Second & Date.Now.Millisecond & ".xml"
+            arquivoTemporario = Date.Now.ToString("ddMMyyyymmssfff", System.Globalization.CultureInfo.InvariantCulture) & ".xml"
             If Not Directory.Exists("C:\EvraFen\Temp") Then
                 Directory.CreateDirectory("C:\EvraFen\Temp")
             End If
