@@ -404,9 +404,9 @@ Public Class frm_nfe_manifestacao
             Dim pMessage = ""
             Dim pCaminhoArquivo As String = ""
             Dim pArquivoXml As String = ""
-            ' Day, month, year and millisecond are joined without separators. Day 12, month 1 and
-            ' millisecond 34 give "121" & year & "34" & ".pdf" inside StartupPath\Temp.
-            Dim pCaminhoArquivoPdf As String = Application.StartupPath & "\Temp\" & Date.Now.Day & Date.Now.Month & Date.Now.Year & Date.Now.Millisecond & ".pdf"
+            ' Day, month, year and millisecond are joined zero-padded without separators. Day 12,
+            ' month 1 and millisecond 34 give "1201" & year & "034" & ".pdf" inside StartupPath\Temp.
+            Dim pCaminhoArquivoPdf As String = Application.StartupPath & "\Temp\" & Date.Now.ToString("ddMMyyyyfff", System.Globalization.CultureInfo.InvariantCulture) & ".pdf"
 
             If pArrayNotas.Length <= 0 Then
                 MessageBox.Show("Necessário selecionar pelo menos 1 nota,operação cancelada!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
