@@ -39,7 +39,7 @@ namespace GwContoles
             ResumeLayout(false);
 
             txt.GotFocus += (s, e) => { pcBase.BackgroundImage = My.Resources.Resources.fundoTextBaseFocus; OnGotFocus(e); };
-            txt.LostFocus += (s, e) => pcBase.BackgroundImage = My.Resources.Resources.fundoTextBase202;
+            txt.LostFocus += (s, e) => { pcBase.BackgroundImage = My.Resources.Resources.fundoTextBase202; OnLostFocus(e); };
             txt.KeyDown += (s, e) => OnKeyDown(e);
             txt.KeyPress += (s, e) => OnKeyPress(e);
             txt.EditValueChanged += (s, e) => OnTextChanged(e);
