@@ -234,6 +234,7 @@ Public Class frm_pizza_lancamento_touch
 			pagMontagem.Controls.Add(form_pizza_montagem_touch)
 			form_pizza_montagem_touch.Show()
 
+			If Not IsNothing(form_pizza_obrigatorio_touch) Then form_pizza_obrigatorio_touch.Dispose()
 			If IsNothing(form_pizza_obrigatorio_touch) Then form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
 			form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch
 			form_pizza_obrigatorio_touch.TopLevel = False
@@ -241,6 +242,7 @@ Public Class frm_pizza_lancamento_touch
 			pagObrigatorio.Controls.Add(form_pizza_obrigatorio_touch)
 			form_pizza_obrigatorio_touch.Show()
 
+			If Not IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch.Dispose()
 			If IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
 			form_pizza_adicionais_touch = New frm_pizza_adicionais_touch
 			form_pizza_adicionais_touch.TopLevel = False
@@ -403,8 +405,11 @@ Public Class frm_pizza_lancamento_touch
 										item = vendasFuncoes.LancamentoDados.ListagemLancamento(linhaMontagem)
 										vendasFuncoes.LancamentoDados.CodigoProduto = item.CodigoProduto
 										vendasFuncoes.LancamentoDados.ListagemLancamento.Remove(item)
-										GravaItemLancamentoPizza(item.SetorLancamento, item.Titulo)
-										vendasFuncoes.LancamentoDados.ListagemLancamento(vendasFuncoes.LancamentoDados.ListagemLancamento.Count - 1).Observacao = item.Observacao
+										If GravaItemLancamentoPizza(item.SetorLancamento, item.Titulo) Then
+											vendasFuncoes.LancamentoDados.ListagemLancamento(vendasFuncoes.LancamentoDados.ListagemLancamento.Count - 1).Observacao = item.Observacao
+										Else
+											vendasFuncoes.LancamentoDados.ListagemLancamento.Insert(linhaMontagem, item)
+										End If
 										Exit For
 									End If
 								Next
@@ -943,10 +948,10 @@ Public Class frm_pizza_lancamento_touch
 
 			Dim qtdMaximaAdicional As Integer = cadastro.Produtos.ObterQtdMaximaAdicional(vendasFuncoes.LancamentoDados.CodigoProduto,
 																						  cadastro.Produtos.DadosGerais.GrupoAdicional)
-			If qtdMaximaAdicional > 0 Then
+			If qtdMaximaAdicional > 0 And setorLancamento = "ADICIONAL" Then
 				' Additionals are counted by the "Ad: " description prefix set below, so changing
-				' that prefix changes this limit. The check runs before the sector is looked at,
-				' so once the limit is reached, flavors and mandatory items are refused too.
+				' that prefix changes this limit. Only additionals are checked against this
+				' limit.
 				If vendasFuncoes.LancamentoDados.ListagemLancamento.FindAll(Function(i) i.Descricao.Contains("Ad:")).Count >= qtdMaximaAdicional Then
 					MsgBox("Quantidade máxima de ítens atingida! São permitidas apenas " & qtdMaximaAdicional & " opções.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Cydarel")
 					Return False
@@ -1071,10 +1076,9 @@ Public Class frm_pizza_lancamento_touch
 				For linha As Integer = 0 To vendasFuncoes.LancamentoDados.ListagemLancamento.Count - 1
 					If vendasFuncoes.LancamentoDados.ListagemLancamento(linha).SetorLancamento = "MONTAGEM" Then
 						linhaPrincipal += 1
-						' linha counts positions in the whole list, not only MONTAGEM rows. The
-						' corrected share goes to the MONTAGEM item at list position qtdPagParte
-						' (1-based).
-						If linha + 1 = qtdPagParte And precoMaior > 0 Then
+						' linhaPrincipal counts only MONTAGEM rows. The corrected share goes to
+						' the MONTAGEM item numbered qtdPagParte (1-based), the last flavor.
+						If linhaPrincipal = qtdPagParte And precoMaior > 0 Then
 							valorParte = precoMaior
 						Else
 							valorParte = valorRestante
