@@ -21,7 +21,7 @@ Public Class frm_portaria_altera_limite
         licenca.ObterDadosLicenca()
 
         idRegistro = _idRegistro
-        nomeOperador = _nomeCliente
+        nomeCliente = _nomeCliente
         codigoOperador = _codigoOperador
         nomeOperador = _nomeOperador
 
