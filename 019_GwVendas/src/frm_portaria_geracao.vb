@@ -164,7 +164,7 @@ Public Class frm_portaria_geracao
                 ElseIf funcoesLocais.VerificaNivelAcessoUsuario(GwOffice.EnumGw.DescricaoPerfilEnum.Portaria_Geracao_Cartao) Then
                     ' With no products, the question asks whether to go on anyway. Otherwise it is
                     ' a plain confirmation. Both default to No.
-                    If grdViewProdutos.RowCount <= 0 Then
+                    If dtProduto.Rows.Count <= 0 Then
                         If MessageBox.Show("Não foi informado nenhum produto deseja continuar assim mesmo?", "Cydarel", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
                             Exit Sub
                         End If
@@ -175,10 +175,10 @@ Public Class frm_portaria_geracao
                     End If
                     Me.Enabled = False
                     funcoesLocais.BarraStatus(Me, 1, 2, "Gerando cartão aguarde...")
-                    ' The products sent are whatever the products grid is bound to at this moment,
-                    ' not dtProduto itself. CarregaListagemProdutos(True) rebinds that grid to a
-                    ' past issue's products.
-                    vendasFuncoes.PortariaGerar(CDec(gwTxtInicio.txt.Text), CDec(gwTxtFinal.txt.Text), CDec(gwTxtLimiteConsumo.txt.Text), grdControlProdutos.DataSource)
+                    ' The products sent are the pending ones in dtProduto, not whatever the
+                    ' products grid is bound to at this moment. CarregaListagemProdutos(True)
+                    ' rebinds that grid to a past issue's products.
+                    vendasFuncoes.PortariaGerar(CDec(gwTxtInicio.txt.Text), CDec(gwTxtFinal.txt.Text), CDec(gwTxtLimiteConsumo.txt.Text), dtProduto)
                     ' The list is reloaded while the form is still disabled. This also rebinds the
                     ' products grid to the focused issue until NovoLancamento clears it.
                     Me.CarregaListagemCartoesGerados()
