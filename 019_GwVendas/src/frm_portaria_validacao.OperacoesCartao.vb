@@ -134,21 +134,19 @@ Partial Public Class frm_portaria_validacao
                                 Exit Sub
                             End If
                             ' The form stays disabled while the cards are processed, so every exit
-                            ' path has to turn it back on (the blocked-card branch and the outer
+                            ' path has to turn it back on (the end of the loop and the outer
                             ' Catch do).
                             Me.Enabled = False
 
                             For iLinhas As Long = 0 To linhasSelecionadas.Length - 1
                                 Try
 
-                                    ' A card already marked "SIM" in the bloqueado column ends the
-                                    ' whole run here: rows earlier in the selection are already
-                                    ' cancelled, but the grids are not reloaded and no summary is
-                                    ' shown.
+                                    ' A card already marked "SIM" in the bloqueado column is skipped
+                                    ' and listed in the summary; the other selected cards are still
+                                    ' processed.
                                     If grdViewCartoes.GetRowCellValue(linhasSelecionadas(iLinhas), "bloqueado").ToString = "SIM" Then
-                                        Me.Enabled = True
-                                        MessageBox.Show("Este cartão já está bloqueado!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                                        Exit Sub
+                                        msgErro = "Cartão " & grdViewCartoes.GetRowCellValue(linhasSelecionadas(iLinhas), "numero_cartao").ToString & ": Este cartão já está bloqueado!" & vbCrLf & msgErro
+                                        Continue For
                                     End If
 
                                     vendasFuncoes.PortariaCancelaValidacao(grdViewCartoes.GetRowCellValue(linhasSelecionadas(iLinhas), "numero_cartao").ToString, form_motivo_cancelamento.motivo)
