@@ -241,7 +241,10 @@ Partial Public Class frm_portaria_validacao
                     If gwTxtMesa.Visible = False Then
                         gwTxtMesa.txt.Text = 0
                     Else
+                        funcoesLocais.BarraFechar()
+                        Me.Enabled = True
                         MessageBox.Show("Numero da mesa não informado!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        gwTxtMesa.Focus()
                         Return False
                     End If
                 End If
@@ -414,8 +417,8 @@ Partial Public Class frm_portaria_validacao
         End If
     End Sub
     ''' <summary>
-    ''' F4 first validates with receipt and then, if dependents are enabled, links dependents. The
-    ''' second F4 block runs whatever the validation returned.
+    ''' F4 validates with receipt; when dependents are enabled, a validation that goes through links
+    ''' them itself, and one that stops (a card already validated) links them as the F4 footer button does.
     ''' </summary>
     Private Sub frm_portaria_validacao_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Me.Enabled = False Then Exit Sub
@@ -426,7 +429,9 @@ Partial Public Class frm_portaria_validacao
             NovaValidacao()
         End If
         If e.KeyCode = Keys.F4 Then
-            ValidaCartaoGerado(True)
+            If Not ValidaCartaoGerado(True) AndAlso configuracao.Geral.PortariaVincularDependente = True Then
+                VincularDependentes()
+            End If
         End If
         If e.KeyCode = Keys.F5 Then
             ValidaCartaoGerado()
@@ -442,11 +447,6 @@ Partial Public Class frm_portaria_validacao
         End If
         If e.KeyCode = Keys.Escape Then
             Fechar()
-        End If
-        If e.KeyCode = Keys.F4 Then
-            If configuracao.Geral.PortariaVincularDependente = True Then
-                VincularDependentes()
-            End If
         End If
         ' Ctrl+G and Ctrl+L fire only with Control alone; for example, Ctrl+Shift+G does nothing.
         If e.KeyCode = Keys.G AndAlso e.Modifiers = Keys.Control Then
