@@ -143,7 +143,7 @@ Public Class frm_portaria_vincular_dependente
     Private Sub NovoForm()
         Try
             dtpAniversario.dtp.EditValue = Nothing
-            dtpAniversario.dtp.Font = New Font(dtpAniversario.dtp.Font.Name, 16)
+            If dtpAniversario.dtp.Font.Size <> 16 Then dtpAniversario.dtp.Font = New Font(dtpAniversario.dtp.Font.Name, 16)
             gwTxtCartao.txt.Text = ""
             gwTxtObservacao.cbo.Text = ""
             ' The label shows the master card number.
@@ -238,7 +238,7 @@ Public Class frm_portaria_vincular_dependente
             CarregaGrid()
 
             'Desvincula todos os dependentes da mesa
-            For index = 0 To grdViewDependentes.RowCount - 1
+            For index = 0 To grdViewDependentes.DataRowCount - 1
                 ' Each ungroup failure is ignored so the remaining cards are still processed.
                 Try
                     VendasFuncoes.MesaDesagrupaMesaCartao(CInt(grdViewDependentes.GetRowCellValue(index, "numero_cartao").ToString))
@@ -250,7 +250,7 @@ Public Class frm_portaria_vincular_dependente
             'Agrupa  Cartão Master na mesa coringa
             VendasFuncoes.MesaAgrupaCartaoMesa(ComandaMaster.numero_cartao, numero_mesa)
             'Agrupa  Cartão Dependentes na mesa coringa
-            For index = 0 To grdViewDependentes.RowCount - 1
+            For index = 0 To grdViewDependentes.DataRowCount - 1
                 ' This loop has no inner Try, so one failure ends it and is logged by the outer
                 ' handler. Cards after that row are then left off the table.
                 VendasFuncoes.MesaAgrupaCartaoMesa(CInt(grdViewDependentes.GetRowCellValue(index, "numero_cartao").ToString), numero_mesa)
@@ -285,6 +285,8 @@ Public Class frm_portaria_vincular_dependente
 
             Dim HaProblemas As Boolean = False
             Dim Cupons As String = ""
+            Dim HaErros As Boolean = False
+            Dim CuponsErro As String = ""
 
 
             If selectedRows.Length > 0 Then
@@ -293,15 +295,17 @@ Public Class frm_portaria_vincular_dependente
                 For Each selectedRow In selectedRows
                     ' Selected handles can include group rows, because the group panel is shown.
                     ' Only valid data rows are unlinked.
-                    If grdViewDependentes.IsValidRowHandle(selectedRow) Then
+                    If grdViewDependentes.IsValidRowHandle(selectedRow) AndAlso grdViewDependentes.IsDataRow(selectedRow) Then
                         Dim item As GwOffice.Models.gw_portaria_cadastro = grdViewDependentes.GetRow(selectedRow)
                         If VendasFuncoes.MesaSeMovimentouComanda(item.numero_cartao) = False Then
                             Try
                                 VendasFuncoes.PortariaDesvincularDependente(item.numero_cartao)
                                 ' Unlinking comes before ungrouping. A failure in either is
-                                ' ignored per card and is not reported in the message.
+                                ' recorded per card and is reported in the message.
                                 VendasFuncoes.MesaDesagrupaMesaCartao(item.numero_cartao)
                             Catch ex As Exception
+                                HaErros = True
+                                CuponsErro += IIf(String.IsNullOrEmpty(CuponsErro), item.numero_cartao.ToString, ", " & item.numero_cartao.ToString)
                             End Try
                         Else
                             HaProblemas = True
@@ -313,8 +317,11 @@ Public Class frm_portaria_vincular_dependente
 
                 If HaProblemas Then
                     MessageBox.Show(Me, "Comanda(s) " & Cupons & " não desvinculada(s), pois há movimentação!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Else
+                ElseIf Not HaErros Then
                     MessageBox.Show(Me, "Operação realizada com sucesso!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+                If HaErros Then
+                    MessageBox.Show(Me, "Comanda(s) " & CuponsErro & " não desvinculada(s) devido a erro!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
                 NovoForm()
                 CarregaGrid()
