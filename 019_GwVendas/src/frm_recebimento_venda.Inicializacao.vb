@@ -163,6 +163,7 @@ Partial Public Class frm_recebimento_venda
     ''' when parking is off or in SVC.
     ''' </summary>
     Public Sub AbrirEstacionamento()
+        Dim frmEstacionamento As frm_estacionamento = Nothing
         Try
             If configuracao.Geral.EstacionamentoHabilitado = False Then
                 Return
@@ -170,7 +171,7 @@ Partial Public Class frm_recebimento_venda
 
             Dim numerosPedidos As List(Of Integer) = New List(Of Integer)
             Dim mesasCartoes As List(Of Integer) = New List(Of Integer)
-            Dim pedidoGeradoEstacionamento As Boolean = False : Dim frmEstacionamento As New frm_estacionamento
+            Dim pedidoGeradoEstacionamento As Boolean = False : frmEstacionamento = New frm_estacionamento
 
             ' The form stays disabled while the parking dialog is open. Each module check below
             ' that gives up re-enables the form and refocuses it before returning.
@@ -360,6 +361,8 @@ Partial Public Class frm_recebimento_venda
         Catch ex As Exception
             Me.Enabled = True
             funcoesLocais.GravaErroGeral(ex, False)
+        Finally
+            If frmEstacionamento IsNot Nothing Then frmEstacionamento.Dispose()
         End Try
 
     End Sub
