@@ -367,7 +367,7 @@ Partial Class frm_recebimento_venda
         Me.lciBtnIdentificacaoCliente.TextSize = New System.Drawing.Size(78, 13)
         Me.lciBtnIdentificacaoCliente.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         Me.lciVoucherFidelidade.AppearanceItemCaption.Font = New System.Drawing.Font("Roboto", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lciVoucherFidelidade.AppearanceItemCaption.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
+        Me.lciVoucherFidelidade.AppearanceItemCaption.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
         Me.lciVoucherFidelidade.AppearanceItemCaption.Options.UseFont = True
         Me.lciVoucherFidelidade.AppearanceItemCaption.Options.UseForeColor = True
         Me.lciVoucherFidelidade.Control = Me.Panel1
