@@ -125,7 +125,9 @@ Partial Public Class frm_recebimento_venda
 
             End Select
 
-            lciPosicao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            If vendasFuncoes.LancamentoDados.Modulo <> ModuloSistema.MESA Then
+                lciPosicao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            End If
 
             ' The embedded keypad is shown only on touch screens.
             If vendasFuncoes.Abertura.ETelaTouch = True Then
@@ -157,8 +159,8 @@ Partial Public Class frm_recebimento_venda
                 lciCpf.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 lciNumeroPessoas.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 txtNumeroPessoas.Enabled = True
-                btnNovaVenda.Enabled = True
-                btnDesconto.Enabled = True
+                btnNovaVenda.Enabled = False
+                btnDesconto.Enabled = False
                 funcoesLocais.CentralizaBotoesMenuNovo(Me, lcBaseRodape, espacoBtnRodapeEsquerdo)
                 ' With the identification fields hidden, focus goes straight to the payment method
                 ' tiles.
@@ -189,6 +191,9 @@ Partial Public Class frm_recebimento_venda
             form.BackColor = pcTeclado.BackColor
 
             ' Clearing the panel keeps repeated calls from stacking several keypads in it.
+            For i As Integer = pcTeclado.Controls.Count - 1 To 0 Step -1
+                pcTeclado.Controls(i).Dispose()
+            Next
             pcTeclado.Controls.Clear()
             pcTeclado.Controls.Add(form)
             form.Show()
