@@ -631,8 +631,11 @@ Partial Public Class frm_recebimento_venda
                             Next
 
                         Catch ex As Exception
+                            funcoesLocais.BarraFechar()
+                            Me.Enabled = True
                             funcoesLocais.FocaFormulario(Me)
-                            MsgBox("Ocorreu um erro ao gravar no numero de pessoas!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+                            MsgBox("Ocorreu um erro na baixa sem consumo!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+                            Exit Sub
                         End Try
 
                         For iForCartao0 = 0 To tlvMesasCartoes.RowCount - 1
