@@ -477,7 +477,7 @@ Partial Public Class frm_recebimento_venda
             'Verifica se não é superior ao total
 
             If Not baixaCreditoPendura Then
-                If porcentagemPago > 0 And vendasFuncoes.LancamentoDados.TotalComServico > 0 Then
+                If valorInformado > 0 And vendasFuncoes.LancamentoDados.TotalComServico > 0 Then
                     porcentagemPago = utilitarios.FormataMoedaBrasil((valorInformado / vendasFuncoes.LancamentoDados.TotalComServico) * 100, True, 2)
                 End If
 
