@@ -20,7 +20,7 @@ Partial Public Class frm_recebimento_venda
             cadastro.Operadores.ModuloSistema = 1
             If cadastro.Operadores.VerificaPerfil(False) = False Then
                 cadastro.Operadores.AbreTelaLogin()
-                If cadastro.Operadores.ConfirmacaoSenha Then Exit Sub
+                If cadastro.Operadores.ConfirmacaoSenha = False Then Exit Sub
             End If
 
             cadastro.Operadores.GravaLogSistema("Abrindo formulário de desconto!", OperacoesFormularioEnum.OpcaoEscolhida, 21, 0, 0)
