@@ -614,6 +614,7 @@ Partial Public Class frm_recebimento_venda
 
             ' No voucher is redeemed when the bill total with service is zero or less.
             If venda.valor_compra <= 0 Then
+                vendasFuncoes.LancamentoDados.NumeroVoucher = ""
                 Exit Sub
             End If
 
