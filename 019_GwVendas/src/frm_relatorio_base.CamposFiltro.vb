@@ -141,7 +141,6 @@ Partial Class frm_relatorio_base
                     lciStatus.Visibility = Utils.LayoutVisibility.Always
                     cboStatus.Properties.Items.Add("BAIXA REALIZADA")
                     cboStatus.Properties.Items.Add("TODOS OS PEDIDOS")
-                    cboStatus.Properties.Items.Add("BAIXA REALIZADA")
                     cboStatus.Text = "BAIXA REALIZADA"
                     lciHabilitaHora.Visibility = Utils.LayoutVisibility.Never
                     lciDataInicial.Visibility = Utils.LayoutVisibility.Never
