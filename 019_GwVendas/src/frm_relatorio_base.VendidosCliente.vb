@@ -342,7 +342,7 @@ Partial Public Class frm_relatorio_base
             ' hides horaPedido, but it still drives the row order.
             Me.grdViewRelatorio.Columns("horaPedido").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
             ' ASC and ViewType.Area keep the chart in the same time order as the grid.
-            Me.MontaGrafico("horaCompleta", "total", "5", Me.grdControlRelatorio.DataSource, OrdenacaoGeralEnum.ASC, ViewType.Area, True, TipoVariavelEnum.TEXTO)
+            Me.MontaGrafico("horaCompleta", "total", "horaCompleta", Me.grdControlRelatorio.DataSource, OrdenacaoGeralEnum.ASC, ViewType.Area, True, TipoVariavelEnum.TEXTO)
 
         Catch ex As Exception
             mdl_formularios.funcoesLocais.GravaErroGeral(ex, True)
