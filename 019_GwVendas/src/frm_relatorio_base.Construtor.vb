@@ -32,13 +32,13 @@ Partial Public Class frm_relatorio_base
     ''' All these views are tied to the same grdControlRelatorio, so the report grid can switch
     ''' between them.
     ''' </summary>
-    Dim grdViewProdutosVendidos As New GridView(grdControlRelatorio)
-    Dim grdViewRecebimentos As New GridView(grdControlRelatorio)
-    Dim grdViewComissoes As New GridView(grdControlRelatorio)
-    Dim grdViewComissoesSetor As New GridView(grdControlRelatorio)
-    Dim grdViewComissoesSetorAtendente As New GridView(grdControlRelatorio)
-    Dim grdViewRepique As New GridView(grdControlRelatorio)
-    Dim grdViewTaxas As New GridView(grdControlRelatorio)
+    Dim grdViewProdutosVendidos As GridView
+    Dim grdViewRecebimentos As GridView
+    Dim grdViewComissoes As GridView
+    Dim grdViewComissoesSetor As GridView
+    Dim grdViewComissoesSetorAtendente As GridView
+    Dim grdViewRepique As GridView
+    Dim grdViewTaxas As GridView
     ''' <summary>
     ''' Starts as False for every new form instance.
     ''' </summary>
@@ -62,6 +62,7 @@ Partial Public Class frm_relatorio_base
 
         ' Esta chamada é exigida pelo designer.
         InitializeComponent()
+        CriarViews()
 
         ' Adicione qualquer inicialização após a chamada InitializeComponent().
         If IsNothing(funcoesLocais) Then funcoesLocais = New cls_funcoes_locais
@@ -98,7 +99,18 @@ Partial Public Class frm_relatorio_base
         InitializeComponent()
 
         ' Adicione qualquer inicialização após a chamada InitializeComponent().
+        CriarViews()
 
+    End Sub
+
+    Private Sub CriarViews()
+        grdViewProdutosVendidos = New GridView(grdControlRelatorio)
+        grdViewRecebimentos = New GridView(grdControlRelatorio)
+        grdViewComissoes = New GridView(grdControlRelatorio)
+        grdViewComissoesSetor = New GridView(grdControlRelatorio)
+        grdViewComissoesSetorAtendente = New GridView(grdControlRelatorio)
+        grdViewRepique = New GridView(grdControlRelatorio)
+        grdViewTaxas = New GridView(grdControlRelatorio)
     End Sub
 
     ''' <summary>
