@@ -87,7 +87,7 @@ Partial Public Class frm_relatorio_base
                         ' A group key that renders as an empty string is labelled "EM BRANCO".
                         sr.Points.Add(New SeriesPoint(IIf(linha.Ph.ToString <> "", linha.Ph.ToString, "EM BRANCO"), New Object() {CDbl(linha.LengthSum)}))
                         sr.LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
-                        chcGrafico.Series.Add(sr)
+                        If tipoGrafico = ViewType.Bar OrElse chcGrafico.Series.Count = 0 Then chcGrafico.Series.Add(sr)
                     Next
                 Else
                     Dim x As Integer
@@ -98,7 +98,7 @@ Partial Public Class frm_relatorio_base
                         ' A non-blank key is passed as its raw value rather than as text.
                         sr.Points.Add(New SeriesPoint(IIf(dtDados.Rows(x)(campoAgrupamento).ToString <> "", dtDados.Rows(x)(campoAgrupamento), "EM BRANCO"), New Object() {CDbl(dtDados.Rows(x)(campoValor))}))
                         sr.LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
-                        chcGrafico.Series.Add(sr)
+                        If tipoGrafico = ViewType.Bar OrElse chcGrafico.Series.Count = 0 Then chcGrafico.Series.Add(sr)
                     Next
                 End If
             End If
