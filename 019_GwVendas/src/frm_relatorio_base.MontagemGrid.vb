@@ -308,7 +308,7 @@ Partial Public Class frm_relatorio_base
                     DesabilitarBotao(False, False, True, True, True, False, False)
 
                     '   TÍTULO
-                    tituloRelatorio = "Cadastro de Unidades"
+                    tituloRelatorio = "Cadastro de Setor de Impressão"
 
                 Case DescricaoPerfilEnum.TelaCadastroUnidades
                     nbcFiltro.Enabled = False
@@ -335,12 +335,12 @@ Partial Public Class frm_relatorio_base
                     '   TÍTULO
                     tituloRelatorio = "Cadastro Formas de Recebimento"
 
-                ' This case sets no title, so lciGrid.Text below shows whatever tituloRelatorio
-                ' held from the previous report. The chart, tiles and combo handler are set inside
-                ' CarregarGridEstacionamento instead.
+                ' The chart, tiles and combo handler are set inside CarregarGridEstacionamento
+                ' instead.
                 Case DescricaoPerfilEnum.TelaControleEstacionamento
                     CriarGridEstacionamento()
                     CarregarGridEstacionamento()
+                    tituloRelatorio = "Controle de Estacionamento"
             End Select
 
             ' The caption is set only after the branch finishes. If a branch throws, the catch
