@@ -140,10 +140,9 @@ Partial Public Class frm_relatorio_base
     Public Sub NovoFormLoad()
         Try
 
-            ' CDate parses this string with the current culture's date order, so it gives the
-            ' first day of the month only where the day comes first; in April 2024 it builds
-            ' "01/4/2024".
-            dtpDataInicial.EditValue = CDate("01/" & Date.Now.Month & "/" & Date.Now.Year)
+            ' The date is built from its parts, so it is the first day of the current month
+            ' whatever the culture's date order.
+            dtpDataInicial.EditValue = New Date(Date.Now.Year, Date.Now.Month, 1)
             dtpDataFinal.EditValue = Date.Now.Date
             tseHoraInicial.EditValue = New TimeSpan(0, 0, 0)
             tseHoraInicial.EditValue = New TimeSpan(0, 0, 0)
