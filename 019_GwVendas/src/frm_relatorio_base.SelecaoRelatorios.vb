@@ -233,8 +233,8 @@ Partial Public Class frm_relatorio_base
             End Select
 
             ' Only families 116 and 81 reset tituloBase before this join. For the others, the
-            ' value tituloBase already holds is extended with tituloRelatorio.
-            tituloBase = tituloBase & tituloRelatorio
+            ' printed title joins the value tituloBase holds with tituloRelatorio.
+            Dim tituloImpressao As String = tituloBase & tituloRelatorio
             ' Tile 2 of the first group is disabled while printing so a second 80-column print
             ' cannot start. It is re-enabled on both the normal and the exception path, and the
             ' index is tied to the tile's position in the menu.
@@ -244,9 +244,9 @@ Partial Public Class frm_relatorio_base
             ' series, and "don't print chart" is unticked. Otherwise Nothing is passed and only
             ' the grid is printed. And evaluates all three conditions.
             If lciGrafico.Visibility = 0 And chcGrafico.Series.Count > 0 And chkNaoImprimirGrafico.Checked = False Then
-                funcoesLocais.ImpressaoDocumento80Col(grdControlRelatorio, grdViewRelatorio, tituloBase, PeriodoData, chcGrafico, modoPaisagem)
+                funcoesLocais.ImpressaoDocumento80Col(grdControlRelatorio, grdViewRelatorio, tituloImpressao, PeriodoData, chcGrafico, modoPaisagem)
             Else
-                funcoesLocais.ImpressaoDocumento80Col(grdControlRelatorio, grdViewRelatorio, tituloBase, PeriodoData, Nothing, modoPaisagem)
+                funcoesLocais.ImpressaoDocumento80Col(grdControlRelatorio, grdViewRelatorio, tituloImpressao, PeriodoData, Nothing, modoPaisagem)
             End If
             tcMenu.Groups(0).Items(2).Enabled = True
         Catch ex As Exception
