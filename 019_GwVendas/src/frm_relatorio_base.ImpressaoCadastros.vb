@@ -66,7 +66,7 @@ Partial Public Class frm_relatorio_base
                         tbTotSubGrupo = 0
 
                         'Varre os produtos do subgrupo
-                        Dim rsProd As DataRow() = dtProdutosVendidos.Select("total>0 and subgrupo='" & Replace(linha(0).ToString, "'", "''") & "'")
+                        Dim rsProd As DataRow() = dtProdutosVendidos.Select("total>0 and " & If(IsDBNull(linha(0)), "subgrupo is null", "subgrupo='" & Replace(linha(0).ToString, "'", "''") & "'"))
                         For ii = 0 To rsProd.Length - 1
                             iDif = (iDifS - Len(Microsoft.VisualBasic.Mid(rsProd(ii).Item("descricao_produto"), 1, iDifS - 1)))
                             ' Quantity, a space and the first two characters of the unit are cut
@@ -82,7 +82,7 @@ Partial Public Class frm_relatorio_base
                             tbTot += CDec(rsProd(ii).Item("total"))
                             tbTotSubGrupo += CDec(rsProd(ii).Item("total"))
                         Next
-                        sGpAnterior = linha(0)
+                        sGpAnterior = linha(0).ToString
                         strCabec &= "<e><ad>Total " & utilitarios.FormataMoedaBrasil(tbTotSubGrupo, True, 2) & "</ad></e>" & vbCrLf & vbCrLf
                     Next
                     strCabec &= "<e><ad>Total " & utilitarios.FormataMoedaBrasil(tbTot, True, 2) & "</ad></e>" & vbCrLf
