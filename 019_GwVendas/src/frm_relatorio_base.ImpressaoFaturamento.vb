@@ -111,6 +111,11 @@ Partial Public Class frm_relatorio_base
                     titulos(3) = "couvert"
 
             End Select
+            If NomeGrupo <> "" Then
+                tamanho_coluna = New Integer() {10, 12, 10, 12, 0}
+                esp = New Integer() {11, 13, 11, 13, 0}
+                titulos = New String() {NomeGrupo, "total", "numero_pessoas", "couvert", Nothing}
+            End If
             ' Each esp is its column's maximum text length plus one. Text is cut to tamanho_coluna
             ' first, so padding is never negative. Column 0 pads after the text (left-aligned);
             ' the others pad before it (right-aligned). For "Hora": 15-4=11, 13-5=8, 7-7=0,
@@ -125,7 +130,7 @@ Partial Public Class frm_relatorio_base
             imprimeTitulo = "<n>" & Tamanho & "</n>" & Space(alinhamento(0)) & Space(alinhamento(1)) & "<n>Total</n>" & Space(alinhamento(2)) & "<n>Pessoas</n>" & Space(alinhamento(3)) & "<n>Couvert</n>" & vbNewLine
             cabecalhoRelatorio &= (imprimeTitulo & vbNewLine)
 
-            For indice = 0 To grdViewRelatorio.RowCount - 1
+            For indice = 0 To grdViewRelatorio.DataRowCount - 1
 
                 ' Each row uses the same left/right alignment as the title line. Currency cells
                 ' are formatted before measuring, so the padding matches the printed text.
@@ -283,7 +288,7 @@ Partial Public Class frm_relatorio_base
 
                     Tamanho = "Mês"
                     NomeGrupo = "mesSistema"
-                    imprimeTotal = True
+                    imprimeTotal = False
 
                 Case "Faturamento Por Ano Listagem"
 
@@ -369,10 +374,11 @@ Partial Public Class frm_relatorio_base
 
                             cabecalhoRelatorio &= vbNewLine
                             cabecalhoRelatorio &= ("<e>" & ValorPrimeiraColuna & "</e>" & vbNewLine)
+                            nomeGroupRowStart = ""
                         End If
 
-                        ' Compared against the last printed inner value, so a repeated value under
-                        ' a new outer group is not printed again.
+                        ' Compared against the last printed inner value, which is cleared when a
+                        ' new outer group starts.
                         If nomeGroupRowStart <> grdViewRelatorio.GetGroupRowValue(IndiceTotalDOBSeg) Then
                             nomeGroupRowStart = grdViewRelatorio.GetGroupRowValue(IndiceTotalDOBSeg)
                             cabecalhoRelatorio &= (Space(2) & "<e>" & nomeGroupRowStart & "</e>" & vbNewLine)
@@ -388,7 +394,7 @@ Partial Public Class frm_relatorio_base
                                     ' the time part of the group value does not start a new group.
                                     If ValorPrimeiraColuna <> CDate(grdViewRelatorio.GetGroupRowValue(IndiceTotalDOBSeg).ToString).Date.ToString("dd/MM/yyyy") Then
 
-                                        ValorPrimeiraColuna = grdViewRelatorio.GetGroupRowValue(IndiceTotalDOBSeg)
+                                        ValorPrimeiraColuna = CDate(grdViewRelatorio.GetGroupRowValue(IndiceTotalDOBSeg).ToString).Date.ToString("dd/MM/yyyy")
 
                                         ' The zero check keeps a Total line from printing before
                                         ' the first group. A group whose values sum to exactly
@@ -441,13 +447,13 @@ Partial Public Class frm_relatorio_base
                     Else
                         espaco1 = 19 - Len(Mid(grdViewRelatorio.GetRowCellValue(indice, "descricao").ToString, 1, 18))
                         espaco2 = 13 - Len(Mid(utilitarios.FormataMoedaBrasil(CDec(grdViewRelatorio.GetRowCellValue(indice, "valor").ToString), True, 2), 1, 12))
-                        ' Here the percentage goes through CStr without N2, so its decimals are
-                        ' not fixed at two as in the flat list.
-                        espaco3 = 16 - Len(Mid(CStr(CDbl(grdViewRelatorio.GetRowCellValue(indice, "porcentagem").ToString) * 100) & "%", 1, 15))
+                        ' Here the percentage goes through N2, so its decimals are fixed at two as
+                        ' in the flat list.
+                        espaco3 = 16 - Len(Mid((CDbl(grdViewRelatorio.GetRowCellValue(indice, "porcentagem").ToString) * 100).ToString("N2") & "%", 1, 15))
 
                         imprimeRelatorio = Mid(grdViewRelatorio.GetRowCellValue(indice, "descricao"), 1, 18) & Space(espaco1) & Space(espaco2) &
                                 Mid(utilitarios.FormataMoedaBrasil(CDec(grdViewRelatorio.GetRowCellValue(indice, "valor")), True, 2), 1, 12) & Space(espaco3) &
-                                Mid(CStr(CDbl(grdViewRelatorio.GetRowCellValue(indice, "porcentagem")) * 100) & "%", 1, 15) & vbNewLine
+                                Mid((CDbl(grdViewRelatorio.GetRowCellValue(indice, "porcentagem")) * 100).ToString("N2") & "%", 1, 15) & vbNewLine
 
                         cabecalhoRelatorio += imprimeRelatorio
                     End If
@@ -473,7 +479,7 @@ Partial Public Class frm_relatorio_base
 
             ' The grand total line is spaced by impressor.Fechamento rather than by the fixed
             ' column widths used above.
-            cabecalhoRelatorio &= "<n>Total Geral</n>" & Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total Geral", utilitarios.FormataMoedaBrasil(NumeroTotal, True, 2), True, False)) & "<e>" & utilitarios.FormataMoedaBrasil(NumeroTotal, True, 2) & "</n>" & vbNewLine
+            cabecalhoRelatorio &= "<n>Total Geral</n>" & Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total Geral", utilitarios.FormataMoedaBrasil(NumeroTotal, True, 2), True, False)) & "<e>" & utilitarios.FormataMoedaBrasil(NumeroTotal, True, 2) & "</e>" & vbNewLine
             cabecalhoRelatorio &= ("</linha_simples>" & vbNewLine)
             NumeroValor = 0
             cabecalhoRelatorio &= ("</linha_simples>" & vbNewLine)
