@@ -49,10 +49,10 @@ Partial Public Class frm_relatorio_base
                     ' negative count and throw, and the report would be dropped.
                     colunas(0) = 13
                     colunas(1) = 21
-                    colunas(2) = 15
+                    colunas(2) = 14
                     TamColunas(0) = 12
                     TamColunas(1) = 20
-                    TamColunas(2) = 14
+                    TamColunas(2) = 13
                     vCampos(0) = "numero_pedido"
                     vCampos(1) = "datahora"
                     vCampos(2) = "valor"
@@ -62,10 +62,10 @@ Partial Public Class frm_relatorio_base
                     vColunas = "Fechamento "
                     colunas(0) = 13
                     colunas(1) = 21
-                    colunas(2) = 15
+                    colunas(2) = 14
                     TamColunas(0) = 12
                     TamColunas(1) = 20
-                    TamColunas(2) = 14
+                    TamColunas(2) = 13
                     vCampos(0) = "numero_pedido"
                     vCampos(1) = "datahora"
                     vCampos(2) = "valor"
@@ -75,10 +75,10 @@ Partial Public Class frm_relatorio_base
                     vColunas = "Caixa "
                     colunas(0) = 13
                     colunas(1) = 21
-                    colunas(2) = 15
+                    colunas(2) = 14
                     TamColunas(0) = 12
                     TamColunas(1) = 20
-                    TamColunas(2) = 14
+                    TamColunas(2) = 13
                     vCampos(0) = "numero_pedido"
                     vCampos(1) = "datahora"
                     vCampos(2) = "valor"
@@ -87,10 +87,10 @@ Partial Public Class frm_relatorio_base
                     FechamentoCaixa = False
                     colunas(0) = 13
                     colunas(1) = 21
-                    colunas(2) = 15
+                    colunas(2) = 14
                     TamColunas(0) = 12
                     TamColunas(1) = 20
-                    TamColunas(2) = 14
+                    TamColunas(2) = 13
                     vCampos(0) = "numero_pedido"
                     vCampos(1) = "datahora"
                     vCampos(2) = "valor"
@@ -118,7 +118,7 @@ Partial Public Class frm_relatorio_base
             + TextoCupom & vbCrLf
 
             ' Item is passed as a row handle to every grid call below.
-            For Item = 0 To grdViewRelatorio.RowCount - 1
+            For Item = 0 To grdViewRelatorio.DataRowCount - 1
 
                 If FechamentoCaixa Then
                     Parent = grdViewRelatorio.GetParentRowHandle(Item)
@@ -225,7 +225,7 @@ Partial Public Class frm_relatorio_base
               & "<n>" & "Total Geral" & "</n>" _
           + Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta(
                           "Total Geral", utilitarios.FormataMoedaBrasil(TotalGeral, True, 2), True, False)) & "<e>" _
-         + utilitarios.FormataMoedaBrasil(TotalGeral, True, 2) & "<e>" & vbCrLf
+         + utilitarios.FormataMoedaBrasil(TotalGeral, True, 2) & "</e>" & vbCrLf
 
             ImpressaoCompleta = ImpressaoCompleta _
                & "</linha_dupla>" & vbCrLf
