@@ -66,20 +66,31 @@ Partial Public Class frm_relatorio_base
                 ' A nested group prints its value when it changes, and its parent group's value is
                 ' printed when that changes too.
                 If rowLevel = 1 Then
-                    If grdViewRelatorio.IsGroupRow(nvPai) Then
-                        If belnonexPai <> grdViewRelatorio.GetGroupRowValue(nvPai).ToString Then
-                            belnonexPai = grdViewRelatorio.GetGroupRowValue(nvPai).ToString
-                            strImprime &= "<e>" & belnonexPai & "</e>" & vbNewLine
-                        End If
-                    End If
-
                     nvGerenteBelnonexPai = grdViewRelatorio.GetParentRowHandle(nvPai)
 
                     If grdViewRelatorio.IsGroupRow(nvGerenteBelnonexPai) Then
                         If gerenteBelnonexPai <> grdViewRelatorio.GetGroupRowValue(nvGerenteBelnonexPai).ToString Then
+                            If totalTipo <> 0 Then
+                                totalGerente = impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total cliente",
+                                                                                       utilitarios.FormataMoedaBrasil(totalTipo, True, 2),
+                                                                                       True, False)
+                                strImprime = strImprime & vbNewLine
+                                strImprime = strImprime & "</linha_simples>" & vbNewLine
+                                strImprime = strImprime & "<n>" & "Total cliente" & "</n>" & Space(totalGerente) & "<e>" & utilitarios.FormataMoedaBrasil(totalTipo, True, 2) & "</e>" & vbNewLine
+                                strImprime = strImprime & "</linha_simples>" & vbNewLine
+                            End If
+                            totalGeral = totalGeral + totalTipo
+                            totalTipo = 0
                             gerenteBelnonexPai = grdViewRelatorio.GetGroupRowValue(nvGerenteBelnonexPai).ToString
                             strImprime = strImprime & vbNewLine
-                            strImprime &= "<e>" & gerenteBelnonexPai & "</e>"
+                            strImprime &= "<e>" & gerenteBelnonexPai & "</e>" & vbNewLine
+                        End If
+                    End If
+
+                    If grdViewRelatorio.IsGroupRow(nvPai) Then
+                        If belnonexPai <> grdViewRelatorio.GetGroupRowValue(nvPai).ToString Then
+                            belnonexPai = grdViewRelatorio.GetGroupRowValue(nvPai).ToString
+                            strImprime &= "<e>" & belnonexPai & "</e>" & vbNewLine
                         End If
                     End If
                 ElseIf rowLevel = 0 Then
@@ -98,6 +109,7 @@ Partial Public Class frm_relatorio_base
                                                                                        False, False)
                                     strImprime = strImprime & vbNewLine
                                     strImprime = strImprime & "<n>" & Mid("Total dia", 1, 9) & "</n>" & Space(totalGerente) & "<n>" & utilitarios.FormataMoedaBrasil(totalDia, True, 2) & "</n>" & vbNewLine
+                                    totalDia = 0
                                 End If
                             End If
 
