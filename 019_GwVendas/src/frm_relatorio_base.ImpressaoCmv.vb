@@ -140,13 +140,13 @@ Partial Public Class frm_relatorio_base
                                     If RowIndexParent <> -1 Then
                                         Conteudo += LinhaImpressaoDados
 
-                                        EspacoComeco2 = 14 - Len(Mid((TotalVendaGrupo).ToString("N2"), 1, 13))
-                                        EspacoComeco5 = 14 - Len(Mid((TotalCustoGrupo).ToString("N2"), 1, 13))
-                                        EspacoComeco6 = 14 - Len(Mid((TotalLucroPrejuizoGrupo).ToString("N2"), 1, 13))
-
                                         TotalVendaGrupo += TotalVenda
                                         TotalCustoGrupo += TotalCusto
                                         TotalLucroPrejuizoGrupo += TotalLucroPrejuizo
+
+                                        EspacoComeco2 = 14 - Len(Mid((TotalVendaGrupo).ToString("N2"), 1, 13))
+                                        EspacoComeco5 = 14 - Len(Mid((TotalCustoGrupo).ToString("N2"), 1, 13))
+                                        EspacoComeco6 = 14 - Len(Mid((TotalLucroPrejuizoGrupo).ToString("N2"), 1, 13))
 
                                         Conteudo = Conteudo + vbNewLine
                                         Conteudo += "</linha_simples>" + vbNewLine
@@ -166,6 +166,7 @@ Partial Public Class frm_relatorio_base
                                     ' added above, so the subgroup change below must not print or
                                     ' add it a second time.
                                     PossuiTotalSubGrupo = False
+                                    SubGrupoAnterior = ""
                                     TotalVendaGrupo = 0
                                     TotalCustoGrupo = 0
                                     TotalLucroPrejuizoGrupo = 0
@@ -199,7 +200,9 @@ Partial Public Class frm_relatorio_base
 
                                 If GrupoAnterior <> grdViewRelatorio.GetGroupRowValue(RowIndexAnterior) Then
                                     GrupoAnterior = CStr(grdViewRelatorio.GetGroupRowValue(RowIndexAnterior))
-                                    Conteudo += LinhaImpressaoDados
+                                    If RowIndexAnterior <> -1 Then
+                                        Conteudo += Replace(LinhaImpressaoDados, "<n>Total Subgrupo </n>", "<n>Total Grupo</n> ")
+                                    End If
                                     Conteudo += vbNewLine
                                     Conteudo = Conteudo + "<e>" + GrupoAnterior + "</e>" + vbNewLine
                                     Conteudo = Conteudo + vbNewLine
