@@ -173,7 +173,7 @@ Partial Public Class frm_relatorio_base
                             End If
 
                             'obtem o valor do subgrupo
-                            If subgrupo <> grdViewRelatorio.GetGroupRowValue(linha_subgrupo) Then
+                            If subgrupo <> grdViewRelatorio.GetGroupRowValue(linha_subgrupo) Or Not imprimiu_total_subgrupo Then
 
                                 'imprimi novo subgrupo
                                 'coloca o novo subgrupo na variável
@@ -266,9 +266,9 @@ Partial Public Class frm_relatorio_base
                 'linha em branco
                 conteudoImpressao += vbNewLine
                 'imprime o total do último subgrupo
-                conteudoImpressao += "<n>Total Subgrupo</n>" + Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total Subgrupo", utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2), False, False)) + "<n>" + utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2) + "</n>" + vbNewLine
+                conteudoImpressao += "<n>" + If(nivel = 1, "Total Subgrupo", "Total Grupo") + "</n>" + Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta(If(nivel = 1, "Total Subgrupo", "Total Grupo"), utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2), False, False)) + "<n>" + utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2) + "</n>" + vbNewLine
 
-                ' After the loop, the last subgroup total was printed just above. Only with two
+                ' After the loop, the total of the last innermost group was printed just above. Only with two
                 ' grouping levels is the last group also closed here.
                 If nivel = 1 Then
                     'linha em branco
@@ -414,6 +414,11 @@ Partial Public Class frm_relatorio_base
                     total_subgrupo += CDec(grdViewRelatorio.GetRowCellValue(i, "valor"))
 
                 Next
+
+                If total_subgrupo <> 0 Then
+                    conteudoImpressao += vbNewLine
+                    conteudoImpressao += "<n>Total Dia</n>" + Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total Dia", utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2), True, False)) + "<e>" + utilitarios.FormataMoedaBrasil(total_subgrupo, True, 2) + "</e>" + vbNewLine
+                End If
 
             ElseIf pendente Then
 
