@@ -142,12 +142,19 @@ Partial Public Class frm_relatorio_base
                                         totalGrupoN2 = 0
                                     End If
                                 End If
-                            ' With a single grouping level only the header is written and the
-                            ' counters reset. The totals for the last group come after the loop.
+                            ' With a single grouping level a group change writes the previous
+                            ' group's totals, then the header, and resets the counters. The totals
+                            ' for the last group come after the loop.
                             Case 0
                                 If grdViewRelatorio.IsGroupRow(rowGrupoN1) Then
                                     If grupoN1 <> grdViewRelatorio.GetGroupRowValue(rowGrupoN1) Then
                                         grupoN1 = grdViewRelatorio.GetGroupRowValue(rowGrupoN1)
+                                        If rowGrupoN1 <> -1 AndAlso Not ImprimeTotalManual Then
+                                            impressao &= "<n>Total Grupo </n>" & vbNewLine
+                                            impressao &= "<n>Total</n>" & Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total", utilitarios.FormataMoedaBrasil(subtotalGrupoN1, True, 2), False, False)) & utilitarios.FormataMoedaBrasil(subtotalGrupoN1, True, 2) & vbNewLine
+                                            impressao &= "<n>Total C/ Desc.</n>" & Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total C/ Desc.", utilitarios.FormataMoedaBrasil(totalGrupoN1, True, 2), False, False)) & utilitarios.FormataMoedaBrasil(totalGrupoN1, True, 2) & vbNewLine
+                                            impressao &= "</linha_simples>" & vbNewLine
+                                        End If
                                         impressao &= "</linha_dupla>" & vbNewLine
                                         impressao &= "<e>" & grupoN1 & "</e>" & vbNewLine
                                         impressao &= "</linha_dupla>" & vbNewLine
@@ -169,6 +176,8 @@ Partial Public Class frm_relatorio_base
                         ' In these modes the grand "Total" adds up manual discounts, not
                         ' subtotals. For that reason "Total C/ Desc." is left out at the end.
                         subtotalGeral += descontoGrupoItem
+                        subtotalGrupoN1 += descontoGrupoItem
+                        subtotalGrupoN2 += descontoGrupoItem
                         ' Example: a 7-character value "Bebidas" gets 24 - 7 = 17 trailing spaces.
                         colGrupoItem = 24 - Len(Mid(CStr(grdViewRelatorio.GetRowCellValue(i, GruparPor)), 1, 23))
                         colGrupoItemSub = 24 - Len(Mid(utilitarios.FormataMoedaBrasil(descontoGrupoItem, True, 2), 1, 23))
@@ -335,7 +344,7 @@ Partial Public Class frm_relatorio_base
             dados = "Gerente" & Space(espacoColunaTitulo) &
                     "Operador" & Space(espacoColunaDescricao) &
                     "Hora" & Space(espacoColunaHora) &
-                    "Fehamento" & Space(espacoColunaValor - espacoColunaFechamento) &
+                    Mid("Fechamento", 1, 5) & Space(espacoColunaFechamento + espacoColunaValor) &
                     "Valor" & vbNewLine
 
             impressao &= dados
