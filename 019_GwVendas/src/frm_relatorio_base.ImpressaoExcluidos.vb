@@ -237,7 +237,7 @@ Partial Public Class frm_relatorio_base
                         LenAcumulado(2) = Tamanho(2) - Len(Mid("Und", 1, QtdColunas(2)))
                         LenAcumulado(3) = Tamanho(3) - Len(Mid("Total", 1, QtdColunas(3)))
 
-                        strCabecalho = "V.Unitário" & Space(LenAcumulado(0)) & "Qtd" & Space(LenAcumulado(1)) & "Und" & Space(LenAcumulado(2)) & Space(LenAcumulado(3)) & "Total" & vbNewLine
+                        strCabecalho = "V.Unitário" & Space(LenAcumulado(0)) & Space(LenAcumulado(1)) & "Qtd" & Space(LenAcumulado(2)) & "Und" & Space(LenAcumulado(3)) & "Total" & vbNewLine
 
                         Valor(0) = RetornaValorColunaFormatado("valor_unitario", Tamanho(0), QtdColunas(0), grdViewRelatorio, linha, True, True, False)
                         Valor(1) = RetornaValorColunaFormatado("quantidade", Tamanho(1), QtdColunas(1), grdViewRelatorio, linha, False, True, False)
