@@ -16,7 +16,7 @@ Partial Public Class frm_relatorio_base
     Public Sub GerarImpressaoTransferenciasMesa()
         Try
 
-            Dim conteudo As String = GeraCabecalhoRelatorio("Transferência Mesa\\Cartão", False)
+            Dim conteudo As String = GeraCabecalhoRelatorio("Transferência Mesa\Cartão", False)
             Dim total_final As Decimal
             Dim totais As Decimal
 
@@ -79,17 +79,17 @@ Partial Public Class frm_relatorio_base
                     ' one group must therefore be consecutive, or the group is printed again with
                     ' a separate subtotal.
                     If atual_grupo <> ObterGrupoESubgrupoNaGrid(Me.grdViewRelatorio, i)("NomeGrupo") Then
-                        atual_grupo = ObterGrupoESubgrupoNaGrid(Me.grdViewRelatorio, i)("NomeGrupo")
-                        ' The pending subtotal is printed only when the new row's HandleSubgrupo
-                        ' is not -1. totais is reset below either way, so the grand total still
-                        ' includes every row.
-                        If ObterGrupoESubgrupoNaGrid(Me.grdViewRelatorio, i)("HandleSubgrupo") <> -1 Then
+                        ' The pending subtotal is printed only when a previous group exists and
+                        ' the new row's HandleSubgrupo is not -1. totais is reset below either way,
+                        ' so the grand total still includes every row.
+                        If atual_grupo <> "" AndAlso ObterGrupoESubgrupoNaGrid(Me.grdViewRelatorio, i)("HandleSubgrupo") <> -1 Then
                             conteudo &= vbNewLine
                             conteudo &= "</linha_simples>" & vbNewLine
                             conteudo &= "<n>Total Grupo</n>" & Space(impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total Grupo", utilitarios.FormataMoedaBrasil(totais, True, 2), False, False)) & utilitarios.FormataMoedaBrasil(totais, True, 2) & vbNewLine
                             conteudo &= "</linha_simples>" & vbNewLine
                             conteudo &= vbNewLine
                         End If
+                        atual_grupo = ObterGrupoESubgrupoNaGrid(Me.grdViewRelatorio, i)("NomeGrupo")
                         conteudo &= "<n>" & atual_grupo & "</n>" & vbNewLine
                         conteudo &= vbNewLine
                         totais = 0
@@ -355,7 +355,7 @@ Partial Public Class frm_relatorio_base
                                                     vet_tamanho_principal(1) - Len(Mid(produtos(k)("qtd_consumo_texto").ToString, 1, vet_tamanho_principal(1) - 1)),
                                                     vet_tamanho_principal(2) - Len(Mid(utilitarios.FormataMoedaBrasil(CDec(produtos(k)("total")), True, 2), 1, vet_tamanho_principal(2) - 1))}
                         If contas(i)("nome").ToString = produtos(k)("nome") And contas(i)("numero_pedido") = produtos(k)("numero_pedido") Then
-                            itens_conta &= produtos(k)("descricao").ToString & Space(vet_complemento_subitens(0)) &
+                            itens_conta &= Mid(produtos(k)("descricao").ToString, 1, vet_tamanho_principal(0) - 1) & Space(vet_complemento_subitens(0)) &
                                             Mid(produtos(k)("qtd_consumo_texto").ToString, 1, vet_tamanho_principal(0) - 1) & Space(vet_complemento_subitens(1)) & Space(vet_complemento_subitens(2)) &
                                             Mid(utilitarios.FormataMoedaBrasil(CDec(produtos(k)("total")), True, 2), 1, vet_tamanho_principal(2) - 1) & vbNewLine
                         End If
