@@ -278,7 +278,7 @@ Partial Public Class frm_relatorio_base
             ' Dates and plain text are left-aligned by default, the opposite of money.
             ' invertePosicaoEspaco right-aligns them instead.
             If CampoData Then
-                valorColuna = CStr(CDate(gridView.GetRowCellValue(indiceLinha, nomeColunaBd)))
+                valorColuna = Mid$(CStr(CDate(gridView.GetRowCellValue(indiceLinha, nomeColunaBd))), 1, midMaximo)
                 linha = tamanhoCampo - Len(Mid$(valorColuna, 1, midMaximo))
                 TextoFormatado = valorColuna + Space(linha)
                 If invertePosicaoEspaco Then
