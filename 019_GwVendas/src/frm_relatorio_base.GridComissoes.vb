@@ -190,8 +190,8 @@ Partial Public Class frm_relatorio_base
             For i As Integer = 0 To view.RowCount - 1
                 ' This uses the same 42-column idea with widths 10, 14, 8 and 10, matching the
                 ' header above. The percentage is not trimmed, and liquido is trimmed to 14 but
-                ' padded against 10. A percentage text longer than 8 characters with its "%", or a
-                ' liquido text longer than 10, gives Space a negative count. That raises an error,
+                ' padded against 10, with no padding once it is longer. A percentage text longer
+                ' than 8 characters with its "%" gives Space a negative count. That raises an error,
                 ' which the Catch logs, and nothing is printed.
                 textoImpresso &= Mid(view.GetRowCellValue(i, "nome_atendente").ToString(), 1, 9) &
                            Space(10 - Mid(view.GetRowCellValue(i, "nome_atendente").ToString(), 1, 9).Length) &
@@ -199,7 +199,7 @@ Partial Public Class frm_relatorio_base
                            Mid(utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "servico")), True, 2), 1, 13) &
                            Space(8 - Len(utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "comissao_porcentagem").ToString()) * 100, True, 2) & "%")) &
                            utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "comissao_porcentagem").ToString()) * 100, True, 2) & "%" &
-                           Space(10 - Mid(utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "liquido").ToString()), True, 2), 1, 14).Length) &
+                           Space(Math.Max(0, 10 - Mid(utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "liquido").ToString()), True, 2), 1, 14).Length)) &
                            Mid(utilitarios.FormataMoedaBrasil(CDec(view.GetRowCellValue(i, "liquido")), True, 2), 1, 14) & vbCrLf
 
                 totalVenda += CDec(view.GetRowCellValue(i, "liquido").ToString())
