@@ -431,6 +431,10 @@ Public Class frm_sms_controle_senha_balcao
             End If
         Catch ex As Exception
             Call funcoesLocais.GravaErroGeral(ex, True)
+        Finally
+            vendasFuncoes.LancamentoDados.NumeroMesa = 0
+            vendasFuncoes.LancamentoDados.NumeroPedido = 0
+            vendasFuncoes.LancamentoDados.SenhaPedido = 0
         End Try
     End Function
     Private Sub frm_sms_controle_senha_balcao_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
