@@ -61,10 +61,11 @@ Public Class frm_teclado_alfanumerico
                         txt.SendKey(New KeyEventArgs(Keys.Return))
                     Case "<<"
                         If Not String.IsNullOrEmpty(txt.SelectedText) Then
-                            If txt.SelectedText.Length = txt.SelectionLength Then
+                            If txt.SelectionLength = txt.Text.Length Then
                                 txt.Text = ""
                                 posicao = 0
                             Else
+                                posicao = txt.SelectionStart
                                 txt.Text = txt.Text.Remove(posicao, txt.SelectionLength)
                             End If
                             txt.Focus()
