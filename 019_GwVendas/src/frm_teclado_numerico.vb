@@ -23,11 +23,13 @@ Public Class frm_teclado_numerico
                     txt.SendKey(New KeyEventArgs(Keys.Enter))
                 Case "VOLTAR"
                     If Not String.IsNullOrEmpty(txt.SelectedText) Then
-                        If txt.SelectedText.Length = txt.SelectionLength Then
+                        If txt.SelectedText.Length = txt.Text.Length Then
                             txt.Text = ""
                             posicao = 0
                         Else
-                            txt.Text = txt.Text.Remove(posicao, txt.SelectionLength)
+                            Dim inicio As Integer = txt.SelectionStart
+                            txt.Text = txt.Text.Remove(inicio, txt.SelectionLength)
+                            posicao = inicio
                         End If
                         txt.Focus()
                     Else
