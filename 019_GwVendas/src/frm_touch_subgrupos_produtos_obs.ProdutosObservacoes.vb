@@ -286,7 +286,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
             If caminhoImagem <> "" Then
                 Try
                     imgGroupItem = New TileItemElement
-                    Dim webClient As System.Net.WebClient = New System.Net.WebClient()
+                    Using webClient As System.Net.WebClient = New System.Net.WebClient()
                     webClient.Proxy = Nothing
 
                     If ValidaUrl(caminhoImagem) Then
@@ -303,6 +303,7 @@ Partial Public Class frm_touch_subgrupos_produtos_obs
 
                         tileItem.Elements.Add(imgGroupItem)
                     End If
+                    End Using
                 Catch ex As Exception
 
                 End Try
