@@ -98,8 +98,8 @@ Public Class frm_transferencia_posicao_mesa
                 txtDestino.Focus()
                 Return False
             End If
-            ' This check runs whichever option is selected.
-            If CInt(txtMesa.Text) = CInt(txtDestino.Text) Then
+            ' Index 0 compares the table with the destination. Any other option compares the position with it.
+            If (optOpcao.SelectedIndex = 0 AndAlso CInt(txtMesa.Text) = CInt(txtDestino.Text)) OrElse (optOpcao.SelectedIndex <> 0 AndAlso CInt(txtPosicao.Text) = CInt(txtDestino.Text)) Then
                 MessageBox.Show("Mesa de origem e destino não podem ser iguais!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtDestino.Focus()
                 Return False
