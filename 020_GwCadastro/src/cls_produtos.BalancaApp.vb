@@ -54,7 +54,7 @@ Partial Public Class cls_produtos
                                                 PreparaLinhaNoArquivoTexto(Replace(Replace(utilitarios.FormataMoedaBrasil(CDec(dtProdutosExportacao.Rows(i)("valor_venda")), True, 2), ".", ","), ",", ""), 6, "0", True) &
                                                 PreparaLinhaNoArquivoTexto(Mid(dtProdutosExportacao.Rows(i)("dias_vencimento"), 1, 3), 3, "0", True) &
                                                 PreparaLinhaNoArquivoTexto(Mid(dtProdutosExportacao.Rows(i)("descricao"), 1, 25), 25, " ", False) &
-                                                PreparaLinhaNoArquivoTexto(Mid(dtProdutosExportacao.Rows(i)("descricao"), 1, 25), 25, " ", False) &
+                                                PreparaLinhaNoArquivoTexto(Mid(dtProdutosExportacao.Rows(i)("descricao"), 26, 25), 25, " ", False) &
                                                 PreparaLinhaNoArquivoTexto(Mid(Replace(dtProdutosExportacao.Rows(i)("receita_produto"), vbCrLf, ""), 1, 50), 50, " ", False) &
                                                 PreparaLinhaNoArquivoTexto(Mid(Replace(dtProdutosExportacao.Rows(i)("receita_produto"), vbCrLf, ""), 51, 50), 50, " ", False) &
                                                 PreparaLinhaNoArquivoTexto(Mid(Replace(dtProdutosExportacao.Rows(i)("receita_produto"), vbCrLf, ""), 101, 50), 50, " ", False) &
@@ -89,9 +89,10 @@ Partial Public Class cls_produtos
                     File.Delete(caminho & arquivo)
                 End If
 
-                Dim streamReader As System.IO.StreamWriter = New System.IO.StreamWriter(caminho & arquivo)
-                streamReader.Write(GerarArquivoDeItensBalanca(VersaoArquivo))
-                streamReader.Close()
+                Using streamReader As System.IO.StreamWriter = New System.IO.StreamWriter(caminho & arquivo)
+                    streamReader.Write(GerarArquivoDeItensBalanca(VersaoArquivo))
+                    streamReader.Close()
+                End Using
 
                 Return True
             End If
