@@ -112,6 +112,7 @@ Public Class cls_codigos_municipios
             ' counting.
             sr = New StreamReader(Application.StartupPath & "\Temp\codigoMunicipio.csv", System.Text.Encoding.UTF7)
 
+            Try
             Do
                 fLinha = sr.ReadLine()
 
@@ -147,16 +148,18 @@ Public Class cls_codigos_municipios
                                 End If
                                 contValues = contValues + 1
                             Else
-                                contValues = 0
+                                contValues = 1
                                 utilitarios.RealizaConecaoMysqlDataTable(Sql & ValuesInsert, TipoConexaoBancoDados.Local, "", "evrafen")  'executa insert
-                                ValuesInsert = ""
+                                ValuesInsert = "('" & EscapaTextoSql(_uf) & "','" & EscapaTextoSql(_codigo) & "','" & EscapaTextoSql(_municipio) & "')"
                             End If
 
                         End If
                     End If
                 End If
             Loop Until fLinha Is Nothing
-            sr.Close()
+            Finally
+                sr.Close()
+            End Try
 
 
             ' Sends the last partial batch.
