@@ -181,6 +181,7 @@ Public Class cls_imposto_codigo_cfop
             sr.Close()
             sr = New StreamReader(Application.StartupPath & "\Temp\cfop.csv")
 
+            Try
             Do
                 fLinha = sr.ReadLine()
 
@@ -191,6 +192,7 @@ Public Class cls_imposto_codigo_cfop
                         ' header, are skipped. Example: "5.102" becomes 5102.
                         If IsNumeric(Replace(c(0), ".", "")) Then
                             _codigoCfop = Replace(c(0), ".", "")
+                            _descricao = If(c.Length > 1, c(1), Nothing)
                             mCont = mCont + 1
 
                             If exibirBarra Then
@@ -218,18 +220,20 @@ Public Class cls_imposto_codigo_cfop
                                 End If
                                 contValues = contValues + 1
                             Else
-                                contValues = 0
                                 utilitarios.RealizaConecaoMysqlDataTable(Sql & ValuesInsert, TipoConexaoBancoDados.Local, "", "evrafen")  'executa insert
-                                ValuesInsert = ""
+                                ValuesInsert = "('" & _codigoCfop & "','" & EscapaTextoSql(_descricao) & "'," & _entrada & ",'" & EscapaTextoSql(_nomeOperadorLogado) & "','" & _codigoOperadorLogado & "','" & utilitarios.ObterDataHoraPadraoMysql & "')"
+                                contValues = 1
                             End If
 
                         End If
                     End If
                 End If
             Loop Until fLinha Is Nothing
+            Finally
             sr.Close()
             ' Restored so later GravarCfop calls on this instance save manual rows again.
             _manual = True
+            End Try
 
             ' Sends the last partial batch.
             If ValuesInsert <> "" Then
