@@ -112,18 +112,18 @@ Public Class cls_cadastro_financeiro_banco
             'consultando para saber se a configuração já está criada 
             Dim dt As DataTable = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_banco where excluido=0 and idloja='" & idLoja & "' and nome_instituicao='" & EscaparSql(nome) & "'", TipoConexaoBancoDados.MySQL, "", "evrafen")
 
-            ' The table serializes as a JSON array. Stripping the brackets leaves a single object
-            ' for the model, which expects exactly one matching row.
+            ' The table serializes as a JSON array. It is read back as a list and the first
+            ' matching row populates the model.
             If dt.Rows.Count > 0 Then
 
                 'serializando para tentar convercer a string
                 criterio = Newtonsoft.Json.JsonConvert.SerializeObject(dt, Newtonsoft.Json.Formatting.Indented)
 
                 'formatando dados para serem deserializados
-                criterio = Replace(Replace(criterio, "[", ""), "]", "")
+                Dim lista As List(Of GwEnum.Model.gw_bancoModel) = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of GwEnum.Model.gw_bancoModel))(criterio)
 
                 'populando a variavel de dados 
-                Dados = Newtonsoft.Json.JsonConvert.DeserializeObject(Of GwEnum.Model.gw_bancoModel)(criterio)
+                Dados = lista(0)
 
                 Return True
 
