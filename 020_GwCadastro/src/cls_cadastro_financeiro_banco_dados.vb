@@ -55,6 +55,6 @@ Public Class cls_cadastro_financeiro_banco_dados
 
     Public Property EspecieDocumento As String
 
-    Private _jurosMes As Decimal
+    Private _jurosMes As String = "0"
 
 End Class
