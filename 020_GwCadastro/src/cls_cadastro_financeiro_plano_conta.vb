@@ -64,8 +64,8 @@ Public Class cls_cadastro_financeiro_plano_conta
 
             Dim toReturn As Decimal = 0D
 
-            ' Only plano1 and plano2 filter the rows here.
-            Dim data As DataTable = utilitarios.RealizaConecaoMysqlDataTable("select * from " & Table & " where excluido=0 and idloja='" & idLoja & "' and plano1='" & EscapaSql(plano1) & "' and plano2='" & EscapaSql(plano2) & "'", TipoConexaoBancoDados.CMD, "", "evrafen")
+            ' plano1 and plano2 always filter the rows here; plano3 and plano4 filter them when given.
+            Dim data As DataTable = utilitarios.RealizaConecaoMysqlDataTable("select * from " & Table & " where excluido=0 and idloja='" & idLoja & "' and plano1='" & EscapaSql(plano1) & "' and plano2='" & EscapaSql(plano2) & "'" & If(String.IsNullOrEmpty(plano3), "", " and plano3='" & EscapaSql(plano3) & "'") & If(String.IsNullOrEmpty(plano4), "", " and plano4='" & EscapaSql(plano4) & "'"), TipoConexaoBancoDados.CMD, "", "evrafen")
             If data.Rows.Count > 0 Then
 
                 For Each row In data.Rows
@@ -151,7 +151,7 @@ Public Class cls_cadastro_financeiro_plano_conta
             ' for level 4.
             Dim splt As String() = Split(planoConta, "|")
 
-            If splt.Length > 0 Then
+            If splt.Length > 0 AndAlso Not String.IsNullOrEmpty(splt(0)) Then
 
                 ' For a path of one to three segments, this looks for a deeper account under it. A
                 ' four-segment path builds no query and is accepted as is.
