@@ -759,6 +759,7 @@ Public Class cls_cadastro_grupo_subgrupo
     ''' throws. IdGrupo here is a gw_cardapio_digital id.
     ''' </summary>
     Public Sub InserirImagemTabletMesa(caminhoFisico As String)
+        Dim caminhoTemp As String = ""
         Try
             If _idLoja <= 0 Then Throw New ArgumentException("Id da loja não informado!")
 
@@ -767,7 +768,7 @@ Public Class cls_cadastro_grupo_subgrupo
             If String.IsNullOrEmpty(caminhoFisico) Then Throw New ArgumentException("É nessesário informar o caminho do arquivo! Arquivo é obrigatório.")
             Dim ArrayArquivo As String() = caminhoFisico.Split(".")
             Dim nomeArquivo As String = _subgrupo & _idLoja & "." & ArrayArquivo(ArrayArquivo.Length - 1)
-            Dim caminhoTemp As String = "C:\\EvraFen\\TempImg\\" & nomeArquivo
+            caminhoTemp = "C:\\EvraFen\\TempImg\\" & nomeArquivo
 
 
             FileCopy(caminhoFisico, caminhoTemp)
@@ -780,6 +781,8 @@ Public Class cls_cadastro_grupo_subgrupo
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            If caminhoTemp <> "" Then System.IO.File.Delete(caminhoTemp)
         End Try
     End Sub
 
@@ -797,7 +800,7 @@ Public Class cls_cadastro_grupo_subgrupo
                 utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_grupo SET imagem_subgrupo='' WHERE id=" & _idGrupo, CytaRio.TipoConexaoBancoDados.MYSQL, "", "evrafen")
             End If
         Catch ex As Exception
-
+            Throw New Exception(ex.Message)
         End Try
     End Sub
 
@@ -962,7 +965,7 @@ Public Class cls_cadastro_grupo_subgrupo
                 ' The Replace keeps only the direction of the name orderings. NomeDESC turns "
                 ' ORDER BY categoria_ecommerce DESC" into " DESC", which gives "order by
                 ' ordenacao_submenu  DESC".
-                Dim sql As String = "SELECT id, submenu as subgrupo, ordenacao_submenu, img_submenu as imagem_subgrupo FROM gw_cardapio_digital WHERE idloja='" & _idLoja & "' AND excluido=0 AND setor_cardapio='" & EscaparSql(setorCardapio) & "' order by ordenacao_submenu " & orderBy_AND_where.Replace("ORDER BY categoria_ecommerce", "")
+                Dim sql As String = "SELECT id, submenu as subgrupo, ordenacao_submenu, img_submenu as imagem_subgrupo FROM gw_cardapio_digital WHERE idloja='" & _idLoja & "' AND excluido=0 AND setor_cardapio='" & EscaparSql(setorCardapio) & "' order by ordenacao_submenu " & orderBy_AND_where.Replace("ORDER BY categoria_ecommerce", "").Replace("ORDER BY ordem_app", "")
                 tblMenus = utilitarios.RealizaConecaoMysqlDataTable(sql, CytaRio.TipoConexaoBancoDados.MYSQL, "", "evrafen")
                 tblMenus.Columns.Add("back_color")
                 tblMenus.Columns.Add("fore_color")
@@ -1113,7 +1116,7 @@ Public Class cls_cadastro_grupo_subgrupo
             If tblGrupo.Rows.Count > 0 Then
                 _subgrupo = subGrupoPesquisa
                 _grupo = grupoPesquisa
-                _categoriaApp = IIf(tblGrupo.Rows(0)("categoria_ecommerce") <> "", tblGrupo.Rows(0)("categoria_ecommerce"), subGrupoPesquisa)
+                _categoriaApp = IIf(tblGrupo.Rows(0)("categoria_ecommerce").ToString() <> "", tblGrupo.Rows(0)("categoria_ecommerce"), subGrupoPesquisa)
                 _categoriaId = tblGrupo.Rows(0)("id")
                 Return True
             End If
