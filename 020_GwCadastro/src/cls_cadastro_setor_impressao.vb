@@ -141,18 +141,19 @@ Public Class cls_cadastro_setor_impressao
             End If
 
             ' A new row is inserted and then read back by description to get its id. Setting
-            ' _perfilEditar lets a newly created sector pass the edit check below with only save
-            ' permission. The flag stays True on this instance for later calls.
+            ' podeEditar lets a newly created sector pass the edit check below with only save
+            ' permission. It applies to this call only.
+            Dim podeEditar As Boolean = _perfilEditar
             If dt.Rows.Count <= 0 Then
                 If Not _perfilGravar = True Then Throw New Exception("Operador sem permissão para gravar!")
                 ' inserir novo
-                _perfilEditar = True
+                podeEditar = True
                 utilitarios.RealizaConecaoMysqlDataTable("INSERT INTO gw_setoresimpressao(idLoja,descricao)VALUES('" & _idLoja & "','" & EscapaSql(_descricao) & "')", TipoConexaoBancoDados.DADOS, "", "evrafen")
                 dt = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_setoresimpressao WHERE idloja='" & _idLoja & "' AND descricao='" & EscapaSql(_descricao) & "' AND excluido=0", TipoConexaoBancoDados.DADOS, "", "evrafen")
             End If
 
             ' From here dt row 0 is the target row, whether it was found or just inserted.
-            If Not _perfilEditar = True Then Throw New Exception("Operador sem permissão para gravar!")
+            If Not podeEditar = True Then Throw New Exception("Operador sem permissão para gravar!")
             If dt.Rows.Count <= 0 Then Throw New Exception("Não foi possivel obter setor de impressão!")
             ' This also sets excluido=0 and pendente_exportacao=1, so the row shows up in
             ' CarregaSetoresImpressaoGerenciadorWeb.
@@ -161,7 +162,7 @@ Public Class cls_cadastro_setor_impressao
             _idSetorImpressao = dt.Rows(0).Item("id")
             'altera o mesmo nome de setor caso encontre 
             If Editar Then
-                If Not _perfilEditar = True Then Throw New Exception("Operador sem permissão para gravar!")
+                If Not podeEditar = True Then Throw New Exception("Operador sem permissão para gravar!")
                 ' Other tables refer to the sector by its description, not its id, so a rename is
                 ' carried over by matching the old text. The caller must set DescricaoAntiga. Each
                 ' SELECT only decides whether its UPDATE runs, and the UPDATE repeats the same
