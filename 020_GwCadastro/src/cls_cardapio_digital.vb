@@ -328,7 +328,7 @@ Public Class cls_cardapio_digital
     ''' </summary>
     Public Sub DeletarCadastro()
         Try
-            If String.IsNullOrEmpty(_id) = True Then Throw New Exception("Produto não encontrado!")
+            If _id <= 0 Then Throw New Exception("Produto não encontrado!")
             utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_cardapio_digital SET excluido=1, datahora_exclusao='" & utilitarios.ObterDataHoraPadraoMysql() & "', codigo_operador_exclusao='" & _codigoOperadorExclusao & "',nome_operador_exclusao='" & EscaparSql(_nomeOperadorExclusao) & "' WHERE id=" & _id, CytaRio.TipoConexaoBancoDados.WampMysql, , "evrafen")
         Catch ex As Exception
             Throw ex
@@ -418,13 +418,14 @@ Public Class cls_cardapio_digital
                 ' holds the local copy's path. The TempImg folder is not created here, so it must
                 ' already exist.
                 Using arquivo As MemoryStream = New MemoryStream(webClient.DownloadData(utilitarios.CaminhoCompletoServidorWamp & _imgSubMenu))
-                    Dim imagem As System.Drawing.Image = System.Drawing.Image.FromStream(arquivo)
+                    Using imagem As System.Drawing.Image = System.Drawing.Image.FromStream(arquivo)
                     ' The file name is the segment after the last "/", so imagens/x/a.jpg gives
                     ' a.jpg.
                     Dim arr As String() = Split(_imgSubMenu, "/")
                     Dim nomeArquivo As String = arr((arr.Length()) - 1)
                     imagem.Save("C:\EvraFen\TempImg\" & nomeArquivo)
                     _imgSubMenu = ("C:\EvraFen\TempImg\" & nomeArquivo)
+                    End Using
                 End Using
             End Using
         Catch ex As Exception
@@ -609,7 +610,7 @@ Public Class cls_cardapio_digital
 
     ''' <summary>
     ''' Uploads a highlight media file to MediaSlide and returns its URL. The file name in the URL
-    ''' is the last "\" segment of the path, and it is taken only when _imgSubMenu is set. Without a
+    ''' is the file name of the uploaded path. Without a
     ''' path, it uploads the TempImg\&lt;codigoProduto&gt;&lt;idloja&gt;.jpg written by
     ''' SalvarEditarImagem for DESTAQUE.
     ''' </summary>
@@ -627,6 +628,7 @@ Public Class cls_cardapio_digital
             End If
 
             diretorioLocal = IIf(String.IsNullOrEmpty(caminho), System.Windows.Forms.Application.StartupPath & "\TempImg\" & _codigoProduto & idlojaLocal & ".jpg", caminho)
+            If String.IsNullOrEmpty(nomeArquivo) Then nomeArquivo = Path.GetFileName(diretorioLocal)
             diretorioServidor = "imagens\cardapiodigital\MediaSlide\"
 
             If Not File.Exists(diretorioLocal) Then Return ""
@@ -647,7 +649,7 @@ Public Class cls_cardapio_digital
     ''' </summary>
     Public Function SalvarEditarImagem(ByVal ofd As OpenFileDialog, ByVal larguraNew As Integer, ByVal alturaNew As Integer, ByVal tipo As String) As String
         Try
-            Dim objImage As System.Drawing.Image = System.Drawing.Bitmap.FromFile(ofd.FileName)
+            Using objImage As System.Drawing.Image = System.Drawing.Bitmap.FromFile(ofd.FileName)
             Dim largura As Integer = objImage.Width
             Dim altura As Integer = objImage.Height
             Dim nomeArquivo As String = ""
@@ -671,10 +673,11 @@ Public Class cls_cardapio_digital
             ' returns an empty string.
             If ArqInfo.Length > 1500000 Then
                 If largura > larguraNew Or altura > alturaNew Then
-                    Dim objimg As New Bitmap(objImage, New Size(larguraNew, alturaNew))
+                    Using objimg As New Bitmap(objImage, New Size(larguraNew, alturaNew))
                     If Not System.IO.Directory.Exists(System.Windows.Forms.Application.StartupPath & "\TempImg\") Then System.IO.Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & "\TempImg\")
                     nomeDiretorioDestino = System.Windows.Forms.Application.StartupPath & "\TempImg\" & nomeArquivo
                     objimg.Save(nomeDiretorioDestino)
+                    End Using
                 End If
                 Return nomeDiretorioDestino
             Else
@@ -684,6 +687,7 @@ Public Class cls_cardapio_digital
                 FileCopy(ofd.FileName, nomeDiretorioDestino)
                 Return nomeDiretorioDestino
             End If
+            End Using
         Catch ex As Exception
             Throw ex
         End Try
