@@ -83,11 +83,11 @@ Partial Public Class cls_clientes
 			If dtContatoSelecionado.Rows.Count > 0 Then
 				_tipoContato = dtContatoSelecionado.Rows(0).Item("tipo_contato").ToString
 				_nomeContato = dtContatoSelecionado.Rows(0).Item("nome_contato").ToString
-				' These three columns are read without ToString, so a NULL in ddd, telefone or
-				' ramal raises a cast error.
-				_dddPesquisa = dtContatoSelecionado.Rows(0).Item("ddd")
-				_telefonePesquisa = dtContatoSelecionado.Rows(0).Item("telefone")
-				_ramalContato = dtContatoSelecionado.Rows(0).Item("ramal")
+				' These three columns are read with ToString, so a NULL in ddd, telefone or
+				' ramal becomes an empty string.
+				_dddPesquisa = dtContatoSelecionado.Rows(0).Item("ddd").ToString
+				_telefonePesquisa = dtContatoSelecionado.Rows(0).Item("telefone").ToString
+				_ramalContato = dtContatoSelecionado.Rows(0).Item("ramal").ToString
 				_email = dtContatoSelecionado.Rows(0).Item("email").ToString
 				_redeSocial = dtContatoSelecionado.Rows(0).Item("rede_social").ToString
 			End If
@@ -211,7 +211,7 @@ Partial Public Class cls_clientes
 				Return listaRet
 			End If
 			For a As Long = 0 To dtContatos.Rows.Count - 1
-				listaRet.Add(New GwOffice.Models.gw_contatos_gerais With {.nome_contato = dtContatos.Rows(a).Item("nome_contato"), .email = dtContatos.Rows(a).Item("email")})
+				listaRet.Add(New GwOffice.Models.gw_contatos_gerais With {.nome_contato = dtContatos.Rows(a).Item("nome_contato").ToString, .email = dtContatos.Rows(a).Item("email").ToString})
 			Next
 			Return listaRet
 		Catch ex As Exception
