@@ -21,6 +21,7 @@ Partial Public Class cls_clientes
             Dim i As Integer
             Dim idEndereco As Integer = 0
             Dim ativar As Integer = 0
+            Dim ativoLista As Boolean = False
 
             If _idLoja <= 0 Then Throw New Exception("Id da loja não informado!")
             If _codigoCliente <= 0 Then Throw New Exception("Código do cliente não informado!")
@@ -28,6 +29,7 @@ Partial Public Class cls_clientes
             For i = 0 To listaEndereco.Count - 1
                 If listaEndereco(i).Ativo Then
                     ativar = 1
+                    ativoLista = True
                     Exit For
                 End If
             Next
@@ -50,30 +52,32 @@ Partial Public Class cls_clientes
                 listaEndereco(i).Cidade = UCase(utilitarios.TrataTextoSemAcentuacaoComLimitador(listaEndereco(i).Cidade, 99))
                 listaEndereco(i).Estado = UCase(utilitarios.TrataTextoSemAcentuacaoComLimitador(listaEndereco(i).Estado, 2))
 
-                dt = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_clientes_endereco WHERE cep='" & listaEndereco(i).Cep & "' AND endereco='" & listaEndereco(i).Endereco & "' AND numero='" & listaEndereco(i).Numero & "' AND codigo_cliente='" & _codigoCliente & "' AND idloja='" & _idLoja & "' AND excluido=0")
+                Dim ativarItem As Integer = If(ativoLista, If(listaEndereco(i).Ativo, 1, 0), ativar)
+
+                dt = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_clientes_endereco WHERE cep='" & EscaparValorSql(listaEndereco(i).Cep) & "' AND endereco='" & EscaparValorSql(listaEndereco(i).Endereco) & "' AND numero='" & EscaparValorSql(listaEndereco(i).Numero) & "' AND codigo_cliente='" & _codigoCliente & "' AND idloja='" & _idLoja & "' AND excluido=0")
                 If dt.Rows.Count <= 0 Then
-                    utilitarios.RealizaConecaoMysqlDataTable("INSERT INTO gw_clientes_endereco(cep,endereco,numero,codigo_cliente,idloja)VALUES('" & listaEndereco(i).Cep & "','" & listaEndereco(i).Endereco & "','" & listaEndereco(i).Numero & "','" & _codigoCliente & "','" & _idLoja & "') ")
-                    dt = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_clientes_endereco WHERE cep='" & listaEndereco(i).Cep & "' AND endereco='" & listaEndereco(i).Endereco & "' AND numero='" & listaEndereco(i).Numero & "' AND codigo_cliente='" & _codigoCliente & "' AND idloja='" & _idLoja & "' AND excluido=0")
+                    utilitarios.RealizaConecaoMysqlDataTable("INSERT INTO gw_clientes_endereco(cep,endereco,numero,codigo_cliente,idloja)VALUES('" & EscaparValorSql(listaEndereco(i).Cep) & "','" & EscaparValorSql(listaEndereco(i).Endereco) & "','" & EscaparValorSql(listaEndereco(i).Numero) & "','" & _codigoCliente & "','" & _idLoja & "') ")
+                    dt = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_clientes_endereco WHERE cep='" & EscaparValorSql(listaEndereco(i).Cep) & "' AND endereco='" & EscaparValorSql(listaEndereco(i).Endereco) & "' AND numero='" & EscaparValorSql(listaEndereco(i).Numero) & "' AND codigo_cliente='" & _codigoCliente & "' AND idloja='" & _idLoja & "' AND excluido=0")
                     GravarLog("O operador " & _nomeOperador & " inseriu o cadastro de endereço para o cliente " & _nomeCompleto & " de codigo " & _codigoCliente, OperacoesFormularioEnum.INSERIR, CInt(dt.Rows(0)("id")), _codigoTransacaoLog)
                 End If
 
                 utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_clientes_endereco SET " &
-                                                                    "endereco='" & listaEndereco(i).Endereco & "'," &
-                                                                    "referencia='" & listaEndereco(i).Referencia & "'," &
-                                                                    "complemento='" & listaEndereco(i).Complemento & "'," &
-                                                                    "bairro='" & listaEndereco(i).Bairro & "'," &
-                                                                    "cidade='" & listaEndereco(i).Cidade & "'," &
-                                                                    "estado='" & listaEndereco(i).Estado & "'," &
-                                                                    "uf='" & listaEndereco(i).Uf & "'," &
-                                                                    "nome_operador='" & _nomeOperador & "'," &
+                                                                    "endereco='" & EscaparValorSql(listaEndereco(i).Endereco) & "'," &
+                                                                    "referencia='" & EscaparValorSql(listaEndereco(i).Referencia) & "'," &
+                                                                    "complemento='" & EscaparValorSql(listaEndereco(i).Complemento) & "'," &
+                                                                    "bairro='" & EscaparValorSql(listaEndereco(i).Bairro) & "'," &
+                                                                    "cidade='" & EscaparValorSql(listaEndereco(i).Cidade) & "'," &
+                                                                    "estado='" & EscaparValorSql(listaEndereco(i).Estado) & "'," &
+                                                                    "uf='" & EscaparValorSql(listaEndereco(i).Uf) & "'," &
+                                                                    "nome_operador='" & EscaparValorSql(_nomeOperador) & "'," &
                                                                     "codigo_operador='" & _codigoOperador & "'," &
                                                                     "datahora='" & utilitarios.ObterDataHoraPadraoMysql & "'," &
-                                                                    "ativo='" & ativar & "'," &
+                                                                    "ativo='" & ativarItem & "'," &
                                                                     "codigo_municipio='" & listaEndereco(i).CodigoMunicipio & "'," &
                                                                     "valor_taxa='" & utilitarios.FormataMoedaMysql(listaEndereco(i).ValorTaxaEntrega) & "'," &
                                                                     "latitude='" & listaEndereco(i).Latitude & "'," &
                                                                     "longitude='" & listaEndereco(i).Longitude & "'," &
-                                                                    "distancia_texto='" & listaEndereco(i).DistanciaTexto & "'," &
+                                                                    "distancia_texto='" & EscaparValorSql(listaEndereco(i).DistanciaTexto) & "'," &
                                                                     "distancia='" & utilitarios.FormataMoedaMysql(listaEndereco(i).Distancia, 4) & "'," &
                                                                     "pendente_exportacao=1 " &
                                                                     "WHERE id='" & dt.Rows(0)("id") & "'")
@@ -82,21 +86,21 @@ Partial Public Class cls_clientes
 
                 idEndereco = CInt(dt.Rows(0)("id"))
 
-                If ativar = 1 Then
+                If ativarItem = 1 Then
 
                     dt = CarregaDadosEndereco(True)
                     If dt.Rows.Count > 0 Then
 
                         utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_clientes SET " &
-                                                                           "cep='" & dt.Rows(0)("cep") & "'," &
-                                                                           "endereco='" & dt.Rows(0)("endereco") & "'," &
-                                                                           "numero='" & dt.Rows(0)("numero") & "'," &
-                                                                           "complemento='" & dt.Rows(0)("complemento") & "'," &
-                                                                           "referencia='" & dt.Rows(0)("referencia") & "'," &
-                                                                           "bairro='" & dt.Rows(0)("bairro") & "'," &
-                                                                           "cidade='" & dt.Rows(0)("cidade") & "'," &
-                                                                           "estado='" & dt.Rows(0)("estado") & "'," &
-                                                                           "uf='" & dt.Rows(0)("uf") & "'," &
+                                                                           "cep='" & EscaparValorSql(dt.Rows(0)("cep")) & "'," &
+                                                                           "endereco='" & EscaparValorSql(dt.Rows(0)("endereco")) & "'," &
+                                                                           "numero='" & EscaparValorSql(dt.Rows(0)("numero")) & "'," &
+                                                                           "complemento='" & EscaparValorSql(dt.Rows(0)("complemento")) & "'," &
+                                                                           "referencia='" & EscaparValorSql(dt.Rows(0)("referencia")) & "'," &
+                                                                           "bairro='" & EscaparValorSql(dt.Rows(0)("bairro")) & "'," &
+                                                                           "cidade='" & EscaparValorSql(dt.Rows(0)("cidade")) & "'," &
+                                                                           "estado='" & EscaparValorSql(dt.Rows(0)("estado")) & "'," &
+                                                                           "uf='" & EscaparValorSql(dt.Rows(0)("uf")) & "'," &
                                                                            "lat='" & dt.Rows(0)("latitude") & "'," &
                                                                            "lng='" & dt.Rows(0)("longitude") & "'," &
                                                                            "distancia='" & utilitarios.FormataMoedaMysql(CDbl(dt.Rows(0)("distancia")), 4) & "'," &
@@ -381,7 +385,7 @@ Partial Public Class cls_clientes
             If model.id <= 0 Then
                 For Each item As KeyValuePair(Of String, Object) In dic
                     campos += item.Key
-                    valores += $"'{item.Value}'"
+                    valores += $"'{EscaparValorSql(item.Value)}'"
                     If dic.Last.Key <> item.Key Then
                         campos += ","
                         valores += ","
@@ -391,7 +395,7 @@ Partial Public Class cls_clientes
             Else
 
                 For Each item As KeyValuePair(Of String, Object) In dic
-                    campos += $"{item.Key}='{item.Value}'"
+                    campos += $"{item.Key}='{EscaparValorSql(item.Value)}'"
                     If dic.Last.Key <> item.Key Then
                         campos += ","
                     End If
@@ -406,6 +410,10 @@ Partial Public Class cls_clientes
         End Try
 
         Return True
+    End Function
+
+    Private Function EscaparValorSql(valor As Object) As String
+        Return Convert.ToString(valor).Replace("\", "\\").Replace("'", "''")
     End Function
 #End Region
 
