@@ -176,6 +176,8 @@ Public Class cls_ficha_tecnica
                             If CDbl(dtConsultaInterna.Rows(0).Item("valor_custo")) > 0 Then
                                 custo_final += CDbl(utilitarios.FormataMoedaBrasil(CDec(((CDbl(dtConsultaInterna.Rows(0).Item("valor_custo")) / dtConsulta.Rows(ii).Item("fator")) * CDbl(dtConsulta.Rows(ii).Item("qtd")))), True, 6))
                                 custo = CDbl((CDbl(dtConsultaInterna.Rows(0).Item("valor_custo")) / dtConsulta.Rows(ii).Item("fator")) * CDbl(dtConsulta.Rows(ii).Item("qtd")))
+                            Else
+                                custo = 0
                             End If
                         Else
                             ' A plain ingredient keeps the cost EditaCustoProduto last stored, and
@@ -217,9 +219,9 @@ Public Class cls_ficha_tecnica
             Dim listaConsulta As List(Of model_gw_estoque_fichatecnica) = ObterTodosMaster(codigoMaster, 0, idlojaFicha, True)
             If listaConsulta.Count > 0 Then
                 For ii As Long = 0 To listaConsulta.Count - 1
-                    ' The list runs from codigoMaster outward, so this walks it backwards: the
-                    ' outermost recipe is processed first and codigoMaster last.
-                    AtualizaCustoMaster(listaConsulta.Item(CInt(listaConsulta.Count - (ii + 1))).codigo_produtomaster, idlojaFicha)
+                    ' The list runs from codigoMaster outward, so this walks it in order:
+                    ' codigoMaster is processed first and the outermost recipe last.
+                    AtualizaCustoMaster(listaConsulta.Item(CInt(ii)).codigo_produtomaster, idlojaFicha)
                 Next
             End If
         Catch ex As Exception
