@@ -504,6 +504,8 @@ Public Class cls_formas_pagamento
                 Case TipoPagamentos.TICKET : Return "TICKET"
                 Case TipoPagamentos.PREPAGO : Return "PREPAGO"
                 Case TipoPagamentos.PIX : Return "PIX"
+                Case TipoPagamentos.BOLETO : Return "BOLETO"
+                Case TipoPagamentos.VOUCHER : Return "VOUCHER"
                 Case Else : Throw New Exception("Tipo não homologado!")
             End Select
         Catch ex As Exception
