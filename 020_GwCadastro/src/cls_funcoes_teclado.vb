@@ -84,16 +84,16 @@ Public Class cls_funcoes_teclado
                 ' With no selection, the character left of the cursor is removed, as a physical
                 ' backspace does.
                 If Not campoTexto.SelectionLength > 0 Then
-                    campoTexto.Text = campoTexto.Text.Remove(posicaoCursor - 1, 1)
+                    If posicaoCursor > 0 Then campoTexto.Text = campoTexto.Text.Remove(posicaoCursor - 1, 1)
                 Else
                     If posicaoCursor = ultimaPosicao Then
                         campoTexto.Text = campoTexto.Text.Remove(posicaoCursor, 1)
                     Else
-                        campoTexto.Text = campoTexto.Text.Remove(posicaoCursor + 1, 1)
+                        campoTexto.Text = campoTexto.Text.Remove(posicaoCursor, campoTexto.SelectionLength)
                     End If
                 End If
                 campoTexto.Focus()
-                If Len(campoTexto.Text) > 0 Then
+                If Len(campoTexto.Text) > 0 AndAlso posicaoCursor > 0 Then
                     campoTexto.Select(posicaoCursor - 1, 1)
                 End If
             Else
