@@ -124,7 +124,7 @@ Public Class cls_gw_log
             ' With grouping, each transaction contributes a single row.
             If AgruparPorIdTransacao Then agrupamento = " GROUP BY id_transacao"
             ' Compares acao with the enum member name, not its numeric value.
-            If FiltrarPorAcao Then filtraAcao = " AND acao=" & _acao.ToString
+            If FiltrarPorAcao Then filtraAcao = " AND acao='" & _acao.ToString & "'"
             dtTransacao = ObterCodigoDeTransacao()
 
             ' The label column is added before merging, so Merge brings in the gw_log columns next
