@@ -314,12 +314,13 @@ Public Class cls_ncm_ipbt
             stream_Ler.Close()
 
             contador_progress = 0
-            insert_ibpt = "insert into gw_ncm_ibpt (ncm,federal_nacional,federal_importado,estadual,municipal,descricao,codigo_operador,nome_operador,datahora,versao,fonte) values "
+            insert_ibpt = "insert into gw_ncm_ibpt (ncm,chave,federal_nacional,federal_importado,estadual,municipal,descricao,codigo_operador,nome_operador,datahora,versao,fonte) values "
             stream_Ler = New StreamReader(Application.StartupPath & "\Temp\ibpt.csv")
             vector = Split(stream_Ler.ReadToEnd(), vbNewLine)
             stream_Ler.Close()
             'LE O ARQUIVO DO IBPT VALORES 
             stream_Ler = New StreamReader(Application.StartupPath & "\Temp\ibpt.csv")
+            Try
             Do
                 linha_arquivo = stream_Ler.ReadLine()
                 If Not linha_arquivo Is Nothing Then
@@ -352,6 +353,7 @@ Public Class cls_ncm_ipbt
                             End If
                             If insert_ibptvalores = "" Then
                                 insert_ibptvalores = "('" & TrataValorSql(_codigoNcm) & "'," _
+                                     & "'" & TrataValorSql(_chaveIPBT) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorFederal, 2, True) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorFederalImportado, 2, True) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorEstadual, 2, True) & "'," _
@@ -365,6 +367,7 @@ Public Class cls_ncm_ipbt
 
                             Else
                                 insert_ibptvalores = insert_ibptvalores & ",('" & TrataValorSql(_codigoNcm) & "'," _
+                                     & "'" & TrataValorSql(_chaveIPBT) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorFederal, 2, True) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorFederalImportado, 2, True) & "'," _
                                      & "'" & utilitarios.FormataMoedaMysql(_valorEstadual, 2, True) & "'," _
@@ -381,7 +384,9 @@ Public Class cls_ncm_ipbt
                     End If
                 End If
             Loop Until linha_arquivo Is Nothing
-            stream_Ler.Close()
+            Finally
+                stream_Ler.Close()
+            End Try
             'GRAVA TAMBÉM UM ÚLTIMO REGISTRO INCOMPLETO DA TABELA
             If insert_ibptvalores <> "" Then
                 utilitarios.RealizaConecaoMysqlDataTable(insert_ibpt & insert_ibptvalores, CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
@@ -587,12 +592,13 @@ Public Class cls_ncm_ipbt
             vector = Split(stream_Ler.ReadToEnd(), vbNewLine)
             stream_Ler.Close()
             stream_Ler = New StreamReader(Application.StartupPath & "\Temp\cest.csv")
+            Try
             Do
                 linha_arquivo = stream_Ler.ReadLine()
                 If Not linha_arquivo Is Nothing Then
                     dados_linha = Split(linha_arquivo, ";")
                     If dados_linha.Length > 0 Then
-                        If IsNumeric(Replace(dados_linha(0), ".", "")) = True And IsNumeric(Replace(dados_linha(1), ".", "")) = True Then
+                        If dados_linha.Length > 4 AndAlso IsNumeric(Replace(dados_linha(0), ".", "")) = True AndAlso IsNumeric(Replace(dados_linha(1), ".", "")) = True Then
                             _codigoCest = Replace(dados_linha(0), ".", "")
                             _codigoNcm = Replace(dados_linha(1), ".", "")
                             If Len(_codigoNcm) < 7 Then
@@ -619,7 +625,9 @@ Public Class cls_ncm_ipbt
                     End If
                 End If
             Loop Until linha_arquivo Is Nothing
-            stream_Ler.Close()
+            Finally
+                stream_Ler.Close()
+            End Try
             _manual = True
             If statusbar <> "" Then
                 'GRAVA TAMBÉM UM ÚLTIMO REGISTRO INCOMPLETO DA TABELA
