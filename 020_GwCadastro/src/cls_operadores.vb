@@ -740,7 +740,7 @@ Public Class cls_operadores
             Return _emailRequerAutenticacao
         End Get
         Set(value As Boolean)
-            _emailRequerAutenticacao = value
+            _emailRequerAutenticacao = If(value, 1, 0)
         End Set
     End Property
 
@@ -1669,33 +1669,33 @@ Public Class cls_operadores
                 Throw New Exception("Não foi possível obter dados do operador!")
             End If
 
-            utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_usuarios SET codigo='" & _codigoOperador & "',nome='" & _nome & "',sobrenome='" & _sobreNome &
-                                                     "',cep='" & _cep & "',endereco='" & _endereco & "',numero='" & _numero & "',complemento='" & _complemento &
-                                                     "',referencia='" & _referencia & "',bairro='" & _bairro & "',municipio='" & _municipio &
-                                                     "',cidade='" & _cidade & "',estado='" & _estado & "',cpf='" & _cpf & "',rg='" & _rg & "',carteira='" & _carteira &
-                                                     "',funcao='" & _funcao & "',salario='" & utilitarios.FormataMoedaMysql(_salario, 2, True) &
-                                                     "',perfil='" & _perfilOperadorCadastrado &
+            utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_usuarios SET codigo='" & _codigoOperador & "',nome='" & EscapaSql(_nome) & "',sobrenome='" & EscapaSql(_sobreNome) &
+                                                     "',cep='" & EscapaSql(_cep) & "',endereco='" & EscapaSql(_endereco) & "',numero='" & EscapaSql(_numero) & "',complemento='" & EscapaSql(_complemento) &
+                                                     "',referencia='" & EscapaSql(_referencia) & "',bairro='" & EscapaSql(_bairro) & "',municipio='" & EscapaSql(_municipio) &
+                                                     "',cidade='" & EscapaSql(_cidade) & "',estado='" & EscapaSql(_estado) & "',cpf='" & EscapaSql(_cpf) & "',rg='" & EscapaSql(_rg) & "',carteira='" & EscapaSql(_carteira) &
+                                                     "',funcao='" & EscapaSql(_funcao) & "',salario='" & utilitarios.FormataMoedaMysql(_salario, 2, True) &
+                                                     "',perfil='" & EscapaSql(_perfilOperadorCadastrado) &
                                                      "',data_nascimento='" & utilitarios.FormataDataHoraMysql(_dataNascimento) &
                                                      "',admissao='" & utilitarios.FormataDataHoraMysql(_dataAdmissao) &
                                                      "',dispensa='" & utilitarios.FormataDataHoraMysql(_dataDispensa) &
                                                      "',desabilitado=0" & ",codigo_operador='" & _codigoOperadorLogado &
-                                                     "',nome_operador='" & _nomeCompleto &
+                                                     "',nome_operador='" & EscapaSql(_nomeCompleto) &
                                                      "',data_atualizacao='" & utilitarios.ObterDataHoraPadraoMysql() &
                                                      "',idloja='" & _idLoja &
                                                      "',numero_caixa='" & _numeroDoCaixa &
                                                      "',excluido=0,usuario_master=0" &
-                                                     ",plano1='" & _plano1 &
-                                                     "',plano2='" & _plano2 &
-                                                     "',plano3='" & _plano3 &
-                                                     "',plano4='" & _plano4 &
-                                                     "',setor_trabalho='" & _setorTrabalho &
+                                                     ",plano1='" & EscapaSql(_plano1) &
+                                                     "',plano2='" & EscapaSql(_plano2) &
+                                                     "',plano3='" & EscapaSql(_plano3) &
+                                                     "',plano4='" & EscapaSql(_plano4) &
+                                                     "',setor_trabalho='" & EscapaSql(_setorTrabalho) &
                                                      "',pontos='" & _pontos &
-                                                     "',observacao='" & _observacao &
-                                                     "',cnh='" & _cnh &
+                                                     "',observacao='" & EscapaSql(_observacao) &
+                                                     "',cnh='" & EscapaSql(_cnh) &
                                                      "',caminho_foto='" & _caminhoFoto &
-                                                     "',tipo_contrato='" & _tipoContrato &
-                                                     "',biometria_nome='" & _biometriaNome &
-                                                     "',biometria_caminho='" & _biometriCaminho &
+                                                     "',tipo_contrato='" & EscapaSql(_tipoContrato) &
+                                                     "',biometria_nome='" & EscapaSql(_biometriaNome) &
+                                                     "',biometria_caminho='" & EscapaSql(_biometriCaminho) &
                                                      "',pendente_exportacao=1 WHERE idloja='" & _idLoja & "' AND id='" & dtb.Rows(0)("id") & "'", TipoConexaoBancoDados.Local, "", "evrafen")
 
 
@@ -1733,6 +1733,10 @@ Public Class cls_operadores
             Throw New Exception(ex.Message)
         End Try
     End Sub
+
+    Private Function EscapaSql(texto As String) As String
+        Return Replace(Replace(texto, "\", "\\"), "'", "''")
+    End Function
 
     Public Sub GravarContato()
 
@@ -1785,21 +1789,21 @@ Public Class cls_operadores
                                                            "' AND idloja='" & _idLoja & "' AND codigo_setor='" & _codigoOperador &
                                                            "' AND descricao_setor='" & _descricaoSetor & "' AND excluido=0", TipoConexaoBancoDados.Local, "", "evrafen")
 
-            utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET ddd='" & _ddd & "',telefone='" & _telefoneFixo &
+            utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET ddd='" & EscapaSql(_ddd) & "',telefone='" & EscapaSql(_telefoneFixo) &
                                                      "',numero_caixa='" & _numeroDoCaixa &
                                                      "',datahora='" & utilitarios.ObterDataHoraPadraoMysql() &
-                                                     "',codigo_operador='" & -CodigoOperadorLogado &
-                                                     "',nome_operador='" & _nomeCompleto &
+                                                     "',codigo_operador='" & _codigoOperadorLogado &
+                                                     "',nome_operador='" & EscapaSql(_nomeCompleto) &
                                                      "',excluido=0,idloja='" & _idLoja &
                                                      "',codigo_setor='" & _codigoOperador &
-                                                     "',tipo_contato='" & _funcao &
-                                                     "',email='" & _email &
-                                                     "',rede_social='" & _redeSocial &
-                                                     "',nome_contato='" & _nomeContato &
-                                                     "',ramal='" & _ramal &
-                                                     "',email_smtp='" & _emailSmtp &
-                                                     "',email_senha='" & _emailSenha &
-                                                     "',email_porta='" & _emailPorta &
+                                                     "',tipo_contato='" & EscapaSql(_funcao) &
+                                                     "',email='" & EscapaSql(_email) &
+                                                     "',rede_social='" & EscapaSql(_redeSocial) &
+                                                     "',nome_contato='" & EscapaSql(_nomeContato) &
+                                                     "',ramal='" & EscapaSql(_ramal) &
+                                                     "',email_smtp='" & EscapaSql(_emailSmtp) &
+                                                     "',email_senha='" & EscapaSql(_emailSenha) &
+                                                     "',email_porta='" & EscapaSql(_emailPorta) &
                                                      "',email_requer_autenticacao='" & _emailRequerAutenticacao &
                                                      "' WHERE id='" & dtb.Rows(0)("id") & "'", TipoConexaoBancoDados.Local, "", "evrafen")
 
@@ -1866,7 +1870,7 @@ Public Class cls_operadores
                                                          "',nome_operador='" & _nomeCompleto &
                                                          "',codigo_operador='" & _codigoOperadorLogado &
                                                          "',numero_caixa='" & _numeroDoCaixa &
-                                                         "' WHERE id='" & dtb(0)("id") & "'", TipoConexaoBancoDados.Local, "", "evrafen")
+                                                         "' WHERE id='" & dtb.Rows(0)("id") & "'", TipoConexaoBancoDados.Local, "", "evrafen")
 
             End If
 
@@ -2006,6 +2010,8 @@ Public Class cls_operadores
             End If
 
             pctFoto.LoadAsync(utilitarios.CaminhoCompletoServidorWamp & "/GwApiPdv/api/util/download/?arquivo=" & _caminhoFoto)
+
+            Return True
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -2613,7 +2619,7 @@ Public Class cls_operadores
                 _cnh = dtb.Rows(0)("cnh")
                 _observacao = dtb.Rows(0)("observacao")
 
-                _celular = dtb(0)("celular")
+                _celular = dtb.Rows(0)("celular")
 
                 _biometriaNome = dtb.Rows(0)("biometria_nome")
 
