@@ -362,7 +362,7 @@ Public Class cls_operadores_perfil
                 If dtbConsulta.Rows.Count > 0 Then  ''registro já existe.
                     sqlUpdate &= String.Format("UPDATE evrafen.gw_perfil_novo SET visualizar={0},gravar={1},editar={2},excluir={3},", perfil.visualizar, perfil.gravar, perfil.editar, perfil.excluir) &
                                  String.Format("codigo_operador={0},nome_operador='{1}',datahora=now(),", perfil.codigo_operador, TextoSql(perfil.nome_operador)) &
-                                 String.Format("perfil_master={0} WHERE id={1};", perfil.perfil_master, dtbConsulta.Rows(0)("id"))
+                                 String.Format("perfil_master={0},pendente_exportacao=1 WHERE id={1};", perfil.perfil_master, dtbConsulta.Rows(0)("id"))
                 Else
                     ' The header ends in "VALUES(", so the first row follows it directly and later
                     ' rows need ",(" first. Two new rows give "...VALUES(r1),(r2);".
@@ -905,8 +905,11 @@ Public Class cls_operadores_perfil
                     ' True so missing permissions are created even for a user without Gravar, then
                     ' set back to the value saved in perfilGravaTemp.
                     _perfilGravar = True
-                    GravarDados(editaPerfil)
-                    _perfilGravar = perfilGravaTemp
+                    Try
+                        GravarDados(editaPerfil)
+                    Finally
+                        _perfilGravar = perfilGravaTemp
+                    End Try
                 End If
             Next
             ''Se o perfil existe então precisa verificar se existe no novo perfil, senão irá ser removido da tabela de usuários
@@ -1007,9 +1010,9 @@ Public Class cls_operadores_perfil
             If _dataFinalHistorico = "" Then
                 Throw New Exception("Não foi possível obter histórico data final não informada!")
             End If
-            ' CDate parses with the current culture. There is no idloja filter here, unlike
-            ' CarregaListaHistorico, so the results span every store.
-            Return utilitarios.RealizaConecaoMysqlDataTable("SELECT codigo_operador,nome_operador,datahora,nome_perfil FROM gw_perfil_novo WHERE registro_excluido=1 AND datahora>='" & utilitarios.FormataDataHoraMysql(CDate(_dataInicioHistorico)) & "' AND datahora<='" & utilitarios.FormataDataHoraMysql(CDate(_dataFinalHistorico)) & "' GROUP BY datahora order by id DESC", TipoConexaoBancoDados.Local, "", "evrafen")
+            ' CDate parses with the current culture. Like CarregaListaHistorico, the results are
+            ' limited to the store in IdLoja.
+            Return utilitarios.RealizaConecaoMysqlDataTable("SELECT codigo_operador,nome_operador,datahora,nome_perfil FROM gw_perfil_novo WHERE registro_excluido=1 AND idloja='" & _idLoja & "' AND datahora>='" & utilitarios.FormataDataHoraMysql(CDate(_dataInicioHistorico)) & "' AND datahora<='" & utilitarios.FormataDataHoraMysql(CDate(_dataFinalHistorico)) & "' GROUP BY datahora order by id DESC", TipoConexaoBancoDados.Local, "", "evrafen")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
