@@ -25,6 +25,7 @@ Partial Public Class cls_produtos
             Dim _sqlProdVenda As String = IIf(somenteProdutoDeVenda = True, " and nao_visualizar=0 ", "")
             Dim _sqlProdDesativado As String = IIf(Not carregarProdutoDesativado = True, " and desativado=0 ", "")
             Dim _sqlProdServico As String = IIf(produtoServico = True, " and servico=1 ", "")
+            Dim _somenteCodigoSolicitado As Boolean = somenteConsultaPeloCampoCodigo
             If aceitarPrezoZero = True Then  'NOTA 01 inserido dia 20/03/2019
                 _sqlPrecoZero = ""
             End If
@@ -49,7 +50,7 @@ Partial Public Class cls_produtos
             If String.IsNullOrEmpty(Me.DadosGerais.CodigoDeReferencia) Then Me.DadosGerais.CodigoDeReferencia = Me.DadosGerais.CodigoProduto
 
             sql = "select * from gw_produto where excluido=0" & _sqlProdVenda & _sqlProdDesativado & " and idloja='" & _idLoja & "'" & _sqlPrecoZero & " and codigo='" & Me.DadosGerais.CodigoProduto & _sqlProdServico & "' or (excluido=0" & _sqlProdVenda & " and desativado=0  and idloja='" & _idLoja & "'" & _sqlPrecoZero & _sqlProdDesativado & _sqlProdServico & " and codigo_referencia='" & Me.DadosGerais.CodigoProduto & "') order by codigo asc"
-            _dtProdutosPesquisa = Await utilitarios.RealizaConecaoMysqlDataTableAsync("select * from gw_produto where excluido=0" & _sqlProdVenda & _sqlProdDesativado & " and idloja='" & _idLoja & "'" & _sqlPrecoZero & " and codigo='" & Me.DadosGerais.CodigoProduto & "'" & _sqlProdServico & " or (excluido=0" & _sqlProdVenda & " and desativado=0  and idloja='" & _idLoja & "'" & _sqlPrecoZero & _sqlProdDesativado & _sqlProdServico & " and codigo_referencia='" & Me.DadosGerais.CodigoProduto & "') order by codigo asc", localConexao, "")
+            _dtProdutosPesquisa = Await utilitarios.RealizaConecaoMysqlDataTableAsync("select * from gw_produto where excluido=0" & _sqlProdVenda & _sqlProdDesativado & " and idloja='" & _idLoja & "'" & _sqlPrecoZero & " and codigo='" & Me.DadosGerais.CodigoProduto & "'" & _sqlProdServico & IIf(_somenteCodigoSolicitado, "", " or (excluido=0" & _sqlProdVenda & " and idloja='" & _idLoja & "'" & _sqlPrecoZero & _sqlProdDesativado & _sqlProdServico & " and codigo_referencia='" & Me.DadosGerais.CodigoProduto & "')") & " order by codigo asc", localConexao, "")
 
             If _dtProdutosPesquisa.Rows.Count > 0 Then
                 '    'REUNINDO AS INFORMAÇÕES DO PRODUTO********************************************************************
