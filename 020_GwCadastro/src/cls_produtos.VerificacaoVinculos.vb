@@ -296,13 +296,13 @@ Partial Public Class cls_produtos
         End Try
     End Function
     ''' <summary>
-    ''' Unlike the CEST and CFOP checks, deleted products are not excluded here. None of the three
+    ''' Like the CEST and CFOP checks, deleted products are excluded here. None of the three
     ''' checks filters by store.
     ''' </summary>
     Public Function VerificaProdutoVinculadoNcm() As Boolean
         Try
             Dim dtProduto As New DataTable
-            dtProduto = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_produto WHERE codigo_ncm='" & EscapaTextoSql(DadosFiscal.CodigoNcm) & "' LIMIT 0,01")
+            dtProduto = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_produto WHERE excluido=0 AND codigo_ncm='" & EscapaTextoSql(DadosFiscal.CodigoNcm) & "' LIMIT 0,01")
             If dtProduto.Rows.Count > 0 Then
                 Return True
             Else
