@@ -208,7 +208,7 @@ Partial Public Class cls_produtos
             If DadosGerais.CodigoProduto = 9999 Or DadosGerais.CodigoProduto = 9998 Or DadosGerais.CodigoProduto = 9997 Then
                 Throw New Exception("Código de uso interno no sistema,operação cancelada!")
             End If
-            dtConsult = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_produto WHERE codigo='" & DadosGerais.CodigoProduto & "' AND excluido=0", TipoConexaoBancoDados.Local, "", "evrafen")
+            dtConsult = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_produto WHERE idloja='" & _idLoja & "' AND codigo='" & DadosGerais.CodigoProduto & "' AND excluido=0", TipoConexaoBancoDados.Local, "", "evrafen")
             If dtConsult.Rows.Count > 0 Then
                 ' This is a logical delete. The row is kept with excluido=1 and flagged for
                 ' export. A second call for the same code throws, because no active row is left.
@@ -240,6 +240,7 @@ Partial Public Class cls_produtos
             ' The image is requested from the server's download API and loaded without waiting for
             ' it. The picture appears when the download finishes.
             pctFoto.LoadAsync(utilitarios.CaminhoCompletoServidorWamp & "/GwApiPdv/api/util/download/?arquivo=" & DadosGerais.ImagemCaminho)
+            Return True
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
