@@ -468,7 +468,8 @@ Partial Public Class cls_produtos
 
 
         Catch ex As Exception
-
+            utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.CADASTRO, False)
+            Throw
         End Try
     End Sub
     Public Sub AdicionaisGravaOrdenacao(idLoja As Long, grupoAdicional As String, titulo As String, codigoProduto As Long, ordem As Integer)
