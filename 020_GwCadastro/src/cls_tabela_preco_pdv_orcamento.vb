@@ -242,7 +242,7 @@ Public Class cls_tabela_preco_pdv_orcamento
                 _datahora = dt.Rows(0)("datahora")
                 _titulo = dt.Rows(0)("titulo")
 
-                Select Case dt.Rows(0)("titulo")
+                Select Case dt.Rows(0)("acrescimo_desconto")
                     Case "ACRESCIMO"
                         _acrescimo_desconto = Enuns.AcrescimoDesconto.acrescimo
                     Case "DESCONTO"
