@@ -88,6 +88,11 @@ Public Class frm_cadastro_editar_grupo_subgrupo
                 ' idGrupo <= 0 means group mode and anything above means subgroup mode. This split
                 ' must match VerificaSeEGrupoOuSubGrupo.
                 If idGrupo <= 0 Then
+                    If String.IsNullOrEmpty(utilitarios.RemoveAcentuacao(txtGrupoSubgrupoNovo.Text, False, True, 0L, False, False, False, False, False).Trim) Then
+                        MsgBox("Não foi possível editar grupo!" + vbNewLine + "Informe o novo grupo!", MsgBoxStyle.Exclamation, "Gw")
+                        txtGrupoSubgrupoNovo.Focus()
+                        Exit Sub
+                    End If
                     ' The name is stripped of accents and trimmed before the check. This is the
                     ' same form saved below, so the check and the stored value agree.
                     If VerificaSeGrupoSubgrupoExiste(utilitarios.RemoveAcentuacao(txtGrupoSubgrupoNovo.Text, False, True, 0L, False, False, False, False, False).Trim) Then
@@ -161,6 +166,7 @@ Public Class frm_cadastro_editar_grupo_subgrupo
             End If
 
         Catch ex As Exception
+            Me.Enabled = True
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.GERAL, True)
         End Try
     End Sub
