@@ -167,7 +167,7 @@ Partial Public Class frm_cadastro_formas_pagamento
 
     End Sub
 
-    Private Sub grdViewFormasRecebimento_KeyDown(sender As Object, e As KeyEventArgs) Handles grdViewFormasRecebimento.KeyDown
+    Private Sub grdViewFormasRecebimento_KeyDown(sender As Object, e As KeyEventArgs) Handles grdViewFormasRecebimento.KeyUp
         If (e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down) Then
             ObtemDadosDaGrid(grdViewFormasRecebimento)
         End If
