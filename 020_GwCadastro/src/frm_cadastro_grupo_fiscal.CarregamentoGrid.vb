@@ -205,7 +205,9 @@ Partial Public Class frm_cadastro_grupo_fiscal
             ' The grid is reloaded on every call, including the category-only refresh.
             CarregaGridGrupoFiscal()
 
+            cmbAliquotaEnvolvidas.Properties.Items.Clear()
             cmbAliquotaEnvolvidas.Properties.Items.AddRange(cadastro.Produtos.GrupoFiscal.PreencheCombosInterestadualAliquotaEnvolvida)
+            cmbAliquotaProvisorio.Properties.Items.Clear()
             cmbAliquotaProvisorio.Properties.Items.AddRange(cadastro.Produtos.GrupoFiscal.PreencheCombosInterestadualAliquotaProvisoria)
 
         Catch ex As Exception
