@@ -458,7 +458,7 @@ Partial Public Class frm_cadastro_grupo_fiscal
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciCfopDentro.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciCfopFora.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciNaturezaOperacao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-                        form_cadastro_grupo_fiscal_Icms_201_202_203.lciPnlBaseCalculo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                        form_cadastro_grupo_fiscal_Icms_201_202_203.lciPnlBaseCalculo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciAliquotaCredito.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciAliquotaImpostoIcmsSt.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_201_202_203.lciFundoCombatePobreza.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -557,7 +557,7 @@ Partial Public Class frm_cadastro_grupo_fiscal
                         form_cadastro_grupo_fiscal_Icms_900.lciFundoCombatePobreza.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_900.lciMensagemObrigatoria.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                         form_cadastro_grupo_fiscal_Icms_900.lciNaturezaOperacao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-                        form_cadastro_grupo_fiscal_Icms_900.lciAliquotaCredito.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                        form_cadastro_grupo_fiscal_Icms_900.lciAliquotaCredito.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                     End If
             End Select
             ' Runs after every selection, including text that matched no case, and receives the
