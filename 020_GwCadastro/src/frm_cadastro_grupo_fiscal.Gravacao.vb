@@ -7,7 +7,7 @@ Partial Public Class frm_cadastro_grupo_fiscal
 
     ''' <summary>
     ''' Saves one tax group. Any exception, including a failed number conversion, is logged by
-    ''' GravaErroGeral and swallowed, so the user sees no message and nothing is stored. Fields
+    ''' GravaErroGeral and reported to the user in a message, and nothing is stored. Fields
     ''' already copied onto the shared GrupoFiscal object keep their new values.
     ''' </summary>
     Public Sub Gravar()
@@ -222,7 +222,7 @@ Partial Public Class frm_cadastro_grupo_fiscal
             LimparCampos(True)
             cmbCategoria.Focus()
         Catch ex As Exception
-            utilitarios.GravaErroGeral(ex)
+            utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.GERAL, True)
         End Try
     End Sub
 
