@@ -227,7 +227,7 @@ Partial Class frm_cadastro_grupo_fiscal_Icms_30
         Me.lciCfopFora.Name = "lciCfopFora"
         Me.lciCfopFora.Size = New System.Drawing.Size(104, 40)
         Me.lciCfopFora.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.lciCfopFora.Text = "CFOP dentro estado"
+        Me.lciCfopFora.Text = "CFOP fora estado"
         Me.lciCfopFora.TextLocation = DevExpress.Utils.Locations.Top
         Me.lciCfopFora.TextSize = New System.Drawing.Size(186, 13)
         '
@@ -240,7 +240,7 @@ Partial Class frm_cadastro_grupo_fiscal_Icms_30
         Me.lciCfopDentro.Name = "lciCfopDentro"
         Me.lciCfopDentro.Size = New System.Drawing.Size(104, 40)
         Me.lciCfopDentro.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.lciCfopDentro.Text = "CFOP fora estado"
+        Me.lciCfopDentro.Text = "CFOP dentro estado"
         Me.lciCfopDentro.TextLocation = DevExpress.Utils.Locations.Top
         Me.lciCfopDentro.TextSize = New System.Drawing.Size(186, 13)
         '
