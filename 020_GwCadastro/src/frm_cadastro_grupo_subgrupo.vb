@@ -268,7 +268,7 @@ Public Class frm_cadastro_grupo_subgrupo
                 End If
                 ' A subgroup name must be unique across all groups of this store, not just within
                 ' the chosen group.
-                If VerificaSeGrupoSubgrupoExiste(Me.txtSubgrupo.Text, True) = True Then
+                If VerificaSeGrupoSubgrupoExiste(cadastro.Produtos.GrupoSubgrupo.Subgrupo, True) = True Then
                     MsgBox("Não foi possível gravar Subgrupo!" & vbNewLine & "Subgrupo informado já existe em outro grupo!", MsgBoxStyle.Exclamation, "Gw")
                     Me.txtSubgrupo.Focus()
                     Exit Sub
@@ -280,6 +280,7 @@ Public Class frm_cadastro_grupo_subgrupo
                 ' The current store is written first. The same GrupoSubgrupo object is then reused
                 ' for each reachable store, with only IdLoja changed between calls.
                 cadastro.Produtos.GrupoSubgrupo.Gravar(0)
+                Dim idReferenciaLog As Integer = cadastro.Produtos.GrupoSubgrupo.IdGrupoSubgrupoReferenteLog
                 Me.Enabled = True
                 Dim perfilEmpresas As List(Of gw_perfil_empresas)
                 ' Nothing means the operator reaches no other store, so only the current store
@@ -296,7 +297,7 @@ Public Class frm_cadastro_grupo_subgrupo
                 End If
 
                 mensagem = "Grupo e subgrupo gravados"
-                GravarLog("O operador " & Me.NomeOperadorLogado & " inseriu o  Grupo " & Me.cmbGrupo.Text & " e Subgrupo " & Me.txtSubgrupo.Text, OperacoesFormularioEnum.INSERIR, CodigoReferencia:=cadastro.Produtos.GrupoSubgrupo.IdGrupoSubgrupoReferenteLog)
+                GravarLog("O operador " & Me.NomeOperadorLogado & " inseriu o  Grupo " & Me.cmbGrupo.Text & " e Subgrupo " & Me.txtSubgrupo.Text, OperacoesFormularioEnum.INSERIR, CodigoReferencia:=idReferenciaLog)
 
                 MsgBox("Grupo e subgrupo adicionados com sucesso!", MsgBoxStyle.Information, "Gw")
                 ' The group text is kept so several subgroups can be entered for the same group in
@@ -330,6 +331,7 @@ Public Class frm_cadastro_grupo_subgrupo
             End If
 
         Catch ex As Exception
+            Me.Enabled = True
             Me.utilitarios.GravaErroGeral(ex, ModuloSistema.CADASTRO, True)
         End Try
 
