@@ -105,7 +105,7 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
                             ' The tablet filter works at group level: a group is kept when any
                             ' product in dtProdutoFast has that group, and then all of its
                             ' subgroup rows are kept with it.
-                            If dtProdutoFast.Select("grupo='" & dtDados.Rows(i)("grupo") & "'").Length <= 0 Then
+                            If dtProdutoFast.Select("grupo='" & dtDados.Rows(i)("grupo").ToString.Replace("'", "''") & "'").Length <= 0 Then
                                 Continue For
                             End If
                         Else
@@ -279,10 +279,10 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
                         If dtProdutoFast.Rows.Count > 0 Then
 
                             For x = 0 To dtDados.Rows.Count - 1
-                                If dtProdutoFast.Select("subgrupo='" & dtDados.Rows(x)("subgrupo") & "'").Length > 0 Then
+                                If dtProdutoFast.Select("subgrupo='" & dtDados.Rows(x)("subgrupo").ToString.Replace("'", "''") & "'").Length > 0 Then
                                     ' A subgroup is imported once even when dtDados lists it more
                                     ' than once.
-                                    If dtProdutoGrupoSub.Select("subgrupo ='" & dtDados.Rows(x)("subgrupo") & "'").Length <= 0 Then
+                                    If dtProdutoGrupoSub.Select("subgrupo ='" & dtDados.Rows(x)("subgrupo").ToString.Replace("'", "''") & "'").Length <= 0 Then
                                         dtProdutoGrupoSub.ImportRow(dtDados.Rows(x))
                                     End If
                                 End If
@@ -322,7 +322,7 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
                         If dtProdutoFast.Rows.Count > 0 Then
                             ' A group is listed only if some product in dtProdutoFast belongs to
                             ' it.
-                            If dtProdutoFast.Select("grupo='" & dtDados.Rows(i)("grupo") & "'").Length <= 0 Then
+                            If dtProdutoFast.Select("grupo='" & dtDados.Rows(i)("grupo").ToString.Replace("'", "''") & "'").Length <= 0 Then
                                 Continue For
                             End If
                         Else
