@@ -229,7 +229,7 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
         ' Assigning Text raises cmbCategoria_TextChanged when the value differs. That handler runs
         ' SelecaoSubgrupo, or Novo(False) if the text is not in the list, before the call on the
         ' next line.
-        cmbCategoria.Text = lkpSubgrupo.GetColumnValue("categoria_ecommerce").ToString
+        cmbCategoria.Text = Convert.ToString(lkpSubgrupo.GetColumnValue("categoria_ecommerce"))
         SelecaoSubgrupo()
     End Sub
 
