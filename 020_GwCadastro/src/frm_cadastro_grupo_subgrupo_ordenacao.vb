@@ -247,7 +247,9 @@ Public Class frm_cadastro_grupo_subgrupo_ordenacao
     Public Sub OrdenacaoASCDESC(asc As Boolean)
         Try
             ' Descending sorts by Descricao and ascending by Codigo.
-            If asc = False Then
+            If rdoVisualizar.SelectedIndex = 2 Then
+                CarregarGridTabletMesa()
+            ElseIf asc = False Then
                 CarregaGridGrupoSubGrupo(IIf(rdoVisualizar.SelectedIndex = 0, False, True), GwEnum.Enuns.OrdenacaoCadastrosGerais.Descricao)
             Else
                 CarregaGridGrupoSubGrupo(IIf(rdoVisualizar.SelectedIndex = 0, False, True), GwEnum.Enuns.OrdenacaoCadastrosGerais.Codigo)
@@ -294,7 +296,11 @@ Public Class frm_cadastro_grupo_subgrupo_ordenacao
 
             Else
                 AcoesBotoesFormulario(OperacoesFormularioEnum.INSERIR)
-                CarregaGridGrupoSubGrupo()
+                If rdoVisualizar.EditValue = 2 Then
+                    CarregarGridTabletMesa()
+                Else
+                    CarregaGridGrupoSubGrupo()
+                End If
 
             End If
         Catch ex As Exception
@@ -507,8 +513,11 @@ Public Class frm_cadastro_grupo_subgrupo_ordenacao
                     cadastro.Produtos.GrupoSubgrupo.GravarOrdemTabletMesa()
                 Next
 
-                Me.Enabled = True
                 CarregarGridTabletMesa()
+                MsgBox("Ordem gravada com sucesso!", vbInformation, "Gw")
+                Me.Enabled = True
+                pgbStatusLoad.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+                lblStatusOperacao.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
                 Exit Sub
             End If
 
@@ -773,8 +782,9 @@ Public Class frm_cadastro_grupo_subgrupo_ordenacao
     End Sub
 
     Private Sub frm_cadastro_grupo_subgrupo_ordenacao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the form is only ever hidden through Fechar and the same
-        ' instance stays alive for reuse.
+        ' Closing is cancelled except on application exit or system shutdown, so the form is only
+        ' ever hidden through Fechar and the same instance stays alive for reuse.
+        If e.CloseReason = CloseReason.ApplicationExitCall OrElse e.CloseReason = CloseReason.WindowsShutDown Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
@@ -831,11 +841,11 @@ Public Class frm_cadastro_grupo_subgrupo_ordenacao
 
 
     Private Sub btbOrdemAsc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btbOrdemAsc.ItemClick
-        CarregaGridGrupoSubGrupo(IIf(rdoVisualizar.SelectedIndex = 0, False, True), GwEnum.Enuns.OrdenacaoCadastrosGerais.Codigo)
+        OrdenacaoASCDESC(True)
     End Sub
 
     Private Sub btnOrdemDesc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrdemDesc.ItemClick
-        CarregaGridGrupoSubGrupo(IIf(rdoVisualizar.SelectedIndex = 0, False, True), GwEnum.Enuns.OrdenacaoCadastrosGerais.Descricao)
+        OrdenacaoASCDESC(False)
     End Sub
 
     Private Sub btnAddImagem_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAddImagem.ItemClick
