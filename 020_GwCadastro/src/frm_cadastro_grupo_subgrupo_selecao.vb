@@ -124,6 +124,8 @@ Public Class frm_cadastro_grupo_subgrupo_selecao
 
             txtGrupo.Text = linha.Item("grupo").ToString
 
+            grdControlSelecionarSubGrupo.DataSource = Nothing
+
             If IsNothing(cadastro.Produtos.GrupoSubgrupo.CarregaGrupoSubGrupoParaSelecao(True, True)) Then Exit Sub
 
             grdControlSelecionarSubGrupo.DataSource = Nothing
