@@ -173,7 +173,7 @@ Public Class frm_cadastro_imposto_codigo_cest
             cadastro.Produtos.Ncm.NomeOperadorLogado = Me.NomeOperadorLogado
             cadastro.Produtos.Ncm.CodigoCest = txtCest.Text
             cadastro.Produtos.Ncm.CodigoNcm = txtNcm.Text
-            If Me.txtDescricao.Text <> "" Then cadastro.Produtos.Ncm.Descricao = utilitarios.RemoveAcentuacao(Me.txtDescricao.Text)
+            cadastro.Produtos.Ncm.Descricao = If(Me.txtDescricao.Text <> "", utilitarios.RemoveAcentuacao(Me.txtDescricao.Text), "")
 
             If cadastro.Produtos.Ncm.GravarCodigoCest Then
                 ' IdCestReferenteLog is read after GravarCodigoCest, so this log must stay after
@@ -229,6 +229,7 @@ Public Class frm_cadastro_imposto_codigo_cest
                     Me.btnAtualizarTabela.Enabled = False
                     HabilitaCampos(False)
             End Select
+            VerificaPermissoes()
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex)
         End Try
