@@ -262,6 +262,7 @@ Public Class frm_cadastro_imposto_codigo_cfop
             cadastro.Produtos.Cfop.NomeOperadorLogado = NomeOperadorLogado
             cadastro.Produtos.Cfop.CodigoCfop = txtCfop.Text
 
+            cadastro.Produtos.Cfop.Descricao = ""
             If Not txtDescricao.Text = "" Then cadastro.Produtos.Cfop.Descricao = utilitarios.RemoveAcentuacao(txtDescricao.Text, False, True, 0L, False, False, False, False, False)
             cadastro.Produtos.Cfop.Entrada = rdoTipoOperacao.EditValue
 
