@@ -550,7 +550,7 @@ Public Class frm_cadastro_imposto_codigo_ncm
             txtAliquotaImportado.Text = dt.Rows(0).Item("federal_importado")
             txtAliquotaEstadual.Text = dt.Rows(0).Item("estadual")
             txtAliquotaMunicipal.Text = dt.Rows(0).Item("municipal")
-            txtDescricao.Text = dt.Rows(0).Item("descricao")
+            txtDescricao.Text = dt.Rows(0).Item("descricao").ToString()
 
             AcoesBotoesFormulario(OperacoesFormularioEnum.ALTERAR)
 
@@ -686,8 +686,9 @@ Public Class frm_cadastro_imposto_codigo_ncm
     End Sub
 
     Private Sub frm_cadastro_imposto_codigo_ncm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. Fechar only hides the form, so this instance and its fields
-        ' survive and the same form can be shown again.
+        ' Closing by the user is cancelled. Fechar only hides the form, so this instance and its
+        ' fields survive and the same form can be shown again.
+        If e.CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Call Fechar()
     End Sub
@@ -748,9 +749,12 @@ Public Class frm_cadastro_imposto_codigo_ncm
 
     Private Sub txtCodigoNcm_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodigoNcm.KeyPress
         Call PermiteApenasNumerosEBackSpace(e)
-        ' KeyPress runs before the pressed character reaches the text box, so the lookup sees the
-        ' text as it was before this key.
-        Call TrazNcmExistente()
+    End Sub
+
+    Private Sub txtCodigoNcm_TextChanged(sender As Object, e As EventArgs) Handles txtCodigoNcm.TextChanged
+        ' TextChanged runs after the typed character reaches the text box, so the lookup sees the
+        ' text including this key. Text set by code while the box has no focus is not looked up.
+        If txtCodigoNcm.Focused Then Call TrazNcmExistente()
     End Sub
 
     Private Sub txtAliquotaNacional_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtAliquotaNacional.KeyPress
