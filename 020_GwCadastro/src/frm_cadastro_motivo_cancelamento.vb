@@ -50,7 +50,7 @@ Public Class frm_cadastro_motivo_cancelamento
             tic.ImageSize = New Size(48, 48)
 
             Dim tiqtdItens As New DevExpress.XtraGrid.Views.Tile.TileViewItemElement
-            Me.tlvMotivos.TileTemplate.Add(tiqtdItens)
+            Me.tlvMotivos.TileTemplate.Add(tic)
             '##AJUSTE PARA AUMENTAR A IMAGEM DO BOTÃO NO GRID
 
         Catch ex As Exception
@@ -80,6 +80,7 @@ Public Class frm_cadastro_motivo_cancelamento
     Sub Novo()
         Try
             txtMotivo.Text = ""
+            _idCarregado = 0
             ' A new reason is saved with ordenacao 9999 until the next drop renumbers every row.
             classeMotivo.Motivo.ordenacao = 9999
             CarregarMotivos()
@@ -182,10 +183,8 @@ Public Class frm_cadastro_motivo_cancelamento
                 Return
             End If
 
-            ' An id loaded by clicking a tile takes precedence over the focused row's id.
-            If _idCarregado <= 0 Then
-                _idCarregado = CInt(linha.Item("id").ToString)
-            End If
+            ' The focused row's id is the one deleted, the same row shown in the confirmation.
+            Dim idExcluir As Integer = CInt(linha.Item("id").ToString)
 
             Dim conf = MessageBox.Show("Deseja excluir '" & linha.Item("motivo_cancelamento") & "'?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question,
                     MessageBoxDefaultButton.Button2)
@@ -196,7 +195,7 @@ Public Class frm_cadastro_motivo_cancelamento
 
             Me.Enabled = False
 
-            classeMotivo.Motivo.id = _idCarregado
+            classeMotivo.Motivo.id = idExcluir
             classeMotivo.Motivo.nome_operado = _nomeOperador
             classeMotivo.Motivo.codigo_operado = _codigoOpedador
             classeMotivo.ExcluirMotivos()
@@ -251,7 +250,7 @@ Public Class frm_cadastro_motivo_cancelamento
             Novo()
         End If
 
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Not txtMotivo.ContainsFocus Then
             Excluir()
         End If
     End Sub
