@@ -70,6 +70,7 @@ Partial Public Class frm_cadastro_produto
             chkEcommerce.Checked = False
             chkPizza.Checked = False
             chkCombo.Checked = False
+            chkObservacao.Checked = False
             pctImagemProduto.Image = Nothing
 
             txtTextoFiscal.Text = ""
