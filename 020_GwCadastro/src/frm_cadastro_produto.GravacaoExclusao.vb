@@ -74,7 +74,7 @@ Partial Public Class frm_cadastro_produto
                         Application.DoEvents()
 
                         'Carrega Dados da Grid no Objeto
-                        If CarregaDadosProduto(grdViewProdutos.GetRowCellValue(linha, "codigo")) = False Then : Me.Enabled = True : Exit Sub : End If
+                        If CarregaDadosProduto(grdViewProdutos.GetRowCellValue(linha, "codigo")) = False Then : barEditCadastroProdutos.Visibility = BarItemVisibility.Never : Me.Enabled = True : Exit Sub : End If
 
                         If cadastro.Produtos.GravarProduto(False, 0) = True Then : GravarLog("Operação: O cadastro para o produto com o código " & CStr(cadastro.Produtos.DadosGerais.CodigoProduto) & " e descrição " & cadastro.Produtos.DadosGerais.DescricaoProduto & " foi " & acao & " pelo operador " & NomeOperadorLogado, acaoFormulario, cadastro.Produtos.DadosGerais.CodigoProduto, 0) : End If
 
