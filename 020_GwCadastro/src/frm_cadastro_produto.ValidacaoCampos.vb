@@ -100,6 +100,7 @@ Partial Public Class frm_cadastro_produto
             ' new menu form.
             If IsNothing(form_produtos_cardapio_digital) Then form_produtos_cardapio_digital = New frm_produtos_cardapio_digital
             form_produtos_cardapio_digital.ShowDialog()
+            form_produtos_cardapio_digital.Dispose()
             form_produtos_cardapio_digital = Nothing
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, 0, True)
