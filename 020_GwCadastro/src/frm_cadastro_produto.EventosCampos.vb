@@ -65,8 +65,8 @@ Partial Public Class frm_cadastro_produto
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to the NFC-e/SAT tab before focusing its fiscal group combo.
             tabCadastroProdutos.SelectedPage = tabNfceSat
+            cmbGrupoFiscalNfceSat.Focus()
         End If
-        cmbGrupoFiscalNfceSat.Focus()
     End Sub
 
     Private Sub chkPizza_CheckStateChanged(sender As Object, e As EventArgs) Handles chkPizza.CheckStateChanged
