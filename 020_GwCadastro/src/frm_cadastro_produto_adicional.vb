@@ -143,9 +143,10 @@ Public Class frm_cadastro_produto_adicional
                     ' A drop on empty space or outside any row gives a negative index, and nothing
                     ' is moved.
                     If dropIndex >= 0 Then
-                        ' Rows are inserted from last to first at the same index, so a multi-row
-                        ' drag keeps its original relative order.
-                        For idx As Integer = data.Count - 1 To 0 Step -1
+                        ' Rows are inserted at the same index, first to last when moving down and
+                        ' last to first when moving up, so a multi-row drag keeps its original
+                        ' relative order.
+                        For idx As Integer = If(dropIndex < targetRowIndex, 0, data.Count - 1) To If(dropIndex < targetRowIndex, data.Count - 1, 0) Step If(dropIndex < targetRowIndex, 1, -1)
                             Dim original As DataRow = data(idx)
                             Dim newbie As DataRow = sourceTable.NewRow()
                             ' The values are copied before Remove. A DataRow taken out of its
@@ -165,7 +166,7 @@ Public Class frm_cadastro_produto_adicional
                     ' dropIndex 1.
                     dropIndex = If(targetRowIndex < sourceRowHandles(0), targetRowIndex + 1, targetRowIndex)
                     If dropIndex >= 0 Then
-                        For idx As Integer = 0 To data.Count - 1
+                        For idx As Integer = If(dropIndex > targetRowIndex, data.Count - 1, 0) To If(dropIndex > targetRowIndex, 0, data.Count - 1) Step If(dropIndex > targetRowIndex, -1, 1)
                             Dim original As DataRow = data(idx)
                             Dim newbie As DataRow = sourceTable.NewRow()
                             newbie.ItemArray = original.ItemArray
