@@ -306,8 +306,8 @@ Public Class frm_cadastro_produto_combo_montagem
                 Exit Sub
             End If
             cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja()
-            cadastro.Produtos.DadosGerais.ComboTitulo = cmbTitulo.Text
-            cadastro.Produtos.DadosGerais.ComboCategoria = cmbCategoria.Text
+            cadastro.Produtos.DadosGerais.ComboTitulo = utilitarios.RemoveAcentuacao(cmbTitulo.Text, False, True, 0L, False, False, False, False, False)
+            cadastro.Produtos.DadosGerais.ComboCategoria = utilitarios.RemoveAcentuacao(cmbCategoria.Text, False, True, 0L, False, False, False, False, False)
             ' The stored quantity overwrites whatever was typed in the box.
             If cadastro.Produtos.CarregaDadosComboMontagem(False) Then
                 txtQtdMinima.Text = cadastro.Produtos.DadosGerais.ComboQtd
@@ -447,8 +447,8 @@ Public Class frm_cadastro_produto_combo_montagem
             cadastro.Produtos.IdLoja = IdLojaCadastro
             cadastro.Produtos.CodigoOperadorLogado = CodigoOperadorLogado
             cadastro.Produtos.NomeOperadorLogado = NomeOperadorLogado
-            cadastro.Produtos.DadosGerais.ComboTitulo = cmbTitulo.Text
-            cadastro.Produtos.DadosGerais.ComboCategoria = cmbCategoria.Text
+            cadastro.Produtos.DadosGerais.ComboTitulo = utilitarios.RemoveAcentuacao(cmbTitulo.Text, False, True, 0L, False, False, False, False, False)
+            cadastro.Produtos.DadosGerais.ComboCategoria = utilitarios.RemoveAcentuacao(cmbCategoria.Text, False, True, 0L, False, False, False, False, False)
             'verifica quantas categorias ha no combo montagem
             cadastro.Produtos.CarregaCategoriaCombo()
             ' When the title has more than one category, nothing is checked here. The usage check
@@ -481,6 +481,9 @@ Public Class frm_cadastro_produto_combo_montagem
                 dr = grdViewProdutoVinculado.GetDataRow(linhas(i))
                 If IsNothing(dr) Then
                     MessageBox.Show("Não foi possível obter dados da linha selecionada! Referência de objeto não encontrado.", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Me.Enabled = True
+                    pgbEditCombo.Visibility = BarItemVisibility.Never
+                    lblStatus.Visibility = BarItemVisibility.Never
                     Exit Sub
                 Else
                     cadastro.Produtos.IdLoja = IdLojaCadastro
@@ -493,7 +496,7 @@ Public Class frm_cadastro_produto_combo_montagem
                             cadastro.Produtos.ExcluirComboMontagem()
                         Next
                     Catch ex As System.Exception
-                        'não faz nada
+                        Throw
                     End Try
                     ' IdLoja goes back to the current store before the next row, because the inner
                     ' loop left it at the last other store.
@@ -534,8 +537,8 @@ Public Class frm_cadastro_produto_combo_montagem
                 grdViewOrdenacaoCombo.OptionsSelection.MultiSelect = True
                 grdViewOrdenacaoCombo.OptionsDragDrop.AllowDrag = True
                 cadastro.Produtos.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja()
-                cadastro.Produtos.DadosGerais.ComboCategoria = cmbCategoria.Text
-                cadastro.Produtos.DadosGerais.ComboTitulo = cmbTitulo.Text
+                cadastro.Produtos.DadosGerais.ComboCategoria = utilitarios.RemoveAcentuacao(cmbCategoria.Text, False, True, 0L, False, False, False, False, False)
+                cadastro.Produtos.DadosGerais.ComboTitulo = utilitarios.RemoveAcentuacao(cmbTitulo.Text, False, True, 0L, False, False, False, False, False)
                 grdControlOrdenacaoCombo.DataSource = cadastro.Produtos.CarregaCategoriaCombo()
             Else
                 grdControlOrdenacaoCombo.DataSource = Nothing
@@ -572,7 +575,7 @@ Public Class frm_cadastro_produto_combo_montagem
                 pgbCombo.Maximum = linhas.Count
                 pgbCombo.Minimum = 0
                 lblStatus.Caption = "Aguarde Gravando Ordem dos Títulos..."
-                cadastro.Produtos.DadosGerais.ComboTitulo = cmbTitulo.Text
+                cadastro.Produtos.DadosGerais.ComboTitulo = utilitarios.RemoveAcentuacao(cmbTitulo.Text, False, True, 0L, False, False, False, False, False)
                 For i As Integer = 0 To linhas.Count - 1
                     dr = grdViewOrdenacaoCombo.GetDataRow(linhas(i))
                     cadastro.Produtos.DadosGerais.ComboCategoria = dr("nome_categoria").ToString()
