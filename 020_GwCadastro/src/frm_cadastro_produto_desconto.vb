@@ -247,6 +247,7 @@ Public Class frm_cadastro_produto_desconto
 
             'Gravação do subgrupo do desconto
             cadastros.Produtos.Desconto.IdReferencia = idReferencia
+            Dim idGrupo As Integer = idReferencia
 
             ' With "apply to all" no subgroup row is written; only the group is saved.
             If Not chkAplicarTodos.Checked Then
@@ -260,7 +261,7 @@ Public Class frm_cadastro_produto_desconto
             If Not chkAplicarTodos.Checked Then
                 'Atualiza grids
                 CarregaGridDescontos()
-                ObtemDadosDasGrids(grdViewDescontos)
+                CarregaGridSubGrupo(idGrupo, utilitarios.RemoveAcentuacao(txtDescricao.Text, False, True, 0L, False, False, False, False, False))
                 ObtemDadosDasGrids(grdViewSubgrupo)
 
                 txtPercentualDesconto.Text = 0
@@ -423,8 +424,8 @@ Public Class frm_cadastro_produto_desconto
             ' Novo toggles the state. While editing, it cancels and locks the form; from CANCELAR,
             ' it starts an insert.
             If acaoFormulario = OperacoesFormularioEnum.INSERIR Or acaoFormulario = OperacoesFormularioEnum.ALTERAR Then
-                AcoesBotoesFormulario(OperacoesFormularioEnum.CANCELAR)
                 LimparCampos(True)
+                AcoesBotoesFormulario(OperacoesFormularioEnum.CANCELAR)
             ElseIf acaoFormulario = OperacoesFormularioEnum.CANCELAR Then
                 AcoesBotoesFormulario(OperacoesFormularioEnum.INSERIR)
                 'Limpa campos do item
@@ -445,7 +446,7 @@ Public Class frm_cadastro_produto_desconto
                 Exit Sub
             Else
                 cadastros.Produtos.Desconto.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-                cadastros.Produtos.Desconto.DescricaoGrupo = txtDescricao.Text
+                cadastros.Produtos.Desconto.DescricaoGrupo = utilitarios.RemoveAcentuacao(txtDescricao.Text, False, True, 0L, False, False, False, False, False)
 
                 ' Runs on every TextChanged, so each keystroke looks for a group with this
                 ' description and switches between ALTERAR and INSERIR. Filling the text from a
