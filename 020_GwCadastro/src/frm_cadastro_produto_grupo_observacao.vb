@@ -190,7 +190,8 @@ Public Class frm_cadastro_produto_grupo_observacao
             cadastro.Produtos.Observacao.NomeOperador = NomeOperadorLogado
             cadastro.Produtos.Observacao.CodigoOperador = CodigoOperadorLogado
             ' The stored title has its accents removed. The text box already forces upper case.
-            cadastro.Produtos.Observacao.Titulo = utilitarios.RemoveAcentuacao(txtTitulo.Text, False, True, 0L, False, False, False, False, False)
+            Dim tituloGravado As String = utilitarios.RemoveAcentuacao(txtTitulo.Text, False, True, 0L, False, False, False, False, False)
+            cadastro.Produtos.Observacao.Titulo = tituloGravado
             logcodigotransacao = cadastro.Log.GerarCodigoTransacao
             If grdViewObservacoes.RowCount > 0 Then
                 If grdViewObservacoes.SelectedRowsCount > 0 Then
@@ -244,7 +245,13 @@ Public Class frm_cadastro_produto_grupo_observacao
                         Me.Enabled = True
                         'aqui carrega todas as grids
                         CarregaGridTitulos()
-                        CarregaGridObservacoes(txtTitulo.Text)
+                        For handleTitulo As Integer = 0 To grdViewTitulos.RowCount - 1
+                            If Convert.ToString(grdViewTitulos.GetRowCellValue(handleTitulo, "titulo")) = tituloGravado Then
+                                grdViewTitulos.FocusedRowHandle = handleTitulo
+                                Exit For
+                            End If
+                        Next
+                        CarregaGridObservacoes(tituloGravado)
                         ' The ordering grid must be reloaded before GravarOrdem runs, or the newly
                         ' linked notes would keep the 9999 order.
                         CarregaGridOrdenacao()
@@ -534,10 +541,12 @@ Public Class frm_cadastro_produto_grupo_observacao
     End Sub
 
     Private Sub frm_cadastro_produto_grupo_observacao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled here. The form is only ever hidden through Fechar after the
+        ' Closing by the user is cancelled here. The form is only hidden through Fechar after the
         ' user confirms, so the same instance and its field values survive between uses.
-        e.Cancel = True
-        Fechar()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Fechar()
+        End If
     End Sub
 
     Private Sub frm_cadastro_produto_grupo_observacao_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -563,8 +572,9 @@ Public Class frm_cadastro_produto_grupo_observacao
     End Sub
 
     Private Sub tlViewOrdenacao_ItemDrop(sender As Object, e As DevExpress.XtraGrid.Views.Tile.ItemDropEventArgs) Handles tlViewOrdenacao.ItemDrop
-        ' Every drop immediately rewrites the order of all tiles. There is no separate save step
-        ' for reordering.
+        ' When saving is allowed, every drop immediately rewrites the order of all tiles. There is
+        ' no separate save step for reordering.
+        If Not btnGravar.Enabled Then Exit Sub
         GravarOrdem()
     End Sub
 
