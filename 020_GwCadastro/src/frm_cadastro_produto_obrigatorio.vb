@@ -519,6 +519,7 @@ Public Class frm_cadastro_produto_obrigatorio
             Me.Enabled = False
 
             Dim listaempresas As List(Of gw_perfil_empresas) = cadastro.MultilojaSelecao(PerfilLogado, IdLojaCadastro, False, CodigoOperadorLogado)
+            Dim erroLoja As Exception = Nothing
 
             For i As Integer = 0 To selecionados.Count - 1
                 Dim dr = grdViewProdutoVinculado.GetDataRow(selecionados(i))
@@ -527,14 +528,15 @@ Public Class frm_cadastro_produto_obrigatorio
                 cadastro.Produtos.DadosGerais.CodigoProduto = dr("codigo_sub")
                 cadastro.Produtos.ExcluirGrupoObrigatorio()
 
-                ' Errors from the other stores are discarded, so the loop goes on to the next
+                ' Errors from the other stores are kept and reported at the end, so the loop goes on to the next
                 ' store. An error in the registering store at 1036 still ends the whole delete
                 ' through the outer catch.
                 For idx As Long = 0 To listaempresas.Count - 1
                     Try
                         cadastro.Produtos.IdLoja = listaempresas(idx).idloja
                         cadastro.Produtos.ExcluirGrupoObrigatorio()
-                    Catch
+                    Catch exLoja As Exception
+                        erroLoja = exLoja
                     End Try
                 Next
 
@@ -551,7 +553,11 @@ Public Class frm_cadastro_produto_obrigatorio
 
             CarregaGridProdutosVinculados()
 
-            MsgBox(mensagem & " de obrigatórios excluido com sucesso!", vbInformation, "Gw")
+            If erroLoja IsNot Nothing Then
+                utilitarios.GravaErroGeral(erroLoja, CytaRio.ModuloSistema.CADASTROS, True)
+            Else
+                MsgBox(mensagem & " de obrigatórios excluido com sucesso!", vbInformation, "Gw")
+            End If
 
         Catch ex As Exception
             Me.Enabled = True
