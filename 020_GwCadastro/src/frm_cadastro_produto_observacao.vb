@@ -142,7 +142,7 @@ Public Class frm_cadastro_produto_observacao
                 txtCodigo.Focus()
                 Exit Sub
             Else
-                If CDbl(txtCodigo.Text) <= 0 Then
+                If CDbl(txtCodigo.Text) <= 0 Or CDbl(txtCodigo.Text) > Integer.MaxValue Then
                     MsgBox("Código da observação inválido!", MsgBoxStyle.Exclamation, "Cydarel")
                     txtCodigo.Focus()
                     Exit Sub
@@ -158,8 +158,8 @@ Public Class frm_cadastro_produto_observacao
             ' Every Observacao field is set once. Only IdLoja is changed below, so each extra
             ' store receives the same code, text and operator.
             cadastro.Produtos.Observacao.IdLoja = idLojaCadastro
-            ' IsNumeric and the positive check accept codes beyond the Integer range. CInt then
-            ' throws, nothing is saved, and the error is only logged.
+            ' Codes beyond the Integer range are rejected above with a message, so CInt does not
+            ' overflow here.
             cadastro.Produtos.Observacao.CodigoObservacao = CInt(txtCodigo.Text)
             ' Accents are stripped before saving. The editor already forces upper case.
             cadastro.Produtos.Observacao.Observacao = utilitarios.RemoveAcentuacao(txtObservacao.Text)
@@ -281,15 +281,16 @@ Public Class frm_cadastro_produto_observacao
         Try
             ' F3 toggles between the states. INSERIR or ALTERAR goes back to CANCELAR, and
             ' CANCELAR starts an insert.
-            If (Me.acaoFormulario = OperacoesFormularioEnum.INSERIR) Or (Me.acaoFormulario = OperacoesFormularioEnum.ALTERAR) Then
+            ' When the code held text, clearing it raises EditValueChanged and CarregaEdicao moves
+            ' the form to INSERIR, so it is cleared before the mode below is applied.
+            Dim acaoAnterior As OperacoesFormularioEnum = Me.acaoFormulario
+            txtCodigo.Text = ""
+            If (acaoAnterior = OperacoesFormularioEnum.INSERIR) Or (acaoAnterior = OperacoesFormularioEnum.ALTERAR) Then
                 AcoesBotoesFormulario(OperacoesFormularioEnum.CANCELAR)
-            ElseIf (Me.acaoFormulario = OperacoesFormularioEnum.CANCELAR) Then
+            ElseIf (acaoAnterior = OperacoesFormularioEnum.CANCELAR) Then
                 AcoesBotoesFormulario(OperacoesFormularioEnum.INSERIR)
             End If
 
-            ' When the code held text, clearing it raises EditValueChanged and CarregaEdicao moves
-            ' the form to INSERIR, after the mode chosen above.
-            txtCodigo.Text = ""
             txtCodigo.Focus()
 
         Catch ex As Exception
@@ -323,8 +324,8 @@ Public Class frm_cadastro_produto_observacao
             cadastro.Produtos.Observacao.NomeOperador = NomeOperadorLogado
             cadastro.Produtos.Observacao.CodigoOperador = CodigoOperadorLogado
 
-            cadastro.Produtos.Observacao.CodigoObservacao = CInt(dr_Dados("codigo"))
-            cadastro.Produtos.Observacao.Observacao = dr_Dados("obs").ToString
+            cadastro.Produtos.Observacao.CodigoObservacao = CInt(txtCodigo.Text)
+            cadastro.Produtos.Observacao.Observacao = utilitarios.RemoveAcentuacao(txtObservacao.Text)
 
             ' Deletion is blocked only when this note is the last one in its group and that group
             ' is linked to a product.
