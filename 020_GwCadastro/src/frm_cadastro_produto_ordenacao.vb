@@ -330,6 +330,8 @@ Public Class frm_cadastro_produto_ordenacao
             'CASO ESTEJA SELECIONADO O TABLET_MESA  REALIZA OPERACAO DE GRAVAR DIFERENTE
             If _cardapioTabletMesa Then
 
+                If Not btnGravar.Enabled Then Exit Sub
+
                 Try
 
                     Me.Enabled = False
@@ -354,11 +356,11 @@ Public Class frm_cadastro_produto_ordenacao
 
                             cadastro.Produtos.GravarOrdenacaoProdutoTableMesa()
 
-                            CarregaGridProdutosOrdenacao()
-
                         End If
 
                     Next
+
+                    CarregaGridProdutosOrdenacao()
 
                     MessageBox.Show("Concluído com sucesso!", "GW",
                                     MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
