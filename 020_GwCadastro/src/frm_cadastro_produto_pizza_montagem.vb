@@ -235,10 +235,6 @@ Public Class frm_cadastro_produto_pizza_montagem
                     MsgBox("Selecione pelo menos um produto para gravação!", MsgBoxStyle.Exclamation, "Gw")
                     Exit Sub
                 End If
-                If arraiId.Count <= 0 Then
-                    MsgBox("Todos os produtos selecionados já estão em uso em algum título!", MsgBoxStyle.Exclamation, "Gw")
-                    Exit Sub
-                End If
             End If
 
 
@@ -252,6 +248,12 @@ Public Class frm_cadastro_produto_pizza_montagem
                 End If
             Next
             arraiId = grdViewProdutoSelecao.GetSelectedRows
+            If grdViewProdutoVinculado.RowCount <= 0 Then
+                If arraiId.Count <= 0 Then
+                    MsgBox("Todos os produtos selecionados já estão em uso em algum título!", MsgBoxStyle.Exclamation, "Gw")
+                    Exit Sub
+                End If
+            End If
 
             ' If the text is not numeric, PizzaQtdMaxima keeps whatever value the last load or
             ' save left on the shared object.
