@@ -71,7 +71,7 @@ Public Class frm_cadastro_setor_impressao
     Public Sub Fechar(Optional ByVal exibirMsg As Boolean = True)
         Try
             If Me.Visible Then
-                If MsgBox("Deseja sair?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
+                If Not exibirMsg OrElse MsgBox("Deseja sair?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
                     GravarLog("O operador " + Me.nomeOperadorLogado + " fechou o cadastro de setores de impressão.", OperacoesFormularioEnum.SAIDA)
                     Me.Hide()
                 End If
@@ -180,9 +180,9 @@ Public Class frm_cadastro_setor_impressao
                 Exit Sub
             End If
 
-            ' Deletion proceeds only when the typed text matches some listed description. The id
-            ' deleted, though, always comes from the focused row read above.
-            If VerificaSeSetrorExite() = True Then
+            ' Deletion proceeds only when the typed text matches the description of the focused
+            ' row read above, whose id is the one deleted.
+            If VerificaSeSetrorExite() = True OrElse utilitarios.RemoveAcentuacao(txtDescricaoSetorImpressao.Text, False, True, 0L, False, False, False, False, False).Trim() <> row("descricao").ToString() Then
                 MsgBox("Não foi possivel excluir setor de impressão!" + Chr(13) + Chr(10) + "Verifique se o setor está cadastrado.", MsgBoxStyle.Exclamation, "Gw")
                 Exit Sub
             End If
@@ -330,8 +330,8 @@ Public Class frm_cadastro_setor_impressao
 
     Public Function VerificaCampos() As Boolean
         Try
-            ' Only an empty box is refused here, so text of spaces passes.
-            If txtDescricaoSetorImpressao.Text = "" Then
+            ' An empty box or text of only spaces is refused here.
+            If txtDescricaoSetorImpressao.Text.Trim() = "" Then
                 MsgBox("Preencha uma descrição ou selecione um setor!", MsgBoxStyle.Exclamation, "Gw")
                 txtDescricaoSetorImpressao.Focus()
                 Return False
@@ -358,7 +358,7 @@ Public Class frm_cadastro_setor_impressao
                 Return True
             End If
 
-            descricao = utilitarios.RemoveAcentuacao(txtDescricaoSetorImpressao.Text, False, True, 0L, False, False, False, False, False)
+            descricao = utilitarios.RemoveAcentuacao(txtDescricaoSetorImpressao.Text, False, True, 0L, False, False, False, False, False).Trim()
 
             row = Nothing
 
@@ -366,8 +366,8 @@ Public Class frm_cadastro_setor_impressao
                 row = Me.grdViewSetoresImpressao.GetDataRow(i)
                 If (Me.grdViewSetoresImpressao.RowCount > 0) Then
                     ' Option Compare Text makes this comparison case-insensitive. The row's
-                    ' description is compared against the accent-stripped text without a Trim,
-                    ' while Gravar stores the trimmed value.
+                    ' description is compared against the accent-stripped, trimmed text, as
+                    ' Gravar stores it.
                     If (descricao = row("descricao").ToString()) Then
                         Return False
                     End If
@@ -394,11 +394,12 @@ Public Class frm_cadastro_setor_impressao
     End Sub
 
     Private Sub frm_cadastro_setor_impressao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The close is always cancelled and the form only hidden, so the instance and its fields
-        ' stay alive for reuse. Fechar still asks "Deseja sair?" because the form is visible at
-        ' this point.
-        e.Cancel = True
-        Fechar(False)
+        ' A close by the user is cancelled and the form only hidden, so the instance and its
+        ' fields stay alive for reuse. Other closes, such as application exit, are let through.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Fechar(False)
+        End If
     End Sub
 
     Private Sub frm_cadastro_setor_impressao_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
