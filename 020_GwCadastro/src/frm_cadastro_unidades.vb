@@ -214,6 +214,8 @@ Public Class frm_cadastro_unidades
             txtUnidadeSigla.Text = drUnidade.Item("unidade")
             txtUnidadeDescricao.Text = drUnidade.Item("descricao")
 
+            AcoesBotoesFormulario(OperacoesFormularioEnum.ALTERAR)
+
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, 0, True)
         End Try
