@@ -94,9 +94,11 @@ Public Class frm_cardapio_config
                     ' A failed resize empties imgTemp and leaves pieLogo and nomeArquivoTemp
                     ' unchanged.
                     imgTemp = ""
+                    utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
                 End Try
 
             End If
+            openFileDialog1.Dispose()
             Me.Enabled = True
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
