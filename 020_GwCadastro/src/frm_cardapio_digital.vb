@@ -335,9 +335,8 @@ Public Class frm_cardapio_digital
             If IsNothing(cadastro) Then
                 cadastro = New cls_cardapio_digital
             End If
-            ' Values other than SUBMENU and MENU, such as the ones sent by F7 and
-            ' btnOrdernaCategorias, match no case. For them the form is only disabled and
-            ' re-enabled.
+            ' Values other than SUBMENU and MENU match no case. For them the form is only
+            ' disabled and re-enabled.
             Select Case tipoOrdenacao
                 Case "SUBMENU"
                     ' The tile's current position is written as its order, so the third tile in
@@ -419,7 +418,7 @@ Public Class frm_cardapio_digital
                     Using c As New WebClient
                         utilitarios.ObterConfigServidor()
                         Using stream As IO.MemoryStream = New IO.MemoryStream(c.DownloadData(caminhoArquivo))
-                            Dim bmp As Bitmap = Bitmap.FromStream(stream)
+                            Using bmp As Bitmap = Bitmap.FromStream(stream)
                             If isMenu Then
                                 ' Icons are forced to 50x50 whatever their aspect ratio. NoScale
                                 ' keeps that size inside the 150x150 menu tile.
@@ -430,11 +429,12 @@ Public Class frm_cardapio_digital
                             Else
 
 
-                                e.BackgroundImage = bmp
+                                e.BackgroundImage = New Bitmap(bmp)
                                 e.BackgroundImageScaleMode = TileItemImageScaleMode.ZoomInside
                                 e.BackgroundImageAlignment = TileItemContentAlignment.MiddleCenter
 
                             End If
+                            End Using
 
                         End Using
                     End Using
@@ -489,7 +489,7 @@ Public Class frm_cardapio_digital
         If e.KeyCode = Keys.F3 Then Call Novo()
         If e.KeyCode = Keys.F5 Then Call Gravar()
         If e.KeyCode = Keys.Escape Then Call Fechar()
-        If e.KeyCode = Keys.F7 Then Call AbrirOrdenacao("Descricao")
+        If e.KeyCode = Keys.F7 Then Call AbrirOrdenacao("MENU")
         If e.KeyCode = Keys.Delete Then Call DeletaCadastro()
     End Sub
 
@@ -503,7 +503,7 @@ Public Class frm_cardapio_digital
     End Sub
 
     Private Sub btnOrdernaCategorias_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
-        Call AbrirOrdenacao("Categorias")
+        Call AbrirOrdenacao("SUBMENU")
     End Sub
 
     Private Sub frm_cardapio_digital_Load(sender As Object, e As EventArgs) Handles MyBase.Load
