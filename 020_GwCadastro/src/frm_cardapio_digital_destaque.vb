@@ -313,6 +313,11 @@ Public Class frm_cardapio_digital_destaque
                     ' When the image step fails, imgTemp is cleared, so Validar reports the image
                     ' as missing for VIDEO items.
                     imgTemp = ""
+                    If isVideo Then
+                        Me.videoAtualizado = False
+                        Me.videoTemp = ""
+                    End If
+                    utilitarios.GravaErroGeral(Ex, , True)
                 End Try
 
             End If
@@ -369,6 +374,8 @@ Public Class frm_cardapio_digital_destaque
         Try
             ' Id is reset so that Id > 0 afterwards means the lookup found a record.
             cadastro.Id = 0
+            Me.videoTemp = ""
+            Me.videoAtualizado = False
             cadastro.CarregarProdutoDestaque()
 
             If cadastro.Id > 0 Then
@@ -397,7 +404,9 @@ Public Class frm_cardapio_digital_destaque
             Else
                 ' Fallback for products with no featured record. Editors are prefilled from the
                 ' product registration as an inactive IMAGEM item with a duration of 15, and
-                ' delete is disabled because there is nothing to delete yet.
+                ' delete is disabled because there is nothing to delete yet. The lookup above leaves
+                ' Ativo at 1 when nothing is stored; this product is not one of the active ones.
+                cadastro.Ativo = 0
                 cadastro.CarregaProdutoCadastro()
                 If cadastro.Id > 0 Then
                     cboTipo.Text = "IMAGEM"
@@ -483,6 +492,7 @@ Public Class frm_cardapio_digital_destaque
             ordenacaoCardapio.TipoOrdenacao = "DESTAQUES"
             ordenacaoCardapio.SetorCardapio = Me._setorCardapio
             ordenacaoCardapio.ShowDialog()
+            ordenacaoCardapio.Dispose()
             Me.Enabled = True
 
         Catch ex As Exception
@@ -645,13 +655,12 @@ Public Class frm_cardapio_digital_destaque
 
             End If
 
-            ' When 10 products are already active, the checkbox is cleared and True is returned,
-            ' so the item is saved as inactive instead of being rejected.
-            If chkAtivo.Checked = True Then
+            ' When 10 products are already active and this one is not one of them, the checkbox is
+            ' cleared and the checks go on, so the item is saved as inactive instead of being rejected.
+            If chkAtivo.Checked = True And cadastro.Ativo = 0 Then
                 If cadastro.GetProdutosAtvivos().Rows.Count >= 10 Then
                     MessageBox.Show("Permitido somente 10 produtos ativos, produto será gravado desatidado!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     chkAtivo.Checked = False
-                    Return True
                 End If
             End If
 
