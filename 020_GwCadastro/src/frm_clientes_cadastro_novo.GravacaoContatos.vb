@@ -266,8 +266,9 @@ Partial Public Class frm_clientes_cadastro_novo
                 Case btnAdicionarFoto.Name
                     pctEditFotoCliente.LoadImage()
                 Case btnWebCam.Name
-                    takePicture.ShowDialog()
-                    pctEditFotoCliente.Image = takePicture.Image
+                    If takePicture.ShowDialog() = DialogResult.OK Then
+                        pctEditFotoCliente.Image = takePicture.Image
+                    End If
                 Case btnRemoverFoto.Name
                     If MsgBox("Deseja excluir a foto do cliente?", vbYesNo + vbQuestion + vbDefaultButton2, "Cydarel") = vbYes Then
                         pctEditFotoCliente.Image = Nothing
