@@ -53,7 +53,7 @@ Partial Public Class frm_clientes_cadastro_novo
       txtDddContatosAdicionais.Text = cadastro.Cliente.DddPesquisa
       txtTelefoneContatosAdicionais.EditValue = cadastro.Cliente.TelefonePesquisa
       txtRamalContatosAdicionais.Text = cadastro.Cliente.RamalContato
-      txtEmailContato.Text = cadastro.Cliente.Email
+      txtEmailContatosAdicionais.Text = cadastro.Cliente.Email
       txtRedeSocialContatosAdicionais.Text = cadastro.Cliente.RedeSocial
     Catch ex As Exception
       utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
@@ -65,10 +65,10 @@ Partial Public Class frm_clientes_cadastro_novo
       cmbTipoContatosAdicionais.SelectedIndex = 0
       txtNomeContatosAdicionais.Text = ""
       txtDddContatosAdicionais.Text = ""
-      txtTelefoneContato.Text = ""
+      txtTelefoneContatosAdicionais.Text = ""
       txtRamalContatosAdicionais.Text = ""
       txtEmailContatosAdicionais.Text = ""
-      txtRedeSocialContato.Text = ""
+      txtRedeSocialContatosAdicionais.Text = ""
     Catch ex As Exception
       utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
     End Try
@@ -207,7 +207,7 @@ Partial Public Class frm_clientes_cadastro_novo
       cmbRegiaoEnderecosAdicionais.Text = ""
       txtCodigoMunicipioEnderecosAdicionais.Text = ""
       cmbEstadoEnderecosAdicionais.Text = "SP"
-      txtValorTaxa.Text = ""
+      txtTaxaEnderecosAdicionais.Text = ""
       chkEnderecoAtivoAdicional.Checked = False
     Catch ex As Exception
       utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
