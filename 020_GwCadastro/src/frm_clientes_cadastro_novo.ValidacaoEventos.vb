@@ -115,7 +115,7 @@ Partial Public Class frm_clientes_cadastro_novo
             If Me.txtTelefoneContato.Text <> "" Then
 
                 If Me.cmbTipoContato.Text = "Celular" Then
-                    If txtTelefoneContato.Text.Length < 8 Then
+                    If txtTelefoneContato.Text.Length < 9 Then
                         MsgBox("O número de celular deve possuir o mínimo 9 digitos!", MsgBoxStyle.Exclamation, "Cydarel")
                         Me.txtTelefoneContato.Focus()
                         ValidaCampos = False
@@ -266,7 +266,7 @@ Partial Public Class frm_clientes_cadastro_novo
             End If
 
             For i = 0 To nome.Length - 1
-                If nome(i) = nome(0) Then
+                If i = 0 Then
                     primeiroNome = nome(i)
                 Else
                     ' Each word is appended after a space, so the surname always starts with a
@@ -589,10 +589,10 @@ Partial Public Class frm_clientes_cadastro_novo
     End Sub
 
     ''' <summary>
-    ''' This handler is attached to EditValueChanged, so the keyboard scan repeats on every change
-    ''' to the extension field instead of once on focus.
+    ''' This handler is attached to GotFocus, so the keyboard scan runs once when the extension
+    ''' field receives focus.
     ''' </summary>
-    Private Sub txtRamalContato_EditValueChanged(sender As Object, e As EventArgs) Handles txtRamalContato.EditValueChanged
+    Private Sub txtRamalContato_EditValueChanged(sender As Object, e As EventArgs) Handles txtRamalContato.GotFocus
 
         tecladoAlfaNumerico.VarrerControles(CType(sender, Control), True)
 
