@@ -65,7 +65,7 @@ Partial Public Class frm_clientes_cadastro_novo
     ''' handler above.
     ''' </summary>
     Private Sub txtCodigoMunicipioEnderecosAdicionais_GotFocus(sender As Object, e As EventArgs) Handles txtCodigoMunicipioEnderecosAdicionais.GotFocus
-        tecladoAlfaNumerico.VarrerControles(DirectCast(sender, Control), False, False, False) 'Tudo bloqueado
+        tecladoAlfaNumerico.VarrerControles(DirectCast(sender, Control), True, False, False) 'Apenas números e sem .?/ 
     End Sub
 
     Private Sub txtTaxaEnderecosAdicionais_GotFocus(sender As Object, e As EventArgs) Handles txtTaxaEnderecosAdicionais.GotFocus
