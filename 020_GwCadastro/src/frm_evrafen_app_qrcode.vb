@@ -169,13 +169,15 @@ Public Class frm_evrafen_app_qrcode
                      GwEnum.Enuns.AplicativosGw.BALCAO_AUTO_ATENDIMENTO,
                      GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_CARTAO_INDVIDUAL,
                      GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_VIDEO_JOGO
+                    ' The combo gets the saved name back, as ValidaCampos does for two of these
+                    ' apps, so the listing, delete and report filter on what is saved.
+                    cboLocalPedido.Text = localPedido
                 Case Else
                     localPedido = utilitarios.RemoveAcentuacao(appSelecionado.ToString.Replace("_", " "), False, True, 0, False, False, False, False, False)
             End Select
 
             ' The range is inclusive: a start of 5 and a final of 8 save codes 5, 6, 7 and 8.
-            ' ValidaCampos rejects a start above the final value only for two apps. For the other
-            ' apps such a range runs the loop zero times, and the success message still appears.
+            ' ValidaCampos rejects a start above the final value for every app.
             For cont = inicio To CInt(txtFinal.Text)
                 ' The caption shows progress, and DoEvents lets it repaint during this synchronous
                 ' loop. The form is disabled beforehand, so no clicks arrive, and the KeyDown
@@ -262,7 +264,10 @@ Public Class frm_evrafen_app_qrcode
             If itemSelecionado Then
                 msg = "Você confirma a exclusão deste item?"
             End If
-            If appSelecionado = GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_COMANDA_INDIVIDUAL_INCLUSIVO Then
+            If appSelecionado = GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_COMANDA_INDIVIDUAL_INCLUSIVO _
+                Or appSelecionado = GwEnum.Enuns.AplicativosGw.BALCAO_AUTO_ATENDIMENTO _
+                Or appSelecionado = GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_CARTAO_INDVIDUAL _
+                Or appSelecionado = GwEnum.Enuns.AplicativosGw.AUTO_ATENDIMENTO_VIDEO_JOGO Then
                 If cboLocalPedido.Text = "" And itemSelecionado = False Then
                     MessageBox.Show("Necessário selecionar o local de pedido!",
                                  "Gw",
@@ -334,7 +339,9 @@ Public Class frm_evrafen_app_qrcode
                          GwEnum.Enuns.AplicativosGw.BALCAO_AUTO_ATENDIMENTO
                         qrCode.Excluir(appSelecionado, codigoOperador, nomeOperador, cboLocalPedido.Text, cboCardapio.Text)
                     Case GwEnum.Enuns.AplicativosGw.LINK_DE_PEDIDOS,
-                         GwEnum.Enuns.AplicativosGw.PORTARIA_PRE_CADASTRO
+                         GwEnum.Enuns.AplicativosGw.PORTARIA_PRE_CADASTRO,
+                         GwEnum.Enuns.AplicativosGw.NUMERO_AVULSO,
+                         GwEnum.Enuns.AplicativosGw.CARDAPIO_DIGITAL
                         qrCode.Excluir(appSelecionado, codigoOperador, nomeOperador, "", "")
                     Case Else
                         qrCode.Excluir(appSelecionado, codigoOperador, nomeOperador, cboLocalPedido.Text, cboCardapio.Text)
@@ -624,6 +631,17 @@ Public Class frm_evrafen_app_qrcode
                 txtFinal.Focus()
                 Return False
 
+            End If
+
+            Dim inicioInformado As Integer
+            If Integer.TryParse(txtInicio.Text, inicioInformado) AndAlso inicioInformado > CInt(txtFinal.Text) Then
+                MessageBox.Show("Inicio é superior ao final,operação cancelada!",
+                                "Gw",
+                                MessageBoxButtons.OK,
+                                MessageBoxIcon.Stop
+                                )
+                txtFinal.Focus()
+                Return False
             End If
             Return True
         Catch ex As Exception
