@@ -182,8 +182,8 @@ Public Class frm_operadores_cadastro
                 grdcontrolOperadoresContato.DataSource = dtFicha
                 cadastro.Operadores.CaminhoFoto = dtFicha.Rows(0)("caminho_foto")
                 cadastro.Operadores.CarregaFotoUsuario(pctFotoOperadorTelaInicial)
-                lblNomeOperadorCadastrado.Text = (dtFicha(0)("nome") & " " & dtFicha(0)("sobrenome")).ToString
-                lblCargoOperadorCadastrado.Text = dtFicha(0)("funcao").ToString
+                lblNomeOperadorCadastrado.Text = (dtFicha.Rows(0)("nome") & " " & dtFicha.Rows(0)("sobrenome")).ToString
+                lblCargoOperadorCadastrado.Text = dtFicha.Rows(0)("funcao").ToString
             End If
             ' The history and the permissions are refreshed on every selection change, including
             ' when no row is focused.
@@ -264,7 +264,7 @@ Public Class frm_operadores_cadastro
                 Case OperacoesFormularioEnum.ALTERAR
                     btnGravar.Enabled = True
                     btnExcluir.Enabled = True
-                    btnDesabilitar.Enabled = True
+                    btnDesabilitar.Enabled = PerfilEditar
                 Case OperacoesFormularioEnum.GRAVAR
                 Case OperacoesFormularioEnum.EXCLUIR
             End Select
@@ -276,7 +276,7 @@ Public Class frm_operadores_cadastro
 
     ''' <summary>
     ''' Only ever disables buttons, never enables them, so it has to run after AcoesBotoesFormulario
-    ''' has set the mode. btnDesabilitar is not tied to any profile flag here.
+    ''' has set the mode. btnDesabilitar follows PerfilEditar in AcoesBotoesFormulario.
     ''' </summary>
     Sub verificarPermissoes()
         Try
@@ -391,9 +391,10 @@ Public Class frm_operadores_cadastro
 
             If opcao = OperacoesFormularioEnum.ALTERAR Then
                 Dim dr As DataRow = grdViewListaOperdores.GetFocusedDataRow()
-                ' This checks the row count of the whole table, not whether a row is focused.
-                If dr.Table.Rows.Count <= 0 Then
+                ' This checks that a data row is focused and that its table has rows.
+                If IsNothing(dr) OrElse dr.Table.Rows.Count <= 0 Then
                     MsgBox("Selecionar pelo menos um registro para editar!")
+                    AcoesBotoesFormulario(OperacoesFormularioEnum.INSERIR)
                     Exit Sub
                 End If
                 cadastro.Operadores.IdLoja = idLojaCadastro
