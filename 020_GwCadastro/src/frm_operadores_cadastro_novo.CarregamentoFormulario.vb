@@ -289,12 +289,13 @@ Partial Public Class frm_operadores_cadastro_novo
             End If
             ' Separate If, checked after the toggle above; acaoFormulario is then INSERIR or
             ' CANCELAR unless it was ALTERAR on entry, so this only runs from edit mode, and it
-            ' leaves acaoFormulario as ALTERAR.
+            ' sets acaoFormulario to CANCELAR.
             If Me.acaoFormulario = OperacoesFormularioEnum.ALTERAR Then
                 'limpa codigo operador
                 txtCodigoOperador.Text = ""
                 'limpa outros campos do formulario
                 LimparCampos()
+                AcoesBotoesFormulario(OperacoesFormularioEnum.CANCELAR)
             End If
 
         Catch ex As Exception
