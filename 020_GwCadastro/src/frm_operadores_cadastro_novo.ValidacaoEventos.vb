@@ -397,10 +397,10 @@ Partial Public Class frm_operadores_cadastro_novo
     Private Sub btnCamera_Click(sender As Object, e As EventArgs) Handles btnCamera.Click
         Try
             Dim CameraDialog As New DevExpress.XtraEditors.Camera.TakePictureDialog
-            ' The dialog result is not checked. The picture takes CameraDialog.Image however the
-            ' dialog was closed.
-            CameraDialog.ShowDialog()
-            pctFotoFuncionario.Image = CameraDialog.Image
+            ' The picture takes CameraDialog.Image only when the dialog is closed with OK.
+            If CameraDialog.ShowDialog() = DialogResult.OK Then
+                pctFotoFuncionario.Image = CameraDialog.Image
+            End If
 
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CType(0, CytaRio.ModuloSistema), True)
