@@ -49,6 +49,9 @@ Public Class frm_operadores_cadastro_senha
             lblEmpresa.Caption = licenca.Cliente(0).DadosFiscais.Fantasia
 
             VerificarSenhaCadastrada()
+            If Me.IsDisposed Then
+                Exit Sub
+            End If
             Limparcampos()
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex)
@@ -115,7 +118,7 @@ Public Class frm_operadores_cadastro_senha
 
             If acaoFormulario = OperacoesFormularioEnum.INSERIR Then
                 cadastro.Operadores.AlterarSenhaUsuario(False)
-                GravarLog("O operador " & NomeOperadorLogado & ", inseriu a senha para o operador de código " & CodigoOperadorCadastrado, OperacoesFormularioEnum.ALTERAR, CodigoOperadorCadastrado)
+                GravarLog("O operador " & NomeOperadorLogado & ", inseriu a senha para o operador de código " & CodigoOperadorCadastrado, OperacoesFormularioEnum.INSERIR, CodigoOperadorCadastrado)
                 MsgBox("Senha gravada com sucesso!", vbInformation, "Gw")
                 AcoesBotoesFormulario(OperacoesFormularioEnum.ALTERAR)
             End If
@@ -137,6 +140,7 @@ Public Class frm_operadores_cadastro_senha
             If cadastro.Operadores.CarregaDadosOperador(OpcaoConsultaOPeradorEnum.CODIGO) = False Then
                 MsgBox("Erro! Não foi possível obter dados do operador!", vbCritical, "Gw")
                 Fechar()
+                Exit Sub
             End If
             Dim senha As String = cadastro.Operadores.SenhaOperador
             If senha = "" Then
@@ -250,7 +254,7 @@ Public Class frm_operadores_cadastro_senha
                 Return False
             End If
 
-            If Trim(txtSenhaNova.Text) <> Trim(txtconfirmaSenha.Text) Then
+            If Not String.Equals(txtSenhaNova.Text, txtconfirmaSenha.Text, StringComparison.Ordinal) Then
                 MsgBox("A senha e confirmação estão diferentes!", vbExclamation, "Gw")
                 txtSenhaNova.Focus()
                 Return False
@@ -286,6 +290,7 @@ Public Class frm_operadores_cadastro_senha
             Return True
 
         Catch ex As Exception
+            utilitarios.GravaErroGeral(ex, , True)
             Return False
         End Try
 
