@@ -253,8 +253,8 @@ Partial Public Class frm_operadores_perfil
                 Me.licenca.AlteraDadosEmpresa(idLojaCadastro)
 
                 'GRAVA UMA MENSAGEM NO LOG
-                GravarLog("O Operador " & cadastro.Operadores.NomeCompleto & " inseriu o perfil de " & cboNomePerfil.Text & ".", _
-                                OperacoesFormularioEnum.INSERIR, cadastro.Operadores.PerfilCadastro.IdPerfilReferenteLog, CodigoTransacao)
+                GravarLog("O Operador " & cadastro.Operadores.NomeCompleto & If(acao = OperacoesFormularioEnum.ALTERAR, " alterou", " inseriu") & " o perfil de " & cboNomePerfil.Text & ".", _
+                                If(acao = OperacoesFormularioEnum.ALTERAR, OperacoesFormularioEnum.ALTERAR, OperacoesFormularioEnum.INSERIR), cadastro.Operadores.PerfilCadastro.IdPerfilReferenteLog, CodigoTransacao)
             Catch ex As Exception
                 lblStatusGravacao.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
                 Me.Enabled = True
