@@ -52,9 +52,9 @@ Partial Public Class frm_operadores_perfil
 
                 ' With Option Compare Text and the & operator, the date becomes text in the
                 ' current culture and the time is appended to it. The window runs from midnight of
-                ' the start date to 23:59:00 of the end date.
+                ' the start date to 23:59:59 of the end date.
                 cadastro.Operadores.PerfilCadastro.DataInicioHistorico = dtpDataInicialHistorico.DateTime.Date & " 00:00:00"
-                cadastro.Operadores.PerfilCadastro.DataFinalHistorico = dtpDataFinalHistorico.DateTime.Date & " 23:59:00"
+                cadastro.Operadores.PerfilCadastro.DataFinalHistorico = dtpDataFinalHistorico.DateTime.Date & " 23:59:59"
                 ' Clearing the source first makes the grid drop the previous result before the new
                 ' one is bound.
                 tlGrdControlHistorico.DataSource = Nothing
@@ -104,8 +104,8 @@ Partial Public Class frm_operadores_perfil
                 "Permitir Acesso a Markup", "Permitir Acesso a Controle de Aporte/Empréstimo", "Permitir Acesso a Compensar Contas",
                 "Permitir Acesso a Ponto de Equilíbrio", "Permitir Acesso a Conciliação de Caixa", "Permitir Acesso ao Lançamento de Crédito/Débito",
                 "Permitir Acesso ao Visualizar Todos os Vendedores", "Permitir Acesso ao gestor de Boletos", "Permitir Acesso ao Gestor de Cobranças",
-                "Permitir Acesso ao Calendário", "Permitir Acesso ao Gestor Gw, Permitir Acesso a Valores", "Permitir Acesso Gestor App/Ecommerce",
-                "Permitir Acesso Receitas X Desopesas Realizadas Ano", "Permitir Visualizar Todos os Orçamentos", "Permitir Visualizar Resumo, Permitir Acesso ao Gestor"
+                "Permitir Acesso ao Calendário", "Permitir Acesso ao Gestor Gw", "Permitir Acesso a Valores", "Permitir Acesso Gestor App/Ecommerce",
+                "Permitir Acesso Receitas X Desopesas Realizadas Ano", "Permitir Visualizar Todos os Orçamentos", "Permitir Visualizar Resumo", "Permitir Acesso ao Gestor"
 
                     Select Case colunas
                         Case "gravar", "editar", "excluir"
