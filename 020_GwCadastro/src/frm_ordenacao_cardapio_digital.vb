@@ -178,6 +178,9 @@ Public Class frm_ordenacao_cardapio_digital
                             Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo).ToString))
                                 e.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Default
                                 e.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.ZoomInside
+                                Using img As Image = Image.FromStream(ms)
+                                    e.Image = New Bitmap(img)
+                                End Using
                             End Using
                         End Using
 
@@ -187,7 +190,9 @@ Public Class frm_ordenacao_cardapio_digital
                             Using ms As New System.IO.MemoryStream(wc.DownloadData(utilitarios.CaminhoCompletoServidorWamp & dr(campo).ToString))
                                 e.ImageToTextAlignment = DevExpress.XtraEditors.TileControlImageToTextAlignment.Default
                                 e.ImageScaleMode = DevExpress.XtraEditors.TileItemImageScaleMode.ZoomInside
-                                e.Image = Image.FromStream(ms)
+                                Using img As Image = Image.FromStream(ms)
+                                    e.Image = New Bitmap(img)
+                                End Using
                             End Using
                         End Using
                 End Select
