@@ -107,7 +107,7 @@ Public Class frm_selecao_plano_conta_tree
                         .plano1 = strQuebra(0)
                         .plano2 = strQuebra(1)
                         If strQuebra.Length > 2 Then .plano3 = strQuebra(2)
-                        If strQuebra.Length > 3 Then .plano3 = strQuebra(3)
+                        If strQuebra.Length > 3 Then .plano4 = strQuebra(3)
                     End With
                 End If
 
