@@ -199,7 +199,7 @@ Public Class frm_setor_cardapio_tablet
     ''' has focus.
     ''' </summary>
     Private Sub frm_setor_cardapio_tablet_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Not txtSetorCadarpio.ContainsFocus Then
             Excluir()
         End If
 
