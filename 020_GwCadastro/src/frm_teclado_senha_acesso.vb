@@ -62,9 +62,10 @@ Public Class frm_teclado_senha_acesso
                 End If
                 operadores.IdLoja = idLoja
                 operadores.CarregaTodosArquivosBiometricosLocais()
-                statusBiometria = BiometriaPreenchidaEnum.BIOMETRIA_NAO_ENCONTRADA
+                statusBiometria = BiometriaPreenchidaEnum.AGUARDANDO
                 tmrBiometria.Enabled = True
                 tmrBiometria.Enabled = True
+                VerificaAcessoBiometria(True)
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -85,7 +86,10 @@ Public Class frm_teclado_senha_acesso
                     thLeitor.Start()
 
                 Case Else
-                    thLeitor.Start()
+                    If Not thLeitor.IsAlive Then
+                        thLeitor = New Threading.Thread(AddressOf VerificaBiometriaAtiva)
+                        thLeitor.Start()
+                    End If
             End Select
             tmrBiometria.Enabled = acionarTime
         Catch ex As Exception
@@ -139,7 +143,7 @@ Public Class frm_teclado_senha_acesso
             Dim encontrou As Boolean = False
             Dim ocorrenciaBiometria As String = ""
             utilitarios = New Funcoes
-            operadores = New cls_operadores
+            Dim operadores As New cls_operadores
             If IsNothing(configuracoes) Then
                 configuracoes = New Configuracao.Funcoes
                 configuracoes.ObterConfiguracao(0)
@@ -179,7 +183,7 @@ Public Class frm_teclado_senha_acesso
             End If
         Catch ex As Exception
             utilitarios.Biometria.FinalizaLeitor()
-            utilitarios = Nothing
+            utilitarios = New Funcoes
             statusBiometria = BiometriaPreenchidaEnum.FALHA_NA_LEITURA
         End Try
     End Sub
@@ -360,7 +364,9 @@ Public Class frm_teclado_senha_acesso
 
     Private Sub frm_teclado_senha_acesso_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         cancelamentoPeloOperador = True
-        e.Cancel = True
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+        End If
         Fechar()
     End Sub
 

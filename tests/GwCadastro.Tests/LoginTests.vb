@@ -32,6 +32,11 @@ Public Class LoginTests
         login.PerfilExcluir = False
         login.perfilGravar = False
         login.ativarBiometria = False
+        ' Its load reads the licence file (the settings' reader): the refusal goes to the thread-exception handler, as the
+        ' desktop's error dialog takes it, and the operator goes on behind it.
+        Dim recusas As New List(Of String)
+        Dim trata As Threading.ThreadExceptionEventHandler = Sub(s, e) recusas.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, trata
         Using janela As New OperaJanela(Of GwCadastro.frm_teclado_senha_acesso)(
             Sub(f)
                 Teclas.Pressiona(f, codigo.Select(Function(c) CStr(c)).ToArray())
@@ -41,9 +46,11 @@ Public Class LoginTests
                 If f.Visible Then Teclas.Campo(Of Button)(f, "btnFechar").PerformClick()
             End Sub)
             login.ShowDialog()
+            RemoveHandler Application.ThreadException, trata
             Assert.True(janela.Executou)
             If janela.Erro IsNot Nothing Then Throw janela.Erro
         End Using
+        Assert.All(recusas, Sub(m) Assert.StartsWith("Arquivo de licença não foi encontrado!", m))
         Return login
     End Function
 

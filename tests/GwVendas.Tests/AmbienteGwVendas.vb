@@ -217,14 +217,21 @@ Public NotInheritable Class AmbienteGwVendas
         login.PerfilExcluir = False
         login.perfilGravar = False
         login.ativarBiometria = False
+        ' Its load reads the licence file (the settings' reader): the refusal goes to the thread-exception handler, as the
+        ' desktop's error dialog takes it, and the operator goes on behind it.
+        Dim recusas As New List(Of String)
+        Dim trata As Threading.ThreadExceptionEventHandler = Sub(s, e) recusas.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, trata
         Using passos As New OperaJanela(Of GwCadastro.frm_teclado_senha_acesso)(
             Sub(f)
                 Teclas.Pressiona(f, codigo.Select(Function(c) CStr(c)).Concat({"ENTER"}).Concat(senha.Select(Function(c) CStr(c))).Concat({"ENTER"}).ToArray())
                 If f.Visible Then CType(Teclas.Controles(f).First(Function(c) c.Name = "btnFechar"), Button).PerformClick()
             End Sub)
             login.ShowDialog()
+            RemoveHandler Application.ThreadException, trata
             If passos.Erro IsNot Nothing Then Throw passos.Erro
         End Using
+        Xunit.Assert.All(recusas, Sub(m) Xunit.Assert.StartsWith("Arquivo de licença não foi encontrado!", m))
         operadores.CancelamentoPeloOperador = login.cancelamentoPeloOperador
         operadores.ConfirmacaoSenha = login.confirmacaoSenhaLogin
         operadores.UsuarioMasterAtivo = login.usuarioMasterAtivo
