@@ -33,6 +33,7 @@ Public Class frm_reparador
     Public Sub ReparacaoBancoDados()
         Try
             Dim resultado As Long = 0
+            Me.Enabled = False
 
             If Me.grdViewTb.RowCount > 0 Then
                 For n As Integer = 0 To Me.grdViewTb.RowCount - 1 Step 1
