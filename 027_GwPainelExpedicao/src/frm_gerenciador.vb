@@ -149,7 +149,7 @@ Public Class frm_gerenciador
                 txtNumeroControle.Text = ""
                 txtNumeroControle.Focus()
                 Exit Sub
-            ElseIf txtNumeroControle.Text <= 0 Then
+            ElseIf txtNumeroControle.Text <= 0 OrElse CDbl(txtNumeroControle.Text) <> Math.Floor(CDbl(txtNumeroControle.Text)) Then
                 MessageBox.Show("Numero do controle inválido!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtNumeroControle.Text = ""
                 txtNumeroControle.Focus()
