@@ -128,6 +128,7 @@ Partial Public Class Funcoes
                                         Retorno.TipoConexaoCopia = TipoConexaoImpressoraEnum.TCP
                                     End If
                                 Else
+                                    Retorno.PortaCopia = Retorno.PortaCopia.Replace("/", "\")
                                     Retorno.TipoConexaoCopia = TipoConexaoImpressoraEnum.RAW
                                 End If
 
@@ -157,6 +158,7 @@ Partial Public Class Funcoes
                                         Retorno.TipoConexaoContingencia = TipoConexaoImpressoraEnum.TCP
                                     End If
                                 Else
+                                    Retorno.PortaContingencia = Retorno.PortaContingencia.Replace("/", "\")
                                     Retorno.TipoConexaoContingencia = TipoConexaoImpressoraEnum.RAW
                                 End If
 
