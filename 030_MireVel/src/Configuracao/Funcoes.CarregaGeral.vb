@@ -754,15 +754,15 @@ Namespace Configuracao
 
                 Me.Geral.GerenteVirtualListagemTelefone = Me.Geral.GerenteVirtual.CarregaListaTelefones()
                 Me.Geral.AutoAtendimentoMesa = dtConfiguracao.Rows(0)("auto_atendimento_mesa")
-                Me.Geral.LiberarMesaMedianteValidacao = dtConfiguracao(0)("auto_atendimento_mesa_validacao")
+                Me.Geral.LiberarMesaMedianteValidacao = dtConfiguracao.Rows(0)("auto_atendimento_mesa_validacao")
 
-                Me.Geral.WhatsappGerencia = dtConfiguracao(0)("whatsapp_gerencia")
-                Me.Geral.DddWhatsGerencia = dtConfiguracao(0)("whatsapp_gerencia_ddd")
-                Me.Geral.TelefoneGerencia = dtConfiguracao(0)("whatsapp_gerencia_telefone")
+                Me.Geral.WhatsappGerencia = dtConfiguracao.Rows(0)("whatsapp_gerencia")
+                Me.Geral.DddWhatsGerencia = dtConfiguracao.Rows(0)("whatsapp_gerencia_ddd")
+                Me.Geral.TelefoneGerencia = dtConfiguracao.Rows(0)("whatsapp_gerencia_telefone")
 
                 '  cardapio_externo cardapio_caminho
-                Me.Geral.CardapioExterno = dtConfiguracao(0)("cardapio_externo")
-                Me.Geral.LinkCardapioEsterno = dtConfiguracao(0)("cardapio_caminho")
+                Me.Geral.CardapioExterno = dtConfiguracao.Rows(0)("cardapio_externo")
+                Me.Geral.LinkCardapioEsterno = dtConfiguracao.Rows(0)("cardapio_caminho")
 
                 ' The homologacao and nfce_homologacao values read from the database above are
                 ' discarded here. From this point only the two INI keys below can turn test mode
@@ -783,9 +783,9 @@ Namespace Configuracao
 
                 End If
 
-                Me.Geral.AutoAtendimentoNotificaTabletsBaixaNaMesa = dtConfiguracao(0)("auto_atendimento_notifica_baixa_na_mesa")
+                Me.Geral.AutoAtendimentoNotificaTabletsBaixaNaMesa = dtConfiguracao.Rows(0)("auto_atendimento_notifica_baixa_na_mesa")
 
-                Me.Geral.AtualizarVendasGwLive = dtConfiguracao(0)("atualizar_gwlife")
+                Me.Geral.AtualizarVendasGwLive = dtConfiguracao.Rows(0)("atualizar_gwlife")
 
                 Me.Geral.FocarTelaVenda = dtConfiguracao.Rows(0)("focar_tela_venda")
 
