@@ -55,9 +55,9 @@ Partial Public Class Funcoes
             Caixa.NfceBairroMult = dt.Rows(0)("bairro_mult")
             Caixa.NfceComplementeMult = dt.Rows(0)("complemento_mult")
             Caixa.NfceMunicipoMult = dt.Rows(0)("municipio_mult")
-            ' This replaces the value set from razao_nfce_mult earlier, so razao_mult is what
-            ' NFCeRazaoSocialMult keeps.
-            Caixa.NFCeRazaoSocialMult = dt.Rows(0)("razao_mult")
+            ' NFCeRazaoSocialMult keeps the value from razao_nfce_mult; razao_mult goes to
+            ' NFCeRazaoMult.
+            Caixa.NFCeRazaoSocialMult = dt.Rows(0)("razao_nfce_mult")
             Caixa.NFCeRazaoMult = dt.Rows(0)("razao_mult")
             Caixa.NfceEnderecoMult = dt.Rows(0)("endereco_mult")
             Caixa.NfceDadosMult = dt.Rows(0)("dados_mult")
