@@ -211,6 +211,7 @@ Public Class cls_geral
     Private _gerenteVirtualEsperaBalcao As Integer
     Private _gerenteVirtualAgrupamento As Integer
     Private _gerenteVirtualCancelamentoLancamento As Integer
+    Private _gerenteVirtualCancelamentoAgrupamento As Integer
     Private _gerenteVirtualDesconto As Integer
     Private _gerenteVirtualSemServico As Integer
     Private _gerenteVirtualDesagrupamento As Integer
@@ -1856,10 +1857,10 @@ Public Class cls_geral
     End Property
     Public Property GerenteVirtualCancelamentoAgrupamento As Boolean
         Get
-            Return _gerenteVirtualCancelamentoLancamento = 1
+            Return _gerenteVirtualCancelamentoAgrupamento = 1
         End Get
         Set(ByVal value As Boolean)
-            _gerenteVirtualCancelamentoLancamento = IIf(value, 1, 0)
+            _gerenteVirtualCancelamentoAgrupamento = IIf(value, 1, 0)
         End Set
     End Property
     Public Property GerenteVirtualAgrupamento As Boolean
