@@ -506,8 +506,7 @@ Namespace Gw
         End Function
         ''' <summary>
         ''' Returns True only when the reply carries 009-000 = "0", and only then is the operation
-        ''' logged. Any other status returns False. A missing status keeps whatever an earlier reply
-        ''' left in Linhas.
+        ''' logged. Any other status returns False. A missing status is treated as not approved.
         ''' </summary>
         Public Function StartPayment(valorTef As Decimal, numeroControleSistema As Double, Optional numeroDocFiscal As String = "", Optional tipoTransacao As String = "", Optional qtdParcelas As Integer = 0, Optional tipoParcelamento As String = "") As Boolean
             Try
@@ -666,6 +665,7 @@ Namespace Gw
                 Me.ExcluiArquivoResp()
 
                 Me.AguardaResposta(False, "\IntPos.001")
+                Linhas._009StatusTransacao = ""
                 Me.TratamentoArquivoTef("\IntPos.001")
                 Me.ExcluiArquivoResp()
 
@@ -754,7 +754,7 @@ Namespace Gw
                 Me.LimpaDiretorioReq()
                 Me.ExcluiArquivoResp()
                 Me.ExcluirArquivoTempReq()
-                _conteudo = "000-000 = " & "CNF" & vbCrLf
+                _conteudo = "000-000 = " & If(desfazer, "NCN", "CNF") & vbCrLf
 
                 _conteudo &= "001-000 = " & _numeroOperacao & vbCrLf
 
@@ -782,7 +782,9 @@ Namespace Gw
                 Me.ExcluiArquivoResp()
 
                 'finaliza operacao tef
-                Me.FinalizaOperacaoTefLog()
+                If Not desfazer Then
+                    Me.FinalizaOperacaoTefLog()
+                End If
 
                 Return True
 
