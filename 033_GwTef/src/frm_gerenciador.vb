@@ -13,6 +13,8 @@ Public Class frm_gerenciador
 
     Public OperacaoTef As OperacaoTefEnum
 
+    Private terminalAtivo As Boolean = False
+
     ''' <summary>
     ''' True only after a sale is approved and confirmed; callers read it once the form is hidden.
     ''' </summary>
@@ -41,6 +43,10 @@ Public Class frm_gerenciador
 
             AtivacaoATV()
 
+            If Not terminalAtivo Then
+                Exit Sub
+            End If
+
             VerificaOperacoes()
 
         Catch ex As Exception
@@ -59,14 +65,16 @@ Public Class frm_gerenciador
                 ' This case and VENDA_AVULSA add nothing beyond the activation already done in
                 ' NovoFormLoad.
                 Case OperacaoTefEnum.ABERTURA_SISTEMA
+                    Fechar()
 
                 Case OperacaoTefEnum.ATIVACAO
-                    AtivacaoATV()
+                    Fechar()
 
                 Case OperacaoTefEnum.VENDA
                     CRT()
 
                 Case OperacaoTefEnum.VENDA_AVULSA
+                    Fechar()
 
             End Select
 
@@ -142,12 +150,16 @@ Public Class frm_gerenciador
     Private Sub AtivacaoATV()
         Try
 
+            terminalAtivo = False
+
             EscreveParaUsuario("Ativando o Tef Aguarde...")
 
             If Tef.Activate Then
+                terminalAtivo = True
                 EscreveParaUsuario("Tef Ativo com sucesso...")
             Else
                 EscreveParaUsuario("Erro na Ativação do Tef...")
+                Fechar()
             End If
 
         Catch ex As Exception
@@ -165,7 +177,7 @@ Public Class frm_gerenciador
 
             ' Spins until 15000 ms have passed since the call, then enables the close button;
             ' returns at once if it is already enabled.
-            If btnFechar.Enabled Then
+            If CBool(Me.Invoke(New Func(Of Boolean)(Function() btnFechar.Enabled))) Then
                 Exit Sub
             End If
 
@@ -175,7 +187,7 @@ Public Class frm_gerenciador
                 dataAtual = Now
 
                 If dataAtual.Subtract(dataIncio).TotalMilliseconds > 15000 Then
-                    btnFechar.Enabled = True
+                    Me.Invoke(New Action(Sub() btnFechar.Enabled = True))
                     Exit While
                 End If
 
@@ -221,7 +233,11 @@ Public Class frm_gerenciador
     Private Sub GravaErro(exErro As Exception)
         Try
 
-            EscreveParaUsuario(exErro.Message)
+            lblStatus.Text = exErro.Message
+
+            Application.DoEvents()
+
+            System.Threading.Thread.Sleep(500)
 
             Fechar()
         Catch ex As Exception
