@@ -55,7 +55,7 @@ Partial Public Class Vendas
                     financeiro_fechamentos = Dt.Rows(i)("numero_abertura")
                 End If
 
-                Dt1 = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_abertura_caixa where idloja='" & Dt.Rows(i)("idloja") & "' and numero_fechamento='" & Dt.Rows(i)("numero_abertura") & "'", TipoConexaoBancoDados.Matriz, "", "evrafen")
+                Dt1 = utilitarios.ExecutaConsulta("select id from gw_abertura_caixa where idloja='" & Dt.Rows(i)("idloja") & "' and (numero_fechamento='" & Dt.Rows(i)("numero_abertura") & "'" & If(CLng(Dt.Rows(i)("numero_abertura")) = 0, " or (integracao=1 and numero_caixa=@caixa and datahoraabertura=@abertura)", "") & ")", {New MySql.Data.MySqlClient.MySqlParameter("@caixa", Dt.Rows(i)("numero_caixa")), New MySql.Data.MySqlClient.MySqlParameter("@abertura", Dt.Rows(i)("data_abertura"))}, "", "evrafen")
                 ' A session is created only when none exists for the store and number. Existing
                 ' sessions keep their details, and conciliado_data starts as data_base.
                 If Dt1.Rows.Count = 0 Then
