@@ -133,17 +133,17 @@ Partial Public Class Vendas
                                       & "',total_com_servico='" & utilitarios.FormataMoedaMysql(dt2.Rows(p).Item("total_produto")) _
                                       & "',numero_pessoas='" & 0 _
                                       & "',codigo_cliente='" & dt2.Rows(p).Item("codigo_cliente") _
-                                      & "',nome_cliente='" & NomeCliente _
-                                      & "',sobrenome_cliente='" & SobrenomeCliente _
-                                      & "',nome_completo_cliente='" & utilitarios.RemoveAcentuacao(NomeCliente & " " & SobrenomeCliente) _
-                                      & "',endereco='" & dt2.Rows(p).Item("endereco") _
-                                      & "',endereco_numero='" & dt2.Rows(p).Item("numero_end") _
-                                      & "',bairro='" & dt2.Rows(p).Item("bairro") _
-                                      & "',cidade='" & dt2.Rows(p).Item("cidade") _
-                                      & "',obs_endereco='" & dt2.Rows(p).Item("complemento_endereco") _
-                                      & "',ddd='" & dt2.Rows(p).Item("ddd") _
-                                      & "',telefone='" & dt2.Rows(p).Item("telefone") _
-                                      & "',cpf_cnpj='" & dt2.Rows(p).Item("cpf_cliente") _
+                                      & "',nome_cliente='" & EscapaTextoSqlAcumulado(NomeCliente) _
+                                      & "',sobrenome_cliente='" & EscapaTextoSqlAcumulado(SobrenomeCliente) _
+                                      & "',nome_completo_cliente='" & EscapaTextoSqlAcumulado(utilitarios.RemoveAcentuacao(NomeCliente & " " & SobrenomeCliente)) _
+                                      & "',endereco='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("endereco")) _
+                                      & "',endereco_numero='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("numero_end")) _
+                                      & "',bairro='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("bairro")) _
+                                      & "',cidade='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("cidade")) _
+                                      & "',obs_endereco='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("complemento_endereco")) _
+                                      & "',ddd='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("ddd")) _
+                                      & "',telefone='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("telefone")) _
+                                      & "',cpf_cnpj='" & EscapaTextoSqlAcumulado(dt2.Rows(p).Item("cpf_cliente")) _
                                       & "',mesa='" & dt2.Rows(p).Item("mesa") _
                                       & "' where id='" & dt3.Rows(0).Item("id") & "'", CytaRio.TipoConexaoBancoDados.MARIADB, , "evrafen")
 
@@ -201,12 +201,17 @@ Partial Public Class Vendas
             Inicializar()
             Dim operacao As New frm_dashboard_atualizar
             operacao.ShowDialog()
+            operacao.Dispose()
             operacao = Nothing
 
         Catch ex As Exception
-            Throw New Exception(ex.Message)
+            Throw
         End Try
     End Sub
+
+    Private Function EscapaTextoSqlAcumulado(ByVal valor As Object) As String
+        Return Convert.ToString(valor).Replace("\", "\\").Replace("'", "''")
+    End Function
 
 
 #End Region
