@@ -172,7 +172,7 @@ Partial Public Class Vendas
                     ' rows in order and count. A longer list fails here and triggers the restore
                     ' below. Example: a total of 100.00 and a share of 10.00 give
                     ' total_com_servico 110.00.
-                    valorBd = CDec(dtBack(i)("total"))
+                    valorBd = CDec(dtBack.Rows(i)("total"))
                     valor = listagem(i).valor
                     valorPost = valorBd + valor
                     utilitarios.RealizaConecaoMysqlDataTable("update gw_vendas set servico='" & utilitarios.FormataMoedaMysql(valor, 2, True) & "',total_com_servico='" & utilitarios.FormataMoedaMysql(valorPost, 2, True) & "',codigo_atendente='" & listagem(i).codigo_atendente & "',nome_atendente='" & EscapaTextoSql(listagem(i).nome_atendente) & "' where id='" & dtBack.Rows(i)("id") & "'", CytaRio.TipoConexaoBancoDados.evrafen, "", "evrafen")
