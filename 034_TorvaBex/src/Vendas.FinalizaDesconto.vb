@@ -401,7 +401,7 @@ Partial Public Class Vendas
                                                        "',acrescimo='" & utilitarios.FormataMoedaMysql(acrescimo, 2, True) &
                                                        "',total='" & utilitarios.FormataMoedaMysql(total, 2, True) &
                                                        "',total_com_servico='" & utilitarios.FormataMoedaMysql(totalComServico, 2, True) &
-                                                       "',desconto_manual='" & utilitarios.FormataMoedaMysql(desconto, 2, True) &
+                                                       "',desconto_manual='" & utilitarios.FormataMoedaMysql(desconto - CDbl(dtVendas.Rows(0)("desconto_automatico")), 2, True) &
                                                        "',servico='" & utilitarios.FormataMoedaMysql(servicoProduto, 2, True) &
                                                        "' where id='" & idProdutoAlteraDesconto & "'", TipoConexaoBancoDados.TipoMysql, "", "evrafen")
                         End If
