@@ -140,6 +140,8 @@ Partial Public Class Vendas
                             End With
                         Catch ex As Exception
                             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.CADASTRO)
+                            utilitarios.ExecutaConsulta("delete from gw_estoque_perdas where guid=@guid", {New MySql.Data.MySqlClient.MySqlParameter("@guid", guidPerda)}, "", "evrafen")
+                            Throw
                         End Try
 
                     End If
