@@ -129,6 +129,7 @@ Partial Public Class Vendas
             Dim db As New DataTable
             If inicio <= 0 Then Throw New Exception("Valor inicial inválido!")
             If final <= 0 Then Throw New Exception("Valor final inválido!")
+            If inicio > final Then Throw New Exception("Valor inicial maior que o valor final!")
             If codigoOperador <= 0 Then Throw New Exception("Valor inicial inválido!")
 
 
