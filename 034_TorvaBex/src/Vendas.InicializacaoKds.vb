@@ -259,6 +259,7 @@ Partial Public Class Vendas
                 RaiseEvent AtualizaStatus(100, 100, String.Format("Selecionando faturamento acumulado da loja {0}...", dw("idloja")))
                 Dim dtFaturamentoAcumulado As DataTable = utilitarios.RealizaConecaoMysqlDataTable(String.Format("SELECT idloja,numero_fechamento FROM gw_caixa_detalha_acumulado WHERE idloja={0} group by numero_fechamento", dw("idloja")), 0, "", "evrafen")
                 Dim listRow As New List(Of DataRow)
+                i = 0
                 For Each dwMov As DataRow In dtMovAcumulado.Rows
                     RaiseEvent AtualizaStatus(dtMovAcumulado.Rows.Count, i, "Separando fechamentos...")
                     ' An opening counts as already closed when a detail row has the same number in
