@@ -277,8 +277,9 @@ Public Class frm_cadastro_editar_grupo_subgrupo
 
     'Encerra o formulário
     Private Sub frm_cadastro_editar_grupo_subgrupo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. Fechar hides the form instead, so the same instance is kept
+        ' Closing by the user is cancelled. Fechar hides the form instead, so the same instance is kept
         ' and shown again later.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
