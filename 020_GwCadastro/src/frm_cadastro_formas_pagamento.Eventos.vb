@@ -80,8 +80,9 @@ Partial Public Class frm_cadastro_formas_pagamento
     End Sub
 
     Private Sub frm_cadastro_formas_pagamento_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close request, including the title-bar button, is cancelled here and handed to
+        ' Every close by the user, including the title-bar button, is cancelled here and handed to
         ' Fechar, so all closes go through the same routine as Esc and the Sair button.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
