@@ -516,8 +516,9 @@ Public Class frm_cadastro_grupo_subgrupo
     End Sub
 
     Private Sub frm_cadastro_grupo_subgrupo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the instance stays alive for reuse; leaving goes through
+        ' Closing by the user is cancelled, so the instance stays alive for reuse; leaving goes through
         ' Fechar, which only hides the form after the operator confirms.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Fechar()
     End Sub
