@@ -149,9 +149,10 @@ Partial Public Class frm_cadastro_grupo_subgrupo_ecommerce
     End Sub
 
     Private Sub frm_cadastro_grupo_subgrupo_ecommerce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The close request is always cancelled here, so the title-bar close button, Escape and
+        ' A close by the user is cancelled here, so the title-bar close button, Escape and
         ' btnVoltar all end up in Fechar, and only Fechar decides whether the form actually goes
         ' away.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
