@@ -430,9 +430,10 @@ Public Class frm_cadastro_imposto_codigo_cest
         If Me.Visible = True Then NovoFormLoad()
     End Sub
     Private Sub frm_cadastro_imposto_codigo_cest_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the form is only ever hidden and the same instance is
+        ' Closing by the user is cancelled, so the form is only ever hidden and the same instance is
         ' reused. Fechar hides it after the operator confirms; removing this line would dispose
         ' the form on the first close.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
