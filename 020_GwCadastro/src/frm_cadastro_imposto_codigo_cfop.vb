@@ -441,8 +441,9 @@ Public Class frm_cadastro_imposto_codigo_cfop
     End Sub
 
     Private Sub frm_cadastro_imposto_codigo_cfop_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the form is only ever hidden, never disposed. Fechar
+        ' Closing by the user is cancelled, so the form is only ever hidden, never disposed. Fechar
         ' decides whether to hide it after asking the user.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
