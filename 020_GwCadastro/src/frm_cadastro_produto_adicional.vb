@@ -785,9 +785,10 @@ Public Class frm_cadastro_produto_adicional
     End Sub
 
     Private Sub frm_cadastro_produtos_adicionais_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled and handed to Fechar, which only hides the form. The same
+        ' Closing by the user is cancelled and handed to Fechar, which only hides the form. The same
         ' instance is hidden and shown again rather than disposed, so its state survives between
         ' uses.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Fechar()
     End Sub
