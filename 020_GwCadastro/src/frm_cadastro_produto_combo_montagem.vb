@@ -811,8 +811,9 @@ Public Class frm_cadastro_produto_combo_montagem
         End If
     End Sub
     Private Sub frm_cadastro_produto_combo_montagem_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled and Fechar only hides the form. The same instance, with its
+        ' Closing by the user is cancelled and Fechar only hides the form. The same instance, with its
         ' store, operator and profile fields, outlives each visit.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
