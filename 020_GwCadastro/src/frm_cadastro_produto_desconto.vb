@@ -608,9 +608,10 @@ Public Class frm_cadastro_produto_desconto
     End Sub
 
     Private Sub frm_cadastro_produto_desconto_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. Fechar only hides the form after confirmation, so the
+        ' Closing by the user is cancelled. Fechar only hides the form after confirmation, so the
         ' instance, its grid columns and its shared cadastros state live on and are reused the
         ' next time it is shown.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
