@@ -691,8 +691,9 @@ Public Class frm_cadastro_produto_obrigatorio
         End If
     End Sub
     Private Sub frm_cadastro_produto_obrigatorio_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. Fechar only hides the form after the operator confirms, so
+        ' Closing by the user is cancelled. Fechar only hides the form after the operator confirms, so
         ' the instance is not disposed here.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Call Fechar()
     End Sub
