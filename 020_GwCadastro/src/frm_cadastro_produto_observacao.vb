@@ -394,8 +394,9 @@ Public Class frm_cadastro_produto_observacao
     End Sub
 
     Private Sub frm_cadastro_produto_observacao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. The form only ever hides, through Fechar, so the same
+        ' Closing by the user is cancelled. The form only ever hides, through Fechar, so the same
         ' instance and its field values survive to the next time it is shown.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
