@@ -628,8 +628,9 @@ Public Class frm_cadastro_produto_ordenacao
     End Sub
 
     Private Sub frm_cadastro_produto_ordenacao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Closing is always cancelled. Fechar only hides the form after the operator confirms, so
+        ' Closing by the user is cancelled. Fechar only hides the form after the operator confirms, so
         ' the same instance and its state survive for the next show.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
