@@ -784,8 +784,9 @@ Public Class frm_cadastro_produto_pizza_montagem
     End Sub
 
     Private Sub frm_cadastro_produto_pizza_montagem_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The form is never closed from here; closing is turned into the same confirm-and-hide as
+        ' A close by the user is turned into the same confirm-and-hide as
         ' Esc and Voltar.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
