@@ -495,8 +495,9 @@ Public Class frm_cadastro_unidades
     End Sub
 
     Private Sub frm_cadastro_unidades_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the form is only ever hidden and the same instance is
+        ' Closing by the user is cancelled, so the form is only ever hidden and the same instance is
         ' reused. Fechar decides whether to hide, after asking when the form is visible.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
