@@ -50,9 +50,9 @@ Module mdl_eventos_form
                     If newDropPosition >= 0 Then
 
                         Dim count As Integer = targetDataRowList.Count - 1
-                        ' Going backwards while inserting at the same position keeps the moved
-                        ' rows in their original relative order.
-                        For i As Integer = count To 0 Step -1
+                        ' Inserting at the same position, first to last when moving down and last
+                        ' to first when moving up, keeps the moved rows in their original order.
+                        For i As Integer = If(newDropPosition < targetRowIndex, 0, count) To If(newDropPosition < targetRowIndex, count, 0) Step If(newDropPosition < targetRowIndex, 1, -1)
                             Dim targetDataRowOriginal As DataRow = targetDataRowList(i)
                             ' Copying into a new row brings each moved row back with RowState
                             ' Added. The original is detached, not marked deleted.
@@ -73,7 +73,7 @@ Module mdl_eventos_form
                     If newDropPosition >= 0 Then
 
                         Dim count As Integer = targetDataRowList.Count - 1
-                        For i As Integer = 0 To count
+                        For i As Integer = If(newDropPosition > targetRowIndex, count, 0) To If(newDropPosition > targetRowIndex, 0, count) Step If(newDropPosition > targetRowIndex, -1, 1)
                             Dim targetDataRowOriginal As DataRow = targetDataRowList(i)
                             Dim targetDataRowDuplicated As DataRow = table.NewRow()
                             targetDataRowDuplicated.ItemArray = targetDataRowOriginal.ItemArray
