@@ -728,8 +728,8 @@ Public Class frm_cardapio_digital_destaque
     End Sub
 
     ''' <summary>
-    ''' KeyPreview is on, so these shortcuts reach the form while any editor has focus, Delete
-    ''' included.
+    ''' KeyPreview is on, so these shortcuts reach the form while any editor has focus. Delete is
+    ''' left to the title, description and duration editors while one of them has focus.
     ''' </summary>
     Private Sub frm_cardapio_digital_slide_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
@@ -740,7 +740,7 @@ Public Class frm_cardapio_digital_destaque
             Gravar()
         End If
 
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Not (txtxTitulo.ContainsFocus Or txtDescricao.ContainsFocus Or spDuracao.ContainsFocus) Then
             DeletarProdutoDestaque()
         End If
 
