@@ -490,7 +490,7 @@ Public Class frm_cardapio_digital
         If e.KeyCode = Keys.F5 Then Call Gravar()
         If e.KeyCode = Keys.Escape Then Call Fechar()
         If e.KeyCode = Keys.F7 Then Call AbrirOrdenacao("MENU")
-        If e.KeyCode = Keys.Delete Then Call DeletaCadastro()
+        If e.KeyCode = Keys.Delete AndAlso Not cboMenu.ContainsFocus Then Call DeletaCadastro()
     End Sub
 
     Private Sub pieIconeDescricao_DoubleClick(sender As Object, e As EventArgs)
