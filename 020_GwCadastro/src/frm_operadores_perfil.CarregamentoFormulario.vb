@@ -425,11 +425,11 @@ Partial Public Class frm_operadores_perfil
                 "Permitir Acesso ao gestor de Boletos",
                 "Permitir Acesso ao Gestor de Cobranças",
                 "Permitir Acesso ao Calendário",
-                "Permitir Acesso ao Gestor Gw, Permitir Acesso a Valores",
+                "Permitir Acesso ao Gestor Gw", "Permitir Acesso a Valores",
                 "Permitir Acesso Gestor App/Ecommerce",
                 "Permitir Acesso Receitas X Desopesas Realizadas Ano",
                 "Permitir Visualizar Todos os Orçamentos",
-                "Permitir Visualizar Resumo, Permitir Acesso ao Gestor", "Comprar Pacote SMS"
+                "Permitir Visualizar Resumo", "Permitir Acesso ao Gestor", "Comprar Pacote SMS"
                     Select Case Index
                         Case "gravar", "editar", "excluir"
                             e.Handled = True
