@@ -134,4 +134,40 @@ Public Class QrCodeAppTests
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>The loose-number app with a start above its final is refused as the table's self-service is, and nothing is saved.</summary>
+    <Fact>
+    Public Sub NumeroAvulsoComInicioAcimaDoFinalERecusado()
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            Dim f = Tela(mensagens)
+            Preenche(f, "NUMERO AVULSO", "6", "5")
+            f.Gravar()
+            Assert.True(mensagens.Disse("Inicio é superior ao final,operação cancelada!"), mensagens.ToString())
+            Assert.False(mensagens.Disse("Operação concluída com sucesso!"))
+            Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_mobile_qrcode WHERE idloja=@p0", Loja).Rows.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The loose-number app's codes, saved after the table's self-service left SALAO and BAR in the hidden location and menu,
+    ''' are all removed by the bulk delete that reports them removed.
+    ''' </summary>
+    <Fact>
+    Public Sub ExclusaoDeTodosDoNumeroAvulsoRemoveOsCodigos()
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            Dim f = Tela(mensagens)
+            Preenche(f, "AUTO ATENDIMENTO MESA", "5", "6")
+            f.Gravar()
+            Preenche(f, "NUMERO AVULSO", "1", "2")
+            f.Gravar()
+            Dim vivos = Function() ambiente.Consulta("SELECT id FROM gw_mobile_qrcode WHERE excluido=0 AND idloja=@p0 AND aplicativo='NUMERO_AVULSO'", Loja).Rows.Count
+            Assert.Equal(2, vivos())
+            mensagens.Textos.Clear()
+            f.ExcluirTodosLocais(False)
+            Assert.True(mensagens.Disse("Operação concluída com sucesso!"), mensagens.ToString())
+            Assert.Equal(0, vivos())
+            f.Close()
+        End Using
+    End Sub
 End Class
