@@ -11,6 +11,7 @@ Public Class cls_controle_vendas_gerente_virtual
     Private _gerenteVirtualEsperaBalcao As Integer
     Private _gerenteVirtualAgrupamento As Integer
     Private _gerenteVirtualCancelamentoLancamento As Integer
+    Private _gerenteVirtualCancelamentoAgrupamento As Integer
     Private _gerenteVirtualDesconto As Integer
     Private _gerenteVirtualSemServico As Integer
     Private _gerenteVirtualDesagrupamento As Integer
@@ -146,10 +147,10 @@ Public Class cls_controle_vendas_gerente_virtual
     End Property
     Public Property GerenteVirtualCancelamentoAgrupamento() As Boolean
         Get
-            Return _gerenteVirtualCancelamentoLancamento = 1
+            Return _gerenteVirtualCancelamentoAgrupamento = 1
         End Get
         Set(value As Boolean)
-            _gerenteVirtualCancelamentoLancamento = IIf(value, 1, 0)
+            _gerenteVirtualCancelamentoAgrupamento = IIf(value, 1, 0)
         End Set
     End Property
     Public Property GerenteVirtualAgrupamento() As Boolean
