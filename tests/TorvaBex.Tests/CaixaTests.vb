@@ -19,7 +19,7 @@ Public Class CaixaTests
 
     Public Sub New()
         ambiente.LimpaLoja(Loja)
-        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_log"}
+        For Each tabela In {"gw_pagamento_caixa", "gw_cortesia", "gw_penduras", "gw_vendas_acumulado", "gw_log", "gw_estoque_perdas"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
         ambiente.CadastraConfiguracao(Loja, NumeroCaixa)
@@ -163,6 +163,21 @@ Public Class CaixaTests
         Assert.Equal(1.5D, relatorio.GetTotal(GwEnum.Enuns.CampoCalculo.ACRESCIMO, Loja, hoje.AddDays(-1), hoje))
         Assert.Equal(29.5D, relatorio.GetTotal(GwEnum.Enuns.CampoCalculo.TOTAL, Loja, hoje.AddDays(-1), hoje))
         Assert.Equal(0D, relatorio.GetTotal(GwEnum.Enuns.CampoCalculo.TOTAL, Loja, hoje.AddDays(1), hoje.AddDays(2)))
+    End Sub
+
+    ''' <summary>
+    ''' An item marked PERDA in the cancel dialog: its stock write-off reads the licence file again and stops. The caller gets
+    ''' that message, and no loss stays recorded without its write-off.
+    ''' </summary>
+    <Fact>
+    Public Sub PerdaDoItem_SemBaixaNoEstoqueNaoFicaGravada()
+        Dim vendas = VendaNoBalcao(1)
+        Dim item = ItemVendido()
+        Dim perda As New GwEnum.Model.gw_vendasModel With {.id = CInt(item("id")), .codigo_produto = CStr(item("codigo_produto")), .descricao_produto = CStr(item("descricao_produto")),
+                                                           .quantidade = 1, .unidade_venda = CStr(item("unidade_venda")), .status = "PERDA"}
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() vendas.GravaProdutoPerda({perda}.ToList(), "caiu no chao", Operador, "BRUNO LIMA", CInt(item("numero_pedido"))))
+        Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
+        Assert.Empty(ambiente.Consulta("SELECT id FROM gw_estoque_perdas WHERE idloja=@p0", Loja).Rows)
     End Sub
 
     ''' <summary>A job whose code reads the licence file again stops with its message and leaves the tables as they were.</summary>
