@@ -75,6 +75,18 @@ Public Class PainelExpedicaoTests
         End Using
     End Sub
 
+    ''' <summary>A pasted number with a fraction names no ticket: refused, and the order it would round to stays.</summary>
+    <Fact>
+    Public Sub NumeroComFracaoERecusado()
+        _ambiente.InserePedidoBalcao(Loja, 9827004, 22, False)
+        Using mensagens As New RespondeMensagens(), painel = NovoPainel("ANA")
+            painel.Controls.Find("txtNumeroControle", True).Single().Text = "21,6"
+            painel.RealizaExpedicao()
+            Assert.Contains("Numero do controle inválido!", mensagens.Textos.Last())
+            Assert.Equal(0, Convert.ToInt32(Pedido(9827004)("painel_pronto")))
+        End Using
+    End Sub
+
     ''' <summary>Clearing the history settles the kitchen's ready and new orders in the operator's name.</summary>
     <Fact>
     Public Sub LimpaHistoricoBaixaOsProntos()
