@@ -295,10 +295,9 @@ Partial Public Class frm_menu_fiscal
             DimensaoFormulario()
             OcultaOpcaoTab()
             CarregaOpcaoTipoDocumentoDownload()
-            ' This builds "01/<month>/<year>" from the current month. For month 3 the text is
-            ' "01/3/<year>". It means the first day of the month only when the current culture
-            ' reads the day first.
-            Me.dtDataInicial.EditValue = CDate("01/" & System.DateTime.Now.Month & "/" & System.DateTime.Now.Year)
+            ' The first day of the current month, built from its parts whatever the culture's
+            ' date order.
+            Me.dtDataInicial.EditValue = New Date(System.DateTime.Now.Year, System.DateTime.Now.Month, 1)
             ' Unlike the start date, this keeps the current time of day, so documents issued
             ' earlier today fall inside the range.
             Me.dtDataFinal.EditValue = System.DateTime.Now
