@@ -208,13 +208,13 @@ Partial Public Class frm_delivery_pedido_realizados
             OcultaBtnTerminalLancamento()
 
             tabGeral.SelectedTabPageIndex = 0
-            ' The string is parsed with the current culture, so this yields the first of the
-            ' current month only where dates read day/month/year. AddMonths(1) then AddDays(-1)
-            ' gives that month's last day; in a leap year, February ends on the 29th.
-            dataInicialCalendario = CDate(1 & "/" & Date.Now.Month & "/" & Date.Now.Year)
+            ' The first of the current month, built from its parts whatever the culture's date
+            ' order. AddMonths(1) then AddDays(-1) gives that month's last day; in a leap year,
+            ' February ends on the 29th.
+            dataInicialCalendario = New Date(Date.Now.Year, Date.Now.Month, 1)
             ' AddDays receives the string "-1", which Visual Basic converts to the Double -1, so
             ' this steps back exactly one day.
-            dataFinalCalendario = CDate(1 & "/" & Date.Now.Month & "/" & Date.Now.Year).AddMonths(1).AddDays("-" & 1)
+            dataFinalCalendario = New Date(Date.Now.Year, Date.Now.Month, 1).AddMonths(1).AddDays("-" & 1)
 
             ' The scheduler is limited to the first through the last day of the month that is
             ' shown, so it cannot scroll outside the month whose orders were loaded.
