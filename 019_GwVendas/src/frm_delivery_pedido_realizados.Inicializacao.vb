@@ -18,17 +18,17 @@ Partial Public Class frm_delivery_pedido_realizados
     Public ddd As Integer = 0
     Public telefone As String = ""
     ''' <summary>
-    ''' The string is parsed with the current culture, so this gives the first day of the current
-    ''' month only where dates are read day first. The value is fixed when the form is created and
-    ''' does not roll over if the form stays open into the next month.
+    ''' The first day of the current month, built from its parts whatever the culture's date
+    ''' order. The value is fixed when the form is created and does not roll over if the form
+    ''' stays open into the next month.
     ''' </summary>
-    Public dataInicialCalendario As Date = CDate(1 & "/" & Date.Now.Month & "/" & Date.Now.Year)
+    Public dataInicialCalendario As Date = New Date(Date.Now.Year, Date.Now.Month, 1)
     ''' <summary>
     ''' The string "-" &amp; 1 is converted to -1, so this is the last day of the current month. For
     ''' March: 01/03 plus one month is 01/04, minus one day is 31/03. For February in a leap year it
     ''' is 29/02.
     ''' </summary>
-    Public dataFinalCalendario As Date = CDate(1 & "/" & Date.Now.Month & "/" & Date.Now.Year).AddMonths(1).AddDays("-" & 1)
+    Public dataFinalCalendario As Date = New Date(Date.Now.Year, Date.Now.Month, 1).AddMonths(1).AddDays("-" & 1)
 
     Dim campoFocado As Boolean = False
 
