@@ -78,4 +78,18 @@ Public Class TouchQuantidadeTests
             Assert.Empty(vigia.Abertas)
         End Using
     End Sub
+
+    ''' <summary>The keypad's back key with part of the quantity selected deletes that part only: 125 with the 2 selected gives 15.</summary>
+    <Fact>
+    Public Sub TecladoDeQuantidade_VoltarApagaSoOSelecionado()
+        AmbienteGwVendas.CarregaSistema(ambiente, Loja, NumeroCaixa)
+        Using tela As New frm_teclado_touch_qtd_produto()
+            tela.NovoFormLoad("125")
+            tela.Show()
+            tela.txtQuantidade.SelectionStart = 1
+            tela.txtQuantidade.SelectionLength = 1
+            Teclas.Pressiona(Teclas.Campo(Of Form)(tela, "teclaLocal"), "VOLTAR")
+            Assert.Equal("15", tela.txtQuantidade.Text)
+        End Using
+    End Sub
 End Class
