@@ -146,10 +146,11 @@ Public Class MesasTests
         End Using
     End Sub
 
-    ''' <summary>Moves seat 2 of table 5 to the table destino; returns what the screen said (TransferePosicao is False each time).</summary>
-    Private Shared Function TransferePosicao(destino As String) As RespondeMensagens
+    ''' <summary>Moves seat 2 of table 5 to the table destino (option 1: to the seat destino); returns what the screen said (TransferePosicao is False each time).</summary>
+    Private Shared Function TransferePosicao(destino As String, Optional opcao As Integer = 0) As RespondeMensagens
         Using tela As New frm_transferencia_posicao_mesa()
             tela.NovaTransferencia()
+            Teclas.Campo(Of DevExpress.XtraEditors.RadioGroup)(tela, "optOpcao").SelectedIndex = opcao
             Teclas.Campo(Of Control)(tela, "txtMesa").Text = "5"
             Teclas.Campo(Of Control)(tela, "txtPosicao").Text = "2"
             Teclas.Campo(Of Control)(tela, "txtDestino").Text = destino
@@ -165,6 +166,14 @@ Public Class MesasTests
     <Fact>
     Public Sub TransferirPosicaoParaAMesmaMesa_Recusa()
         Assert.True(TransferePosicao("5").Disse("Mesa de origem e destino não podem ser iguais!"))
+    End Sub
+
+    ''' <summary>Seat 2 of table 5 changed to seat 5 (the position option): a seat number equal to the table's is no same origin and destination.</summary>
+    <Fact>
+    Public Sub AlterarPosicaoParaONumeroDaMesa_Segue()
+        Dim mensagens = TransferePosicao("5", opcao:=1)
+        Assert.False(mensagens.Disse("Mesa de origem e destino não podem ser iguais!"), mensagens.ToString())
+        Assert.True(Licenca(mensagens), mensagens.ToString())
     End Sub
 
     ''' <summary>Saves the floor plan for the range inicio..final; returns what the screen said.</summary>
