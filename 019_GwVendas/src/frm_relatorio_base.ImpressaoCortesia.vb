@@ -54,7 +54,7 @@ Partial Public Class frm_relatorio_base
 
             strImprime = strImprime & strTotalDia
 
-            For i As Integer = 0 To (grdViewRelatorio.RowCount - 1) 'colocado o menos um para não dar -1
+            For i As Integer = 0 To (grdViewRelatorio.DataRowCount - 1) 'colocado o menos um para não dar -1
 
                 ' The row level only changes when the parent is a group row, so otherwise the
                 ' previous row's level is kept.
