@@ -102,7 +102,7 @@ Partial Public Class frm_relatorio_base
             Else
                 ' Each row looks up its parent group row, so group and subgroup changes are
                 ' handled before the row itself is printed.
-                For l As Integer = 0 To grdViewRelatorio.RowCount - 1
+                For l As Integer = 0 To grdViewRelatorio.DataRowCount - 1
                     RowIndexAnterior = grdViewRelatorio.GetParentRowHandle(l)
 
                     If grdViewRelatorio.IsGroupRow(RowIndexAnterior) Then
