@@ -110,7 +110,7 @@ Partial Public Class frm_relatorio_base
 
                 'possui agrupamento
                 'varre a tabela para listar os dados pelos grupos
-                For i = 0 To grdViewRelatorio.RowCount - 1
+                For i = 0 To grdViewRelatorio.DataRowCount - 1
 
                     ' The parent of a data row is its innermost group row. Level 1 means two
                     ' grouping levels (group and subgroup), and level 0 means a single grouping
