@@ -79,7 +79,7 @@ Partial Public Class frm_relatorio_base
 
             ' i is used as a row handle. Rows for which GetDataRow returns Nothing print nothing
             ' below; they only take part in the group checks.
-            For i As Integer = 0 To grdViewRelatorio.RowCount - 1
+            For i As Integer = 0 To grdViewRelatorio.DataRowCount - 1
                 If ImprimeTotalMercadoria = True Then
                     ' A data row's parent is its innermost group row. Level 1 means two grouping
                     ' levels (group and subgroup); level 0 means a single level.
