@@ -351,7 +351,7 @@ Partial Public Class frm_relatorio_base
                 Titulo = Tamanho & Space(espaco1) & Space(espaco2) & "Valor" & Space(espaco3) & "%" & vbNewLine
                 cabecalhoRelatorio &= Titulo
 
-                For indice = 0 To grdViewRelatorio.RowCount - 1
+                For indice = 0 To grdViewRelatorio.DataRowCount - 1
 
                     ' A parent handle that is not a group row leaves IndiceTotalDOB at its
                     ' previous value, so the level seen for the last group row keeps steering
