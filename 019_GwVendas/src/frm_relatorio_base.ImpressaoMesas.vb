@@ -64,7 +64,7 @@ Partial Public Class frm_relatorio_base
             ' total are right-aligned, with their padding placed before the value.
             conteudo &= "Cód Prod" & Space(vet_complemento(0)) & "Desc Prod" & Space(vet_complemento(1)) & Space(vet_complemento(2)) & "Qtd" & Space(vet_complemento(3)) & "Total Prod" & vbNewLine
 
-            For i As Integer = 0 To grdViewRelatorio.RowCount - 1
+            For i As Integer = 0 To grdViewRelatorio.DataRowCount - 1
                 ' Rows with no data row behind them are skipped. They add nothing to the totals.
                 If Not IsNothing(grdViewRelatorio.GetDataRow(i)) Then
 
