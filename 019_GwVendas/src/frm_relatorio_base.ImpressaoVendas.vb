@@ -71,9 +71,9 @@ Partial Public Class frm_relatorio_base
 
                 Dim MostraTotalItem As Boolean = False
 
-                ' RowCount counts the rows the view currently shows, in its current order, group
-                ' rows included.
-                For i As Integer = 0 To grdViewRelatorio.RowCount - 1
+                ' i is a data row handle, so the loop runs over every data row (DataRowCount),
+                ' those of collapsed groups too.
+                For i As Integer = 0 To grdViewRelatorio.DataRowCount - 1
                     ' GetDataRow returns Nothing for grid group rows, so only data rows are
                     ' printed and totalled.
                     If Not IsNothing(grdViewRelatorio.GetDataRow(i)) Then
