@@ -386,12 +386,12 @@ Public Class cls_ncm_ipbt
             Loop Until linha_arquivo Is Nothing
             Finally
                 stream_Ler.Close()
+                _manual = True
             End Try
             'GRAVA TAMBÉM UM ÚLTIMO REGISTRO INCOMPLETO DA TABELA
             If insert_ibptvalores <> "" Then
                 utilitarios.RealizaConecaoMysqlDataTable(insert_ibpt & insert_ibptvalores, CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
             End If
-            _manual = True
             If File.Exists(Application.StartupPath & "\Temp\ncm.csv") Then
                 File.Delete(Application.StartupPath & "\Temp\ncm.csv")
             End If
@@ -627,8 +627,8 @@ Public Class cls_ncm_ipbt
             Loop Until linha_arquivo Is Nothing
             Finally
                 stream_Ler.Close()
+                _manual = True
             End Try
-            _manual = True
             If statusbar <> "" Then
                 'GRAVA TAMBÉM UM ÚLTIMO REGISTRO INCOMPLETO DA TABELA
                 utilitarios.RealizaConecaoMysqlDataTable(commit_script & statusbar, CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
