@@ -16,7 +16,7 @@ Public Class CadastrosTests
 
     Public Sub New(a As AmbienteCadastro)
         ambiente = a
-        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes")
+        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco")
     End Sub
 
     <Theory>
@@ -56,6 +56,32 @@ Public Class CadastrosTests
         setor.DescricaoAntiga = "BAR"
         setor.Excluir()
         Assert.Equal(0, setor.CarregaGridSetoresImpressao().Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SetorCriadoSemDireitoDeEditarNaoLiberaAEdicao()
+        ' An operator who may save but not edit creates a sector; renaming it on the same instance is still refused.
+        Dim setor As New GwCadastro.cls_cadastro_setor_impressao With {.IdLoja = Loja, .Descricao = "COZINHA", .codigoOperador = 7,
+            .Nomecompleto = "ANA SOUZA", .NumeroCaixa = 1, .PerfilGravar = True, .PerfilEditar = False}
+        setor.Gravar(False)
+        setor.IdSetorImpressao = CInt(setor.CarregaGridSetoresImpressao().Rows(0)("id"))
+        setor.DescricaoAntiga = "COZINHA"
+        setor.Descricao = "BAR"
+        Assert.Equal("Operador sem permissão para gravar!", Assert.Throws(Of Exception)(Sub() setor.Gravar(True)).Message)
+        Assert.Equal("COZINHA", setor.CarregaGridSetoresImpressao().Rows(0)("descricao"))
+    End Sub
+
+    <Fact>
+    Public Sub EnderecosGravadosSoOMarcadoFicaAtivo()
+        ambiente.Consulta("INSERT INTO gw_clientes(idloja,nome,sobrenome,excluido) VALUES(@p0,'MARIA','SILVA',0)", Loja)
+        Dim id = CInt(ambiente.Consulta("SELECT id FROM gw_clientes WHERE idloja=@p0", Loja).Rows(0)(0))
+        Dim cliente As New GwCadastro.cls_clientes With {.IdLoja = Loja, .CodigoCliente = id, .CodigoOperador = 7, .NomeOperador = "ANA SOUZA"}
+        cliente.GravaEndereco(New List(Of GwCadastro.cls_cliente_endereco) From {
+            New GwCadastro.cls_cliente_endereco With {.Cep = "24030000", .Endereco = "RUA NOVA", .Numero = "200", .Bairro = "INGA", .Cidade = "NITEROI", .Estado = "RJ", .Uf = "RJ"},
+            New GwCadastro.cls_cliente_endereco With {.Cep = "24020000", .Endereco = "RUA DAS FLORES", .Numero = "10", .Bairro = "CENTRO", .Cidade = "NITEROI", .Estado = "RJ", .Uf = "RJ", .Ativo = True}})
+        Dim enderecos = ambiente.Consulta("SELECT endereco, ativo FROM gw_clientes_endereco WHERE idloja=@p0 AND codigo_cliente=@p1 ORDER BY id", Loja, id).Rows
+        Assert.Equal({"RUA NOVA:0", "RUA DAS FLORES:1"}, enderecos.Cast(Of DataRow).Select(Function(r) r("endereco") & ":" & CInt(r("ativo"))).ToArray())
+        Assert.Equal("RUA DAS FLORES", ambiente.Consulta("SELECT endereco FROM gw_clientes WHERE id=@p0", id).Rows(0)(0))
     End Sub
 
     <Fact>
