@@ -16,7 +16,7 @@ Public Class CadastrosTests
 
     Public Sub New(a As AmbienteCadastro)
         ambiente = a
-        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco")
+        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco", "gw_produto")
     End Sub
 
     <Theory>
@@ -82,6 +82,21 @@ Public Class CadastrosTests
         Dim enderecos = ambiente.Consulta("SELECT endereco, ativo FROM gw_clientes_endereco WHERE idloja=@p0 AND codigo_cliente=@p1 ORDER BY id", Loja, id).Rows
         Assert.Equal({"RUA NOVA:0", "RUA DAS FLORES:1"}, enderecos.Cast(Of DataRow).Select(Function(r) r("endereco") & ":" & CInt(r("ativo"))).ToArray())
         Assert.Equal("RUA DAS FLORES", ambiente.Consulta("SELECT endereco FROM gw_clientes WHERE id=@p0", id).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ProdutoAbertoPeloCodigoNaoTrazOutroPelaReferencia()
+        ' Product 5 has 10 as its reference code; the product form opens product 10 by its code alone.
+        ambiente.Consulta("INSERT INTO gw_produto(codigo,idloja,descricao,codigo_referencia,valor_venda,excluido,desativado,tempo,datahora,ecf_iptt,pizza,montagem,loja_virtual,dias_vencimento) " &
+                          "VALUES(5,@p0,'PIZZA','10',30,0,0,'0',NOW(),'T','0','0','0','0'),(10,@p0,'SUCO','',8,0,0,'0',NOW(),'T','0','0','0','0')", Loja)
+        Dim produtos = CType(TelasAposLicenca.AteALicenca(GetType(GwCadastro.cls_produtos)), GwCadastro.cls_produtos)
+        TelasAposLicenca.LicencaDaLoja(produtos, Loja)
+        produtos.IdLoja = Loja
+        produtos.DadosGerais.CodigoProduto = 10
+        ' The load reads the licence file again further on and refuses there; the code is taken from the row found before.
+        Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.SERVIDOR, True, False, True, True, "", False)).Message)
+        Assert.Equal("SUCO", Assert.Single(produtos.DtProdutosPesquisa.Rows.Cast(Of DataRow))("descricao"))
+        Assert.Equal(10, produtos.DadosGerais.CodigoProduto)
     End Sub
 
     <Fact>
