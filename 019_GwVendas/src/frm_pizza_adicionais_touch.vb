@@ -301,8 +301,9 @@ Public Class frm_pizza_adicionais_touch
                 If cadastro.Produtos.DtProdutosAdicionais.Rows.Count > 0 Then
                     If Not (pesquisa = "") Then
                         ' Single quotes are doubled so the search text cannot end the string
-                        ' literal in the filter expression.
-                        resultados = cadastro.Produtos.DtProdutosAdicionais.Select("descricao like '%" & pesquisa.Replace("'", "''") & "%'")
+                        ' literal in the filter expression; *, %, [ and ] are bracketed so they
+                        ' match as typed.
+                        resultados = cadastro.Produtos.DtProdutosAdicionais.Select("descricao like '%" & System.Text.RegularExpressions.Regex.Replace(pesquisa, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'")
                         For Each rowFound As DataRow In resultados
 
 
