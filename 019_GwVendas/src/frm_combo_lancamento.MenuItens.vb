@@ -11,6 +11,7 @@ Partial Public Class frm_combo_lancamento
             'adiciona frm de montagem
             pagMontagem.Controls.Clear()
             navFrame.SelectedPage = pagMontagem
+            If Not IsNothing(form_combo_montagem_touch) Then form_combo_montagem_touch.Dispose()
             form_combo_montagem_touch = New frm_combo_montagem()
             ' TopLevel must be False, otherwise WinForms refuses to add a Form to another
             ' control's Controls collection.
@@ -20,6 +21,7 @@ Partial Public Class frm_combo_lancamento
             form_combo_montagem_touch.Show()
 
             'adiciona form pizza obrigatorio touch
+            If Not IsNothing(form_pizza_obrigatorio_touch) Then form_pizza_obrigatorio_touch.Dispose()
             form_pizza_obrigatorio_touch = New frm_pizza_obrigatorio_touch()
             form_pizza_obrigatorio_touch.TopLevel = False
             form_pizza_obrigatorio_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
@@ -27,6 +29,7 @@ Partial Public Class frm_combo_lancamento
             form_pizza_obrigatorio_touch.Show()
 
             'adiciona form pizza adicionais touch
+            If Not IsNothing(form_pizza_adicionais_touch) Then form_pizza_adicionais_touch.Dispose()
             form_pizza_adicionais_touch = New frm_pizza_adicionais_touch()
             form_pizza_adicionais_touch.TopLevel = False
             form_pizza_adicionais_touch.opcaoProduto = OpcaoProdutosEspeciais.COMBO
