@@ -118,6 +118,28 @@ Public Class PizzaTests
     End Sub
 
     ''' <summary>
+    ''' Three flavours with the crust chosen between the second and the third: the shares still make one whole pizza (the third
+    ''' flavour takes the rounding, 0,334).
+    ''' </summary>
+    <Fact>
+    Public Sub Pizza_TresSaboresComBordaNoMeioSomamUmaPizza()
+        ambiente.Consulta("UPDATE gw_produto_pizza_subgrupo SET qtd_maxima=3 WHERE idloja=@p0", Loja)
+        Using mensagens As New RespondeMensagens(DialogResult.OK), vigia As New Vigia(90)
+            Dim partes As Double = 0
+            MontaPizza(mensagens,
+                Sub(f)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA MUSSARELA")
+                    AmbienteEspeciais.EscolheObrigatorio(f.tbMenu, 703)
+                    AmbienteEspeciais.Toca(mdl_formularios.form_pizza_montagem_touch.tcProdutos, "PIZZA PORTUGUESA")
+                    partes = mdl_formularios.vendasFuncoes.LancamentoDados.ListagemLancamento.Where(Function(i) i.SetorLancamento = "MONTAGEM").Sum(Function(i) CDbl(i.Quantidade))
+                    AmbienteEspeciais.Toca(f.tbMenu, "FINALIZAR")
+                End Sub)
+            Assert.Equal(1.0, partes, 3)
+            Assert.Empty(vigia.Abertas)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Editing the posted pizza from the counter touch screen (its edit of a special item, EditaProdutoEspecial): the pizza builder
     ''' opens on the posted pizza (idLancamentoEdicao), and its loader of the posted parts (Vendas.CarregaItensMontagem) re-reads
     ''' the licence file: the code's licence message, the builder lists nothing, and the posted rows stay as they were.
