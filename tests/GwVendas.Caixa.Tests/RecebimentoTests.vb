@@ -81,6 +81,18 @@ Public Class RecebimentoTests
         Assert.Equal(1, Pagamentos().Rows.Count)
     End Sub
 
+    ''' <summary>200,00 on a 15,00 sale (over ten times the total) is asked about first; No leaves it unrecorded.</summary>
+    <Fact>
+    Public Sub PagamentoMuitoAcimaDoTotal_PedeConfirmacao()
+        Using mensagens As New RespondeMensagens(DialogResult.No)
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Paga(form, 0, "200")
+            Assert.True(mensagens.Disse("superior ao total"), mensagens.ToString)
+        End Using
+        Assert.Equal(0, Pagamentos().Rows.Count)
+    End Sub
+
     ''' <summary>Enter with no value on an unpaid sale takes the whole remainder in the chosen form.</summary>
     <Fact>
     Public Sub EnterSemValor_LancaORestante()
