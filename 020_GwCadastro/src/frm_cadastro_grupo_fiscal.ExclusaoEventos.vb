@@ -322,8 +322,9 @@ Partial Public Class frm_cadastro_grupo_fiscal
         End If
     End Sub
     Private Sub frm_cadastro_grupo_fiscal_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled and handed to Fechar, so the form instance and its field
-        ' values survive between openings.
+        ' A close by the user is cancelled and handed to Fechar, so the form instance and its
+        ' field values survive between openings.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True 'mantem o fomulario na memoria para evitar erros
         Fechar()
     End Sub
