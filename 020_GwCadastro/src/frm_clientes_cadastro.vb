@@ -426,8 +426,9 @@ Public Class frm_clientes_cadastro
 
     Private Sub frm_clientes_cadastro_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
-        ' Closing is always cancelled; Fechar only hides the form, so the instance and its data
-        ' survive.
+        ' A close by the user is cancelled; Fechar only hides the form, so the instance and its
+        ' data survive.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
 
