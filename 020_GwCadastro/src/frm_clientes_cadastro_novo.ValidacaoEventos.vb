@@ -287,8 +287,9 @@ Partial Public Class frm_clientes_cadastro_novo
 
     Private Sub frm_clientes_cadastro_novo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Every close request, including the title-bar button and Alt+F4, is cancelled here and
+        ' Every close by the user, including the title-bar button and Alt+F4, is cancelled here and
         ' routed through Fechar.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
 
         'Força o ENTER sair do form, o cancel das linhas acima faz com que não saia da tela, então precisa força a saída.
