@@ -333,8 +333,9 @@ Public Class frm_resumo_venda
     End Sub
 
     Private Sub frm_resumo_venda_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Fechar()
-        ' Closing is always cancelled, so the window is only ever hidden and the same instance is
+        ' A close by the user is cancelled, so the window is only hidden and the same instance is
         ' reused. While the form is disabled, Fechar does nothing and the window stays open.
         e.Cancel = True
     End Sub
