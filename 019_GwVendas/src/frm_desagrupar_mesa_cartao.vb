@@ -219,8 +219,9 @@ Public Class frm_desagrupar_mesa_cartao
     End Sub
 
     Private Sub frm_desagrupar_mesa_cartao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The form is never disposed. Fechar hides it after releasing the locks, and the next
-        ' Shown reloads it.
+        ' A close by the user does not dispose the form. Fechar hides it after releasing the
+        ' locks, and the next Shown reloads it.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
