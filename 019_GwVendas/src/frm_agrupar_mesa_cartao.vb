@@ -295,8 +295,9 @@ Public Class frm_agrupar_mesa_cartao
     End Sub
 
     Private Sub frm_agrupar_mesa_cartao_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled; the form is only hidden and reused, and Fechar unlocks
-        ' every listed entry first.
+        ' A close by the user is cancelled; the form is only hidden and reused, and Fechar
+        ' unlocks every listed entry first.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
