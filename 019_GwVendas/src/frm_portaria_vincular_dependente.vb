@@ -341,8 +341,9 @@ Public Class frm_portaria_vincular_dependente
     End Sub
 
     Private Sub frm_portaria_vincular_dependente_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The close is cancelled and the form is hidden instead, so the instance can be shown
-        ' again.
+        ' A close by the user is cancelled and the form is hidden instead, so the instance can be
+        ' shown again.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Fechar()
     End Sub
