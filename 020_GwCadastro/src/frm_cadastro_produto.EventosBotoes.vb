@@ -154,8 +154,9 @@ Partial Public Class frm_cadastro_produto
     End Sub
 
     Private Sub frm_cadastro_produto_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close request is cancelled here, whatever its CloseReason. Whether the form
-        ' actually goes away is left to Fechar.
+        ' Every close by the user is cancelled here. Whether the form actually goes away is left
+        ' to Fechar.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True 'cancela a execução do clique do X oq fecha o form
         Fechar()        'então chama rotina de Fechar
     End Sub
