@@ -319,21 +319,6 @@ Public Class frm_pizza_montagem_touch
     End Sub
 
     ''' <summary>
-    ''' Envolve em colchetes os caracteres especiais do LIKE para que sejam tratados como texto
-    ''' </summary>
-    Private Function EscapaCaracteresLike(ByVal texto As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In texto
-            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
-                sb.Append("[").Append(c).Append("]")
-            Else
-                sb.Append(c)
-            End If
-        Next
-        Return sb.ToString()
-    End Function
-
-    ''' <summary>
     ''' Busca adicionais com o filtro selecionado
     ''' </summary>
     Public Sub ProcuraAdicionais()
@@ -353,7 +338,8 @@ Public Class frm_pizza_montagem_touch
                         ' Single quotes are doubled so the text stays inside the Select string
                         ' literal, e.g. d'agua becomes 'd''agua'. With no matches the control
                         ' stays empty, because the groups were already cleared above.
-                        drProdutos = cadastro.Produtos.DtProdutosMontagem.Select("descricao like '%" & EscapaCaracteresLike(nome).Replace("'", "''") & "%'")
+                        ' *, %, [ and ] are bracketed so they match as typed.
+                        drProdutos = cadastro.Produtos.DtProdutosMontagem.Select("descricao like '%" & System.Text.RegularExpressions.Regex.Replace(nome, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'")
 
                         For Each linha As DataRow In drProdutos
                             ' The first match clears the control and creates the group; later
