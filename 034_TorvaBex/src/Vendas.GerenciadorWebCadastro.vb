@@ -266,6 +266,7 @@ Partial Public Class Vendas
         ' Keeps the .xml name, because NomeArquivo gets ".zip" appended later and the cleanup
         ' needs both names.
         Dim NomeArquivoSemExt As String = NomeArquivo
+        Dim xml As XmlTextWriter = Nothing
         Try
             Call Inicializar()
 
@@ -283,7 +284,7 @@ Partial Public Class Vendas
 
             ' With no encoding given, the writer emits UTF-8. No XML declaration is written,
             ' because WriteStartDocument is never called.
-            Dim xml As New XmlTextWriter(Application.StartupPath & "\Temp\" & NomeArquivo, Nothing)
+            xml = New XmlTextWriter(Application.StartupPath & "\Temp\" & NomeArquivo, Nothing)
             'dados do arquivo
             xml.WriteStartElement("cadastros")
 
@@ -334,10 +335,10 @@ Partial Public Class Vendas
             xml.Close()
 
             'compacta arquivo
-            System.IO.File.Copy(Application.StartupPath & "\Temp\" & NomeArquivo, "c:\" & NomeArquivo)
-            ' The zip is built from the copy at the root of C:, and it is written to Temp as
+            System.IO.File.Copy(Application.StartupPath & "\Temp\" & NomeArquivo, System.IO.Path.GetTempPath() & NomeArquivo)
+            ' The zip is built from the copy in the user's temp folder, and it is written to Temp as
             ' "name.xml.zip".
-            utilitarios.CompactarArquivo("c:\" & NomeArquivo, Application.StartupPath & "\Temp\" & NomeArquivo & ".zip")
+            utilitarios.CompactarArquivo(System.IO.Path.GetTempPath() & NomeArquivo, Application.StartupPath & "\Temp\" & NomeArquivo & ".zip")
 
             ' From here on, NomeArquivo names the zip. Replace(..., ".zip", "") gives back the XML
             ' name.
@@ -354,21 +355,22 @@ Partial Public Class Vendas
                     'apaga arquivo
                     System.IO.File.Delete(Application.StartupPath & "\Temp\" & NomeArquivo)
                     System.IO.File.Delete(Application.StartupPath & "\Temp\" & Replace(NomeArquivo, ".zip", ""))
-                    System.IO.File.Delete("c:\" & Replace(NomeArquivo, ".zip", ""))
-                    System.IO.File.Delete("c:\" & NomeArquivoSemExt)
+                    System.IO.File.Delete(System.IO.Path.GetTempPath() & Replace(NomeArquivo, ".zip", ""))
+                    System.IO.File.Delete(System.IO.Path.GetTempPath() & NomeArquivoSemExt)
                 End If
 
             End If
 
             Return True
         Catch ex As Exception
+            If xml IsNot Nothing Then xml.Close()
 
             ' If the failure came before the zip name was set, both Replace calls give the XML
             ' name. File.Delete ignores missing files, so the repeated deletes do not throw.
             System.IO.File.Delete(Application.StartupPath & "\Temp\" & NomeArquivo)
             System.IO.File.Delete(Application.StartupPath & "\Temp\" & Replace(NomeArquivo, ".zip", ""))
-            System.IO.File.Delete("c:\" & Replace(NomeArquivo, ".zip", ""))
-            System.IO.File.Delete("c:\" & NomeArquivoSemExt)
+            System.IO.File.Delete(System.IO.Path.GetTempPath() & Replace(NomeArquivo, ".zip", ""))
+            System.IO.File.Delete(System.IO.Path.GetTempPath() & NomeArquivoSemExt)
 
             ' Rethrows with the original stack after removing the files.
             Throw
