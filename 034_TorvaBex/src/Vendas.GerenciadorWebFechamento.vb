@@ -309,7 +309,7 @@ Partial Public Class Vendas
                     For i As Integer = 0 To dt.Rows.Count - 1
                         descontoConvertidoProduto = utilitarios.CalculaPorcentagem(dt.Rows(i)("subtotal"), porcentagemDesconto)
                         valorCalculo = utilitarios.FormataMoedaBrasil(CDec(dt.Rows(i)("subtotal")) - descontoConvertidoProduto, True, 2)
-                        utilitarios.RealizaConecaoMysqlDataTableAsync("update gw_pedidodelivery_local set desconto='" & utilitarios.FormataMoedaMysql(descontoConvertidoProduto, 2, True) & "',total_produto='" & utilitarios.FormataMoedaMysql(valorCalculo, 2, True) & "' where id='" & dt.Rows(i)("id") & "'", TipoConexaoBancoDados.LOCAL, "")
+                        utilitarios.RealizaConecaoMysqlDataTableAsync("update gw_pedidodelivery_local set desconto='" & utilitarios.FormataMoedaMysql(descontoConvertidoProduto, 2, True) & "',total_produto='" & utilitarios.FormataMoedaMysql(valorCalculo, 2, True) & "' where id='" & dt.Rows(i)("id") & "'", TipoConexaoBancoDados.LOCAL, "").GetAwaiter.GetResult
                         ' Each share is rounded to 2 decimals, so the accumulated total can differ
                         ' from valorDesconto by cents.
                         acumulador += descontoConvertidoProduto
