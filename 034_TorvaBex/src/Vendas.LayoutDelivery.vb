@@ -208,9 +208,9 @@ Partial Public Class Vendas
                     Case "LAYOUT1"
                         linhaFinal = Mid(descricaoProduto, 1, qtdColunasFonteAlta - 1) &
                                    Space(qtdColunasFonteAlta - Len(Mid(descricaoProduto, 1, qtdColunasFonteAlta - 1))) &
-                                   Space(tamInt - Len(Mid(utilitarios.FormataMoedaBrasil(valorUnitario, True, 2), 1, qtdColunasFonteAlta - 1))) & Mid(utilitarios.FormataMoedaBrasil(valorUnitario, True, 2), 1, qtdColunasFonteAlta - 1) &
-                                   Space(tamInt - Len(Mid(quantidade, 1, qtdColunasFonteAlta - 1))) & Mid(quantidade, 1, qtdColunasFonteAlta - 1) &
-                                   Space(tamInt - Len(Mid(utilitarios.FormataMoedaBrasil(total, True, 2), 1, qtdColunasFonteAlta - 1))) & Mid(utilitarios.FormataMoedaBrasil(total, True, 2), 1, qtdColunasFonteAlta - 1) & vbCrLf
+                                   Space(tamInt - Len(Mid(utilitarios.FormataMoedaBrasil(valorUnitario, True, 2), 1, tamInt - 1))) & Mid(utilitarios.FormataMoedaBrasil(valorUnitario, True, 2), 1, tamInt - 1) &
+                                   Space(tamInt - Len(Mid(quantidade, 1, tamInt - 1))) & Mid(quantidade, 1, tamInt - 1) &
+                                   Space(tamInt - Len(Mid(utilitarios.FormataMoedaBrasil(total, True, 2), 1, tamInt - 1))) & Mid(utilitarios.FormataMoedaBrasil(total, True, 2), 1, tamInt - 1) & vbCrLf
                     ' Fixed widths regardless of the column parameters: quantity 8, description
                     ' 24, unit price 8, total 8, for 48 in all. Each field is cut one short of its
                     ' width.
