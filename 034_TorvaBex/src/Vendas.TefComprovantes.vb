@@ -170,13 +170,12 @@ Partial Public Class Vendas
 
                                     Next
 
-                                    ' In this branch a printer failure is swallowed and the method
-                                    ' still returns True. In the other branches it reaches the
-                                    ' caller.
+                                    ' A printer failure is passed on to the caller, as in the
+                                    ' other branches.
                                     Try
                                         Impressao.ImprimeDocumentoNaoFiscal(fiscal, VesaoSistemaEnum.NOVO, "", 0)
                                     Catch ex As Exception
-
+                                        Throw New Exception(ex.Message)
                                     End Try
                                 Else
                                 End If
@@ -202,6 +201,7 @@ Partial Public Class Vendas
                             End If
 
                             If formTef.Tef.Linhas.ComprovanteEstabelecimento.Count > 0 Then
+                                Impressao.Conteudo.Clear()
 
                                 For i As Integer = 0 To formTef.Tef.Linhas.ComprovanteEstabelecimento.Count - 1
 
@@ -220,8 +220,8 @@ Partial Public Class Vendas
                 Case ModeloTef.GERTEC
 
 
-                    ' Same cut-mark handling as the REDE ADM branch. Here, however, a printer
-                    ' failure is not caught.
+                    ' Same cut-mark handling as the REDE ADM branch. Here a printer failure is
+                    ' not caught.
                     If formTef.Tef.Linhas._028001MarcaCorte <> "" Then
                         posicaoComprovante = Split(formTef.Tef.Linhas._028001MarcaCorte, ":")
                     Else
@@ -603,6 +603,7 @@ Partial Public Class Vendas
 
                 Next
             Next
+            Return True
 
         Catch ex As Exception
             ' Rethrowing the same object keeps its type, but the stack trace restarts here.
