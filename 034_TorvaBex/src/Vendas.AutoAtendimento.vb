@@ -158,7 +158,7 @@ Partial Public Class Vendas
 
             Dim dtVendas As DataTable = utilitarios.RealizaConecaoMysqlDataTable("select sum(total_com_servico) as total_com_servico,modulo from gw_vendas where excluido=0 and idloja='" & licenca.Cliente(0).DadosFiscais.Idloja & "' and numero_pedido='" & numeroPedido & "'")
 
-            If totalValorLancado < CDbl(dtVendas.Rows(0)("total_com_servico")) Then Throw New Exception("O valor recebido e menor que o total da compra!")
+            If dadosPagamento.Sum(Function(p) p.valor) < CDbl(dtVendas.Rows(0)("total_com_servico")) Then Throw New Exception("O valor recebido e menor que o total da compra!")
 
             If dtVendas.Rows.Count = 0 Then Throw New Exception("Nenhum produto encontrado!")
             If IsDBNull(dtVendas.Rows(0)("modulo")) Then Throw New Exception("Módulo não encontrado!")
@@ -371,8 +371,12 @@ Partial Public Class Vendas
 
                         If String.IsNullOrEmpty(configuracao.Geral.BiLojas) = False Then
                             For Each item As String In dadosBi
-                                item = Trim(item)
-                                ExportacaoBi(item, dtInicial, ";")
+                                Try
+                                    item = Trim(item)
+                                    ExportacaoBi(item, dtInicial, ";")
+                                Catch ex As Exception
+                                    utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.GeralDll)
+                                End Try
                             Next
                             dtInicial = dtInicial.AddDays(1)
                             If dtInicial.Date >= Date.Now.Date Then
