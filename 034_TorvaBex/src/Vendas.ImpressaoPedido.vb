@@ -382,6 +382,7 @@ Partial Public Class Vendas
                 Impressao.Conteudo.Add(New cls_impressao("----------" & vbNewLine))
 
                 Impressao.ImprimeDocumentoNaoFiscal(fiscal, VesaoSistemaEnum.NOVO, "", 0)
+                Return True
             End If
 
         Catch ex As Exception
