@@ -156,7 +156,7 @@ Partial Public Class Vendas
                                 Case "BALCAO"
                                     Impressao.Conteudo.Add(New cls_impressao("</zera>BALCAO: " & dadosRecibo.Rows(0)("mesa_agrupamento_numero_pedido") & vbCrLf))
                                 Case "DELIVERY"
-                                    Impressao.Conteudo.Add(New cls_impressao("</zera>BALCAO: " & dadosRecibo.Rows(0)("mesa_agrupamento_numero_pedido") & vbCrLf))
+                                    Impressao.Conteudo.Add(New cls_impressao("</zera>DELIVERY: " & dadosRecibo.Rows(0)("mesa_agrupamento_numero_pedido") & vbCrLf))
                             End Select
                         End If
 
@@ -184,10 +184,9 @@ Partial Public Class Vendas
                             Impressao.Conteudo.Add(New cls_impressao(Mid(dadosProdutoRecibo.Rows(c)("codigo_produto"), 1, 13) & Space(14 - Len(Mid(dadosProdutoRecibo.Rows(c)("codigo_produto").ToString(), 1, 13))) & Space(qtdColuna - 14 - Len(Mid(dadosProdutoRecibo.Rows(c)("descricao_produto").ToString(), 1, qtdColuna - 15))) & Mid(dadosProdutoRecibo.Rows(c)("descricao_produto").ToString(), 1, qtdColuna - 15) & vbCrLf))
                             ' Second item line: a 9-space indent, then quantity, unit, " X "
                             ' and unit price, with the item total pushed to the right edge.
-                            ' Space raises ArgumentException if this text is longer than
-                            ' qtdColuna - 9, so there is no floor here as there is on the
-                            ' totals lines.
-                            Impressao.Conteudo.Add(New cls_impressao(Space(9) & dadosProdutoRecibo.Rows(c)("quantidade") & dadosProdutoRecibo.Rows(c)("unidade_venda") & " X " & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("valor_unitario"), True, 2) & Space(qtdColuna - 9 - Len(dadosProdutoRecibo.Rows(c)("quantidade").ToString() & dadosProdutoRecibo.Rows(c)("unidade_venda").ToString() & " X " & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("valor_unitario"), True, 2).ToString & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("total"), True, 2).ToString)) & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("total"), True, 2) & vbCrLf))
+                            ' The padding has a floor of 1 space, as on the totals lines,
+                            ' so a text longer than qtdColuna - 9 runs past qtdColuna.
+                            Impressao.Conteudo.Add(New cls_impressao(Space(9) & dadosProdutoRecibo.Rows(c)("quantidade") & dadosProdutoRecibo.Rows(c)("unidade_venda") & " X " & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("valor_unitario"), True, 2) & Space(Math.Max(1, qtdColuna - 9 - Len(dadosProdutoRecibo.Rows(c)("quantidade").ToString() & dadosProdutoRecibo.Rows(c)("unidade_venda").ToString() & " X " & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("valor_unitario"), True, 2).ToString & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("total"), True, 2).ToString))) & utilitarios.FormataMoedaBrasil(dadosProdutoRecibo.Rows(c)("total"), True, 2) & vbCrLf))
                         Next
 
                         ' A 10-char rule under the right-aligned item totals.
