@@ -36,8 +36,8 @@ Partial Public Class Vendas
                 Return True
             End If
 
-            ' Only rows not yet printed (impressao_excluido_caixa=0) are selected. After the loop
-            ' below flags them, a second call for the same order prints nothing.
+            ' Only rows not yet printed (impressao_excluido_caixa=0) are selected. Once the slip
+            ' is sent they are flagged, so a second call for the same order prints nothing.
             vDtsPedidos = utilitarios.RealizaConecaoMysqlDataTable("SELECT * FROM gw_vendas WHERE idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' AND numero_pedido='" & numeroPedido & "' AND excluido=1 AND pedido_finalizado=1 and imprimir_cancelamento=1 and impressao_excluido_caixa=0", CytaRio.TipoConexaoBancoDados.Local, "", "evrafen")
             If vDtsPedidos.Rows.Count > 0 Then
                 campos = "<e>CANCELAMENTO</e>" & vbNewLine
@@ -85,14 +85,14 @@ Partial Public Class Vendas
                                 adicionais = ""
                                 dados = dados &
                                     Mid(vDtsPedidos.Rows(i).Item("codigo_produto").ToString, 1, 6) & Space(7 - Len(Mid(vDtsPedidos.Rows(i).Item("codigo_produto").ToString, 1, 6))) &
-                                    Mid(vDtsPedidos.Rows(i).Item("descricao_produto").ToString, 1, 33) & Space(34 - Len(Mid(vDtsPedidos.Rows(i).Item("descricao_produto").ToString, 1, 33))) &
+                                    Mid(vDtsPedidos.Rows(i).Item("descricao_produto").ToString, 1, 23) & Space(24 - Len(Mid(vDtsPedidos.Rows(i).Item("descricao_produto").ToString, 1, 23))) &
                                     Space(7 - Len(Mid(vDtsPedidos.Rows(i).Item("quantidade").ToString, 1, 6))) & Mid(vDtsPedidos.Rows(i).Item("quantidade").ToString, 1, 6) &
                                     vbNewLine
                                 For Each p In prod
                                     ' Space(10 - 3) gives seven spaces, so add-on lines start with
                                     ' ">>>" at column eight, under the main item.
                                     adicionais = adicionais & Space(10 - Len(Mid(">>>", 1, 9))) & ">>>" &
-                                        Mid(p.Item("descricao_produto").ToString, 1, 30) & Space(31 - Len(Mid(p.Item("descricao_produto").ToString, 1, 30))) &
+                                        Mid(p.Item("descricao_produto").ToString, 1, 20) & Space(21 - Len(Mid(p.Item("descricao_produto").ToString, 1, 20))) &
                                         Space(7 - Len(Mid(p.Item("quantidade").ToString, 1, 6))) & p.Item("quantidade").ToString &
                                         vbNewLine
                                 Next
@@ -105,10 +105,6 @@ Partial Public Class Vendas
                                         Space(7 - Len(Mid(vDtsPedidos.Rows(i).Item("quantidade").ToString, 1, 6))) & Mid(vDtsPedidos.Rows(i).Item("quantidade").ToString, 1, 6) &
                                         vbNewLine
                         End If
-                        ' Every fetched row is flagged, add-ons included, and this happens before
-                        ' the slip is sent at ImprimeDocumentoNaoFiscal. If printing then fails,
-                        ' the rows stay flagged and are not selected again.
-                        utilitarios.RealizaConecaoMysqlDataTable("update gw_vendas set impressao_excluido_caixa=1 where id='" & vDtsPedidos.Rows(i).Item("id") & "'", CytaRio.TipoConexaoBancoDados.Local, "", "evrafen")
                     Next
                 End If
                 rodape = vbNewLine
@@ -124,6 +120,11 @@ Partial Public Class Vendas
                 Me.Impressao.Conteudo.Add(New cls_impressao(rodape))
 
                 Me.Impressao.ImprimeDocumentoNaoFiscal(Me.fiscal, VesaoSistemaEnum.NOVO, "", 0)
+                ' Every fetched row is flagged, add-ons included, only after the slip is sent at
+                ' ImprimeDocumentoNaoFiscal. If printing fails, the rows can be selected again.
+                For i As Integer = 0 To vDtsPedidos.Rows.Count - 1
+                    utilitarios.RealizaConecaoMysqlDataTable("update gw_vendas set impressao_excluido_caixa=1 where id='" & vDtsPedidos.Rows(i).Item("id") & "'", CytaRio.TipoConexaoBancoDados.Local, "", "evrafen")
+                Next
             End If
 
         Catch ex As Exception
