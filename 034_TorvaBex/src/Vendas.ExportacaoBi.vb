@@ -135,6 +135,7 @@ Partial Public Class Vendas
             ' An empty table writes nothing. In replace mode this leaves no file for that day,
             ' because any earlier file has already been deleted.
             If Not String.IsNullOrEmpty(conteudoArquivo) = True Then
+                If File.Exists(configuracao.Geral.BiDiretorioCompras & "\" & nomeArquivo) AndAlso New FileInfo(configuracao.Geral.BiDiretorioCompras & "\" & nomeArquivo).Length > 0 Then conteudoArquivo = vbCrLf & conteudoArquivo
                 File.AppendAllText(configuracao.Geral.BiDiretorioCompras & "\" & nomeArquivo, conteudoArquivo)
             End If
 
@@ -213,6 +214,7 @@ Partial Public Class Vendas
 
             ' No file is created when the day has no entries.
             If Not String.IsNullOrEmpty(conteudoArquivo) = True Then
+                If File.Exists(configuracao.Geral.BiDiretorioContas & "\" & nomeArquivo) AndAlso New FileInfo(configuracao.Geral.BiDiretorioContas & "\" & nomeArquivo).Length > 0 Then conteudoArquivo = vbCrLf & conteudoArquivo
                 File.AppendAllText(configuracao.Geral.BiDiretorioContas & "\" & nomeArquivo, conteudoArquivo)
             End If
 
