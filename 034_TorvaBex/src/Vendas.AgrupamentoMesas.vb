@@ -115,6 +115,7 @@ Partial Public Class Vendas
             Else
                 utilitarios.RealizaConecaoMysqlDataTable("delete from gw_cartaoagrupado where " & sSqlCartao, TipoConexaoBancoDados.MYSQL, "", "evrafen")
             End If
+            Return True
         Catch ex As Exception
             Throw ex
         End Try
