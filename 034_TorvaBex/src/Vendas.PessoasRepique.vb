@@ -139,6 +139,7 @@ Partial Public Class Vendas
         ' The caller's module is saved because Modulo is forced to DELIVERY or BALCAO while
         ' the listing loads. It is put back on both the return path and the exception path.
         Dim moduloAntigo = LancamentoDados.Modulo
+        Dim pedidoAntigo = LancamentoDados.NumeroPedido
         Try
             Inicializar()
             Dim dtPagamentoAtendente As New DataTable
@@ -192,6 +193,7 @@ Partial Public Class Vendas
             valorCadaRepique = utilitarios.FormataMoedaBrasil(valorRepique / dtPagamentoAtendente.Rows.Count, True, 2)
             sobraRepique = utilitarios.FormataMoedaBrasil(valorRepique - (valorCadaRepique * dtPagamentoAtendente.Rows.Count), True, 2)
 
+            LancamentoDados.NumeroPedido = numeroPedido
             For i = 0 To dtPagamentoAtendente.Rows.Count - 1
                 ' A negative remainder is taken off the last row's share. In the 20.00 example
                 ' the rows get 6.67, 6.67 and 6.66, which sums to 20.00. The remainder is then
@@ -221,9 +223,11 @@ Partial Public Class Vendas
             End If
 
             LancamentoDados.Modulo = moduloAntigo
+            LancamentoDados.NumeroPedido = pedidoAntigo
             Return True
         Catch ex As Exception
             LancamentoDados.Modulo = moduloAntigo
+            LancamentoDados.NumeroPedido = pedidoAntigo
             Throw New Exception(ex.Message)
         End Try
     End Function
@@ -264,8 +268,8 @@ Partial Public Class Vendas
 
             ' Each call inserts a new row and reads its id back as the newest row for this
             ' store, register, opening and order. The order number comes from
-            ' LancamentoDados.NumeroPedido, not from the numeroPedido passed to the split
-            ' method.
+            ' LancamentoDados.NumeroPedido, which the split method sets to its numeroPedido
+            ' while recording the shares.
             utilitarios.RealizaConecaoMysqlDataTable("insert into gw_controle_repique (numero_caixa,idloja,numero_abertura,numero_pedido) values ('" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "','" & licenca.Cliente(0).DadosFiscais.IdLoja & "','" & Abertura.NumeroFechamento & "','" & LancamentoDados.NumeroPedido & "')", TipoConexaoBancoDados.LOCAL, "", "evrafen")
             dtControleRepique = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_controle_repique where excluido=0 and idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "' and numero_abertura='" & Abertura.NumeroFechamento & "' and numero_pedido='" & LancamentoDados.NumeroPedido & "' order by id desc limit 0,1", TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
