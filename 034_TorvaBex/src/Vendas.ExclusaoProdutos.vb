@@ -28,6 +28,7 @@ Partial Public Class Vendas
               & "numero_pedido_ifood='" & numeroPedidoIfood & "'"
 
             utilitarios.RealizaConecaoMysqlDataTable(ComandoExecucao, CytaRio.TipoConexaoBancoDados.EVRAFEN, "", "evrafen")
+            Return True
         Catch ex As Exception
             Throw ex
         End Try
@@ -337,7 +338,7 @@ Partial Public Class Vendas
                 cliente.ObservacaoPedido = dadosGrid.Rows(i).Item("observacao_pedido")
 
                 ' Rows without a stored type fall back to a lookup by product code.
-                If String.IsNullOrEmpty(dadosGrid.Rows(i).Item("tipo_produto")) Then
+                If IsDBNull(dadosGrid.Rows(i).Item("tipo_produto")) OrElse String.IsNullOrEmpty(dadosGrid.Rows(i).Item("tipo_produto")) Then
                     cliente.TipoProduto = Me.ObterTipoProdutoPorCodigo(dadosGrid.Rows(i).Item("codigo_produto"))
                 Else
                     cliente.TipoProduto = Me.ObterTipoProdutoPelaDescricao(dadosGrid.Rows(i).Item("tipo_produto"))
