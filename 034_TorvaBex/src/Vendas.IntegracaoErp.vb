@@ -50,7 +50,7 @@ Partial Public Class Vendas
                     dtDados.Rows(i)("bairro") & ";" & dtDados.Rows(i)("cidade") & ";" & dtDados.Rows(i)("ddd") & ";" & dtDados.Rows(i)("telefone") & ";" & dtDados.Rows(i)("cpf_cnpj") & ";" & dtDados.Rows(i)("mesa") & IIf(i = dtDados.Rows.Count - 1, "", vbCrLf)
             Next
             ' An empty table writes nothing, so no file is created or touched.
-            If Not String.IsNullOrEmpty(conteudoArquivo) Then File.AppendAllText(configuracao.Geral.BiDiretorio & "\" & nomeArquivo, conteudoArquivo)
+            If Not String.IsNullOrEmpty(conteudoArquivo) Then File.AppendAllText(configuracao.Geral.BiDiretorio & "\" & nomeArquivo, If(File.Exists(configuracao.Geral.BiDiretorio & "\" & nomeArquivo) AndAlso New FileInfo(configuracao.Geral.BiDiretorio & "\" & nomeArquivo).Length > 0, vbCrLf, "") & conteudoArquivo)
             licenca.AlteraDadosEmpresa(idLojaAtual)
         Catch ex As Exception
             ' Restore the original store before rethrowing, so a failure does not leave the
@@ -162,6 +162,8 @@ Partial Public Class Vendas
             rsIntegracao = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_integracao where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and exportado=0 and nome_software='EVEREST' or (idloja ='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and exportado=0 and nome_software='ACOM') group by data_movimento", TipoConexaoBancoDados.Local, "", "evrafen")
             If rsIntegracao.Rows.Count <= 0 Then Exit Sub
 
+            ' Each day's messages are moved here, so a later day cannot wipe them.
+            Dim ocorrenciaDias As String = ""
             For i = 0 To rsIntegracao.Rows.Count - 1
                 Try
                     ' Today's movement is never sent, only days before the server date.
@@ -172,7 +174,6 @@ Partial Public Class Vendas
                         ' Otherwise it is reported as pending.
                         If rsAbertura.Rows.Count = 0 Then
 
-                            _ocorrencia = ""
                             Thread.Sleep(2000)
                             EverestVendas(rsIntegracao.Rows(i)("data_movimento"))
                             Thread.Sleep(2000)
@@ -191,8 +192,11 @@ Partial Public Class Vendas
                     ' unexported and is retried next run.
                     _ocorrencia += vbCrLf & ex.Message
                 End Try
+                ocorrenciaDias &= _ocorrencia
+                _ocorrencia = ""
 
             Next
+            _ocorrencia = ocorrenciaDias
             ' All collected problems are raised together as one exception after every day has been
             ' tried.
             If Not String.IsNullOrEmpty(_ocorrencia) Then Throw New Exception(_ocorrencia)
@@ -229,7 +233,7 @@ Partial Public Class Vendas
                     ' The temporary XML is removed before sending. If the load fails, it stays on
                     ' disk.
                     If File.Exists(Application.StartupPath & "\Integracao\" & rsFiscal.Rows(i)("chave_nfe_nfce") & ".xml") Then File.Delete(Application.StartupPath & "\Integracao\" & rsFiscal.Rows(i)("chave_nfe_nfce") & ".xml")
-                    arquivoCodificado = Convert.ToBase64String(Encoding.ASCII.GetBytes(json))
+                    arquivoCodificado = Convert.ToBase64String(Encoding.UTF8.GetBytes(json))
                     With Everest
                         .cnpj = cnpj
                         .dt_movimento = utilitarios.FormataDataMysql(dataBase)
