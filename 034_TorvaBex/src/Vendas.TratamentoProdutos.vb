@@ -557,7 +557,7 @@ Positivo:
                             If isCombo1Quantidade Then
                                 produto.MontagemProduto(i).PrecoVenda = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).PrecoVenda - valorDiferencaRateio, True, 2)
                                 produto.MontagemProduto(i).SubTotal = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).PrecoVenda * produto.MontagemProduto(i).Quantidade, True, 2)
-                                produto.MontagemProduto(i).Total = produto.MontagemProduto(i).SubTotal
+                                produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).SubTotal - produto.MontagemProduto(i).Desconto, True, 2)
 
                                 ' Only the downward adjustment can push a line below zero, so only
                                 ' it is checked.
@@ -567,7 +567,7 @@ Positivo:
                             Else
                                 produto.MontagemProduto(i).PrecoVenda = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).PrecoVenda + valorDiferencaRateio, True, 2)
                                 produto.MontagemProduto(i).SubTotal = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).PrecoVenda * produto.MontagemProduto(i).Quantidade, True, 2)
-                                produto.MontagemProduto(i).Total = produto.MontagemProduto(i).SubTotal
+                                produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).SubTotal - produto.MontagemProduto(i).Desconto, True, 2)
                             End If
 
                             Exit For
@@ -607,10 +607,10 @@ Positivo:
 
                         If isCombo1Quantidade Then
                             produto.MontagemProduto(i).Desconto = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).Desconto + diferencaDescontoTotalCombo, True, 2)
-                            produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).Total - produto.MontagemProduto(i).Desconto, True, 2)
+                            produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).SubTotal - produto.MontagemProduto(i).Desconto, True, 2)
                         Else
                             produto.MontagemProduto(i).Desconto = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).Desconto - diferencaDescontoTotalCombo, True, 2)
-                            produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).Total - produto.MontagemProduto(i).Desconto, True, 2)
+                            produto.MontagemProduto(i).Total = utilitarios.FormataMoedaBrasil(produto.MontagemProduto(i).SubTotal - produto.MontagemProduto(i).Desconto, True, 2)
                         End If
 
                         If produto.MontagemProduto(i).Total < 0 Then
