@@ -332,7 +332,7 @@ Partial Public Class Vendas
             If (numeroTransferenciaAlteracao <= 0) Then Throw New Exception("Numero da transferencia inválida!")
             If (codigoGerenteTransferencia <= 0) Then Throw New Exception("Código do gerente inválido!")
             If (codigoOperadorTransferencia <= 0) Then Throw New Exception("Código do operador inválido!")
-            If (Not IsNothing(cadastro)) Then cadastro = New GwCadastro.Operacoes
+            If (IsNothing(cadastro)) Then cadastro = New GwCadastro.Operacoes
             If (IsNothing(utilitarios)) Then
                 utilitarios = New CytaRio.Funcoes
                 utilitarios.ObterConfigServidor()
