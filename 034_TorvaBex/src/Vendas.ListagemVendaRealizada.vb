@@ -185,7 +185,7 @@ Partial Public Class Vendas
                 End If
 
                 If condicaoSQLExtra <> "" Then
-                    montagemSQLCaixa += " " & condicaoSQLExtra & " "
+                    montagemSQLCaixa = "(" & montagemSQLCaixa & ") " & condicaoSQLExtra & " "
                 End If
 
                 If montagemSQLCaixa = "" Then
