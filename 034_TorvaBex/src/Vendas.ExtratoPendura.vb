@@ -184,7 +184,11 @@ Partial Public Class Vendas
 
             Await Task.Run(Sub() ImprimePedido(acionarImpressor))
 
+            Return True
+
         Catch ex As Exception
+
+            Return False
 
         End Try
 
