@@ -206,6 +206,7 @@ Partial Public Class Vendas
                 ' The raw body of a non-OK response is kept in the field, and the error list is
                 ' left empty.
                 _ocorrencia = restResponse.Content
+                Throw New Exception("Vendas: " + vbCrLf + _ocorrencia)
             Else
                 'avalia o retorno, para confirmar se foi gravado corretamente
                 requisicaoObjeto = JsonConvert.DeserializeObject(Of Everest)(restResponse.Content)
@@ -366,8 +367,8 @@ Partial Public Class Vendas
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(i).Item("numero_pedido"), False, True, 10, False, False, False, False, False) + vbTab
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(i).Item("mesa"), False, True, 10, False, False, False, False, False) + vbTab
 
-                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(i).Item("datahora_pedido")).ToString("h:mm") + vbTab
-                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(i).Item("datahora_pedido")).ToString("h:mm") + vbTab
+                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(i).Item("datahora_pedido")).ToString("H:mm") + vbTab
+                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(i).Item("datahora_pedido")).ToString("H:mm") + vbTab
 
 
                 ' Any period other than MANHA, TARDE or NOITE is sent as 1, the same code as
@@ -439,7 +440,7 @@ Partial Public Class Vendas
                     conteudoLinhaVendaRecebimento += utilitarios.RemoveAcentuacao(listaFormasRecebimento.Rows(k).Item("nome_operador"), False, True, 70, False, False, False, False, False) + vbTab
 
                     conteudoLinhaVendaRecebimento += utilitarios.RemoveAcentuacao(listaFormasRecebimento.Rows(k).Item("numero_pedido"), False, True, 10, False, False, False, False, False) + vbTab
-                    conteudoLinhaVendaRecebimento += CDate(listaFormasRecebimento.Rows(k).Item("datahora")).ToString("h:mm") + vbTab
+                    conteudoLinhaVendaRecebimento += CDate(listaFormasRecebimento.Rows(k).Item("datahora")).ToString("H:mm") + vbTab
 
                     If Not String.IsNullOrEmpty(cadastro.FormasRecebimento.CodigoIntegracaoErp) Then
                         conteudoLinhaVendaRecebimento += utilitarios.RemoveAcentuacao(cadastro.FormasRecebimento.CodigoIntegracaoErp, False, True, 0, False, False, False, False, False) + vbTab
@@ -497,7 +498,7 @@ PassaNovamente:
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(j).Item("nome_atendente"), False, True, 70, False, False, False, False, False) + vbTab
 
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(j).Item("numero_pedido"), False, True, 10, False, False, False, False, False) + vbTab
-                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(j).Item("datahora_pedido")).ToString("h:mm") + vbTab
+                conteudoLinhaVendaItem += CDate(listaVendasProduto.Rows(j).Item("datahora_pedido")).ToString("H:mm") + vbTab
 
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(j).Item("codigo_produto"), False, True, 10, False, False, False, False, False) + vbTab
                 conteudoLinhaVendaItem += utilitarios.RemoveAcentuacao(listaVendasProduto.Rows(j).Item("descricao_produto"), False, True, 25, False, False, False, False, False) + vbTab
