@@ -264,7 +264,7 @@ Partial Public Class Vendas
             Try
                 FechamentoCaixa.BaixaEstoqueVersaoAntiga(idlojaFechamento, numeroFechamento)
             Catch ex As Exception
-
+                _ocorrencia = "Erro na baixa de estoque..." & ex.Message & vbCrLf & _ocorrencia
             End Try
 
             Return True
