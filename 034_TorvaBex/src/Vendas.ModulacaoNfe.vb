@@ -26,7 +26,7 @@ Partial Public Class Vendas
 							' The month is not zero-padded, so July gives "7", not "07".
 							caminhoServer = "GwFiscal\Emissao\" & dt.Rows(i)("idloja") & "\" & CDate(dt.Rows(i)("dhRecbto")).Year & "\" & CDate(dt.Rows(i)("dhRecbto")).Month & "\"
 							utilitarios.SalvaArquivoParaServidor(caminhoServer, caminho + "\" & dt.Rows(i)("chNFe") & "-nfe.xml")
-							caminhoServer = "/GwApiPdv/api/util/download/?arquivo=" + caminhoServer + "\" & dt.Rows(i)("chNFe") & "-nfe.xml"
+							caminhoServer = "/GwApiPdv/api/util/download/?arquivo=" + caminhoServer & dt.Rows(i)("chNFe") & "-nfe.xml"
 							licenca.AlteraDadosEmpresa(dt.Rows(i)("idloja"))
 							utilitarios.FiscalGravaDadosFiscal(dt.Rows(i)("idloja"), licenca.Cliente(0).DadosFiscais.Fantasia, licenca.Cliente(0).DadosFiscais.RazaoSocial, dt.Rows(i)("numero_caixa"),
 																dt.Rows(i)("numero_orcamento"), dt.Rows(i)("numero_orcamento"), dt.Rows(i)("codigo_operador"), dt.Rows(i)("nome_operador"), dt.Rows(i)("dhRecbto"), dt.Rows(i)("dhRecbto"),
