@@ -381,7 +381,7 @@ parteantiga:
         If Not IsNothing(dt) Then
             If dt.Rows.Count > 0 Then
                 Dim nomeLoja As Object = dt.Rows(0)("nome_loja")
-                If Not String.IsNullOrEmpty(nomeLoja) Then
+                If Not IsDBNull(nomeLoja) AndAlso Not String.IsNullOrEmpty(nomeLoja) Then
                     Return vbNewLine &
                         "<e>" & nomeLoja & "</e>" &
                         vbNewLine &
