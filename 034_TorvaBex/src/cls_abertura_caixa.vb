@@ -742,6 +742,10 @@ Public Class cls_abertura_caixa
 
         Try
 
+            If configuracao.ObterConfiguracao(0) = False Then
+                Throw New Exception("Não foi possível selecionar as configurações do sistema!")
+            End If
+
             Select Case configuracao.Caixa.EmissorAtivo
 
                 Case ModeloEmissor.ECF
