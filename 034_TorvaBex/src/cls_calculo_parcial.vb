@@ -308,6 +308,7 @@ Public Class cls_calculo_parcial
 
                     Case Else
                         _qtdConsumo = Math.Round(total, 3)
+                        _total = 0
 
                 End Select
 
@@ -405,13 +406,14 @@ Public Class cls_calculo_parcial
             End If
             Dim listaDefinida = (From l In ObterPagamentosLancadosPorMesaELoja() Where l.codigo_produto = _codigoProduto And l.numero_pedido = _numeroPedido).ToList()
 
-            ' When rows for this product already exist in the order, only the fraction text
-            ' changes and _qtdConsumo keeps its value.
+            ' When rows for this product already exist in the order, _qtdConsumo takes the
+            ' remaining quantity divided by qtdPessoas (when above zero) and the fraction text changes.
             If Not IsNothing(listaDefinida) AndAlso listaDefinida.Count > 0 Then
                 restoValor = _valorUnitario - (listaDefinida.Sum(Function(p) p.total))
                 restoQuantidade = _qtdVendida - (listaDefinida.Sum(Function(p) p.qtd_consumo))
                 quantidadeDividida = Math.Round((restoQuantidade / qtdPessoas), 3)
                 valorDividido = Math.Round((restoValor / qtdPessoas), 3)
+                If qtdPessoas > 0 Then _qtdConsumo = quantidadeDividida
                 ' "1/" & totalExcluir + 1 adds before joining, because + binds tighter than &. A
                 ' previous fraction of "1/3" gives "1/4".
                 _qtdConsumoTexto = "1/" & totalExcluir + 1
@@ -552,9 +554,9 @@ Public Class cls_calculo_parcial
             For Each linha As DataRow In tabela.Rows
                 Dim pagamento = lista.FindAll(Function(p) p.codigo_produto = linha("codigo_produto"))
 
-                ' Sums valor_unitario of the split rows, not total. A line of 30 with split rows
+                ' Sums total of the split rows. A line of 30 with split rows
                 ' of 10 and 10 leaves 10 pending.
-                Dim totalComDesconto = (From p As cls_calculo_parcial In pagamento Select p.valor_unitario).Sum
+                Dim totalComDesconto = (From p As cls_calculo_parcial In pagamento Select p.total).Sum
                 Dim qtd As Decimal = (From p As cls_calculo_parcial In pagamento Select p.qtd_consumo).Sum
                 Dim valorCalculado = CDbl(linha("valor_unitario")) - totalComDesconto
                 Dim qtdCalculada = CDbl(linha("quantidade")) - qtd
@@ -636,9 +638,9 @@ Public Class cls_calculo_parcial
                 Dim totalParaParcial As Double = totalVenda + totalSemServico
                 Dim totalComDesconto As Decimal = Math.Round(listaParcial.Sum(Function(t) t.total), 2)
                 Dim totalParcial As Double = Math.Round(totalParaParcial, 2)
-                ' lista.Count is zero when gw_vendas has no rows for the order, and the Decimal
-                ' division then throws DivideByZeroException.
-                Dim totalParcialAtual As Decimal = Math.Round(totalComDesconto / (lista.Count), 2)
+                ' lista.Count is zero when gw_vendas has no rows for the order, and then
+                ' totalParcialAtual is 0.
+                Dim totalParcialAtual As Decimal = If(lista.Count > 0, Math.Round(totalComDesconto / (lista.Count), 2), 0D)
                 Dim restoParcial As Decimal = Math.Round(totalComDesconto - (totalParcialAtual * (lista.Count)), 3)
                 Dim desconto As Double = totalComDesconto - totalParcial
                 ' Distinct diner names, in order of first appearance.
@@ -649,7 +651,7 @@ Public Class cls_calculo_parcial
                 For Each pessoaNome In listaPessoasParcial
                     Dim listagem As List(Of cls_calculo_parcial)
                     listagem = listaParcial.Where(Function(c) c.nome = pessoaNome).ToList
-                    Dim formaPagamento As DataTable = utilitario.RealizaConecaoMysqlDataTable("SELECT * FROM gw_vendas_parcial_pagamento WHERE nome='" & EscapaTextoSql(pessoaNome) & "' AND numero_pedido=" & _numeroPedido, TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                    Dim formaPagamento As DataTable = utilitario.RealizaConecaoMysqlDataTable("SELECT * FROM gw_vendas_parcial_pagamento WHERE nome='" & EscapaTextoSql(pessoaNome) & "' AND numero_pedido=" & _numeroPedido & " AND excluido=0 AND idloja=" & _idloja, TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
                     For i = 0 To formaPagamento.Rows.Count - 1
                         ' The result is divided by 100, so it is read as a percentage of the
