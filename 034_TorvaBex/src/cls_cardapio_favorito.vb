@@ -117,11 +117,12 @@ Public Class cls_cardapio_favorito
                 Throw New Exception("Nome no operador não informado!")
             End If
 
-            ' The title is saved as given, without the accent and length treatment applied in
+            ' The title is saved with the same accent and length treatment applied in
             ' GravaFavorito. Listings compare titles exactly.
             If Trim(_titulo) = "" Then
                 Throw New Exception("Título inválido!")
             End If
+            _titulo = utilitarios.TrataTextoSemAcentuacaoComLimitador(_titulo, 99)
 
             utilitarios.RealizaConecaoMysqlDataTable("update gw_venda_favorito_ativo set excluido=1,codigo_operador='" & _codigoOperador & "',nome_operador='" & EscapaTextoSql(_nomeOperador) & "',datahora='" & utilitarios.ObterDataHoraPadraoMysql & "' where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_caixa='" & _numeroCaixa & "'", CytaRio.TipoConexaoBancoDados.MYSQL_DIRETO, "", "evrafen")
             utilitarios.RealizaConecaoMysqlDataTable("insert into gw_venda_favorito_ativo (idloja,codigo_operador,nome_operador,datahora,titulo,numero_caixa) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "','" & _codigoOperador & "','" & EscapaTextoSql(_nomeOperador) & "','" & utilitarios.ObterDataHoraPadraoMysql & "','" & EscapaTextoSql(_titulo) & "','" & _numeroCaixa & "')", CytaRio.TipoConexaoBancoDados.MYSQL_DIRETO, "", "evrafen")
