@@ -178,6 +178,7 @@ Public Class cls_impressao_doc_nao_fiscal
                         End If
                     End If
                 End If
+                Try
                 For id As Integer = 0 To Conteudo.Count - 1
                     If relatorioAberto = True Then
                         If configuracao.Caixa.EmissorAtivo = MireVel.ModeloEmissor.ECF Then
@@ -201,6 +202,11 @@ Public Class cls_impressao_doc_nao_fiscal
                         End If
                     End If
                 Next
+                Catch When relatorioAberto = True
+                    fiscal.Ecf.FechaRelatorioNaoFiscal()
+                    fiscal.Ecf.Desativar()
+                    Throw
+                End Try
                 ' Closing the report and deactivating happen only on the ECF path.
                 If relatorioAberto = True Then
                     If fiscal.Ecf.FechaRelatorioNaoFiscal() = False Then
