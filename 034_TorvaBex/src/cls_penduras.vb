@@ -597,8 +597,9 @@ Public Class cls_penduras
 
                 If penduraSobreTroco > 0 Then
 
-                    ' From here totalGravado counts only the leftover pass.
+                    ' From here totalGravado counts only the leftover pass, measured against the leftover.
                     totalGravado = 0
+                    totalPenduraVali = penduraSobreTroco
                     Me._codigoCliente = codigoClientePrincipal
                     ' The leftover is spread evenly over all linked customers again, whatever
                     ' their balance. With 20 left and 2 customers, each gets 10.
