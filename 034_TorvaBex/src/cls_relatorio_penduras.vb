@@ -117,7 +117,9 @@ Public Class cls_relatorio_penduras
             Select Case campoAgrupamento
                 Case OpcaoAgrupamentoReccebimentosEnum.GERENCIADOR_WEB_FECHAMENTO
 
-                    campos_gw_penduras = " * "
+                    ' The converted keys are added only for the products relation, so the table sent
+                    ' to the web manager keeps the columns of gw_penduras.
+                    campos_gw_penduras = IIf(incluirProdutos, " *,CAST(CONV(idloja,16,10) AS UNSIGNED integer) as idloja_convert,CAST(CONV(numero_pedido,16,10) AS UNSIGNED integer) as numero_pedido_convert ", " * ")
 
                     orderSql_vendas = " order by id asc"
 
@@ -179,13 +181,13 @@ Public Class cls_relatorio_penduras
                 If incluirPagamento = True Or incluirProdutos = True Then
 
                     ' Comma-joined numero_pedido of every returned row. For example, orders 10 and
-                    ' 11 give "10,11". It is built only when products or payments are requested,
+                    ' 11 give "'10','11'". It is built only when products or payments are requested,
                     ' and both child queries reuse it.
                     For f As Integer = 0 To dt_penduras.Rows.Count - 1
                         If f <> 0 Then
-                            pedidos = pedidos & "," & dt_penduras.Rows(f).Item("numero_pedido").ToString
+                            pedidos = pedidos & ",'" & EscapaValorSql(dt_penduras.Rows(f).Item("numero_pedido").ToString) & "'"
                         Else
-                            pedidos = pedidos & dt_penduras.Rows(f).Item("numero_pedido").ToString
+                            pedidos = pedidos & "'" & EscapaValorSql(dt_penduras.Rows(f).Item("numero_pedido").ToString) & "'"
                         End If
                     Next
 
@@ -228,6 +230,7 @@ Public Class cls_relatorio_penduras
             ' standalone table.
             If campoAgrupamento = OpcaoAgrupamentoReccebimentosEnum.GERENCIADOR_WEB_FECHAMENTO Then
                 dt_penduras.TableName = "gw_penduras"
+                ds.Relations.Clear()
                 ds.Tables.Remove(dt_penduras)
                 Return dt_penduras
             Else
