@@ -134,7 +134,7 @@ Public Class cls_relatorios_calculo_parcial
 
             End If
 
-            Return ds.Tables("Base")
+            Return dtRetorno
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
