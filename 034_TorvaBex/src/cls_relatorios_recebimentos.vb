@@ -233,8 +233,8 @@ Public Class cls_relatorios_recebimentos
                     sGroup = " group by data_base"
                     sOrder = " order by data_base asc"
                 Case OpcaoAgrupamentoReccebimentosEnum.MES_LISTAGEM
-                    sGroup = " group by mesSistema,descricao"
-                    sOrder = " order by mesSistema asc"
+                    sGroup = " group by anoSistema,mesSistema,descricao"
+                    sOrder = " order by anoSistema asc,mesSistema asc"
                 Case OpcaoAgrupamentoReccebimentosEnum.MES_AGRUPADO
                     sGroup = " group by mesSistema,anoSistema"
                     sOrder = " order by anoSistema asc,mesSistema asc"
@@ -307,7 +307,7 @@ Public Class cls_relatorios_recebimentos
                 End If
             Next
 
-            If campoAgrupamento <> OpcaoAgrupamentoReccebimentosEnum.ENVIO_FECHAMENTO_CAIXA Then
+            If campoAgrupamento <> OpcaoAgrupamentoReccebimentosEnum.ENVIO_FECHAMENTO_CAIXA AndAlso campoAgrupamento <> OpcaoAgrupamentoReccebimentosEnum.NUMERO_PEDIDO_SELECAO Then
                 ' Share of the total as a fraction: the group sum over the sum of the whole
                 ' filtered set, rounded as a percent to 2 places, then divided by 100. Example: 1
                 ' of 3 gives 33.333, then 33.33, then 0.3333. An empty set or a zero total gives
