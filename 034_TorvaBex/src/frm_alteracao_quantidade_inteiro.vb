@@ -37,6 +37,7 @@ Public Class frm_alteracao_quantidade_inteiro
             teclado.txt = GwTextComLinha302.txt
             pnlTeclado.Controls.Add(teclado)
         Catch ex As Exception
+            If IsNothing(utilitarios) Then utilitarios = New CytaRio.Funcoes
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.ModuloVendas, True)
             Me.Fechar(0)
         End Try
@@ -124,7 +125,7 @@ Public Class frm_alteracao_quantidade_inteiro
                                 ' Example: unit value 10 and entry 3 give subtotal 30. With
                                 ' acrescimo 2 and desconto 5, total is 27, and the service charge
                                 ' is added on top of that.
-                                p.subtotal = p.valor_unitario * GwTextComLinha302.txt.Text
+                                p.subtotal = p.valor_unitario * p.quantidade
                                 p.total = p.subtotal + p.acrescimo - p.desconto
 
                                 Dim servicoResult As Double = utilitarios.CalculaPorcentagem(p.total, p.servico_percentual)
