@@ -7,6 +7,8 @@ Public Class frm_dashboard_atualizar
     ''' </summary>
     Dim vendas As New Vendas
     Dim theadProcesso As Threading.Thread
+    Dim idLojaProcesso As Object
+    Dim erroProcesso As Exception
 
     Sub New()
         ' Inicializa o componente
@@ -23,15 +25,16 @@ Public Class frm_dashboard_atualizar
 
     ''' <summary>
     ''' Runs on the worker thread. A non-numeric or empty id sends 0, which the screen's label
-    ''' describes as every store. Exceptions end the thread quietly, so the monitor sees Stopped
-    ''' just as for a finished run.
+    ''' describes as every store. Exceptions end the thread and are kept so the monitor can
+    ''' report them when it sees Stopped.
     ''' </summary>
     Sub AtualizaDash()
         Try
             ' Efetua a atualização do DashBoard
-            vendas.DashBoardEfetuaOperacao(IIf(IsNumeric(txtIdLoja.Text), txtIdLoja.Text, 0))
+            vendas.DashBoardEfetuaOperacao(idLojaProcesso)
         Catch ex As Exception
-            ' Em caso de exceção apenas libera o erro
+            ' Guarda o erro para o monitoramento
+            erroProcesso = ex
         End Try
     End Sub
 
@@ -73,7 +76,11 @@ Public Class frm_dashboard_atualizar
                     tmrThead.Enabled = False
 
                     ' Finaliza o processo
-                    MessageBox.Show("Operação concluída!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If erroProcesso IsNot Nothing Then
+                        MessageBox.Show(erroProcesso.Message, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        MessageBox.Show("Operação concluída!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    End If
 
                     ' Sai da iteração
                     Exit Sub
@@ -95,6 +102,11 @@ Public Class frm_dashboard_atualizar
 
     Public Sub IniciaThead()
         Try
+            ' Ignora se já existe uma execução em andamento
+            If theadProcesso IsNot Nothing AndAlso theadProcesso.IsAlive Then
+                MessageBox.Show("Atualização já em andamento!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             ' Valida o id da loja informado
             If txtIdLoja.Text <> "" Then
                 ' An empty id passes, meaning every store.
@@ -110,6 +122,8 @@ Public Class frm_dashboard_atualizar
             End If
 
             ' Executa a Thread
+            erroProcesso = Nothing
+            idLojaProcesso = IIf(IsNumeric(txtIdLoja.Text), txtIdLoja.Text, 0)
             theadProcesso = New Threading.Thread(AddressOf AtualizaDash)
             ' The thread is not marked as background, so it keeps running after the form is
             ' hidden.
@@ -152,7 +166,11 @@ Public Class frm_dashboard_atualizar
     End Sub
 
     Private Sub txtIdLoja_EditValueChanged(sender As Object, e As EventArgs) Handles txtIdLoja.EditValueChanged
-        ConsultaCliente()
+        Try
+            ConsultaCliente()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub btnFechar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFechar.ItemClick
