@@ -28,6 +28,7 @@ Public Class frm_teclado_numerico
 
             Dim Campo As TextEdit
             Campo = ConverteCampoTextoFormulario()
+            If IsNothing(Campo) Then Exit Sub
 
             Select Case valorInformado
                 Case ","
@@ -136,13 +137,13 @@ Public Class frm_teclado_numerico
 
     ''' <summary>
     ''' Every keypad button lands here, and its Tag is the key value: a digit, "," or "NOVO".
-    ''' TrataTeclado runs first, then EventoText, both with the same tag.
+    ''' TrataTeclado runs first only when txt is not set, then EventoText, both with the same tag.
     ''' </summary>
     Private Sub SimpleButton10_Click(sender As Object, e As EventArgs) Handles SimpleButton10.Click, SimpleButton9.Click, SimpleButton8.Click, SimpleButton7.Click, SimpleButton6.Click, SimpleButton5.Click, SimpleButton4.Click, SimpleButton3.Click,
     SimpleButton2.Click, SimpleButton12.Click, SimpleButton11.Click, SimpleButton1.Click
         Try
             Dim but As SimpleButton = DirectCast(sender, SimpleButton)
-            TrataTeclado(but.Tag)
+            If IsNothing(txt) Then TrataTeclado(but.Tag)
             EventoText(but.Tag)
         Catch ex As Exception
             Throw New Exception(ex.Message)
