@@ -117,27 +117,27 @@ Public Class cls_teclado_alfanumerico
                 Throw New Exception("Nenhum objeto ou campo informado no parâmetro Controle!")
             End If
 
-            Dim tipoControle As Type = _controle.GetType()
-
-            ' Is compares exact types, so a class derived from TextEdit or TextBox is not matched
-            ' here.
-            If tipoControle Is GetType(TextEdit) Then
+            ' TypeOf also matches derived classes. DateEdit and ComboBoxEdit derive from TextEdit,
+            ' so they are excluded from the first test.
+            If TypeOf _controle Is TextEdit AndAlso Not TypeOf _controle Is DateEdit AndAlso Not TypeOf _controle Is ComboBoxEdit Then
                 Controle = New cls_textedit(_controle)
             Else
-                If tipoControle Is GetType(System.Windows.Forms.TextBox) Then
+                If TypeOf _controle Is System.Windows.Forms.TextBox Then
                     Controle = New cls_textBox(_controle)
                 Else
-                    If tipoControle Is GetType(DateEdit) Then
+                    If TypeOf _controle Is DateEdit Then
                         Controle = New cls_dateEdit(_controle)
                     Else
-                        If tipoControle Is GetType(ComboBoxEdit) Then
+                        If TypeOf _controle Is ComboBoxEdit Then
                             Controle = New cls_comboEdit(_controle)
+                        Else
+                            Controle = New cls_controle
                         End If
                     End If
                 End If
             End If
-            ' For an unmatched type, Controle keeps the previous wrapper. If none has been built
-            ' yet, this line throws.
+            ' An unmatched type gets the base wrapper, which ignores the keys, so the previous
+            ' wrapper is never reused.
             Controle.CampoMoeda = _campoMoeda
             Controle.CampoNumerico = _campoNumerico
 
