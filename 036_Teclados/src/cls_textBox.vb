@@ -35,9 +35,9 @@ Public Class cls_textBox
             If posicao > 0 And posicao < comprimento Then
                 _controle.Text = _controle.Text.Insert(posicao, Texto)
                 _controle.Focus()
-                ' Setting Text resets the selection, so the new character is reselected at
-                ' posicao.
-                _controle.Select(posicao, 1)
+                ' Setting Text resets the selection, so the caret is placed again after the
+                ' inserted text.
+                _controle.Select(posicao + Len(Texto), 0)
             Else
                 _controle.Text = _controle.Text + Texto
                 _controle.Focus()
@@ -77,7 +77,7 @@ Public Class cls_textBox
                     If Selecionado = comp Then ' se selecionado foi diferente
                         _controle.Text = _controle.Text.Remove(Selecionado, 1)
                     Else
-                        _controle.Text = _controle.Text.Remove(Selecionado + 1, 1)
+                        _controle.Text = _controle.Text.Remove(Start, 1)
                     End If
                 End If
                 If Len(_controle.Text) > 0 Then
@@ -98,7 +98,7 @@ Public Class cls_textBox
             If posicao > 0 And posicao < comprimento Then
                 _controle.Text = _controle.Text.Insert(posicao, " ")
                 _controle.Focus()
-                _controle.Select(posicao, 1)
+                _controle.Select(posicao + 1, 0)
             Else
                 _controle.Text = _controle.Text + " "
                 _controle.Focus()
