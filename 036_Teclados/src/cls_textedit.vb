@@ -52,7 +52,7 @@ Public Class cls_textedit
             If posicao > 0 And posicao < comprimento Then
                 _controle.Text = _controle.Text.Insert(posicao, Texto)
                 _controle.Focus()
-                _controle.Select(posicao, 1)
+                _controle.Select(posicao + Len(Texto), 0)
             Else
                 _controle.Text = _controle.Text + Texto
                 _controle.Focus()
@@ -93,7 +93,7 @@ Public Class cls_textedit
                         _controle.Text = _controle.Text.Remove(Selecionado, 1)
 
                     Else
-                        _controle.Text = _controle.Text.Remove(Selecionado + 1, 1)
+                        _controle.Text = _controle.Text.Remove(Start, 1)
                     End If
                 End If
 
@@ -119,7 +119,7 @@ Public Class cls_textedit
             If posicao > 0 And posicao < comprimento Then
                 _controle.Text = _controle.Text.Insert(posicao, " ")
                 _controle.Focus()
-                _controle.Select(posicao, 1)
+                _controle.Select(posicao + 1, 0)
             Else
                 _controle.Text = _controle.Text + " "
                 _controle.Focus()
