@@ -54,7 +54,7 @@ Public Class bi_exportacao
             cboEmpresas.Properties.DataSource = dt
             cboEmpresas.Properties.DisplayMember = "fantasia"
             cboEmpresas.Properties.ValueMember = "idloja"
-            cboEmpresas.EditValue = 0
+            cboEmpresas.EditValue = Nothing
 
         Catch ex As Exception
 
