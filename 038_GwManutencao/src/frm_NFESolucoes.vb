@@ -120,8 +120,8 @@ Public Class frm_NFESolucoes
                 ' Lowercased path is the source for all XML copies and for GerarPdf. Windows paths
                 ' are case-insensitive, so the file is still found.
                 caminho = dialog.FileName.ToLower
-                Xml()
                 btnGrabar.Enabled = True
+                Xml()
             End If
         Catch ex As Exception
             MessageBox.Show("Arquivo corrompido ou inválido!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2)
@@ -163,6 +163,7 @@ Public Class frm_NFESolucoes
 
             gridProdutos.DataSource = dataT
         Catch ex As Exception
+            btnGrabar.Enabled = False
             utilitarios.GravaErroGeral(ex, ModuloSistema.Manutencao, True)
         End Try
     End Sub
@@ -280,6 +281,10 @@ Public Class frm_NFESolucoes
             MessageBox.Show("Este formulário só poder ser aberto no servidor, operação cancelada!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+    End Sub
+
+    Private Sub frm_NFESolucoes_Load(sender As Object, e As EventArgs) Handles Me.Load
+        If utilitarios.IsServer() = False Then Me.Close()
     End Sub
 
     Public Sub Fechar()
