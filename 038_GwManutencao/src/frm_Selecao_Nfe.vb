@@ -176,7 +176,7 @@ Public Class frm_Selecao_Nfe
                 row = gridViewSelectNfe.GetDataRow(selecionado(0))
                 Dim chave As Object
                 chave = row("chnfe")
-                If String.IsNullOrEmpty(chave) Then
+                If IsDBNull(chave) OrElse String.IsNullOrEmpty(chave) Then
                     MessageBox.Show("Chave da inválido", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
