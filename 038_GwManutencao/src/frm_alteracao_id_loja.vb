@@ -96,6 +96,7 @@ Public Class frm_alteracao_id_loja
 
             Me.grdControlTb.DataSource = utilitarios.RealizaConecaoMysqlDataTable("SHOW TABLES", TipoConexaoBancoDados.Local, "", "evrafen")
             Me.grdViewTb.BestFitColumns()
+            Me.txtLog.Text = ""
             AlteraID()
             Me.Enabled = True
             If Me.txtLog.Text <> "" Then
