@@ -127,9 +127,18 @@ Public Class frm_alterar_taxa_delivery
                 If GridViewTaxa.GetSelectedRows.Count > 0 Then
                     itemSelecinados = GridViewTaxa.GetSelectedRows
                     Me.Wait(True)
+                    ' Fees are applied so that no value already changed is matched again:
+                    ' highest first when fees go up, lowest first when they go down.
+                    Dim taxasSelecionadas(itemSelecinados.Length - 1) As Double
+                    For j = 0 To itemSelecinados.Length - 1
+                        rows = GridViewTaxa.GetRow(itemSelecinados(j))
+                        taxasSelecionadas(j) = Double.Parse(rows("valor_taxa"))
+                    Next
+                    Array.Sort(taxasSelecionadas)
+                    If checkSomar.Checked = (Double.Parse(txtValor.Text.ToString) >= 0) Then Array.Reverse(taxasSelecionadas)
+                    Dim falhou As Boolean = False
                     For i = 0 To itemSelecinados.Length - 1
-                        rows = GridViewTaxa.GetRow(itemSelecinados(i))
-                        taxaOld = Double.Parse(rows("valor_taxa"))
+                        taxaOld = taxasSelecionadas(i)
                         If Not String.IsNullOrEmpty(txtValor.Text.ToString) Then
                             valorTxBox = Double.Parse(txtValor.Text.ToString)
                             If checkSomar.Checked Then
@@ -146,12 +155,12 @@ Public Class frm_alterar_taxa_delivery
 
                         ' The caption shows progress per fee and is restored after the loop.
                         Me.Text = "Alterando taxa De: R$" & taxaOld & " para: R$" & novaTx
-                        UpdateTaxa()
+                        If Not UpdateTaxa() Then falhou = True : Exit For
                     Next
                     ' Reload once after all updates rather than per row.
                     CarregarTaxa()
                     Me.Wait(False)
-                    MessageBox.Show("Concluído com sucesso!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
+                    If Not falhou Then MessageBox.Show("Concluído com sucesso!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
                     Me.Text = "Alterar taxa"
                 Else
                     MessageBox.Show("Selecione ao menos uma taxa!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2)
@@ -163,17 +172,19 @@ Public Class frm_alterar_taxa_delivery
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Manutencao, True)
         End Try
     End Sub
-    Public Sub UpdateTaxa()
+    Public Function UpdateTaxa() As Boolean
         Try
             ' Both updates match on the old fee value, not on a row key, so every non-deleted
             ' customer and address with that fee changes. Callers must set taxaOld and novaTx
             ' before calling. Amounts are written with 2 decimals.
             util.RealizaConecaoMysqlDataTable("update evrafen.gw_clientes set valortaxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valortaxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0", CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
             util.RealizaConecaoMysqlDataTable("update evrafen.gw_clientes_endereco set valor_taxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valor_taxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0", CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
+            Return True
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Manutencao, True)
+            Return False
         End Try
-    End Sub
+    End Function
     ''' <summary>
     ''' Bulk edit needs a value and one calculation type.
     ''' </summary>
