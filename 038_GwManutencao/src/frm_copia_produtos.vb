@@ -172,9 +172,11 @@ Public Class frm_copia_produtos
             log = 0
 
             ' These validators show their own message and return; they do not stop this method.
-            ' After a rejected selection the fields keep their last values, and both start at 0,
-            ' so the equality test below also blocks a run with no company chosen.
+            ' The destination is cleared first, so it stays 0 when rejected and the run stops
+            ' here; the source keeps its last value after a rejected selection.
+            idlojaDestino = 0
             ValidacaoEmpresas()
+            If idlojaDestino = 0 Then Exit Sub
 
             'VALIDA PARA NÃO COPIAR PARA A MESMA LOJA
             If idloja = idlojaDestino Then
@@ -371,28 +373,28 @@ Public Class frm_copia_produtos
                     If Integer.Parse(rows("pizza")) <> 0 Then Verificar_Insert_Geral("gw_produto_pizza_subgrupo", rows("grupo_montagem"), "titulo")
                     ' The same tax-group table is checked again for grupo_fiscal_nfe; a category
                     ' already copied here is not inserted twice.
-                    If Not String.IsNullOrEmpty(rows("grupo_fiscal")) Then Verificar_Insert_Geral("gw_produto_imposto", rows("grupo_fiscal"), "categoria")
-                    If Not String.IsNullOrEmpty(rows("subgrupo")) Then Verificar_Insert_Geral("gw_grupo", rows("subgrupo"), "subgrupo")
-                    If Not String.IsNullOrEmpty(rows("impressao")) Then Verificar_Insert_Geral("gw_setoresimpressao", rows("impressao"), "descricao")
-                    If Not String.IsNullOrEmpty(rows("grupo_obrigatorio")) Then Verificar_Insert_Geral("gw_produto_selecao_app", rows("grupo_obrigatorio").ToString(), "grupo")
-                    If Not String.IsNullOrEmpty(rows("grupo_adicional")) Then Verificar_Insert_Geral("gw_produto_adicionais_ecommerce", rows("grupo_adicional").ToString(), "grupo")
-                    If Not String.IsNullOrEmpty(rows("grupo_observacao")) Then
+                    If Not String.IsNullOrEmpty(rows("grupo_fiscal").ToString()) Then Verificar_Insert_Geral("gw_produto_imposto", rows("grupo_fiscal").ToString(), "categoria")
+                    If Not String.IsNullOrEmpty(rows("subgrupo").ToString()) Then Verificar_Insert_Geral("gw_grupo", rows("subgrupo").ToString(), "subgrupo")
+                    If Not String.IsNullOrEmpty(rows("impressao").ToString()) Then Verificar_Insert_Geral("gw_setoresimpressao", rows("impressao").ToString(), "descricao")
+                    If Not String.IsNullOrEmpty(rows("grupo_obrigatorio").ToString()) Then Verificar_Insert_Geral("gw_produto_selecao_app", rows("grupo_obrigatorio").ToString(), "grupo")
+                    If Not String.IsNullOrEmpty(rows("grupo_adicional").ToString()) Then Verificar_Insert_Geral("gw_produto_adicionais_ecommerce", rows("grupo_adicional").ToString(), "grupo")
+                    If Not String.IsNullOrEmpty(rows("grupo_observacao").ToString()) Then
                         ' With an empty value, every source observation item is copied, but only
                         ' when the destination has none yet.
                         Verificar_Insert_Geral("gw_cadobs_item", "", "")
-                        Verificar_Insert_Geral("gw_cadobs", rows("grupo_observacao"), "titulo")
+                        Verificar_Insert_Geral("gw_cadobs", rows("grupo_observacao").ToString(), "titulo")
                     End If
-                    If Not String.IsNullOrEmpty(rows("happy_hour")) Then Verificar_Insert_Geral("gw_produto_happy", rows("happy_hour").ToString(), "titulo")
-                    If Not String.IsNullOrEmpty(rows("grupo_fiscal_nfe")) Then Verificar_Insert_Geral("gw_produto_imposto", rows("grupo_fiscal_nfe").ToString(), "categoria")
-                    If Not String.IsNullOrEmpty(rows("codigo")) Then
+                    If Not String.IsNullOrEmpty(rows("happy_hour").ToString()) Then Verificar_Insert_Geral("gw_produto_happy", rows("happy_hour").ToString(), "titulo")
+                    If Not String.IsNullOrEmpty(rows("grupo_fiscal_nfe").ToString()) Then Verificar_Insert_Geral("gw_produto_imposto", rows("grupo_fiscal_nfe").ToString(), "categoria")
+                    If Not String.IsNullOrEmpty(rows("codigo").ToString()) Then
                         Verificar_Insert_Geral("gw_produto_mult", rows("codigo").ToString(), "codigo_principal")
                         Verificar_Insert_Geral("gw_estoque_fichatecnica", rows("codigo").ToString(), "codigo_produtomaster")
                     End If
-                    If Not String.IsNullOrEmpty(rows("tabela_preco_ecommerce")) Then Verificar_Insert_Geral("gw_produto_tabela", rows("tabela_preco_ecommerce").ToString(), "titulo")
-                    If Not String.IsNullOrEmpty(rows("plano2_compras")) Then Verificar_Insert_Geral("gw_planodespesa", rows("plano2_compras").ToString(), "plano2")
-                    If Not String.IsNullOrEmpty(rows("plano2_vendas")) Then Verificar_Insert_Geral("gw_planoreceita", rows("plano2_vendas").ToString(), "plano2")
-                    If Not String.IsNullOrEmpty(rows("und_venda")) Then Verificar_Insert_Geral("gw_estoque_unidade", rows("und_venda").ToString(), "unidade")
-                    If Not String.IsNullOrEmpty(rows("grupo_markup")) Then Verificar_Insert_Geral("gw_produto_markup", rows("grupo_markup").ToString(), "titulo")
+                    If Not String.IsNullOrEmpty(rows("tabela_preco_ecommerce").ToString()) Then Verificar_Insert_Geral("gw_produto_tabela", rows("tabela_preco_ecommerce").ToString(), "titulo")
+                    If Not String.IsNullOrEmpty(rows("plano2_compras").ToString()) Then Verificar_Insert_Geral("gw_planodespesa", rows("plano2_compras").ToString(), "plano2")
+                    If Not String.IsNullOrEmpty(rows("plano2_vendas").ToString()) Then Verificar_Insert_Geral("gw_planoreceita", rows("plano2_vendas").ToString(), "plano2")
+                    If Not String.IsNullOrEmpty(rows("und_venda").ToString()) Then Verificar_Insert_Geral("gw_estoque_unidade", rows("und_venda").ToString(), "unidade")
+                    If Not String.IsNullOrEmpty(rows("grupo_markup").ToString()) Then Verificar_Insert_Geral("gw_produto_markup", rows("grupo_markup").ToString(), "titulo")
                 Catch ex As Exception
                     utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.GWManutencao, True)
                 End Try
@@ -435,7 +437,7 @@ Public Class frm_copia_produtos
 
     Private Sub btnCarregar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCarregar.ItemClick
         ' Validates first so CarregarProdutos uses the company picked in the source combo.
-        ValidacaoEmpresas()
+        ValidarEmpresaOrigem()
         CarregarProdutos()
     End Sub
 
