@@ -2,6 +2,7 @@ Public Class frm_deletar_lojas
     Private AllTable As DataTable
     Private idloja As Long
     Private out As Integer = 0
+    Private deletando As Boolean = False
 
     Public Sub New()
         InitializeComponent()
@@ -18,6 +19,8 @@ Public Class frm_deletar_lojas
     End Sub
 
     Sub DeletarLoja()
+        If deletando Then Return
+        deletando = True
         Try
             If Not ValidarIdloja() Then Return
             listBD.Items.Clear()
@@ -57,6 +60,8 @@ Public Class frm_deletar_lojas
             MessageBox.Show("Registros com IDLOJA " & idloja & " foram deletadas!")
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Manutencao, True)
+        Finally
+            deletando = False
         End Try
     End Sub
 
@@ -91,6 +96,7 @@ Public Class frm_deletar_lojas
             End If
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Manutencao, True)
+            Return False
         End Try
         Return True
 
