@@ -1,6 +1,7 @@
 Imports TorvaBex
 Imports DevExpress.XtraEditors
 Public Class frm_deletar_registro_antigos
+    Private _backupFalhou As Boolean = False
     Public Sub New()
         MyBase.New()
         'Instanciamento das variáveis
@@ -36,10 +37,14 @@ Public Class frm_deletar_registro_antigos
             Else
                 ' No is the default button, so pressing Enter does not delete anything.
                 If MessageBox.Show("Confirma a exclusão dos registros?", "Gw", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
-                    ' Backup runs before any delete. It catches and logs its own exceptions, so
-                    ' the deletion loop still runs if a table backup fails.
+                    ' Backup runs before any delete. It catches and logs its own exceptions, and
+                    ' the deletion loop does not run if a table backup fails.
                     If chkBackup.Checked Then
                         Backup()
+                        If _backupFalhou Then
+                            MessageBox.Show("Falha no backup. Nenhum registro foi excluído.", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
+                        End If
                     End If
                     Dim L As Integer = tabelas.GetUpperBound(0)
                     For index = 0 To L
@@ -52,11 +57,13 @@ Public Class frm_deletar_registro_antigos
             End If
         Catch ex As Exception
             ' An exception from one table ends the loop, so the remaining tables keep their rows.
-            ' The error is only logged here.
+            ' The error is logged and shown to the user here.
             funcoesLocais.GravaErros(ex)
+            MessageBox.Show("Erro ao excluir os registros. A exclusão pode estar incompleta." & vbNewLine & ex.Message, "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Public Sub Backup()
+        _backupFalhou = False
         Try
             'tabelas com registros que devam ser mantidos na instalação
             Dim tabelas(,) As String = New String(,) {{"gw_produto_mov", "Backup Manual\Backup gw_produto_mov"}, {"gw_recebimento_mov", "Backup Manual\Backup gw_recebimento_mov"}, {"gw_caixa_detalha", "Backup Manual\Backup gw_caixa_detalha"}, {"gw_cortesia", "Backup Manual\Backup gw_cortesia"}, {"gw_financeiro_preconciliacao", "Backup Manual\Backup gw_financeiro_preconciliacao"}, {"gw_preconciliacao", "Backup Manual\Backup gw_preconciliacao"}}
@@ -69,6 +76,7 @@ Public Class frm_deletar_registro_antigos
                 utilitarios.BackupIndividualTabela(tabelas(index, 0), tabelas(index, 1) & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
             Next
         Catch ex As Exception
+            _backupFalhou = True
             funcoesLocais.GravaErros(ex)
         End Try
     End Sub
