@@ -10,6 +10,7 @@ Public Class frm_fechamento_reenvio
     Private util As New CytaRio.Funcoes
     Private licenca As New GwLicenca.Gw.Licenca
     Private vendas As New TorvaBex.Vendas
+    Private empresaPesquisada As Long
 
 
     Public Sub New()
@@ -135,7 +136,9 @@ Public Class frm_fechamento_reenvio
                 Exit Sub
             End If
 
-            grdControlFechamentos.DataSource = vendas.Abertura.GetListagemFechamentos(CLng(cboEmpresa.EditValue), CDate(dtInicio.EditValue), CDate(dtFinal.EditValue))
+            Dim idEmpresa As Long = CLng(cboEmpresa.EditValue)
+            grdControlFechamentos.DataSource = vendas.Abertura.GetListagemFechamentos(idEmpresa, CDate(dtInicio.EditValue), CDate(dtFinal.EditValue))
+            empresaPesquisada = idEmpresa
 
 
             grdViewFechamentos.BestFitColumns()
@@ -183,9 +186,8 @@ Public Class frm_fechamento_reenvio
                 selecionadas += IIf(String.IsNullOrEmpty(selecionadas), "", ",") & grdViewFechamentos.GetRowCellValue(linhasSelecionadas(i), "numero_fechamento").ToString
             Next
 
-            ' Uses the company currently in the combo, not necessarily the one the list was loaded
-            ' with.
-            vendas.ReenvioFechamentoCaixa(selecionadas, CLng(cboEmpresa.EditValue))
+            ' Uses the company the list was loaded with, not the one currently in the combo.
+            vendas.ReenvioFechamentoCaixa(selecionadas, empresaPesquisada)
 
             Me.Enabled = True
 
