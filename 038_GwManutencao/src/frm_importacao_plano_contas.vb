@@ -80,7 +80,7 @@ Public Class frm_importacao_plano_contas
             ' type.
             lstPlanoImp = grdControlImpPlano.DataSource
 
-            ' The form is enabled again only after the success message.
+            ' The form is enabled again after the success message, or when an error is caught.
             Me.Enabled = False
 
 
@@ -119,6 +119,7 @@ Public Class frm_importacao_plano_contas
 
             Me.Enabled = True
         Catch ex As Exception
+            Me.Enabled = True
             utilitarios.GravaErroGeral(ex, ModuloSistema.GestorEmpresarial, True)
         End Try
     End Sub
