@@ -373,7 +373,7 @@ Public Class frm_importacao_produtos
                             cadastro.Produtos.PlanoVersaoAntiga = New GwCadastro.cls_plano_conta()
                         End If
 
-                        cadastro.Produtos.PlanoVersaoAntiga.Gravar(linha.plano1_compras, linha.plano2_compras, linha.plano3_compras, linha.plano4_compras, GwEnum.Enuns.SetorFinanceiro.Compra, 9999, "USUARIO MASTES", 0)
+                        cadastro.Produtos.PlanoVersaoAntiga.Gravar(linha.plano1_compras, linha.plano2_compras, linha.plano3_compras, linha.plano4_compras, GwEnum.Enuns.SetorFinanceiro.Compra, 9999, "USUARIO MASTER", 0)
 
                     End If
                 Catch ex As Exception
