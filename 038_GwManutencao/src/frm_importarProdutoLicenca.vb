@@ -87,7 +87,7 @@ Public Class frm_importarProdutoLicenca
 
             Else
 
-                For i = 0 To listTable.Rows.Count
+                For i = 0 To listTable.Rows.Count - 1
 
                     Try
 
