@@ -6,6 +6,8 @@ Partial Public Class frm_manutencao
     ''' </summary>
     Private WithEvents vendas As TorvaBex.Vendas
 
+    Private falhouModulacao As Boolean
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -290,6 +292,7 @@ Partial Public Class frm_manutencao
             ' The modulation runs on a worker thread while this UI thread polls it. The shared
             ' vendas instance is handed over so that its Ocorrencia text can be shown in the title
             ' as progress.
+            falhouModulacao = False
             threadModulacao = New Threading.Thread(Sub() IniciarModulacaoVersaoNova(vendas))
             threadModulacao.Start()
             ' This loop exits only when the thread reaches Stopped. In Running the title is
@@ -305,7 +308,11 @@ Partial Public Class frm_manutencao
                 End Select
             End While
             Me.Enabled = True
-            MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If falhouModulacao Then
+                MessageBox.Show("Operação não concluída, verifique o log de erros!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show("Operação concluída com sucesso!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
         Catch ex As Exception
             Me.Enabled = True
             funcoesLocais.GravaErros(ex)
@@ -346,13 +353,14 @@ Partial Public Class frm_manutencao
 
     ''' <summary>
     ''' Errors are logged here on the worker thread because nothing thrown here would reach the
-    ''' caller's Try. After the thread stops, the caller shows its success message whether or not an
-    ''' error was logged.
+    ''' caller's Try. The failure is recorded so that, after the thread stops, the caller shows its
+    ''' success message only when no error was logged.
     ''' </summary>
     Public Sub IniciarModulacaoVersaoNova(ByRef vendasModulacao As TorvaBex.Vendas)
         Try
             vendasModulacao.ModulacaoNovaVersao()
         Catch ex As Exception
+            falhouModulacao = True
             funcoesLocais.GravaErros(ex)
         End Try
 
