@@ -266,7 +266,7 @@ Public Class frm_nfce_inutilizacao
 
                         Case "DATA"
 
-                            rows = dtRetorno.Select("data_base>='" & dtInicial.EditValue & "' AND data_base<='" & dtFinal.EditValue & "'")
+                            rows = dtRetorno.Select("data_base>='" & dtInicial.EditValue & "' AND data_base<'" & CDate(dtFinal.EditValue).Date.AddDays(1) & "'")
 
                     End Select
 
@@ -378,6 +378,10 @@ Public Class frm_nfce_inutilizacao
             For Each selectRow As Integer In selectedRows
 
                 dr = grdViewNota.GetDataRow(selectRow)
+
+                If IsNothing(dr) Then
+                    Continue For
+                End If
 
                 'CAPTURANDO O ID LANÇADO NO BANCO.
                 dtNota = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_fiscal WHERE idloja='" & _idLoja & "' AND numero_serie='" & dr("numero_serie") & "' AND numero_cupom='" & dr("numero_cupom") & "'", TipoConexaoBancoDados.LOCAL, "", "evrafen")
