@@ -183,7 +183,7 @@ Public Class AnotaAiMetodos
                             .prepaid = IIf(pedidos(i).FormaPagamento(n).pagamentoOnline, "true", "false")
                         End With
 
-                        .Add(PagItem)
+                        .Item(.Count - pedidos(i).FormaPagamento.Count + n).prepaid = PagItem.prepaid
                     End With
 
                 Next
@@ -381,7 +381,7 @@ Public Class AnotaAiMetodos
                         ' through unchanged.
                         .descricao = IIf(pagamento.info.payments(i).cardSelected = "money", "DINHEIRO", pagamento.info.payments(i).cardSelected)
                     Else
-                        .descricao = IIf(pagamento.info.payments(i).name = "money", "DINHEIRO", pagamento.info.payments(i).cardSelected)
+                        .descricao = IIf(pagamento.info.payments(i).name = "money", "DINHEIRO", pagamento.info.payments(i).name)
                     End If
                     .pagamentoOnline = pagamento.info.payments(i).prepaid
                     ' Only the payment name "money" is cash (ESPECIE). Every other payment is
