@@ -581,7 +581,7 @@ Partial Public Class Funcoes
             cadastros.Cliente.ValorTaxaEntrega = cliente.taxaEntrega
             cadastros.Cliente.DddPesquisa = cliente.ddd
             cadastros.Cliente.DddAtivo = cliente.ddd
-            cadastros.Cliente.TelefonePesquisa = If(cliente.telefone.Length > 9, cliente.telefone.Substring(2), cliente.telefone)
+            cadastros.Cliente.TelefonePesquisa = If(IsNothing(cliente.telefone), cadastros.Cliente.TelefonePesquisa, If(cliente.telefone.Length > 9, cliente.telefone.Substring(2), cliente.telefone))
             cadastros.Cliente.Nome = cliente.nome_cliente
             cadastros.Cliente.Sobrenome = cliente.sobrenome_cliente
             cadastros.Cliente.NomeCompleto = cliente.nome_completo_cliente
