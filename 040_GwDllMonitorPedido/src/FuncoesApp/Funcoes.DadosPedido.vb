@@ -331,8 +331,9 @@ Namespace FuncoesApp
                     Case PlayerAppEnum.IFOOD : Return ifood.Dispatch(numeroReferencia)
                     Case PlayerAppEnum.GW_MOBILE
                     Case PlayerAppEnum.DELIVERY_DIRETO
-                        Task.FromResult(deliveryDireto.AlterarStatusPedido(CInt(numeroReferencia), StatusPollingEnum.DISPATCHED))
-                        Return True
+                        If deliveryDireto.AlterarStatusPedido(CInt(numeroReferencia), StatusPollingEnum.DISPATCHED).Result Then
+                            Return True
+                        End If
                     Case PlayerAppEnum.IFOOD_2
 
                         If IsNothing(iFoodMerchantV_1_0) Then
@@ -349,15 +350,17 @@ Namespace FuncoesApp
 
                     Case PlayerAppEnum.ANOTA_AI
                         Dim anotaAi As cls_funcoes_pedido_anota_ai
+                        Dim sucesso As Boolean = False
 
                         For Each row As DataRow In configuracao.Geral.DtAppTerceiros.Select("empresa='ANOTA AI'")
                             anotaAi = New cls_funcoes_pedido_anota_ai(row("merchant_id"))
                             If anotaAi.AlteraStatusPedido(AnotaAiStatusPedido.PRONTO, numeroReferencia, "") Then
                                 AlterarStatusPedido(StatusPollingEnum.DISPATCHED, numeroReferencia)
+                                sucesso = True
                             End If
                         Next
 
-                        Return True
+                        Return sucesso
 
                     Case PlayerAppEnum.OPEN_DELIVERY
                         Dim sucesso As Boolean = False
