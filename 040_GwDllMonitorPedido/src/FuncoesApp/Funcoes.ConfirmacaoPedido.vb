@@ -43,16 +43,16 @@ Partial Public Class Funcoes
             Select Case appPedido
                 Case PlayerAppEnum.ANOTA_AI
                     ' Every ANOTA AI row sends the status change. The local row becomes CONFIRMED
-                    ' whenever any of them accepts it, yet the result is True even if none did.
+                    ' whenever any of them accepts it, and the result is True only if one did.
                     Dim dtApps As DataRow() = configuracao.Geral.DtAppTerceiros.Select("empresa='ANOTA AI'")
                     For Each drApp In dtApps
                         Dim anotaAiObj As New cls_funcoes_pedido_anota_ai(CStr(drApp("merchant_id")))
                         If anotaAiObj.AlteraStatusPedido(AnotaAiStatusPedido.EM_PRODUCAO, numeroReferencia, "") Then
                             AlterarStatusPedido(StatusPollingEnum.CONFIRMED, numeroReferencia)
+                            retorno = True
                         End If
                     Next
 
-                    retorno = True
                 Case PlayerAppEnum.EVRAFEN, PlayerAppEnum.APP_TERCEIROS
                     retorno = evraFenApp.BaixaPedido(numeroReferencia, appPedido, senhaPedido)
 
@@ -98,6 +98,7 @@ Partial Public Class Funcoes
                         AlterarStatusPedido(StatusPollingEnum.INTEGRATED, numeroReferencia)
                         AlterarStatusPedido(StatusPollingEnum.CONFIRMED, numeroReferencia)
 
+                        If IsNothing(iFoodMerchantV_1_0) Then iFoodMerchantV_1_0 = New cls_funcoes_ifood_merchant_api_v1_0
                         retorno = iFoodMerchantV_1_0.SetStartPreparation(numeroReferencia).Result
                         DescartarEventosIfoodAPI(numeroReferencia)
                     End If
@@ -291,12 +292,12 @@ Partial Public Class Funcoes
         Try
             Dim utilitariosLocal As New cls_utilitarios_local
             ' Order fee minus customer fee. E.g. order 10.00 and customer 8.00 give 2.00. Order
-            ' 5.00 and customer 8.00 give -3.00, and the negative value is replaced below.
+            ' 5.00 and customer 8.00 give -3.00, and the negative value is made positive below.
             Dim diferencaTaxa As Double = Convert.ToDouble(pedido.taxaEntrega - pedido.DadosCliente.taxaEntrega)
             If diferencaTaxa < 0 Then
-                ' A negative difference stores the full customer fee instead, so with the figures
-                ' above taxa_desconto becomes 8.00.
-                diferencaTaxa = Convert.ToDouble(pedido.DadosCliente.taxaEntrega)
+                ' A negative difference stores the discount amount instead, so with the figures
+                ' above taxa_desconto becomes 3.00.
+                diferencaTaxa = -diferencaTaxa
             End If
             ' The store id comes from the first licensed client entry.
             utilitarios.RealizaConecaoMysqlDataTable($"INSERT INTO gw_vendas_taxas_historico(codigo_cliente,nome_cliente,taxa_sem_desconto,taxa_com_desconto,taxa_desconto,numero_pedido_sistema,id_pedido_integracao," &
