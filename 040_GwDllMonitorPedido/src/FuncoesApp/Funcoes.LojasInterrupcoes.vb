@@ -65,7 +65,7 @@ Partial Public Class Funcoes
                                         ' The ContainsKey branch below then overwrites its status
                                         ' instead of adding a second key.
                                         Dim statuss = Await iFoodMerchantV_1_0.ObterStatusMerchant(merchantid(j)).ConfigureAwait(False)
-                                        If Not IsNothing(statuss) Then
+                                        If Not IsNothing(statuss) AndAlso statuss.Any() Then
                                             Dim statusPrincipal = statuss.FirstOrDefault
                                             If Not lojaStatusIfoodRetorno.ContainsKey(merchantid(j)) Then
                                                 ' The state is parsed by name into
@@ -73,11 +73,11 @@ Partial Public Class Funcoes
                                                 ' name that is not a member. The pause reason is
                                                 ' taken only from the first validation of the first
                                                 ' status entry.
-                                                lojaStatusIfoodRetorno.Add(merchantid(j), New StatusFormatado With {.nomePlayer = "IFOOD", .tipoPlayer = PlayerAppEnum.IFOOD_2.ToString, .nomeLoja = nomeLojas(j), .status = [Enum].Parse(GetType(Enuns.StatusLojaMonitor), statusPrincipal.state), .motivoPausa = statusPrincipal.validations(0).message.description})
+                                                lojaStatusIfoodRetorno.Add(merchantid(j), New StatusFormatado With {.nomePlayer = "IFOOD", .tipoPlayer = PlayerAppEnum.IFOOD_2.ToString, .nomeLoja = nomeLojas(j), .status = [Enum].Parse(GetType(Enuns.StatusLojaMonitor), statusPrincipal.state), .motivoPausa = If(statusPrincipal.validations?.FirstOrDefault()?.message?.description, "")})
                                             Else
                                                 With lojaStatusIfoodRetorno(merchantid(j))
                                                     .status = [Enum].Parse(GetType(Enuns.StatusLojaMonitor), statusPrincipal.state)
-                                                    .motivoPausa = statusPrincipal.validations(0).message.description
+                                                    .motivoPausa = If(statusPrincipal.validations?.FirstOrDefault()?.message?.description, "")
                                                 End With
                                             End If
                                         End If
