@@ -40,6 +40,8 @@ Partial Public Class Funcoes
             If Await iFoodMerchantV_1_0.SetConfirm(correlationId).ConfigureAwait(False) = True Then
                 AlterarStatusPedido(StatusPollingEnum.CONFIRMED, correlationId)
                 DescartarEventosIfoodAPI(correlationId)
+            Else
+                Return False
             End If
 
 
