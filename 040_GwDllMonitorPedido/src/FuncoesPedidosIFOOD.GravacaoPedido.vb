@@ -259,8 +259,8 @@ SaiDaRotina:
             End If
 
             qtdPizza = utilitariosLocal.VerificaPizzaQtdPedacos(itemPizza.subItems)
-            ' Keeps the quantity as received, because quantity is set to 1 next. Non-pizza
-            ' subitems below are still multiplied by this original count.
+            ' Keeps the quantity as received, because quantity is set to 1 next. Each entry above
+            ' stands for one pizza, so non-pizza subitems keep their per-pizza quantity.
             qtdTotalItemPizza = itemPizza.quantity
 
             With itemPizza
@@ -281,7 +281,7 @@ SaiDaRotina:
                 With itemPizza.subItems(contaPedacos)
                     ' Additions are zeroed on every subitem of a pizza, pieces and extras alike.
                     itemPizza.subItems(contaPedacos).addition = 0
-                    qtdPedaco = .quantity * qtdTotalItemPizza
+                    qtdPedaco = .quantity
                     ' Builds the whole-pizza price from one piece's total, e.g. 2 pieces with
                     ' totalPrice 25 give 50.
                     precoTotalItemPizza = qtdPizza * .totalPrice
@@ -530,7 +530,10 @@ SaiDaRotina:
             End If
 
             If _versaoSistema = VersaoSistemaEnum.ANTIGA Then
-                EmitissaoCupomFiscalVersaoAntiga()
+                If Not EmitissaoCupomFiscalVersaoAntiga() Then
+                    _ocorrencia = "Não foi possível aprovar o pedido no servidor fiscal!"
+                    Return False
+                End If
                 BaixaVersaoAntiga()
             Else
 
