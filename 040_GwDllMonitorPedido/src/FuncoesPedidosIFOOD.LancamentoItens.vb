@@ -145,7 +145,7 @@ Partial Public Class FuncoesPedidosIFOOD
                                                     "',cartao_datahora='" & utilitarios.ObterDataHoraPadraoMysql() &
                                                     "',cartao_valor='" & utilitarios.FormataMoedaMysql(valorPago, 2, True) &
                                                     "',cartao_AuthorizationCode='" & EscapaTextoSql(transacao) &
-                                                    "', previsao_entrega='" & CDate(listaPedidos.deliveryDateTime) &
+                                                    "', previsao_entrega='" & utilitarios.FormataDataHoraMysql(CDate(listaPedidos.deliveryDateTime)) &
                                                     "',codigo_operador='" & vendas.Abertura.CodigoOperadorAbertura &
                                                     "',nome_operador='" & EscapaTextoSql(vendas.Abertura.NomeCompletoOperadorAbertura) &
                                                     "',numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa &
