@@ -88,6 +88,8 @@ Partial Public Class FuncoesPedidosIFOOD
 
                     Next
                     listaPedidos.items(idx).observations &= " " & listaPedidos.items(idx).name
+                    ' The sub-item quantities above already include the item quantity.
+                    quantidadePedido = 1
 
                 Else
 
@@ -197,7 +199,7 @@ sao_pizza:
 
                                 cadastros.Produtos.DadosGerais.CodigoProduto = CDbl(listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).externalCode)
                                 If Not cadastros.Produtos.PesquisaProdutoVendaPeloCodigoProduto(CytaRio.TipoConexaoBancoDados.MySQL, True, True, False, False, "", False) Then
-                                    Throw New Exception("Produto:   " & listaPedidos.items(idx).name & " Código: " & listaPedidos.items(idx).externalCode & " Não cadastrado!")
+                                    Throw New Exception("Produto:   " & listaPedidos.items(idx).name & " Código: " & listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).externalCode & " Não cadastrado!")
                                 End If
 
                                 dadosProduto.Desconto = listaPedidos.items(idx).subItems(listaPedidos.items(idx).subItems.Count - (idp + 1)).discount
@@ -648,7 +650,7 @@ sao_pizza:
 
                 ' A missing pickup code is read from the stored JSON, and only for player ifood_2.
                 ' If the JSON cannot be parsed, the code stays blank and the listing continues.
-                If String.IsNullOrEmpty(row("codigo_coleta")) Then
+                If String.IsNullOrEmpty(row("codigo_coleta").ToString) Then
                     If row("player").ToString.ToLower = "ifood_2" Then
                         Try
                             Dim pedido As GwEnum.RetornoIFood.RespostaDetalhesPedido = Newtonsoft.Json.JsonConvert.DeserializeObject(Of GwEnum.RetornoIFood.RespostaDetalhesPedido)(row("json_original"))
