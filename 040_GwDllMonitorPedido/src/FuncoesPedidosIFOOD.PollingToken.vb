@@ -82,10 +82,10 @@ Partial Public Class FuncoesPedidosIFOOD
                         End If
 
                     Next
-                    ' One payment with prepaid False marks the whole order as pending, whatever
+                    ' One named payment with prepaid False marks the whole order as pending, whatever
                     ' order the loop saw the payments in. Without this the text would reflect only
                     ' the last named payment.
-                    If listaPedidos.payments.Any(Function(x) x.prepaid = False) Then
+                    If listaPedidos.payments.Any(Function(x) x.name <> Nothing AndAlso x.prepaid = False) Then
                         PagamentoOnline = False
                         PagamentoOnlineTexto = "PAGAMENTO PENDENTE"
                     End If
@@ -369,7 +369,7 @@ Partial Public Class FuncoesPedidosIFOOD
             request.AddHeader("cache-control", "no-cache")
             request.AddHeader("accept", "application/json")
             request.AddHeader("content-type", "application/x-www-form-urlencoded")
-            request.AddParameter("application/x-www-form-urlencoded", "client_id=YOUR_CLIENT_ID&client_secret=YOUR_CLIENT_SECRET&grant_type=password&username=" & _userName & "&password=" & _passWord, ParameterType.RequestBody)
+            request.AddParameter("application/x-www-form-urlencoded", "client_id=YOUR_CLIENT_ID&client_secret=YOUR_CLIENT_SECRET&grant_type=password&username=" & Uri.EscapeDataString(_userName) & "&password=" & Uri.EscapeDataString(_passWord), ParameterType.RequestBody)
 
             ' A cached token is reused only when it has an expiry, was issued less than 30 minutes
             ' ago and belongs to the same user name. Issued at 10:00, it is reused at 10:29 and
