@@ -90,7 +90,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
                                         Me.GravaGrupoOptionItensObrigatoriosAsync().GetAwaiter().GetResult
 
-                                        Me.GravaGrupoOptionItensAdicionaisAsync().GetAwaiter()
+                                        Me.GravaGrupoOptionItensAdicionaisAsync().GetAwaiter().GetResult()
                                     Else
 
                                     End If
