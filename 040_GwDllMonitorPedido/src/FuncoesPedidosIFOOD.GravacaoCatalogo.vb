@@ -203,7 +203,7 @@ Partial Public Class FuncoesPedidosIFOOD
             request.AddHeader("Content-Type", "application/json")
             request.AddHeader("cache-control", "no-cache")
             request.AddHeader("accept", "application/json")
-            request.AddHeader("content-type", "application/x-www-form-urlencoded")
+            request.AddHeader("content-type", "application/json")
 
             request.AddHeader("Authorization", "bearer " & _token.Access_token)
 
@@ -276,7 +276,7 @@ Partial Public Class FuncoesPedidosIFOOD
             request.AddHeader("Authorization", "bearer " & _token.Access_token)
             request.AddHeader("cache-control", "no-cache")
             request.AddHeader("accept", "application/json")
-            request.AddHeader("content-type", "application/x-www-form-urlencoded")
+            request.AddHeader("content-type", "application/json")
 
             request.AddParameter("application/json", jsonBody, ParameterType.RequestBody)
             Dim response As IRestResponse = client.Execute(request)
