@@ -242,8 +242,8 @@ Partial Public Class FuncoesPedidosIFOOD
             request = New RestSharp.RestRequest(Method.POST)
             Dim response As RestSharp.IRestResponse
             Dim produtoCategoria As cls_produtos = New cls_produtos
-            ' The result is not checked, so the header uses whatever _token currently holds.
-            GerarToken()
+            ' The token must be valid before the Authorization header is built.
+            If GerarToken() = False Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             request.Parameters.Clear()
             request.AddHeader("Authorization", "Bearer " & _token.Access_token)
             request.AddHeader("cache-control", "no-cache")
