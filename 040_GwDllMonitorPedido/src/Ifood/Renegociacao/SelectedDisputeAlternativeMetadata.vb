@@ -8,6 +8,14 @@ Namespace Ifood.Renegociacao
 
         Public Property amount As Amount
         Public Property allowedsAdditionalTimeInMinutes As Integer()
+        Public Property allowedsAdditionalTimeReasons As String()
+            Get
+                Return _allowedsAdditionalTimeReasons
+            End Get
+            Set(value As String())
+                _allowedsAdditionalTimeReasons = value
+            End Set
+        End Property
         Public Property NewProperty As String()
             Get
                 Return _allowedsAdditionalTimeReasons
