@@ -82,19 +82,20 @@ Public Class cls_funcoes_delivery_direto
             Dim divisaoParte As Double = Math.Round(1 / qtdMeios, 3)
             Dim resultadoParaSomar As Double = Math.Round(1 - (qtdMeios * divisaoParte), 3)
 
+            Dim quantidadePizzas As Double = produtoPizza.quantidade
             Dim valor_calculado As Double = Math.Round(produtoPizza.valor_unitario * (divisaoParte + resultadoParaSomar), 3)
-            produtoPizza.total_com_servico = Math.Round(produtoPizza.valor_unitario * (divisaoParte + resultadoParaSomar), 3)
-            ' This replaces the quantity TratarProdutoPizza copied from the order, so the main
-            ' product's quantidade becomes its share, for example 0.334.
-            produtoPizza.quantidade = divisaoParte + resultadoParaSomar
+            produtoPizza.total_com_servico = Math.Round(produtoPizza.valor_unitario * (divisaoParte + resultadoParaSomar) * quantidadePizzas, 3)
+            ' This scales the quantity TratarProdutoPizza copied from the order by the share, so the
+            ' main product's quantidade becomes its share times the count, for example 0.334 for one.
+            produtoPizza.quantidade = (divisaoParte + resultadoParaSomar) * quantidadePizzas
 
             produtoPizza.Montagem.ForEach(Sub(itemMontagem)
-                                              itemMontagem.quantidade = divisaoParte
+                                              itemMontagem.quantidade = divisaoParte * quantidadePizzas
                                               ' Each extra flavour is priced by its own unit price
                                               ' times its share. At 60.00 per flavour with 3
                                               ' flavours, that is 19.98 each, and the main flavour
                                               ' gets 20.04.
-                                              itemMontagem.total_com_servico = itemMontagem.valor_unitario * divisaoParte
+                                              itemMontagem.total_com_servico = itemMontagem.valor_unitario * divisaoParte * quantidadePizzas
                                           End Sub)
         End If
     End Sub
@@ -340,6 +341,7 @@ Public Class cls_funcoes_delivery_direto
                     Else
 
 
+                        Dim indicePrimeiraOpcao As Integer = produtos.Count
                         For Each opcao As OptionsDeliveryDireto In itemProduto.Options
                             Dim produtoDetalhe As New cls_produtos
                             produtoDetalhe.codigo_produto = IIf(Long.TryParse(opcao.ref_variacao, produtoDetalhe.codigo_produto),
@@ -347,8 +349,8 @@ Public Class cls_funcoes_delivery_direto
                             produtoDetalhe.tipo_produto = tipoProduto
                             produtoDetalhe.descricao_produto = opcao.title
                             produtoDetalhe.subtotal = opcao.subtotal
-                            ' Every option gets the total of the whole group, not its own total.
-                            produtoDetalhe.total = item.total
+                            ' Every option gets its own subtotal as its total.
+                            produtoDetalhe.total = opcao.subtotal
                             produtoDetalhe.valor_unitario = opcao.price_un
                             produtoDetalhe.total_com_servico = opcao.price_un
                             produtoDetalhe.quantidade = opcao.quantity
@@ -361,10 +363,9 @@ Public Class cls_funcoes_delivery_direto
                         Next
 
                         ' produtos accumulates across every group and product in this call, so
-                        ' index 0 is the first entry added in this call, not the first entry of
-                        ' this option loop.
-                        If (produtos.Count > 0) Then
-                            produtos(0).Adicionais = adicionalPrincipal
+                        ' indicePrimeiraOpcao marks the first entry of this option loop.
+                        If (produtos.Count > indicePrimeiraOpcao) Then
+                            produtos(indicePrimeiraOpcao).Adicionais = adicionalPrincipal
                         End If
 
                     End If
@@ -435,6 +436,10 @@ Public Class cls_funcoes_delivery_direto
                              })
             Next
 
+            If adicionalPrincipalAdicionado = False Then
+                produtos.AddRange(TratarProdutosAdicionais(pedido.OrderAdditionals))
+                adicionalPrincipalAdicionado = True
+            End If
 
             ' Produtos ends up ordered as order additionals, then whole items, then pizzas, then
             ' promotion groups.
