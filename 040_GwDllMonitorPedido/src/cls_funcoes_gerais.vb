@@ -20,6 +20,7 @@ Public Class cls_funcoes_gerais
     Sub GravaPedidoTbMonitor(pedidos As List(Of cls_pedido_geral))
         Try
             If pedidos.Count > 0 Then
+                _ocorrencia = Nothing
                 ConvertePedidoGeralParaTabelaIfood(pedidos)
                 If Not IsNothing(_ocorrencia) Then
                     Throw New Exception(_ocorrencia.ToString)
@@ -175,10 +176,10 @@ Public Class cls_funcoes_gerais
 
                 Dim forma As String = pagamento(i).descricao
 
-                ' Contains is case-sensitive and checks the unnormalized description. Example:
+                ' The check ignores case on the unnormalized description. Example:
                 ' offline "CREDITO" becomes "CREDITO (MAQUINA)", while cash and online payments
                 ' keep their description.
-                If Not forma.Contains("DINHEIRO") Then
+                If Not forma.ToUpper().Contains("DINHEIRO") Then
 
                     If pagamento(i).pagamentoOnline = True Then
                         forma = pagamento(i).descricao
