@@ -55,9 +55,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         'Adiciona motivo, se existir
         If Not IsNothing(motivo) Then
             raiz = New Dictionary(Of String, Object)
-            ' Only the detalhes text is sent, under "reason". The motivo value just decides
-            ' whether a body exists.
-            raiz.Add("reason", detalhes)
+            ' The detalhes text goes out as the reason, or the motivo's name when no text is given.
+            raiz.Add("reason", If(String.IsNullOrEmpty(detalhes), motivo.ToString(), detalhes))
             ' ChamarApi sends only the "content" entry as the JSON body.
             raiz = New Dictionary(Of String, Object) From {{"content", raiz}}
         End If
