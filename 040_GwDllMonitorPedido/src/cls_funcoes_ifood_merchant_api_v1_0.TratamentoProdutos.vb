@@ -107,7 +107,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                     ProdutoPizza.codigo_produto = itemIfood.externalCode
                     ProdutoPizza.descricao_produto = itemIfood.name
                     ProdutoPizza.quantidade = itemIfood.quantity
-                    ProdutoPizza.tipo_produto = TipoProdutoEnum.PIZZA
+                    ProdutoPizza.tipo_produto = TipoProdutoEnum.INTEIRO
                     ProdutoPizza.total = itemIfood.price
                     ProdutoPizza.total_com_servico = itemIfood.totalPrice
                     ProdutoPizza.valor_unitario = itemIfood.unitPrice
@@ -298,11 +298,11 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                 ' product taken from the first option.
                 ProdutoInteiro.quantidade = itemIfood.quantity * itemIfood.options(0).quantity
                 ProdutoInteiro.valor_unitario = itemIfood.options(0).unitPrice
-                ProdutoInteiro.total = itemIfood.options(0).unitPrice * itemIfood.quantity
-                ProdutoInteiro.total_com_servico = itemIfood.options(0).unitPrice * itemIfood.quantity
+                ProdutoInteiro.total = itemIfood.options(0).unitPrice * ProdutoInteiro.quantidade
+                ProdutoInteiro.total_com_servico = itemIfood.options(0).unitPrice * ProdutoInteiro.quantidade
                 ProdutoInteiro.tipo_produto = TipoProdutoEnum.INTEIRO
                 ProdutoInteiro.Adicionais = New List(Of cls_produtos_adicionais)
-                ProdutoInteiro.subtotal = itemIfood.options(0).unitPrice * itemIfood.quantity
+                ProdutoInteiro.subtotal = itemIfood.options(0).unitPrice * ProdutoInteiro.quantidade
                 ProdutoInteiro.acrescimo = itemIfood.options(0).addition
 
                 For Each adicional In itemIfood.options
@@ -555,6 +555,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                     ' Options that were extracted are removed from their parent so they are not
                     ' also read as add-ons.
                     itemCustom.options = itemCustom.options.Except(ItemsToDelete).ToList
+                    ItemsToDelete.Clear()
                 End If
             Next
 
