@@ -98,7 +98,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                         Dim vFormData As String = ""
                         For Each Parameter In dados
                             If vFormData <> "" Then vFormData &= "&"
-                            vFormData &= String.Format("{0}={1}", Parameter.Key, Parameter.Value)
+                            vFormData &= String.Format("{0}={1}", WebUtility.UrlEncode(Parameter.Key), WebUtility.UrlEncode(Convert.ToString(Parameter.Value)))
                         Next
 
                         request.Parameters.Clear()
