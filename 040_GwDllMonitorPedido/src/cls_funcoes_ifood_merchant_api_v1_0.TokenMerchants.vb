@@ -37,7 +37,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                 pa.Add("authorizationCode", configuracoes.Geral.IfoodAuthorizationCode)
             End If
             Dim retornoD = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/authentication/v1.0/oauth/token", New GwEnum.RetornoIFood.RespostaOauthToken(), pa, Method.POST, "application/x-www-form-urlencoded", Nothing).ConfigureAwait(False)
-            If Not IsNothing(retornoD) And retornoD.ContainsKey("content") Then
+            If Not IsNothing(retornoD) AndAlso retornoD.ContainsKey("content") Then
                 Dim resposta As GwEnum.RetornoIFood.RespostaOauthToken = retornoD("content")
                 Dim detalhes As Dictionary(Of String, Object) = retornoD("header")
                 Dim dataExpira As DateTime = DateTime.MinValue
