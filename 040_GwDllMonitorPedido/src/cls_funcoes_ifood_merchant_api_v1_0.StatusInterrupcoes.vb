@@ -140,8 +140,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             bodyReq.Add("content", New Dictionary(Of String, Object) From {
                         {"id", ""},
                         {"description", interrupcao.description},
-                        {"start", $"{interrupcao.start.ToString("o")}z"},
-                        {"end", $"{interrupcao.end.ToString("o")}z"}
+                        {"start", FormatarDataInterrupcao(interrupcao.start)},
+                        {"end", FormatarDataInterrupcao(interrupcao.end)}
             })
 
             Dim resp = Await ChamarApi($"{GwEnum.UrlIfoodMerchant}/merchant/v1.0/merchants/{interrupcao.id}/interruptions",
@@ -162,6 +162,16 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
         End Try
 
         Return respInterrupcao
+    End Function
+
+    ''' <summary>
+    ''' Formata a data no padrão round-trip com indicação de fuso; datas sem Kind definido são enviadas como UTC.
+    ''' </summary>
+    Private Shared Function FormatarDataInterrupcao(data As DateTime) As String
+        If data.Kind = DateTimeKind.Unspecified Then
+            Return $"{data.ToString("o")}z"
+        End If
+        Return data.ToUniversalTime().ToString("o")
     End Function
 
 End Class
