@@ -64,6 +64,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
                     Try
 
+                        pedidoGeral = Nothing
+
                         If (Not codigos.Any(Function(e) e = pedido.salesChannel)) Then
                             ' Every polled event for the discarded order is acknowledged, not just
                             ' the latest one.
@@ -139,7 +141,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                                         ' seja o status da própriamente liberado, se não for o ifood está se reportando a um status acima e ainda é preciso passar pelo processo da higienização do status para que o mesmo possa ser atualizado em seguida.
                                         If (Not [Enum].TryParse(evento.fullCode, pedidoGeral.statusPedido)) Then
 
-                                            Await Acknowledgment(respostasPolling).ConfigureAwait(False)
+                                            Await Acknowledgment(respostasPolling.FindAll(Function(e) e.orderId = pedido.id)).ConfigureAwait(False)
 
                                             pedidoGeral.statusPedido = StatusPollingEnum.PLACED
 
@@ -202,7 +204,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
                     Catch ex As Exception
 
-                        msgOcorrencia = ex.Message
+                        msgOcorrencia += ex.Message & vbNewLine
 
                     End Try
 
