@@ -87,8 +87,11 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
         ' The error body is parsed only when the raw text contains "error". The server message is
         ' then appended to the fixed text of each case below.
-        If response.Content.Contains("error") Then
-            retornoServidor = JsonConvert.DeserializeObject(Of RespostaErro)(response.Content).error.message
+        If response.StatusCode <> HttpStatusCode.OK AndAlso response.Content.Contains("error") Then
+            Try
+                retornoServidor = JsonConvert.DeserializeObject(Of RespostaErro)(response.Content)?.error?.message
+            Catch ex As JsonException
+            End Try
         End If
 
         Select Case response.StatusCode
@@ -275,7 +278,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
     End Function
 
     ''' <summary>
-    ''' Returns Nothing when the order has no payments. Any failure is rethrown with the method name
+    ''' Returns Nothing when the order has no payments and no benefits. Any failure is rethrown with the method name
     ''' prepended to the message.
     ''' </summary>
     Private Function TratarFormasPagamento(pedidoIfood As RetornoIFood.RespostaDetalhesPedido) As List(Of cls_forma_pagamento)
@@ -357,6 +360,9 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
 
             If Not IsNothing(pedidoIfood.benefits) Then
                 If pedidoIfood.benefits.Count > 0 Then
+                    If IsNothing(formasPagamento) Then
+                        formasPagamento = New List(Of cls_forma_pagamento)()
+                    End If
                     Dim beneficiosIfood As Double = 0
 
                     ' Delivery-fee benefits are left out because the delivery fee itself is zeroed
@@ -364,7 +370,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                     ' on DELIVERY_FEE give a voucher of 8.
                     beneficiosIfood = Aggregate x In pedidoIfood.benefits Where x.target <> "DELIVERY_FEE" Into Sum(x.value)
 
-                    If RemoverDescontosIfood AndAlso beneficiosIfood > 0 Then
+                    If RemoverDescontosIfood Then
+                        If beneficiosIfood > 0 Then
                         formasPagamento.Add(New cls_forma_pagamento() With
                                 {
                                     .descricao = "VOUCHER (PAGO)",
@@ -376,6 +383,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                                     .transacaoCartao = "VOUCHER",
                                     .tipo = "CREDITO"
                                 })
+                        End If
 
                     Else
 
@@ -384,6 +392,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                         ' ignores case.
                         For i = 0 To pedidoIfood.benefits.Count - 1
 
+                            If Not IsNothing(pedidoIfood.benefits(i).sponsorshipValues) Then
                             For Each sonsorsIfood In pedidoIfood.benefits(i).sponsorshipValues
                                 If sonsorsIfood.name.ToUpper = "IFOOD" Then
                                     If sonsorsIfood.value > 0 Then
@@ -401,6 +410,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                                     End If
                                 End If
                             Next
+                            End If
                         Next
                     End If
                 End If
@@ -537,7 +547,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                     For Each it In itemIfood.options
                         'verifica se é numerico o valor passado no campo
                         If IsNumeric(it.externalCode) Then
-                            If CInt(it.externalCode) = 10000 Then
+                            If CDbl(it.externalCode) = 10000 Then
                                 If String.IsNullOrEmpty(observacao) Then
                                     observacao = it.name
                                 Else
