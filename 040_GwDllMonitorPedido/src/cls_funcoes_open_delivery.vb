@@ -189,7 +189,7 @@ Public Class cls_funcoes_open_delivery
                     params.Add("createdAt", pedidoOriginal.createdAt.ToString("s"))
                     params.Add("orderExternalCode", pedidoOriginal.displayId)
                 Case StatusPollingEnum.READY_TO_PICKUP
-                    _acao = "/readForPickup"
+                    _acao = "/readyForPickup"
                 Case StatusPollingEnum.DISPATCHED
                     _acao = "/dispatch"
                 Case StatusPollingEnum.DELIVERED
@@ -443,6 +443,7 @@ Public Class cls_funcoes_open_delivery
             If Not IsNothing(orderDetail.discounts) Then
                 If orderDetail.discounts.Count > 0 Then
                     For i = 0 To orderDetail.discounts.Count - 1
+                        If IsNothing(orderDetail.discounts.Item(i).sponsorShipValues) Then Continue For
                         For Each desconto In orderDetail.discounts.Item(i).sponsorShipValues
                             If desconto.name = SponsorshipType.MARKETPLACE Then
                                 If desconto.amount.value > 0 Then
@@ -898,10 +899,10 @@ Public Class cls_funcoes_open_delivery
                             Dim achou As Boolean = False
                             Dim mensagem As String = ""
                             For Each opcao In produto.options
-                                ' Count > 1 means at least two other options share this option's
-                                ' code under different names. That case aborts the whole order.
+                                ' Count > 0 means at least one other option shares this option's
+                                ' code under a different name. That case aborts the whole order.
                                 listaItens = produto.options.Where(Function(ob) ob.externalCode = opcao.externalCode AndAlso ob.name <> opcao.name).ToList()
-                                If listaItens.Count > 1 Then
+                                If listaItens.Count > 0 Then
                                     achou = True
                                     Exit For
                                 End If
@@ -1065,8 +1066,8 @@ Public Class cls_funcoes_open_delivery
     End Function
 
     ''' <summary>
-    ''' Order of steps: refresh the token, poll, map each order, acknowledge, store in the monitor
-    ''' table. appId is copied onto every order returned.
+    ''' Order of steps: refresh the token, poll, map each order, store in the monitor table,
+    ''' acknowledge. appId is copied onto every order returned.
     ''' </summary>
     Public Async Function ObterPedidos(Optional ByVal appId As Integer = 0) As Task(Of List(Of cls_pedido_geral))
         Dim retorno As New List(Of cls_pedido_geral)
@@ -1150,13 +1151,11 @@ Public Class cls_funcoes_open_delivery
                             If Not IsNothing(listaEventos) Then
                                 ' The last event for the order decides the status handed to the
                                 ' monitor.
-                                Dim confirmacao As Polling = listaEventos.FindLast(Function(z) CDbl(z.orderId) = orderDetail.id)
+                                Dim confirmacao As Polling = listaEventos.FindLast(Function(z) z.orderId = orderDetail.id)
                                 If Not IsNothing(confirmacao) Then
                                     ' If the event type has no StatusPollingEnum member of the
-                                    ' same name, the acknowledgments gathered so far are sent at
-                                    ' once and the order is treated as placed.
+                                    ' same name, the order is treated as placed.
                                     If Not [Enum].TryParse(Of StatusPollingEnum)(confirmacao.eventType.ToString, pedidoGw.statusPedido) Then
-                                        Acknowledgment(listaAcknowledgment)
                                         pedidoGw.statusPedido = StatusPollingEnum.PLACED
                                     End If
                                 End If
@@ -1177,11 +1176,11 @@ Public Class cls_funcoes_open_delivery
 
             Next
 
-            ' Acknowledgment happens before the orders are stored. A failure in
-            ' GravaPedidoTbMonitor does not undo it.
-            Acknowledgment(listaAcknowledgment)
+            ' The orders are stored before the acknowledgment. A failure in
+            ' GravaPedidoTbMonitor leaves the events unacknowledged.
             Dim cls_pedido As New cls_funcoes_gerais
             cls_pedido.GravaPedidoTbMonitor(retorno)
+            Acknowledgment(listaAcknowledgment)
             Return retorno
         Catch ex As Exception
             Throw

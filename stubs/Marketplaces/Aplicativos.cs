@@ -274,7 +274,7 @@ namespace Marketplaces
             switch (p.Length == 5 && metodo == "POST" ? p[4] : "")
             {
                 case "confirm": tipo = "CONFIRMED"; break;
-                case "readForPickup": tipo = "READY_FOR_PICKUP"; break;
+                case "readyForPickup": tipo = "READY_FOR_PICKUP"; break;
                 case "dispatch": tipo = "DISPATCHED"; break;
                 case "delivered": tipo = "DELIVERED"; break;
                 case "requestCancellation":
