@@ -161,7 +161,7 @@ Public Class cls_funcoes_pedido_anota_ai
 
             Dim eventos = ObterEventos()
 
-            If eventos.info.count > 0 Then
+            If Not IsNothing(eventos.info) AndAlso eventos.info.count > 0 Then
 
                 If eventos.info.docs.Any(Function(p) p._id = idPedido) Then
 
@@ -248,7 +248,7 @@ Public Class cls_funcoes_pedido_anota_ai
                 dados.nome_completo_cliente = pedido.info.customer.name
                 dados.DadosEndereco = TratarEnderecoCliente(pedido)
 
-                dados.taxaEntrega = pedido.info.deliveryFee + pedido.info.additionalFees.Sum(Function(f) f.amount)
+                dados.taxaEntrega = pedido.info.deliveryFee + If(pedido.info.additionalFees, New List(Of Fee)).Sum(Function(f) f.amount)
 
             End If
 
@@ -783,10 +783,10 @@ Public Class cls_funcoes_pedido_anota_ai
 
                     pizzaProduto.codigo_produto = itemPedido.externalId
                     pizzaProduto.descricao_produto = itemPedido.name
-                    pizzaProduto.quantidade = itemPedido.quantity
+                    pizzaProduto.quantidade = 1
                     pizzaProduto.tipo_produto = TipoProdutoEnum.PIZZA
-                    pizzaProduto.total = itemPedido.total
-                    pizzaProduto.total_com_servico = itemPedido.total
+                    pizzaProduto.total = itemPedido.total / itemPedido.quantity
+                    pizzaProduto.total_com_servico = itemPedido.total / itemPedido.quantity
                     pizzaProduto.valor_unitario = itemPedido.price
 
                 End If
@@ -1173,7 +1173,7 @@ Public Class cls_funcoes_pedido_anota_ai
                                     .numeroGuid = pedido.info._id,
                                     .referencia = pedido.info.shortReference,
                                     .idReferenciaInterno = pedido.info.shortReference,
-                                    .numeroLocalizador = If(String.IsNullOrEmpty(pedido.info.customer.phone), pedido.info.shortReference, pedido.info.customer.phone),
+                                    .numeroLocalizador = If(IsNothing(pedido.info.customer) OrElse String.IsNullOrEmpty(pedido.info.customer.phone), pedido.info.shortReference, pedido.info.customer.phone),
                                     .numeroPedidoPlayer = pedido.info.shortReference,
                                     .numeroPedido = pedido.info.shortReference,
                                     .numeroReferencia = pedido.info.shortReference,
