@@ -284,7 +284,7 @@ Public Class cls_funcoes_rappi
                 ' When first_name holds a space, only its first word is kept as the name.
                 If orderDetail.customer.first_name.Contains(" ") Then
                     tpCliente.nome_cliente = orderDetail.customer.first_name.Substring(0, orderDetail.customer.first_name.IndexOf(" "))
-                    tpCliente.sobrenome_cliente = orderDetail.customer.last_name.Substring(orderDetail.customer.last_name.IndexOf(" "))
+                    tpCliente.sobrenome_cliente = (orderDetail.customer.first_name.Substring(orderDetail.customer.first_name.IndexOf(" ") + 1) & " " & orderDetail.customer.last_name).Trim()
                 End If
 
 
@@ -425,7 +425,7 @@ Public Class cls_funcoes_rappi
                 If (itemPrincipal.subitems.Count > 0) Then
                     For Each item In itemPrincipal.subitems
                         If (IsNumeric(item.sku)) Then
-                            If (CInt(item.sku) = 10000) Then
+                            If (CDbl(item.sku) = 10000) Then
                                 If (String.IsNullOrEmpty(observacao)) Then
                                     observacao = item.name
                                 Else
@@ -523,11 +523,11 @@ Public Class cls_funcoes_rappi
                 ' around a subitem with quantity 1 at 3.00 gives quantity 2 and total 6.00.
                 produtoGw.quantidade = itemPrincipal.quantity * itemPrincipal.subitems(0).quantity
                 produtoGw.valor_unitario = FormatarValor(itemPrincipal.subitems(0).price)
-                produtoGw.total = FormatarValor(itemPrincipal.subitems(0).price) * itemPrincipal.quantity
-                produtoGw.total_com_servico = FormatarValor(itemPrincipal.subitems(0).price) * itemPrincipal.quantity
+                produtoGw.total = FormatarValor(itemPrincipal.subitems(0).price) * produtoGw.quantidade
+                produtoGw.total_com_servico = FormatarValor(itemPrincipal.subitems(0).price) * produtoGw.quantidade
                 produtoGw.tipo_produto = TipoProdutoEnum.INTEIRO
                 produtoGw.Adicionais = New List(Of cls_produtos_adicionais)
-                produtoGw.subtotal = FormatarValor(itemPrincipal.subitems(0).price) * itemPrincipal.quantity
+                produtoGw.subtotal = FormatarValor(itemPrincipal.subitems(0).price) * produtoGw.quantidade
                 produtoGw.acrescimo = 0
 
                 For Each subitem In itemPrincipal.subitems
@@ -650,7 +650,7 @@ Public Class cls_funcoes_rappi
                     SobraFracao = 0
                 Next
 
-                ContemPrecoTamanho = (CDbl(itemPrincipal.sku) = 10000)
+                ContemPrecoTamanho = IsNumeric(itemPrincipal.sku) AndAlso (CDbl(itemPrincipal.sku) = 10000)
 
                 ' A main item with sku 10000 and a positive price carries the size price. That
                 ' price and the item quantity replace the first flavor's values.
@@ -778,8 +778,9 @@ Public Class cls_funcoes_rappi
                             tpProduto = TratarProdutoInteiro(itemPrincipal)
                     End Select
                     tpProduto.observacao_pedido = observacao
-                    If (tpProduto.tipo_produto = TipoProdutoEnum.PIZZA) Then
-                        ' A pizza item of quantity 2 adds the same cls_produtos instance twice, so
+                    If (tpProduto.tipo_produto = TipoProdutoEnum.PIZZA) AndAlso tpProduto.quantidade <> itemPrincipal.quantity Then
+                        ' When the product does not already carry the item quantity, a pizza item
+                        ' of quantity 2 adds the same cls_produtos instance twice, so
                         ' a change to one entry shows in every copy.
                         For index As Integer = 0 To itemPrincipal.quantity - 1
                             produtos.Add(tpProduto)
