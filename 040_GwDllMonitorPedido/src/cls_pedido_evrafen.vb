@@ -25,6 +25,10 @@ Public Class cls_pedido_evrafen
     Private cadastro As New GwCadastro.Operacoes
     Private ifood As FuncoesPedidosIFOOD
     Private config As MireVel.Configuracao.Funcoes
+    ''' <summary>
+    ''' Index in pedidoGw of the order being converted by TrataPedidoApp.
+    ''' </summary>
+    Private indicePedido As Integer
 
     Sub New()
         urls = New GwEnum.Urls()
@@ -113,6 +117,7 @@ Public Class cls_pedido_evrafen
                         .taxaEntrega = pedidoGw(i).taxa_entrega
                         .totalPedido = pedidoGw(i).total
 
+                        indicePedido = i
                         .beneficio = DescontoPedido()
 
                         ' A retirada_balcao of 0 means delivery, and any other value means counter
@@ -161,11 +166,11 @@ Public Class cls_pedido_evrafen
 
             ' Returns an empty list when the automatic discount is zero or negative. Otherwise it
             ' creates one cart-level benefit with the full amount attributed to the merchant.
-            If pedidoGw(0).produtos(0).desconto_automatico > 0 Then
+            If pedidoGw(indicePedido).produtos(0).desconto_automatico > 0 Then
                 Dim beneficio As New cls_beneficios
                 With beneficio
-                    .value = pedidoGw(0).produtos(0).desconto_automatico
-                    .sponsorshipValues.MERCHANT = pedidoGw(0).produtos(0).desconto_automatico
+                    .value = pedidoGw(indicePedido).produtos(0).desconto_automatico
+                    .sponsorshipValues.MERCHANT = pedidoGw(indicePedido).produtos(0).desconto_automatico
 
                     .Target = "CART"
                 End With
@@ -603,12 +608,11 @@ Public Class cls_pedido_evrafen
 
 
                     For t As Integer = 0 To pedidoGw(i).pagamento.Count - 1
-                        Dim pagamento As New cls_PagamentoPedido
+                        Dim pagamento As cls_PagamentoPedido = ifood.listaPedidos.payments(ifood.listaPedidos.payments.Count - pedidoGw(i).pagamento.Count + t)
                         With pagamento
                             .changeFor = 0
                             .prepaid = IIf(pedidoGw(i).pagamento(t).pago_online = 1, "true", "false")
                         End With
-                        ifood.listaPedidos.payments.Add(pagamento)
                     Next
 
                     'Inverte data de entrega, necessário para correto cálculo no bloco gerencia pedidos
