@@ -687,6 +687,10 @@ Public Class cls_utilitarios_local
             Call licenca.ObterDadosLicenca()
             dt = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_abertura_caixa where fechado=0 and idloja='" & licenca.Cliente.Item(0).DadosFiscais.IdLoja & "' AND numero_caixa='" & licenca.Cliente.Item(0).DadosFiscais.NumeroCaixa & "' order by id desc", CytaRio.TipoConexaoBancoDados.GWSQL, "", "evrafen")
 
+            If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
+                numeroAbertura = CInt(dt.Rows(0).Item("id"))
+            End If
+
             Return numeroAbertura
         Catch ex As Exception
             Throw New Exception(ex.Message)
