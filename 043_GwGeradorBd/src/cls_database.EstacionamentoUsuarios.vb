@@ -34,9 +34,9 @@ Partial Public Class cls_database
         superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento_log", "datahora", TipoCampoTabela.datahora, 0, "", False)
         ' These varcharIncremento entries name columns defined earlier, so they stay after all the
         ' column entries.
-        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento", "numero_pedido", TipoCampoTabela.varcharIncremento, 0, "", False)
-        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento", "ticket_placa", TipoCampoTabela.varcharIncremento, 0, "", False)
-        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento", "idloja", TipoCampoTabela.varcharIncremento, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento_log", "numero_pedido", TipoCampoTabela.varcharIncremento, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento_log", "ticket_placa", TipoCampoTabela.varcharIncremento, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_estacionamento_log", "idloja", TipoCampoTabela.varcharIncremento, 0, "", False)
 
 
         utilitarios.RealizaConecaoMysqlDataTable(superQuery, TipoConexaoBancoDados.ConexaoGwAdm, "", "evrafen")
