@@ -103,7 +103,9 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_financeiro_numero_lote", "" , GwEnum.Enuns.TipoCampoTabela.gwTabela , 0, "")
         superQuery += utilitarios.CriaQueryProcedure("gw_financeiro_numero_lote", "guid", GwEnum.Enuns.TipoCampoTabela.gwVarchar, 100, "")
         superQuery += utilitarios.CriaQueryProcedure("gw_financeiro_numero_lote", "guid", GwEnum.Enuns.TipoCampoTabela.gwChaveIndice, 0, "")
-        ' Unlike the other methods, this runs one statement asynchronously, using the stored
+        utilitarios.RealizaConecaoMysqlDataTable(superQuery)
+        superQuery = ""
+        ' Unlike the other methods, this also runs one statement asynchronously, using the stored
         ' connection type and store id. MySQL rejects CREATE INDEX when an index of that name
         ' already exists, and On Error Resume Next hides that rejection.
         utilitarios.RealizaConecaoMysqlDataTableAsync("CREATE INDEX guid on gw_financeiro_numero_lote (guid)", localConexao, _idLojaBd)
