@@ -74,8 +74,8 @@ Partial Public Class cls_database
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_pedido", "guid_kds", Enuns.TipoCampoTabela.Texto, 255, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_pedido", "setor", Enuns.TipoCampoTabela.Texto, 255, "", False)
 
-        superQuery &= utilitarios.CriaQueryProcedure("gw_kds", "idloja", Enuns.TipoCampoTabela.Long_, 0, "", False)
-        superQuery &= utilitarios.CriaQueryProcedure("gw_kds", "numero_pedido", Enuns.TipoCampoTabela.Long_, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_kds_pedido", "idloja", Enuns.TipoCampoTabela.Long_, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_kds_pedido", "numero_pedido", Enuns.TipoCampoTabela.Long_, 0, "", False)
 
         utilitarios.RealizaConecaoMysqlDataTable(superQuery, CytaRio.TipoConexaoBancoDados.GwServer, "", "evrafen")
         superQuery = ""
@@ -103,7 +103,7 @@ Partial Public Class cls_database
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "principal_id", Enuns.TipoCampoTabela.ChavePrimaria, 0, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "montagem_id", Enuns.TipoCampoTabela.ChavePrimaria, 0, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "tempo_preparo", Enuns.TipoCampoTabela.Inteiro, 0, "", False)
-        superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "quantidade", Enuns.TipoCampoTabela.AutoIncremento, 0, "", False)
+        superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "quantidade", Enuns.TipoCampoTabela.Inteiro, 0, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "id_lancamento", Enuns.TipoCampoTabela.AutoIncremento, 0, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "setor", Enuns.TipoCampoTabela.Texto, 255, "", False)
         superQuery &= utilitarios.CriaQueryProcedure("gw_kds_produto", "codigo_operador_exclusao", Enuns.TipoCampoTabela.Inteiro, 0, "", False)
