@@ -136,11 +136,10 @@ Partial Public Class cls_database
             superQuery += utilitarios.CriaQueryProcedure(tabela, "ecf_iptt", GwEnum.Enuns.TipoCampoTabela.tcBinario)
 
             'Update das tabelas antigas....
-            utilitarios.RealizaConecaoMysqlDataTable("ALTER TABLE " + tabela + " MODIFY COLUMN nome_completo_cliente VARCHAR(255) NOT NULL DEFAULT ''", CytaRio.TipoConexaoBancoDados.MYSQL, "", "evrafen")
+            utilitarios.RealizaConecaoMysqlDataTable("ALTER TABLE " + tabela + " MODIFY COLUMN nome_completo_cliente VARCHAR(255) NOT NULL DEFAULT ''", localConexao, _idLojaBd)
 
-            ' One execution per table. The ALTER just above runs first and on its own, through a
-            ' fixed connection type and database name instead of localConexao and _idLojaBd, and
-            ' it repeats on every pass.
+            ' One execution per table. The ALTER just above runs first and on its own, through
+            ' localConexao and _idLojaBd like the batch, and it repeats on every pass.
             utilitarios.RealizaConecaoMysqlDataTable(superQuery, localConexao, _idLojaBd)
 
             ' Emptied here so the next table's batch does not carry this table's statements.
