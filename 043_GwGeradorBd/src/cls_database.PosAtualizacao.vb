@@ -241,6 +241,7 @@ Partial Public Class cls_database
                     entrada.Extract(Application.StartupPath & "\Sat\NFeNFCe\Schemas", ExtractExistingFileAction.OverwriteSilently)
                 Next
 
+                zipFile.Dispose()
                 zipFile = Nothing
 
                 Try
@@ -294,6 +295,7 @@ Partial Public Class cls_database
                     entrada.Extract(Application.StartupPath & "\Temp", ExtractExistingFileAction.OverwriteSilently)
                 Next
 
+                zipFile.Dispose()
                 zipFile = Nothing
                 System.IO.File.Delete(Application.StartupPath & "\LogosBoletos.zip")
             End If
@@ -368,6 +370,7 @@ Partial Public Class cls_database
                 entrada.Extract(Application.StartupPath & "\GwServer", ExtractExistingFileAction.OverwriteSilently)
             Next
 
+            zipFile.Dispose()
             zipFile = Nothing
 
 
@@ -430,10 +433,10 @@ Partial Public Class cls_database
     Private Sub CriaBancoDadosGw()
         Try
             Dim servidor As String = "localhost"
+            If IsNothing(utilitarios) Then utilitarios = New Funcoes
+
             ' The port falls back to 3306 when the INI has no PORTA entry.
             Dim porta As String = utilitarios.LeArquivoINI("", "SERVIDOR", "PORTA", "3306")
-
-            If IsNothing(utilitarios) Then utilitarios = New Funcoes
 
             ' Only PROVEDOR mode connects to the configured server name; every other mode uses
             ' localhost.
@@ -452,6 +455,7 @@ Partial Public Class cls_database
             conn = Nothing
 
         Catch ex As Exception
+            If Not IsNothing(conn) Then conn.Close()
             ' Callers get a plain Exception carrying only the message, not the original type or
             ' stack trace.
             Throw New Exception(ex.Message)
