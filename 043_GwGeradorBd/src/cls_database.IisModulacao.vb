@@ -86,6 +86,8 @@ Partial Public Class cls_database
 
             Next index
 
+            iis.Dispose()
+
             Return True
 
         Catch ex As Exception
@@ -112,9 +114,10 @@ Partial Public Class cls_database
             'primeiro busca todos os sites
             For index As Integer = 0 To sites.Count - 1 Step 1
 
-                ' This is overwritten for each site, so when /GwApiPdv is missing it ends up as
-                ' the name of the last site.
-                app_de_sites = sites.Item(index).Name
+                ' When /GwApiPdv is missing this ends up as the name of the default site, if any.
+                If sites.Item(index).Name = "Default Web Site" OrElse sites.Item(index).Name = "Default" Then
+                    app_de_sites = sites.Item(index).Name
+                End If
 
                 'depois varre todas as applications dos sites para saber em qual esiste o site
                 For x As Integer = 0 To sites.Item(index).Applications.Count - 1 Step 1
@@ -180,6 +183,9 @@ Partial Public Class cls_database
 
             iisapp.CommitChanges()
 
+            iis.Dispose()
+            iisapp.Dispose()
+
             Return True
 
         Catch ex As Exception
@@ -215,7 +221,11 @@ Partial Public Class cls_database
                 Next
 
             Next index
+            iis.Dispose()
             'valida IIS para iniciar todo o serviço
+            If seviço.Status = ServiceControllerStatus.Stopped Then
+                seviço.Start()
+            End If
             While seviço.Status <> ServiceControllerStatus.Running
 
                 ' There is no time limit. The call blocks until W3SVC reports Running, checking
@@ -224,6 +234,7 @@ Partial Public Class cls_database
 
                 ' A ServiceController keeps its Status until refreshed, so a new one is made on
                 ' each pass to read the current state.
+                seviço.Dispose()
                 seviço = New System.ServiceProcess.ServiceController("W3SVC")
 
             End While
