@@ -177,7 +177,7 @@ Partial Public Class cls_database
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "fantasia", GwEnum.Enuns.TipoCampoTabela.tpVarchar, 100, "", False)
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "razao", GwEnum.Enuns.TipoCampoTabela.tpVarchar, 100, "", False)
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "data_base", GwEnum.Enuns.TipoCampoTabela.tpDate, 0, "", False)
-        superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "setor", GwEnum.Enuns.TipoCampoTabela.tpDate, 0, "", False)
+        superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "setor", GwEnum.Enuns.TipoCampoTabela.tpVarchar, 100, "", False)
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "valor", GwEnum.Enuns.TipoCampoTabela.tpMoney, 0, "", False)
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "pessoa_qtd", GwEnum.Enuns.TipoCampoTabela.tpInt, 0, "", False)
         superQuery += utilitarios.CriaQueryProcedure("gw_dashboard_vendas_setor", "pessoa_valor", GwEnum.Enuns.TipoCampoTabela.tpMoney, 0, "", False)
