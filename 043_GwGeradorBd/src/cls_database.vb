@@ -186,7 +186,8 @@ Partial Public Class cls_database
 
             _statusTexto = "Checando dependência..."
             Try
-                Dim p As New Process()
+                Dim custom As String
+                Using p As New Process()
 
                 Dim psi As New ProcessStartInfo("node", "--version")
                 psi.UseShellExecute = False
@@ -194,9 +195,10 @@ Partial Public Class cls_database
 
                 p.StartInfo = psi
                 p.Start()
-                Dim custom As String
                 Using sout As IO.StreamReader = p.StandardOutput
                     custom = sout.ReadToEnd()
+                End Using
+                p.WaitForExit()
                 End Using
 
                 existeNode = True
@@ -228,9 +230,10 @@ Partial Public Class cls_database
                 inst.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                 inst.StartInfo.CreateNoWindow = True
                 inst.StartInfo.FileName = "C:\Windows\System32\msiexec.exe"
-                inst.StartInfo.Arguments = "/c /i """ & arquivoMsi & """ /passive /qn /norestart"
+                inst.StartInfo.Arguments = "/i """ & arquivoMsi & """ /passive /qn /norestart"
                 inst.Start()
                 inst.WaitForExit()
+                inst.Dispose()
             End If
 
             If (Not IO.Directory.Exists(Application.StartupPath & "\GwServer\GwNotificacao")) Then
