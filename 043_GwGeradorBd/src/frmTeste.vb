@@ -9,7 +9,8 @@ Public Class frmTeste
     ''' Shows the generator form modally, blocking this form until it closes.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim gerador As New frm_gerador
-        frm_gerador.ShowDialog()
+        Using gerador As New frm_gerador
+            gerador.ShowDialog()
+        End Using
     End Sub
 End Class
