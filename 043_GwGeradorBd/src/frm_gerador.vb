@@ -27,7 +27,6 @@ Public Class frm_gerador
 
             lblVersao.Text = utilitarios.VersaoSistemaCompleto
             lojasCriacao = utilitarios.LeArquivoINI("", "SERVIDOR", "LOJAS", "")
-            lojasCriacao = ""
             If Not lojasCriacao = "" Then
                 separaLojaCriacao = Split(lojasCriacao, ",")
                 utilitarios.GravaArquivoINI("", "SERVIDOR", "LOJAS", "")
