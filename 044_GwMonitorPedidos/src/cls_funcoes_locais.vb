@@ -20,7 +20,7 @@ Public Class cls_funcoes_locais
     Sub BarraFechar()
         Try
             form_monitor.lciPedidos.Enabled = True
-            If IsNothing(form_barra) = False Then form_barra.Hide()
+            If IsNothing(form_barra) = False Then form_barra.Hide() : form_barra.Dispose()
             ' Next BarraStatus then builds a new overlay.
             form_barra = Nothing
         Catch ex As Exception
