@@ -370,36 +370,38 @@ Partial Public Class frm_monitor_pedidos
             grdControlPedidos.DataSource = dtPedido
             monitorLista = Nothing
             Try
-                If Not IsNothing(ultimoPedido) Then
-                    For laco As Integer = 0 To tvPedidos.RowCount - 1
+                For laco As Integer = 0 To tvPedidos.RowCount - 1
+                    Dim linhaPedido As DataRow = tvPedidos.GetDataRow(laco)
+                    If IsNothing(linhaPedido) Then Continue For
 
+                    If Not IsNothing(ultimoPedido) Then
                         If ultimoPedido("correlationId").ToString = tvPedidos.GetRowCellValue(laco, "correlationId").ToString Then
                             tvPedidos.FocusedRowHandle = laco
                         End If
-                        ' This is a DataTable filter expression, so app_id must be a value the
-                        ' "id=" expression can parse.
-                        Dim drApp() As DataRow = configuracao.Geral.DtAppTerceiros.Select("id=" & ultimoPedido("app_id"))
-                        If drApp.Length > 0 Then
-                            ' Only the text "1" in app_importacao_automatica turns automatic
-                            ' import on for this app.
-                            configuracao.Geral.IfoodImportacaoAtomatica = drApp(0)("app_importacao_automatica") = "1"
+                    End If
+                    ' This is a DataTable filter expression, so app_id must be a value the
+                    ' "id=" expression can parse.
+                    Dim drApp() As DataRow = configuracao.Geral.DtAppTerceiros.Select("id=" & linhaPedido("app_id"))
+                    If drApp.Length > 0 Then
+                        ' Only the text "1" in app_importacao_automatica turns automatic
+                        ' import on for this app.
+                        configuracao.Geral.IfoodImportacaoAtomatica = drApp(0)("app_importacao_automatica") = "1"
+                    End If
+                    ' Without automatic import, a row with a non-empty novo_pedido makes the
+                    ' order count as pending. With it, only code PLACED counts.
+                    If configuracao.Geral.IfoodImportacaoAtomatica = False Then
+                        If linhaPedido("novo_pedido").ToString <> "" Then
+                            numero += 1
+                            nome = linhaPedido("player").ToString
                         End If
-                        ' Without automatic import, any row with a non-empty novo_pedido makes the
-                        ' order count as pending. With it, only code PLACED counts.
-                        If configuracao.Geral.IfoodImportacaoAtomatica = False Then
-                            If dtPedido.Select("novo_pedido <> ''").Length > 0 Then
-                                numero += 1
-                                nome = ultimoPedido("player").ToString
-                            End If
-                        Else
-                            If ultimoPedido("code") = "PLACED" Then
-                                numero += 1
-                                nome = ultimoPedido("player").ToString
-                            End If
+                    Else
+                        If linhaPedido("code").ToString = "PLACED" Then
+                            numero += 1
+                            nome = linhaPedido("player").ToString
                         End If
+                    End If
 
-                    Next
-                End If
+                Next
 
                 If numero > 0 Then
                     ' A minimized window is maximized first, so the alert and sound are not
@@ -411,6 +413,7 @@ Partial Public Class frm_monitor_pedidos
                     AtivarSom(True)
                 End If
             Catch ex As Exception
+                GravaErro(ex)
             End Try
             ' The total counts the rows the view shows after the current option and search filter.
             lblTotalPedidos.Text = "Total Nº " + CStr(tvPedidos.RowCount)
