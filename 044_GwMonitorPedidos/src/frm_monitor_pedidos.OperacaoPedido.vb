@@ -107,7 +107,7 @@ Partial Public Class frm_monitor_pedidos
 
             ' Clearing novo_pedido marks the order as seen.
             row("novo_pedido") = ""
-            tvPedidos.SetFocusedValue(row)
+            tvPedidos.SetFocusedRowCellValue("novo_pedido", "")
 
             grdControlCliente.DataSource = pedidosLista.CarregaDadosPedidoPeloId(row("correlationId").ToString)
             grdControlProdutos.DataSource = pedidosLista.CarregaProdutoPedido()
@@ -281,6 +281,7 @@ Partial Public Class frm_monitor_pedidos
 
                         ' The default button is No, so pressing Enter does not confirm.
                         If MessageBox.Show("Você confirma a baixa manual deste pedido?", "Cydarel", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+                            btnOperacao.Enabled = True
                             Exit Sub
                         End If
 
@@ -301,6 +302,9 @@ Partial Public Class frm_monitor_pedidos
                                     pedidosLista.imprimirExpedicao = True
                                     funcoesLocais.BarraStatus(Me, 1, 2, "Tentando gravar o pedido...", False)
                                     pedidosLista.GravaPedido()
+                                    ' The optional parameter is reused here as the flag read before
+                                    ' the "not imported" warning below.
+                                    efetuarBaixaManual = True
                                     funcoesLocais.BarraFechar()
                                     monitorOperacaoBotacao = Nothing
                                     btnOperacao.Enabled = True
@@ -343,9 +347,6 @@ Partial Public Class frm_monitor_pedidos
                                 funcoesLocais.BarraStatus(Me, 1, 3, "Confirmação realizada com sucesso...", False)
                                 monitorOperacaoBotacao = Nothing
                                 btnOperacao.Enabled = True
-                                ' The optional parameter is reused here as the flag read before
-                                ' the "not imported" warning below.
-                                efetuarBaixaManual = True
                             Else
                                 funcoesLocais.BarraFechar()
                                 If Not IsNothing(monitorOperacaoBotacao) Then
