@@ -39,9 +39,9 @@ Partial Public Class frm_monitor_pedidos
                         motivo = InputBox("Informe o motivo para o IFood!", "Cancelamento de Pedido")
 
                         ' A blank or whitespace-only reason aborts before the confirmation.
-                        If Trim(motivo) = "" Then Exit Sub
+                        If Trim(motivo) = "" Then funcoesLocais.BarraFechar() : Exit Sub
 
-                        If MsgBox("Você confirma o cancelamento deste pedido?" + vbNewLine + "Nº: " + dr("numero_pedido_ifood").ToString, vbYesNo + vbDefaultButton2, "Gw") = vbNo Then Exit Sub
+                        If MsgBox("Você confirma o cancelamento deste pedido?" + vbNewLine + "Nº: " + dr("numero_pedido_ifood").ToString, vbYesNo + vbDefaultButton2, "Gw") = vbNo Then funcoesLocais.BarraFechar() : Exit Sub
 
                         funcoes = New FuncoesPedidosIFOOD
 
@@ -90,9 +90,9 @@ Partial Public Class frm_monitor_pedidos
 
                             motivo = InputBox("Informe o motivo para o Cancelamento!", "Cancelamento de Pedido")
 
-                            If Trim(motivo) = "" Then Exit Sub
+                            If Trim(motivo) = "" Then funcoesLocais.BarraFechar() : Exit Sub
 
-                            If MsgBox("Você confirma o cancelamento deste pedido?" + vbNewLine + "Nº: " + dr("numero_pedido_ifood").ToString, vbYesNo + vbDefaultButton2, "Gw") = vbNo Then Exit Sub
+                            If MsgBox("Você confirma o cancelamento deste pedido?" + vbNewLine + "Nº: " + dr("numero_pedido_ifood").ToString, vbYesNo + vbDefaultButton2, "Gw") = vbNo Then funcoesLocais.BarraFechar() : Exit Sub
 
                             Dim funcoesAnotaAi As New cls_funcoes_pedido_anota_ai(dr_merchant!merchant_id)
 
@@ -157,8 +157,13 @@ Partial Public Class frm_monitor_pedidos
             If ativar Then
                 Me.Text = "ativando som"
                 Application.DoEvents()
-                ' Each call with True creates a new player and replaces tocaSom, so Stop below
-                ' only reaches the player created last.
+                ' Each call with True stops and releases the previous player before it creates
+                ' a new one, so Stop below reaches the only one playing.
+                If Not IsNothing(tocaSom) Then
+                    tocaSom.Stop()
+                    If Not IsNothing(tocaSom.Stream) Then tocaSom.Stream.Dispose()
+                    tocaSom.Dispose()
+                End If
                 tocaSom = New System.Media.SoundPlayer(My.Resources.delivery)
                 tocaSom.PlayLooping()
 
@@ -463,15 +468,17 @@ Partial Public Class frm_monitor_pedidos
 
             MyBase.Enabled = False
 
-            ' These names are matched case-sensitively, unlike CancelarPedido, which upper-cases
-            ' empresa. Any other name leaves estrategia at its default enum value.
-            Select Case dr("empresa").ToString
+            ' These names are matched after upper-casing, as CancelarPedido does with empresa.
+            ' Any other name is resolved through ObterEnumPlayer.
+            Select Case dr("empresa").ToString.ToUpper
                 Case "IFOOD"
                     estrategia = PlayerAppEnum.IFOOD
                 Case "GWMOBILE"
                     estrategia = PlayerAppEnum.GW_MOBILE
                 Case "IFOOD_2"
                     estrategia = PlayerAppEnum.IFOOD_2
+                Case Else
+                    estrategia = funcaoPronto.ObterEnumPlayer(dr("empresa"))
             End Select
 
             ' GetAwaiter().GetResult() blocks the UI thread until the platform answers, and the
