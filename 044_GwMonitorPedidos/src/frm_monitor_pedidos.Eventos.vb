@@ -254,7 +254,7 @@ Partial Public Class frm_monitor_pedidos
             End Select
 
         Catch ex As Exception
-
+            GravaErro(ex)
         End Try
 
     End Sub
@@ -268,6 +268,7 @@ Partial Public Class frm_monitor_pedidos
             .MerchantId = pedidoOriginal.merchant.id
         }
         frmNegociacaoItem.ShowDialog()
+        frmNegociacaoItem.Dispose()
     End Sub
 
     Private Sub btnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
