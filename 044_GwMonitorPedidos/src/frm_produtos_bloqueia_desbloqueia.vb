@@ -217,6 +217,7 @@ Public Class frm_produtos_bloqueia_desbloqueia
 
             If form_produtos_procura.codigoSelecionado > Nothing Then
                 txtCodigo.Text = form_produtos_procura.codigoSelecionado
+                Call ConsultaProduto()
             End If
         Catch ex As Exception
             GravaErro(ex)
