@@ -275,7 +275,7 @@ Partial Public Class cls_fechamento_de_caixa
                     If qtdEspacosColuna3 <= 0 Then qtdEspacosColuna3 = 1
                     If qtdEspacos <= 0 Then qtdEspacos = 1
 
-                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao_produto"), 1, _qtdColunasImpressora - 7) & Space(qtdEspacos + qtdEspacosColuna2) & _
+                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao_produto"), 1, _qtdColunasImpressora - 19) & Space(qtdEspacos + qtdEspacosColuna2) & _
                                            dtInfoRegistros.Rows(linhas).Item("quantidade") & _
                                            Space(qtdEspacosColuna3) & utilitarios.FormataMoedaBrasil(dtInfoRegistros.Rows(linhas).Item("total"), True, 2) & vbCrLf
 
@@ -343,7 +343,7 @@ Partial Public Class cls_fechamento_de_caixa
                     If qtdEspacosColuna3 <= 0 Then qtdEspacosColuna3 = 1
                     If qtdEspacos <= 0 Then qtdEspacos = 1
 
-                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao"), 1, _qtdColunasImpressora - 7) & Space(qtdEspacos + qtdEspacosColuna2) & _
+                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao"), 1, _qtdColunasImpressora - 19) & Space(qtdEspacos + qtdEspacosColuna2) & _
                                            dtInfoRegistros.Rows(linhas).Item("qtdinformada_fator_venda") & _
                                            Space(qtdEspacosColuna3) & utilitarios.FormataMoedaBrasil(totalLin, True, 2) & vbCrLf
 
@@ -402,7 +402,7 @@ Partial Public Class cls_fechamento_de_caixa
                     If qtdEspacosColuna3 <= 0 Then qtdEspacosColuna3 = 1
                     If qtdEspacos <= 0 Then qtdEspacos = 1
 
-                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao_produto"), 1, _qtdColunasImpressora - 7) & Space(qtdEspacos + qtdEspacosColuna2) & _
+                    _conteudoFechamento += Mid(dtInfoRegistros.Rows(linhas).Item("descricao_produto"), 1, _qtdColunasImpressora - 19) & Space(qtdEspacos + qtdEspacosColuna2) & _
                                            dtInfoRegistros.Rows(linhas).Item("quantidade") & _
                                            Space(qtdEspacosColuna3) & utilitarios.FormataMoedaBrasil(dtInfoRegistros.Rows(linhas).Item("total"), True, 2) & vbCrLf
 
