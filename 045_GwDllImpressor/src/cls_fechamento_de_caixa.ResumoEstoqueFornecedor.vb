@@ -153,7 +153,7 @@ Partial Public Class cls_fechamento_de_caixa
                         ' counts toward the width.
                         tamanho_estoque_atual = 14 - Len(CStr(c_estoque.Rows(item).Item("estoque_fator_venda_atual") & " " & c_estoque.Rows(item).Item("und_venda")))
 
-                        aux_colunas = _qtdColunasImpressora - 14 - Len(c_estoque.Rows(item).Item("descricao"))
+                        aux_colunas = _qtdColunasImpressora - 14 - Len(Mid(c_estoque.Rows(item).Item("descricao"), 1, (_qtdColunasImpressora - 30)))
 
                         If tamanho_estoque_anterior <= 0 Then
                             tamanho_estoque_anterior = 1
@@ -436,9 +436,9 @@ Partial Public Class cls_fechamento_de_caixa
 
                 tamanho_qtd = 7 - Len("Qtd")
                 tamanho_unitario = 10 - Len("Unitário")
-                soma_caracter = 12 - Len("Total")
+                soma_caracter = 11 - Len("Total")
                 ' In this section the right block is 28 columns and the row total field is 11. The
-                ' header still pads "Total" to 12.
+                ' header also pads "Total" to 11.
                 espacamento_direita = _qtdColunasImpressora - 28 - Len("Descrição")
 
                 _conteudoFechamento &= "Descrição" & Space(espacamento_direita + tamanho_unitario) & "Unitário" & Space(tamanho_qtd) & "Qtd" & Space(soma_caracter) & "Total" & vbNewLine
