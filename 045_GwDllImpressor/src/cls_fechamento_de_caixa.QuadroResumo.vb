@@ -336,7 +336,7 @@ Partial Public Class cls_fechamento_de_caixa
             Dim espacamentoValor As Integer = 0
 
 
-            _conteudoFechamento += "<e>Bordero Caixa</e></e>" & vbCrLf
+            _conteudoFechamento += "<e>Bordero Caixa</e></ce>" & vbCrLf
             _conteudoFechamento += "Todos os recebimentos informados" & vbCrLf
             _conteudoFechamento += "pelo operador do caixa no fechamento" & vbCrLf
 
@@ -358,7 +358,7 @@ Partial Public Class cls_fechamento_de_caixa
                     espacamento = _qtdColunasImpressora - 12 - Len(Mid(dt.Rows(i)("descricao_pag"), 1, _qtdColunasImpressora - 12))
                     espacamentoValor = 12 - Len(utilitarios.FormataMoedaBrasil(dt.Rows(i)("valor"), True))
 
-                    If espacamento <= 0 Then espacamento = 1
+                    If espacamento <= 0 Then espacamento = 0
                     If espacamentoValor <= 0 Then espacamentoValor = 1
 
                     _conteudoFechamento += Mid(dt.Rows(i)("descricao_pag"), 1, _qtdColunasImpressora - 12) & Space(espacamento + espacamentoValor) & utilitarios.FormataMoedaBrasil(dt.Rows(i)("valor"), True) & vbCrLf
