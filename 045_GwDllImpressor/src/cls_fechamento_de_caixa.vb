@@ -827,7 +827,7 @@ Partial Public Class cls_fechamento_de_caixa
                 For i As Integer = 0 To dt.Rows.Count - 1
 
                     qtdColunaEspaco = 12 - Len(utilitarios.FormataMoedaBrasil(dt.Rows(i)("valor"), True, 2))
-                    qtdColunaDescricao = _qtdColunasImpressora - 12 - Len(Mid(dt.Rows(i)("forma_pagamento"), 1, _qtdColunasImpressora - 24))
+                    qtdColunaDescricao = _qtdColunasImpressora - 12 - Len(Mid(dt.Rows(i)("forma_pagamento"), 1, _qtdColunasImpressora - 12))
 
                     ' Clamped to 1 so a long species name or value still keeps a single space
                     ' between them.
