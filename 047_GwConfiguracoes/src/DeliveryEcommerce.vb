@@ -692,7 +692,7 @@ Public Class cls_configuracao_delivery_km
                 "codigo_operador='" & Usuario.Codigo & "', " &
                 "nome_operador='" & MySqlHelper.EscapeString(If(Usuario.NomeCompleto, "")) & "', " &
                 "datahora='" & UtilitariosGlobal.ObterDataHoraPadraoMysql() & "' " &
-                "where idloja='" & DadosEmpresa.IdLoja & "' and excluido=0 and id='" & dt(0)("id") & "'")
+                "where idloja='" & DadosEmpresa.IdLoja & "' and excluido=0 and id='" & dt.Rows(0)("id") & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
