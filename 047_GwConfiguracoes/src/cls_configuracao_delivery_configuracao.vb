@@ -410,7 +410,7 @@ Public Class cls_configuracao_delivery_configuracao
             ' Filters only by store, while the save also filters by configuration id. Only the
             ' first row returned is read.
             tbl = UtilitariosGlobal.RealizaConecaoMysqlDataTable("Select idloja, tipo_taxa, valor_taxa, tempo_entrega, minuto_texto, tempo_limite_pedido, pizza_maiorpreco," & _
-                      "delivery_nao_obs, imprimir_motoboy, imprimir_expedicao, nao_expedicao_cupom, expedicao_baixa, delivery_tabela_preco, delivery_tabela_manter,delivery_layout_pedido,delivery_layout_expedicao " & _
+                      "delivery_nao_obs, imprimir_motoboy, imprimir_expedicao, nao_expedicao_cupom, expedicao_baixa, delivery_tabela_preco, delivery_tabela_manter,delivery_layout_pedido,delivery_layout_expedicao,taxa_cupom_acrescimo,delivery_nao_despachar_mktplace " & _
                       "From mirevel where idloja='" & DadosEmpresa.IdLoja & "'")
 
             If tbl.Rows.Count > 0 Then
@@ -436,6 +436,8 @@ Public Class cls_configuracao_delivery_configuracao
                 _imprimirExpedicaoNaBaixa = tbl.Rows(0).Item("expedicao_baixa")
                 _trabalharComTabelaPreco = tbl.Rows(0).Item("delivery_tabela_preco")
                 _manterTabelaSelecionada = tbl.Rows(0).Item("delivery_tabela_manter")
+                _taxaEmissaoCupomAcrescimo = tbl.Rows(0).Item("taxa_cupom_acrescimo")
+                _naoDespacharNoMktplace = tbl.Rows(0).Item("delivery_nao_despachar_mktplace")
 
                 'Impressora
 
