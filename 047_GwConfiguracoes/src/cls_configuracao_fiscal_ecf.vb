@@ -143,7 +143,7 @@ Public Class cls_configuracao_fiscal_ecf
                 _habilitaGuilhotinaManual = tabela.Rows(0).Item("corte_manual")
                 _portaEcf = tabela.Rows(0).Item("porta_serial_ecf")
 
-                _modeloEcf = tabela(0)("modelo_ecf")
+                _modeloEcf = tabela.Rows(0).Item("modelo_ecf")
 
                 'BITPORSEGUNDO
                 _bitPorSegundo = tabela.Rows(0).Item("ecf_bit_por_segundo")
