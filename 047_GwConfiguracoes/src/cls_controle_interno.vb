@@ -274,6 +274,12 @@ Public Class cls_controle_interno
                 Me._trabalharCheckOutBaixaEstoque = CBool(dt.Rows(0)("leitor_checkin"))
                 Me._autoAtendimentoMesa = CBool(dt.Rows(0)("auto_atendimento_mesa"))
                 Me._liberarMesaMedianteValidacao = CBool(dt.Rows(0)("auto_atendimento_mesa_validacao"))
+                Me._exportaVersaoAnterior = CBool(dt.Rows(0)("exportar_cadastros_versao_antiga"))
+                Me._whatsappGerencia = CBool(dt.Rows(0)("whatsapp_gerencia"))
+                Me._dddWhatsGerencia = dt.Rows(0)("whatsapp_gerencia_ddd").ToString()
+                Me._telefoneGerencia = dt.Rows(0)("whatsapp_gerencia_telefone").ToString()
+                Me._cardapioExterno = CBool(dt.Rows(0)("cardapio_externo"))
+                Me._linkCardapioExterno = dt.Rows(0)("cardapio_caminho").ToString()
 
                 dt = UtilitariosGlobal.RealizaConecaoMysqlDataTable("select * from gw_config_cx where id='" & idConfigCx & "'")
                 ' Only checked when the configuration row exists. If the configuration id is
@@ -288,9 +294,8 @@ Public Class cls_controle_interno
                     [Enum].TryParse(Of Enuns.LayoutGuardiaoWeb)(CStr(dt.Rows(0)("layout_guardiao_web")), Me._layoutGuardiaoWeb)
                 End If
 
-                ' Only the flags written by GravaConfiguracao are loaded here.
-                ' ExportaVersaoAnterior, the WhatsApp settings and the external menu settings are
-                ' not loaded, so they keep their in-memory values.
+                ' Every setting written by GravaConfiguracao is loaded here, including
+                ' ExportaVersaoAnterior, the WhatsApp settings and the external menu settings.
                 Return True
             Else
                 Return False
