@@ -630,10 +630,13 @@ Public Class cls_integracao
                 _imprimirCartaoApp = IIf(dt.Rows(0)("app_imprimir_cartao") = 1, True, False)
                 _enviarEmailApp = IIf(dt.Rows(0)("app_enviar_email") = 1, True, False)
                 _naoControlarTaxa = dt.Rows(0)("nao_controlar_entrega")
-                ' Only the two tokens are guarded against DBNull; the authorization code, user
-                ' code and verifier are not read back by this method.
+                ' The tokens, the authorization code, user code and verifier are guarded against
+                ' DBNull.
                 _ifood_refresh_token = IIf(IsDBNull(dt.Rows(0)("ifood_refresh_token")), "", dt.Rows(0)("ifood_refresh_token"))
                 _ifoodToken = IIf(IsDBNull(dt.Rows(0)("ifood_token")), "", dt.Rows(0)("ifood_token"))
+                _ifoodAuthorizationCode = IIf(IsDBNull(dt.Rows(0)("ifood_authorizationCode")), "", dt.Rows(0)("ifood_authorizationCode"))
+                _ifoodUserCode = IIf(IsDBNull(dt.Rows(0)("ifood_userCode")), "", dt.Rows(0)("ifood_userCode"))
+                _ifoodAuthorizationCodeVerifier = IIf(IsDBNull(dt.Rows(0)("ifood_authorizationCodeVerifier")), "", dt.Rows(0)("ifood_authorizationCodeVerifier"))
                 _obs = dt.Rows(0)("obs")
                 _nomeLoja = ""
                 If Not IsDBNull(dt.Rows(0)("nome_loja")) Then
@@ -657,9 +660,14 @@ Public Class cls_integracao
                     End If
                 End If
             Else
-                ' Tokens, authorization codes and NaoControlarTaxa are not cleared here and keep
-                ' whatever the instance held before.
+                ' Tokens, authorization codes and NaoControlarTaxa are cleared here as well.
                 _cadastroID = 0
+                _ifoodAuthorizationCode = ""
+                _ifoodUserCode = ""
+                _ifoodAuthorizationCodeVerifier = ""
+                _ifood_refresh_token = ""
+                _ifoodToken = ""
+                _naoControlarTaxa = False
                 _empresaAppIntegracao = ""
                 _ifoodUsuario = ""
                 _ifoodSenha = ""
@@ -706,6 +714,10 @@ Public Class cls_integracao
                 _integracaoSeridor = Replace(dt.Rows(0).Item("integra_provedor"), "/", "\")
                 _integracaoEmpresa = dt.Rows(0).Item("integracao_empresa")
                 _naoNotificarOcorrencias = dt.Rows(0).Item("delivery_nao_notifica_ocorrencia")
+                _ifoodUsuario = dt.Rows(0).Item("ifood_username").ToString
+                _ifoodSenha = dt.Rows(0).Item("ifood_password").ToString
+                _ifoodMerchantId = dt.Rows(0).Item("ifood_merchant_id").ToString
+                _ifoodImportacaoAutomatica = dt.Rows(0).Item("ifood_importacao_automatica")
 
                 _fidelidadeAtivo = dt.Rows(0).Item("fidelidade_ativo")
                 _fidelidadeApp = dt.Rows(0).Item("fidelidade_app")
@@ -716,6 +728,7 @@ Public Class cls_integracao
                 _fidelidadeGerarCreditoAutomaticamente = dt.Rows(0).Item("fidelidade_gerar_credito_auto")
 
                 _estacionamentoChaveKey = dt.Rows(0).Item("estacionamento_chave_key")
+                _estacionamentoApplicationId = dt.Rows(0).Item("estacionamento_application_id").ToString
                 _estacionamentoEmpresa = dt.Rows(0).Item("estacionamento_empresa")
                 _estacionamentoHabilitado = dt.Rows(0).Item("estacionamento_habilitado")
                 _estacionamentoHabilitarComprovante = dt.Rows(0).Item("estacionamento_habilitar_comprovante")
