@@ -102,9 +102,9 @@ Public Class cls_microterminais_impressoras
                 Throw New Exception("Não foi possível selecionar as configurações de impressão do terminal!")
             End If
         Catch ex As Exception
-            ' Errors are logged and not rethrown, so the caller returns normally even when nothing
-            ' was saved.
+            ' Errors are logged and then passed on to the caller.
             ErroGeral.GravaErro(ex)
+            Throw
         End Try
     End Sub
 
