@@ -183,7 +183,7 @@ Public Class cls_tef
             ' Text values double any single quote so it stays inside the literal, for example a'b
             ' becomes a''b. Booleans are written as 1 or 0.
             UtilitariosGlobal.RealizaConecaoMysqlDataTable("update gw_config_cx set tef='" & IIf(_habiltiarTef = True, 1, 0) &
-                                                           "',modelo_tef='" & Replace(_modeloTef, "'", "''") &
+                                                           "',modelo_tef='" & Replace(Replace(_modeloTef, "\", "\\"), "'", "''") &
                                                            "',cupom_cliente='" & IIf(_comprovanteClinete = True, 1, 0) &
                                                            "',cupom_lojista='" & IIf(_comprovanteLogista = True, 1, 0) &
                                                            "',tef_confirmar='" & IIf(_solicitarConfirmacao = True, 1, 0) &
@@ -193,9 +193,9 @@ Public Class cls_tef
                                                            "',tef_caminho_req='" & Replace(_caminhoReq, "'", "''") &
                                                            "',tef_caminho_resp='" & Replace(_caminhoResp, "'", "''") &
                                                            "', tef_qtd_parcelas='" & _qtdMaxParcelas &
-                                                           "',tef_tipo_parcelamento='" & Replace(_tipoParcelamento, "'", "''") &
+                                                           "',tef_tipo_parcelamento='" & Replace(Replace(_tipoParcelamento, "\", "\\"), "'", "''") &
                                                            "', tef_ativar_parcelamento='" & IIf(_ativarParcelamento = True, 1, 0) &
-                                                           "',tef_pagamento_pix='" & Replace(_pagamentoPix, "'", "''") &
+                                                           "',tef_pagamento_pix='" & Replace(Replace(_pagamentoPix, "\", "\\"), "'", "''") &
                                                            "' where id='" & idConfigCx & "'")
 
         Catch ex As Exception
