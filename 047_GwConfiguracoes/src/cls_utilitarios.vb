@@ -230,8 +230,8 @@ Public Class cls_utilitarios
                         Return ModeloImpressora.ELGIN_I9
                     Case "EPSON"
                         Return ModeloImpressora.EPSON
-                    Case ModeloImpressora.NENHUMA
-                        Return ""
+                    Case ""
+                        Return ModeloImpressora.NENHUMA
                     Case Else
                         Throw New Exception("Modelo não Encontrado")
                 End Select
