@@ -102,7 +102,7 @@ Public Class frm_backup
     Public Sub AbrirDiretorio(diretorioPadrao As Boolean)
         Try
 
-            Dim dialogo As New FolderBrowserDialog()
+            Using dialogo As New FolderBrowserDialog()
             ' Cancelling the dialog leaves the current folder unchanged.
             If dialogo.ShowDialog = DialogResult.OK Then
                 If diretorioPadrao Then
@@ -112,6 +112,7 @@ Public Class frm_backup
                 End If
 
             End If
+            End Using
 
         Catch ex As Exception
             UtilitariosDll.GravaErroGeral(ex, CytaRio.ModuloSistema.Configuracoes, True)
