@@ -261,6 +261,7 @@ Partial Public Class frm_balanca
                 configuracao.ObtemIdConfigCx()
 
                 configuracaoDll.Caixa.BalancaSelecaoProduto = chkPrecoFixo.Checked
+                configuracaoDll.Caixa.BalancaExibirTotaisPedido = chkExibirTotaisPedido.Checked
                 ' A non-numeric product code is stored as 0.
                 configuracaoDll.Caixa.BalancaCodigoProdutoAVontade = IIf(IsNumeric(txtCodigoPrecoFixo.Text), txtCodigoPrecoFixo.Text, 0)
                 ' The register-level settings, keyed by store and register, are saved first. If a
