@@ -50,6 +50,7 @@ Public Class frm_codigo_ifood
             If String.IsNullOrEmpty(UserCode) Then
                 MessageBox.Show("Não foi possível obter userCode do iFood!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Fechar()
+                Return
             End If
 
             ' TempoExpira is multiplied by 1000, and IniciarRelogio divides the result by 60000 to
@@ -194,7 +195,7 @@ Public Class frm_codigo_ifood
                         End If
                     End If
 
-                    If IsNothing(dataExpiracao) Then
+                    If dataExpiracao = Nothing Then
                         Throw New Exception("Não foi possível obter data de Expiração do Token!")
                     Else
 
