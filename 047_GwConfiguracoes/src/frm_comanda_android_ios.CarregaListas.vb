@@ -67,18 +67,16 @@ Partial Public Class frm_comanda_android_ios
     End Sub
     Public Sub CarregaGridListagem()
         Try
-            ' The guard checks the print sector combo, but the listing is filtered by the work
-            ' sector text. If CarregaSetoresImpressao found no print sectors, this combo stays
-            ' empty and the grid is never filled, even when a work sector is selected.
-            If cmbSetorImpressao.Text = "" Then
+            ' The guard checks the work sector combo, which is also the text the listing is
+            ' filtered by.
+            If cmbSetorTrabalho.Text = "" Then
                 Exit Sub
 
             End If
 
             configuracao = New cls_configuracao
             ' The filter is the work sector's displayed text, so it must match the stored sector
-            ' name exactly. An empty work sector still reaches CarregaGridListagem when the print
-            ' sector combo has text.
+            ' name exactly.
             configuracao.ComandaAndroidIos.Setores = cmbSetorTrabalho.Text
             grdControlComanda.DataSource = configuracao.ComandaAndroidIos.CarregaGridListagem
             ' Widths depend on the loaded rows, so they are refitted after every new data source.
@@ -305,7 +303,6 @@ Partial Public Class frm_comanda_android_ios
             configuracao = New cls_configuracao()
             retorno = configuracao.ImpressoraProducao.CarregaSetoresImpressao
             ' With no print sectors, the combo is left empty and nothing here is disabled.
-            ' CarregaGridListagem then skips loading the grid.
             If retorno.Rows.Count > 0 Then
 
                 For i As Integer = 0 To retorno.Rows.Count - 1
