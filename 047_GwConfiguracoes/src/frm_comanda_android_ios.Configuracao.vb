@@ -29,6 +29,8 @@ Partial Public Class frm_comanda_android_ios
                 cmbEspacamentoCaixa.Text = configuracao.ComandaAndroidIos.EspacamentoCaixa
                 cmbSetorEstoque.Text = configuracao.ComandaAndroidIos.SetorEstoque
             Else
+                cboColunasCaixa.Text = "48"
+                cmbSetorEstoque.Text = ""
                 cmbComunicacaoCaixa.Text = "DLL (PADRÃO)"
                 cmbModeloCaixa.Text = ""
                 cmbIpCaixa.Text = ""
@@ -63,6 +65,7 @@ Partial Public Class frm_comanda_android_ios
                 cmbBipCopia.Text = configuracao.ComandaAndroidIos.BipCopia
                 cmbEspacamentoCopia.Text = configuracao.ComandaAndroidIos.EspacamentoCopia
             Else
+                cboColunasProducao.Text = "48"
                 chkDesativarImpressoraMaster.Checked = False
                 cmbComunicacaoProducao.Text = "DLL (PADRÃO)"
                 cmbModeloProducao.Text = ""
@@ -308,7 +311,7 @@ Partial Public Class frm_comanda_android_ios
     ''' </summary>
     Public Sub StatusContingencia()
         Try
-            If chkAtivaContingencia.Checked Then
+            If chkAtivaContingencia.Checked AndAlso Not chkDesativarImpressoraMaster.Checked Then
                 abaContingencia.Enabled = True
             Else
                 abaContingencia.Enabled = False
@@ -323,7 +326,7 @@ Partial Public Class frm_comanda_android_ios
     ''' </summary>
     Public Sub StatusCopia()
         Try
-            If chkAtivaCopia.Checked Then
+            If chkAtivaCopia.Checked AndAlso Not chkDesativarImpressoraMaster.Checked Then
                 abaCopia.Enabled = True
             Else
                 abaCopia.Enabled = False
