@@ -11,6 +11,7 @@ Public Class frm_config_servidor
     Public Sub NovoForm()
         Try
             txtEnderecoIp.Text = UtilitariosGlobal.LeArquivoINI("GwConfig.ini", "SERVIDOR", "SERVER", "")
+            txtPortaPadraoWamp.Text = UtilitariosGlobal.LeArquivoINI("GwConfig.ini", "SERVIDOR", "PORTAWAMP", txtPortaPadraoWamp.Text)
 
             'Versão sistema
             UtilitariosDll.ObterVersaoSistema()
