@@ -151,6 +151,7 @@ Public Class frm_configuracoes
                 Case "Backup"
                     ' Backup gets a new instance on every open, so it always starts from a fresh
                     ' state.
+                    If Not IsNothing(formBackup) Then formBackup.Dispose()
                     formBackup = New frm_backup
                     Call AbreFormularios(SelecaoFormulario.Backup, formBackup)
 
@@ -220,10 +221,11 @@ Public Class frm_configuracoes
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled, so the window never closes itself. Leaving goes through
+    ''' Closing is cancelled unless the application is exiting, so the window never closes itself. Leaving goes through
     ''' FechaFormularios, which asks first and then ends the whole application.
     ''' </summary>
     Private Sub frm_configuracoes_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso DirectCast(e, FormClosingEventArgs).CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         e.Cancel = True
         Call FechaFormularios(True)
     End Sub
@@ -383,6 +385,7 @@ Public Class frm_configuracoes
 
     Private Sub btnBackup_LinkClicked(sender As Object, e As NavBarLinkEventArgs) Handles btnBackup.LinkClicked
         ' Like the Backup group case, this creates a new frm_backup on every click.
+        If Not IsNothing(formBackup) Then formBackup.Dispose()
         formBackup = New frm_backup
         Call AbreFormularios(SelecaoFormulario.Backup, formBackup)
     End Sub
