@@ -208,6 +208,13 @@ Partial Public Class frm_controle_interno
                 End If
             End If
 
+            Dim layoutGuardiao As GwEnum.Enuns.LayoutGuardiaoWeb
+            If Not [Enum].TryParse(cmbLayoutGuardiaoWeb.Text.Replace(" ", ""), layoutGuardiao) Then
+                MessageBox.Show("Selecione um layout válido para o Guardião Web!", "Gw", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                cmbLayoutGuardiaoWeb.Focus()
+                Exit Sub
+            End If
+
             ' A non-numeric or negative amount is stored as zero and shown as "0", so "abc" and
             ' "-5" both save as 0.
             If Not IsNumeric(txtValorMinimoBalcao.Text) Then
@@ -249,8 +256,7 @@ Partial Public Class frm_controle_interno
             configuracao.ControleInterno.CardapioExterno = chkCardapioExterno.Checked
             configuracao.ControleInterno.LinkCardapioEsterno = txtLinkCardapioExterno.Text
             ' Spaces are removed so a display text with spaces still matches the enum name.
-            ' Enum.Parse throws on empty or unknown text, which skips the ControleInterno save
-            ' after the Geral save above has already run.
+            ' Empty or unknown text is rejected by the layout check before anything is written.
             configuracao.ControleInterno.LayoutGuardiaoWeb = CType([Enum].Parse(GetType(GwEnum.Enuns.LayoutGuardiaoWeb), cmbLayoutGuardiaoWeb.Text.Replace(" ", "")), GwEnum.Enuns.LayoutGuardiaoWeb)
 
             configuracao.ControleInterno.GravaConfiguracao(configuracao.IdConfiguracao, configuracao.IdConfigCx)
