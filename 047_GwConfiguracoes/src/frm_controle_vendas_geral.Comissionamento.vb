@@ -4,6 +4,7 @@ Partial Public Class frm_controle_vendas_geral
     Inherits System.Windows.Forms.Form
 
 #Region "Atributos"
+    Private bErroGravacaoComissao As Boolean
 #End Region
 
 #Region "Metodos"
@@ -89,7 +90,7 @@ Partial Public Class frm_controle_vendas_geral
         Try
             If grdViewComissionamento.RowCount > 0 Then
                 Dim dr As DataRow = grdViewComissionamento.GetFocusedDataRow
-                Dim rowIndex As Integer = grdViewComissionamento.GetFocusedDataSourceRowIndex()
+                Dim rowIndex As Integer = grdViewComissionamento.FocusedRowHandle
                 If Not IsNothing(dr) Then
                     If MsgBox("Você confirma a exclusão deste registro?" + vbCrLf + vbCrLf + "Descrição: " + dr("descricao").ToString + vbCrLf + "Comissão: " & dr("valor") & "%", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Cydarel") = MsgBoxResult.Yes Then
                         'Verifica se é um registro inserido
@@ -144,7 +145,7 @@ Partial Public Class frm_controle_vendas_geral
                 Exit Sub
             Else
                 SalvaComissaoGrid()
-                MsgBox("Comissionamento Salvo com Sucesso!", MsgBoxStyle.Information, "Cydarel")
+                If Not bErroGravacaoComissao Then MsgBox("Comissionamento Salvo com Sucesso!", MsgBoxStyle.Information, "Cydarel")
             End If
         Catch ex As Exception
             ErroGeral.GravaErro(ex)
@@ -156,6 +157,7 @@ Partial Public Class frm_controle_vendas_geral
     ''' later save does not insert it again.
     ''' </summary>
     Public Sub SalvaComissaoGrid()
+        bErroGravacaoComissao = False
         Try
             Try
                 configuracao = New cls_configuracao
@@ -173,6 +175,7 @@ Partial Public Class frm_controle_vendas_geral
                 Next
                 configuracao = Nothing
             Catch ex As Exception
+                bErroGravacaoComissao = True
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Cydarel")
             End Try
         Catch ex As Exception
