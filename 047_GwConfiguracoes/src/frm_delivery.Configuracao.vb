@@ -277,7 +277,7 @@ Partial Public Class frm_delivery
 
             Select Case cboEtiquetaModelo.Text
 
-                Case "ELGIN"
+                Case "ELGIN", "ELGIN L42 PRO"
 
                     configuracaoDll.Caixa.EtiquetadoraModelo = GwEnum.Enuns.ModeloEtiquetadora.ELGIN_L42_PRO
 
