@@ -250,7 +250,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.DomFechamento = TimeSpan.Parse(tmDomFechamento.Text)
                 End If
 
-                If chkDomIntervalo.Checked Then
+                If chkDomingo.Checked AndAlso chkDomIntervalo.Checked Then
                     config.DeliveryEcommerce.DomIntervaloAbertura = TimeSpan.Parse(tmDomIntervaloAbertura.Text)
                     config.DeliveryEcommerce.DomIntervaloFechamento = TimeSpan.Parse(tmDomIntervaloFechamento.Text)
                 End If
@@ -260,7 +260,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.SegFechamento = TimeSpan.Parse(tmSegFechamento.Text)
                 End If
 
-                If chkSegIntervalo.Checked Then
+                If chkSegunda.Checked AndAlso chkSegIntervalo.Checked Then
                     config.DeliveryEcommerce.SegIntervaloAbertura = TimeSpan.Parse(tmSegIntervaloAbertura.Text)
                     config.DeliveryEcommerce.SegIntervaloFechamento = TimeSpan.Parse(tmSegIntervaloFechamento.Text)
                 End If
@@ -270,7 +270,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.TerFechamento = TimeSpan.Parse(tmTerFechamento.Text)
                 End If
 
-                If chkTerIntervalo.Checked Then
+                If chkTerca.Checked AndAlso chkTerIntervalo.Checked Then
                     config.DeliveryEcommerce.TerIntervaloAbertura = TimeSpan.Parse(tmTerIntervaloAbertura.Text)
                     config.DeliveryEcommerce.TerIntervaloFechamento = TimeSpan.Parse(tmTerIntervaloFechamento.Text)
                 End If
@@ -280,7 +280,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.QuaFechamento = TimeSpan.Parse(tmQuaFechamento.Text)
                 End If
 
-                If chkQuaIntervalo.Checked Then
+                If chkQuarta.Checked AndAlso chkQuaIntervalo.Checked Then
                     config.DeliveryEcommerce.QuaIntervaloAbertura = TimeSpan.Parse(tmQuaIntervaloAbertura.Text)
                     config.DeliveryEcommerce.QuaIntervaloFechamento = TimeSpan.Parse(tmQuaIntervaloFechamento.Text)
                 End If
@@ -290,7 +290,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.QuiFechamento = TimeSpan.Parse(tmQuiFechamento.Text)
                 End If
 
-                If chkQuiIntervalo.Checked Then
+                If chkQuinta.Checked AndAlso chkQuiIntervalo.Checked Then
                     config.DeliveryEcommerce.QuiIntervaloAbertura = TimeSpan.Parse(tmQuiIntervaloAbertura.Text)
                     config.DeliveryEcommerce.QuiIntervaloFechamento = TimeSpan.Parse(tmQuiIntervaloFechamento.Text)
                 End If
@@ -300,7 +300,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.SexFehamento = TimeSpan.Parse(tmSexFechamento.Text)
                 End If
 
-                If chkSexIntervalo.Checked Then
+                If chkSexta.Checked AndAlso chkSexIntervalo.Checked Then
                     config.DeliveryEcommerce.SexIntervaloAbertura = TimeSpan.Parse(tmSexIntervaloAbertura.Text)
                     config.DeliveryEcommerce.SexIntervaloFechamento = TimeSpan.Parse(tmSexIntervaloFechamento.Text)
                 End If
@@ -310,7 +310,7 @@ Partial Public Class frm_delivery_ecommerce
                     config.DeliveryEcommerce.SabFechamento = TimeSpan.Parse(tmSabFechamento.Text)
                 End If
 
-                If chkSabIntervalo.Checked Then
+                If chkSabado.Checked AndAlso chkSabIntervalo.Checked Then
                     config.DeliveryEcommerce.SabIntervaloAbertura = TimeSpan.Parse(tmSabIntervaloAbertura.Text)
                     config.DeliveryEcommerce.SabIntervaloFechamento = TimeSpan.Parse(tmSabIntervaloFechamento.Text)
                 End If
