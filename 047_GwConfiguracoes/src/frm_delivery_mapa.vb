@@ -74,7 +74,12 @@ Public Class frm_delivery_mapa
 
 
       ' The stored option replaces the default set just above.
-      cboOpcaoMapa.Text = configuracaoDll.Geral.MapaOpcao.ToString
+      Select Case configuracaoDll.Geral.MapaOpcao
+        Case GwEnum.Enuns.MapaEmpresa.GoogleMaps
+          cboOpcaoMapa.Text = "GOOGLE_MAPS"
+        Case GwEnum.Enuns.MapaEmpresa.OpenStreet
+          cboOpcaoMapa.Text = "OPEN_STREET"
+      End Select
 
       txtChaveGoogleMaps.Text = configuracaoDll.Geral.MapaChave
 
@@ -265,6 +270,7 @@ Public Class frm_delivery_mapa
 
     Catch ex As Exception
       ErroGeral.GravaErro(ex)
+      Throw
     End Try
   End Sub
 
@@ -502,6 +508,11 @@ Public Class frm_delivery_mapa
       End If
       '-------------------------------------
 
+      If OpcaoTaxa = "Zoneamento" AndAlso ExisteAreaSemTaxa() Then
+        MsgBox("Existem áreas sem valor da Taxa!", vbCritical, "Gw")
+        Exit Sub
+      End If
+
       For index As Integer = 0 To mapaGeral.Layers.Count - 1
         layer = mapaGeral.Layers(index)
 
@@ -535,8 +546,8 @@ Public Class frm_delivery_mapa
                     zona = valores(0).Trim
                   End If
 
-                  ' Leaving here keeps any rows already written and retired by earlier iterations
-                  ' of this loop.
+                  ' ExisteAreaSemTaxa has already checked every area before the first write, so
+                  ' this exit is not reached after a row was written.
                   If Not IsNumeric(valor) Then
                     MsgBox("Existem áreas sem valor da Taxa!", vbCritical, "Gw")
                     Exit Sub
@@ -605,6 +616,28 @@ Public Class frm_delivery_mapa
 
   End Sub
 
+  Private Function ExisteAreaSemTaxa() As Boolean
+    For Each camada As LayerBase In mapaGeral.Layers
+      If TypeName(camada) = "VectorItemsLayer" Then
+        Dim armazenamento As MapItemStorage = TryCast(DirectCast(camada, VectorItemsLayer).Data, MapItemStorage)
+        If Not IsNothing(armazenamento) Then
+          For Each item As MapItem In armazenamento.Items
+            If TypeName(item) = "MapPath" Then
+              Dim texto As String = If(item.ToolTipPattern, "")
+              If texto.Contains(":") Then
+                texto = texto.Split(":"c)(1).Trim.Replace("R$", "")
+              End If
+              If Not IsNumeric(texto) Then
+                Return True
+              End If
+            End If
+          Next
+        End If
+      End If
+    Next
+    Return False
+  End Function
+
   '-----Marca o endereço da empresa
   Sub MarcarEnderecoEmpresa(Optional remover As Boolean = False)
 
@@ -661,9 +694,8 @@ Public Class frm_delivery_mapa
              "',datahora='" & UtilitariosDll.ObterDataHoraPadraoMysql & "' " &
              "Where excluido=0 and idloja='" & DadosEmpresa.IdLoja & "'", TipoConexaoBancoDados.Padrao, "", "evrafen")
 
+        MsgBox("Operação realizada com sucesso!", vbInformation, "Gw")
       End If
-
-      MsgBox("Operação realizada com sucesso!", vbInformation, "Gw")
 
       LimparMapa()
 
