@@ -205,6 +205,7 @@ Public Class frm_fiscal_ecf
     ''' or a loaded value.
     ''' </summary>
     Sub TesteEcf()
+        Dim ativado As Boolean = False
         Try
             If cboModeloEcf.Text = "" Then
                 MsgBox("Necessário informar o modelo do ecf!", 16, "Cydarel")
@@ -234,6 +235,7 @@ Public Class frm_fiscal_ecf
             End With
 
             fiscal.Ecf.AtivarEcf()
+            ativado = True
             fiscal.Ecf.LeituraX()
             fiscal.Ecf.Desativar()
             fiscal = Nothing
@@ -242,6 +244,13 @@ Public Class frm_fiscal_ecf
             MsgBox("Operação concluída com sucesso!", 64, "Cydarel")
         Catch ex As Exception
             btnTesteImpressora.Enabled = True
+            If ativado AndAlso fiscal IsNot Nothing Then
+                Try
+                    fiscal.Ecf.Desativar()
+                Catch exDesativar As Exception
+                    ErroGeral.GravaErro(exDesativar)
+                End Try
+            End If
             fiscal = Nothing
             MsgBox(ex.Message, 16, "Cydarel")
         End Try
