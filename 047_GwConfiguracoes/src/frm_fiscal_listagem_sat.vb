@@ -147,7 +147,8 @@ Public Class frm_fiscal_listagem_sat
                     If Not destino.StartsWith(pastaBase, StringComparison.OrdinalIgnoreCase) Then
                         Throw New IOException("Entrada do arquivo fora da pasta da aplicação: " & entry.FullName)
                     End If
-                    entry.ExtractToFile(destino, True)
+                    Directory.CreateDirectory(Path.GetDirectoryName(destino))
+                    If entry.Name <> "" Then entry.ExtractToFile(destino, True)
                 Next
             End Using
             Return True
