@@ -415,6 +415,10 @@ Partial Public Class frm_fiscal_nfce_nfe
 
             ' A case-insensitive match on SAT.DLL leaves the loop. If the last name is reached
             ' without a match, the import is aborted before anything is copied.
+            If resultadoDialogo.Length = 0 Then
+                MsgBox("Arquivo SAT.dll não encontrado!", MsgBoxStyle.Critical, "GW")
+                Exit Sub
+            End If
             For a As Integer = 0 To resultadoDialogo.Length - 1
                 If UCase(resultadoDialogo(a)) = "SAT.DLL" Then
                     Exit For
@@ -426,7 +430,7 @@ Partial Public Class frm_fiscal_nfce_nfe
             Next
 
             ' Existing files with the same name in the application folder are overwritten. If
-            ' there is no selection, neither loop runs and the success message is still shown.
+            ' there is no selection, the import stops before this loop and no success is shown.
             For f As Integer = 0 To resultadoDialogo.Length - 1
                 diretorioFinal = Application.StartupPath + "\" + resultadoDialogo(f)
                 arquivoNome = caminhosDialogo(f)
