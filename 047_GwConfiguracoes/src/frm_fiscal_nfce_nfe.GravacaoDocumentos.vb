@@ -154,7 +154,7 @@ Partial Public Class frm_fiscal_nfce_nfe
                         MessageBox.Show("Necessário informar o id da loja!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
-                    btnConfrmaCertMultNFCe.Enabled = True
+                    btnConfrmaCertMultNFCe.Enabled = False
 
                     idLoja = lblidlojaMultNFCe.Text
 
@@ -190,6 +190,7 @@ Partial Public Class frm_fiscal_nfce_nfe
                     btnConfrmaCertMultNFCe.Enabled = True
 
             End Select
+            If nfe IsNot Nothing Then nfe.FinalizarDll()
             nfe = Nothing
 
             ErroGeral.GravaErro(ex)
@@ -241,6 +242,7 @@ Partial Public Class frm_fiscal_nfce_nfe
             ' again.
             lciCertificadoSerial.Visibility = LayoutVisibility.Never
             lciSenhaCertificado.Visibility = LayoutVisibility.Never
+            lciCertificadoCaminho.Visibility = LayoutVisibility.Always
 
             If cboCertificadoModelo.Text = "A3" Then
 
@@ -365,6 +367,9 @@ Partial Public Class frm_fiscal_nfce_nfe
 
             ' A number is rejected if it already belongs to a cancelled document or to an
             ' authorised one, so both lookups must run before saving.
+            If IsNothing(fiscal) Then
+                fiscal = New GwFiscal.Emissor.Funcoes()
+            End If
             If fiscal.VerificaSeExisteSerieNumeroEmitido(txtNfseSerie.Text, CInt(txtNfseNumero.Text), TipoEmissorSistema.gwNFSe, GwFiscal.OpcaoConsulta.consultaCanceladaNumeroMaquinaERPModeloDocumento) Then
                 MessageBox.Show("Numeração já em uso!", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
