@@ -264,7 +264,7 @@ Public Class frm_impressora_caixa_boqueta
                 Exit Sub
             End If
 
-            If cmbComunicacaoCaixa.Text = "DLL (PADRÃO)" Then
+            If cmbComunicacaoBoqueta.Text = "DLL (PADRÃO)" Then
                 configuracao = New cls_configuracao
                 configuracao.ImpressoraProducao.RealizaTesteImpressoraProducao(SetorOperacaoImpressaoEnum.Boqueta, SetorSolicitacaoImpressaoEnum.Formularios, OperacaoSolicitadaImpressaoEnum.Test, "")
             Else
