@@ -128,8 +128,8 @@ Partial Public Class frm_impressora_producao
         Try
 
             ' Disabling the sector turns off all three tabs and both option checkboxes. Clearing
-            ' it re-enables every tab without looking at the backup and copy checkboxes. Their own
-            ' handlers run only when those boxes change.
+            ' it re-enables the production tab, while the backup and copy tabs follow their
+            ' checkboxes. Their own handlers run only when those boxes change.
             If chkDesativarImpressoraMaster.Checked Then
                 abaProducao.Enabled = False
                 abaContingencia.Enabled = False
@@ -138,8 +138,8 @@ Partial Public Class frm_impressora_producao
                 chkAtivaCopia.Enabled = False
             Else
                 abaProducao.Enabled = True
-                abaContingencia.Enabled = True
-                abaCopia.Enabled = True
+                abaContingencia.Enabled = chkAtivaContingencia.Checked
+                abaCopia.Enabled = chkAtivaCopia.Checked
                 chkAtivaContingencia.Enabled = True
                 chkAtivaCopia.Enabled = True
             End If
