@@ -145,21 +145,30 @@ Public Class frm_deletar_fechamento
                     If MessageBox.Show("Deseja realizar o backup das tabelas afetadas?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                         ' The backup runs once, before any delete, so it covers every selected
                         ' closing.
-                        BackupFechamento()
+                        If Not BackupFechamento() Then
+                            PrgAguarde.Visible = False
+                            Me.Enabled = True
+                            Exit Sub
+                        End If
                     End If
+                    Dim falhou As Boolean = False
                     For i As Long = 0 To regras.Length - 1
                         ' Selected entries are view row handles. A handle with no DataRow behind
                         ' it is skipped.
                         Dim dataRow As DataRow = grdViewDeletarFechamento.GetDataRow(regras(i))
                         If grdViewDeletarFechamento.IsValidRowHandle(i) Then
                             If Not IsNothing(dataRow) Then
-                                DeletarFechamentosBD(dataRow("idloja"), dataRow("numero_fechamento"))
+                                If Equals(DeletarFechamentosBD(dataRow("idloja"), dataRow("numero_fechamento")), False) Then falhou = True
                             End If
                         End If
                     Next
                     ' Hides the panel that PrgLoad showed during the backup and the deletes.
                     PrgAguarde.Visible = False
-                    MessageBox.Show("Exclusão concluída com sucesso!")
+                    If falhou Then
+                        MessageBox.Show("Exclusão não concluída para todos os fechamentos!", "GW", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        MessageBox.Show("Exclusão concluída com sucesso!")
+                    End If
                     ' Reloads the grid with the filters still in place, so the deleted closings
                     ' drop out of the list.
                     ConsultarFechamentos()
@@ -251,8 +260,10 @@ Public Class frm_deletar_fechamento
                 Dim strSql As Object = "delete from " & arrTabelas(i, 0) & " where idloja=" & CLng(idloja) & " and " & arrTabelas(i, 1) & "= " & CLng(numeroFechamento)
                 utilitarios.RealizaConecaoMysqlDataTable(strSql, TipoConexaoBancoDados.Local, "", "evrafen")
             Next
+            Return True
         Catch ex As Exception
             util.GravaErroGeral(ex, ModuloSistema.manutencao, True)
+            Return False
         End Try
     End Function
 
@@ -272,8 +283,21 @@ Public Class frm_deletar_fechamento
             utilitarios.BackupIndividualTabela("gw_numeropessoas", "Backup Manual\Backup gw_numeropessoas Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
             utilitarios.BackupIndividualTabela("gw_historico_estoque", "Backup Manual\Backup gw_historico_estoque Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
             utilitarios.BackupIndividualTabela("gw_produto_mov_insumos", "Backup Manual\Backup gw_produto_mov_insumos Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_fechadas_mesas", "Backup Manual\Backup gw_fechadas_mesas Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_trans_mesas", "Backup Manual\Backup gw_trans_mesas Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_troco", "Backup Manual\Backup gw_troco Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_mesa_reaberta", "Backup Manual\Backup gw_mesa_reaberta Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_pagamento_caixa", "Backup Manual\Backup gw_pagamento_caixa Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_desconto_produto", "Backup Manual\Backup gw_desconto_produto Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_troco_extra", "Backup Manual\Backup gw_troco_extra Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_controle_repique", "Backup Manual\Backup gw_controle_repique Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_produtos_excluidos", "Backup Manual\Backup gw_produtos_excluidos Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_caixa_detalha_acumulado", "Backup Manual\Backup gw_caixa_detalha_acumulado Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            utilitarios.BackupIndividualTabela("gw_preconciliacao", "Backup Manual\Backup gw_preconciliacao Delete Fechamento" & Date.Now.ToString("ddMMyyyy HHmm", System.Globalization.CultureInfo.InvariantCulture))
+            Return True
         Catch ex As Exception
             util.GravaErroGeral(ex, ModuloSistema.manutencao, True)
+            Return False
         End Try
     End Function
 
