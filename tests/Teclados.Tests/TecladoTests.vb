@@ -79,6 +79,17 @@ Public Class TecladoTests
     End Sub
 
     <Fact>
+    Public Sub NoMeioDoTextoEscreveEmOrdemEApagaParaTras()
+        _campo.Text = "AFG"
+        _campo.Select(1, 0)
+        _teclado.VarrerControles(_campo)
+
+        Tecla("btnB", "btnC", "btnSpace", "btnD", "btnE", "btnBackspace", "btnBackspace")
+
+        Assert.Equal("ABC FG", _campo.Text)
+    End Sub
+
+    <Fact>
     Public Sub CaixaDeTextoComumTambemRecebe()
         Dim caixa As New TextBox With {.Top = 10, .Left = 320, .Width = 200}
         _form.Controls.Add(caixa)
