@@ -298,6 +298,40 @@ Public Class ManutencaoTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The closings' deletion with the backup the user asks for: a till's change row that the deletion removes is in the
+    ''' backup taken before it, so it can be restored.
+    ''' </summary>
+    <Fact>
+    Public Sub FechamentoExcluidoTemSeuTrocoNoBackup()
+        Dim fechamento = ambiente.InsereAbertura(Loja, 1, 21, "JOAO", 50D)
+        ambiente.Consulta("DELETE FROM gw_troco WHERE idloja=@p0", Loja)
+        ambiente.Consulta("INSERT INTO gw_troco(idloja,numero_abertura,numero_caixa,troco) VALUES(@p0,@p1,1,25)", Loja, fechamento)
+        Dim f = TelaAposLicenca(Of GwManutencao.frm_deletar_fechamento)(
+            Sub(t)
+                GetType(GwManutencao.frm_deletar_fechamento).GetField("vendas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(t, ambiente.NovaVendas(Loja, 1))
+                GetType(GwManutencao.frm_deletar_fechamento).GetMethod("InitializeComponent", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, Nothing)
+                t.CriarGrid()
+            End Sub)
+        Using mensagens As New RespondeMensagens(DialogResult.Yes)
+            f.Show()
+            f.NovaConsulta()
+            Teclas.Campo(Of DevExpress.XtraEditors.LookUpEdit)(f, "cboEmpresa").EditValue = Loja
+            f.ConsultarFechamentos()
+            Teclas.Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "grdViewDeletarFechamento").SelectRow(0)
+            f.DeletarFechamento()
+            Assert.True(mensagens.Disse("Exclusão concluída com sucesso!"), mensagens.ToString() & Erros())
+        End Using
+        f.Close()
+        Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_troco WHERE idloja=@p0", Loja).Rows.Count)
+        Dim backup = Directory.GetFiles(ambiente.Pasta).Where(Function(a) Path.GetFileName(a).StartsWith("C:\EvraFen\Backup\Backup Manual\Backup gw_troco Delete Fechamento") AndAlso a.EndsWith("\gw_troco.xml")).Single()
+        Dim copia As New DataTable
+        Using arquivo = File.OpenRead(backup)
+            copia.ReadXml(arquivo)
+        End Using
+        Assert.Equal(1, copia.Select("idloja=" & Loja & " AND numero_abertura=" & fechamento).Length)
+    End Sub
+
     ''' <summary>The ribbon's integration button runs the integration to the current version (clients' full names filled).</summary>
     <Fact>
     Public Sub BotaoDeIntegracaoExecutaAIntegracao()
