@@ -90,9 +90,8 @@ Partial Public Class frm_comanda_android_ios
             End If
             configuracao = Nothing
             CarregaGridListagem()
-            ' StatusProducao must run before the other two. It enables the contingency and copy
-            ' tabs whenever the master printer is active, and StatusContingencia and StatusCopia
-            ' then disable them again according to their own checkboxes.
+            ' The contingency and copy tabs follow their own checkboxes while the master printer
+            ' is active.
             StatusProducao()
             StatusContingencia()
             StatusCopia()
@@ -296,8 +295,8 @@ Partial Public Class frm_comanda_android_ios
                 chkAtivaCopia.Enabled = False
             Else
                 abaProducao.Enabled = True
-                abaContingencia.Enabled = True
-                abaCopia.Enabled = True
+                abaContingencia.Enabled = chkAtivaContingencia.Checked
+                abaCopia.Enabled = chkAtivaCopia.Checked
                 chkAtivaContingencia.Enabled = True
                 chkAtivaCopia.Enabled = True
             End If
