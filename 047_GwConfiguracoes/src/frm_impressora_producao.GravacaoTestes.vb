@@ -159,9 +159,8 @@ Partial Public Class frm_impressora_producao
 
         Try
 
-            ' The backup tab follows its checkbox directly, independent of the sector-disabled
-            ' state.
-            If chkAtivaContingencia.Checked = True Then
+            ' The backup tab follows its checkbox while the sector is not disabled.
+            If chkAtivaContingencia.Checked = True AndAlso Not chkDesativarImpressoraMaster.Checked Then
                 abaContingencia.Enabled = True
             Else
                 abaContingencia.Enabled = False
@@ -182,7 +181,7 @@ Partial Public Class frm_impressora_producao
 
         Try
 
-            If chkAtivaCopia.Checked = True Then
+            If chkAtivaCopia.Checked = True AndAlso Not chkDesativarImpressoraMaster.Checked Then
                 abaCopia.Enabled = True
             Else
                 abaCopia.Enabled = False
