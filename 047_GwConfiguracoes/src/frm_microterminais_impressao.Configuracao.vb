@@ -104,10 +104,8 @@ Partial Public Class frm_microterminais_impressao
             configuracao = Nothing
             CarregaGridListagem()
 
-            ' Order matters here. StatusProducao first switches all tabs on or off, then
-            ' StatusContingencia and StatusCopia set their own tabs from their checkboxes. If
-            ' StatusProducao ran last, the backup and copy tabs would stay enabled with their
-            ' boxes unchecked.
+            ' StatusProducao switches the tabs on or off, the backup and copy tabs from their
+            ' checkboxes, and StatusContingencia and StatusCopia set their own tabs the same way.
             StatusProducao()
             StatusContingencia()
             StatusCopia()
@@ -348,8 +346,8 @@ Partial Public Class frm_microterminais_impressao
                 Me.chkAtivaCopia.Enabled = False
             Else
                 Me.abaProducao.Enabled = True
-                Me.abaContingencia.Enabled = True
-                Me.abaCopia.Enabled = True
+                Me.abaContingencia.Enabled = Me.chkAtivaContingencia.Checked
+                Me.abaCopia.Enabled = Me.chkAtivaCopia.Checked
 
                 Me.chkAtivaContingencia.Enabled = True
                 Me.chkAtivaCopia.Enabled = True
