@@ -358,11 +358,12 @@ Partial Public Class frm_microterminais_impressao
     End Sub
 
     ''' <summary>
-    ''' The backup tab follows only its own checkbox. StatusCopia does the same for the copy tab.
+    ''' The backup tab follows its own checkbox while the sector's printer is not disabled.
+    ''' StatusCopia does the same for the copy tab.
     ''' </summary>
     Public Sub StatusContingencia()
         Try
-            If Me.chkAtivaContingencia.Checked Then
+            If Me.chkAtivaContingencia.Checked AndAlso Not Me.chkDesativarImpressoraMaster.Checked Then
                 Me.abaContingencia.Enabled = True
             Else
                 Me.abaContingencia.Enabled = False
@@ -375,7 +376,7 @@ Partial Public Class frm_microterminais_impressao
     Public Sub StatusCopia()
 
         Try
-            If Me.chkAtivaCopia.Checked Then
+            If Me.chkAtivaCopia.Checked AndAlso Not Me.chkDesativarImpressoraMaster.Checked Then
                 Me.abaCopia.Enabled = True
             Else
                 Me.abaCopia.Enabled = False
