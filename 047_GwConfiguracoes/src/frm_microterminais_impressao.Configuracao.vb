@@ -68,6 +68,9 @@ Partial Public Class frm_microterminais_impressao
             Else
                 ' Defaults are the DLL communication mode, no model, no address, beep on, spacing
                 ' and copies of 1, and backup and copy printers off.
+                Me.cboColunasCaixa.Text = "48"
+                Me.cboColunasProducao.Text = "48"
+                Me.cmbSetorEstoque.Text = ""
                 Me.cmbComunicacaoCaixa.Text = "DLL (PADRÃO)"
                 Me.cmbModeloCaixa.Text = ""
                 Me.cmbIpCaixa.Text = ""
