@@ -249,6 +249,8 @@ Partial Public Class frm_impressora_producao
 
             Else
 
+                Me.cboColunas.Text = "48"
+                Me.cmbSetorEstoque.Text = ""
                 Me.chkDesativarImpressoraMaster.Checked = False
 
                 Me.cmbComunicacaoProducao.Text = "DLL (PADRÃO)"
