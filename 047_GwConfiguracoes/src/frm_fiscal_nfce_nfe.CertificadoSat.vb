@@ -120,7 +120,7 @@ Partial Public Class frm_fiscal_nfce_nfe
 
     Public Sub SelecionaCertificado(destino As GwEnum.Enuns.ConfigMultNFCe)
         Try
-            Dim dialogoSelecionar As New OpenFileDialog
+            Using dialogoSelecionar As New OpenFileDialog
             If cboCertificadoModelo.Text = "A1" Then
                 ' The A1 password field stays hidden until a .pfx is actually chosen. Cancelling
                 ' the dialog leaves it hidden.
@@ -156,6 +156,7 @@ Partial Public Class frm_fiscal_nfce_nfe
                     txtSerial.Text = listaCarregada.numeroSerie
                 End If
             End If
+            End Using
         Catch ex As Exception
             configuracoes = Nothing
             ErroGeral.GravaErro(ex)
