@@ -182,6 +182,30 @@ Public Class MerchantApiTests
     End Sub
 
     <Fact>
+    Public Sub StatusDasLojasIfoodListaALojaAberta()
+        ' The monitor's store status poll (044 VerificaStatusLoja) over the store's IFOOD_2 app row; an open store's
+        ' validations carry no message.
+        Const Loja As Integer = 942
+        Using ambiente As New AmbienteVendas(), marketplace = AmbienteMarketplace.NovoMarketplace()
+            ambiente.LimpaLoja(Loja)
+            ambiente.LimpaLoja(Loja, "mirevel_app")
+            ambiente.CadastraConfiguracao(Loja, 1)
+            ambiente.Consulta("INSERT INTO mirevel_app(idloja,empresa,user_name,password,merchant_id,ifood_token,ifood_refresh_token,ifood_authorizationCode," &
+                              "ifood_authorizationCodeVerifier,ifood_userCode,excluido,app_importacao_automatica,app_imprimir_pedido,app_imprimir_expedicao," &
+                              "app_imprimir_cartao,app_baixa_automatica,app_imprimir_danfe,app_enviar_email,nao_controlar_entrega) " &
+                              "VALUES(@p0,'IFOOD_2','Loja Sete','','loja-7','','',@p1,@p2,'usuario-teste',0,0,0,0,0,0,0,0,0)",
+                              Loja, AmbienteMarketplace.CodigoAutorizacao, AmbienteMarketplace.Verificador)
+            Dim pedidos = CType(AmbienteMarketplace.AposLicenca(GetType(FuncoesApp.Funcoes), Loja), FuncoesApp.Funcoes)
+            AmbienteMarketplace.DefineCampo(pedidos, "iFoodMerchantV_1_0", AmbienteMarketplace.NovaApiMerchant())
+
+            Dim status = pedidos.ObterStatusLojas().Result
+
+            Assert.Equal(GwEnum.Enuns.StatusLojaMonitor.OK, status("loja-7").status)
+            Assert.Equal("Loja Sete", status("loja-7").nomeLoja)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StatusDaLojaExigeMerchantId()
         Using ambiente As New AmbienteMarketplace()
             Dim api = ambiente.NovaApiMerchant()
