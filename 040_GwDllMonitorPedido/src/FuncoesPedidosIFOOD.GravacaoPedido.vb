@@ -27,7 +27,7 @@ Partial Public Class FuncoesPedidosIFOOD
                     TrataItemPizza(listaPedidos.items(contaItem), statusPedido)
                 Else
                     ' This is an exact string match. A code such as " 10001" does not count as a
-                    ' combo here, though the CInt checks in TrataItemCombo would treat it as
+                    ' combo here, though the CDbl checks in TrataItemCombo would treat it as
                     ' 10001.
                     If listaPedidos.items(contaItem).externalCode = "10001" Then
                         listaPedidos.items(contaItem).tipoProduto = TipoProdutoEnum.COMBO
@@ -103,7 +103,7 @@ Partial Public Class FuncoesPedidosIFOOD
             ' code 10001 are left as received.
             For contaItemCombo As Integer = 0 To item.subItems.Count - 1
                 If IsNumeric(item.subItems(contaItemCombo).externalCode) Then
-                    If CInt(item.subItems(contaItemCombo).externalCode) <> 10001 Then
+                    If CDbl(item.subItems(contaItemCombo).externalCode) <> 10001 Then
                         With item.subItems(contaItemCombo)
                             .addition = item.subItems(contaItemCombo).addition
                             .discount = item.subItems(contaItemCombo).discount
@@ -161,10 +161,10 @@ Partial Public Class FuncoesPedidosIFOOD
                 ' A placeholder item takes over the first numeric subitem whose code is not 10000.
                 ' Its quantity and totalPrice were already scaled by the loop above, and that
                 ' subitem is then removed.
-                If CInt(item.externalCode) = 10000 Then
+                If CDbl(item.externalCode) = 10000 Then
                     For contaItemInteiro As Integer = 0 To item.subItems.Count - 1
                         If IsNumeric(item.subItems(contaItemInteiro).externalCode) Then
-                            If CInt(item.subItems(contaItemInteiro).externalCode) <> 10000 Then
+                            If CDbl(item.subItems(contaItemInteiro).externalCode) <> 10000 Then
                                 With item
                                     .addition = item.subItems(contaItemInteiro).addition
                                     .discount = item.subItems(contaItemInteiro).discount
@@ -200,7 +200,7 @@ Partial Public Class FuncoesPedidosIFOOD
 RelerItem:
             For contaSubItem As Integer = 0 To item.subItems.Count - 1
                 If IsNumeric(item.subItems(contaSubItem).externalCode) Then
-                    If CInt(item.subItems(contaSubItem).externalCode) = 10000 Then
+                    If CDbl(item.subItems(contaSubItem).externalCode) = 10000 Then
                         If observacaoDoItem = "" Then
                             observacaoDoItem = item.subItems(contaSubItem).name
                         Else
@@ -219,7 +219,7 @@ RelerItem:
             If observacaoDoItem <> "" Then
                 For contaNovoItem As Integer = 0 To item.subItems.Count - 1
                     If IsNumeric(item.subItems(contaNovoItem).externalCode) Then
-                        If CInt(item.subItems(contaNovoItem).externalCode) <> 10000 Then
+                        If CDbl(item.subItems(contaNovoItem).externalCode) <> 10000 Then
                             item.subItems(contaNovoItem).observations = observacaoDoItem
                             ' Leaves after the first assignment, so only one subitem receives the
                             ' text.
