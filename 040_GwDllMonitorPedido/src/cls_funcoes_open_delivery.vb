@@ -573,7 +573,7 @@ Public Class cls_funcoes_open_delivery
                 If itemPrincipal.options.Count > 0 Then
                     For Each itensExtra In itemPrincipal.options
                         If IsNumeric(itensExtra.externalCode) Then
-                            If CInt(itensExtra.externalCode) = 10000 Then
+                            If CDbl(itensExtra.externalCode) = 10000 Then
                                 If String.IsNullOrEmpty(observacao) Then
                                     observacao = itensExtra.name
                                 Else
