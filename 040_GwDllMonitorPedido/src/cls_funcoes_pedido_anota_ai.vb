@@ -562,7 +562,7 @@ Public Class cls_funcoes_pedido_anota_ai
                         ' products.
                         If IsNumeric(subitem.externalId) Then
 
-                            If CInt(subitem.externalId) = 10000 Then
+                            If CDbl(subitem.externalId) = 10000 Then
 
                                 If String.IsNullOrEmpty(obs) Then
                                     obs = subitem.name
