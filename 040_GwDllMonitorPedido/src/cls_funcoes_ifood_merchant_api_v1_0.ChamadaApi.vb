@@ -194,7 +194,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             Dim retorno = Await ChamarApi(GwEnum.UrlIfoodMerchant & "/authentication/v1.0/oauth/token", New RespostaOauthToken, data, Method.POST, "application/x-www-form-urlencoded")
             ' When the call returns without a "content" key, this falls through and the function
             ' returns Nothing.
-            If Not IsNothing(retorno) And retorno.ContainsKey("content") Then
+            If Not IsNothing(retorno) AndAlso retorno.ContainsKey("content") Then
                 Dim content As RespostaOauthToken = CType(retorno("content"), RespostaOauthToken)
                 Dim header As Dictionary(Of String, Object) = CType(retorno("header"), Dictionary(Of String, Object))
                 Dim expires As Date = Nothing
