@@ -719,7 +719,7 @@ Public Class cls_funcoes_open_delivery
                     produtoGw.codigo_produto = itemPrincipal.externalCode
                     produtoGw.descricao_produto = itemPrincipal.name
                     produtoGw.quantidade = itemPrincipal.quantity
-                    produtoGw.tipo_produto = TipoProdutoEnum.PIZZA
+                    produtoGw.tipo_produto = TipoProdutoEnum.INTEIRO
                     produtoGw.total = itemPrincipal.totalPrice.value
                     produtoGw.total_com_servico = itemPrincipal.totalPrice.value
                     produtoGw.valor_unitario = itemPrincipal.unitPrice.value
