@@ -212,7 +212,7 @@ Partial Public Class FuncoesPedidosIFOOD
             ' with its offset.
             dataAlteracao = dataAlteracao.AddMinutes(2)
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/skus/{codigoProduto}/prices")
 
             ' The merchant id is inserted between the brackets without quotes, so the configured
@@ -267,7 +267,7 @@ Partial Public Class FuncoesPedidosIFOOD
 
             client.Proxy = Nothing
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/skus/{codigoProduto}")
 
             json = JsonConvert.SerializeObject(fechamento, Formatting.Indented)
@@ -391,7 +391,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim json As String = ""
             Dim fechamento As New RequisicaoIFood.FechamentoLoja(statusOperacao.ToString, motivoRejeicao)
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
             client = New RestClient($"{GwEnum.UrlIfoodPos}/v1.0/merchants/{Me._merchandId}/statuses")
 
             ' Indented formatting only adds whitespace, so the payload content is the same as
@@ -475,7 +475,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim json As String = ""
 
             json = "{""details"":""" & motivoRejeicao & """}"
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
             request.Parameters.Clear()
             request.AddHeader("Authorization", "bearer " & Me._token.Access_token)
@@ -505,7 +505,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
             request.Parameters.Clear()
             request.AddHeader("Authorization", "bearer" & Me._token.Access_token)
@@ -541,7 +541,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim request As New RestRequest(Method.POST)
             Dim response As IRestResponse
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
             request.Parameters.Clear()
             request.AddHeader("Authorization", "bearer" & Me._token.Access_token)
@@ -593,7 +593,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 Case "IFOOD"
                     If pedidoAgendado Then
                     Else
-                        Me.GerarToken()
+                        If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
                         request.Parameters.Clear()
                         request.AddHeader("Authorization", "bearer" & Me._token.Access_token)
@@ -647,7 +647,7 @@ Partial Public Class FuncoesPedidosIFOOD
                 Return True
             End If
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
             request.Parameters.Clear()
             request.AddHeader("Authorization", "bearer " & Me._token.Access_token)
@@ -694,7 +694,7 @@ Partial Public Class FuncoesPedidosIFOOD
             Dim response As IRestResponse
             Dim produtos As New cls_produtos
 
-            Me.GerarToken()
+            If Not Me.GerarToken() Then Throw New Exception("Erro ao obter o Token: " & _ocorrencia)
 
             request.Parameters.Clear()
             request.AddHeader("Authorization", "Bearer " & Me._token.Access_token)
