@@ -676,14 +676,14 @@ Partial Public Class cls_fechamento_de_caixa
                     qtdColunaDescricao = _qtdColunasImpressora - 12 - Len(Mid(dt.Rows(i)("espera_identificacao"), 1, _qtdColunasImpressora - 12))
                     qtdColunaEspaco = 12 - Len(utilitarios.FormataMoedaBrasil(dt.Rows(i)("total_com_servico"), True, 2))
 
-                    ' Gaps are kept at least 1 so text and value never touch; a value longer than
-                    ' 12 characters therefore makes the line wider than the printer width.
+                    ' The value's gap is kept at least 1 so text and value never touch; a value
+                    ' longer than 12 characters therefore makes the line wider than the printer width.
                     If qtdColunaEspaco <= 0 Then
                         qtdColunaEspaco = 1
                     End If
 
                     If qtdColunaDescricao <= 0 Then
-                        qtdColunaDescricao = 1
+                        qtdColunaDescricao = 0
                     End If
 
                     _conteudoFechamento += Mid(dt.Rows(i)("espera_identificacao"), 1, _qtdColunasImpressora - 12) & Space(qtdColunaDescricao + qtdColunaEspaco) & utilitarios.FormataMoedaBrasil(dt.Rows(i)("total_com_servico"), True, 2) & vbNewLine
@@ -829,14 +829,14 @@ Partial Public Class cls_fechamento_de_caixa
                     qtdColunaEspaco = 12 - Len(utilitarios.FormataMoedaBrasil(dt.Rows(i)("valor"), True, 2))
                     qtdColunaDescricao = _qtdColunasImpressora - 12 - Len(Mid(dt.Rows(i)("forma_pagamento"), 1, _qtdColunasImpressora - 12))
 
-                    ' Clamped to 1 so a long species name or value still keeps a single space
-                    ' between them.
+                    ' The value's gap is clamped to 1 so a long species name or value still keeps a
+                    ' single space between them.
                     If qtdColunaEspaco <= 0 Then
                         qtdColunaEspaco = 1
                     End If
 
                     If qtdColunaDescricao <= 0 Then
-                        qtdColunaDescricao = 1
+                        qtdColunaDescricao = 0
                     End If
 
                     _conteudoFechamento += Mid(dt.Rows(i)("forma_pagamento"), 1, _qtdColunasImpressora - 12) & Space(qtdColunaDescricao + qtdColunaEspaco) & utilitarios.FormataMoedaBrasil(dt.Rows(i)("valor"), True, 2) & vbNewLine
