@@ -26,7 +26,7 @@ Public Class FechamentoEnums2Tests
     End Sub
 
     Private Sub Limpa()
-        For Each tabela In {"gw_vendas_acumulado", "gw_caixa_detalha_acumulado", "gw_caixa_detalha", "gw_vendas"}
+        For Each tabela In {"gw_vendas_acumulado", "gw_caixa_detalha_acumulado", "gw_caixa_detalha", "gw_vendas", "gw_pagamento_caixa"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
     End Sub
@@ -51,6 +51,26 @@ Public Class FechamentoEnums2Tests
         Assert.Equal(15D, relatorio.Servico)
         Assert.Equal(7D, relatorio.TaxaEntrega)
         Assert.Contains("Taxa Entrega(+)", relatorio.ConteudoFechamento)
+    End Sub
+
+    <Fact>
+    Public Sub PagamentosRealizados_EspecieLongaCabeNaLarguraDaImpressora()
+        ambiente.Consulta("INSERT INTO gw_pagamento_caixa (idloja, numero_abertura, setor, excluido, forma_pagamento, valor, descricao) VALUES (@p0, @p1, 'PAGAMENTO', 0, @p2, 10, 'FORNECEDOR')",
+                          Loja, Fechamento, "VALE REFEICAO CONVENIO")
+
+        Dim relatorio = NovoRelatorio()
+        relatorio.IdLoja = Loja
+        relatorio.NumeroFechamento = Fechamento
+        Dim vendas = FormatterServices.GetUninitializedObject(GetType(TorvaBex.Vendas))
+        GetType(TorvaBex.Vendas).GetField("Relatorios").SetValue(vendas, New TorvaBex.cls_relatoiros_ponte)
+        Dim tipo = GetType(GwDllImpressor.cls_fechamento_de_caixa)
+        tipo.GetField("vendas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(relatorio, vendas)
+        Assert.True(CBool(tipo.GetMethod("ResumoPagamentoRetiradas", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(relatorio, {True})))
+
+        ' The species and its value fill the 40 columns, the value at the right edge.
+        Dim linha = relatorio.ConteudoFechamento.Split({vbNewLine}, StringSplitOptions.None).Single(Function(l) l.StartsWith("VALE REFEICAO CONVENIO"))
+        Assert.Equal(40, linha.Length)
+        Assert.EndsWith(" 10,00", linha)
     End Sub
 
     ''' <summary>The report as its construction leaves it after a valid licence: the services it makes, its licence holding this store.</summary>
