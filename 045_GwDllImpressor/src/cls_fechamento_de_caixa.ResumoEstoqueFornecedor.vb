@@ -362,7 +362,7 @@ Partial Public Class cls_fechamento_de_caixa
 
 
                         If espacamento_direita <= 0 Then
-                            espacamento_direita = 1
+                            espacamento_direita = 0
                         End If
 
                         ' The product name is cut to width - 29 characters so the three numeric
