@@ -69,7 +69,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                         If (Not codigos.Any(Function(e) e = pedido.salesChannel)) Then
                             ' Every polled event for the discarded order is acknowledged, not just
                             ' the latest one.
-                            Dim eventosDescartados = respostasPolling.FindAll(Function(e) e.id = pedido.id)
+                            Dim eventosDescartados = respostasPolling.FindAll(Function(e) e.orderId = pedido.id)
                             Await Acknowledgment(eventosDescartados).ConfigureAwait(False)
                             Continue For
                         End If
@@ -134,7 +134,7 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
                                 ' tratando o evento 
                                 If (Not IsNothing(respostasPolling)) Then
                                     ' localizando o último evento do pedido para gravar no banco
-                                    evento = respostasPolling.FindLast(Function(e) e.id = pedido.Id)
+                                    evento = respostasPolling.FindLast(Function(e) e.orderId = pedido.Id)
 
                                     If (IsNothing(evento) = False) Then
 
