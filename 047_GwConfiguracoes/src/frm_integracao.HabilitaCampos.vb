@@ -62,7 +62,7 @@ Partial Public Class frm_integracao
                     txtIfoodMerchantId.Enabled = True
                     lciTxtIfoodMerchantId.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     lciTxtIfoodPassword.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                    lciTxtIfoodPassword.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                    lciTxtIfoodUserName.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     grdViewApp.Columns("id").VisibleIndex = 0
                     grdViewApp.Columns("user_name").VisibleIndex = 1
                     grdViewApp.Columns("password").VisibleIndex = 2
