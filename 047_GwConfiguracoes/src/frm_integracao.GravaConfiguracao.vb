@@ -29,7 +29,7 @@ Partial Public Class frm_integracao
 
                 If ((txtClubeServidor.Text = "")) Then
                     MsgBox("Necessário informar o servidor do clube!", MsgBoxStyle.Critical, "Cydarel")
-                    cboClube.Focus()
+                    txtClubeServidor.Focus()
                     Return
                 End If
 
@@ -45,7 +45,7 @@ Partial Public Class frm_integracao
 
                 If ((txtCatracaServidor.Text = "")) Then
                     MsgBox("Necessário informar o servidor da catraca!", MsgBoxStyle.Critical, "Cydarel")
-                    cboCatracaModelo.Focus()
+                    txtCatracaServidor.Focus()
                     Return
                 End If
 
