@@ -190,7 +190,9 @@ Partial Public Class frm_integracao
                             Call CarregaConfiguracao()
                         End If
                 End Select
+                If Not IsNothing(form_codigo_ifood) Then form_codigo_ifood.Dispose()
                 form_codigo_ifood = Nothing
+                If Not IsNothing(form_lista_merchants_ifood) Then form_lista_merchants_ifood.Dispose()
                 form_lista_merchants_ifood = Nothing
             End If
         Catch ex As Exception
