@@ -138,7 +138,7 @@ Public Class frm_kds
         Try
             ' The combo text is used as the resource name, so each item must match a sound stream
             ' in the project resources.
-            Dim player As New System.Media.SoundPlayer(My.Resources.ResourceManager.GetStream(cmbSom.Text))
+            Using stream As System.IO.Stream = My.Resources.ResourceManager.GetStream(cmbSom.Text), player As New System.Media.SoundPlayer(stream)
             Dim qtdVezes As Integer = cmbRepeteSom.SelectedIndex + 1
 
             ' PlaySync blocks until each play ends, so the repeats run back to back and the form
@@ -146,6 +146,7 @@ Public Class frm_kds
             For i As Integer = 1 To qtdVezes
                 player.PlaySync()
             Next
+            End Using
         Catch ex As Exception
             mdl_formulario.UtilitariosDll.GravaErroGeral(ex, ModuloSistema.Configuracoes, True)
         End Try
