@@ -212,7 +212,7 @@ Partial Public Class frm_microterminais
             configuracao.Microterminais.EnderecoIp = txtEnderecoIpTerminal.Text
             configuracao.Microterminais.Balanca = chkBalanca.Checked
             configuracao.Microterminais.ModeloBalanca = cmbModeloBalanca.Text
-            configuracao.Microterminais.PortaSerial = 0
+            configuracao.Microterminais.PortaSerial = IIf(chkBalanca.Checked, cmbPortaSerial.Text, 0)
             configuracao.Microterminais.GerarNumeroAutomatico = chkGerarnumeroAutomatico.Checked
             configuracao.Microterminais.ImprimirResumoGeralVenda = chkImprimirResumoGeralVenda.Checked
             configuracao.Microterminais.ImprimirResumoItensLancados = chkImprimirResumoItensLancados.Checked
@@ -305,9 +305,9 @@ Partial Public Class frm_microterminais
 
     Public Sub ExibirConfigTermainalConsulta()
         If String.Compare(cmbModeloTerminal.Text, "GERTEC TC506") = 0 Then
-            lciTempoExibi.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-            lciTexto1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-            lciTexto2.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            lciTempoExibi.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+            lciTexto1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+            lciTexto2.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             lciModulo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
         Else
             lciTempoExibi.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
