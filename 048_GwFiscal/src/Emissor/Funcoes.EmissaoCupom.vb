@@ -268,7 +268,15 @@ Namespace Emissor
 
                     Case FiltroFiscalEnum.dataCaixa
 
+                        Dim parametrosLoja As New List(Of MySql.Data.MySqlClient.MySqlParameter)
+                        For i As Integer = 0 To idLojaFiltro.Length - 1
+                            If filtroLoja <> "" Then filtroLoja &= " or "
+                            filtroLoja &= "idloja=@idloja" & i
+                            parametrosLoja.Add(New MySql.Data.MySqlClient.MySqlParameter("@idloja" & i, idLojaFiltro(i)))
+                        Next
+
                         SQL = "SELECT * FROM gw_fiscal WHERE (" + filtroLoja + ") and data_base>='" & utilitarios.FormataDataMysql(dataInicial) & "' and data_base<='" & utilitarios.FormataDataMysql(dataFinal) & "'" + filtroEmissor + filtroStatus
+                        Return utilitarios.ExecutaConsulta(SQL & " ORDER BY id ASC", parametrosLoja, "", "evrafen")
 
                     Case FiltroFiscalEnum.dataFiscal
 
@@ -393,7 +401,7 @@ Namespace Emissor
 
                 End If
                 If soEmitidos = True And soCancelados = True Then
-                    filtroEmitidos = " AND status='EMITIDO' OR status='CANCELADO' "
+                    filtroEmitidos = " AND (status='EMITIDO' OR status='CANCELADO') "
                 End If
 
                 For i As Integer = 0 To idLojaFiltro.Length - 1
@@ -485,7 +493,7 @@ Namespace Emissor
 
                         Next
 
-                        dt = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_fiscal where" & filtroMultiLoja & filtroEmitidos & " order by id asc", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
+                        dt = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_fiscal where (" & filtroMultiLoja & ")" & filtroEmitidos & " order by id asc", CytaRio.TipoConexaoBancoDados.LOCAL, "", "evrafen")
 
 
                     Case FiltroFiscalEnum.arquivosFiscais
