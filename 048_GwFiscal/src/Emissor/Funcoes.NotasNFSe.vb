@@ -130,7 +130,7 @@ Partial Public Class Funcoes
         Try
             Me.Inicializar()
 
-            Return utilitarios.RealizaConecaoMysqlDataTable("select * from gw_nfse_notas where excluido=0 and idloja='" + idLoja.ToString() + "'" + IIf(notaGerada, " and gerado=1", " and gerado=0") + " order by id desc", TipoConexaoBancoDados.Mysql, "", "evrafen")
+            Return utilitarios.ExecutaConsulta("select * from gw_nfse_notas where excluido=0 and idloja='" + idLoja.ToString() + "'" + IIf(notaGerada, " and gerado=1", " and gerado=0") + " and numero_controle=@numero_controle order by id desc", {New MySql.Data.MySqlClient.MySqlParameter("@numero_controle", numeroControle)}, "", "evrafen")
 
         Catch ex As Exception
             Throw ex
