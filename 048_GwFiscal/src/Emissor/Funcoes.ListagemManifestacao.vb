@@ -337,12 +337,13 @@ Namespace Emissor
 
                         DFe = New cls_dfe_acbr(CLng(dt.Rows(i).Item("idloja")))
                         DFe.GetNotasEmitidasContraCnpj()
-                        ' The component is finalized before the next store's instance is created.
-                        DFe.Finalizar()
-                        DFe = Nothing
 
                     Catch ex As Exception
                         utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.GERAL, False)
+                    Finally
+                        ' The component is finalized before the next store's instance is created.
+                        If DFe IsNot Nothing Then DFe.Finalizar()
+                        DFe = Nothing
                     End Try
                 Next
 
@@ -372,9 +373,15 @@ Namespace Emissor
                 ' A GUID file name keeps separate downloads from overwriting each other in Temp.
                 nomeArquivo = utilitarios.GetGuid() & ".xml"
 
-                utilitarios.DownLoadArquivo(caminhoXml, Application.StartupPath & "\Temp\" & nomeArquivo)
+                Dim caminhoLocal As String = Application.StartupPath & "\Temp\" & nomeArquivo
 
-                Return DFe.CarregaClasseDfe(caminhoXml)
+                utilitarios.DownLoadArquivo(caminhoXml, caminhoLocal)
+
+                Try
+                    Return DFe.CarregaClasseDfe(caminhoLocal)
+                Finally
+                    If System.IO.File.Exists(caminhoLocal) Then System.IO.File.Delete(caminhoLocal)
+                End Try
 
             Catch ex As Exception
                 Throw ex
