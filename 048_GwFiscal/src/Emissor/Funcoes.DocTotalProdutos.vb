@@ -107,7 +107,7 @@ Namespace Emissor
             Try
 
                 Dim produtos As New DataTable
-                Dim cont As Long = 1, vlrServico As Decimal = 0, cod_servico As Long = 0, haSerSem As Boolean = False
+                Dim cont As Long = 1, vlrServico As Decimal = 0, cod_servico As Long = 0, haSerSem As Boolean = True
                 Select Case parametros.Modulo
                     Case ModuloVenda.ORCAMENTO
                         produtos = utilitarios.RealizaConecaoMysqlDataTable("select * from gw_nota_produto where excluido=0 and numero_controle='" & parametros.NumeroPedido & "'", TipoConexaoBancoDados.Mysql, "", "evrafen")
@@ -156,7 +156,7 @@ Namespace Emissor
                                 If produtos.Rows(prod).Item("codigo_produto") = 9991 And parametros.ModuloFiscal = TipoEmissorSistema.NFCE Then
                                     Continue For
                                 Else
-                                    haSerSem = produtos.Rows(prod).Item("sem_servico")
+                                    haSerSem = haSerSem And CBool(produtos.Rows(prod).Item("sem_servico"))
                                     nota.Produtos.Add(SetProdutoDFe(nota,
                                                                                     produtos.Rows(prod).Item("codigo_produto"),
                                                                                     produtos.Rows(prod).Item("numero_pedido"),
