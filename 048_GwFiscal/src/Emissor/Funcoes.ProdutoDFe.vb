@@ -172,7 +172,7 @@ Partial Public Class Funcoes
                                 End If
                             End If
                             cadastro.Produtos.GrupoFiscal.IdLoja = licenca.Cliente(0).DadosFiscais.IdLoja
-                            cadastro.Produtos.GrupoFiscal.Categoria = grupoFiscal
+                            cadastro.Produtos.GrupoFiscal.Categoria = cadastro.Produtos.DadosFiscal.GrupoFiscalNfe
                             cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFE
                     End Select
                     ' Origin and destination states must be set before CarregaVariaveis, together
@@ -211,12 +211,13 @@ Partial Public Class Funcoes
                     '-------------calculo base-----------
                     '----base icms-------
                     _bcIcms = utilitarios.FormataMoedaBrasil(subtotal, True, 2)
-                    ' If any one of the three flags is set, the ICMS base becomes subtotal +
-                    ' freight + surcharge + insurance. Otherwise it stays the rounded subtotal.
+                    ' If any one of the three flags is set, the ICMS base becomes subtotal plus
+                    ' freight, surcharge and insurance, each only when its own flag is set.
+                    ' Otherwise it stays the rounded subtotal.
                     If cadastro.Produtos.GrupoFiscal.BaseCalculoFrete Or cadastro.Produtos.GrupoFiscal.BaseCalculoAcrescimo Or
                         cadastro.Produtos.GrupoFiscal.BaseCalculoIcmsSeguro Then
 
-                        _bcIcms = utilitarios.FormataMoedaBrasil(subtotal + frete + acrescimo + seguro, True, 2)
+                        _bcIcms = utilitarios.FormataMoedaBrasil(subtotal + If(cadastro.Produtos.GrupoFiscal.BaseCalculoFrete, frete, 0D) + If(cadastro.Produtos.GrupoFiscal.BaseCalculoAcrescimo, acrescimo, 0D) + If(cadastro.Produtos.GrupoFiscal.BaseCalculoIcmsSeguro, seguro, 0D), True, 2)
                     End If
 
                     If cadastro.Produtos.GrupoFiscal.BaseCalculoPisAcrescimo Or cadastro.Produtos.GrupoFiscal.BaseCalculoPisFrete Or
