@@ -71,10 +71,10 @@ Namespace Emissor
         ''' </summary>
         Private Sub Icms51Calculo(item As ProdutoNFe)
             Try
-                ' Here vBC is the pRedBC share of _bcIcms itself, not _bcIcms minus that share as
-                ' in Icms20Calculo. Each step is rounded to two places before feeding the next, so
+                ' Here vBC is _bcIcms minus its pRedBC share, as in Icms20Calculo. Each step is
+                ' rounded to two places before feeding the next, so
                 ' vICMS is exactly the difference of the two rounded figures.
-                Dim vBC As Decimal = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(Convert.ToDouble(_bcIcms), cadastro.Produtos.GrupoFiscal.Icms51_pRedBC), True, 2)
+                Dim vBC As Decimal = utilitarios.FormataMoedaBrasil(Convert.ToDouble(_bcIcms) - utilitarios.CalculaPorcentagem(Convert.ToDouble(_bcIcms), cadastro.Produtos.GrupoFiscal.Icms51_pRedBC), True, 2)
                 Dim vICMSOp As Decimal = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(Convert.ToDouble(vBC), cadastro.Produtos.GrupoFiscal.Icms51_pICMS), True, 2)
                 Dim vICMSDif As Decimal = utilitarios.FormataMoedaBrasil(utilitarios.CalculaPorcentagem(Convert.ToDouble(vICMSOp), cadastro.Produtos.GrupoFiscal.Icms51_pDif), True, 2)
                 Dim vICMS As Decimal = utilitarios.FormataMoedaBrasil(vICMSOp - vICMSDif, True, 2)
