@@ -41,7 +41,7 @@ Public Class Cabecalho
     Public Property Sucesso As Boolean
     <XmlElement(ElementName:="InformacoesLote")>
     Public Property InformacoesLote As InformacoesLote
-    <XmlAttribute(AttributeName:="xmlns")>
+    <XmlIgnore>
     Public Property Xmlns As Object
     <XmlAttribute(AttributeName:="Versao")>
     Public Property Versao As Integer
@@ -70,7 +70,7 @@ Public Class Erro
     Public Property Descricao As String
     <XmlElement(ElementName:="ChaveRPS")>
     Public Property ChaveRPS As ChaveRPS
-    <XmlAttribute(AttributeName:="xmlns")>
+    <XmlIgnore>
     Public Property Xmlns As Object
     <XmlText>
     Public Property Text As String
@@ -84,7 +84,7 @@ Public Class Alerta
     Public Property Descricao As String
     <XmlElement(ElementName:="ChaveRPS")>
     Public Property ChaveRPS As ChaveRPS
-    <XmlAttribute(AttributeName:="xmlns")>
+    <XmlIgnore>
     Public Property Xmlns As Object
     <XmlText>
     Public Property Text As String
@@ -106,7 +106,7 @@ Public Class ChaveNFeRPS
     Public Property ChaveNFe As ChaveNFe
     <XmlElement(ElementName:="ChaveRPS")>
     Public Property ChaveRPS As ChaveRPS
-    <XmlAttribute(AttributeName:="xmlns")>
+    <XmlIgnore>
     Public Property Xmlns As Object
     <XmlText>
     Public Property Text As String
