@@ -346,7 +346,7 @@ Public Class XmlSatProdutoImposto
             Case GrupoIcmsEnum._900_Outros
                 retorno.AppendLine("<ICMSSN900>")
                 retorno.AppendLine(String.Format("<Orig>{0}</Orig>", Mid(_origemMercadoria, 1, 1))) 'pode ser 0 - Nacional
-                retorno.AppendLine("<CSOSN>00</CSOSN>")
+                retorno.AppendLine("<CSOSN>900</CSOSN>")
                 retorno.AppendLine(String.Format("<pICMS>{0}</pICMS>", UtilitariosGlobal.FormataMoedaMysql(_pICMS, 2, True)))
                 retorno.AppendLine("</ICMSSN900>")
             Case Else
