@@ -178,9 +178,9 @@ Public Class XmlSatProdutos
             retorno.AppendLine(String.Format("<cEAN>{0}</cEAN>", _codigoEan))
         End If
         retorno.AppendLine(String.Format("<xProd>{0}</xProd>", _descricaoProduto))
-        ' Left-pads to seven characters, e.g. "12345" becomes "0012345". Longer codes pass
+        ' Left-pads to eight characters, e.g. "12345" becomes "00012345". Longer codes pass
         ' unchanged.
-        retorno.AppendLine(String.Format("<NCM>{0}</NCM>", _impostos.CodigoNcm.PadLeft(7, "0"c)))
+        retorno.AppendLine(String.Format("<NCM>{0}</NCM>", _impostos.CodigoNcm.PadLeft(8, "0"c)))
         If Not String.IsNullOrEmpty(_impostos.CodigoCest) Then
             retorno.AppendLine(String.Format("<CEST>{0}</CEST>", _impostos.CodigoCest.PadLeft(7, "0"c)))
         End If
