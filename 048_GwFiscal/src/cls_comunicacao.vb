@@ -399,7 +399,7 @@ Public Class cls_comunicacao
                                                                "",
                                                                _mesaCartao,
                                                                "",
-                                                               TipoEmissorSistema.NFE,
+                                                               TipoEmissorSistema.NFCE,
                                                                True,
                                                                _desconto,
                                                                _acrescimo)
@@ -939,11 +939,14 @@ Public Class cls_comunicacao
                 objReq = WebRequest.Create(caminho)
                 objReq.Proxy = Nothing
                 objResp = objReq.GetResponse
-                objRespStream = New StreamReader(objResp.GetResponseStream())
+                Try
+                    objRespStream = New StreamReader(objResp.GetResponseStream())
 
-                resultadoArquivo = objRespStream.ReadToEnd()
-                objRespStream.Close()
-                objResp.Close()
+                    resultadoArquivo = objRespStream.ReadToEnd()
+                    objRespStream.Close()
+                Finally
+                    objResp.Close()
+                End Try
 
                 document.LoadXml(resultadoArquivo)
 
