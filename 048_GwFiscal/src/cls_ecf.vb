@@ -123,9 +123,9 @@ Public Class cls_ecf
         Try
 
             Inicializar()
-            ' A False from AtivarEcf does not stop the sequence. Only an exception reaches the
-            ' catch.
-            AtivarEcf()
+            ' A False from AtivarEcf stops the sequence and returns False. Only an exception reaches
+            ' the catch.
+            If Not AtivarEcf() Then Return False
             Desativar()
 
             Return True
@@ -472,7 +472,7 @@ Public Class cls_ecf
 
             If Not ConfiguraEcf() Then Return False
 
-            Return False
+            Return True
         Catch ex As Exception
             _ocorrencia = ex.Message
             Return False

@@ -41,11 +41,11 @@ Public Class MenuFiscalTests
     End Sub
 
     ''' <summary>
-    ''' Reduction Z on an ECF till: two confirmations, then the code's own end (the ECF part of the fiscal engine holds no
-    ''' device: its ReducaoZ reports done).
+    ''' Reduction Z on an ECF till: two confirmations, then the ECF part of the fiscal engine re-reads the licence file to
+    ''' activate the ECF and the menu shows its refusal (the reduction is not reported done).
     ''' </summary>
     <Fact>
-    Public Sub ReducaoZ_DuasConfirmacoesEConclui()
+    Public Sub ReducaoZ_DuasConfirmacoesEParaNaLicenca()
         Using form = Menu(ModeloEmissor.ECF)
             mensagens.Textos.Clear()
             Clica(form, "btnReducaoZnew_Click")
@@ -53,7 +53,7 @@ Public Class MenuFiscalTests
         Assert.Equal(3, mensagens.Textos.Count)
         Assert.Contains("Você deseja realmente emitir a redução Z", mensagens.Textos(0))
         Assert.Contains("Ultimo questionamento", mensagens.Textos(1))
-        Assert.Contains("Operação concluída com suceso!", mensagens.Textos(2))
+        Assert.Contains(SemLicenca, mensagens.Textos(2))
     End Sub
 
     ''' <summary>An NFC-e void needs the series, then a start not above the end.</summary>
