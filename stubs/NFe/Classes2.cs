@@ -7,6 +7,9 @@ using global::NFe.Classes.Informacoes.Detalhe.Tributacao.Federal;
 
 namespace NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos
 {
+    /// <summary>ICMS tax situation codes (CST) in the library's order: the code's literal values are these positions.</summary>
+    public enum Csticms { Cst00, Cst10, CstPart10, Cst20, Cst30, Cst40, Cst41, CstRep41, Cst50, Cst51, Cst60, CstRep60, Cst70, Cst90, CstPart90 }
+
     /// <summary>Base of the ICMS groups; the element name is the concrete class name (ICMS00, ICMSSN102 ...).</summary>
     public abstract class ICMSBasico
     {
