@@ -390,7 +390,7 @@ Public Class cls_nfce
             ' The name is built from cUF, year, CNPJ and model, then the series padded to 3 digits
             ' and the first and last numbers padded to 9 digits, then "-inu.xml". Example: series
             ' 1 with range 5 to 7 contributes "001000000005000000007".
-            utilitarios.NomeArquivoFiscal = retorno.Retorno.infInut.cUF & retorno.Retorno.infInut.ano & retorno.Retorno.infInut.CNPJ & retorno.Retorno.infInut.mod & CSng(retorno.Retorno.infInut.serie.Value).ToString("000") & CSng(retorno.Retorno.infInut.nNFIni.Value).ToString("000000000") & CSng(retorno.Retorno.infInut.nNFFin.Value).ToString("000000000") & "-inu.xml"
+            utilitarios.NomeArquivoFiscal = retorno.Retorno.infInut.cUF & retorno.Retorno.infInut.ano & retorno.Retorno.infInut.CNPJ & retorno.Retorno.infInut.mod & CLng(retorno.Retorno.infInut.serie.Value).ToString("000") & CLng(retorno.Retorno.infInut.nNFIni.Value).ToString("000000000") & CLng(retorno.Retorno.infInut.nNFFin.Value).ToString("000000000") & "-inu.xml"
             nomeArquivoLocal = Application.StartupPath & "\Sat\NFeNFCe\" & utilitarios.NomeArquivoFiscal
             sat.ConteudoXmlCupomFiscal = nomeArquivoLocal
             sat.nomeArquivoFiscal = utilitarios.NomeArquivoFiscal
@@ -747,7 +747,7 @@ Public Class cls_nfce
 
             qrcode = NFe.Utils.InformacoesSuplementares.ExtinfNFeSupl.ObterUrlQrCode(nfce.infNFeSupl, nfce, VersaoQrCode.QrCodeVersao2, configuracaoDll.Geral.NfceCodigoToken, configuracaoDll.Geral.NfceChaveCliente)
             If qrcode = "" Then : Throw New Exception("Não foi possível gerar o QrCode do documento fiscal!") : End If
-            urlchave = NFe.Utils.InformacoesSuplementares.ExtinfNFeSupl.ObterUrl(nfce.infNFeSupl, nfce.infNFe.ide.tpAmb, nfce.infNFe.ide.cUF, TipoUrlConsultaPublica.UrlQrCode, DFe.Classes.Flags.VersaoServico.Versao400, VersaoQrCode.QrCodeVersao2)
+            urlchave = NFe.Utils.InformacoesSuplementares.ExtinfNFeSupl.ObterUrl(nfce.infNFeSupl, nfce.infNFe.ide.tpAmb, nfce.infNFe.ide.cUF, TipoUrlConsultaPublica.UrlConsultaPorChave, DFe.Classes.Flags.VersaoServico.Versao400, VersaoQrCode.QrCodeVersao2)
             If urlchave = "" Then : Throw New Exception("Não foi possível gerar a Url do QrCode do documento fiscal!") : End If
 
             infNFeSupl.qrCode = qrcode
@@ -1203,7 +1203,7 @@ Public Class cls_nfce
             ' For these modes the service item is loaded as product 9999. That product must exist
             ' in the catalog or emission stops.
             Select Case _moduloVendaCupom
-                Case ModuloVenda.BALCAO, ModuloVenda.MESA, ModuloVenda.CARTAO
+                Case ModuloVenda.BALCAO, ModuloVenda.MESA, ModuloVenda.CARTAO, ModuloVenda.DELIVERY
                     If valorServicoTotal > 0 Then
 
                         If _moduloVendaCupom = ModuloVenda.DELIVERY Then
@@ -1646,7 +1646,7 @@ Public Class cls_nfce
             Dim icmsBasico As Tributacao.Estadual.Tipos.ICMSBasico
             With is90
                 .orig = Mid(cadastro.Produtos.DadosFiscal.OrigemMercadoria, 1, 1)
-                .CST = 10
+                .CST = Tributacao.Estadual.Tipos.Csticms.Cst90
                 If cadastro.Produtos.GrupoFiscal.PFCP > 0 Then
                     .vBCFCP = total
                     .pFCP = cadastro.Produtos.GrupoFiscal.PFCP
@@ -1738,7 +1738,7 @@ Public Class cls_nfce
 
     ''' <summary>
     ''' modBC falls back to 3 when it is not configured. vICMSDeson is filled only when the
-    ''' exemption reason is numeric, and it is computed from total and pRedBC. The computed vICMS
+    ''' exemption reason is numeric, and it is the tax relieved by the base reduction. The computed vICMS
     ''' becomes _icmsDebito.
     ''' </summary>
     Private Function Icms20Calculo(total As Decimal) As ICMS20
@@ -1757,9 +1757,9 @@ Public Class cls_nfce
 
                 .pRedBC = cadastro.Produtos.GrupoFiscal.Icms20_pRedBC
 
-                .vBC = total
+                .vBC = total - utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms20_pRedBC)
                 .pICMS = cadastro.Produtos.GrupoFiscal.Icms20_pICMS
-                .vICMS = utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms20_pICMS)
+                .vICMS = utilitarios.CalculaPorcentagem(.vBC, cadastro.Produtos.GrupoFiscal.Icms20_pICMS)
 
                 If cadastro.Produtos.GrupoFiscal.PFCP > 0 Then
                     .vBCFCP = total
@@ -1768,7 +1768,7 @@ Public Class cls_nfce
                 End If
 
                 If IsNumeric(cadastro.Produtos.GrupoFiscal.Icms20MotDesICMS) Then
-                    .vICMSDeson = utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms20_pRedBC)
+                    .vICMSDeson = utilitarios.CalculaPorcentagem(total, cadastro.Produtos.GrupoFiscal.Icms20_pICMS) - .vICMS
                     .motDesICMS = cadastro.Produtos.GrupoFiscal.Icms20MotDesICMS
                 End If
 
