@@ -89,7 +89,7 @@ Public Class cls_nfse
 
     End Sub
 
-    Public Sub CarregaConfig(NfseImpressao As ACBrNFSe)
+    Public Sub CarregaConfig(ByRef NfseImpressao As ACBrNFSe)
         Try
             CarregaConfig()
             NfseImpressao = NFSe
@@ -325,7 +325,7 @@ Public Class cls_nfse
                                                pathRelativoPdf,
                                                retorno.RetornoEnvioLoteRPS.Cabecalho.InformacoesLote.NumeroLote,
                                                retorno.RetornoEnvioLoteRPS.ChaveNFeRPS.ChaveNFe.CodigoVerificacao,
-                                               HambienteTrabalhoEnum.Homologacao,
+                                               HambienteTrabalhoEnum.Producao,
                                                "", ModuloVendaEnum.PDV,
                                                0, 0, "", "")
 
@@ -366,6 +366,7 @@ Public Class cls_nfse
                 Throw New Exception("Não foi possível encontrar a nota fiscal na tb gw_nfse_notas")
             End If
             GeraArquivoCancelamento(nomeArquivoIni, dtDados, motivo)
+            NFSe.Close()
             NFSe = New ACBrNFSe("", "")
             Dim resp As String = NFSe.Cancelar(Application.StartupPath & "\Sat\NFSe\Tmp\" & nomeArquivoIni)
 
