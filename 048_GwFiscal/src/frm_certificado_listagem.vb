@@ -174,6 +174,13 @@ Public Class frm_certificado_listagem
         NovoFormLoad()
     End Sub
 
+    Private Sub frm_certificado_listagem_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        If fiscal IsNot Nothing Then
+            fiscal.Dispose()
+            fiscal = Nothing
+        End If
+    End Sub
+
     Private Sub frm_certificado_listagem_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is set, so this handler sees keys before the grid does. A disabled form
         ' ignores them.
