@@ -70,6 +70,8 @@ Public Class frm_consulta_cnpj
             ' form locked.
             Text = "Consulta de Cnpj"
             Enabled = True
+            dadosEmpresa = New ACBrLib.Core.DFe.ConsultaCadastroResposta
+            txtResultado.Text = ""
             util.GravaErroGeral(ex, 0, True)
         End Try
     End Sub
