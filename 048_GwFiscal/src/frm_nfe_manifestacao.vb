@@ -259,6 +259,9 @@ Public Class frm_nfe_manifestacao
                 If pTable.Rows(i)("status") = "DESCONHECIMENTO" And pTable.Rows(i)("situacao") = "AUTORIZADA" Then
                     pQtdDesconhecido += 1
                 End If
+                If pTable.Rows(i)("status") = "NAO REALIZADA" And pTable.Rows(i)("situacao") = "AUTORIZADA" Then
+                    pQtdNaoRealizado += 1
+                End If
 
                 If pTable.Rows(i)("situacao") = "CANCELADA" Then
                     pQtdCancelado += 1
@@ -496,17 +499,29 @@ Public Class frm_nfe_manifestacao
     End Sub
 
     Private Sub btnProcura_Click(sender As Object, e As EventArgs) Handles btnProcura.Click
-        ConsultaNfe()
+        Try
+            ConsultaNfe()
+        Catch ex As Exception
+            UtilitariosGlobal.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
+        End Try
     End Sub
 
     Private Sub grdViewMenu_Click(sender As Object, e As EventArgs) Handles grdViewMenu.Click
-        CarregaListagemSelecao()
+        Try
+            CarregaListagemSelecao()
+        Catch ex As Exception
+            UtilitariosGlobal.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
+        End Try
     End Sub
 
     Private Sub grdViewMenu_KeyUp(sender As Object, e As KeyEventArgs) Handles grdViewMenu.KeyUp
         ' KeyUp fires after the focused row has already moved, so the new selection is loaded.
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then
-            CarregaListagemSelecao()
+            Try
+                CarregaListagemSelecao()
+            Catch ex As Exception
+                UtilitariosGlobal.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
+            End Try
         End If
     End Sub
 
@@ -538,7 +553,11 @@ Public Class frm_nfe_manifestacao
 
     Private Sub dtFinal_KeyDown(sender As Object, e As KeyEventArgs) Handles dtFinal.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ConsultaNfe()
+            Try
+                ConsultaNfe()
+            Catch ex As Exception
+                UtilitariosGlobal.GravaErroGeral(ex, CytaRio.ModuloSistema.Geral, True)
+            End Try
         End If
     End Sub
 
