@@ -191,7 +191,7 @@ Public Class frm_gerenciador
 
     End Sub
     ''' <summary>
-    ''' End is used because the Closing handler always cancels, so a normal Close would never exit.
+    ''' End is used because the Closing handler cancels a user close, so a normal Close would never exit.
     ''' </summary>
     Sub FechaSistema()
         'fecha frmgerenciador
@@ -269,7 +269,8 @@ Public Class frm_gerenciador
     Private Sub frm_gerenciador_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         OcultaMostraForm(False)
     End Sub
-    Private Sub frm_gerenciador_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub frm_gerenciador_Closing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.WindowsShutDown Then Exit Sub
         ' The window is minimized instead of closed, and Resize then hides it to the tray.
         e.Cancel = True
         Me.WindowState = FormWindowState.Minimized
