@@ -53,10 +53,7 @@ Public Class EmissorCalculoTests
             .UfOrigem = "SP", .UfDestino = "SP", .GrupoIcmsTexto = "51=Diferimento", .Icms51_pRedBC = 20, .Icms51_pICMS = 18, .Icms51_pDif = 50,
             .BaseCalculoFrete = True, .GrupoPisTexto = "07=Operação Isenta da Contribuição", .GrupoCofinsTexto = "07=Operação Isenta da Contribuição"}
         grupo.Gravar()
-        ambiente.Consulta("INSERT INTO gw_produto (codigo, idloja, descricao, texto_fiscal, valor_venda, und_venda, und_compra, codigo_ncm, cfop_dentro, grupo_fiscal, grupo_fiscal_nfe, grupo_ipi, origem_produto, " &
-                          "excluido, desativado, tempo, datahora, ecf_iptt, pizza, montagem, loja_virtual, dias_vencimento) " &
-                          "VALUES (201, @p0, 'CAFE', 'CAFE TORRADO 500G', 100, 'UN', 'UN', '09012100', '5102', 'BEBIDAS', 'REVENDA', '53', '0', 0, 0, '0', NOW(), 'T', '0', '0', '0', '0')",
-                          AmbienteFiscal.Loja)
+        GravaProduto(201, "CAFE TORRADO 500G")
         ambiente.Consulta("INSERT INTO gw_nota_produto (idloja, numero_controle, codigo_produto, infadprod, indescala, cnpjfab, cbenef, qtd, valor_unitario, subtotal, valor_desconto, " &
                           "valor_acrescimo, total, valor_frete, valor_seguro, grupo_fiscal, cfop, und, vipidevol, excluido) " &
                           "VALUES (@p0, 948101, 201, '', '', '', '', 1, 100, 100, 0, 5, 105, 10, 2, 'REVENDA', '5102', 'UN', 0, 0)", AmbienteFiscal.Loja)
@@ -68,11 +65,54 @@ Public Class EmissorCalculoTests
         nota.Identificacao.indFinal = ACBrLib.NFe.ConsumidorFinal.cfNao
         nota.Destinatario.UF = "SP"
 
-        GetType(GwFiscal.Emissor.Funcoes).GetMethod("DocProdutos", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fiscal,
-            {nota, New cls_fiscal_parametro With {.IdLoja = AmbienteFiscal.Loja, .NumeroPedido = 948101, .Modulo = ModuloVenda.ORCAMENTO, .ModuloFiscal = TipoEmissorSistema.NFE}})
+        DocProdutos(fiscal, nota, ModuloVenda.ORCAMENTO, 948101, TipoEmissorSistema.NFE)
 
         Dim icms = nota.Produtos.Single().ICMS
         Assert.Equal({88D, 15.84D, 7.92D, 7.92D}, {icms.vBC, icms.vICMSOp, icms.vICMSDif, icms.vICMS})
+    End Sub
+
+    ''' <summary>
+    ''' A counter sale of three items of which only the middle one carries a service charge; the first and the last were taken
+    ''' off the service (sem_servico), so the last item read is one without service whatever the rows' order. The NFC-e gets
+    ''' the middle item's service as the service product 9999.
+    ''' </summary>
+    <Fact>
+    Public Sub DocProdutos_NfceUltimoItemSemServico_ServicoDosOutrosItensEmitido()
+        Dim grupo As New GwCadastro.cls_grupo_fiscal With {.IdLoja = AmbienteFiscal.Loja, .Categoria = "BEBIDAS", .DocumentoFiscal = GwCadastro.TipoDocumentoFiscal.NFCE,
+            .GrupoIcmsTexto = "00=Tributada integralmente", .Icms00PICMS = 18, .GrupoPisTexto = "07=Operação Isenta da Contribuição", .GrupoCofinsTexto = "07=Operação Isenta da Contribuição"}
+        grupo.Gravar()
+        GravaProduto(201, "CAFE TORRADO 500G")
+        GravaProduto(9999, "TAXA DE SERVICO")
+        ambiente.Consulta("INSERT INTO gw_vendas (idloja, numero_pedido, mesa, modulo, codigo_produto, descricao_produto, quantidade, valor_unitario, subtotal, desconto, acrescimo, total, " &
+                          "servico, total_com_servico, sem_servico, grupo_fiscal, unidade_venda, excluido, baixa) VALUES " &
+                          "(@p0, 701, 0, 'BALCAO', 201, 'CAFE', 1, 100, 100, 0, 0, 100, 0, 100, 1, 'BEBIDAS', 'UN', 0, 0), " &
+                          "(@p0, 701, 0, 'BALCAO', 201, 'CAFE', 1, 100, 100, 0, 0, 100, 10, 110, 0, 'BEBIDAS', 'UN', 0, 0), " &
+                          "(@p0, 701, 0, 'BALCAO', 201, 'CAFE', 1, 100, 100, 0, 0, 100, 0, 100, 1, 'BEBIDAS', 'UN', 0, 0)", AmbienteFiscal.Loja)
+        Dim fiscal = EmissorComCatalogo()
+        ' The note as DocIdentificacao leaves it for an NFC-e.
+        Dim nota As New ACBrLib.NFe.NotaFiscal
+        nota.Identificacao.modelo = ACBrLib.Core.NFe.ModeloNFe.moNFCe
+        nota.Identificacao.tpAmb = ACBrLib.Core.DFe.TipoAmbiente.taProducao
+        nota.Identificacao.indFinal = ACBrLib.NFe.ConsumidorFinal.cfConsumidorFinal
+
+        DocProdutos(fiscal, nota, ModuloVenda.BALCAO, 701, TipoEmissorSistema.NFCE)
+
+        Assert.Equal({"201", "201", "201", "9999"}, nota.Produtos.Select(Function(p) p.cProd).ToArray())
+        Assert.Equal(10D, CDec(nota.Produtos.Last().vProd))
+    End Sub
+
+    ''' <summary>A product of the store's catalogue, in the NFC-e/SAT group BEBIDAS and the NF-e group REVENDA.</summary>
+    Private Sub GravaProduto(codigo As Integer, textoFiscal As String)
+        ambiente.Consulta("INSERT INTO gw_produto (codigo, idloja, descricao, texto_fiscal, valor_venda, und_venda, und_compra, codigo_ncm, cfop_dentro, grupo_fiscal, grupo_fiscal_nfe, grupo_ipi, origem_produto, " &
+                          "excluido, desativado, tempo, datahora, ecf_iptt, pizza, montagem, loja_virtual, dias_vencimento) " &
+                          "VALUES (@p1, @p0, @p2, @p2, 100, 'UN', 'UN', '09012100', '5102', 'BEBIDAS', 'REVENDA', '53', '0', 0, 0, '0', NOW(), 'T', '0', '0', '0', '0')",
+                          AmbienteFiscal.Loja, codigo, textoFiscal)
+    End Sub
+
+    ''' <summary>The note's items as EmissaoDfe has DocProdutos build them for the sale or note numero.</summary>
+    Private Shared Sub DocProdutos(fiscal As GwFiscal.Emissor.Funcoes, nota As ACBrLib.NFe.NotaFiscal, modulo As ModuloVenda, numero As Long, emissor As TipoEmissorSistema)
+        GetType(GwFiscal.Emissor.Funcoes).GetMethod("DocProdutos", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fiscal,
+            {nota, New cls_fiscal_parametro With {.IdLoja = AmbienteFiscal.Loja, .NumeroPedido = numero, .Modulo = modulo, .ModuloFiscal = emissor}})
     End Sub
 
     ''' <summary>
