@@ -901,9 +901,12 @@ Public Class cls_fiscal_sat
             request = WebRequest.Create(caminhoCompletoServidor & "/gwApiPdv/api/util/criardiretorio/" & arrayVariaveisJson)
             request.Proxy = Nothing
             response = request.GetResponse
-            responseReader = New StreamReader(response.GetResponseStream)
-            dadosServidor = responseReader.ReadToEnd()
-            response.Close()
+            Try
+                responseReader = New StreamReader(response.GetResponseStream)
+                dadosServidor = responseReader.ReadToEnd()
+            Finally
+                response.Close()
+            End Try
             'Carrega os dados do servidor
             retornoApi = JsonConvert.DeserializeObject(Of ApiRetorno)(dadosServidor)
             If retornoApi.retorno <> "0" Then
@@ -2310,9 +2313,12 @@ ReGeraNumerosessao:
             'aguarda resposta do servidor
             request.Proxy = Nothing
             response = request.GetResponse
-            responseReader = New StreamReader(response.GetResponseStream)
-            responseData = responseReader.ReadToEnd()
-            response.Close()
+            Try
+                responseReader = New StreamReader(response.GetResponseStream)
+                responseData = responseReader.ReadToEnd()
+            Finally
+                response.Close()
+            End Try
             'obtem a variavel de retorno
             Dim retornoApi As RespostaServidorFiscal
             retornoApi = JsonConvert.DeserializeObject(Of RespostaServidorFiscal)(responseData)
