@@ -11,6 +11,15 @@ Public Class EcfTests
         Assert.False(String.IsNullOrEmpty(ecf.Ocorrencia))
     End Sub
 
+    ''' <summary>The Z reduction (frm_menu_fiscal.EcfReducaoZ) with no ECF to activate is reported as failed, not as done.</summary>
+    <Fact>
+    Public Sub ReducaoZ_SemEcf_RetornaFalsoComOcorrencia()
+        Dim ecf As New GwFiscal.cls_ecf()
+
+        Assert.False(CBool(ecf.ReducaoZ()))
+        Assert.False(String.IsNullOrEmpty(ecf.Ocorrencia))
+    End Sub
+
     <Fact>
     Public Sub ObterNumeroSerie_SemEcf_RetornaFalso()
         Dim ecf As New GwFiscal.cls_ecf()
