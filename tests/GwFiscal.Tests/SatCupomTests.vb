@@ -283,4 +283,20 @@ Public Class SatCupomTests
         Assert.False(CancelaVenda(sat, chave, AmbienteFiscal.NumeroCaixa))
         Assert.Equal("07002", Split(sat.Resposta, "|")(1))
     End Sub
+
+    ''' <summary>
+    ''' A product whose NCM is kept without its leading zero (seven digits, as the IBPT table import keeps the codes of
+    ''' chapters 01 to 09) goes into the CF-e with the eight digits of the layout.
+    ''' </summary>
+    <Fact>
+    Public Sub VendaComNcmDeSeteDigitos_LevaONcmComOitoDigitos()
+        ambiente.Consulta("UPDATE gw_produto SET codigo_ncm='9012100' WHERE codigo=@p0 AND idloja=@p1", Produto, AmbienteFiscal.Loja)
+        GravaVendaPaga(641, 1, 10)
+        Dim sat = NovoSat(641)
+
+        Assert.True(EnviaVenda(sat), sat.Resposta)
+        LeCupom(sat, StatusOperacao.EMITIDO)
+
+        Assert.Equal("09012100", sat.XmlSat.informacao.detalhes(0).produtos.NCM)
+    End Sub
 End Class
