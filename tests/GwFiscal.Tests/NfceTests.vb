@@ -56,4 +56,23 @@ Partial Public Class SatCupomTests
         Assert.Equal(18D, produtos.Sum(Function(d) d.prod.vProd))
     End Sub
 
+    ''' <summary>
+    ''' A product of a fiscal group with ICMS 20 (base reduced by 50 %, rate 18 %): on its 13,00 the NFC-e's ICMS is taken
+    ''' on the reduced base of 6,50.
+    ''' </summary>
+    <Fact>
+    Public Sub NfceIcms20_ImpostoSobreABaseReduzida()
+        Dim grupo As New GwCadastro.cls_grupo_fiscal With {.IdLoja = AmbienteFiscal.Loja, .Categoria = "REDUZIDO", .DocumentoFiscal = 1,
+            .GrupoIcmsTexto = "20=Com redução de base de cálculo", .Icms20_pRedBC = 50, .Icms20_pICMS = 18, .GrupoPisTexto = "01=Operação Tributável",
+            .Pis_pPIS = 0.65, .GrupoCofinsTexto = "01=Operação Tributável", .Cofins_pCOFINS = 3}
+        grupo.Gravar()
+        ambiente.Consulta("UPDATE gw_produto SET grupo_fiscal='REDUZIDO' WHERE codigo=@p0 AND idloja=@p1", Produto, AmbienteFiscal.Loja)
+        GravaVendaPaga(661, 2, 20)
+
+        Dim icms = Itens(NovaNfce(661, ModuloVenda.BALCAO))(0).imposto.ICMS.TipoICMS
+
+        Assert.Equal(6.5D, icms.vBC)
+        Assert.Equal(1.17D, icms.vICMS)
+    End Sub
+
 End Class
