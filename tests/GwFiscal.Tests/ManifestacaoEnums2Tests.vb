@@ -39,6 +39,20 @@ Public Class ManifestacaoEnums2Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Menu_ContaAsNotasNaoRealizadas()
+        Nota("NOTA-NAO-REALIZADA", "NAO REALIZADA", "AUTORIZADA")
+        Nota("NOTA-PENDENTE", "PENDENTE", "AUTORIZADA")
+
+        Using tela As New GwFiscal.frm_nfe_manifestacao(1, "OPERADOR", AmbienteFiscal.Loja)
+            GetType(GwFiscal.frm_nfe_manifestacao).GetField("fiscal", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(tela, ambiente.NovoEmissor())
+            tela.NovoFormLoad()
+
+            Dim grade = CType(GetType(GwFiscal.frm_nfe_manifestacao).GetProperty("grdControlMenu", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(tela), DevExpress.XtraGrid.GridControl)
+            Assert.Contains("Não Realizada (1)", CType(grade.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("texto"))))
+        End Using
+    End Sub
+
     ''' <summary>The notes (chave) that the listing shows after the menu entry of that key is chosen, as a click on the menu does.</summary>
     Private Shared Function Listagem(tela As GwFiscal.frm_nfe_manifestacao, menu As String) As String()
         Dim campo = Function(nome As String) GetType(GwFiscal.frm_nfe_manifestacao).GetProperty(nome, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(tela)
