@@ -237,6 +237,7 @@ Partial Public Class Funcoes
     Public Function ObterListaCertificado() As GwEnum.Retorno.CertificadoDados
         Try
             ' The dialog is modal, so certificado is read only after the user closes it.
+            If formCertificadoListagem IsNot Nothing Then formCertificadoListagem.Dispose()
             formCertificadoListagem = New frm_certificado_listagem
             formCertificadoListagem.ShowDialog()
             Return formCertificadoListagem.certificado
