@@ -4,12 +4,12 @@ Imports TorvaBex
 Imports Xunit
 
 ''' <summary>
-''' The till's screens where a name that the engine never handled was pointed at the one it handles (ENUMS3): the bill's
+''' The till's screens that look a record up by an option name: the bill's
 ''' attendant code (frm_fechamento_conta, CarregaDadosOperador by CODIGO), and on the receipt (frm_recebimento_venda) the
 ''' customer found by CPF and by DDD + mobile, and the payment forms offered when a house-account credit is paid; the
 ''' products, operators and payment forms reports (frm_relatorio_base, by TODOS). Stores 9810, 9811 and 9812.
 ''' </summary>
-Public Class Enums3FechamentoContaTests
+Public Class FechamentoContaAtendenteTests
     Implements IDisposable
 
     Private Const Mesa As Integer = 14
@@ -40,7 +40,7 @@ Public Class Enums3FechamentoContaTests
     End Sub
 End Class
 
-Public Class Enums3RecebimentoTests
+Public Class RecebimentoClienteTests
     Implements IDisposable
 
     Private ReadOnly caixa As New AmbienteCaixa(9811, 1, 982, "OTAVIO", "LIMA")
@@ -110,7 +110,7 @@ Public Class Enums3RecebimentoTests
     End Sub
 End Class
 
-Public Class Enums3RelatorioProdutosTests
+Public Class RelatorioCadastrosTests
     Implements IDisposable
 
     Private ReadOnly caixa As New AmbienteCaixa(9812, 1, 983, "LUANA", "PIRES")
