@@ -4,7 +4,8 @@ Imports GwConfiguracoes
 Imports Xunit
 
 ''' <summary>
-''' The printer profile screen (frm_impressora_configuracao_boqueta), its nine events of shared/JOBS.md section 4, behind the
+''' The printer profile screen (frm_impressora_configuracao_boqueta) and its nine event handlers (shown, Novo, Salvar, the
+''' grid's row click and Delete, the two activation boxes, the communication type, the columns' key press), behind the
 ''' licence check (AmbienteAposLicenca, store 9471): made as frm_configuracoes makes it at its first use and opened through
 ''' its AbreFormularios into the shown menu. Showing it runs NovoFormLoad, which reads the licence file again first and stops
 ''' there with the licence's message; the other tests go on from there (the form's licence object filled as after a valid
