@@ -89,7 +89,7 @@ Partial Public Class Vendas
             Inicializar()
             ' The licence file is read when no client is loaded yet; data already in memory is reused.
             If licenca.Cliente.Count <= 0 AndAlso licenca.ObterDadosLicenca() = False Then Throw New Exception("Não foi possível selecionar os dados da licença!")
-            Dim idLoja As Long = CLng(licenca.Cliente(0).DadosFiscais.IdLoja)
+            Dim idLoja As Long = licenca.Cliente(0).DadosFiscais.IdLoja
 
             Dim dtFaixas As DataTable = utilitarios.ExecutaConsulta("select inicio,final from gw_vendas_mapa where excluido=0 and idloja=@idloja order by inicio asc",
                                                                    {New MySqlParameter("@idloja", idLoja)}, "", "evrafen")

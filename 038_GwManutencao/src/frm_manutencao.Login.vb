@@ -16,7 +16,7 @@ Partial Public Class frm_manutencao
                 utilitarios.GravaErroGeral(ex, ModuloSistema.Manutencao, False)
             End Try
 
-            cadastro.Operadores.IdLoja = If(licenca.Cliente.Count > 0, CInt(licenca.Cliente(0).DadosFiscais.IdLoja), 0)
+            cadastro.Operadores.IdLoja = If(licenca.Cliente.Count > 0, licenca.Cliente(0).DadosFiscais.IdLoja, 0)
             cadastro.Operadores.ativarBiometria = False
             cadastro.Operadores.AbreTelaLogin()
 
