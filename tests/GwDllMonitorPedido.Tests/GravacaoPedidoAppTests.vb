@@ -8,7 +8,7 @@ Imports Xunit
 ''' engine (034 Vendas.GravaProdutoVenda): the engine takes the order's launch sector by name (setor_lancamento). Store 9522,
 ''' till 3. The engine and the registrations are built as the monitor holds them after its licence check (no licence file).
 ''' </summary>
-Public Class IfoodEnums2Tests
+Public Class GravacaoPedidoAppTests
 
     Private Const Loja As Integer = 9522
     Private Const Caixa As Integer = 3

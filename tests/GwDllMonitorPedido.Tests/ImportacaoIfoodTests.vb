@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' The record of an imported order (040 FuncoesPedidosIFOOD.GravaPolling with IMPORTADO), which every iFood import
 ''' (Reference, after reading the order) and every Anota AI import go through: the order as read from the marketplace fills its
-''' gw_vendas_ifood row. The importer is the one the monitor holds after its licence check (IfoodEnums2Tests), store 9522.
+''' gw_vendas_ifood row. The importer is the one the monitor holds after its licence check (GravacaoPedidoAppTests), store 9522.
 ''' </summary>
 Public Class ImportacaoIfoodTests
 
@@ -16,8 +16,8 @@ Public Class ImportacaoIfoodTests
         Using ambiente As New AmbienteMarketplace()
             ambiente.LimpaLoja(Loja, "gw_vendas_ifood")
             Try
-                Dim importador = CType(IfoodEnums2Tests.AposLicenca(GetType(FuncoesPedidosIFOOD)), FuncoesPedidosIFOOD)
-                IfoodEnums2Tests.PreencheLicencas(importador, New HashSet(Of Object))
+                Dim importador = CType(GravacaoPedidoAppTests.AposLicenca(GetType(FuncoesPedidosIFOOD)), FuncoesPedidosIFOOD)
+                GravacaoPedidoAppTests.PreencheLicencas(importador, New HashSet(Of Object))
                 Dim json = "{""id"":""ped-43"",""shortReference"":""4343"",""subTotal"":35.0,""deliveryFee"":5.0,""totalPrice"":40.0," &
                            """deliveryDateTime"":""2026-12-14 12:40:00"",""customer"":{""id"":1,""name"":""CLIENTE TESTE"",""phone"":""21999990000""}," &
                            """deliveryAddress"":{""formattedAddress"":""RUA DA ASSEMBLEIA, 10"",""streetNumber"":""10"",""city"":""RIO DE JANEIRO""," &

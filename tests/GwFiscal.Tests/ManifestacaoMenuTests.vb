@@ -6,7 +6,7 @@ Imports Xunit
 ''' under each entry of its menu: the status that the entry maps to is the one the listing's query takes. Store 9481 of
 ''' AmbienteFiscal, notes of today.
 ''' </summary>
-Public Class ManifestacaoEnums2Tests
+Public Class ManifestacaoMenuTests
     Implements IDisposable
 
     Private ReadOnly ambiente As New AmbienteFiscal()

@@ -8,7 +8,7 @@ Imports Xunit
 ''' closing 77. The report object is built as the service holds it after the licence check (its constructor stops at the
 ''' missing licence file).
 ''' </summary>
-Public Class FechamentoEnums2Tests
+Public Class RelatorioFechamentoTests
     Implements IDisposable
 
     Private Const Loja As Integer = 9453
