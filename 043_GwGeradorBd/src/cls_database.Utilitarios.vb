@@ -1,6 +1,6 @@
 Imports GwEnum.Enuns
 
-' cls_database: the schema helpers that its table routines call without utilitarios, and TabelasPadrao.
+' cls_database: the schema helpers that its table routines call without utilitarios.
 Partial Public Class cls_database
 
     Private Function CriaQueryProcedure(tabela As String, campo As String, tipo As TipoCampoTabela, Optional tamanho As Object = 0,
