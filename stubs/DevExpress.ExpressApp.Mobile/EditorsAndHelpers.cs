@@ -35,8 +35,7 @@ namespace DevExpress.ExpressApp.Mobile.Editors {
             get { var detailView = View as DetailView; return detailView != null ? detailView.ViewEditMode : ViewEditMode.View; }
         }
         protected override object CreateControlCore() {
-            object control = ViewEditMode == ViewEditMode.Edit && AllowEdit.ResultValue ? CreateEditModeControlCore() : CreateViewModeControlCore();
-            return control;
+            return ViewEditMode == ViewEditMode.Edit && AllowEdit.ResultValue ? CreateEditModeControlCore() : CreateViewModeControlCore();
         }
         protected override void OnControlCreated() {
             ReadValue();

@@ -100,8 +100,7 @@ namespace DevExpress.ExpressApp {
         public Window CreateWindow(TemplateContext context, ICollection<Controller> controllers, bool createAllControllers, bool isMain, View view = null) {
             var list = new List<Controller>(controllers ?? new Controller[0]);
             if(createAllControllers) list.AddRange(CreateControllers().Where(c => !list.Any(l => l.GetType() == c.GetType())));
-            Window window = CreateWindowCore(context, list, isMain, true);
-            return window;
+            return CreateWindowCore(context, list, isMain, true);
         }
         public Window CreateWindow(TemplateContext context, ICollection<Controller> controllers, bool isMain) { return CreateWindow(context, controllers, true, isMain); }
         /// <summary>A lookup view's window context stays; other views keep the context asked for.</summary>
@@ -124,8 +123,7 @@ namespace DevExpress.ExpressApp {
         protected virtual LogonController CreateLogonController() { return CreateController<LogonController>(); }
         /// <summary>The controllers of the logon window: the logon controller and those that CreateCustomLogonWindowControllers adds.</summary>
         protected virtual List<Controller> CreateLogonWindowControllers() {
-            var result = new List<Controller> { CreateLogonController() };
-            return result;
+            return new List<Controller> { CreateLogonController() };
         }
         /// <summary>A popup action that shows the logon parameters in a detail view.</summary>
         protected PopupWindowShowAction CreateLogonAction() {

@@ -90,8 +90,7 @@ namespace DevExpress.XtraEditors.Repository
         public virtual string GetDisplayText(object editValue)
         {
             if (editValue == null || editValue is DBNull) return NullText ?? "";
-            string s = DisplayFormat.GetDisplayText(editValue);
-            return s;
+            return DisplayFormat.GetDisplayText(editValue);
         }
         public string GetDisplayText(FormatInfo format, object editValue) { return format == null ? GetDisplayText(editValue) : format.GetDisplayText(editValue); }
 

@@ -176,8 +176,7 @@ namespace DevExpress.XtraRichEdit {
             text = Regex.Replace(text, @"<style[^>]*>.*?</style>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
             text = Regex.Replace(text, @"\s*(</p>|<br\s*/?>)\s*", "\n", RegexOptions.IgnoreCase);
             text = Regex.Replace(text, "<[^>]+>", "");
-            List<string> lines = text.TrimEnd('\n').Split('\n').Select(l => WebUtility.HtmlDecode(l).Replace('\u00a0', ' ').Trim()).ToList();
-            return lines;
+            return text.TrimEnd('\n').Split('\n').Select(l => WebUtility.HtmlDecode(l).Replace('\u00a0', ' ').Trim()).ToList();
         }
         /// <summary>The document as an OpenXML word-processing package (.docx): a w:p with one run per paragraph.</summary>
         public byte[] OpenXmlBytes {
