@@ -89,7 +89,7 @@ namespace ExpressAppHost {
                 form.Show();
                 Application.DoEvents();
                 Console.WriteLine("MenuManagerController: ribbon pages " + string.Join(", ", view.GetItems<RichTextPropertyEditor>().SelectMany(e => ((Control)e.Control).Controls.OfType<DevExpress.XtraBars.Ribbon.RibbonControl>())
-                    .SelectMany(r => ((IEnumerable<DevExpress.XtraBars.Ribbon.RibbonPage>)r.Pages).Select(p => p.Text + (p.Category != null ? " [" + p.Category.Text + "]" : "")))));
+                    .SelectMany(r => r.Pages.Select(p => p.Text + (p.Category != null ? " [" + p.Category.Text + "]" : "")))));
                 foreach(RichTextPropertyEditor editor in view.GetItems<RichTextPropertyEditor>()) {
                     RichEditControl rich = editor.RichEditControl;
                     rich.InsertText("Meeting of " + editor.PropertyName + Environment.NewLine + "Agreed: ship <v2> & celebrate.");

@@ -53,7 +53,7 @@ namespace ACBrLib.NFe
 
         private static long Proximo(XElement raiz, string contador)
         {
-            long v = (long)(raiz.Attribute(contador) == null ? 0 : (long)raiz.Attribute(contador)) + 1;
+            long v = (raiz.Attribute(contador) == null ? 0 : (long)raiz.Attribute(contador)) + 1;
             raiz.SetAttributeValue(contador, v);
             return v;
         }

@@ -246,7 +246,7 @@ namespace DevExpress.DashboardCommon {
         public DashboardItemGroupCollection Groups { get { return groups ?? (groups = new DashboardItemGroupCollection()); } }
         /// <summary>An item or a group of the dashboard by its component name.</summary>
         public DashboardItem GetDashboardItem(string componentName) {
-            return (DashboardItem)Items[componentName] ?? Groups[componentName];
+            return Items[componentName] ?? Groups[componentName];
         }
         /// <summary>What the title bar shows: the dashboard's title text and visibility.</summary>
         public DashboardTitleViewModel CreateTitleViewModel() {

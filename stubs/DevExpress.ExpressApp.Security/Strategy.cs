@@ -428,7 +428,7 @@ namespace DevExpress.ExpressApp.Security.Strategy.PermissionMatrix {
         /// <summary>The source object as the given object space holds it (a new one there when the source is new).</summary>
         public SecuritySystemTypePermissionObject CreateSourceInSpecificObjectSpace(IObjectSpace objectSpace) {
             if(source == null) return objectSpace.CreateObject<SecuritySystemTypePermissionObject>();
-            return (SecuritySystemTypePermissionObject)objectSpace.GetObject(source);
+            return objectSpace.GetObject(source);
         }
     }
 }

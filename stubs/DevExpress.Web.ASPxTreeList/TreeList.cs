@@ -75,7 +75,7 @@ namespace DevExpress.Web.ASPxTreeList {
         public bool ShowFilterRowMenu { get { return GetBoolProperty("ShowFilterRowMenu", false); } set { SetBoolProperty("ShowFilterRowMenu", false, value); LayoutChanged(); } }
         public bool ShowHeaderFilterButton { get { return GetBoolProperty("ShowHeaderFilterButton", false); } set { SetBoolProperty("ShowHeaderFilterButton", false, value); LayoutChanged(); } }
         public bool ShowFooter { get { return GetBoolProperty("ShowFooter", false); } set { SetBoolProperty("ShowFooter", false, value); LayoutChanged(); } }
-        public AutoFilterCondition AutoFilterCondition { get { return (AutoFilterCondition)GetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default); } set { SetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default, value); } }
+        public AutoFilterCondition AutoFilterCondition { get { return GetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default); } set { SetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default, value); } }
         public override void Assign(TreeListSettingsBase source) {
             base.Assign(source);
         }

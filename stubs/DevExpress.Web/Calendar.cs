@@ -44,8 +44,8 @@ namespace DevExpress.Web {
 		CalendarAdaptivitySettings settingsAdaptivity;
 
 		/// <summary>The first and last dates a user may pick; DateTime.MinValue (the default) sets no limit.</summary>
-		public DateTime MinDate { get { return (DateTime)GetObjectProperty("MinDate", DateTime.MinValue); } set { SetObjectProperty("MinDate", DateTime.MinValue, value); } }
-		public DateTime MaxDate { get { return (DateTime)GetObjectProperty("MaxDate", DateTime.MinValue); } set { SetObjectProperty("MaxDate", DateTime.MinValue, value); } }
+		public DateTime MinDate { get { return GetObjectProperty("MinDate", DateTime.MinValue); } set { SetObjectProperty("MinDate", DateTime.MinValue, value); } }
+		public DateTime MaxDate { get { return GetObjectProperty("MaxDate", DateTime.MinValue); } set { SetObjectProperty("MaxDate", DateTime.MinValue, value); } }
 		public bool HighlightWeekends { get { return GetBoolProperty("HighlightWeekends", true); } set { SetBoolProperty("HighlightWeekends", true, value); } }
 		public bool HighlightToday { get { return GetBoolProperty("HighlightToday", true); } set { SetBoolProperty("HighlightToday", true, value); } }
 		public bool ShowDayHeaders { get { return GetBoolProperty("ShowDayHeaders", true); } set { SetBoolProperty("ShowDayHeaders", true, value); } }
@@ -57,8 +57,8 @@ namespace DevExpress.Web {
 		public bool EnableYearNavigation { get { return GetBoolProperty("EnableYearNavigation", true); } set { SetBoolProperty("EnableYearNavigation", true, value); } }
 		public string TodayButtonText { get { return GetStringProperty("TodayButtonText", string.Empty); } set { SetStringProperty("TodayButtonText", string.Empty, value); } }
 		/// <summary>The day a week row starts with; Default takes the current culture's first day.</summary>
-		public FirstDayOfWeek FirstDayOfWeek { get { return (FirstDayOfWeek)GetEnumProperty("FirstDayOfWeek", FirstDayOfWeek.Default); } set { SetEnumProperty("FirstDayOfWeek", FirstDayOfWeek.Default, value); } }
-		public DayNameFormat DayNameFormat { get { return (DayNameFormat)GetEnumProperty("DayNameFormat", DayNameFormat.Short); } set { SetEnumProperty("DayNameFormat", DayNameFormat.Short, value); } }
+		public FirstDayOfWeek FirstDayOfWeek { get { return GetEnumProperty("FirstDayOfWeek", FirstDayOfWeek.Default); } set { SetEnumProperty("FirstDayOfWeek", FirstDayOfWeek.Default, value); } }
+		public DayNameFormat DayNameFormat { get { return GetEnumProperty("DayNameFormat", DayNameFormat.Short); } set { SetEnumProperty("DayNameFormat", DayNameFormat.Short, value); } }
 		/// <summary>Dates the user cannot pick.</summary>
 		public DateTimeCollection DisabledDates { get { return disabledDates; } }
 		public CalendarAdaptivitySettings SettingsAdaptivity { get { return settingsAdaptivity ?? (settingsAdaptivity = CreateCalendarAdaptivitySettings()); } }

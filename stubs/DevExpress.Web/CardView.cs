@@ -293,10 +293,10 @@ namespace DevExpress.Web {
         /// <summary>Whether the filter builder lists this column: its settings say so, else yes.</summary>
         public bool ShowInFilterControl { get { return Settings.ShowInFilterControl != DefaultBoolean.False; } }
         public string FieldName { get { return GetStringProperty("FieldName", string.Empty); } set { SetStringProperty("FieldName", string.Empty, value); OnColumnChanged(); } }
-        public UnboundColumnType UnboundType { get { return (UnboundColumnType)GetEnumProperty("UnboundType", UnboundColumnType.Bound); } set { SetEnumProperty("UnboundType", UnboundColumnType.Bound, value); } }
+        public UnboundColumnType UnboundType { get { return GetEnumProperty("UnboundType", UnboundColumnType.Bound); } set { SetEnumProperty("UnboundType", UnboundColumnType.Bound, value); } }
         public string UnboundExpression { get { return GetStringProperty("UnboundExpression", string.Empty); } set { SetStringProperty("UnboundExpression", string.Empty, value); } }
         public int SortIndex { get { return GetIntProperty("SortIndex", -1); } set { SetIntProperty("SortIndex", -1, value); } }
-        public ColumnSortOrder SortOrder { get { return (ColumnSortOrder)GetEnumProperty("SortOrder", ColumnSortOrder.None); } set { SetEnumProperty("SortOrder", ColumnSortOrder.None, value); } }
+        public ColumnSortOrder SortOrder { get { return GetEnumProperty("SortOrder", ColumnSortOrder.None); } set { SetEnumProperty("SortOrder", ColumnSortOrder.None, value); } }
         public bool ReadOnly { get { return GetBoolProperty("ReadOnly", false); } set { SetBoolProperty("ReadOnly", false, value); } }
         /// <summary>Whether the column sits on a designer's surface.</summary>
         protected internal bool IsDesignMode() { return ((IWebControlObject)this).IsDesignMode(); }
@@ -342,13 +342,13 @@ namespace DevExpress.Web {
 
     public partial class ASPxCardViewSettings {
         public ASPxCardViewSettings(ASPxCardView grid) : base(grid) { }
-        public Layout LayoutMode { get { return (Layout)GetEnumProperty("LayoutMode", Layout.Table); } set { SetEnumProperty("LayoutMode", Layout.Table, value); Changed(); } }
+        public Layout LayoutMode { get { return GetEnumProperty("LayoutMode", Layout.Table); } set { SetEnumProperty("LayoutMode", Layout.Table, value); Changed(); } }
         public bool EnableFilterControlPopupMenuScrolling { get { return GetBoolProperty("EnableFilterControlPopupMenuScrolling", false); } set { SetBoolProperty("EnableFilterControlPopupMenuScrolling", false, value); } }
-        public ScrollBarMode HorizontalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden, value); } }
-        public ScrollBarMode VerticalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
-        public GridViewVerticalScrollBarStyle VerticalScrollBarStyle { get { return (GridViewVerticalScrollBarStyle)GetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard); } set { SetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard, value); } }
+        public ScrollBarMode HorizontalScrollBarMode { get { return GetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden, value); } }
+        public ScrollBarMode VerticalScrollBarMode { get { return GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
+        public GridViewVerticalScrollBarStyle VerticalScrollBarStyle { get { return GetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard); } set { SetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard, value); } }
         public int VerticalScrollableHeight { get { return GetIntProperty("VerticalScrollableHeight", 200); } set { SetIntProperty("VerticalScrollableHeight", 200, value); } }
-        public GridViewStatusBarMode ShowFilterBar { get { return (GridViewStatusBarMode)GetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden); } set { SetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden, value); Changed(); } }
+        public GridViewStatusBarMode ShowFilterBar { get { return GetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden); } set { SetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden, value); Changed(); } }
         public bool ShowHeaderPanel { get { return GetBoolProperty("ShowHeaderPanel", false); } set { SetBoolProperty("ShowHeaderPanel", false, value); Changed(); } }
         public bool ShowSummaryPanel { get { return GetBoolProperty("ShowSummaryPanel", false); } set { SetBoolProperty("ShowSummaryPanel", false, value); Changed(); } }
         public bool ShowCardHeader { get { return GetBoolProperty("ShowCardHeader", false); } set { SetBoolProperty("ShowCardHeader", false, value); Changed(); } }
@@ -480,13 +480,13 @@ namespace DevExpress.Web {
         CardViewFlowLayoutSettings flowLayout;
         CardViewTableLayoutSettings tableLayout;
         CardViewBreakpointsLayoutSettings breakpointsLayout;
-        public ASPxCardViewPagerSettings(ASPxCardView grid) : base((IPropertiesOwner)grid) { Grid = grid; }
+        public ASPxCardViewPagerSettings(ASPxCardView grid) : base(grid) { Grid = grid; }
         protected ASPxCardView Grid { get; private set; }
         public CardViewFlowLayoutSettings SettingsFlowLayout { get { return flowLayout ?? (flowLayout = CreateFlowLayoutSettings() ?? new CardViewFlowLayoutSettings(Grid)); } }
         public CardViewTableLayoutSettings SettingsTableLayout { get { return tableLayout ?? (tableLayout = new CardViewTableLayoutSettings(Grid)); } }
         public CardViewBreakpointsLayoutSettings SettingsBreakpointsLayout { get { return breakpointsLayout ?? (breakpointsLayout = new CardViewBreakpointsLayoutSettings(Grid)); } }
-        public CardViewEndlessPagingMode EndlessPagingMode { get { return (CardViewEndlessPagingMode)GetEnumProperty("EndlessPagingMode", default(CardViewEndlessPagingMode)); } set { SetEnumProperty("EndlessPagingMode", default(CardViewEndlessPagingMode), value); } }
-        public GridViewPagerMode Mode { get { return (GridViewPagerMode)GetEnumProperty("Mode", GridViewPagerMode.ShowPager); } set { SetEnumProperty("Mode", GridViewPagerMode.ShowPager, value); Changed(); } }
+        public CardViewEndlessPagingMode EndlessPagingMode { get { return GetEnumProperty("EndlessPagingMode", default(CardViewEndlessPagingMode)); } set { SetEnumProperty("EndlessPagingMode", default(CardViewEndlessPagingMode), value); } }
+        public GridViewPagerMode Mode { get { return GetEnumProperty("Mode", GridViewPagerMode.ShowPager); } set { SetEnumProperty("Mode", GridViewPagerMode.ShowPager, value); Changed(); } }
     }
 
     /// <summary>A card layout: its item settings, with the card view as the owner of its column items.</summary>

@@ -159,7 +159,7 @@ namespace DevExpress.Web {
     public partial class GridCommandButtonSettings : GridCommandButtonSettingsBase {
         public GridCommandButtonSettings(IPropertiesOwner owner) : base(owner) { }
         protected virtual GridCommandButtonRenderMode DefaultButtonRenderMode { get { return GridCommandButtonRenderMode.Default; } }
-        public GridCommandButtonRenderMode RenderMode { get { return (GridCommandButtonRenderMode)GetEnumProperty("RenderMode", DefaultButtonRenderMode); } set { SetEnumProperty("RenderMode", DefaultButtonRenderMode, value); } }
+        public GridCommandButtonRenderMode RenderMode { get { return GetEnumProperty("RenderMode", DefaultButtonRenderMode); } set { SetEnumProperty("RenderMode", DefaultButtonRenderMode, value); } }
     }
 
     /// <summary>The command buttons of a grid, one settings object per kind; the derived class makes them.</summary>

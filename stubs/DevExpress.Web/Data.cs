@@ -108,7 +108,7 @@ namespace DevExpress.Web {
         public CalendarFastNavProperties() { }
         public CalendarFastNavProperties(IPropertiesOwner owner) : base(owner) { }
         public virtual FastNavigationDisplayMode DisplayMode {
-            get { return (FastNavigationDisplayMode)GetEnumProperty("DisplayMode", GetDefaultDisplayMode()); }
+            get { return GetEnumProperty("DisplayMode", GetDefaultDisplayMode()); }
             set { SetEnumProperty("DisplayMode", GetDefaultDisplayMode(), value); }
         }
         protected virtual FastNavigationDisplayMode GetDefaultDisplayMode() { return FastNavigationDisplayMode.Inline; }

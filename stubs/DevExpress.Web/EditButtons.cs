@@ -35,12 +35,12 @@ namespace DevExpress.Web {
         public EditButton(string text) { Text = text; }
         public virtual string Text { get { return GetStringProperty("Text", string.Empty); } set { SetStringProperty("Text", string.Empty, value); } }
         public virtual ButtonImageProperties Image { get { return image ?? (image = new ButtonImageProperties()); } }
-        public virtual ImagePosition ImagePosition { get { return (ImagePosition)GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); } }
+        public virtual ImagePosition ImagePosition { get { return GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); } }
         public Unit Width { get { return GetUnitProperty("Width", Unit.Empty); } set { SetUnitProperty("Width", Unit.Empty, value); } }
         public bool Visible { get { return GetBoolProperty("Visible", true); } set { SetBoolProperty("Visible", true, value); } }
         public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); } }
         public bool ClientVisible { get { return GetBoolProperty("ClientVisible", true); } set { SetBoolProperty("ClientVisible", true, value); } }
-        public ButtonsPosition Position { get { return (ButtonsPosition)GetEnumProperty("Position", ButtonsPosition.Right); } set { SetEnumProperty("Position", ButtonsPosition.Right, value); } }
+        public ButtonsPosition Position { get { return GetEnumProperty("Position", ButtonsPosition.Right); } set { SetEnumProperty("Position", ButtonsPosition.Right, value); } }
         public bool AccessibilityCompliant { get { return GetBoolProperty("AccessibilityCompliant", false); } set { SetBoolProperty("AccessibilityCompliant", false, value); } }
         public override void Assign(CollectionItem source) {
             base.Assign(source);
@@ -70,7 +70,7 @@ namespace DevExpress.Web {
         public ClearButton() { Visible = false; }
         public ClearButton(IWebControlObject control) { Control = control; Visible = false; }
         protected IWebControlObject Control { get; private set; }
-        public new ButtonsPosition Position { get { return (ButtonsPosition)GetEnumProperty("ClearPosition", ButtonsPosition.Left); } set { SetEnumProperty("ClearPosition", ButtonsPosition.Left, value); } }
+        public new ButtonsPosition Position { get { return GetEnumProperty("ClearPosition", ButtonsPosition.Left); } set { SetEnumProperty("ClearPosition", ButtonsPosition.Left, value); } }
     }
 
     /// <summary>A list of plain values (numbers, texts) that tells when it changes; empty values are not taken.</summary>

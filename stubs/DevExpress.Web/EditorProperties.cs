@@ -45,7 +45,7 @@ namespace DevExpress.Web {
 		public EditButtonStyle ClearButtonStyle { get { return clearButtonStyle; } }
 		public ButtonImageProperties ButtonEditEllipsisImage { get { return buttonEditEllipsisImage; } }
 		public MaskHintStyle MaskHintStyle { get { return maskHintStyle; } }
-		public CustomButtonsPosition CustomButtonsPosition { get { return (CustomButtonsPosition)GetEnumProperty("CustomButtonsPosition", default(CustomButtonsPosition)); } set { SetEnumProperty("CustomButtonsPosition", default(CustomButtonsPosition), value); } }
+		public CustomButtonsPosition CustomButtonsPosition { get { return GetEnumProperty("CustomButtonsPosition", default(CustomButtonsPosition)); } set { SetEnumProperty("CustomButtonsPosition", default(CustomButtonsPosition), value); } }
 	}
 
 	/// <summary>The drop-down button and the popup window of a drop-down editor.</summary>
@@ -56,9 +56,9 @@ namespace DevExpress.Web {
 		public DropDownWindowStyle DropDownWindowStyle { get { return dropDownWindowStyle; } }
 		public Unit DropDownWindowHeight { get { return GetUnitProperty("DropDownWindowHeight", Unit.Empty); } set { SetUnitProperty("DropDownWindowHeight", Unit.Empty, value); } }
 		public Unit DropDownWindowWidth { get { return GetUnitProperty("DropDownWindowWidth", Unit.Empty); } set { SetUnitProperty("DropDownWindowWidth", Unit.Empty, value); } }
-		public AnimationType AnimationType { get { return (AnimationType)GetEnumProperty("AnimationType", AnimationType.Auto); } set { SetEnumProperty("AnimationType", AnimationType.Auto, value); } }
-		public PopupHorizontalAlign PopupHorizontalAlign { get { return (PopupHorizontalAlign)GetEnumProperty("PopupHorizontalAlign", PopupHorizontalAlign.LeftSides); } set { SetEnumProperty("PopupHorizontalAlign", PopupHorizontalAlign.LeftSides, value); } }
-		public PopupVerticalAlign PopupVerticalAlign { get { return (PopupVerticalAlign)GetEnumProperty("PopupVerticalAlign", PopupVerticalAlign.Below); } set { SetEnumProperty("PopupVerticalAlign", PopupVerticalAlign.Below, value); } }
+		public AnimationType AnimationType { get { return GetEnumProperty("AnimationType", AnimationType.Auto); } set { SetEnumProperty("AnimationType", AnimationType.Auto, value); } }
+		public PopupHorizontalAlign PopupHorizontalAlign { get { return GetEnumProperty("PopupHorizontalAlign", PopupHorizontalAlign.LeftSides); } set { SetEnumProperty("PopupHorizontalAlign", PopupHorizontalAlign.LeftSides, value); } }
+		public PopupVerticalAlign PopupVerticalAlign { get { return GetEnumProperty("PopupVerticalAlign", PopupVerticalAlign.Below); } set { SetEnumProperty("PopupVerticalAlign", PopupVerticalAlign.Below, value); } }
 		public DefaultBoolean RenderIFrameForPopupElements { get { return GetDefaultBooleanProperty("RenderIFrameForPopupElements", DefaultBoolean.Default); } set { SetDefaultBooleanProperty("RenderIFrameForPopupElements", DefaultBoolean.Default, value); } }
 		public bool ShowShadow { get { return GetBoolProperty("ShowShadow", true); } set { SetBoolProperty("ShowShadow", true, value); } }
 	}

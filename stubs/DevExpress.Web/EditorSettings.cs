@@ -41,16 +41,16 @@ namespace DevExpress.Web {
         protected internal bool ShowColonInternal { get { return GetBoolProperty("ShowColon", true); } set { SetBoolProperty("ShowColon", true, value); } }
         protected internal string RequiredMarkInternal { get { return GetStringProperty("RequiredMark", "*"); } set { SetStringProperty("RequiredMark", "*", value); } }
         protected internal string OptionalMarkInternal { get { return GetStringProperty("OptionalMark", "(optional)"); } set { SetStringProperty("OptionalMark", "(optional)", value); } }
-        protected internal EditorRequiredMarkMode RequiredMarkDisplayModeInternal { get { return (EditorRequiredMarkMode)GetEnumProperty("RequiredMarkDisplayMode", EditorRequiredMarkMode.Auto); } set { SetEnumProperty("RequiredMarkDisplayMode", EditorRequiredMarkMode.Auto, value); } }
+        protected internal EditorRequiredMarkMode RequiredMarkDisplayModeInternal { get { return GetEnumProperty("RequiredMarkDisplayMode", EditorRequiredMarkMode.Auto); } set { SetEnumProperty("RequiredMarkDisplayMode", EditorRequiredMarkMode.Auto, value); } }
     }
 
     /// <summary>Where and how a text editor shows its help text.</summary>
     public partial class TextEditHelpTextSettings : PropertiesBase {
         readonly Margins popupMargins = new Margins();
         public TextEditHelpTextSettings(IPropertiesOwner owner) : base(owner) { }
-        public HelpTextPosition Position { get { return (HelpTextPosition)GetEnumProperty("Position", HelpTextPosition.Auto); } set { SetEnumProperty("Position", HelpTextPosition.Auto, value); } }
-        public HelpTextHorizontalAlign HorizontalAlign { get { return (HelpTextHorizontalAlign)GetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet, value); } }
-        public HelpTextVerticalAlign VerticalAlign { get { return (HelpTextVerticalAlign)GetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet, value); } }
+        public HelpTextPosition Position { get { return GetEnumProperty("Position", HelpTextPosition.Auto); } set { SetEnumProperty("Position", HelpTextPosition.Auto, value); } }
+        public HelpTextHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet, value); } }
+        public HelpTextVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet, value); } }
         public Margins PopupMargins { get { return popupMargins; } set { popupMargins.Margin = value != null ? value.Margin : Unit.Empty; } }
     }
 }

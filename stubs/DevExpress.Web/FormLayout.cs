@@ -69,9 +69,9 @@ namespace DevExpress.Web {
         public LayoutItemCaptionSettings(LayoutItemBase item) : base(item) { Item = item; }
         protected LayoutItemBase Item { get; private set; }
         public DefaultBoolean AllowWrapCaption { get { return GetDefaultBooleanProperty("AllowWrapCaption", DefaultBoolean.Default); } set { SetDefaultBooleanProperty("AllowWrapCaption", DefaultBoolean.Default, value); } }
-        public virtual LayoutItemCaptionLocation Location { get { return (LayoutItemCaptionLocation)GetEnumProperty("Location", LayoutItemCaptionLocation.NotSet); } set { SetEnumProperty("Location", LayoutItemCaptionLocation.NotSet, value); } }
-        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return (FormLayoutHorizontalAlign)GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
-        public virtual FormLayoutVerticalAlign VerticalAlign { get { return (FormLayoutVerticalAlign)GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
+        public virtual LayoutItemCaptionLocation Location { get { return GetEnumProperty("Location", LayoutItemCaptionLocation.NotSet); } set { SetEnumProperty("Location", LayoutItemCaptionLocation.NotSet, value); } }
+        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
+        public virtual FormLayoutVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
         public string ChangedImageUrl { get { return GetStringProperty("ChangedImageUrl", string.Empty); } set { SetStringProperty("ChangedImageUrl", string.Empty, value); } }
         /// <summary>The caption's alignment: its own, else the one its group gives its items' captions.</summary>
         public FormLayoutHorizontalAlign GetHorizontalAlign() {
@@ -84,8 +84,8 @@ namespace DevExpress.Web {
     public class LayoutItemHelpTextSettings : PropertiesBase {
         public LayoutItemHelpTextSettings(LayoutItemBase item) : base(item) { Item = item; }
         protected LayoutItemBase Item { get; private set; }
-        public virtual HelpTextPosition Position { get { return (HelpTextPosition)GetEnumProperty("Position", HelpTextPosition.Auto); } set { SetEnumProperty("Position", HelpTextPosition.Auto, value); } }
-        public virtual HelpTextHorizontalAlign HorizontalAlign { get { return (HelpTextHorizontalAlign)GetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet, value); } }
+        public virtual HelpTextPosition Position { get { return GetEnumProperty("Position", HelpTextPosition.Auto); } set { SetEnumProperty("Position", HelpTextPosition.Auto, value); } }
+        public virtual HelpTextHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", HelpTextHorizontalAlign.NotSet, value); } }
         /// <summary>The help text's place: its own, else the one its group gives its items (Auto when none says).</summary>
         public HelpTextPosition GetPosition() {
             LayoutItemHelpTextSettings parent = GetParentSettings();
@@ -99,13 +99,13 @@ namespace DevExpress.Web {
             LayoutGroupBase group = Item == null ? null : Item.ParentGroup;
             return group == null || group.SettingsItemHelpTexts == this ? null : group.SettingsItemHelpTexts;
         }
-        public virtual HelpTextVerticalAlign VerticalAlign { get { return (HelpTextVerticalAlign)GetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet, value); } }
+        public virtual HelpTextVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", HelpTextVerticalAlign.NotSet, value); } }
     }
     /// <summary>The settings a group gives its items: their size and alignment.</summary>
     public class LayoutGroupItemSettings : PropertiesBase {
         public LayoutGroupItemSettings(LayoutItemBase group) : base(group) { }
-        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return (FormLayoutHorizontalAlign)GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
-        public virtual FormLayoutVerticalAlign VerticalAlign { get { return (FormLayoutVerticalAlign)GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
+        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
+        public virtual FormLayoutVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
         public virtual Unit Height { get { return GetUnitProperty("Height", Unit.Empty); } set { SetUnitProperty("Height", Unit.Empty, value); } }
         public virtual Unit Width { get { return GetUnitProperty("Width", Unit.Empty); } set { SetUnitProperty("Width", Unit.Empty, value); } }
     }
@@ -131,8 +131,8 @@ namespace DevExpress.Web {
         public virtual int ColumnSpan { get { return ColSpan; } set { ColSpan = value; } }
         public virtual int RowSpan { get { return GetIntProperty("RowSpan", 1); } set { SetIntProperty("RowSpan", 1, value); LayoutChanged(); } }
         public virtual SpanRules SpanRules { get { return spanRules; } }
-        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return (FormLayoutHorizontalAlign)GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
-        public virtual FormLayoutVerticalAlign VerticalAlign { get { return (FormLayoutVerticalAlign)GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
+        public virtual FormLayoutHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", FormLayoutHorizontalAlign.NotSet, value); } }
+        public virtual FormLayoutVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", FormLayoutVerticalAlign.NotSet, value); } }
         public virtual Unit Height { get { return GetUnitProperty("Height", Unit.Empty); } set { SetUnitProperty("Height", Unit.Empty, value); } }
         public virtual Unit Width { get { return GetUnitProperty("Width", Unit.Empty); } set { SetUnitProperty("Width", Unit.Empty, value); } }
         public virtual Color BackColor { get { return style.BackColor; } set { style.BackColor = value; } }
@@ -360,7 +360,7 @@ namespace DevExpress.Web {
         protected internal LayoutGroup(FormLayoutProperties owner) : base(owner) { }
         public virtual LayoutGroupBoxStyle GroupBoxStyle { get { return groupBoxStyle; } }
         public virtual LayoutGroupCellStyle CellStyle { get { return cellStyle; } }
-        public virtual GroupBoxDecoration GroupBoxDecoration { get { return (GroupBoxDecoration)GetEnumProperty("GroupBoxDecoration", GroupBoxDecoration.Default); } set { SetEnumProperty("GroupBoxDecoration", GroupBoxDecoration.Default, value); } }
+        public virtual GroupBoxDecoration GroupBoxDecoration { get { return GetEnumProperty("GroupBoxDecoration", GroupBoxDecoration.Default); } set { SetEnumProperty("GroupBoxDecoration", GroupBoxDecoration.Default, value); } }
         public override void Assign(CollectionItem source) {
             base.Assign(source);
             LayoutGroup group = source as LayoutGroup;
@@ -517,7 +517,7 @@ namespace DevExpress.Web {
         public TabbedLayoutGroup() { }
         public TabbedLayoutGroup(string caption) : base(caption) { }
         public int ActiveTabIndex { get { return GetIntProperty("ActiveTabIndex", 0); } set { SetIntProperty("ActiveTabIndex", 0, value); } }
-        public TabPosition TabPosition { get { return (TabPosition)GetEnumProperty("TabPosition", TabPosition.Top); } set { SetEnumProperty("TabPosition", TabPosition.Top, value); } }
+        public TabPosition TabPosition { get { return GetEnumProperty("TabPosition", TabPosition.Top); } set { SetEnumProperty("TabPosition", TabPosition.Top, value); } }
         public Unit TabSpacing { get { return GetUnitProperty("TabSpacing", Unit.Empty); } set { SetUnitProperty("TabSpacing", Unit.Empty, value); } }
         public TabbedLayoutGroupTabPageImage Images { get { return images; } }
         public TabbedLayoutGroupTabPageStyles Styles { get { return styles; } }

@@ -569,12 +569,12 @@ namespace DevExpress.Web {
     // header filter settings of a data column
     public class GridColumnDateRangeCalendarSettings : PropertiesBase {
         public bool ShowWeekNumbers { get { return GetBoolProperty("ShowWeekNumbers", false); } set { SetBoolProperty("ShowWeekNumbers", false, value); } }
-        public DayOfWeek FirstDayOfWeek { get { return (DayOfWeek)GetEnumProperty("FirstDayOfWeek", DayOfWeek.Sunday); } set { SetEnumProperty("FirstDayOfWeek", DayOfWeek.Sunday, value); } }
+        public DayOfWeek FirstDayOfWeek { get { return GetEnumProperty("FirstDayOfWeek", DayOfWeek.Sunday); } set { SetEnumProperty("FirstDayOfWeek", DayOfWeek.Sunday, value); } }
     }
     public class GridColumnDateRangePickerSettings : PropertiesBase {
         public string DisplayFormatString { get { return GetStringProperty("DisplayFormatString", string.Empty); } set { SetStringProperty("DisplayFormatString", string.Empty, value); } }
-        public DateTime MinDate { get { return (DateTime)GetObjectProperty("MinDate", DateTime.MinValue); } set { SetObjectProperty("MinDate", DateTime.MinValue, value); } }
-        public DateTime MaxDate { get { return (DateTime)GetObjectProperty("MaxDate", DateTime.MaxValue); } set { SetObjectProperty("MaxDate", DateTime.MaxValue, value); } }
+        public DateTime MinDate { get { return GetObjectProperty("MinDate", DateTime.MinValue); } set { SetObjectProperty("MinDate", DateTime.MinValue, value); } }
+        public DateTime MaxDate { get { return GetObjectProperty("MaxDate", DateTime.MaxValue); } set { SetObjectProperty("MaxDate", DateTime.MaxValue, value); } }
     }
     public partial class GridColumnDateRangePeriodsSettings : PropertiesBase {
         public bool ShowDaysSection { get { return GetBoolProperty("ShowDaysSection", true); } set { SetBoolProperty("ShowDaysSection", true, value); } }
@@ -589,7 +589,7 @@ namespace DevExpress.Web {
         GridColumnDateRangePeriodsSettings periods;
         public GridDataColumnHeaderFilterSettings(IDataColumnAdapter columnAdapter) { ColumnAdapter = columnAdapter; }
         protected IDataColumnAdapter ColumnAdapter { get; private set; }
-        public GridHeaderFilterMode Mode { get { return (GridHeaderFilterMode)GetEnumProperty("Mode", GridHeaderFilterMode.Default); } set { SetEnumProperty("Mode", GridHeaderFilterMode.Default, value); } }
+        public GridHeaderFilterMode Mode { get { return GetEnumProperty("Mode", GridHeaderFilterMode.Default); } set { SetEnumProperty("Mode", GridHeaderFilterMode.Default, value); } }
         public GridColumnDateRangeCalendarSettings DateRangeCalendarSettings { get { return calendar ?? (calendar = CreateCalendarSettings()); } }
         public GridColumnDateRangePickerSettings DateRangePickerSettings { get { return picker ?? (picker = CreateDateRangePickerSettings()); } }
         public GridColumnDateRangePeriodsSettings DateRangePeriodsSettings { get { return periods ?? (periods = CreateDateRangePeriodsSettings()); } }
@@ -619,9 +619,9 @@ namespace DevExpress.Web {
         public bool ShowHeader { get { return GetBoolProperty("ShowHeader", true); } set { SetBoolProperty("ShowHeader", true, value); } }
         public bool Modal { get { return GetBoolProperty("Modal", false); } set { SetBoolProperty("Modal", false, value); } }
         public bool AllowResize { get { return GetBoolProperty("AllowResize", false); } set { SetBoolProperty("AllowResize", false, value); } }
-        public AutoBoolean CloseOnEscape { get { return (AutoBoolean)GetEnumProperty("CloseOnEscape", AutoBoolean.Auto); } set { SetEnumProperty("CloseOnEscape", AutoBoolean.Auto, value); } }
-        public PopupHorizontalAlign HorizontalAlign { get { return (PopupHorizontalAlign)GetEnumProperty("HorizontalAlign", PopupHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", PopupHorizontalAlign.NotSet, value); } }
-        public PopupVerticalAlign VerticalAlign { get { return (PopupVerticalAlign)GetEnumProperty("VerticalAlign", PopupVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", PopupVerticalAlign.NotSet, value); } }
+        public AutoBoolean CloseOnEscape { get { return GetEnumProperty("CloseOnEscape", AutoBoolean.Auto); } set { SetEnumProperty("CloseOnEscape", AutoBoolean.Auto, value); } }
+        public PopupHorizontalAlign HorizontalAlign { get { return GetEnumProperty("HorizontalAlign", PopupHorizontalAlign.NotSet); } set { SetEnumProperty("HorizontalAlign", PopupHorizontalAlign.NotSet, value); } }
+        public PopupVerticalAlign VerticalAlign { get { return GetEnumProperty("VerticalAlign", PopupVerticalAlign.NotSet); } set { SetEnumProperty("VerticalAlign", PopupVerticalAlign.NotSet, value); } }
         public int HorizontalOffset { get { return GetIntProperty("HorizontalOffset", 0); } set { SetIntProperty("HorizontalOffset", 0, value); } }
         public int VerticalOffset { get { return GetIntProperty("VerticalOffset", 0); } set { SetIntProperty("VerticalOffset", 0, value); } }
     }
@@ -637,7 +637,7 @@ namespace DevExpress.Web {
         public int Delay { get { return GetIntProperty("Delay", 300); } set { SetIntProperty("Delay", 300, value); } }
         public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); } }
         public bool ShowImage { get { return GetBoolProperty("ShowImage", true); } set { SetBoolProperty("ShowImage", true, value); } }
-        public ImagePosition ImagePosition { get { return (ImagePosition)GetObjectProperty("ImagePosition", ImagePosition.Left); } set { SetObjectProperty("ImagePosition", ImagePosition.Left, value); } }
+        public ImagePosition ImagePosition { get { return GetObjectProperty("ImagePosition", ImagePosition.Left); } set { SetObjectProperty("ImagePosition", ImagePosition.Left, value); } }
     }
     public enum ImagePosition { Left, Top, Right, Bottom }
 
@@ -645,7 +645,7 @@ namespace DevExpress.Web {
     public partial class PagerSettingsEx : PropertiesBase {
         public PagerSettingsEx(IPropertiesOwner owner) : base(owner) { }
         public bool Visible { get { return GetBoolProperty("Visible", true); } set { SetBoolProperty("Visible", true, value); } }
-        public virtual PagerPosition Position { get { return (PagerPosition)GetEnumProperty("Position", PagerPosition.Bottom); } set { SetEnumProperty("Position", PagerPosition.Bottom, value); Changed(); } }
+        public virtual PagerPosition Position { get { return GetEnumProperty("Position", PagerPosition.Bottom); } set { SetEnumProperty("Position", PagerPosition.Bottom, value); Changed(); } }
         public int NumericButtonCount { get { return GetIntProperty("NumericButtonCount", 10); } set { SetIntProperty("NumericButtonCount", 10, value); } }
     }
 

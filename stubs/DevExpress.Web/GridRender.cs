@@ -486,7 +486,7 @@ namespace DevExpress.Web {
     /// <summary>Which rows a column header's select-all box selects: none, the page's or all.</summary>
     public enum GridViewSelectAllCheckBoxMode { None, Page, AllPages }
     public partial class GridViewCommandColumn {
-        public GridViewSelectAllCheckBoxMode SelectAllCheckboxMode { get { return (GridViewSelectAllCheckBoxMode)GetEnumProperty("SelectAllCheckboxMode", GridViewSelectAllCheckBoxMode.None); } set { SetEnumProperty("SelectAllCheckboxMode", GridViewSelectAllCheckBoxMode.None, value); } }
+        public GridViewSelectAllCheckBoxMode SelectAllCheckboxMode { get { return GetEnumProperty("SelectAllCheckboxMode", GridViewSelectAllCheckBoxMode.None); } set { SetEnumProperty("SelectAllCheckboxMode", GridViewSelectAllCheckBoxMode.None, value); } }
         public bool ShowNewButtonInHeader { get { return GetBoolProperty("ShowNewButtonInHeader", false); } set { SetBoolProperty("ShowNewButtonInHeader", false, value); } }
     }
     public partial class GridViewStyles {

@@ -9,11 +9,11 @@ namespace DevExpress.Web {
     public enum GridViewVerticalScrollBarStyle { Standard, Virtual, VirtualSmooth }
 
     public partial class ASPxGridViewSettings {
-        public AutoFilterCondition AutoFilterCondition { get { return (AutoFilterCondition)GetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default); } set { SetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default, value); } }
+        public AutoFilterCondition AutoFilterCondition { get { return GetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default); } set { SetEnumProperty("AutoFilterCondition", AutoFilterCondition.Default, value); } }
         public bool EnableFilterControlPopupMenuScrolling { get { return GetBoolProperty("EnableFilterControlPopupMenuScrolling", false); } set { SetBoolProperty("EnableFilterControlPopupMenuScrolling", false, value); } }
-        public ScrollBarMode HorizontalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden, value); } }
-        public GridViewStatusBarMode ShowFilterBar { get { return (GridViewStatusBarMode)GetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden); } set { SetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden, value); } }
-        public GridViewVerticalScrollBarStyle VerticalScrollBarStyle { get { return (GridViewVerticalScrollBarStyle)GetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard); } set { SetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard, value); } }
+        public ScrollBarMode HorizontalScrollBarMode { get { return GetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("HorizontalScrollBarMode", ScrollBarMode.Hidden, value); } }
+        public GridViewStatusBarMode ShowFilterBar { get { return GetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden); } set { SetEnumProperty("ShowFilterBar", GridViewStatusBarMode.Hidden, value); } }
+        public GridViewVerticalScrollBarStyle VerticalScrollBarStyle { get { return GetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard); } set { SetEnumProperty("VerticalScrollBarStyle", GridViewVerticalScrollBarStyle.Standard, value); } }
     }
 
     /// <summary>What a grid keeps in a cookie between visits.</summary>
@@ -43,7 +43,7 @@ namespace DevExpress.Web {
         readonly ButtonControlStyles styles;
         public GridCommandButtonSettingsBase(IPropertiesOwner owner) : base(owner) { styles = new ButtonControlStyles(owner as ISkinOwner); }
         public string Text { get { return GetStringProperty("Text", string.Empty); } set { SetStringProperty("Text", string.Empty, value); } }
-        public ButtonType ButtonType { get { return (ButtonType)GetEnumProperty("ButtonType", ButtonType.Link); } set { SetEnumProperty("ButtonType", ButtonType.Link, value); } }
+        public ButtonType ButtonType { get { return GetEnumProperty("ButtonType", ButtonType.Link); } set { SetEnumProperty("ButtonType", ButtonType.Link, value); } }
         public ImageProperties Image { get { return image; } }
         public ButtonControlStyles Styles { get { return styles; } }
         public override void Assign(PropertiesBase source) {
@@ -67,7 +67,7 @@ namespace DevExpress.Web {
         public GridEditFormPopupControlAdaptivitySettings(IPropertiesOwner owner) : base(owner) { }
         /// <summary>The mode a new settings object has (a derived class sets its own).</summary>
         protected PopupControlAdaptivityMode DefaultMode { get; set; }
-        public PopupControlAdaptivityMode Mode { get { return (PopupControlAdaptivityMode)GetEnumProperty("Mode", DefaultMode); } set { SetEnumProperty("Mode", DefaultMode, value); } }
+        public PopupControlAdaptivityMode Mode { get { return GetEnumProperty("Mode", DefaultMode); } set { SetEnumProperty("Mode", DefaultMode, value); } }
         public int SwitchAtWindowInnerWidth { get { return GetIntProperty("SwitchAtWindowInnerWidth", 0); } set { SetIntProperty("SwitchAtWindowInnerWidth", 0, value); } }
     }
 

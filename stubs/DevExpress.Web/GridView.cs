@@ -34,7 +34,7 @@ namespace DevExpress.Web {
     /// <summary>A grid view's loading panel: the panel's settings with the place it shows.</summary>
     public class GridViewLoadingPanelSettings : SettingsLoadingPanel {
         public GridViewLoadingPanelSettings(IPropertiesOwner owner) : base(owner) { }
-        public GridViewLoadingPanelMode Mode { get { return (GridViewLoadingPanelMode)GetEnumProperty("Mode", GridViewLoadingPanelMode.Default); } set { SetEnumProperty("Mode", GridViewLoadingPanelMode.Default, value); } }
+        public GridViewLoadingPanelMode Mode { get { return GetEnumProperty("Mode", GridViewLoadingPanelMode.Default); } set { SetEnumProperty("Mode", GridViewLoadingPanelMode.Default, value); } }
     }
 
     /// <summary>A column of a grid view: its grid, its band, its child columns and its cell styles.</summary>
@@ -104,7 +104,7 @@ namespace DevExpress.Web {
         public GridViewCommandColumn(string caption) { Caption = caption; }
         internal override GridExportAppearanceBase ExportCellStyleInternal { get { return ExportCellStyle; } }
         public GridViewCommandColumnCustomButtonCollection CustomButtons { get { return customButtons ?? (customButtons = CreateCustomButtonsCollection() ?? new GridViewCommandColumnCustomButtonCollection(this)); } }
-        public GridSelectCheckBoxPosition SelectCheckBoxPosition { get { return (GridSelectCheckBoxPosition)GetEnumProperty("SelectCheckBoxPosition", default(GridSelectCheckBoxPosition)); } set { SetEnumProperty("SelectCheckBoxPosition", default(GridSelectCheckBoxPosition), value); OnColumnChanged(); } }
+        public GridSelectCheckBoxPosition SelectCheckBoxPosition { get { return GetEnumProperty("SelectCheckBoxPosition", default(GridSelectCheckBoxPosition)); } set { SetEnumProperty("SelectCheckBoxPosition", default(GridSelectCheckBoxPosition), value); OnColumnChanged(); } }
         internal override GridViewColumnCollection CreateChildColumns() { return CreateColumnCollection() ?? new GridViewColumnCollection(this); }
     }
 
@@ -185,10 +185,10 @@ namespace DevExpress.Web {
         /// <summary>Whether the filter builder lists the column: the column's setting, else yes.</summary>
         public bool ShowInFilterControl { get { return Settings.ShowInFilterControl != DevExpress.Utils.DefaultBoolean.False; } }
         public string FilterExpression { get { return GetStringProperty("FilterExpression", string.Empty); } set { SetStringProperty("FilterExpression", string.Empty, value); } }
-        public UnboundColumnType UnboundType { get { return (UnboundColumnType)GetEnumProperty("UnboundType", UnboundColumnType.Bound); } set { SetEnumProperty("UnboundType", UnboundColumnType.Bound, value); } }
+        public UnboundColumnType UnboundType { get { return GetEnumProperty("UnboundType", UnboundColumnType.Bound); } set { SetEnumProperty("UnboundType", UnboundColumnType.Bound, value); } }
         public string UnboundExpression { get { return GetStringProperty("UnboundExpression", string.Empty); } set { SetStringProperty("UnboundExpression", string.Empty, value); } }
         public int SortIndex { get { return GetIntProperty("SortIndex", -1); } set { SetIntProperty("SortIndex", -1, value); } }
-        public DevExpress.Data.ColumnSortOrder SortOrder { get { return (DevExpress.Data.ColumnSortOrder)GetEnumProperty("SortOrder", DevExpress.Data.ColumnSortOrder.None); } set { SetEnumProperty("SortOrder", DevExpress.Data.ColumnSortOrder.None, value); } }
+        public DevExpress.Data.ColumnSortOrder SortOrder { get { return GetEnumProperty("SortOrder", DevExpress.Data.ColumnSortOrder.None); } set { SetEnumProperty("SortOrder", DevExpress.Data.ColumnSortOrder.None, value); } }
         public bool ReadOnly { get { return GetBoolProperty("ReadOnly", false); } set { SetBoolProperty("ReadOnly", false, value); } }
         internal override GridViewColumnCollection CreateChildColumns() { return CreateColumnCollection() ?? new GridViewColumnCollection(this); }
         internal override GridExportAppearanceBase ExportCellStyleInternal { get { return ExportCellStyle; } }
@@ -215,7 +215,7 @@ namespace DevExpress.Web {
         public string Caption { get { return GetStringProperty("Caption", string.Empty); } set { SetStringProperty("Caption", string.Empty, value); } }
         /// <summary>Whether the column's editor shows in the edit form (Default: when the column is visible).</summary>
         public DevExpress.Utils.DefaultBoolean Visible { get { return GetDefaultBooleanProperty("Visible", DevExpress.Utils.DefaultBoolean.Default); } set { SetDefaultBooleanProperty("Visible", DevExpress.Utils.DefaultBoolean.Default, value); } }
-        public ASPxColumnCaptionLocation CaptionLocation { get { return (ASPxColumnCaptionLocation)GetEnumProperty("CaptionLocation", ASPxColumnCaptionLocation.Default); } set { SetEnumProperty("CaptionLocation", ASPxColumnCaptionLocation.Default, value); } }
+        public ASPxColumnCaptionLocation CaptionLocation { get { return GetEnumProperty("CaptionLocation", ASPxColumnCaptionLocation.Default); } set { SetEnumProperty("CaptionLocation", ASPxColumnCaptionLocation.Default, value); } }
         /// <summary>Tells the column that a setting changed.</summary>
         protected void OnChanged() { Changed(); }
     }
@@ -256,8 +256,8 @@ namespace DevExpress.Web {
         public bool Visible { get { return GetBoolProperty("Visible", true); } set { SetBoolProperty("Visible", true, value); LayoutChanged(); } }
         public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); LayoutChanged(); } }
         public bool EnableAdaptivity { get { return GetBoolProperty("EnableAdaptivity", false); } set { SetBoolProperty("EnableAdaptivity", false, value); LayoutChanged(); } }
-        public GridToolbarItemAlign ItemAlign { get { return (GridToolbarItemAlign)GetEnumProperty("ItemAlign", default(GridToolbarItemAlign)); } set { SetEnumProperty("ItemAlign", default(GridToolbarItemAlign), value); LayoutChanged(); } }
-        public GridToolbarPosition Position { get { return (GridToolbarPosition)GetEnumProperty("Position", GridToolbarPosition.Top); } set { SetEnumProperty("Position", GridToolbarPosition.Top, value); LayoutChanged(); } }
+        public GridToolbarItemAlign ItemAlign { get { return GetEnumProperty("ItemAlign", default(GridToolbarItemAlign)); } set { SetEnumProperty("ItemAlign", default(GridToolbarItemAlign), value); LayoutChanged(); } }
+        public GridToolbarPosition Position { get { return GetEnumProperty("Position", GridToolbarPosition.Top); } set { SetEnumProperty("Position", GridToolbarPosition.Top, value); LayoutChanged(); } }
         /// <summary>Tells the grid that the toolbar's look changed.</summary>
         protected void LayoutChanged() {
             IWebControlObject grid = Grid;
@@ -476,7 +476,7 @@ namespace DevExpress.Web {
     /// <summary>A grid view's adaptivity: the mode, the window width below which cells hide, and the detail row's layout.</summary>
     public partial class ASPxGridViewAdaptivitySettings {
         GridViewFormLayoutProperties adaptiveDetailLayoutProperties;
-        public GridViewAdaptivityMode AdaptivityMode { get { return (GridViewAdaptivityMode)GetEnumProperty("AdaptivityMode", GridViewAdaptivityMode.Off); } set { SetEnumProperty("AdaptivityMode", GridViewAdaptivityMode.Off, value); } }
+        public GridViewAdaptivityMode AdaptivityMode { get { return GetEnumProperty("AdaptivityMode", GridViewAdaptivityMode.Off); } set { SetEnumProperty("AdaptivityMode", GridViewAdaptivityMode.Off, value); } }
         public int HideDataCellsAtWindowInnerWidth { get { return GetIntProperty("HideDataCellsAtWindowInnerWidth", 0); } set { SetIntProperty("HideDataCellsAtWindowInnerWidth", 0, value); } }
         public GridViewFormLayoutProperties AdaptiveDetailLayoutProperties { get { return adaptiveDetailLayoutProperties ?? (adaptiveDetailLayoutProperties = CreateEditFormLayoutProperties() ?? new GridViewFormLayoutProperties(Owner)); } }
     }
@@ -693,7 +693,7 @@ namespace DevExpress.Web {
         public bool ShowFilterRow { get { return GetBoolProperty("ShowFilterRow", false); } set { SetBoolProperty("ShowFilterRow", false, value); LayoutChanged(); } }
     }
     public partial class ASPxGridViewEditingSettings {
-        public GridViewEditingMode Mode { get { return (GridViewEditingMode)GetEnumProperty("Mode", GridViewEditingMode.EditFormAndDisplayRow); } set { SetEnumProperty("Mode", GridViewEditingMode.EditFormAndDisplayRow, value); LayoutChanged(); } }
+        public GridViewEditingMode Mode { get { return GetEnumProperty("Mode", GridViewEditingMode.EditFormAndDisplayRow); } set { SetEnumProperty("Mode", GridViewEditingMode.EditFormAndDisplayRow, value); LayoutChanged(); } }
         /// <summary>Whether rows are edited in batches on the client.</summary>
         public bool IsBatchEdit { get { return Mode == GridViewEditingMode.Batch; } }
         public bool IsPopupEditForm { get { return Mode == GridViewEditingMode.PopupEditForm; } }
@@ -734,7 +734,7 @@ namespace DevExpress.Web {
     }
     /// <summary>How a toolbar item shows: text, image, or both.</summary>
     public partial class GridToolbarItem {
-        public GridToolbarItemDisplayMode DisplayMode { get { return (GridToolbarItemDisplayMode)GetEnumProperty("DisplayMode", GridToolbarItemDisplayMode.Default); } set { SetEnumProperty("DisplayMode", GridToolbarItemDisplayMode.Default, value); } }
+        public GridToolbarItemDisplayMode DisplayMode { get { return GetEnumProperty("DisplayMode", GridToolbarItemDisplayMode.Default); } set { SetEnumProperty("DisplayMode", GridToolbarItemDisplayMode.Default, value); } }
     }
     /// <summary>The grouping and sorting of a grid view's data: its grouped and sorted columns.</summary>
     public partial class ASPxGridView {
@@ -748,7 +748,7 @@ namespace DevExpress.Web {
     /// <summary>When a grid view shows its grouped columns in one merged group row.</summary>
     public enum GridViewMergeGroupsMode { Disabled, Always }
     public partial class ASPxGridViewBehaviorSettings {
-        public GridViewMergeGroupsMode MergeGroupsMode { get { return (GridViewMergeGroupsMode)GetEnumProperty("MergeGroupsMode", GridViewMergeGroupsMode.Disabled); } set { SetEnumProperty("MergeGroupsMode", GridViewMergeGroupsMode.Disabled, value); } }
+        public GridViewMergeGroupsMode MergeGroupsMode { get { return GetEnumProperty("MergeGroupsMode", GridViewMergeGroupsMode.Disabled); } set { SetEnumProperty("MergeGroupsMode", GridViewMergeGroupsMode.Disabled, value); } }
     }
     /// <summary>A grid view data column's grouping place (-1: not grouped).</summary>
     public partial class GridViewDataColumn {
@@ -769,7 +769,7 @@ namespace DevExpress.Web {
     /// <summary>Whether a header filter's list shows its search box.</summary>
     public class GridHeaderFilterListBoxSearchUISettings : PropertiesBase {
         public GridHeaderFilterListBoxSearchUISettings(IPropertiesOwner owner) : base(owner) { }
-        public GridHeaderFilterListBoxSearchUIVisibility Visibility { get { return (GridHeaderFilterListBoxSearchUIVisibility)GetEnumProperty("Visibility", GridHeaderFilterListBoxSearchUIVisibility.Default); } set { SetEnumProperty("Visibility", GridHeaderFilterListBoxSearchUIVisibility.Default, value); } }
+        public GridHeaderFilterListBoxSearchUIVisibility Visibility { get { return GetEnumProperty("Visibility", GridHeaderFilterListBoxSearchUIVisibility.Default); } set { SetEnumProperty("Visibility", GridHeaderFilterListBoxSearchUIVisibility.Default, value); } }
     }
     public partial class GridDataColumnHeaderFilterSettings {
         GridHeaderFilterListBoxSearchUISettings listBoxSearchUISettings;

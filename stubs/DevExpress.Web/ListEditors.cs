@@ -30,8 +30,8 @@ namespace DevExpress.Web {
 		/// <summary>The items are made anew on each request (bound from data), so they are not kept in view state.</summary>
 		public bool PreventSaveItemsInViewState { get { return GetBoolProperty("PreventSaveItemsInViewState", false); } set { SetBoolProperty("PreventSaveItemsInViewState", false, value); } }
 		public ImageProperties ItemImage { get { return itemImage ?? (itemImage = new ImageProperties(this)); } }
-		public DefaultBoolean EnableSynchronization { get { return (DefaultBoolean)GetObjectProperty("EnableSynchronization", DefaultBoolean.Default); } set { SetObjectProperty("EnableSynchronization", DefaultBoolean.Default, value); } }
-		public DataSecurityMode DataSecurityMode { get { return (DataSecurityMode)GetObjectProperty("DataSecurityMode", GetDefaultDataSecurityMode()); } set { SetObjectProperty("DataSecurityMode", GetDefaultDataSecurityMode(), value); } }
+		public DefaultBoolean EnableSynchronization { get { return GetObjectProperty("EnableSynchronization", DefaultBoolean.Default); } set { SetObjectProperty("EnableSynchronization", DefaultBoolean.Default, value); } }
+		public DataSecurityMode DataSecurityMode { get { return GetObjectProperty("DataSecurityMode", GetDefaultDataSecurityMode()); } set { SetObjectProperty("DataSecurityMode", GetDefaultDataSecurityMode(), value); } }
 		protected virtual DataSecurityMode GetDefaultDataSecurityModeCore() { return DataSecurityMode.Default; }
 		DataSecurityMode GetDefaultDataSecurityMode() { return GetDefaultDataSecurityModeCore(); }
 		/// <summary>The items' text: the format string applied to the value when one is set.</summary>
@@ -59,7 +59,7 @@ namespace DevExpress.Web {
 		/// <summary>The items shown: all items (the stand-in filters none on the server).</summary>
 		public ListEditItemCollection VisibleItems { get { return Items; } }
 		public int Rows { get { return GetIntProperty("Rows", 0); } set { CheckRowsValue(value); SetIntProperty("Rows", 0, value); } }
-		public ListEditSelectionMode SelectionMode { get { return (ListEditSelectionMode)GetObjectProperty("SelectionMode", ListEditSelectionMode.Single); } set { SetObjectProperty("SelectionMode", ListEditSelectionMode.Single, value); } }
+		public ListEditSelectionMode SelectionMode { get { return GetObjectProperty("SelectionMode", ListEditSelectionMode.Single); } set { SetObjectProperty("SelectionMode", ListEditSelectionMode.Single, value); } }
 		public bool EnableSelectAll { get { return GetBoolProperty("EnableSelectAll", false); } set { SetBoolProperty("EnableSelectAll", false, value); } }
 		public string SelectAllText { get { return GetStringProperty("SelectAllText", "Select All"); } set { SetStringProperty("SelectAllText", "Select All", value); } }
 		public ListBoxFilteringSettings FilteringSettings { get { return filteringSettings ?? (filteringSettings = new ListBoxFilteringSettings(this)); } }
@@ -88,7 +88,7 @@ namespace DevExpress.Web {
 		public bool UseCompactView { get { return GetBoolProperty("UseCompactView", true); } set { SetBoolProperty("UseCompactView", true, value); } }
 		public bool EnableAnimation { get { return GetBoolProperty("EnableAnimation", true); } set { SetBoolProperty("EnableAnimation", true, value); } }
 		public string EditorNullText { get { return GetStringProperty("EditorNullText", string.Empty); } set { SetStringProperty("EditorNullText", string.Empty, value); } }
-		public NullTextDisplayMode EditorNullTextDisplayMode { get { return (NullTextDisplayMode)GetObjectProperty("EditorNullTextDisplayMode", NullTextDisplayMode.Unfocused); } set { SetObjectProperty("EditorNullTextDisplayMode", NullTextDisplayMode.Unfocused, value); } }
+		public NullTextDisplayMode EditorNullTextDisplayMode { get { return GetObjectProperty("EditorNullTextDisplayMode", NullTextDisplayMode.Unfocused); } set { SetObjectProperty("EditorNullTextDisplayMode", NullTextDisplayMode.Unfocused, value); } }
 	}
 
 	/// <summary>A combo box's settings: its list (kept in the drop-down list box's settings) and the drop-down's behaviour.</summary>
@@ -107,9 +107,9 @@ namespace DevExpress.Web {
 		/// <summary>The list shows several columns of each item.</summary>
 		public bool IsMultiColumn { get { return Columns.Count > 0; } }
 		public string TextFormatString { get { return GetStringProperty("TextFormatString", string.Empty); } set { SetStringProperty("TextFormatString", string.Empty, value); } }
-		public DefaultBoolean EnableSynchronization { get { return (DefaultBoolean)GetObjectProperty("EnableSynchronization", DefaultBoolean.Default); } set { SetObjectProperty("EnableSynchronization", DefaultBoolean.Default, value); } }
-		public DataSecurityMode DataSecurityMode { get { return (DataSecurityMode)GetObjectProperty("DataSecurityMode", DataSecurityMode.Default); } set { SetObjectProperty("DataSecurityMode", DataSecurityMode.Default, value); } }
-		public IncrementalFilteringMode IncrementalFilteringMode { get { return (IncrementalFilteringMode)GetObjectProperty("IncrementalFilteringMode", IncrementalFilteringMode.Contains); } set { SetObjectProperty("IncrementalFilteringMode", IncrementalFilteringMode.Contains, value); } }
+		public DefaultBoolean EnableSynchronization { get { return GetObjectProperty("EnableSynchronization", DefaultBoolean.Default); } set { SetObjectProperty("EnableSynchronization", DefaultBoolean.Default, value); } }
+		public DataSecurityMode DataSecurityMode { get { return GetObjectProperty("DataSecurityMode", DataSecurityMode.Default); } set { SetObjectProperty("DataSecurityMode", DataSecurityMode.Default, value); } }
+		public IncrementalFilteringMode IncrementalFilteringMode { get { return GetObjectProperty("IncrementalFilteringMode", IncrementalFilteringMode.Contains); } set { SetObjectProperty("IncrementalFilteringMode", IncrementalFilteringMode.Contains, value); } }
 		public bool ShowImageInEditBox { get { return GetBoolProperty("ShowImageInEditBox", false); } set { SetBoolProperty("ShowImageInEditBox", false, value); } }
 		/// <summary>The size of the drop-down list (empty: as the items need).</summary>
 		public Unit DropDownHeight { get { return GetUnitProperty("DropDownHeight", Unit.Empty); } set { SetUnitProperty("DropDownHeight", Unit.Empty, value); } }
@@ -173,7 +173,7 @@ namespace DevExpress.Web {
 	}
 	/// <summary>A check box's settings: its value states and looks.</summary>
 	public partial class CheckBoxProperties {
-		public ToggleSwitchDisplayMode ToggleSwitchDisplayMode { get { return (ToggleSwitchDisplayMode)GetObjectProperty("ToggleSwitchDisplayMode", default(ToggleSwitchDisplayMode)); } set { SetObjectProperty("ToggleSwitchDisplayMode", default(ToggleSwitchDisplayMode), value); } }
+		public ToggleSwitchDisplayMode ToggleSwitchDisplayMode { get { return GetObjectProperty("ToggleSwitchDisplayMode", default(ToggleSwitchDisplayMode)); } set { SetObjectProperty("ToggleSwitchDisplayMode", default(ToggleSwitchDisplayMode), value); } }
 		public bool AllowGrayed { get { return GetBoolProperty("AllowGrayed", false); } set { SetBoolProperty("AllowGrayed", false, value); } }
 		public bool AllowGrayedByClick { get { return GetBoolProperty("AllowGrayedByClick", true); } set { SetBoolProperty("AllowGrayedByClick", true, value); } }
 		public object ValueChecked { get { return GetObjectProperty("ValueChecked", true); } set { SetObjectProperty("ValueChecked", true, value); } }
@@ -464,7 +464,7 @@ namespace DevExpress.Web {
 		public event EventHandler<ListBoxItemRowPreparedEventArgs> ItemRowPrepared { add { Events.AddHandler(EventItemRowPrepared, value); } remove { Events.RemoveHandler(EventItemRowPrepared, value); } }
 	}
 	public partial class ComboBoxProperties {
-		protected internal virtual DropDownStyle DropDownStyleInternal { get { return (DropDownStyle)GetObjectProperty("DropDownStyle", DropDownStyle.DropDownList); } set { SetObjectProperty("DropDownStyle", DropDownStyle.DropDownList, value); } }
+		protected internal virtual DropDownStyle DropDownStyleInternal { get { return GetObjectProperty("DropDownStyle", DropDownStyle.DropDownList); } set { SetObjectProperty("DropDownStyle", DropDownStyle.DropDownList, value); } }
 	}
 
 	/// <summary>A token box: the combo box whose value is a list of tokens.</summary>

@@ -42,8 +42,8 @@ namespace DevExpress.Web {
         public bool Enabled { get { return GetBoolProperty("Enabled", true); } set { SetBoolProperty("Enabled", true, value); } }
         public bool Expanded { get { return GetBoolProperty("Expanded", true); } set { SetBoolProperty("Expanded", true, value); } }
         public bool AllowDragging { get { return GetBoolProperty("AllowDragging", false); } set { SetBoolProperty("AllowDragging", false, value); } }
-        public GroupItemLinkMode ItemLinkMode { get { return (GroupItemLinkMode)GetObjectProperty("ItemLinkMode", default(GroupItemLinkMode)); } set { SetObjectProperty("ItemLinkMode", default(GroupItemLinkMode), value); } }
-        public ImagePosition ItemImagePosition { get { return (ImagePosition)GetObjectProperty("ItemImagePosition", ImagePosition.Left); } set { SetObjectProperty("ItemImagePosition", ImagePosition.Left, value); } }
+        public GroupItemLinkMode ItemLinkMode { get { return GetObjectProperty("ItemLinkMode", default(GroupItemLinkMode)); } set { SetObjectProperty("ItemLinkMode", default(GroupItemLinkMode), value); } }
+        public ImagePosition ItemImagePosition { get { return GetObjectProperty("ItemImagePosition", ImagePosition.Left); } set { SetObjectProperty("ItemImagePosition", ImagePosition.Left, value); } }
         public ItemBulletStyle ItemBulletStyle { get { return itemBulletStyle ?? (itemBulletStyle = new ItemBulletStyle()); } set { itemBulletStyle = value; } }
         public ImageProperties CollapseImage { get { return collapseImage; } }
         public ImageProperties ExpandImage { get { return expandImage; } }

@@ -25,7 +25,7 @@ namespace DevExpress.Web {
 		public virtual string Text { get { return GetStringProperty("Text", string.Empty); } set { SetStringProperty("Text", string.Empty, value); Changed(); } }
 		public virtual bool ShowDefaultText { get { return GetBoolProperty("ShowDefaultText", true); } set { SetBoolProperty("ShowDefaultText", true, value); Changed(); } }
 		public virtual ImagePropertiesEx Image { get { return image ?? (image = new ImagePropertiesEx()); } }
-		public virtual ImagePosition ImagePosition { get { return (ImagePosition)GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); Changed(); } }
+		public virtual ImagePosition ImagePosition { get { return GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); Changed(); } }
 		/// <summary>The text drawn: the one set, else the default text when ShowDefaultText is on.</summary>
 		public string GetText() {
 			if(!string.IsNullOrEmpty(Text)) return Text;
@@ -89,7 +89,7 @@ namespace DevExpress.Web {
 
 	public partial class PageSizeItemSettings {
 		public string Caption { get { return GetStringProperty("Caption", string.Empty); } set { SetStringProperty("Caption", string.Empty, value); } }
-		public PagerPageSizePosition Position { get { return (PagerPageSizePosition)GetEnumProperty("Position", PagerPageSizePosition.Right); } set { SetEnumProperty("Position", PagerPageSizePosition.Right, value); } }
+		public PagerPageSizePosition Position { get { return GetEnumProperty("Position", PagerPageSizePosition.Right); } set { SetEnumProperty("Position", PagerPageSizePosition.Right, value); } }
 	}
 
 	/// <summary>The base of the image settings: where a derived kind keeps its sprite settings.</summary>
@@ -107,7 +107,7 @@ namespace DevExpress.Web {
 	public class PagerSummaryProperties : PropertiesBase {
 		public PagerSummaryProperties(IPropertiesOwner owner) : base(owner) { }
 		public bool Visible { get { return GetBoolProperty("Visible", true); } set { SetBoolProperty("Visible", true, value); Changed(); } }
-		public PagerButtonPosition Position { get { return (PagerButtonPosition)GetEnumProperty("Position", PagerButtonPosition.Left); } set { SetEnumProperty("Position", PagerButtonPosition.Left, value); Changed(); } }
+		public PagerButtonPosition Position { get { return GetEnumProperty("Position", PagerButtonPosition.Left); } set { SetEnumProperty("Position", PagerButtonPosition.Left, value); Changed(); } }
 		public string Text { get { return GetStringProperty("Text", "Page {0} of {1} ({2} items)"); } set { SetStringProperty("Text", "Page {0} of {1} ({2} items)", value); Changed(); } }
 		public string AllPagesText { get { return GetStringProperty("AllPagesText", "Pages: {0} - {1} ({2} items)"); } set { SetStringProperty("AllPagesText", "Pages: {0} - {1} ({2} items)", value); Changed(); } }
 	}

@@ -111,12 +111,12 @@ namespace DevExpress.Web.ASPxScheduler {
         public string SelectionToolTipUrl { get { return GetStringProperty("SelectionToolTipUrl", string.Empty); } set { SetStringProperty("SelectionToolTipUrl", string.Empty, value); } }
         public string AppointmentToolTipUrl { get { return GetStringProperty("AppointmentToolTipUrl", string.Empty); } set { SetStringProperty("AppointmentToolTipUrl", string.Empty, value); } }
         public string AppointmentDragToolTipUrl { get { return GetStringProperty("AppointmentDragToolTipUrl", string.Empty); } set { SetStringProperty("AppointmentDragToolTipUrl", string.Empty, value); } }
-        public ToolTipCornerType SelectionToolTipCornerType { get { return (ToolTipCornerType)GetEnumProperty("SelectionToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("SelectionToolTipCornerType", ToolTipCornerType.Rounded, value); } }
-        public ToolTipCornerType AppointmentToolTipCornerType { get { return (ToolTipCornerType)GetEnumProperty("AppointmentToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("AppointmentToolTipCornerType", ToolTipCornerType.Rounded, value); } }
-        public ToolTipCornerType AppointmentDragToolTipCornerType { get { return (ToolTipCornerType)GetEnumProperty("AppointmentDragToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("AppointmentDragToolTipCornerType", ToolTipCornerType.Rounded, value); } }
+        public ToolTipCornerType SelectionToolTipCornerType { get { return GetEnumProperty("SelectionToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("SelectionToolTipCornerType", ToolTipCornerType.Rounded, value); } }
+        public ToolTipCornerType AppointmentToolTipCornerType { get { return GetEnumProperty("AppointmentToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("AppointmentToolTipCornerType", ToolTipCornerType.Rounded, value); } }
+        public ToolTipCornerType AppointmentDragToolTipCornerType { get { return GetEnumProperty("AppointmentDragToolTipCornerType", ToolTipCornerType.Rounded); } set { SetEnumProperty("AppointmentDragToolTipCornerType", ToolTipCornerType.Rounded, value); } }
         public bool ShowSelectionToolTip { get { return GetBoolProperty("ShowSelectionToolTip", true); } set { SetBoolProperty("ShowSelectionToolTip", true, value); } }
         public bool ShowAppointmentToolTip { get { return GetBoolProperty("ShowAppointmentToolTip", true); } set { SetBoolProperty("ShowAppointmentToolTip", true, value); } }
-        public AppointmentToolTipMode AppointmentToolTipMode { get { return (AppointmentToolTipMode)GetEnumProperty("AppointmentToolTipMode", AppointmentToolTipMode.Hint); } set { SetEnumProperty("AppointmentToolTipMode", AppointmentToolTipMode.Hint, value); } }
+        public AppointmentToolTipMode AppointmentToolTipMode { get { return GetEnumProperty("AppointmentToolTipMode", AppointmentToolTipMode.Hint); } set { SetEnumProperty("AppointmentToolTipMode", AppointmentToolTipMode.Hint, value); } }
     }
 }
 

@@ -38,25 +38,25 @@ namespace DevExpress.Web {
                 ViewState[key] = value;
             OnPropertyChanged(key);
         }
-        protected internal bool GetBoolProperty(string key, bool defaultValue) { return (bool)GetObjectProperty(key, defaultValue); }
+        protected internal bool GetBoolProperty(string key, bool defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetBoolProperty(string key, bool defaultValue, bool value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal int GetIntProperty(string key, int defaultValue) { return (int)GetObjectProperty(key, defaultValue); }
+        protected internal int GetIntProperty(string key, int defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetIntProperty(string key, int defaultValue, int value) { SetObjectProperty(key, defaultValue, value); }
         protected internal double GetDoubleProperty(string key, double defaultValue) { return (double)GetObjectProperty(key, defaultValue); }
         protected internal void SetDoubleProperty(string key, double defaultValue, double value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal decimal GetDecimalProperty(string key, decimal defaultValue) { return (decimal)GetObjectProperty(key, defaultValue); }
+        protected internal decimal GetDecimalProperty(string key, decimal defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetDecimalProperty(string key, decimal defaultValue, decimal value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal string GetStringProperty(string key, string defaultValue) { return (string)GetObjectProperty(key, defaultValue); }
+        protected internal string GetStringProperty(string key, string defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetStringProperty(string key, string defaultValue, string value) { SetObjectProperty(key, defaultValue, value); }
         protected internal object GetEnumProperty(string key, Enum defaultValue) { return GetObjectProperty(key, defaultValue); }
-        protected internal T GetEnumProperty<T>(string key, T defaultValue) where T : struct, Enum { return (T)GetObjectProperty(key, defaultValue); }
+        protected internal T GetEnumProperty<T>(string key, T defaultValue) where T : struct, Enum { return GetObjectProperty(key, defaultValue); }
         protected internal void SetEnumProperty(string key, Enum defaultValue, Enum value) { SetObjectProperty(key, defaultValue, value); }
         protected internal void SetEnumProperty(string key, object defaultValue, object value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal DefaultBoolean GetDefaultBooleanProperty(string key, DefaultBoolean defaultValue) { return (DefaultBoolean)GetObjectProperty(key, defaultValue); }
+        protected internal DefaultBoolean GetDefaultBooleanProperty(string key, DefaultBoolean defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetDefaultBooleanProperty(string key, DefaultBoolean defaultValue, DefaultBoolean value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal System.Web.UI.WebControls.Unit GetUnitProperty(string key, System.Web.UI.WebControls.Unit defaultValue) { return (System.Web.UI.WebControls.Unit)GetObjectProperty(key, defaultValue); }
+        protected internal System.Web.UI.WebControls.Unit GetUnitProperty(string key, System.Web.UI.WebControls.Unit defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetUnitProperty(string key, System.Web.UI.WebControls.Unit defaultValue, System.Web.UI.WebControls.Unit value) { SetObjectProperty(key, defaultValue, value); }
-        protected internal System.Drawing.Color GetColorProperty(string key, System.Drawing.Color defaultValue) { return (System.Drawing.Color)GetObjectProperty(key, defaultValue); }
+        protected internal System.Drawing.Color GetColorProperty(string key, System.Drawing.Color defaultValue) { return GetObjectProperty(key, defaultValue); }
         protected internal void SetColorProperty(string key, System.Drawing.Color defaultValue, System.Drawing.Color value) { SetObjectProperty(key, defaultValue, value); }
 
         /// <summary>Called after a property is written.</summary>

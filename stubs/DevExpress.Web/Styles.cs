@@ -96,7 +96,7 @@ namespace DevExpress.Web {
         public Border() { }
         public Border(Color color, BorderStyle style, Unit width) { BorderColor = color; BorderStyle = style; BorderWidth = width; }
         public Color BorderColor { get { return GetColorProperty("BorderColor", Color.Empty); } set { SetColorProperty("BorderColor", Color.Empty, value); } }
-        public BorderStyle BorderStyle { get { return (BorderStyle)GetEnumProperty("BorderStyle", BorderStyle.NotSet); } set { SetEnumProperty("BorderStyle", BorderStyle.NotSet, value); } }
+        public BorderStyle BorderStyle { get { return GetEnumProperty("BorderStyle", BorderStyle.NotSet); } set { SetEnumProperty("BorderStyle", BorderStyle.NotSet, value); } }
         public Unit BorderWidth { get { return GetUnitProperty("BorderWidth", Unit.Empty); } set { SetUnitProperty("BorderWidth", Unit.Empty, value); } }
         public bool IsEmpty { get { return BorderColor.IsEmpty && BorderStyle == BorderStyle.NotSet && BorderWidth.IsEmpty; } }
         public void CopyFrom(Border source) {

@@ -366,7 +366,7 @@ namespace DevExpress.Web.Internal {
         public TabControlProperties(IPropertiesOwner owner) : base(owner) { }
         public bool EnableTabScrolling { get { return GetBoolProperty("EnableTabScrolling", false); } set { SetBoolProperty("EnableTabScrolling", false, value); } }
         public int ActiveTabIndex { get { return GetIntProperty("ActiveTabIndex", 0); } set { SetIntProperty("ActiveTabIndex", 0, value); } }
-        public TabPosition TabPosition { get { return (TabPosition)GetEnumProperty("TabPosition", TabPosition.Top); } set { SetEnumProperty("TabPosition", TabPosition.Top, value); } }
+        public TabPosition TabPosition { get { return GetEnumProperty("TabPosition", TabPosition.Top); } set { SetEnumProperty("TabPosition", TabPosition.Top, value); } }
         public bool EnableHotTrack { get { return GetBoolProperty("EnableHotTrack", true); } set { SetBoolProperty("EnableHotTrack", true, value); } }
         /// <summary>Copies the source's settings in the given mode (the view state keys are the settings).</summary>
         public void Merge(TabControlProperties source, PropertiesAssignMode mode) {

@@ -8,7 +8,7 @@ namespace DevExpress.Web {
 	public enum HelpTextDisplayMode { Inline, Popup }
 
 	public partial class TextEditHelpTextSettings {
-		public HelpTextDisplayMode DisplayMode { get { return (HelpTextDisplayMode)GetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline); } set { SetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline, value); } }
+		public HelpTextDisplayMode DisplayMode { get { return GetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline); } set { SetEnumProperty("DisplayMode", HelpTextDisplayMode.Inline, value); } }
 	}
 
 	public partial class ASPxInternalWebControl {

@@ -20,7 +20,7 @@ namespace DevExpress.Web {
     /// <summary>The tree view's loading panel: the common settings and where it is shown.</summary>
     public class TreeViewSettingsLoadingPanel : SettingsLoadingPanel {
         public TreeViewSettingsLoadingPanel(IPropertiesOwner owner) : base(owner) { }
-        public TreeViewLoadingPanelMode Mode { get { return (TreeViewLoadingPanelMode)GetObjectProperty("Mode", TreeViewLoadingPanelMode.ShowAsPopup); } set { SetObjectProperty("Mode", TreeViewLoadingPanelMode.ShowAsPopup, value); } }
+        public TreeViewLoadingPanelMode Mode { get { return GetObjectProperty("Mode", TreeViewLoadingPanelMode.ShowAsPopup); } set { SetObjectProperty("Mode", TreeViewLoadingPanelMode.ShowAsPopup, value); } }
     }
 
     /// <summary>The container a node's template is instantiated in (its data item is the node).</summary>

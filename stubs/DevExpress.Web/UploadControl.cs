@@ -31,7 +31,7 @@ namespace DevExpress.Web {
         protected virtual ImagePropertiesEx CreateImage() { return new ImagePropertiesEx(); }
         protected ImagePropertiesEx ImageInternal { get { return image ?? (image = CreateImage()); } }
         public string Text { get { return GetStringProperty("Text", DefaultText); } set { SetStringProperty("Text", DefaultText, value); } }
-        public virtual ImagePosition ImagePosition { get { return (ImagePosition)GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); } }
+        public virtual ImagePosition ImagePosition { get { return GetEnumProperty("ImagePosition", ImagePosition.Left); } set { SetEnumProperty("ImagePosition", ImagePosition.Left, value); } }
         /// <summary>The suffix that the button's element ID carries within the upload control.</summary>
         public string GetButtonIDSuffix() { return IDSuffix; }
         public override void Assign(PropertiesBase source) {
@@ -106,7 +106,7 @@ namespace DevExpress.Web {
     public class UploadProgressBarSettings : PropertiesBase {
         public UploadProgressBarSettings(IPropertiesOwner owner) : base(owner) { }
         public string DisplayFormatString { get { return GetStringProperty("DisplayFormatString", string.Empty); } set { SetStringProperty("DisplayFormatString", string.Empty, value); } }
-        public ProgressBarDisplayMode DisplayMode { get { return (ProgressBarDisplayMode)GetEnumProperty("DisplayMode", ProgressBarDisplayMode.Percentage); } set { SetEnumProperty("DisplayMode", ProgressBarDisplayMode.Percentage, value); } }
+        public ProgressBarDisplayMode DisplayMode { get { return GetEnumProperty("DisplayMode", ProgressBarDisplayMode.Percentage); } set { SetEnumProperty("DisplayMode", ProgressBarDisplayMode.Percentage, value); } }
         public bool ShowPosition { get { return GetBoolProperty("ShowPosition", true); } set { SetBoolProperty("ShowPosition", true, value); } }
     }
 

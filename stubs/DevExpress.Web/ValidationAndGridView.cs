@@ -73,9 +73,9 @@ namespace DevExpress.Web {
     public partial class ASPxGridViewSettings : ASPxGridSettings {
         public ASPxGridViewSettings() { }
         public ASPxGridViewSettings(ASPxGridView grid) : base(grid) { }
-        public GridViewStatusBarMode ShowStatusBar { get { return (GridViewStatusBarMode)GetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto); } set { SetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto, value); } }
+        public GridViewStatusBarMode ShowStatusBar { get { return GetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto); } set { SetEnumProperty("ShowStatusBar", GridViewStatusBarMode.Auto, value); } }
         public bool ShowHeaderFilterButton { get { return GetBoolProperty("ShowHeaderFilterButton", false); } set { SetBoolProperty("ShowHeaderFilterButton", false, value); } }
-        public ScrollBarMode VerticalScrollBarMode { get { return (ScrollBarMode)GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
+        public ScrollBarMode VerticalScrollBarMode { get { return GetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden); } set { SetEnumProperty("VerticalScrollBarMode", ScrollBarMode.Hidden, value); } }
         public int VerticalScrollableHeight { get { return GetIntProperty("VerticalScrollableHeight", 0); } set { SetIntProperty("VerticalScrollableHeight", 0, value); } }
     }
     public partial class ASPxGridViewPagerSettings {

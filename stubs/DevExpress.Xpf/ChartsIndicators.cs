@@ -39,9 +39,9 @@ namespace DevExpress.Xpf.Charts {
     }
     public abstract class FinancialIndicator : Indicator {
         public static readonly DependencyProperty Argument1Property = DependencyProperty.Register("Argument1", typeof(object), typeof(FinancialIndicator), new PropertyMetadata(null));
-        public object Argument1 { get { return (object)GetValue(Argument1Property); } set { SetValue(Argument1Property, value); } }
+        public object Argument1 { get { return GetValue(Argument1Property); } set { SetValue(Argument1Property, value); } }
         public static readonly DependencyProperty Argument2Property = DependencyProperty.Register("Argument2", typeof(object), typeof(FinancialIndicator), new PropertyMetadata(null));
-        public object Argument2 { get { return (object)GetValue(Argument2Property); } set { SetValue(Argument2Property, value); } }
+        public object Argument2 { get { return GetValue(Argument2Property); } set { SetValue(Argument2Property, value); } }
         public static readonly DependencyProperty ValueLevel1Property = DependencyProperty.Register("ValueLevel1", typeof(ValueLevel), typeof(FinancialIndicator), new PropertyMetadata(ValueLevel.Value));
         public ValueLevel ValueLevel1 { get { return (ValueLevel)GetValue(ValueLevel1Property); } set { SetValue(ValueLevel1Property, value); } }
         public static readonly DependencyProperty ValueLevel2Property = DependencyProperty.Register("ValueLevel2", typeof(ValueLevel), typeof(FinancialIndicator), new PropertyMetadata(ValueLevel.Value));

@@ -198,11 +198,11 @@ namespace DevExpress.Xpf.Charts {
     }
     public class BarSideBySideStackedSeries2D : BarStackedSeries2D {
         public static readonly DependencyProperty StackedGroupProperty = DependencyProperty.Register("StackedGroup", typeof(object), typeof(BarSideBySideStackedSeries2D), new PropertyMetadata(null));
-        public object StackedGroup { get { return (object)GetValue(StackedGroupProperty); } set { SetValue(StackedGroupProperty, value); } }
+        public object StackedGroup { get { return GetValue(StackedGroupProperty); } set { SetValue(StackedGroupProperty, value); } }
     }
     public class BarSideBySideFullStackedSeries2D : BarFullStackedSeries2D {
         public static readonly DependencyProperty StackedGroupProperty = DependencyProperty.Register("StackedGroup", typeof(object), typeof(BarSideBySideFullStackedSeries2D), new PropertyMetadata(null));
-        public object StackedGroup { get { return (object)GetValue(StackedGroupProperty); } set { SetValue(StackedGroupProperty, value); } }
+        public object StackedGroup { get { return GetValue(StackedGroupProperty); } set { SetValue(StackedGroupProperty, value); } }
     }
     public abstract partial class FinancialSeries2D : XYSeries2D {
         public static readonly DependencyProperty CloseValueDataMemberProperty = DependencyProperty.Register("CloseValueDataMember", typeof(string), typeof(FinancialSeries2D), new PropertyMetadata(null));
@@ -316,7 +316,7 @@ namespace DevExpress.Xpf.Charts {
     }
     public class NestedDonutSeries2D : PieSeries2D {
         public static readonly DependencyProperty GroupProperty = DependencyProperty.Register("Group", typeof(object), typeof(NestedDonutSeries2D), new PropertyMetadata(null));
-        public object Group { get { return (object)GetValue(GroupProperty); } set { SetValue(GroupProperty, value); } }
+        public object Group { get { return GetValue(GroupProperty); } set { SetValue(GroupProperty, value); } }
         public static readonly DependencyProperty InnerIndentProperty = DependencyProperty.Register("InnerIndent", typeof(double), typeof(NestedDonutSeries2D), new PropertyMetadata(5.0));
         public double InnerIndent { get { return (double)GetValue(InnerIndentProperty); } set { SetValue(InnerIndentProperty, value); } }
         public static readonly DependencyProperty WeightProperty = DependencyProperty.Register("Weight", typeof(double), typeof(NestedDonutSeries2D), new PropertyMetadata(1.0));

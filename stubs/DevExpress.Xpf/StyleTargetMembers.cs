@@ -13,16 +13,16 @@ namespace DevExpress.Xpf.Accordion {
 	public partial class AccordionItem {
 		public bool AllowPeekForm { get { return (bool)GetValue(AllowPeekFormProperty); } set { SetValue(AllowPeekFormProperty, value); } }
 		public global::System.Windows.Input.ICommand Command { get { return (global::System.Windows.Input.ICommand)GetValue(CommandProperty); } set { SetValue(CommandProperty, value); } }
-		public object CommandParameter { get { return (object)GetValue(CommandParameterProperty); } set { SetValue(CommandParameterProperty, value); } }
+		public object CommandParameter { get { return GetValue(CommandParameterProperty); } set { SetValue(CommandParameterProperty, value); } }
 		public global::System.Windows.IInputElement CommandTarget { get { return (global::System.Windows.IInputElement)GetValue(CommandTargetProperty); } set { SetValue(CommandTargetProperty, value); } }
-		public object ExpandButtonPosition { get { return (object)GetValue(ExpandButtonPositionProperty); } set { SetValue(ExpandButtonPositionProperty, value); } }
+		public object ExpandButtonPosition { get { return GetValue(ExpandButtonPositionProperty); } set { SetValue(ExpandButtonPositionProperty, value); } }
 		public global::System.Windows.Media.ImageSource Glyph { get { return (global::System.Windows.Media.ImageSource)GetValue(GlyphProperty); } set { SetValue(GlyphProperty, value); } }
-		public object GlyphPosition { get { return (object)GetValue(GlyphPositionProperty); } set { SetValue(GlyphPositionProperty, value); } }
+		public object GlyphPosition { get { return GetValue(GlyphPositionProperty); } set { SetValue(GlyphPositionProperty, value); } }
 		public global::System.Windows.DataTemplate GlyphTemplate { get { return (global::System.Windows.DataTemplate)GetValue(GlyphTemplateProperty); } set { SetValue(GlyphTemplateProperty, value); } }
 		public global::System.Windows.Controls.DataTemplateSelector GlyphTemplateSelector { get { return (global::System.Windows.Controls.DataTemplateSelector)GetValue(GlyphTemplateSelectorProperty); } set { SetValue(GlyphTemplateSelectorProperty, value); } }
-		public object HighlightOnHover { get { return (object)GetValue(HighlightOnHoverProperty); } set { SetValue(HighlightOnHoverProperty, value); } }
-		public object HighlightOnPress { get { return (object)GetValue(HighlightOnPressProperty); } set { SetValue(HighlightOnPressProperty, value); } }
-		public object ItemDisplayMode { get { return (object)GetValue(ItemDisplayModeProperty); } set { SetValue(ItemDisplayModeProperty, value); } }
+		public object HighlightOnHover { get { return GetValue(HighlightOnHoverProperty); } set { SetValue(HighlightOnHoverProperty, value); } }
+		public object HighlightOnPress { get { return GetValue(HighlightOnPressProperty); } set { SetValue(HighlightOnPressProperty, value); } }
+		public object ItemDisplayMode { get { return GetValue(ItemDisplayModeProperty); } set { SetValue(ItemDisplayModeProperty, value); } }
 		public global::System.Windows.DataTemplate PeekFormTemplate { get { return (global::System.Windows.DataTemplate)GetValue(PeekFormTemplateProperty); } set { SetValue(PeekFormTemplateProperty, value); } }
 		public global::System.Windows.Controls.DataTemplateSelector PeekFormTemplateSelector { get { return (global::System.Windows.Controls.DataTemplateSelector)GetValue(PeekFormTemplateSelectorProperty); } set { SetValue(PeekFormTemplateSelectorProperty, value); } }
 		public string SearchTag { get { return (string)GetValue(SearchTagProperty); } set { SetValue(SearchTagProperty, value); } }
@@ -104,7 +104,7 @@ namespace DevExpress.Xpf.Charts {
 		public static readonly global::System.Windows.DependencyProperty QualitativeScaleComparerProperty = global::System.Windows.DependencyProperty.Register("QualitativeScaleComparer", typeof(object), typeof(AxisBase));
 	}
 	public partial class AxisElementTitlePanel {
-		public object Title { get { return (object)GetValue(TitleProperty); } set { SetValue(TitleProperty, value); } }
+		public object Title { get { return GetValue(TitleProperty); } set { SetValue(TitleProperty, value); } }
 	}
 	public partial class AxisLabel {
 		public static readonly global::System.Windows.DependencyProperty AngleProperty = global::System.Windows.DependencyProperty.Register("Angle", typeof(global::System.Int32), typeof(AxisLabel));
@@ -114,10 +114,10 @@ namespace DevExpress.Xpf.Charts {
 		public static readonly global::System.Windows.DependencyProperty TextPatternProperty = global::System.Windows.DependencyProperty.Register("TextPattern", typeof(string), typeof(AxisLabel));
 	}
 	public partial class AxisScrollBar {
-		public object Command { get { return (object)GetValue(CommandProperty); } set { SetValue(CommandProperty, value); } }
+		public object Command { get { return GetValue(CommandProperty); } set { SetValue(CommandProperty, value); } }
 		public double MaxValue { get { return (double)GetValue(MaxValueProperty); } set { SetValue(MaxValueProperty, value); } }
 		public double MinValue { get { return (double)GetValue(MinValueProperty); } set { SetValue(MinValueProperty, value); } }
-		public object Orientation { get { return (object)GetValue(OrientationProperty); } set { SetValue(OrientationProperty, value); } }
+		public object Orientation { get { return GetValue(OrientationProperty); } set { SetValue(OrientationProperty, value); } }
 		public bool Visible { get { return (bool)GetValue(VisibleProperty); } set { SetValue(VisibleProperty, value); } }
 	}
 	public partial class AxisTitle {
@@ -190,16 +190,16 @@ namespace DevExpress.Xpf.Charts {
 	}
 	public partial class ChartControlBase {
 		public bool AutoLayout { get { return (bool)GetValue(AutoLayoutProperty); } set { SetValue(AutoLayoutProperty, value); } }
-		public object CrosshairEnabled { get { return (object)GetValue(CrosshairEnabledProperty); } set { SetValue(CrosshairEnabledProperty, value); } }
-		public object CrosshairSeriesLabelItemTemplate { get { return (object)GetValue(CrosshairSeriesLabelItemTemplateProperty); } set { SetValue(CrosshairSeriesLabelItemTemplateProperty, value); } }
-		public object CrosshairSeriesLabelPrintingTemplate { get { return (object)GetValue(CrosshairSeriesLabelPrintingTemplateProperty); } set { SetValue(CrosshairSeriesLabelPrintingTemplateProperty, value); } }
-		public object LegendItemTemplate { get { return (object)GetValue(LegendItemTemplateProperty); } set { SetValue(LegendItemTemplateProperty, value); } }
-		public object LegendItemTemplateSelector { get { return (object)GetValue(LegendItemTemplateSelectorProperty); } set { SetValue(LegendItemTemplateSelectorProperty, value); } }
-		public object LegendItemsSource { get { return (object)GetValue(LegendItemsSourceProperty); } set { SetValue(LegendItemsSourceProperty, value); } }
-		public object Legends { get { return (object)GetValue(LegendsProperty); } set { SetValue(LegendsProperty, value); } }
-		public object Palette { get { return (object)GetValue(PaletteProperty); } set { SetValue(PaletteProperty, value); } }
-		public object PrintOptions { get { return (object)GetValue(PrintOptionsProperty); } set { SetValue(PrintOptionsProperty, value); } }
-		public object Titles { get { return (object)GetValue(TitlesProperty); } set { SetValue(TitlesProperty, value); } }
+		public object CrosshairEnabled { get { return GetValue(CrosshairEnabledProperty); } set { SetValue(CrosshairEnabledProperty, value); } }
+		public object CrosshairSeriesLabelItemTemplate { get { return GetValue(CrosshairSeriesLabelItemTemplateProperty); } set { SetValue(CrosshairSeriesLabelItemTemplateProperty, value); } }
+		public object CrosshairSeriesLabelPrintingTemplate { get { return GetValue(CrosshairSeriesLabelPrintingTemplateProperty); } set { SetValue(CrosshairSeriesLabelPrintingTemplateProperty, value); } }
+		public object LegendItemTemplate { get { return GetValue(LegendItemTemplateProperty); } set { SetValue(LegendItemTemplateProperty, value); } }
+		public object LegendItemTemplateSelector { get { return GetValue(LegendItemTemplateSelectorProperty); } set { SetValue(LegendItemTemplateSelectorProperty, value); } }
+		public object LegendItemsSource { get { return GetValue(LegendItemsSourceProperty); } set { SetValue(LegendItemsSourceProperty, value); } }
+		public object Legends { get { return GetValue(LegendsProperty); } set { SetValue(LegendsProperty, value); } }
+		public object Palette { get { return GetValue(PaletteProperty); } set { SetValue(PaletteProperty, value); } }
+		public object PrintOptions { get { return GetValue(PrintOptionsProperty); } set { SetValue(PrintOptionsProperty, value); } }
+		public object Titles { get { return GetValue(TitlesProperty); } set { SetValue(TitlesProperty, value); } }
 	}
 	public partial class CircularAreaSeries2D {
 		public static readonly global::System.Windows.DependencyProperty ActualBorderProperty = global::System.Windows.DependencyProperty.Register("ActualBorder", typeof(object), typeof(CircularAreaSeries2D));
@@ -268,7 +268,7 @@ namespace DevExpress.Xpf.Charts {
 		public static readonly global::System.Windows.DependencyProperty VisibleProperty = global::System.Windows.DependencyProperty.Register("Visible", typeof(bool), typeof(ConstantLine));
 	}
 	public partial class CrosshairLinesRenderControl {
-		public object LineItems { get { return (object)GetValue(LineItemsProperty); } set { SetValue(LineItemsProperty, value); } }
+		public object LineItems { get { return GetValue(LineItemsProperty); } set { SetValue(LineItemsProperty, value); } }
 	}
 	public partial class CustomAxisLabel {
 		public static readonly global::System.Windows.DependencyProperty GridLineVisibleProperty = global::System.Windows.DependencyProperty.Register("GridLineVisible", typeof(bool), typeof(CustomAxisLabel));
@@ -323,11 +323,11 @@ namespace DevExpress.Xpf.Charts {
 		public global::System.Windows.Controls.DataTemplateSelector CustomItemTemplateSelector { get { return (global::System.Windows.Controls.DataTemplateSelector)GetValue(CustomItemTemplateSelectorProperty); } set { SetValue(CustomItemTemplateSelectorProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomItemsProperty = global::System.Windows.DependencyProperty.Register("CustomItems", typeof(object), typeof(Legend));
 		public static readonly global::System.Windows.DependencyProperty CustomItemsSourceProperty = global::System.Windows.DependencyProperty.Register("CustomItemsSource", typeof(object), typeof(Legend));
-		public object CustomItemsSource { get { return (object)GetValue(CustomItemsSourceProperty); } set { SetValue(CustomItemsSourceProperty, value); } }
+		public object CustomItemsSource { get { return GetValue(CustomItemsSourceProperty); } set { SetValue(CustomItemsSourceProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty ItemTemplateProperty = global::System.Windows.DependencyProperty.Register("ItemTemplate", typeof(global::System.Windows.DataTemplate), typeof(Legend));
 		public global::System.Windows.DataTemplate ItemTemplate { get { return (global::System.Windows.DataTemplate)GetValue(ItemTemplateProperty); } set { SetValue(ItemTemplateProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty ItemsProperty = global::System.Windows.DependencyProperty.Register("Items", typeof(object), typeof(Legend));
-		public object Items { get { return (object)GetValue(ItemsProperty); } set { SetValue(ItemsProperty, value); } }
+		public object Items { get { return GetValue(ItemsProperty); } set { SetValue(ItemsProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty ItemsPanelProperty = global::System.Windows.DependencyProperty.Register("ItemsPanel", typeof(global::System.Windows.Controls.ItemsPanelTemplate), typeof(Legend));
 		public global::System.Windows.Controls.ItemsPanelTemplate ItemsPanel { get { return (global::System.Windows.Controls.ItemsPanelTemplate)GetValue(ItemsPanelProperty); } set { SetValue(ItemsPanelProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty UseCheckBoxesProperty = global::System.Windows.DependencyProperty.Register("UseCheckBoxes", typeof(bool), typeof(Legend));
@@ -556,16 +556,16 @@ namespace DevExpress.Xpf.Core {
 	public partial class DXExpander {
 		public bool AllowTracksRevealing { get { return (bool)GetValue(AllowTracksRevealingProperty); } set { SetValue(AllowTracksRevealingProperty, value); } }
 		public double AnimationProgress { get { return (double)GetValue(AnimationProgressProperty); } set { SetValue(AnimationProgressProperty, value); } }
-		public object CollapseStoryboard { get { return (object)GetValue(CollapseStoryboardProperty); } set { SetValue(CollapseStoryboardProperty, value); } }
+		public object CollapseStoryboard { get { return GetValue(CollapseStoryboardProperty); } set { SetValue(CollapseStoryboardProperty, value); } }
 		public bool Collapsing { get { return (bool)GetValue(CollapsingProperty); } set { SetValue(CollapsingProperty, value); } }
 		public double Duration { get { return (double)GetValue(DurationProperty); } set { SetValue(DurationProperty, value); } }
-		public object ExpandStoryboard { get { return (object)GetValue(ExpandStoryboardProperty); } set { SetValue(ExpandStoryboardProperty, value); } }
+		public object ExpandStoryboard { get { return GetValue(ExpandStoryboardProperty); } set { SetValue(ExpandStoryboardProperty, value); } }
 		public bool Expanding { get { return (bool)GetValue(ExpandingProperty); } set { SetValue(ExpandingProperty, value); } }
-		public object HorizontalExpand { get { return (object)GetValue(HorizontalExpandProperty); } set { SetValue(HorizontalExpandProperty, value); } }
+		public object HorizontalExpand { get { return GetValue(HorizontalExpandProperty); } set { SetValue(HorizontalExpandProperty, value); } }
 		public bool IsExpanded { get { return (bool)GetValue(IsExpandedProperty); } set { SetValue(IsExpandedProperty, value); } }
 		public bool StretchChild { get { return (bool)GetValue(StretchChildProperty); } set { SetValue(StretchChildProperty, value); } }
 		public bool TracksRevealing { get { return (bool)GetValue(TracksRevealingProperty); } set { SetValue(TracksRevealingProperty, value); } }
-		public object VerticalExpand { get { return (object)GetValue(VerticalExpandProperty); } set { SetValue(VerticalExpandProperty, value); } }
+		public object VerticalExpand { get { return GetValue(VerticalExpandProperty); } set { SetValue(VerticalExpandProperty, value); } }
 		public static readonly global::System.Windows.RoutedEvent AllowAddingEvent = global::System.Windows.EventManager.RegisterRoutedEvent("AllowAdding", global::System.Windows.RoutingStrategy.Bubble, typeof(global::System.Windows.RoutedEventHandler), typeof(DXExpander));
 	}
 }
@@ -576,7 +576,7 @@ namespace DevExpress.Xpf.Core.Native {
 }
 namespace DevExpress.Xpf.DataAccess.DataSourceWizard.Native {
 	public partial class PasswordRequestDialog {
-		public object EditValue { get { return (object)GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
+		public object EditValue { get { return GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
 		public global::System.Windows.DataTemplate OpenFileDialogServiceTemplate { get { return (global::System.Windows.DataTemplate)GetValue(OpenFileDialogServiceTemplateProperty); } set { SetValue(OpenFileDialogServiceTemplateProperty, value); } }
 	}
 	public partial class WizardTitle {
@@ -585,37 +585,37 @@ namespace DevExpress.Xpf.DataAccess.DataSourceWizard.Native {
 }
 namespace DevExpress.Xpf.DataAccess.Native.Editors {
 	public partial class QueryBuilderDiagramControl {
-		public object View { get { return (object)GetValue(ViewProperty); } set { SetValue(ViewProperty, value); } }
+		public object View { get { return GetValue(ViewProperty); } set { SetValue(ViewProperty, value); } }
 	}
 	public partial class QueryBuilderFilterControl {
-		public object EditValue { get { return (object)GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
+		public object EditValue { get { return GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
 	}
 	public partial class QueryBuilderParametersEditor {
-		public object GetPreviewData { get { return (object)GetValue(GetPreviewDataProperty); } set { SetValue(GetPreviewDataProperty, value); } }
+		public object GetPreviewData { get { return GetValue(GetPreviewDataProperty); } set { SetValue(GetPreviewDataProperty, value); } }
 		public global::System.Windows.DataTemplate MessageBoxServiceTemplate { get { return (global::System.Windows.DataTemplate)GetValue(MessageBoxServiceTemplateProperty); } set { SetValue(MessageBoxServiceTemplateProperty, value); } }
-		public object ParameterService { get { return (object)GetValue(ParameterServiceProperty); } set { SetValue(ParameterServiceProperty, value); } }
-		public object Parameters { get { return (object)GetValue(ParametersProperty); } set { SetValue(ParametersProperty, value); } }
+		public object ParameterService { get { return GetValue(ParameterServiceProperty); } set { SetValue(ParameterServiceProperty, value); } }
+		public object Parameters { get { return GetValue(ParametersProperty); } set { SetValue(ParametersProperty, value); } }
 		public global::System.Windows.DataTemplate PreviewTemplate { get { return (global::System.Windows.DataTemplate)GetValue(PreviewTemplateProperty); } set { SetValue(PreviewTemplateProperty, value); } }
-		public object SelectedParameter { get { return (object)GetValue(SelectedParameterProperty); } set { SetValue(SelectedParameterProperty, value); } }
+		public object SelectedParameter { get { return GetValue(SelectedParameterProperty); } set { SetValue(SelectedParameterProperty, value); } }
 		public bool UseLegacyExpressionEditor { get { return (bool)GetValue(UseLegacyExpressionEditorProperty); } set { SetValue(UseLegacyExpressionEditorProperty, value); } }
 	}
 	public partial class QueryParameterEditor {
-		public object EditValue { get { return (object)GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
+		public object EditValue { get { return GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
 	}
 	public partial class ReportParameterEditor {
-		public object EditValue { get { return (object)GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
+		public object EditValue { get { return GetValue(EditValueProperty); } set { SetValue(EditValueProperty, value); } }
 	}
 	public partial class ReportParameterEditor2 {
-		public object Parameter { get { return (object)GetValue(ParameterProperty); } set { SetValue(ParameterProperty, value); } }
+		public object Parameter { get { return GetValue(ParameterProperty); } set { SetValue(ParameterProperty, value); } }
 	}
 }
 namespace DevExpress.Xpf.DataAccess.QueryBuilder {
 	public partial class DiagramQueryBuilderView {
-		public object Connectors { get { return (object)GetValue(ConnectorsProperty); } set { SetValue(ConnectorsProperty, value); } }
-		public object Items { get { return (object)GetValue(ItemsProperty); } set { SetValue(ItemsProperty, value); } }
+		public object Connectors { get { return GetValue(ConnectorsProperty); } set { SetValue(ConnectorsProperty, value); } }
+		public object Items { get { return GetValue(ItemsProperty); } set { SetValue(ItemsProperty, value); } }
 	}
 	public partial class QueryBuilderViewBase {
-		public object QueryBuilderViewModel { get { return (object)GetValue(QueryBuilderViewModelProperty); } set { SetValue(QueryBuilderViewModelProperty, value); } }
+		public object QueryBuilderViewModel { get { return GetValue(QueryBuilderViewModelProperty); } set { SetValue(QueryBuilderViewModelProperty, value); } }
 	}
 }
 namespace DevExpress.Xpf.Diagram {
@@ -840,10 +840,10 @@ namespace DevExpress.Xpf.Editors {
 		public static readonly global::System.Windows.RoutedEvent ValidateEvent = global::System.Windows.EventManager.RegisterRoutedEvent("Validate", global::System.Windows.RoutingStrategy.Bubble, typeof(global::System.Windows.RoutedEventHandler), typeof(BaseEdit));
 	}
 	public partial class BrushEditBase {
-		public object BrushType { get { return (object)GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
+		public object BrushType { get { return GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
 	}
 	public partial class BrushTypeSelectorControl {
-		public object BrushType { get { return (object)GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
+		public object BrushType { get { return GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
 	}
 	public partial class ButtonEdit {
 		public static readonly global::System.Windows.DependencyProperty ActualShowLeftButtonsProperty = global::System.Windows.DependencyProperty.Register("ActualShowLeftButtons", typeof(bool), typeof(ButtonEdit));
@@ -895,7 +895,7 @@ namespace DevExpress.Xpf.Editors {
 	}
 	public partial class LookUpEditBase {
 		public static readonly global::System.Windows.DependencyProperty AddNewButtonPlacementProperty = global::System.Windows.DependencyProperty.Register("AddNewButtonPlacement", typeof(object), typeof(LookUpEditBase));
-		public object AddNewButtonPlacement { get { return (object)GetValue(AddNewButtonPlacementProperty); } set { SetValue(AddNewButtonPlacementProperty, value); } }
+		public object AddNewButtonPlacement { get { return GetValue(AddNewButtonPlacementProperty); } set { SetValue(AddNewButtonPlacementProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty AllowCollectionViewProperty = global::System.Windows.DependencyProperty.Register("AllowCollectionView", typeof(bool), typeof(LookUpEditBase));
 		public bool AllowCollectionView { get { return (bool)GetValue(AllowCollectionViewProperty); } set { SetValue(AllowCollectionViewProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty AllowItemHighlightingProperty = global::System.Windows.DependencyProperty.Register("AllowItemHighlighting", typeof(bool), typeof(LookUpEditBase));
@@ -915,17 +915,17 @@ namespace DevExpress.Xpf.Editors {
 		public bool ClearSelectionOnBackspace { get { return (bool)GetValue(ClearSelectionOnBackspaceProperty); } set { SetValue(ClearSelectionOnBackspaceProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty DisplayMemberProperty = global::System.Windows.DependencyProperty.Register("DisplayMember", typeof(string), typeof(LookUpEditBase));
 		public static readonly global::System.Windows.DependencyProperty FilterConditionProperty = global::System.Windows.DependencyProperty.Register("FilterCondition", typeof(object), typeof(LookUpEditBase));
-		public object FilterCondition { get { return (object)GetValue(FilterConditionProperty); } set { SetValue(FilterConditionProperty, value); } }
+		public object FilterCondition { get { return GetValue(FilterConditionProperty); } set { SetValue(FilterConditionProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FilterCriteriaProperty = global::System.Windows.DependencyProperty.Register("FilterCriteria", typeof(object), typeof(LookUpEditBase));
-		public object FilterCriteria { get { return (object)GetValue(FilterCriteriaProperty); } set { SetValue(FilterCriteriaProperty, value); } }
+		public object FilterCriteria { get { return GetValue(FilterCriteriaProperty); } set { SetValue(FilterCriteriaProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FindButtonPlacementProperty = global::System.Windows.DependencyProperty.Register("FindButtonPlacement", typeof(object), typeof(LookUpEditBase));
-		public object FindButtonPlacement { get { return (object)GetValue(FindButtonPlacementProperty); } set { SetValue(FindButtonPlacementProperty, value); } }
+		public object FindButtonPlacement { get { return GetValue(FindButtonPlacementProperty); } set { SetValue(FindButtonPlacementProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FindModeProperty = global::System.Windows.DependencyProperty.Register("FindMode", typeof(object), typeof(LookUpEditBase));
-		public object FindMode { get { return (object)GetValue(FindModeProperty); } set { SetValue(FindModeProperty, value); } }
+		public object FindMode { get { return GetValue(FindModeProperty); } set { SetValue(FindModeProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty ImmediatePopupProperty = global::System.Windows.DependencyProperty.Register("ImmediatePopup", typeof(bool), typeof(LookUpEditBase));
 		public bool ImmediatePopup { get { return (bool)GetValue(ImmediatePopupProperty); } set { SetValue(ImmediatePopupProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty IncrementalFilteringProperty = global::System.Windows.DependencyProperty.Register("IncrementalFiltering", typeof(object), typeof(LookUpEditBase));
-		public object IncrementalFiltering { get { return (object)GetValue(IncrementalFilteringProperty); } set { SetValue(IncrementalFilteringProperty, value); } }
+		public object IncrementalFiltering { get { return GetValue(IncrementalFilteringProperty); } set { SetValue(IncrementalFilteringProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty IncrementalSearchProperty = global::System.Windows.DependencyProperty.Register("IncrementalSearch", typeof(bool), typeof(LookUpEditBase));
 		public bool IncrementalSearch { get { return (bool)GetValue(IncrementalSearchProperty); } set { SetValue(IncrementalSearchProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty IsAsyncOperationInProgressProperty = global::System.Windows.DependencyProperty.Register("IsAsyncOperationInProgress", typeof(bool), typeof(LookUpEditBase));
@@ -945,19 +945,19 @@ namespace DevExpress.Xpf.Editors {
 		public static readonly global::System.Windows.DependencyProperty ItemsPanelProperty = global::System.Windows.DependencyProperty.Register("ItemsPanel", typeof(global::System.Windows.Controls.ItemsPanelTemplate), typeof(LookUpEditBase));
 		public global::System.Windows.Controls.ItemsPanelTemplate ItemsPanel { get { return (global::System.Windows.Controls.ItemsPanelTemplate)GetValue(ItemsPanelProperty); } set { SetValue(ItemsPanelProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty PopupContentSelectionChangedProperty = global::System.Windows.DependencyProperty.Register("PopupContentSelectionChanged", typeof(object), typeof(LookUpEditBase));
-		public object PopupContentSelectionChanged { get { return (object)GetValue(PopupContentSelectionChangedProperty); } set { SetValue(PopupContentSelectionChangedProperty, value); } }
+		public object PopupContentSelectionChanged { get { return GetValue(PopupContentSelectionChangedProperty); } set { SetValue(PopupContentSelectionChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty ProcessNewValueProperty = global::System.Windows.DependencyProperty.Register("ProcessNewValue", typeof(object), typeof(LookUpEditBase));
-		public object ProcessNewValue { get { return (object)GetValue(ProcessNewValueProperty); } set { SetValue(ProcessNewValueProperty, value); } }
+		public object ProcessNewValue { get { return GetValue(ProcessNewValueProperty); } set { SetValue(ProcessNewValueProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectAllOnAcceptPopupProperty = global::System.Windows.DependencyProperty.Register("SelectAllOnAcceptPopup", typeof(object), typeof(LookUpEditBase));
-		public object SelectAllOnAcceptPopup { get { return (object)GetValue(SelectAllOnAcceptPopupProperty); } set { SetValue(SelectAllOnAcceptPopupProperty, value); } }
+		public object SelectAllOnAcceptPopup { get { return GetValue(SelectAllOnAcceptPopupProperty); } set { SetValue(SelectAllOnAcceptPopupProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectItemWithNullValueProperty = global::System.Windows.DependencyProperty.Register("SelectItemWithNullValue", typeof(bool), typeof(LookUpEditBase));
 		public bool SelectItemWithNullValue { get { return (bool)GetValue(SelectItemWithNullValueProperty); } set { SetValue(SelectItemWithNullValueProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectedIndexProperty = global::System.Windows.DependencyProperty.Register("SelectedIndex", typeof(int), typeof(LookUpEditBase));
 		public int SelectedIndex { get { return (int)GetValue(SelectedIndexProperty); } set { SetValue(SelectedIndexProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectedIndexChangedProperty = global::System.Windows.DependencyProperty.Register("SelectedIndexChanged", typeof(object), typeof(LookUpEditBase));
-		public object SelectedIndexChanged { get { return (object)GetValue(SelectedIndexChangedProperty); } set { SetValue(SelectedIndexChangedProperty, value); } }
+		public object SelectedIndexChanged { get { return GetValue(SelectedIndexChangedProperty); } set { SetValue(SelectedIndexChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectedItemProperty = global::System.Windows.DependencyProperty.Register("SelectedItem", typeof(object), typeof(LookUpEditBase));
-		public object SelectedItem { get { return (object)GetValue(SelectedItemProperty); } set { SetValue(SelectedItemProperty, value); } }
+		public object SelectedItem { get { return GetValue(SelectedItemProperty); } set { SetValue(SelectedItemProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectedItemValueProperty = global::System.Windows.DependencyProperty.Register("SelectedItemValue", typeof(object), typeof(LookUpEditBase));
 		public static readonly global::System.Windows.DependencyProperty SelectedItemsProperty = global::System.Windows.DependencyProperty.Register("SelectedItems", typeof(object), typeof(LookUpEditBase));
 		public static readonly global::System.Windows.DependencyProperty SeparatorStringProperty = global::System.Windows.DependencyProperty.Register("SeparatorString", typeof(string), typeof(LookUpEditBase));
@@ -1025,13 +1025,13 @@ namespace DevExpress.Xpf.Editors {
 		public static readonly global::System.Windows.DependencyProperty EditNonEditableTemplateProperty = global::System.Windows.DependencyProperty.Register("EditNonEditableTemplate", typeof(global::System.Windows.Controls.ControlTemplate), typeof(TextEditBase));
 		public global::System.Windows.Controls.ControlTemplate EditNonEditableTemplate { get { return (global::System.Windows.Controls.ControlTemplate)GetValue(EditNonEditableTemplateProperty); } set { SetValue(EditNonEditableTemplateProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty HorizontalScrollBarVisibilityProperty = global::System.Windows.DependencyProperty.Register("HorizontalScrollBarVisibility", typeof(object), typeof(TextEditBase));
-		public object HorizontalScrollBarVisibility { get { return (object)GetValue(HorizontalScrollBarVisibilityProperty); } set { SetValue(HorizontalScrollBarVisibilityProperty, value); } }
+		public object HorizontalScrollBarVisibility { get { return GetValue(HorizontalScrollBarVisibilityProperty); } set { SetValue(HorizontalScrollBarVisibilityProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty MaxLengthProperty = global::System.Windows.DependencyProperty.Register("MaxLength", typeof(global::System.Int32), typeof(TextEditBase));
 		public global::System.Int32 MaxLength { get { return (global::System.Int32)GetValue(MaxLengthProperty); } set { SetValue(MaxLengthProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty NullTextForegroundProperty = global::System.Windows.DependencyProperty.Register("NullTextForeground", typeof(global::System.Windows.Media.Brush), typeof(TextEditBase));
 		public global::System.Windows.Media.Brush NullTextForeground { get { return (global::System.Windows.Media.Brush)GetValue(NullTextForegroundProperty); } set { SetValue(NullTextForegroundProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty PrintTextWrappingProperty = global::System.Windows.DependencyProperty.Register("PrintTextWrapping", typeof(object), typeof(TextEditBase));
-		public object PrintTextWrapping { get { return (object)GetValue(PrintTextWrappingProperty); } set { SetValue(PrintTextWrappingProperty, value); } }
+		public object PrintTextWrapping { get { return GetValue(PrintTextWrappingProperty); } set { SetValue(PrintTextWrappingProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectAllOnGotFocusProperty = global::System.Windows.DependencyProperty.Register("SelectAllOnGotFocus", typeof(global::System.Boolean), typeof(TextEditBase));
 		public global::System.Boolean SelectAllOnGotFocus { get { return (global::System.Boolean)GetValue(SelectAllOnGotFocusProperty); } set { SetValue(SelectAllOnGotFocusProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty SelectAllOnMouseUpProperty = global::System.Windows.DependencyProperty.Register("SelectAllOnMouseUp", typeof(global::System.Boolean), typeof(TextEditBase));
@@ -1041,18 +1041,18 @@ namespace DevExpress.Xpf.Editors {
 		public static readonly global::System.Windows.DependencyProperty TextProperty = global::System.Windows.DependencyProperty.Register("Text", typeof(global::System.String), typeof(TextEditBase));
 		public global::System.String Text { get { return (global::System.String)GetValue(TextProperty); } set { SetValue(TextProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty TextTrimmingProperty = global::System.Windows.DependencyProperty.Register("TextTrimming", typeof(object), typeof(TextEditBase));
-		public object TextTrimming { get { return (object)GetValue(TextTrimmingProperty); } set { SetValue(TextTrimmingProperty, value); } }
+		public object TextTrimming { get { return GetValue(TextTrimmingProperty); } set { SetValue(TextTrimmingProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty TextWrappingProperty = global::System.Windows.DependencyProperty.Register("TextWrapping", typeof(object), typeof(TextEditBase));
-		public object TextWrapping { get { return (object)GetValue(TextWrappingProperty); } set { SetValue(TextWrappingProperty, value); } }
+		public object TextWrapping { get { return GetValue(TextWrappingProperty); } set { SetValue(TextWrappingProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty VerticalScrollBarVisibilityProperty = global::System.Windows.DependencyProperty.Register("VerticalScrollBarVisibility", typeof(object), typeof(TextEditBase));
-		public object VerticalScrollBarVisibility { get { return (object)GetValue(VerticalScrollBarVisibilityProperty); } set { SetValue(VerticalScrollBarVisibilityProperty, value); } }
+		public object VerticalScrollBarVisibility { get { return GetValue(VerticalScrollBarVisibilityProperty); } set { SetValue(VerticalScrollBarVisibilityProperty, value); } }
 	}
 }
 namespace DevExpress.Xpf.Editors.Internal {
 	public partial class BrushPicker {
-		public object Brush { get { return (object)GetValue(BrushProperty); } set { SetValue(BrushProperty, value); } }
-		public object BrushType { get { return (object)GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
-		public object EditMode { get { return (object)GetValue(EditModeProperty); } set { SetValue(EditModeProperty, value); } }
+		public object Brush { get { return GetValue(BrushProperty); } set { SetValue(BrushProperty, value); } }
+		public object BrushType { get { return GetValue(BrushTypeProperty); } set { SetValue(BrushTypeProperty, value); } }
+		public object EditMode { get { return GetValue(EditModeProperty); } set { SetValue(EditModeProperty, value); } }
 	}
 }
 namespace DevExpress.Xpf.Editors.Settings {
@@ -1826,76 +1826,76 @@ namespace DevExpress.Xpf.Map {
 namespace DevExpress.Xpf.PivotGrid {
 	public partial class PivotGridControl {
 		public static readonly global::System.Windows.DependencyProperty AsyncOperationCompletedProperty = global::System.Windows.DependencyProperty.Register("AsyncOperationCompleted", typeof(object), typeof(PivotGridControl));
-		public object AsyncOperationCompleted { get { return (object)GetValue(AsyncOperationCompletedProperty); } set { SetValue(AsyncOperationCompletedProperty, value); } }
+		public object AsyncOperationCompleted { get { return GetValue(AsyncOperationCompletedProperty); } set { SetValue(AsyncOperationCompletedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty AsyncOperationStartingProperty = global::System.Windows.DependencyProperty.Register("AsyncOperationStarting", typeof(object), typeof(PivotGridControl));
-		public object AsyncOperationStarting { get { return (object)GetValue(AsyncOperationStartingProperty); } set { SetValue(AsyncOperationStartingProperty, value); } }
+		public object AsyncOperationStarting { get { return GetValue(AsyncOperationStartingProperty); } set { SetValue(AsyncOperationStartingProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty BeforeLoadLayoutProperty = global::System.Windows.DependencyProperty.Register("BeforeLoadLayout", typeof(object), typeof(PivotGridControl));
-		public object BeforeLoadLayout { get { return (object)GetValue(BeforeLoadLayoutProperty); } set { SetValue(BeforeLoadLayoutProperty, value); } }
+		public object BeforeLoadLayout { get { return GetValue(BeforeLoadLayoutProperty); } set { SetValue(BeforeLoadLayoutProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty BeginRefreshProperty = global::System.Windows.DependencyProperty.Register("BeginRefresh", typeof(object), typeof(PivotGridControl));
-		public object BeginRefresh { get { return (object)GetValue(BeginRefreshProperty); } set { SetValue(BeginRefreshProperty, value); } }
+		public object BeginRefresh { get { return GetValue(BeginRefreshProperty); } set { SetValue(BeginRefreshProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty BrushChangedProperty = global::System.Windows.DependencyProperty.Register("BrushChanged", typeof(object), typeof(PivotGridControl));
-		public object BrushChanged { get { return (object)GetValue(BrushChangedProperty); } set { SetValue(BrushChangedProperty, value); } }
+		public object BrushChanged { get { return GetValue(BrushChangedProperty); } set { SetValue(BrushChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CellClickProperty = global::System.Windows.DependencyProperty.Register("CellClick", typeof(object), typeof(PivotGridControl));
-		public object CellClick { get { return (object)GetValue(CellClickProperty); } set { SetValue(CellClickProperty, value); } }
+		public object CellClick { get { return GetValue(CellClickProperty); } set { SetValue(CellClickProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CellDoubleClickProperty = global::System.Windows.DependencyProperty.Register("CellDoubleClick", typeof(object), typeof(PivotGridControl));
-		public object CellDoubleClick { get { return (object)GetValue(CellDoubleClickProperty); } set { SetValue(CellDoubleClickProperty, value); } }
+		public object CellDoubleClick { get { return GetValue(CellDoubleClickProperty); } set { SetValue(CellDoubleClickProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CellSelectionChangedProperty = global::System.Windows.DependencyProperty.Register("CellSelectionChanged", typeof(object), typeof(PivotGridControl));
-		public object CellSelectionChanged { get { return (object)GetValue(CellSelectionChangedProperty); } set { SetValue(CellSelectionChangedProperty, value); } }
+		public object CellSelectionChanged { get { return GetValue(CellSelectionChangedProperty); } set { SetValue(CellSelectionChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomCellAppearanceProperty = global::System.Windows.DependencyProperty.Register("CustomCellAppearance", typeof(object), typeof(PivotGridControl));
-		public object CustomCellAppearance { get { return (object)GetValue(CustomCellAppearanceProperty); } set { SetValue(CustomCellAppearanceProperty, value); } }
+		public object CustomCellAppearance { get { return GetValue(CustomCellAppearanceProperty); } set { SetValue(CustomCellAppearanceProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomCellDisplayTextProperty = global::System.Windows.DependencyProperty.Register("CustomCellDisplayText", typeof(object), typeof(PivotGridControl));
-		public object CustomCellDisplayText { get { return (object)GetValue(CustomCellDisplayTextProperty); } set { SetValue(CustomCellDisplayTextProperty, value); } }
+		public object CustomCellDisplayText { get { return GetValue(CustomCellDisplayTextProperty); } set { SetValue(CustomCellDisplayTextProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomCellValueProperty = global::System.Windows.DependencyProperty.Register("CustomCellValue", typeof(object), typeof(PivotGridControl));
-		public object CustomCellValue { get { return (object)GetValue(CustomCellValueProperty); } set { SetValue(CustomCellValueProperty, value); } }
+		public object CustomCellValue { get { return GetValue(CustomCellValueProperty); } set { SetValue(CustomCellValueProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomFieldValueCellsProperty = global::System.Windows.DependencyProperty.Register("CustomFieldValueCells", typeof(object), typeof(PivotGridControl));
-		public object CustomFieldValueCells { get { return (object)GetValue(CustomFieldValueCellsProperty); } set { SetValue(CustomFieldValueCellsProperty, value); } }
+		public object CustomFieldValueCells { get { return GetValue(CustomFieldValueCellsProperty); } set { SetValue(CustomFieldValueCellsProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomFilterPopupItemsProperty = global::System.Windows.DependencyProperty.Register("CustomFilterPopupItems", typeof(object), typeof(PivotGridControl));
-		public object CustomFilterPopupItems { get { return (object)GetValue(CustomFilterPopupItemsProperty); } set { SetValue(CustomFilterPopupItemsProperty, value); } }
+		public object CustomFilterPopupItems { get { return GetValue(CustomFilterPopupItemsProperty); } set { SetValue(CustomFilterPopupItemsProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomPrefilterDisplayTextProperty = global::System.Windows.DependencyProperty.Register("CustomPrefilterDisplayText", typeof(object), typeof(PivotGridControl));
-		public object CustomPrefilterDisplayText { get { return (object)GetValue(CustomPrefilterDisplayTextProperty); } set { SetValue(CustomPrefilterDisplayTextProperty, value); } }
+		public object CustomPrefilterDisplayText { get { return GetValue(CustomPrefilterDisplayTextProperty); } set { SetValue(CustomPrefilterDisplayTextProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty CustomValueAppearanceProperty = global::System.Windows.DependencyProperty.Register("CustomValueAppearance", typeof(object), typeof(PivotGridControl));
-		public object CustomValueAppearance { get { return (object)GetValue(CustomValueAppearanceProperty); } set { SetValue(CustomValueAppearanceProperty, value); } }
+		public object CustomValueAppearance { get { return GetValue(CustomValueAppearanceProperty); } set { SetValue(CustomValueAppearanceProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty DataSourceChangedProperty = global::System.Windows.DependencyProperty.Register("DataSourceChanged", typeof(object), typeof(PivotGridControl));
-		public object DataSourceChanged { get { return (object)GetValue(DataSourceChangedProperty); } set { SetValue(DataSourceChangedProperty, value); } }
+		public object DataSourceChanged { get { return GetValue(DataSourceChangedProperty); } set { SetValue(DataSourceChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty EndRefreshProperty = global::System.Windows.DependencyProperty.Register("EndRefresh", typeof(object), typeof(PivotGridControl));
-		public object EndRefresh { get { return (object)GetValue(EndRefreshProperty); } set { SetValue(EndRefreshProperty, value); } }
+		public object EndRefresh { get { return GetValue(EndRefreshProperty); } set { SetValue(EndRefreshProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldAreaChangedProperty = global::System.Windows.DependencyProperty.Register("FieldAreaChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldAreaChanged { get { return (object)GetValue(FieldAreaChangedProperty); } set { SetValue(FieldAreaChangedProperty, value); } }
+		public object FieldAreaChanged { get { return GetValue(FieldAreaChangedProperty); } set { SetValue(FieldAreaChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldAreaChangingProperty = global::System.Windows.DependencyProperty.Register("FieldAreaChanging", typeof(object), typeof(PivotGridControl));
-		public object FieldAreaChanging { get { return (object)GetValue(FieldAreaChangingProperty); } set { SetValue(FieldAreaChangingProperty, value); } }
+		public object FieldAreaChanging { get { return GetValue(FieldAreaChangingProperty); } set { SetValue(FieldAreaChangingProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldAreaIndexChangedProperty = global::System.Windows.DependencyProperty.Register("FieldAreaIndexChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldAreaIndexChanged { get { return (object)GetValue(FieldAreaIndexChangedProperty); } set { SetValue(FieldAreaIndexChangedProperty, value); } }
+		public object FieldAreaIndexChanged { get { return GetValue(FieldAreaIndexChangedProperty); } set { SetValue(FieldAreaIndexChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldExpandedInGroupChangedProperty = global::System.Windows.DependencyProperty.Register("FieldExpandedInGroupChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldExpandedInGroupChanged { get { return (object)GetValue(FieldExpandedInGroupChangedProperty); } set { SetValue(FieldExpandedInGroupChangedProperty, value); } }
+		public object FieldExpandedInGroupChanged { get { return GetValue(FieldExpandedInGroupChangedProperty); } set { SetValue(FieldExpandedInGroupChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldFilterChangedProperty = global::System.Windows.DependencyProperty.Register("FieldFilterChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldFilterChanged { get { return (object)GetValue(FieldFilterChangedProperty); } set { SetValue(FieldFilterChangedProperty, value); } }
+		public object FieldFilterChanged { get { return GetValue(FieldFilterChangedProperty); } set { SetValue(FieldFilterChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldFilterChangingProperty = global::System.Windows.DependencyProperty.Register("FieldFilterChanging", typeof(object), typeof(PivotGridControl));
-		public object FieldFilterChanging { get { return (object)GetValue(FieldFilterChangingProperty); } set { SetValue(FieldFilterChangingProperty, value); } }
+		public object FieldFilterChanging { get { return GetValue(FieldFilterChangingProperty); } set { SetValue(FieldFilterChangingProperty, value); } }
 		public double FieldHeaderDragIndicatorSize { get { return (double)GetValue(FieldHeaderDragIndicatorSizeProperty); } set { SetValue(FieldHeaderDragIndicatorSizeProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldPropertyChangedProperty = global::System.Windows.DependencyProperty.Register("FieldPropertyChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldPropertyChanged { get { return (object)GetValue(FieldPropertyChangedProperty); } set { SetValue(FieldPropertyChangedProperty, value); } }
+		public object FieldPropertyChanged { get { return GetValue(FieldPropertyChangedProperty); } set { SetValue(FieldPropertyChangedProperty, value); } }
 		public static readonly global::System.Windows.DependencyProperty FieldSizeChangedProperty = global::System.Windows.DependencyProperty.Register("FieldSizeChanged", typeof(object), typeof(PivotGridControl));
-		public object FieldSizeChanged { get { return (object)GetValue(FieldSizeChangedProperty); } set { SetValue(FieldSizeChangedProperty, value); } }
-		public object PivotGrid { get { return (object)GetValue(PivotGridProperty); } set { SetValue(PivotGridProperty, value); } }
+		public object FieldSizeChanged { get { return GetValue(FieldSizeChangedProperty); } set { SetValue(FieldSizeChangedProperty, value); } }
+		public object PivotGrid { get { return GetValue(PivotGridProperty); } set { SetValue(PivotGridProperty, value); } }
 		public bool ShowOnlyAvailableFilterItems { get { return (bool)GetValue(ShowOnlyAvailableFilterItemsProperty); } set { SetValue(ShowOnlyAvailableFilterItemsProperty, value); } }
-		public object ShowPrefilterPanelMode { get { return (object)GetValue(ShowPrefilterPanelModeProperty); } set { SetValue(ShowPrefilterPanelModeProperty, value); } }
+		public object ShowPrefilterPanelMode { get { return GetValue(ShowPrefilterPanelModeProperty); } set { SetValue(ShowPrefilterPanelModeProperty, value); } }
 		public bool ShowRowGrandTotalHeader { get { return (bool)GetValue(ShowRowGrandTotalHeaderProperty); } set { SetValue(ShowRowGrandTotalHeaderProperty, value); } }
 		public bool ShowRowGrandTotals { get { return (bool)GetValue(ShowRowGrandTotalsProperty); } set { SetValue(ShowRowGrandTotalsProperty, value); } }
 		public bool ShowRowHeaders { get { return (bool)GetValue(ShowRowHeadersProperty); } set { SetValue(ShowRowHeadersProperty, value); } }
 		public bool ShowRowTotals { get { return (bool)GetValue(ShowRowTotalsProperty); } set { SetValue(ShowRowTotalsProperty, value); } }
 		public bool ShowTotalsForSingleValues { get { return (bool)GetValue(ShowTotalsForSingleValuesProperty); } set { SetValue(ShowTotalsForSingleValuesProperty, value); } }
-		public object SortBySummaryDefaultOrder { get { return (object)GetValue(SortBySummaryDefaultOrderProperty); } set { SetValue(SortBySummaryDefaultOrderProperty, value); } }
-		public object SummaryDataSourceFieldNaming { get { return (object)GetValue(SummaryDataSourceFieldNamingProperty); } set { SetValue(SummaryDataSourceFieldNamingProperty, value); } }
+		public object SortBySummaryDefaultOrder { get { return GetValue(SortBySummaryDefaultOrderProperty); } set { SetValue(SortBySummaryDefaultOrderProperty, value); } }
+		public object SummaryDataSourceFieldNaming { get { return GetValue(SummaryDataSourceFieldNamingProperty); } set { SetValue(SummaryDataSourceFieldNamingProperty, value); } }
 		public bool UseAsyncMode { get { return (bool)GetValue(UseAsyncModeProperty); } set { SetValue(UseAsyncModeProperty, value); } }
-		public object UseLightweightTemplates { get { return (object)GetValue(UseLightweightTemplatesProperty); } set { SetValue(UseLightweightTemplatesProperty, value); } }
-		public object ValueBackground { get { return (object)GetValue(ValueBackgroundProperty); } set { SetValue(ValueBackgroundProperty, value); } }
-		public object ValueForeground { get { return (object)GetValue(ValueForegroundProperty); } set { SetValue(ValueForegroundProperty, value); } }
-		public object ValueSelectedBackground { get { return (object)GetValue(ValueSelectedBackgroundProperty); } set { SetValue(ValueSelectedBackgroundProperty, value); } }
-		public object ValueSelectedForeground { get { return (object)GetValue(ValueSelectedForegroundProperty); } set { SetValue(ValueSelectedForegroundProperty, value); } }
-		public object ValueTotalBackground { get { return (object)GetValue(ValueTotalBackgroundProperty); } set { SetValue(ValueTotalBackgroundProperty, value); } }
-		public object ValueTotalForeground { get { return (object)GetValue(ValueTotalForegroundProperty); } set { SetValue(ValueTotalForegroundProperty, value); } }
-		public object ValueTotalSelectedBackground { get { return (object)GetValue(ValueTotalSelectedBackgroundProperty); } set { SetValue(ValueTotalSelectedBackgroundProperty, value); } }
-		public object ValueTotalSelectedForeground { get { return (object)GetValue(ValueTotalSelectedForegroundProperty); } set { SetValue(ValueTotalSelectedForegroundProperty, value); } }
+		public object UseLightweightTemplates { get { return GetValue(UseLightweightTemplatesProperty); } set { SetValue(UseLightweightTemplatesProperty, value); } }
+		public object ValueBackground { get { return GetValue(ValueBackgroundProperty); } set { SetValue(ValueBackgroundProperty, value); } }
+		public object ValueForeground { get { return GetValue(ValueForegroundProperty); } set { SetValue(ValueForegroundProperty, value); } }
+		public object ValueSelectedBackground { get { return GetValue(ValueSelectedBackgroundProperty); } set { SetValue(ValueSelectedBackgroundProperty, value); } }
+		public object ValueSelectedForeground { get { return GetValue(ValueSelectedForegroundProperty); } set { SetValue(ValueSelectedForegroundProperty, value); } }
+		public object ValueTotalBackground { get { return GetValue(ValueTotalBackgroundProperty); } set { SetValue(ValueTotalBackgroundProperty, value); } }
+		public object ValueTotalForeground { get { return GetValue(ValueTotalForegroundProperty); } set { SetValue(ValueTotalForegroundProperty, value); } }
+		public object ValueTotalSelectedBackground { get { return GetValue(ValueTotalSelectedBackgroundProperty); } set { SetValue(ValueTotalSelectedBackgroundProperty, value); } }
+		public object ValueTotalSelectedForeground { get { return GetValue(ValueTotalSelectedForegroundProperty); } set { SetValue(ValueTotalSelectedForegroundProperty, value); } }
 	}
 }
 namespace DevExpress.Xpf.Reports.UserDesigner.PivotGridDesigner {

@@ -116,7 +116,7 @@ namespace DevExpress.XtraBars.Ribbon {
         public RibbonPageCategory DefaultPageCategory {
             get {
                 var category = new RibbonPageCategory();
-                foreach(RibbonPage page in ((IEnumerable<RibbonPage>)Pages).Where(p => p.Category == null)) category.Pages.Add(page);
+                foreach(RibbonPage page in Pages.Where(p => p.Category == null)) category.Pages.Add(page);
                 return category;
             }
         }
@@ -124,8 +124,8 @@ namespace DevExpress.XtraBars.Ribbon {
         public RibbonPageCategory TotalPageCategory {
             get {
                 var category = new RibbonPageCategory();
-                foreach(RibbonPage page in ((IEnumerable<RibbonPage>)Pages).ToList()) category.Pages.Add(page);
-                if(MergedRibbon != null) foreach(RibbonPage page in ((IEnumerable<RibbonPage>)MergedRibbon.Pages).ToList()) category.Pages.Add(page);
+                foreach(RibbonPage page in Pages.ToList()) category.Pages.Add(page);
+                if(MergedRibbon != null) foreach(RibbonPage page in MergedRibbon.Pages.ToList()) category.Pages.Add(page);
                 return category;
             }
         }

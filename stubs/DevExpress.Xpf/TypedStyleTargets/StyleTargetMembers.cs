@@ -4,7 +4,7 @@ namespace DevExpress.Xpf.Diagram {
 		public bool CanAddItems { get { return (bool)GetValue(CanAddItemsProperty); } set { SetValue(CanAddItemsProperty, value); } }
 		public bool ClipItemsToBounds { get { return (bool)GetValue(ClipItemsToBoundsProperty); } set { SetValue(ClipItemsToBoundsProperty, value); } }
 		public global::System.Windows.Media.Brush ContentBackground { get { return (global::System.Windows.Media.Brush)GetValue(ContentBackgroundProperty); } set { SetValue(ContentBackgroundProperty, value); } }
-		public object DragMode { get { return (object)GetValue(DragModeProperty); } set { SetValue(DragModeProperty, value); } }
+		public object DragMode { get { return GetValue(DragModeProperty); } set { SetValue(DragModeProperty, value); } }
 		public string Header { get { return (string)GetValue(HeaderProperty); } set { SetValue(HeaderProperty, value); } }
 		public global::System.Windows.Thickness HeaderPadding { get { return (global::System.Windows.Thickness)GetValue(HeaderPaddingProperty); } set { SetValue(HeaderPaddingProperty, value); } }
 		public bool ItemsCanAttachConnectorBeginPoint { get { return (bool)GetValue(ItemsCanAttachConnectorBeginPointProperty); } set { SetValue(ItemsCanAttachConnectorBeginPointProperty, value); } }
@@ -19,11 +19,11 @@ namespace DevExpress.Xpf.Diagram {
 		public bool ItemsCanSelect { get { return (bool)GetValue(ItemsCanSelectProperty); } set { SetValue(ItemsCanSelectProperty, value); } }
 		public bool ItemsCanSnapToOtherItems { get { return (bool)GetValue(ItemsCanSnapToOtherItemsProperty); } set { SetValue(ItemsCanSnapToOtherItemsProperty, value); } }
 		public bool ItemsCanSnapToThisItem { get { return (bool)GetValue(ItemsCanSnapToThisItemProperty); } set { SetValue(ItemsCanSnapToThisItemProperty, value); } }
-		public object Shape { get { return (object)GetValue(ShapeProperty); } set { SetValue(ShapeProperty, value); } }
+		public object Shape { get { return GetValue(ShapeProperty); } set { SetValue(ShapeProperty, value); } }
 		public bool ShowHeader { get { return (bool)GetValue(ShowHeaderProperty); } set { SetValue(ShowHeaderProperty, value); } }
 	}
 	public partial class DiagramContainerBase {
-		public object AdjustBoundsBehavior { get { return (object)GetValue(AdjustBoundsBehaviorProperty); } set { SetValue(AdjustBoundsBehaviorProperty, value); } }
+		public object AdjustBoundsBehavior { get { return GetValue(AdjustBoundsBehaviorProperty); } set { SetValue(AdjustBoundsBehaviorProperty, value); } }
 		public bool IsSnapScope { get { return (bool)GetValue(IsSnapScopeProperty); } set { SetValue(IsSnapScopeProperty, value); } }
 	}
 }
