@@ -121,7 +121,7 @@ namespace DevExpress.ExpressApp {
         public string CurrentLanguage { get; private set; }
         protected virtual bool UseNestedObjectSpace(Frame sourceFrame, TargetWindow targetWindow, Type objectType) { return sourceFrame != null && targetWindow != TargetWindow.NewWindow; }
         protected virtual LogonController CreateLogonController() { return CreateController<LogonController>(); }
-        /// <summary>The controllers of the logon window: the logon controller and those that CreateCustomLogonWindowControllers adds.</summary>
+        /// <summary>The controllers of the logon window: the logon controller.</summary>
         protected virtual List<Controller> CreateLogonWindowControllers() {
             return new List<Controller> { CreateLogonController() };
         }
