@@ -171,7 +171,7 @@ namespace DevExpress.Web.Bootstrap {
         /// </summary>
         protected void CreateNestedControlCellContent(WebControl parent) {
             BootstrapLayoutItemNestedControlsContainer nestedControlsContainer = new BootstrapLayoutItemNestedControlsContainer(LayoutItem);
-            NestedControlCell = nestedControlsContainer as WebControl;
+            NestedControlCell = nestedControlsContainer;
             parent.Controls.Add(nestedControlsContainer);
 
             nestedControlsContainer.Controls.Add(LayoutItem.NestedControlContainer);
