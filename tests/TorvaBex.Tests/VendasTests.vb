@@ -108,6 +108,16 @@ Public Class VendasTests
         Assert.Equal("SUCO DE LARANJA", CStr(lida.Rows(0)("descricao_produto")))
     End Sub
 
+    ''' <summary>An attendant whose surname has an apostrophe: the item row is written with the name as registered.</summary>
+    <Fact>
+    Public Sub LancaItemDeAtendenteComApostrofo_GravaONome()
+        ambiente.Consulta("UPDATE gw_usuarios SET sobrenome=@p1 WHERE idloja=@p0", Loja, "D'ÁVILA")
+        LancaItem(ModuloSistema.BALCAO, 0, 1)
+        Dim linha = ambiente.Consulta("SELECT * FROM gw_vendas WHERE idloja=@p0 AND excluido=0", Loja).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("ANA D'ÁVILA", CStr(linha("nome_atendente")))
+        Assert.Equal(8.5, CDbl(linha("total")), 2)
+    End Sub
+
     ''' <summary>
     ''' On a table or a card the post validates the table/card first (MesaValidaMesaCartao), which reads the licence file
     ''' again: with none on this PC the post stops there and writes nothing.
