@@ -115,6 +115,30 @@ Public Class CaixaTests
         Assert.StartsWith("Arquivo de licença não foi encontrado!", erro.Message)
     End Sub
 
+    ''' <summary>A payment of a registered customer whose surname has an apostrophe: the till row takes the name as registered.</summary>
+    <Fact>
+    Public Sub RecebimentoDeClienteComApostrofo_GravaONomeNoCaixa()
+        ambiente.LimpaLoja(Loja, "gw_formas_recebimento", "gw_clientes")
+        ambiente.Consulta("INSERT INTO gw_formas_recebimento(idloja,descricao,tipo,excluido,plano1,plano2,plano3,plano4,banco,portal,posicao,pagamento_oline,gravar_ecf) " &
+                          "VALUES(@p0,'DINHEIRO','ESPECIE',0,'','','','','','0','1','0','0')", Loja)
+        Dim cliente = CInt(ambiente.Consulta("INSERT INTO gw_clientes(nome,sobrenome,nome_completo,numero_caixa,idloja,data_cadastro,data_alteracao,dddfixo,telefone,valortaxa,tipo_cliente," &
+                                             "excluido,desativado,endereco,numero,bairro,cidade,uf) VALUES('MARIA',@p0,@p1,@p2,@p3,NOW(),NOW(),'21','988887777',0,'FISICA',0,0," &
+                                             "'RUA DAS FLORES','10','CENTRO','NITEROI','RJ'); SELECT LAST_INSERT_ID()", "D'ÁVILA", "MARIA D'ÁVILA", NumeroCaixa, Loja).Rows(0)(0))
+        Dim vendas = VendaNoBalcao(1)
+        ' The post left a customer object of its own, which reads the licence file when it loads: here it holds the store's data.
+        AmbienteVendas.PreencheLicencas(vendas, Loja, NumeroCaixa)
+        vendas.Recebimento.IdCadastro = 0
+        vendas.Recebimento.Descricao = "DINHEIRO"
+        vendas.Recebimento.Tipo = "ESPECIE"
+        vendas.Recebimento.Valor = 5
+        vendas.Recebimento.CodigoCliente = cliente
+        vendas.GravaRecebimentoCaixa()
+        Dim pago = ambiente.Consulta("SELECT nome_cliente, codigo_cliente, valor FROM gw_caixa_detalha WHERE idloja=@p0 AND excluido=0", Loja).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("MARIA D'ÁVILA", CStr(pago("nome_cliente")))
+        Assert.Equal(cliente, CInt(pago("codigo_cliente")))
+        Assert.Equal(5.0, CDbl(pago("valor")), 2)
+    End Sub
+
     ''' <summary>The closing's figures of withdrawals, payments, courtesies and house-account sales of one opening.</summary>
     <Fact>
     Public Sub FechamentoDeCaixa_SomaRetiradasPagamentosCortesiasEPenduras()
