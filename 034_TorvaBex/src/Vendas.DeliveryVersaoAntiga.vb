@@ -4,6 +4,7 @@ Imports Newtonsoft.Json
 Imports RestSharp
 Imports Newtonsoft.Json.Linq
 Imports GwEnum
+Imports MySql.Data.MySqlClient
 
 Partial Public Class Vendas
 
@@ -64,11 +65,12 @@ Partial Public Class Vendas
 
             setor = Replace(LancamentoDados.SetorLancamentoPedido.ToString, "_", " ")
 
-            Dim sql = "insert into gw_pedidodelivery_local (idloja,numero_pedido_app,app_web,integracao_guid) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "','" & LancamentoDados.IdPedidoIdentificacao & "','" & setor & "','" & LancamentoDados.IntegracaoGuid & "')"
+            Dim sql = "insert into gw_pedidodelivery_local (idloja,numero_pedido_app,app_web,integracao_guid) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "',@numero_pedido_app,'" & setor & "',@integracao_guid)"
 
-            utilitarios.RealizaConecaoMysqlDataTable(sql, , "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
 
-            dt = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_pedidodelivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido_app='" & LancamentoDados.IdPedidoIdentificacao & "' and app_web='" & setor & "' and integracao_guid='" & LancamentoDados.IntegracaoGuid & "' order by id desc limit 0,1", , "", "evrafen")
+            dt = utilitarios.ExecutaConsulta("select id from gw_pedidodelivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido_app=@numero_pedido_app and app_web='" & setor & "' and integracao_guid=@integracao_guid order by id desc limit 0,1",
+                                             {New MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
 
             If dt.Rows.Count <= 0 Then
 
@@ -82,48 +84,48 @@ Partial Public Class Vendas
                 "numero_pedido_temp='" & LancamentoDados.NumeroPedido & "'," & _
                 "codigo_cliente='" & cadastro.Cliente.CodigoCliente & "'," & _
                 "codigo_produto='" & LancamentoDados.CodigoProduto & "'," & _
-                "descricao='" & cadastro.Produtos.DadosGerais.DescricaoProduto & "'," & _
+                "descricao=@descricao," & _
                 "qtd='" & utilitarios.FormataMoedaMysql(LancamentoDados.Quantidade, 4, True) & "'," & _
                 "total_produto='" & utilitarios.FormataMoedaMysql(LancamentoDados.Total, 2, True) & "'," & _
-                "obs_produto='" & utilitarios.TrataTextoSemAcentuacaoComLimitador(LancamentoDados.ObservacaoPedido, 499) & "'," & _
+                "obs_produto=@obs_produto," & _
                 "datahora_pedido='" & utilitarios.ObterDataHoraPadraoMysql & "'," & _
                 "data_pedido='" & utilitarios.ObterDataAtualPadraoMysql & "'," & _
                 "codigo_operador='" & LancamentoDados.CodigoAtendente & "'," & _
-                "nome_operador='" & LancamentoDados.NomeAtendente & "'," & _
+                "nome_operador=@nome_operador," & _
                 "numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "'," & _
                 "datahora_operacao='" & utilitarios.ObterDataHoraPadraoMysql & "'," & _
-                "ddd='" & cadastro.Cliente.DddAtivo & "'," & _
-                "telefone='" & cadastro.Cliente.TelefoneAtivo & "'," & _
+                "ddd=@ddd," & _
+                "telefone=@telefone," & _
                 "unitario='" & utilitarios.FormataMoedaMysql(LancamentoDados.PrecoVenda, 2, True) & "'," & _
                 "und_venda='" & cadastro.Produtos.DadosGerais.UnidadeVenda & "'," & _
-                "local_impressao='" & cadastro.Produtos.DadosGerais.LocalImpressao & "'," & _
-                "grupo='" & cadastro.Produtos.DadosGerais.Grupo & "'," & _
-                "subgrupo='" & cadastro.Produtos.DadosGerais.SubGrupo & "'," & _
+                "local_impressao=@local_impressao," & _
+                "grupo=@grupo," & _
+                "subgrupo=@subgrupo," & _
                 "qtd_pessoas='1',pedido_web=1," & _
                 "desconto='" & utilitarios.FormataMoedaMysql(LancamentoDados.Desconto, 2, True) & "'," & _
                 "acrescimo='" & utilitarios.FormataMoedaMysql(LancamentoDados.Acrescimo, 2, True) & "'," & _
-                "plano1='" & cadastro.Produtos.DadosGerais.PlanoContaVenda1 & "'," & _
-                "plano2='" & cadastro.Produtos.DadosGerais.PlanoContaVenda2 & "'," & _
-                "plano3='" & cadastro.Produtos.DadosGerais.PlanoContaVenda3 & "'," & _
-                "plano4='" & cadastro.Produtos.DadosGerais.PlanoContaVenda4 & "'," & _
+                "plano1=@plano1," & _
+                "plano2=@plano2," & _
+                "plano3=@plano3," & _
+                "plano4=@plano4," & _
                 "numero_controle='" & LancamentoDados.NumeroControleDelivery & "'," & _
                 "finalizado=1," & _
                 "subtotal='" & utilitarios.FormataMoedaMysql(LancamentoDados.SubTotal, 2, True) & "'," & _
-                "nome_cliente='" & cadastro.Cliente.NomeCompleto & "'," & _
-                "cpf_cnpj='" & LancamentoDados.CpfCnpj & "'," & _
+                "nome_cliente=@nome_cliente," & _
+                "cpf_cnpj=@cpf_cnpj," & _
                 "taxa_entrega='0'," & _
                 "setor_venda='" & setor & "'," & _
                 "app_web='" & setor & "'," & _
                 "cartao_pagamento_online='0'," & _
-                "cep='" & cadastro.Cliente.EnderecoAtivoCep & "'," & _
-                "endereco='" & cadastro.Cliente.EnderecoAtivoEndereco & "'," & _
-                "numero_end='" & cadastro.Cliente.EnderecoAtivoNumero & "'," & _
-                "complemento_endereco='" & cadastro.Cliente.EnderecoAtivoComplemento & "'," & _
-                "bairro='" & cadastro.Cliente.EnderecoAtivoBairro & "'," & _
-                "cidade='" & cadastro.Cliente.EnderecoAtivoCidade & "'," & _
-                "estado='" & cadastro.Cliente.EnderecoAtivoEstado & "'," & _
+                "cep=@cep," & _
+                "endereco=@endereco," & _
+                "numero_end=@numero_end," & _
+                "complemento_endereco=@complemento_endereco," & _
+                "bairro=@bairro," & _
+                "cidade=@cidade," & _
+                "estado=@estado," & _
                 "modulo='DELIVERY'," & _
-                "numero_portal='" & LancamentoDados.AppNumeroPedido & "'," & _
+                "numero_portal=@numero_portal," & _
                 "id_adicional_inteiro_master='" & id_adicional_inteiro_master & "'," & _
                 "id_adicional_inteiro_filho='" & id_adicional_inteiro_filho & "'," & _
                 "pizza='" & IIf(itemPizzaTag = True, 1, 0) & "'," & _
@@ -134,14 +136,21 @@ Partial Public Class Vendas
                 "combo='" & idComboPrincipal & "'," & _
                 "id_combo='" & idComboMontagem & "'," & _
                 "entregar_mesa='" & LancamentoDados.EntregarMesa & "'," & _
-                "local_pedido='" & LancamentoDados.LocalPedido & "'," & _
+                "local_pedido=@local_pedido," & _
                 "sequencia_app='" & LancamentoDados.NumeroSequenciaPedido & "'," & _
                 "integracao_id='" & LancamentoDados.IntegracaoId & "'," & _
                 "agendado=" & LancamentoDados.PedidoAgendado & "," & _
                 "datahora_preparo='" & utilitarios.FormataDataHoraMysql(LancamentoDados.InicioPreparoPedido) & "'" & _
                 " where id='" & dt.Rows(0)("id") & "'"
 
-            utilitarios.RealizaConecaoMysqlDataTable(sql, , "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@descricao", If(cadastro.Produtos.DadosGerais.DescricaoProduto, "")), New MySqlParameter("@obs_produto", If(utilitarios.TrataTextoSemAcentuacaoComLimitador(LancamentoDados.ObservacaoPedido, 499), "")), New MySqlParameter("@nome_operador", If(LancamentoDados.NomeAtendente, "")),
+                New MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")), New MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySqlParameter("@local_impressao", If(cadastro.Produtos.DadosGerais.LocalImpressao, "")),
+                New MySqlParameter("@grupo", If(cadastro.Produtos.DadosGerais.Grupo, "")), New MySqlParameter("@subgrupo", If(cadastro.Produtos.DadosGerais.SubGrupo, "")), New MySqlParameter("@plano1", If(cadastro.Produtos.DadosGerais.PlanoContaVenda1, "")),
+                New MySqlParameter("@plano2", If(cadastro.Produtos.DadosGerais.PlanoContaVenda2, "")), New MySqlParameter("@plano3", If(cadastro.Produtos.DadosGerais.PlanoContaVenda3, "")), New MySqlParameter("@plano4", If(cadastro.Produtos.DadosGerais.PlanoContaVenda4, "")),
+                New MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySqlParameter("@cpf_cnpj", If(LancamentoDados.CpfCnpj, "")), New MySqlParameter("@cep", If(cadastro.Cliente.EnderecoAtivoCep, "")),
+                New MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")), New MySqlParameter("@numero_end", If(cadastro.Cliente.EnderecoAtivoNumero, "")), New MySqlParameter("@complemento_endereco", If(cadastro.Cliente.EnderecoAtivoComplemento, "")),
+                New MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySqlParameter("@estado", If(cadastro.Cliente.EnderecoAtivoEstado, "")),
+                New MySqlParameter("@numero_portal", If(LancamentoDados.AppNumeroPedido, "")), New MySqlParameter("@local_pedido", If(LancamentoDados.LocalPedido, ""))}, "", "evrafen")
 
             Return True
 
@@ -204,16 +213,16 @@ Partial Public Class Vendas
 
             End If
 
-            utilitarios.RealizaConecaoMysqlDataTable("update gw_pagamento_delivery_local set " & _
+            utilitarios.ExecutaConsulta("update gw_pagamento_delivery_local set " & _
                  "cod_pag='" & 0 & "'," & _
                  "descricao_pag='" & "" & "'," & _
                  "troco='" & utilitarios.FormataMoedaMysql(recebimento.troco, 2, True) & "'," & _
                  "previsao_entrega='" & recebimento.previsao_entrega & "'," & _
                  "codigo_operador='" & recebimento.codigo_operador & "'," & _
-                 "nome_operador='" & recebimento.nome_operador & "'," & _
+                 "nome_operador=@nome_operador," & _
                  "numero_caixa='" & licenca.Cliente(0).DadosFiscais.NumeroCaixa & "'," & _
                  "tempo_entrega='" & recebimento.tempo_entrega & "'," & _
-                 "tipo_pag='" & recebimento.tipo_pag & "'," & _
+                 "tipo_pag=@tipo_pag," & _
                  "total_pedido='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "'," & _
                  "total_desconto='" & utilitarios.FormataMoedaMysql(recebimento.total_desconto, 2, True) & "'," & _
                  "total_geral='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "'," & _
@@ -228,34 +237,41 @@ Partial Public Class Vendas
                  "codigo_cliente='" & cadastro.Cliente.CodigoCliente & "'," & _
                  "idlojaentrega='" & licenca.Cliente(0).DadosFiscais.IdLoja & "'," & _
                   "numero_pedido_alterado='" & recebimento.numero_pedido & "'," & _
-                  "ddd='" & cadastro.Cliente.DddAtivo & "'," & _
-                  "telefone='" & cadastro.Cliente.TelefoneAtivo & "'," & _
+                  "ddd=@ddd," & _
+                  "telefone=@telefone," & _
                   "pedido_web=" & recebimento.pedido_web & "," & _
-                  "formaweb='" & recebimento.formaweb & "'," & _
-                  "obsweb='" & recebimento.obsweb & "'," & _
-                  "numero_portal_web='" & recebimento.numero_portal_web & "'," & _
-                  "nome_cliente='" & cadastro.Cliente.NomeCompleto & "'," & _
+                  "formaweb=@formaweb," & _
+                  "obsweb=@obsweb," & _
+                  "numero_portal_web=@numero_portal_web," & _
+                  "nome_cliente=@nome_cliente," & _
                   "numero_controle='" & recebimento.numero_controle & "'," & _
-                  "endereco='" & cadastro.Cliente.EnderecoAtivoEndereco & "'," & _
-                  "bairro='" & cadastro.Cliente.EnderecoAtivoBairro & "'," & _
-                  "cidade='" & cadastro.Cliente.EnderecoAtivoCidade & "',app_web='" & recebimento.app_web & "'," & _
+                  "endereco=@endereco," & _
+                  "bairro=@bairro," & _
+                  "cidade=@cidade,app_web='" & recebimento.app_web & "'," & _
                   "cartao_pagamento_online=" & recebimento.DadosCartaoCredito.cartao_pagamento_online & "," & _
-                  "cartao_nome='" & recebimento.DadosCartaoCredito.cartao_nome & "'," & _
-                  "cartao_validade='" & recebimento.DadosCartaoCredito.cartao_validade & "'," & _
+                  "cartao_nome=@cartao_nome," & _
+                  "cartao_validade=@cartao_validade," & _
                   "cartao_datahora='" & utilitarios.FormataDataHoraMysql(recebimento.DadosCartaoCredito.cartao_datahora) & "'," & _
                   "cartao_valor='" & utilitarios.FormataMoedaMysql(recebimento.DadosCartaoCredito.cartao_valor, 2, True) & "'," & _
-                  "cartao_ProofOfSale='" & recebimento.DadosCartaoCredito.cartao_ProofOfSale & "'," & _
-                  "cartao_Tid='" & recebimento.DadosCartaoCredito.cartao_Tid & "'," & _
-                  "cartao_AuthorizationCode='" & recebimento.DadosCartaoCredito.cartao_AuthorizationCode & "'," & _
-                  "cartao_PaymentId='" & recebimento.DadosCartaoCredito.cartao_PaymentId & "'," & _
-                  "cartao_ECI='" & recebimento.DadosCartaoCredito.cartao_ECI & "'," & _
-                  "cartao_Status='" & recebimento.DadosCartaoCredito.cartao_Status & "'," & _
-                  "cartao_ReturnCode='" & recebimento.DadosCartaoCredito.cartao_ReturnCode & "'," & _
-                  "cartao_ReturnMessage='" & recebimento.DadosCartaoCredito.cartao_ReturnMessage & "'," & _
-                  "cartao_operadora='" & recebimento.DadosCartaoCredito.cartao_operadora & "'," & _
-                  "cartao_numero='" & recebimento.DadosCartaoCredito.cartao_numero & "'," & _
+                  "cartao_ProofOfSale=@cartao_ProofOfSale," & _
+                  "cartao_Tid=@cartao_Tid," & _
+                  "cartao_AuthorizationCode=@cartao_AuthorizationCode," & _
+                  "cartao_PaymentId=@cartao_PaymentId," & _
+                  "cartao_ECI=@cartao_ECI," & _
+                  "cartao_Status=@cartao_Status," & _
+                  "cartao_ReturnCode=@cartao_ReturnCode," & _
+                  "cartao_ReturnMessage=@cartao_ReturnMessage," & _
+                  "cartao_operadora=@cartao_operadora," & _
+                  "cartao_numero=@cartao_numero," & _
                   "retira_balcao=" & recebimento.retira_balcao & _
-                  " where id='" & id & "'", , "", "evrafen")
+                  " where id='" & id & "'", {New MySqlParameter("@nome_operador", If(recebimento.nome_operador, "")), New MySqlParameter("@tipo_pag", If(recebimento.tipo_pag, "")), New MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")),
+                New MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySqlParameter("@formaweb", If(recebimento.formaweb, "")), New MySqlParameter("@obsweb", If(recebimento.obsweb, "")),
+                New MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, "")), New MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")),
+                New MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySqlParameter("@cartao_nome", If(recebimento.DadosCartaoCredito.cartao_nome, "")),
+                New MySqlParameter("@cartao_validade", If(recebimento.DadosCartaoCredito.cartao_validade, "")), New MySqlParameter("@cartao_ProofOfSale", If(recebimento.DadosCartaoCredito.cartao_ProofOfSale, "")), New MySqlParameter("@cartao_Tid", If(recebimento.DadosCartaoCredito.cartao_Tid, "")),
+                New MySqlParameter("@cartao_AuthorizationCode", If(recebimento.DadosCartaoCredito.cartao_AuthorizationCode, "")), New MySqlParameter("@cartao_PaymentId", If(recebimento.DadosCartaoCredito.cartao_PaymentId, "")), New MySqlParameter("@cartao_ECI", If(recebimento.DadosCartaoCredito.cartao_ECI, "")),
+                New MySqlParameter("@cartao_Status", If(recebimento.DadosCartaoCredito.cartao_Status, "")), New MySqlParameter("@cartao_ReturnCode", If(recebimento.DadosCartaoCredito.cartao_ReturnCode, "")), New MySqlParameter("@cartao_ReturnMessage", If(recebimento.DadosCartaoCredito.cartao_ReturnMessage, "")),
+                New MySqlParameter("@cartao_operadora", If(recebimento.DadosCartaoCredito.cartao_operadora, "")), New MySqlParameter("@cartao_numero", If(recebimento.DadosCartaoCredito.cartao_numero, ""))}, "", "evrafen")
 
             Return True
 
@@ -308,9 +324,9 @@ Partial Public Class Vendas
             End If
 
 
-            Dim sql = "update gw_recebimento_caixa set codigo_operador='9999',nome_operador='GW MONITOR',data_base='" & utilitarios.FormataDataMysql(Abertura.DataBaseMovimento) & "',datahora='" & utilitarios.ObterDataHoraPadraoMysql & "',cpf='" & recebimento.cpfCnpj & "',dinheiro='" & 0 & "',cheque=0,cartao='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',ticket=0,cortesia=0,pendura=0,total_recebimento='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',troco='" & utilitarios.FormataMoedaMysql(recebimento.troco, 2, True) & "',total_produto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',servico='" & utilitarios.FormataMoedaMysql(recebimento.taxa_entrega, 2, True) & "',desconto=0,liquido='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',numero_abertura='" & Abertura.NumeroFechamento & "',fechado=0,modulo='" & LancamentoDados.Modulo.ToString & "',periodo='" & Abertura.Periodo.ToString & "',codigo_atendente='9999',nome_atendente='GW MONITOR',dinheiro_bruto=0,cheque_bruto=0,cartao_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_recebimento_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_produto_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',liquido_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',codigo_cliente='" & recebimento.codigo_cliente & "',nome_cliente='" & recebimento.nome_operador & "',pedido_web=1,numero_portal_web='" & recebimento.numero_portal_web & "',app_web='" & recebimento.app_web & "',cartao_pagamento_online=1 where cupom='" & cupom & "'"
+            Dim sql = "update gw_recebimento_caixa set codigo_operador='9999',nome_operador='GW MONITOR',data_base='" & utilitarios.FormataDataMysql(Abertura.DataBaseMovimento) & "',datahora='" & utilitarios.ObterDataHoraPadraoMysql & "',cpf=@cpf,dinheiro='" & 0 & "',cheque=0,cartao='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',ticket=0,cortesia=0,pendura=0,total_recebimento='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',troco='" & utilitarios.FormataMoedaMysql(recebimento.troco, 2, True) & "',total_produto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',servico='" & utilitarios.FormataMoedaMysql(recebimento.taxa_entrega, 2, True) & "',desconto=0,liquido='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',numero_abertura='" & Abertura.NumeroFechamento & "',fechado=0,modulo='" & LancamentoDados.Modulo.ToString & "',periodo='" & Abertura.Periodo.ToString & "',codigo_atendente='9999',nome_atendente='GW MONITOR',dinheiro_bruto=0,cheque_bruto=0,cartao_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_recebimento_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_produto_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',liquido_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',codigo_cliente='" & recebimento.codigo_cliente & "',nome_cliente=@nome_cliente,pedido_web=1,numero_portal_web=@numero_portal_web,app_web='" & recebimento.app_web & "',cartao_pagamento_online=1 where cupom='" & cupom & "'"
 
-            utilitarios.RealizaConecaoMysqlDataTable(sql, , "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@cpf", If(recebimento.cpfCnpj, "")), New MySqlParameter("@nome_cliente", If(recebimento.nome_operador, "")), New MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, ""))}, "", "evrafen")
 
             Return True
 

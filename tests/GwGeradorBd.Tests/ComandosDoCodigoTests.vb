@@ -76,7 +76,7 @@ Public Class ComandosDoCodigoTests
     End Function
 
     ''' <summary>
-    ''' The SQL text of the statement around trecho: from the call or assignment that begins it (RealizaConecaoMysqlDataTable(,
+    ''' The SQL text of the statement around trecho: from the call or assignment that begins it (RealizaConecaoMysqlDataTable(, ExecutaConsulta(,
     ''' sql =, stg =), its operands joined by &amp; or + up to its end; a literal gives its text, String.Format its format with
     ''' each {n} a 0, an operand named in valores that value, any other operand a 0.
     ''' </summary>
@@ -84,7 +84,7 @@ Public Class ComandosDoCodigoTests
         Dim codigo As String = Texto(arquivo).Replace(vbCr, "")
         Dim posicao As Integer = codigo.IndexOf(trecho, StringComparison.Ordinal)
         Assert.True(posicao >= 0, trecho & " not found in " & arquivo)
-        Dim inicio = Regex.Matches(codigo.Substring(0, posicao + trecho.Length), "RealizaConecaoMysqlDataTable\(|\b(?:sql|stg) = ", RegexOptions.IgnoreCase).Cast(Of Match)().Last()
+        Dim inicio = Regex.Matches(codigo.Substring(0, posicao + trecho.Length), "RealizaConecaoMysqlDataTable\(|ExecutaConsulta\(|\b(?:sql|stg) = ", RegexOptions.IgnoreCase).Cast(Of Match)().Last()
         Dim i As Integer = inicio.Index + inicio.Length
         Dim operandos As New List(Of String)
         Dim atual As New StringBuilder

@@ -4,8 +4,8 @@ Imports Xunit
 ''' <summary>
 ''' An app order's payment in the old version (034 Vendas.DeliveryVersaoAntiga.vb DeliveryGravaPagamentoVersaoAntiga, which 040 calls for each
 ''' imported order) writes the card's holder, number, TID, authorisation code and status as text into gw_pagamento_delivery_local.
-''' Its statement, read from the file with those values (ComandosDoCodigoTests.Comando), runs as the code runs it (CytaRio's session
-''' mode) on a database that an earlier 043 made with those columns DECIMAL and the product's montagem as text with '' rows, after
+''' Its statement, read from the file (ComandosDoCodigoTests.Comando) with those values as its parameters, runs as the code runs it
+''' (CytaRio's session mode) on a database that an earlier 043 made with those columns DECIMAL and the product's montagem as text with '' rows, after
 ''' 043 runs again on it.
 ''' </summary>
 <Collection("BancoGerado")>
@@ -31,23 +31,27 @@ Public Class PedidoAppGuardaCartaoTests
         Dim id = BancoGerado.Executa("SELECT id FROM evrafen.gw_pagamento_delivery_local WHERE idloja=@p0", 966).Rows(0)(0).ToString()
         Dim cartao As New Dictionary(Of String, String) From {
             {"id", id},
-            {"recebimento.DadosCartaoCredito.cartao_nome", "MARIA S OLIVEIRA"},
-            {"recebimento.DadosCartaoCredito.cartao_numero", "516292******4417"},
-            {"recebimento.DadosCartaoCredito.cartao_Tid", "10069930690009F1A2B3"},
-            {"recebimento.DadosCartaoCredito.cartao_AuthorizationCode", "A7C31F"},
-            {"recebimento.DadosCartaoCredito.cartao_Status", "Authorized"}}
+            {"@cartao_nome", "MARIA D'ÁVILA"},
+            {"@cartao_numero", "516292******4417"},
+            {"@cartao_Tid", "10069930690009F1A2B3"},
+            {"@cartao_AuthorizationCode", "A7C31F"},
+            {"@cartao_Status", "Authorized"}}
         Using c As New MySqlConnection(BancoGerado.Conexao & ";database=evrafen")
             c.Open()
             For Each comando In {"SET SESSION sql_mode='NO_ENGINE_SUBSTITUTION'",
-                             ComandosDoCodigoTests.Comando("034_TorvaBex/src/Vendas.DeliveryVersaoAntiga.vb", """cartao_Status='""", cartao)}
+                             ComandosDoCodigoTests.Comando("034_TorvaBex/src/Vendas.DeliveryVersaoAntiga.vb", """cartao_Status=@cartao_Status,""", cartao)}
                 Using cmd As New MySqlCommand(comando, c)
+                    ' The statement's other parameters take a 0, as Comando gives its other operands.
+                    For Each nome In Text.RegularExpressions.Regex.Matches(comando, "@\w+").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Value).Distinct()
+                        cmd.Parameters.AddWithValue(nome, If(cartao.ContainsKey(nome), cartao(nome), "0"))
+                    Next
                     cmd.ExecuteNonQuery()
                 End Using
             Next
         End Using
 
         Dim linha = BancoGerado.Executa("SELECT cartao_nome, cartao_numero, cartao_tid, cartao_authorizationcode, cartao_status FROM evrafen.gw_pagamento_delivery_local WHERE id=@p0", id).Rows(0)
-        Assert.Equal({"MARIA S OLIVEIRA", "516292******4417", "10069930690009F1A2B3", "A7C31F", "Authorized"}, linha.ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Assert.Equal({"MARIA D'ÁVILA", "516292******4417", "10069930690009F1A2B3", "A7C31F", "Authorized"}, linha.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
 End Class
