@@ -4,7 +4,6 @@ Imports Newtonsoft.Json
 Imports RestSharp
 Imports Newtonsoft.Json.Linq
 Imports GwEnum
-Imports MySql.Data.MySqlClient
 
 Partial Public Class Vendas
 
@@ -67,10 +66,10 @@ Partial Public Class Vendas
 
             Dim sql = "insert into gw_pedidodelivery_local (idloja,numero_pedido_app,app_web,integracao_guid) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "',@numero_pedido_app,'" & setor & "',@integracao_guid)"
 
-            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySql.Data.MySqlClient.MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySql.Data.MySqlClient.MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
 
             dt = utilitarios.ExecutaConsulta("select id from gw_pedidodelivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido_app=@numero_pedido_app and app_web='" & setor & "' and integracao_guid=@integracao_guid order by id desc limit 0,1",
-                                             {New MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
+                                             {New MySql.Data.MySqlClient.MySqlParameter("@numero_pedido_app", If(LancamentoDados.IdPedidoIdentificacao, "")), New MySql.Data.MySqlClient.MySqlParameter("@integracao_guid", If(LancamentoDados.IntegracaoGuid, ""))}, "", "evrafen")
 
             If dt.Rows.Count <= 0 Then
 
@@ -143,14 +142,14 @@ Partial Public Class Vendas
                 "datahora_preparo='" & utilitarios.FormataDataHoraMysql(LancamentoDados.InicioPreparoPedido) & "'" & _
                 " where id='" & dt.Rows(0)("id") & "'"
 
-            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@descricao", If(cadastro.Produtos.DadosGerais.DescricaoProduto, "")), New MySqlParameter("@obs_produto", If(utilitarios.TrataTextoSemAcentuacaoComLimitador(LancamentoDados.ObservacaoPedido, 499), "")), New MySqlParameter("@nome_operador", If(LancamentoDados.NomeAtendente, "")),
-                New MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")), New MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySqlParameter("@local_impressao", If(cadastro.Produtos.DadosGerais.LocalImpressao, "")),
-                New MySqlParameter("@grupo", If(cadastro.Produtos.DadosGerais.Grupo, "")), New MySqlParameter("@subgrupo", If(cadastro.Produtos.DadosGerais.SubGrupo, "")), New MySqlParameter("@plano1", If(cadastro.Produtos.DadosGerais.PlanoContaVenda1, "")),
-                New MySqlParameter("@plano2", If(cadastro.Produtos.DadosGerais.PlanoContaVenda2, "")), New MySqlParameter("@plano3", If(cadastro.Produtos.DadosGerais.PlanoContaVenda3, "")), New MySqlParameter("@plano4", If(cadastro.Produtos.DadosGerais.PlanoContaVenda4, "")),
-                New MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySqlParameter("@cpf_cnpj", If(LancamentoDados.CpfCnpj, "")), New MySqlParameter("@cep", If(cadastro.Cliente.EnderecoAtivoCep, "")),
-                New MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")), New MySqlParameter("@numero_end", If(cadastro.Cliente.EnderecoAtivoNumero, "")), New MySqlParameter("@complemento_endereco", If(cadastro.Cliente.EnderecoAtivoComplemento, "")),
-                New MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySqlParameter("@estado", If(cadastro.Cliente.EnderecoAtivoEstado, "")),
-                New MySqlParameter("@numero_portal", If(LancamentoDados.AppNumeroPedido, "")), New MySqlParameter("@local_pedido", If(LancamentoDados.LocalPedido, ""))}, "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySql.Data.MySqlClient.MySqlParameter("@descricao", If(cadastro.Produtos.DadosGerais.DescricaoProduto, "")), New MySql.Data.MySqlClient.MySqlParameter("@obs_produto", If(utilitarios.TrataTextoSemAcentuacaoComLimitador(LancamentoDados.ObservacaoPedido, 499), "")), New MySql.Data.MySqlClient.MySqlParameter("@nome_operador", If(LancamentoDados.NomeAtendente, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")), New MySql.Data.MySqlClient.MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySql.Data.MySqlClient.MySqlParameter("@local_impressao", If(cadastro.Produtos.DadosGerais.LocalImpressao, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@grupo", If(cadastro.Produtos.DadosGerais.Grupo, "")), New MySql.Data.MySqlClient.MySqlParameter("@subgrupo", If(cadastro.Produtos.DadosGerais.SubGrupo, "")), New MySql.Data.MySqlClient.MySqlParameter("@plano1", If(cadastro.Produtos.DadosGerais.PlanoContaVenda1, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@plano2", If(cadastro.Produtos.DadosGerais.PlanoContaVenda2, "")), New MySql.Data.MySqlClient.MySqlParameter("@plano3", If(cadastro.Produtos.DadosGerais.PlanoContaVenda3, "")), New MySql.Data.MySqlClient.MySqlParameter("@plano4", If(cadastro.Produtos.DadosGerais.PlanoContaVenda4, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySql.Data.MySqlClient.MySqlParameter("@cpf_cnpj", If(LancamentoDados.CpfCnpj, "")), New MySql.Data.MySqlClient.MySqlParameter("@cep", If(cadastro.Cliente.EnderecoAtivoCep, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")), New MySql.Data.MySqlClient.MySqlParameter("@numero_end", If(cadastro.Cliente.EnderecoAtivoNumero, "")), New MySql.Data.MySqlClient.MySqlParameter("@complemento_endereco", If(cadastro.Cliente.EnderecoAtivoComplemento, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySql.Data.MySqlClient.MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySql.Data.MySqlClient.MySqlParameter("@estado", If(cadastro.Cliente.EnderecoAtivoEstado, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@numero_portal", If(LancamentoDados.AppNumeroPedido, "")), New MySql.Data.MySqlClient.MySqlParameter("@local_pedido", If(LancamentoDados.LocalPedido, ""))}, "", "evrafen")
 
             Return True
 
@@ -264,14 +263,14 @@ Partial Public Class Vendas
                   "cartao_operadora=@cartao_operadora," & _
                   "cartao_numero=@cartao_numero," & _
                   "retira_balcao=" & recebimento.retira_balcao & _
-                  " where id='" & id & "'", {New MySqlParameter("@nome_operador", If(recebimento.nome_operador, "")), New MySqlParameter("@tipo_pag", If(recebimento.tipo_pag, "")), New MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")),
-                New MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySqlParameter("@formaweb", If(recebimento.formaweb, "")), New MySqlParameter("@obsweb", If(recebimento.obsweb, "")),
-                New MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, "")), New MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")),
-                New MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySqlParameter("@cartao_nome", If(recebimento.DadosCartaoCredito.cartao_nome, "")),
-                New MySqlParameter("@cartao_validade", If(recebimento.DadosCartaoCredito.cartao_validade, "")), New MySqlParameter("@cartao_ProofOfSale", If(recebimento.DadosCartaoCredito.cartao_ProofOfSale, "")), New MySqlParameter("@cartao_Tid", If(recebimento.DadosCartaoCredito.cartao_Tid, "")),
-                New MySqlParameter("@cartao_AuthorizationCode", If(recebimento.DadosCartaoCredito.cartao_AuthorizationCode, "")), New MySqlParameter("@cartao_PaymentId", If(recebimento.DadosCartaoCredito.cartao_PaymentId, "")), New MySqlParameter("@cartao_ECI", If(recebimento.DadosCartaoCredito.cartao_ECI, "")),
-                New MySqlParameter("@cartao_Status", If(recebimento.DadosCartaoCredito.cartao_Status, "")), New MySqlParameter("@cartao_ReturnCode", If(recebimento.DadosCartaoCredito.cartao_ReturnCode, "")), New MySqlParameter("@cartao_ReturnMessage", If(recebimento.DadosCartaoCredito.cartao_ReturnMessage, "")),
-                New MySqlParameter("@cartao_operadora", If(recebimento.DadosCartaoCredito.cartao_operadora, "")), New MySqlParameter("@cartao_numero", If(recebimento.DadosCartaoCredito.cartao_numero, ""))}, "", "evrafen")
+                  " where id='" & id & "'", {New MySql.Data.MySqlClient.MySqlParameter("@nome_operador", If(recebimento.nome_operador, "")), New MySql.Data.MySqlClient.MySqlParameter("@tipo_pag", If(recebimento.tipo_pag, "")), New MySql.Data.MySqlClient.MySqlParameter("@ddd", If(cadastro.Cliente.DddAtivo, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@telefone", If(cadastro.Cliente.TelefoneAtivo, "")), New MySql.Data.MySqlClient.MySqlParameter("@formaweb", If(recebimento.formaweb, "")), New MySql.Data.MySqlClient.MySqlParameter("@obsweb", If(recebimento.obsweb, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, "")), New MySql.Data.MySqlClient.MySqlParameter("@nome_cliente", If(cadastro.Cliente.NomeCompleto, "")), New MySql.Data.MySqlClient.MySqlParameter("@endereco", If(cadastro.Cliente.EnderecoAtivoEndereco, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@bairro", If(cadastro.Cliente.EnderecoAtivoBairro, "")), New MySql.Data.MySqlClient.MySqlParameter("@cidade", If(cadastro.Cliente.EnderecoAtivoCidade, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_nome", If(recebimento.DadosCartaoCredito.cartao_nome, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@cartao_validade", If(recebimento.DadosCartaoCredito.cartao_validade, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_ProofOfSale", If(recebimento.DadosCartaoCredito.cartao_ProofOfSale, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_Tid", If(recebimento.DadosCartaoCredito.cartao_Tid, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@cartao_AuthorizationCode", If(recebimento.DadosCartaoCredito.cartao_AuthorizationCode, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_PaymentId", If(recebimento.DadosCartaoCredito.cartao_PaymentId, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_ECI", If(recebimento.DadosCartaoCredito.cartao_ECI, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@cartao_Status", If(recebimento.DadosCartaoCredito.cartao_Status, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_ReturnCode", If(recebimento.DadosCartaoCredito.cartao_ReturnCode, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_ReturnMessage", If(recebimento.DadosCartaoCredito.cartao_ReturnMessage, "")),
+                New MySql.Data.MySqlClient.MySqlParameter("@cartao_operadora", If(recebimento.DadosCartaoCredito.cartao_operadora, "")), New MySql.Data.MySqlClient.MySqlParameter("@cartao_numero", If(recebimento.DadosCartaoCredito.cartao_numero, ""))}, "", "evrafen")
 
             Return True
 
@@ -326,7 +325,7 @@ Partial Public Class Vendas
 
             Dim sql = "update gw_recebimento_caixa set codigo_operador='9999',nome_operador='GW MONITOR',data_base='" & utilitarios.FormataDataMysql(Abertura.DataBaseMovimento) & "',datahora='" & utilitarios.ObterDataHoraPadraoMysql & "',cpf=@cpf,dinheiro='" & 0 & "',cheque=0,cartao='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',ticket=0,cortesia=0,pendura=0,total_recebimento='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',troco='" & utilitarios.FormataMoedaMysql(recebimento.troco, 2, True) & "',total_produto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',servico='" & utilitarios.FormataMoedaMysql(recebimento.taxa_entrega, 2, True) & "',desconto=0,liquido='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',numero_abertura='" & Abertura.NumeroFechamento & "',fechado=0,modulo='" & LancamentoDados.Modulo.ToString & "',periodo='" & Abertura.Periodo.ToString & "',codigo_atendente='9999',nome_atendente='GW MONITOR',dinheiro_bruto=0,cheque_bruto=0,cartao_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_recebimento_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',total_produto_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_pedido, 2, True) & "',liquido_bruto='" & utilitarios.FormataMoedaMysql(recebimento.total_geral, 2, True) & "',codigo_cliente='" & recebimento.codigo_cliente & "',nome_cliente=@nome_cliente,pedido_web=1,numero_portal_web=@numero_portal_web,app_web='" & recebimento.app_web & "',cartao_pagamento_online=1 where cupom='" & cupom & "'"
 
-            utilitarios.ExecutaConsulta(sql, {New MySqlParameter("@cpf", If(recebimento.cpfCnpj, "")), New MySqlParameter("@nome_cliente", If(recebimento.nome_operador, "")), New MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, ""))}, "", "evrafen")
+            utilitarios.ExecutaConsulta(sql, {New MySql.Data.MySqlClient.MySqlParameter("@cpf", If(recebimento.cpfCnpj, "")), New MySql.Data.MySqlClient.MySqlParameter("@nome_cliente", If(recebimento.nome_operador, "")), New MySql.Data.MySqlClient.MySqlParameter("@numero_portal_web", If(recebimento.numero_portal_web, ""))}, "", "evrafen")
 
             Return True
 
