@@ -92,9 +92,13 @@ Partial Public Class frm_delivery_finaliza_pedido
             ' failure does not leave it locked.
             Me.Enabled = False
 
-            ' This removes every launched payment, not just the focused one. The focused row only
-            ' has to exist.
+            ' This removes every launched payment, not just the focused one (a voucher only once
+            ' the loyalty service reverses it). The focused row only has to exist.
             For i As Integer = 0 To tvLancados.RowCount - 1 Step 1
+                If tvLancados.GetRowCellValue(i, "tipo").ToString = "VOUCHER" Then
+                    ExcluirPagamentoVoucher(tvLancados.GetRowCellValue(i, "id").ToString)
+                    If Not voucherEstornado Then Continue For
+                End If
                 Call mdl_formularios.vendasFuncoes.ExcluiFormaPagamentoLancada(CInt(tvLancados.GetRowCellValue(i, "id").ToString))
             Next
 

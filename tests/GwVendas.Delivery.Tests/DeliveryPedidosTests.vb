@@ -343,6 +343,77 @@ Public Class DeliveryPedidosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The finish screen of order 7005 with a voucher of 10,00 of the loyalty app (stubs/FidelidadeServidor) redeemed as its
+    ''' payment, as in the test above: the voucher's debit in gw_fidelidade and its payment row; app is already [URLS] FIDELIDADE.
+    ''' </summary>
+    Private Function TelaComVoucherPago(app As FidelidadeServidor.Servidor) As frm_delivery_finaliza_pedido
+        Dim fidelidade As New GwFidelidadeDll.Classes.Cls_fidelidade
+        Assert.True(fidelidade.CadastrarCliente(New GwFidelidadeDll.Models.GwClienteModel With {.idLoja = Loja, .NomeCliente = "MARIA SOUZA", .CpfCnpj = "529.982.247-25",
+                                                .DDD = "21", .Telefone = "988887777", .Endereco = "RUA DAS FLORES, 10, "}, True), fidelidade.gwResponseJson.mensagem)
+        Assert.True(fidelidade.AdicionarCredito(New GwFidelidadeDll.Models.GwClienteModel, New GwOffice.Models.gw_fidelidade With {
+                                                .idloja = Loja, .cpf_cnpj_cliente = "52998224725", .valor_compra = 150D, .numero_pedido = 7004}))
+        Dim voucher = app.EmiteVoucher("52998224725", 10D)
+        Dim form = TelaFinalizacao(0D)
+        ambiente.Banco.Consulta("UPDATE gw_formas_recebimento SET plano1='',plano2='',plano3='',plano4='',banco='',portal='0',pagamento_oline='0',gravar_ecf='0' WHERE idloja=@p0", Loja)
+        form.tvPagamentos.FocusedRowHandle = 1
+        form.txtVoucher.Text = voucher.NumVoucher
+        form.ValidarVoucher()
+        Assert.Equal("-35,00", form.lblTroco.Text)
+        Assert.Equal(0, CInt(Coluna("SELECT excluido FROM gw_fidelidade WHERE idloja=@p0 AND tipo_operacao='DEBITO' AND numero_voucher=@p1", Loja, voucher.NumVoucher)))
+        ambiente.SemErros()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Removing the voucher payment while its reversal fails (gw_fidelidade out of reach: the database's own error) shows that
+    ''' error and keeps the payment: its removal (which re-reads the licence file) is not reached.
+    ''' </summary>
+    <Fact>
+    Public Sub VoucherSemEstorno_PagamentoNaoEExcluido()
+        Dim utilitarios As New CytaRio.Funcoes
+        Using app As New FidelidadeServidor.Servidor(0, 10D)
+            utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", app.Url)
+            Try
+                Dim form = TelaComVoucherPago(app)
+                form.tvLancados.FocusedRowHandle = 0
+                ambiente.Banco.Consulta("RENAME TABLE gw_fidelidade TO gw_fidelidade_fora")
+                Try
+                    form.DeletaFormaPagamentoLancada()
+                Finally
+                    ambiente.Banco.Consulta("RENAME TABLE gw_fidelidade_fora TO gw_fidelidade")
+                End Try
+                Assert.Contains(mensagens.Textos, Function(t) t.Contains("Você deseja realmente excluir este lançamento?"))
+                Assert.Contains(mensagens.Textos, Function(t) t.Contains("gw_fidelidade"))
+                ambiente.SemErros()
+            Finally
+                utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", "")
+                ambiente.Banco.Consulta("DELETE FROM gw_fidelidade WHERE idloja=@p0", Loja)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Novo (F3) with the voucher payment launched reverses the voucher with the loyalty service (its debit deleted) before the
+    ''' payment's removal, which re-reads the licence file and refuses.
+    ''' </summary>
+    <Fact>
+    Public Sub NovoComVoucherPago_EstornaOVoucher()
+        Dim utilitarios As New CytaRio.Funcoes
+        Using app As New FidelidadeServidor.Servidor(0, 10D)
+            utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", app.Url)
+            Try
+                Dim form = TelaComVoucherPago(app)
+                form.CancelaPagamentoLancado()
+                Assert.Equal(1, CInt(Coluna("SELECT excluido FROM gw_fidelidade WHERE idloja=@p0 AND tipo_operacao='DEBITO'", Loja)))
+                Assert.Contains(SemLicenca, ambiente.ErrosGravados())
+            Finally
+                utilitarios.GravaArquivoINI("", "URLS", "FIDELIDADE", "")
+                ambiente.Banco.Consulta("DELETE FROM gw_fidelidade WHERE idloja=@p0", Loja)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Finish of an order not paid: the amount still owed is shown and the code's own "Lançamento pendente!"; nothing is asked or finished.</summary>
     <Fact>
     Public Sub FinalizacaoSemPagamento_DaLancamentoPendente()
