@@ -88,6 +88,33 @@ Public Class DeliveryTests
         Assert.Contains("DeliveryVerificaQuantosPedidosTemPendente", ambiente.ErrosGravados())
     End Sub
 
+    ''' <summary>
+    ''' New customer (F3) on the list of the two customers of a phone: the registration screen opens with the phone and is
+    ''' closed; the list is searched again by that phone and still shows both.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaDoTelefone_NovoClienteRecarregaPeloTelefone()
+        ambiente.InsereCliente("21", "955554444", "PEDRO", "ALVES", 5D)
+        ambiente.InsereCliente("21", "955554444", "LUCIA", "ALVES", 5D)
+        Dim tela = ambiente.TelaDelivery()
+        tela.txtTelefone.Text = "955554444"
+        Dim antes = 0, depois = 0
+        Using cadastro As New OperaJanela(Of frm_cadastro_cliente)(Sub(c) c.Fechar())
+            Using janela As New OperaJanela(Of frm_clientes_listagem)(Sub(f)
+                                                                          antes = f.tvClientes.RowCount
+                                                                          f.NovaCadastroCliente()
+                                                                          depois = f.tvClientes.RowCount
+                                                                          f.Fechar()
+                                                                      End Sub)
+                Assert.False(tela.ChecagemInicialFormulario())
+                Assert.True(janela.Executou)
+            End Using
+            Assert.True(cadastro.Executou)
+        End Using
+        Assert.Equal({2, 2}, {antes, depois})
+        ambiente.SemErros()
+    End Sub
+
     ''' <summary>The customer search screen (frm_pesquisa_cliente): by name and by phone it lists the matching customers; confirming one makes him the active customer.</summary>
     <Fact>
     Public Sub PesquisaDeCliente_PorNomeEPorTelefone()
@@ -234,6 +261,40 @@ Public Class DeliveryTests
         form.txtCep.Text = "2420"
         Assert.False(form.ValidaCampos())
         Assert.Contains(mensagens.Textos, Function(t) t.Contains("Cep inválido!"))
+    End Sub
+
+    ''' <summary>
+    ''' The fee by distance (bands in km): a customer 850 m away, as the map look-up writes a distance under one kilometre, takes
+    ''' the band up to 2 km (5,00).
+    ''' </summary>
+    <Fact>
+    Public Sub TaxaPorKilometragem_DistanciaEmMetros_FaixaDoQuilometro()
+        ambiente.Banco.Consulta("DELETE FROM gw_config_delivery_km WHERE idloja=@p0", Loja)
+        ambiente.Banco.Consulta("INSERT INTO gw_config_delivery_km(idloja,excluido,km_inicio,km_final,valor) VALUES(@p0,0,0,2,5),(@p0,0,2,10,9)", Loja)
+        Try
+            Dim form = CadastroPreenchido("Joana Prado")
+            form.txtTaxa.Text = ""
+            form.lblDistancia.Text = "850 m"
+            Assert.True(form.ObtemTaxaPorKilometragem())
+            Assert.Equal("5,00", form.txtTaxa.Text)
+            ambiente.SemErros()
+            form.Dispose()
+        Finally
+            ambiente.Banco.Consulta("DELETE FROM gw_config_delivery_km WHERE idloja=@p0", Loja)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Commissions (its menu key) while the customer's order 7001 is being entered: the code's own "Finalize a venda primeiro!",
+    ''' and the order stays on the screen (no new sale).
+    ''' </summary>
+    <Fact>
+    Public Sub ComissoesComPedidoAberto_PedeParaFinalizar()
+        Dim tela = TelaComPedido()
+        tela.Comissoes()
+        Assert.Contains(mensagens.Textos, Function(t) t.Contains("Finalize a venda primeiro!"))
+        Assert.Equal(7001L, CLng(mdl_formularios.vendasFuncoes.LancamentoDados.NumeroPedido))
+        ambiente.SemErros()
     End Sub
 
     ''' <summary>The calendar's day window lists the delivery orders due that day only (one line an item), not other days'.</summary>
