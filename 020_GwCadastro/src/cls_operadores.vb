@@ -1916,12 +1916,12 @@ Public Class cls_operadores
                 Throw New Exception("Operador sem permissão para gravar!")
             End If
 
-            utilitarios.RealizaConecaoMysqlDataTable("UPDATE gw_usuarios SET senha='" & _senhaOperadorCadastrado &
-                                                     "',codigo_operador='" & _codigoOperadorLogado &
-                                                     "',nome_operador='" & _nomeCompleto &
-                                                     "',numero_caixa='" & _numeroDoCaixa &
-                                                     "',data_atualizacao='" & utilitarios.ObterDataHoraPadraoMysql() &
-                                                     "',pendente_exportacao=1 WHERE idloja='" & _idLoja & "' AND codigo='" & _codigoOperador & "'", TipoConexaoBancoDados.Local, "", "evrafen")
+            utilitarios.ExecutaConsulta("UPDATE gw_usuarios SET senha=@senha,codigo_operador=@operador,nome_operador=@nome,numero_caixa=@caixa,data_atualizacao=@data" &
+                                        ",pendente_exportacao=1 WHERE idloja=@loja AND codigo=@codigo",
+                                        {New MySql.Data.MySqlClient.MySqlParameter("@senha", _senhaOperadorCadastrado), New MySql.Data.MySqlClient.MySqlParameter("@operador", _codigoOperadorLogado),
+                                         New MySql.Data.MySqlClient.MySqlParameter("@nome", _nomeCompleto), New MySql.Data.MySqlClient.MySqlParameter("@caixa", CStr(_numeroDoCaixa)),
+                                         New MySql.Data.MySqlClient.MySqlParameter("@data", utilitarios.ObterDataHoraPadraoMysql()), New MySql.Data.MySqlClient.MySqlParameter("@loja", CStr(_idLoja)),
+                                         New MySql.Data.MySqlClient.MySqlParameter("@codigo", CStr(_codigoOperador))}, "", "evrafen")
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -1956,7 +1956,6 @@ Public Class cls_operadores
             Dim dtb As New DataTable
 
             _codigoOperador = Replace(_codigoOperador, "'", "")
-            _senhaOperador = Replace(_senhaOperador, "'", "")
 
             licenca.GerarSenhaMaster()
 
@@ -1971,10 +1970,9 @@ Public Class cls_operadores
                 _usuarioMasterAtivo = False
             End If
 
-            dtb = utilitarios.RealizaConecaoMysqlDataTable("select perfil,nome,sobrenome from gw_usuarios where excluido=0 and idloja='" &
-                                                           _idLoja & "' and senha='" &
-                                                           _senhaOperador & "' and codigo='" &
-                                                           _codigoOperador & "' and desabilitado=0", TipoConexaoBancoDados.Local, "", "evrafen")
+            dtb = utilitarios.ExecutaConsulta("select perfil,nome,sobrenome from gw_usuarios where excluido=0 and idloja=@loja and senha=@senha and codigo=@codigo and desabilitado=0",
+                                              {New MySql.Data.MySqlClient.MySqlParameter("@loja", CStr(_idLoja)), New MySql.Data.MySqlClient.MySqlParameter("@senha", _senhaOperador),
+                                               New MySql.Data.MySqlClient.MySqlParameter("@codigo", CStr(_codigoOperador))}, "", "evrafen")
             If dtb.Rows.Count > 0 Then
 
                 _perfil = dtb.Rows(0)("perfil")

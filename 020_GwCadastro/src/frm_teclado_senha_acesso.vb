@@ -249,7 +249,6 @@ Public Class frm_teclado_senha_acesso
         Try
             ' Replace aplicado para retirar qualquer caracter inserido que vá prejudicar o sistema do ACBr
             txtCodigo.Text = Replace(txtCodigo.Text, "'", "")
-            txtSenha.Text = Replace(txtSenha.Text, "'", "")
             If setorLogin = SetorTecladoLogin.CODIGO Then
                 txtSenha.Focus()
             Else

@@ -45,6 +45,18 @@ Public Class OperadorTests
     End Sub
 
     <Fact>
+    Public Sub SenhaComApostrofoEGravadaEEntra()
+        Dim operador = NovoOperador()
+        operador.GravarOperador()
+        operador.SenhaOperadorCadastrado = "d'agua1"
+        operador.AlterarSenhaUsuario()
+
+        Assert.Equal("d'agua1", ambiente.Consulta("SELECT senha FROM gw_usuarios WHERE idloja=@p0 AND codigo=31", Loja).Rows(0)(0))
+        Dim acesso As New GwCadastro.cls_operadores With {.IdLoja = Loja, .CodigoOperador = 31, .SenhaOperador = "d'agua1", .SetorPermissao = DescricaoPerfilEnum.ALTERAR_SENHA}
+        Assert.True(acesso.ValidacaoAcesso())
+    End Sub
+
+    <Fact>
     Public Sub EdicaoSemDireitoDeEditarERecusada()
         Dim operador = NovoOperador()
         operador.GravarOperador()
