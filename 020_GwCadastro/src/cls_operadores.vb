@@ -875,10 +875,10 @@ Public Class cls_operadores
                 If VerificaPerfil() = True Then
                     If _perfilVisualizar = True Then
                         If deletado = False Then
-                            resposta = utilitarios.WebService("http://servidor.example/app/login.php?codigoOperador=" & dtb.Rows(i)("codigo") &
-                                                          "&nomeOperador=" & dtb.Rows(i)("nome") & "&sobreNomeOperador=" & dtb.Rows(i)("sobrenome") &
-                                                          "&senha=" & dtb.Rows(i)("senha") & "&acao=EXCLUIR&empresaMaster=" & empresaMasterID &
-                                                          "&empresaFilial=" & empresaFilialID, requisicao, 0, False)
+                            resposta = utilitarios.WebService("http://servidor.example/app/login.php?codigoOperador=" & Uri.EscapeDataString(dtb.Rows(i)("codigo").ToString()) &
+                                                          "&nomeOperador=" & Uri.EscapeDataString(dtb.Rows(i)("nome").ToString()) & "&sobreNomeOperador=" & Uri.EscapeDataString(dtb.Rows(i)("sobrenome").ToString()) &
+                                                          "&senha=" & Uri.EscapeDataString(dtb.Rows(i)("senha").ToString()) & "&acao=EXCLUIR&empresaMaster=" & Uri.EscapeDataString(empresaMasterID) &
+                                                          "&empresaFilial=" & Uri.EscapeDataString(empresaFilialID), requisicao, 0, False)
 
                             If resposta.StatusCode <> Net.HttpStatusCode.OK Then
                                 Throw New Exception(resposta.Content)
@@ -889,10 +889,10 @@ Public Class cls_operadores
 
                         operadorID = dtb.Rows(i)("codigo") & "|" & dtb.Rows(i)("nome") & "|" & dtb.Rows(i)("sobrenome")
 
-                        resposta = utilitarios.WebService("http://servidor.example/app/login.php?codigoOperador=" & dtb.Rows(i)("codigo") &
-                                                          "&nomeOperador=" & dtb.Rows(i)("nome") & "&sobreNomeOperador=" & dtb.Rows(i)("sobrenome") &
-                                                          "&senha=" & dtb.Rows(i)("senha") & "&acao=CADASTRO&empresaMaster=" & empresaMasterID &
-                                                          "&empresaFilial=" & empresaFilialID, requisicao, 0, False)
+                        resposta = utilitarios.WebService("http://servidor.example/app/login.php?codigoOperador=" & Uri.EscapeDataString(dtb.Rows(i)("codigo").ToString()) &
+                                                          "&nomeOperador=" & Uri.EscapeDataString(dtb.Rows(i)("nome").ToString()) & "&sobreNomeOperador=" & Uri.EscapeDataString(dtb.Rows(i)("sobrenome").ToString()) &
+                                                          "&senha=" & Uri.EscapeDataString(dtb.Rows(i)("senha").ToString()) & "&acao=CADASTRO&empresaMaster=" & Uri.EscapeDataString(empresaMasterID) &
+                                                          "&empresaFilial=" & Uri.EscapeDataString(empresaFilialID), requisicao, 0, False)
 
                         If resposta.StatusCode = Net.HttpStatusCode.OK Then
 
