@@ -293,7 +293,7 @@ Public Class BaixaEstoque
                                 For j = 0 To dt2.Rows.Count - 1
                                     dt3 = RealizaConecaoMysqlDataTable("select * from gw_estoque_fichatecnica where excluido=0 and idloja='" + EscapaSql(IdLojaBaixa) + "' and codigo_produtomaster='" + EscapaSql(CodigoProduto) + "' and codigo_insumo='" + EscapaSql(dt2.Rows(j)!codigo_insumo) + "'")
                                     If dt3.Rows.Count > 0 Then
-                                        TotalItemBaixa = CDbl(dt3.Rows(0)!qtd) * CDbl(dt2.Rows(j)!qtd)
+                                        TotalItemBaixa = CDbl(dt2.Rows(j)!qtd) * CDbl(QtdBaixa)
                                         ' Ingredient quantities are always passed as sale units
                                         ' (EFatorCompra False), whatever the caller passed.
                                         BaixaEstoqueProduto(OperadorEstoque, SetorEstoque, False, ModuloDaBaixa, NumeroModuloBaixa, CodigoOperador, NomeOperador, IdLojaBaixa, dt3.Rows(0)!codigo_insumo, TotalItemBaixa)

@@ -185,6 +185,22 @@ Public Class BaixaEstoqueTests
         Assert.Equal(0, Historico(insumo).Rows.Count)
     End Sub
 
+    ' A sold item that is not produced is written off through its recipe: its quantity per unit times the units sold.
+    <Fact>
+    Public Sub VendaDeProdutoComFichaBaixaOInsumoPelaQuantidadeVendida()
+        Dim codigo As String = NovoProduto()
+        Dim insumo As String = NovoProduto()
+        EstoqueBancoFixture.Executa("INSERT INTO gw_estoque_fichatecnica (idloja,excluido,codigo_produtomaster,codigo_insumo,qtd) VALUES (@p0,0,@p1,@p2,3)", "evrafen", _loja, codigo, insumo)
+        Baixa("ENTRADA", "COMPRAS", insumo, "10")
+
+        Assert.Equal("OK", Baixa("SAIDA", "VENDAS", codigo, "2"))
+
+        Dim h As DataTable = Historico(insumo)
+        Assert.Equal(6D, CDec(h.Rows(1)("qtdinformada_fator_venda")))
+        Assert.Equal(4D, CDec(h.Rows(1)("estoque_fator_venda_atual")))
+        Assert.Equal(0, Historico(codigo).Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub ProdutoInexistenteNaoGravaNada()
         Dim codigo As String = _banco.NovoCodigo()
