@@ -279,6 +279,8 @@ Public Class cls_update
 
             Dim zip As ZipFile = ZipFile.Read(caminhoArquivo)
             For Each e As ZipEntry In zip
+                ''Entrada cujo caminho sai da pasta de destino não é extraída
+                If Not Path.GetFullPath(Path.Combine(diretorioDestino, e.FileName)).StartsWith(Path.GetFullPath(diretorioDestino).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) Then Continue For
                 e.Extract(diretorioDestino, ExtractExistingFileAction.OverwriteSilently)
             Next
             zip = Nothing
