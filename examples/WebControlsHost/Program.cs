@@ -172,6 +172,30 @@ namespace WebControlsHost {
             ICallbackEventHandler schedulerCallback = schedulerPage.Scheduler;
             schedulerCallback.RaiseCallbackEvent("GOTODATE|2027-01-20T00:00:00");
             Console.WriteLine("== 004 callback GOTODATE answered: " + schedulerCallback.GetCallbackResult());
+            // 004: the appointments' view infos that a callback sends the client; when two controls swap places in the block with
+            // unchanged data, each view info is sent again with its new index
+            var block = new DevExpress.Web.ASPxScheduler.AppointmentsBlock(schedulerPage.Scheduler);
+            for(int i = 0; i < 2; i++) {
+                DevExpress.XtraScheduler.Appointment apt = schedulerPage.Scheduler.Storage.CreateAppointment(DevExpress.XtraScheduler.AppointmentType.Normal);
+                apt.Id = 10 + i;
+                apt.Start = new DateTime(2026, 12, 15, 10 + i, 0, 0);
+                apt.End = apt.Start.AddHours(1);
+                block.Controls.Add(new DevExpress.Web.ASPxScheduler.AppointmentControl(new DevExpress.Web.ASPxScheduler.AppointmentViewInfo(apt),
+                    new DevExpress.Web.ASPxScheduler.Drawing.VerticalAppointmentTemplateItems()));
+            }
+            Hashtable viewInfoSums = new Hashtable();
+            foreach(IList info in (IList)((Hashtable)new DevExpress.Web.ASPxScheduler.Internal.ClientRenderAppointmentsJsonSerializer(block, schedulerPage.Scheduler).GetCallbackResult(null))[3])
+                viewInfoSums[info[0]] = new ArrayList { info[info.Count - 1] };
+            System.Web.UI.Control first = block.Controls[0];
+            block.Controls.Remove(first);
+            block.Controls.Add(first);
+            Hashtable clientSums = new Hashtable { { "0", new Hashtable() }, { "1", new Hashtable() }, { "2", viewInfoSums }, { "3", new Hashtable() } };
+            IList sent = (IList)((Hashtable)new DevExpress.Web.ASPxScheduler.Internal.ClientRenderAppointmentsJsonSerializer(block, schedulerPage.Scheduler).GetCallbackResult(clientSums))[3];
+            Console.WriteLine("== 004 view infos sent after the two appointment controls swapped places: " + DevExpress.Web.Internal.HtmlConvertor.ToJSON(sent));
+            if(sent.Count != 2) {
+                Console.WriteLine("   FAILED: the moved controls' view infos were left out, the client keeps their old indexes");
+                return 1;
+            }
 
             // 053: a Bootstrap button with an icon and a badge, rendered to HTML (its inner controls and classes are 053's)
             Console.WriteLine("== 053 BootstrapButton: markup");

@@ -48,11 +48,10 @@ namespace DevExpress.Web.ASPxScheduler.Internal {
         }
         protected ViewInfoJsonWithCheckSum GetViewInfoJsonWithCheckSum(AppointmentControl aptControl, int index) {
             List<object> viewInfo = GetAppointmentViewInfoJson(aptControl);
-            // The checksum is taken before the index and checksum are appended, so it covers only
-            // the appointment's view data; a control moved to a new position keeps the same
-            // checksum.
-            string checkSum = HashValueBase.CalcCollectionHashString(viewInfo);
+            // The index is appended before the checksum is taken, so it covers the appointment's
+            // view data and its position; a control moved to a new position gets a new checksum.
             viewInfo.Add(index);
+            string checkSum = HashValueBase.CalcCollectionHashString(viewInfo);
             viewInfo.Add(checkSum);
             return new ViewInfoJsonWithCheckSum(viewInfo, checkSum);
         }
