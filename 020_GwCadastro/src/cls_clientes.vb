@@ -1027,10 +1027,6 @@ Partial Public Class cls_clientes
     ''' </summary>
     Public Sub ModulacaoRevenda(ByVal idLojaRevenda As Integer)
         Try
-            'Idloja da aplicacao trocada para a referente a loja da revenda
-            idLojaRevenda = 47
-
-
             If idLojaRevenda <= 0 Then Throw New Exception("id da loja inválida!")
 
             Dim request As New RestSharp.RestRequest

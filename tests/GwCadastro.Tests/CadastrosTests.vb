@@ -151,6 +151,30 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub ClientesDaRevendaPedidosEGravadosNaLojaDada()
+        ' The maintenance's reseller import asks the provider (here a listener, through the provider setting) for the store's
+        ' clients and writes them under that store.
+        Dim livre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        livre.Start()
+        Dim url = "http://127.0.0.1:" & CType(livre.LocalEndpoint, Net.IPEndPoint).Port
+        livre.Stop()
+        Using provedor As New Net.HttpListener
+            provedor.Prefixes.Add(url & "/")
+            provedor.Start()
+            Dim rota = provedor.GetContextAsync().ContinueWith(Function(t)
+                                                                   Dim corpo = Text.Encoding.UTF8.GetBytes("{""clientes"":[{""codigo_cliente"":501,""nome"":""MARIA"",""nome_operador"":""ANA SOUZA"",""codigo_operador"":7}]}")
+                                                                   t.Result.Response.OutputStream.Write(corpo, 0, corpo.Length)
+                                                                   t.Result.Response.Close()
+                                                                   Return t.Result.Request.Url.AbsolutePath
+                                                               End Function)
+            Call New CytaRio.Funcoes().GravaArquivoINI("", "URLS", "PROVEDOR", url)
+            Call New GwCadastro.cls_clientes().ModulacaoRevenda(Loja)
+            Assert.Equal("/api/sistema/GetClientesRevenda/" & Loja, rota.Result)
+        End Using
+        Assert.Equal("MARIA", ambiente.Consulta("SELECT nome FROM gw_clientes WHERE idloja=@p0 AND codigo_cliente=501", Loja).Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub ProdutoPedeALicenca()
         ' cls_produtos reads the licence file as it is made, before any field is set.
         Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() New GwCadastro.cls_produtos()).Message)
