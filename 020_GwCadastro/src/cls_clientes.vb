@@ -864,17 +864,15 @@ Partial Public Class cls_clientes
             If id <= 0 Then
                 ' Soft-deleted rows are ignored, so adding back a deleted name creates a new
                 ' row. If duplicates exist, the one with the highest id is used.
-                Dim dtSexos As DataTable = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_cadastro_sexo WHERE idloja='" & Me._idLoja & "' AND sexo='" & EscaparTextoSql(sexo) & "' AND excluido=0 order by id desc limit 0,1", TipoConexaoBancoDados.Padrao, "", "evrafen")
+                Dim dtSexos As DataTable = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_cadastro_sexo WHERE idloja='" & Me._idLoja & "' AND sexo='" & EscaparTextoSql(utilitarios.RemoveAcentuacao(sexo, False, True, 0L, False, False, False, False, False)) & "' AND excluido=0 order by id desc limit 0,1", TipoConexaoBancoDados.Padrao, "", "evrafen")
                 If dtSexos.Rows.Count > 0 Then id = dtSexos.Rows(0).Item("id")
             End If
             If id <= 0 Then
-                ' Accents are removed only for the stored value; the lookup above compares the
-                ' text exactly as the caller passed it.
+                ' Accents and quotes are removed from the stored value, as in the lookup above.
                 utilitarios.RealizaConecaoMysqlDataTable("insert into gw_cadastro_sexo (idloja, sexo, excluido) values ('" & Me._idLoja & "', '" & EscaparTextoSql(utilitarios.RemoveAcentuacao(sexo, False, True, 0L, False, False, False, False, False)) & "', 0) ", TipoConexaoBancoDados.Padrao, "", "evrafen")
                 ' The insert writes only idloja, sexo and excluido. The recursive call finds
                 ' the new row through the lookup above and then fills in the company and
-                ' operator columns. That second pass depends on the lookup matching the
-                ' accent-stripped text just stored.
+                ' operator columns.
                 GravarSexoCadastrado(sexo, 0)
             Else
                 ' Only the company names from the license, the operator and the timestamp are
@@ -922,7 +920,7 @@ Partial Public Class cls_clientes
             If id <= 0 Then
                 ' Soft-deleted rows are ignored, so adding back a deleted entry creates a new
                 ' row. If duplicates exist, the one with the highest id is used.
-                Dim dt As DataTable = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_cadastro_onde_conheceu WHERE idloja='" & Me._idLoja & "' AND onde_conheceu='" & EscaparTextoSql(ondeConheceu) & "' AND excluido=0 order by id desc limit 0,1", TipoConexaoBancoDados.Padrao, "", "evrafen")
+                Dim dt As DataTable = utilitarios.RealizaConecaoMysqlDataTable("SELECT id FROM gw_cadastro_onde_conheceu WHERE idloja='" & Me._idLoja & "' AND onde_conheceu='" & EscaparTextoSql(utilitarios.RemoveAcentuacao(ondeConheceu, False, True, 0L, False, False, False, False, False)) & "' AND excluido=0 order by id desc limit 0,1", TipoConexaoBancoDados.Padrao, "", "evrafen")
                 If dt.Rows.Count > 0 Then id = dt.Rows(0).Item("id")
             End If
 
@@ -930,8 +928,7 @@ Partial Public Class cls_clientes
                 utilitarios.RealizaConecaoMysqlDataTable("insert into gw_cadastro_onde_conheceu (idloja, onde_conheceu, excluido) values ('" & Me._idLoja & "', '" & EscaparTextoSql(utilitarios.RemoveAcentuacao(ondeConheceu, False, True, 0L, False, False, False, False, False)) & "', 0) ", TipoConexaoBancoDados.Padrao, "", "evrafen")
                 ' The insert writes only idloja, onde_conheceu and excluido. The recursive
                 ' call finds the new row through the lookup above and fills in the company and
-                ' operator columns. It depends on that lookup matching the accent-stripped
-                ' text just stored.
+                ' operator columns.
                 GravarOndeConheceuCadastrado(ondeConheceu, 0)
             Else
                 ' Unlike GravarSexoCadastrado, this method does not call ObterDadosLicenca, so

@@ -16,7 +16,7 @@ Public Class CadastrosTests
 
     Public Sub New(a As AmbienteCadastro)
         ambiente = a
-        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco", "gw_produto")
+        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco", "gw_produto", "gw_cadastro_onde_conheceu")
     End Sub
 
     <Theory>
@@ -172,6 +172,15 @@ Public Class CadastrosTests
             Assert.Equal("/api/sistema/GetClientesRevenda/" & Loja, rota.Result)
         End Using
         Assert.Equal("MARIA", ambiente.Consulta("SELECT nome FROM gw_clientes WHERE idloja=@p0 AND codigo_cliente=501", Loja).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub OndeConheceuComApostrofoGravadoUmaVez()
+        Dim cliente As New GwCadastro.cls_clientes With {.IdLoja = Loja, .CodigoOperador = 7, .NomeOperador = "ANA SOUZA"}
+        TelasAposLicenca.LicencaDaLoja(cliente, Loja)
+        cliente.GravarOndeConheceuCadastrado("PINGO D'AGUA")
+        Dim linha = Assert.Single(cliente.CarregaOndeConheceuCadastrado().Rows.Cast(Of DataRow))
+        Assert.Equal("PINGO DAGUA ANA SOUZA", linha("onde_conheceu") & " " & linha("nome_operador"))
     End Sub
 
     <Fact>
