@@ -198,8 +198,8 @@ Partial Public Class frm_cadastro_grupo_fiscal
                 cmbEstadoDestino.Properties.Items.AddRange(cadastro.Produtos.GrupoFiscal.PreencheCombosEstado())
                 ' Both states default to the same store value, so a new group starts with origin
                 ' equal to destination.
-                cmbEstadoOrigem.SelectedItem = licenca.Cliente(0).Endereco.Cidade
-                cmbEstadoDestino.SelectedItem = licenca.Cliente(0).Endereco.Cidade
+                cmbEstadoOrigem.SelectedItem = licenca.Cliente(0).Endereco.Uf
+                cmbEstadoDestino.SelectedItem = licenca.Cliente(0).Endereco.Uf
             End If
 
             ' The grid is reloaded on every call, including the category-only refresh.

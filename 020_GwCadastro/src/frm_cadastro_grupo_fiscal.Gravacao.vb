@@ -52,8 +52,8 @@ Partial Public Class frm_cadastro_grupo_fiscal
             ' line throws and the save stops.
             If (rdoGrpNfeSat.EditValue = True) Then
                 cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFCE
-                cadastro.Produtos.GrupoFiscal.UfOrigem = licenca.Cliente(0).Endereco.Cidade
-                cadastro.Produtos.GrupoFiscal.UfDestino = licenca.Cliente(0).Endereco.Cidade
+                cadastro.Produtos.GrupoFiscal.UfOrigem = licenca.Cliente(0).Endereco.Uf
+                cadastro.Produtos.GrupoFiscal.UfDestino = licenca.Cliente(0).Endereco.Uf
             Else
                 cadastro.Produtos.GrupoFiscal.DocumentoFiscal = TipoDocumentoFiscal.NFE
                 cadastro.Produtos.GrupoFiscal.UfOrigem = cmbEstadoOrigem.Text
