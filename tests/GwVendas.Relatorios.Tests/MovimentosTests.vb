@@ -81,4 +81,19 @@ Public Class MovimentosTests
         Dim dados = ambiente.Gera(DescricaoPerfilEnum.TelaPendura, opcao)
         Assert.Equal(esperado.Split(";"c), dados.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("cupom"))).OrderBy(Function(s) s))
     End Sub
+
+    ''' <summary>
+    ''' A tab sale of customer 97815 this morning, not paid yet: the tab report shows its start under Data Inicial and no
+    ''' payment date under Data Final (that column read the start again).
+    ''' </summary>
+    <Fact>
+    Public Sub Penduras_DataFinalNaoRepeteADataInicial()
+        ambiente.Banco.Consulta("INSERT INTO gw_penduras(idloja,numero_caixa,numero_abertura,cod_cliente,nome_cliente,tipo_operacao,valor_pendura,saldo,numero_pedido,datahora,data_base,excluido,motivo) " &
+                                "VALUES(@p0,1,1,97815,'CLIENTE','VENDA',40,-40,9780015,@p1,DATE(@p1),0,'')", Loja, hoje.AddHours(9))
+        Using form = ambiente.Relatorio(DescricaoPerfilEnum.TelaPendura)
+            Dim texto = Function(titulo As String) form.grdViewRelatorio.GetRowCellDisplayText(0, form.grdViewRelatorio.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn).Single(Function(c) c.Caption = titulo))
+            Assert.NotEqual("", texto("Data Inicial"))
+            Assert.Equal("", texto("Data Final"))
+        End Using
+    End Sub
 End Class
