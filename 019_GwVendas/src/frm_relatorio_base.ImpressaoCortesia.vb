@@ -70,6 +70,11 @@ Partial Public Class frm_relatorio_base
 
                     If grdViewRelatorio.IsGroupRow(nvGerenteBelnonexPai) Then
                         If gerenteBelnonexPai <> grdViewRelatorio.GetGroupRowValue(nvGerenteBelnonexPai).ToString Then
+                            If totalDia <> 0 Then
+                                totalGerente = impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total dia", utilitarios.FormataMoedaBrasil(totalDia, True, 2), False, False)
+                                strImprime = strImprime & vbNewLine & "<n>" & Mid("Total dia", 1, 9) & "</n>" & Space(totalGerente) & "<n>" & utilitarios.FormataMoedaBrasil(totalDia, True, 2) & "</n>" & vbNewLine
+                                totalDia = 0
+                            End If
                             If totalTipo <> 0 Then
                                 totalGerente = impressor.Fechamento.ObterEspacamentoEsquerdaCaixaAlta("Total cliente",
                                                                                        utilitarios.FormataMoedaBrasil(totalTipo, True, 2),
