@@ -265,10 +265,10 @@ Partial Public Class frm_portaria_validacao
             ' The asterisk marks DDD and telephone as required. The labels change only here, so
             ' the configuration is read once per load, not as the user types.
             If configuracao.Geral.PortariaNaoObrigarTelefone Then
-                gwTxtDdd.txt.Text = "Ddd"
+                lciTxtDdd.Text = "Ddd"
                 lcitxtTelefone.Text = "Telefone"
             Else
-                gwTxtDdd.txt.Text = "Ddd*"
+                lciTxtDdd.Text = "Ddd*"
                 lcitxtTelefone.Text = "Telefone*"
             End If
             IncluiTeclado()

@@ -137,6 +137,18 @@ Public Class PortariaTests
         Assert.Equal(0, ambiente.Consulta("SELECT id FROM gw_portaria_cadastro WHERE idloja=@p0", AmbienteMesas.Loja).Rows.Count)
     End Sub
 
+    ''' <summary>With the telephone not required (the settings' option), the screen's load drops the asterisk from the DDD's and the telephone's captions.</summary>
+    <Fact>
+    Public Sub Validacao_TelefoneNaoObrigatorio_TiraOAsteriscoDosRotulos()
+        ambiente.Consulta("UPDATE mirevel SET portaria_nao_obrigar_telefone=1 WHERE idloja=@p0", AmbienteMesas.Loja)
+        CType(AmbienteMesas.Global_("configuracao"), MireVel.Configuracao.Funcoes).ObterConfiguracao(0)
+        Using tela As New frm_portaria_validacao(), mensagens As New RespondeMensagens()
+            tela.NovoFormLoad()
+            Assert.Equal("Ddd", Teclas.Campo(Of DevExpress.XtraLayout.LayoutControlItem)(tela, "lciTxtDdd").Text)
+            Assert.Equal("Telefone", Teclas.Campo(Of DevExpress.XtraLayout.LayoutControlItem)(tela, "lcitxtTelefone").Text)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Linking a dependant is opened from the validation screen (VincularDependentes, on the typed card): the dependant
     ''' screen makes its own sale engine as it loads, which reads the licence file; nothing is linked.
