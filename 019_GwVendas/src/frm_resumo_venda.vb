@@ -264,7 +264,7 @@ Public Class frm_resumo_venda
 
             textoCabecalho = "<e>" & titulo & "</e>" & vbNewLine
 
-            textoCabecalho += IIf(vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.CARTAO, "Mesa: ", "Cartao: ") & "<e>" & vendasFuncoes.LancamentoDados.MesaCartao & "</e>" & vbNewLine
+            textoCabecalho += IIf(vendasFuncoes.LancamentoDados.Modulo = CytaRio.ModuloSistema.CARTAO, "Cartao: ", "Mesa: ") & "<e>" & vendasFuncoes.LancamentoDados.MesaCartao & "</e>" & vbNewLine
 
             textoCabecalho += "Data Impressão: " & utilitarios.DataHoraServidor & vbNewLine
 
