@@ -306,7 +306,7 @@ Partial Public Class frm_recebimento_venda
                 Return False
             End If
 
-            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.GwRecebimentoMesa Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.GwRecebimentoMesa Then
+            If vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.MESA Or vendasFuncoes.LancamentoDados.Modulo = ModuloSistema.CARTAO Then
                 If vendasFuncoes.ExistePagamentoParcialMesaCartao(txtMesa.Text) = True Then
                     MessageBox.Show("Nessa conta existe pagamento parcial, operação cancelada!" + vbCrLf + "Somente 1 baixa por vez", "Cydarel", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return True

@@ -123,3 +123,66 @@ Public Class RecebimentoTests
         End Using
     End Sub
 End Class
+
+''' <summary>
+''' Receiving card accounts on frm_recebimento_venda (cards typed into the listing, CarregaMesaCartaoBaixa). Store 9510, till 13;
+''' cards 31 and 32 with 2 items of 6,00 each, posted by the counter engine and moved to the cards as the card screen leaves them.
+''' </summary>
+Public Class RecebimentoCartaoTests
+    Implements IDisposable
+
+    Private ReadOnly caixa As New AmbienteCaixa(9510, 13, 30, "RUI", "COSTA")
+
+    Public Sub New()
+        caixa.Ambiente.LimpaLoja(caixa.Loja, "gw_vendas_parcial_pagamento")
+        caixa.Ambiente.InsereProduto(caixa.Loja, 710, "CHOPP", 6D)
+        caixa.DefineEmissor()
+        caixa.AbreCaixa(50D)
+        For Each cartao In {31, 32}
+            caixa.Vendas.LancamentoDados.NumeroPedido = 0
+            caixa.VendaNoBalcao(710, 2)
+            caixa.Ambiente.Consulta("UPDATE gw_vendas SET modulo='CARTAO', mesa=@p1, numero_mesa=@p1, pedido_finalizado=1 WHERE idloja=@p0 AND numero_pedido=@p2", caixa.Loja, cartao, caixa.Vendas.LancamentoDados.NumeroPedido)
+        Next
+        caixa.Vendas.Abertura.Modulo = ModuloSistema.CARTAO
+        caixa.Vendas.LancamentoDados.Modulo = ModuloSistema.CARTAO
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        caixa.Ambiente.LimpaLoja(caixa.Loja, "gw_vendas_parcial_pagamento")
+        caixa.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' With card 31 listed, typing card 32, which a diner already paid part of (frm_pagamento_parcial's save), is refused before
+    ''' the card's load goes on (to its lock check, which re-reads the licence file): that message alone, one settlement at a time.
+    ''' </summary>
+    <Fact>
+    Public Sub CartaoComPagamentoParcial_NaoEntraNaListagem()
+        ' A diner's part of card 32 paid in cash, as frm_pagamento_parcial's Gravar saves it.
+        caixa.Vendas.LancamentoDados.MesaCartao = 32
+        Dim pagamentos As New DataTable
+        For Each coluna In {"idForma", "descricao", "tipo", "valor"}
+            pagamentos.Columns.Add(coluna)
+        Next
+        pagamentos.Rows.Add("1", "DINHEIRO", "ESPECIE", "6")
+        Assert.True(caixa.Vendas.MesaPagamentoParcialGravaFormaPagamento(pagamentos, 6D, "JOAO"))
+        Using mensagens As New RespondeMensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            ' Card 31 in the listing as its load leaves it behind the licence re-reads (IncluiNaListagemMesas: one ungrouped card).
+            Dim listagem As New DataTable
+            listagem.Columns.Add("mesa", GetType(Integer))
+            listagem.Columns.Add("modulo", GetType(String))
+            listagem.Columns.Add("agrupado", GetType(Integer))
+            listagem.Columns.Add("numero", GetType(Integer))
+            listagem.Rows.Add(31, "CARTAO", 0, 0)
+            form.grdControlMesas.DataSource = listagem
+            form.txtMesa.Text = "32"
+            Dim antes = mensagens.Textos.Count
+            form.CarregaMesaCartaoBaixa()
+            Dim ditas = mensagens.Textos.Skip(antes).ToList()
+            Assert.True(ditas.Count = 1 AndAlso ditas(0).Contains("Nessa conta existe pagamento parcial"), mensagens.ToString())
+            Assert.Equal(1, form.tlvMesasCartoes.RowCount)
+        End Using
+    End Sub
+End Class
