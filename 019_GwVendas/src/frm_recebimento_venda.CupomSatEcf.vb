@@ -56,9 +56,8 @@ Partial Public Class frm_recebimento_venda
                         ' gets the looked-up one.
                         vendasFuncoes.fiscal.Sat.MesaCartao = vendasFuncoes.MesaObterNumeroMesaPeloNumeroPedido(vendasFuncoes.LancamentoDados.NumeroPedido, False)
 
-                        ' The SAT path passes today's date as the movement date, while the ECF
-                        ' path passes Abertura.DataBaseMovimento. The file location is the server
-                        ' link joined to the file name.
+                        ' The movement date is Abertura.DataBaseMovimento, as on the ECF path. The
+                        ' file location is the server link joined to the file name.
                         vendasFuncoes.fiscal.GravaDadosFiscal(licenca.Cliente(0).DadosFiscais.IdLoja,
                                                               licenca.Cliente(0).DadosFiscais.NumeroCaixa,
                                                               vendasFuncoes.fiscal.Sat.NumeroPedido,
@@ -66,7 +65,7 @@ Partial Public Class frm_recebimento_venda
                                                               vendasFuncoes.Abertura.CodigoOperadorAbertura,
                                                               vendasFuncoes.Abertura.NomeCompletoOperadorAbertura,
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.identificacao.dataHoraEmissao,
-                                                              Date.Now.Date,
+                                                              vendasFuncoes.Abertura.DataBaseMovimento,
                                                               TipoEmissorSistema.SAT,
                                                               "",
                                                               vendasFuncoes.fiscal.Sat.XmlSat.informacao.identificacao.nCFe,
