@@ -122,6 +122,19 @@ Public Class RecebimentoTests
             Assert.Equal("-13,50", form.lblTroco.Text)
         End Using
     End Sub
+
+    ''' <summary>A table's receipt with the table-position setting on (the configuration screen's) shows the position field beside the table's.</summary>
+    <Fact>
+    Public Sub MesaComPosicao_MostraOCampoDaPosicao()
+        CType(AmbienteCaixa.Obtem("configuracao"), MireVel.Configuracao.Funcoes).Geral.MesaPosicaoMesa = True
+        caixa.Vendas.LancamentoDados.Modulo = ModuloSistema.MESA
+        Using New RespondeMensagens()
+            Dim form As New GwVendas.frm_recebimento_venda
+            form.NovoFormLoad()
+            Assert.Equal("Mesa", form.lciMesa.Text)
+            Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Always, form.lciPosicao.Visibility)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>
