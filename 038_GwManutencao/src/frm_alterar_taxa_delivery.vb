@@ -175,10 +175,10 @@ Public Class frm_alterar_taxa_delivery
     Public Function UpdateTaxa() As Boolean
         Try
             ' Both updates match on the old fee value, not on a row key, so every non-deleted
-            ' customer and address with that fee changes. Callers must set taxaOld and novaTx
-            ' before calling. Amounts are written with 2 decimals.
-            util.RealizaConecaoMysqlDataTable("update evrafen.gw_clientes set valortaxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valortaxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0", CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
-            util.RealizaConecaoMysqlDataTable("update evrafen.gw_clientes_endereco set valor_taxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valor_taxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0", CytaRio.TipoConexaoBancoDados.Padrao, "", "evrafen")
+            ' customer and address of this store with that fee changes. Callers must set taxaOld
+            ' and novaTx before calling. Amounts are written with 2 decimals.
+            util.ExecutaConsulta("update evrafen.gw_clientes set valortaxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valortaxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0 and idloja=@idloja", {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja)}, "", "evrafen")
+            util.ExecutaConsulta("update evrafen.gw_clientes_endereco set valor_taxa=" & utilitarios.FormataMoedaMysql(novaTx, 2, True) & " where valor_taxa=" & utilitarios.FormataMoedaMysql(taxaOld, 2, True) & " and excluido=0 and idloja=@idloja", {New MySql.Data.MySqlClient.MySqlParameter("@idloja", licenca.Cliente(0).DadosFiscais.IdLoja)}, "", "evrafen")
             Return True
         Catch ex As Exception
             utilitarios.GravaErroGeral(ex, CytaRio.ModuloSistema.Manutencao, True)

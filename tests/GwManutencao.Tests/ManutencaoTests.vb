@@ -345,4 +345,36 @@ Public Class ManutencaoTests
         f.Dispose()
         Assert.Equal("ANA SOUZA", CStr(ambiente.Consulta("SELECT nome_completo FROM gw_clientes WHERE idloja=@p0", Loja).Rows(0)(0)))
     End Sub
+
+    ''' <summary>
+    ''' The delivery fees' bulk edit lists this store's fees: the fee ticked and raised changes this store's customers and
+    ''' addresses, not another store's with the same fee.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxaDeEntregaAlteradaSoNaLoja()
+        For Each l In {Loja, OutraLoja}
+            ambiente.LimpaLoja(l, "gw_clientes", "gw_clientes_endereco")
+            ambiente.Consulta("INSERT INTO gw_clientes(idloja,nome,valortaxa,excluido) VALUES(@p0,'ANA',5,0)", l)
+            ambiente.Consulta("INSERT INTO gw_clientes_endereco(idloja,codigo_cliente,valor_taxa,excluido) VALUES(@p0,1,5,0)", l)
+        Next
+        Try
+            Dim f As New GwManutencao.frm_alterar_taxa_delivery
+            f.Show()
+            f.BotoesVisiveis(True)
+            Teclas.Campo(Of Control)(f, "txtValor").Text = "1"
+            Teclas.Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "GridViewTaxa").SelectRow(0)
+            Using mensagens As New RespondeMensagens(DialogResult.OK)
+                f.EditarTaxaGeral()
+                Assert.True(mensagens.Disse("Concluído com sucesso!"), mensagens.ToString() & Erros())
+            End Using
+            f.Close()
+            For Each l In {Loja, OutraLoja}
+                Dim esperado = If(l = Loja, 6D, 5D)
+                Assert.Equal(esperado, CDec(ambiente.Consulta("SELECT valortaxa FROM gw_clientes WHERE idloja=@p0", l).Rows(0)(0)))
+                Assert.Equal(esperado, CDec(ambiente.Consulta("SELECT valor_taxa FROM gw_clientes_endereco WHERE idloja=@p0", l).Rows(0)(0)))
+            Next
+        Finally
+            ambiente.LimpaLoja(OutraLoja, "gw_clientes", "gw_clientes_endereco")
+        End Try
+    End Sub
 End Class
