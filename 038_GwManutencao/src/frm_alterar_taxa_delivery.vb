@@ -71,9 +71,8 @@ Public Class frm_alterar_taxa_delivery
     Public Sub EditarTaxa()
         Try
             item = GridViewTaxa.GetFocusedRow()
-            ' Reads position 21 of the select * row as the old fee, so reordering the table's
-            ' columns changes what is read here.
-            taxaOld = Double.Parse(item.Row.ItemArray(21))
+            ' Reads the old fee from the row's valor_taxa column.
+            taxaOld = Double.Parse(item.Row("valor_taxa"))
             ' Asks again until the value is non-negative and differs from the old fee. Non-numeric
             ' input throws instead, and the catch below shows the error and ends without updating.
             Do Until 1 = 0

@@ -377,4 +377,35 @@ Public Class ManutencaoTests
             ambiente.LimpaLoja(OutraLoja, "gw_clientes", "gw_clientes_endereco")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A single fee's edit (the row's Editar button) reads the old fee from the row and asks for the new one, prefilled with it.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxaDeEntregaEditadaPelaLinha()
+        ambiente.LimpaLoja(Loja, "gw_clientes", "gw_clientes_endereco")
+        ambiente.Consulta("INSERT INTO gw_clientes_endereco(idloja,codigo_cliente,referencia,valor_taxa,excluido) VALUES(@p0,1,'',5,0)", Loja)
+        Dim f As New GwManutencao.frm_alterar_taxa_delivery
+        f.Show()
+        Dim pedido As String = Nothing
+        Using valor As New Timer With {.Interval = 100}
+            AddHandler valor.Tick, Sub()
+                                       For Each caixa In Application.OpenForms.Cast(Of Form)().Where(Function(j) j.Modal AndAlso Not j.GetType().Name.Contains("MessageBox")).ToList()
+                                           Dim texto = caixa.Controls.OfType(Of TextBox)().FirstOrDefault()
+                                           If texto Is Nothing Then Continue For
+                                           pedido = texto.Text
+                                           texto.Text = "7"
+                                           caixa.AcceptButton.PerformClick()
+                                       Next
+                                   End Sub
+            valor.Start()
+            Using mensagens As New RespondeMensagens(DialogResult.Yes)
+                f.EditarTaxa()
+                Assert.False(mensagens.Disse("Taxa inválida"), mensagens.ToString())
+            End Using
+        End Using
+        f.Close()
+        Assert.Equal(5D, CDec(pedido))
+        Assert.Equal(7D, CDec(ambiente.Consulta("SELECT valor_taxa FROM gw_clientes_endereco WHERE idloja=@p0", Loja).Rows(0)(0)))
+    End Sub
 End Class
