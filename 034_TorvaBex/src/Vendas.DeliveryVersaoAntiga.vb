@@ -194,15 +194,15 @@ Partial Public Class Vendas
             End If
 
 
-            dt = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_pagamento_delivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido='" & LancamentoDados.NumeroPedido & "'", , "", "evrafen")
+            dt = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_pagamento_delivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido='" & recebimento.numero_pedido & "'", , "", "evrafen")
 
             If dt.Rows.Count > 0 Then
                 id = dt.Rows(0)("id")
             Else
 
-                utilitarios.RealizaConecaoMysqlDataTable("insert into gw_pagamento_delivery_local (idloja,numero_pedido) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "','" & LancamentoDados.NumeroPedido & "')", , "", "evrafen")
+                utilitarios.RealizaConecaoMysqlDataTable("insert into gw_pagamento_delivery_local (idloja,numero_pedido) values ('" & licenca.Cliente(0).DadosFiscais.IdLoja & "','" & recebimento.numero_pedido & "')", , "", "evrafen")
 
-                dt = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_pagamento_delivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido='" & LancamentoDados.NumeroPedido & "'", , "", "evrafen")
+                dt = utilitarios.RealizaConecaoMysqlDataTable("select id from gw_pagamento_delivery_local where idloja='" & licenca.Cliente(0).DadosFiscais.IdLoja & "' and numero_pedido='" & recebimento.numero_pedido & "'", , "", "evrafen")
 
                 If dt.Rows.Count <= 0 Then
                     Throw New Exception("Não foi possível selecionar o registro na tabela pagamento_delivery_local!")
