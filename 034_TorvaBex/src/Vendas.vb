@@ -32,9 +32,9 @@ Partial Public Class Vendas
             Dim mensagem As String = ""
             Dim OpcaoGV As String = ""
 
-            ' Every status except CANCELAMENTO_NO_LANCAMENTO only reports counter (BALCAO) orders;
-            ' that status clears the filter so all modules are included.
-            Dim StrWhere As String = " And modulo ='BALCAO'"
+            ' Only CANCELAMENTO_NO_LANCAMENTO is limited to counter (BALCAO) orders; every other
+            ' status reports all modules.
+            Dim StrWhere As String = ""
             Dim TotalDia As Decimal = 0.0
             Dim TotalCancelado As Decimal = 0.0
             Dim TotalEmEspera As Decimal = 0.0
@@ -45,7 +45,7 @@ Partial Public Class Vendas
             Dim dataEmitir As DateTime = utilitarios.DataHoraServidor.AddDays(-1)
             Select Case statusGV
                 Case StatusGerenteVirtualEnum.CANCELAMENTO_NO_LANCAMENTO
-                    StrWhere = ""
+                    StrWhere = " And modulo ='BALCAO'"
             End Select
             ' Grouping by numero_pedido gives one SMS per order even when several rows exist for
             ' the same order and status.

@@ -4,7 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The sales engine's first jobs (TorvaBex.Vendas) against the MariaDB of .ci/run, with the schema made by 043's code: the
-''' till, items on a table, a card and the counter read back, and an item cancelled with a reason. Store 9401, till 2.
+''' till, items on a table, a card and the counter read back, an item cancelled with a reason, the virtual manager's alert send
+''' and the sales report's totals with and without service. Store 9401, till 2.
 ''' </summary>
 Public Class VendasTests
     Implements IDisposable
@@ -144,5 +145,24 @@ Public Class VendasTests
         Assert.Equal(Operador, CInt(linha("codigo_operador_exclusao")))
         Assert.Equal("CAIXA(" & NumeroCaixa & ")", CStr(linha("numero_terminal_exclusao")))
         Assert.Equal(0, vendas.CarregaVendaRealizadaListagem().Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' A table's transfer alert, recorded as the transfer records it: the virtual manager's send picks it up (to the store's
+    ''' phone list, empty here) and marks it sent.
+    ''' </summary>
+    <Fact>
+    Public Sub GerenteVirtual_AlertaDeTransferenciaDaMesaEEnviado()
+        ambiente.InsereAbertura(Loja, NumeroCaixa, Operador, "ANA SOUZA", 0D)
+        Dim vendas = ambiente.NovaVendas(Loja, NumeroCaixa)
+        ' The table's open order, whose number the record reads back from the table.
+        ambiente.Consulta("INSERT INTO gw_vendas(idloja,modulo,mesa,numero_mesa,numero_pedido,excluido,baixa) VALUES(@p0,'MESA',12,12,77,0,0)", Loja)
+        vendas.LancamentoDados.Modulo = ModuloSistema.MESA
+        vendas.GerenteVirtualGravarAsync(New cls_gerente_virtual With {.Mesa = 12, .Modulo = ModuloSistema.MESA, .NumeroPedido = 77, .Status = StatusGerenteVirtualEnum.TRANSFERENCIA,
+                                         .CodigoOperador = Operador, .DataBase = Date.Today, .NomeOperador = "ANA SOUZA"}, False).GetAwaiter().GetResult()
+        Assert.True(vendas.GerenteVirtualEfetuaOperacao(StatusGerenteVirtualEnum.TRANSFERENCIA))
+        Dim linha = ambiente.Consulta("SELECT modulo, enviado FROM gw_vendas_gerente WHERE idloja=@p0 AND numero_pedido=77", Loja).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("MESA", CStr(linha("modulo")))
+        Assert.Equal("1", CStr(linha("enviado")))
     End Sub
 End Class
