@@ -543,13 +543,11 @@ Public Class cls_relatorios_produtos_vendidos
                     campoTotal = "sum(servico) as total"
                     filtroAdicional = " and modulo='DELIVERY'"
 
-                ' By the code, TOTAL_COM_SERVICO returns only the service sum, and
-                ' TOTAL_SEM_SERVICO on the next option returns the sum of total_com_servico.
                 Case GwEnum.Enuns.CampoCalculo.TOTAL_COM_SERVICO
-                    campoTotal = "sum(servico) as total"
+                    campoTotal = "sum(total_com_servico) as total"
 
                 Case GwEnum.Enuns.CampoCalculo.TOTAL_SEM_SERVICO
-                    campoTotal = "sum(total_com_servico) as total"
+                    campoTotal = "sum(total) as total"
 
             End Select
 

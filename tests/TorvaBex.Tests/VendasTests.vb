@@ -165,4 +165,18 @@ Public Class VendasTests
         Assert.Equal("MESA", CStr(linha("modulo")))
         Assert.Equal("1", CStr(linha("enviado")))
     End Sub
+
+    ''' <summary>The sales report's total with service and total without it, over a period's finished sales.</summary>
+    <Fact>
+    Public Sub RelatorioDeVendas_TotalComESemServico()
+        ambiente.Consulta("DELETE FROM gw_vendas_acumulado WHERE idloja=@p0", Loja)
+        ambiente.Consulta("INSERT INTO gw_vendas_acumulado(idloja,data_base_abertura,subtotal,total,servico,total_com_servico,baixa,excluido) VALUES(@p0,CURDATE(),100,100,10,110,1,0)", Loja)
+        Dim relatorio = ambiente.NovaVendas(Loja, NumeroCaixa).Relatorios.VendasProdutos
+        Try
+            Assert.Equal(110D, relatorio.GetTotal(GwEnum.Enuns.CampoCalculo.TOTAL_COM_SERVICO, Loja, Date.Today, Date.Today))
+            Assert.Equal(100D, relatorio.GetTotal(GwEnum.Enuns.CampoCalculo.TOTAL_SEM_SERVICO, Loja, Date.Today, Date.Today))
+        Finally
+            ambiente.Consulta("DELETE FROM gw_vendas_acumulado WHERE idloja=@p0", Loja)
+        End Try
+    End Sub
 End Class
