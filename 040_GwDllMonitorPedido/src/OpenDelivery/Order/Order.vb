@@ -1,6 +1,6 @@
 Namespace OpenDelivery.Order
 Public Class Order
-    Public Property id As Integer
+    Public Property id As String
     Public Property type As OrderTypeEnum
     Public Property displayId As String
     Public Property sourceAppId As String
