@@ -30,6 +30,8 @@ Partial Public Class cls_funcoes_ifood_merchant_api_v1_0
             ' Consultando o polling no web service do IFood
             ' Nestas consulta, pode ser que venha varioas informação referente a um mesmo código de pedido, por este motivo, as informações são enviadas para a posterior validação
             If (Not testeJson) Then
+                ' A poll with no events leaves no orders, not the previous poll's.
+                pedidosIfood = Nothing
                 respostasPolling = Await GetPolling(Nothing).ConfigureAwait(False)
                 If (IsNothing(respostasPolling) = False) Then
                     ' CONCLUDED and DISPATCHED events are acknowledged up front so they are not

@@ -51,6 +51,23 @@ Public Class MerchantApiTests
     End Sub
 
     <Fact>
+    Public Sub PollingSemEventosNaoRetomaOPedidoDoPollingAnterior()
+        ' After a poll that brought an order, a poll with no events (204) has no order to take up again.
+        Using ambiente As New AmbienteMarketplace()
+            ambiente.Marketplace.ColocarPedido(AmbienteMarketplace.PedidoJson("ped-8", "loja-1", "1008"))
+            Dim api = ambiente.NovaApiMerchant("loja-1")
+            api.ObterPedidos(False, 3).Wait()
+            Assert.Contains("""id"":""ped-8""", api.Ocorrencia)
+            api.Acknowledgment(api.GetPolling(Nothing).Result).Wait()
+            api.Ocorrencia = ""
+
+            Dim pedidos = api.ObterPedidos(False, 3).Result
+            Assert.True(pedidos Is Nothing OrElse pedidos.Count = 0)
+            Assert.DoesNotContain("ped-8", api.Ocorrencia)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PollingSoTrazPedidosDaLojaConfigurada()
         Using ambiente As New AmbienteMarketplace()
             ambiente.Marketplace.ColocarPedido(AmbienteMarketplace.PedidoJson("ped-a", "loja-a", "2001"))
