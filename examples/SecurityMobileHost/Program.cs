@@ -9,6 +9,7 @@ using DevExpress.ExpressApp.Model.Core;
 using DevExpress.ExpressApp.Security;
 using DevExpress.ExpressApp.Security.Adapters;
 using DevExpress.ExpressApp.Security.Strategy;
+using DevExpress.ExpressApp.Security.Strategy.PermissionMatrix;
 using DevExpress.ExpressApp.Security.Xpo.Adapters;
 using DevExpress.ExpressApp.Xpo;
 using DevExpress.Xpo;
@@ -141,6 +142,7 @@ namespace SecurityMobileHost {
                 Console.WriteLine(DiagnosticTool.GetDiagnosticInfo(objectSpace, typeof(Order), SecurityOperations.Delete, null, objectSpace.GetObjects<Order>().First()));
             }
             AdapterRequest(policySecurity, layer);
+            MatrixRowPopup(layer);
             MobileClientModel();
             MobileApplicationModel();
             return 0;
@@ -160,6 +162,30 @@ namespace SecurityMobileHost {
                     bool granted = adapter.IsGranted(requestSecurity, objectSpace, typeof(Order), order, "Amount", SecurityOperations.Write, out handled);
                     Console.WriteLine("  Write Order (" + order.Number + ", " + order.Amount + ").Amount: " + (granted ? "allowed" : "denied") + (handled ? "" : " (not handled)"));
                 }
+            }
+        }
+        /// <summary>028: a matrix row opened from its list shows the row's type permission in a modal popup; the host's strategy prints the mode the popup opens in.</summary>
+        static void MatrixRowPopup(IObjectLayer layer) {
+            Title("028 permission matrix row opened in its popup");
+            XafTypesInfo.Instance.RegisterEntity(typeof(TypePermissionMatrixItem));
+            var application = new XafApplication();
+            application.ShowViewStrategy = new ModalShowViewStrategy(application);
+            using(IObjectSpace objectSpace = NewObjectSpace(layer)) {
+                var row = new TypePermissionMatrixItem(objectSpace.GetObjects<SecuritySystemTypePermissionObject>().First());
+                var processController = new DevExpress.ExpressApp.SystemModule.ListViewProcessCurrentObjectController();
+                var frame = new Frame(application);
+                frame.RegisterController(new Controller[] { processController, new ListViewProcessMatrixTypePermissionObjectController() });
+                frame.AssignControllers();
+                frame.SetView(application.CreateListView(objectSpace, typeof(TypePermissionMatrixItem)));
+                processController.ProcessCurrentObject(new DevExpress.ExpressApp.Actions.SimpleActionExecuteEventArgs(null, row));
+            }
+        }
+        /// <summary>Shows a modal view as a blocking popup would: what the user sees is the view as it is when shown.</summary>
+        class ModalShowViewStrategy : ShowViewStrategyBase {
+            public ModalShowViewStrategy(XafApplication application) : base(application) { }
+            protected override void ShowViewInModalWindow(DevExpress.ExpressApp.Actions.ShowViewParameters parameters, ShowViewSource showViewSource) {
+                Console.WriteLine("  popup " + parameters.CreatedView.Id + " opens in " + ((DetailView)parameters.CreatedView).ViewEditMode + " mode");
+                base.ShowViewInModalWindow(parameters, showViewSource);
             }
         }
         /// <summary>The mobile application itself: 054's MobileApplication is set up with the mobile system module and builds its client application model.</summary>

@@ -105,9 +105,9 @@ namespace DevExpress.ExpressApp.Security.Strategy.PermissionMatrix
                 DialogController dialogController = Application.CreateController<DialogController>();
                 parameters.Controllers.Add(dialogController);
     
-                Application.ShowViewStrategy.ShowView(parameters, new ShowViewSource(Frame, null));
-                // Edit mode is set after ShowView so the popup opens editable.
+                // Edit mode is set before ShowView, which blocks while the modal popup is open, so the popup opens editable.
                 view.ViewEditMode = ViewEditMode.Edit; 
+                Application.ShowViewStrategy.ShowView(parameters, new ShowViewSource(Frame, null));
 
                 ((HandledEventArgs)e).Handled = true;
             }
