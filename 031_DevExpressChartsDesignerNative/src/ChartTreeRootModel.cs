@@ -20,12 +20,9 @@ namespace DevExpress.Charts.Designer.Native {
                 // refused; null is accepted.
                 if (selection != value && (value == null || value.IsSelectable) ) {
                     selection = value;
-                    // Setting null only resets the field; the chart model and Selection listeners
-                    // are left unchanged.
-                    if (selection != null) {
-                        ChartModel.SelectedModel = selection == null ? null : selection.DataModel;
-                        OnPropertyChanged("Selection");
-                    }
+                    // null is passed on to the chart model too, and Selection listeners are told.
+                    ChartModel.SelectedModel = selection == null ? null : selection.DataModel;
+                    OnPropertyChanged("Selection");
                 }
             }
         }
