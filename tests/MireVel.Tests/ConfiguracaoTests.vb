@@ -222,6 +222,7 @@ Public Class ConfiguracaoTests
         Assert.Equal(2, impressora.QtdCopiasCopia)
         Assert.True(impressora.ImpressoraContingencia)
         Assert.Equal(TipoConexaoImpressoraEnum.RAW, impressora.TipoConexaoContingencia)
+        Assert.Equal("IMPRESSORA\COZINHA", impressora.PortaContingencia)
         Assert.False(impressora.BipContingencia)
     End Sub
 
