@@ -93,9 +93,9 @@ Public Class frm_teclado_alfanumerico
     End Sub
 
     ''' <summary>
-    ''' This also runs when focus moves onto the Enter key, not only when it is clicked.
+    ''' Not wired to focus entering the Enter key: only its Click (above) sends Enter.
     ''' </summary>
-    Private Sub btnEnter_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles btnEnter.Enter
+    Private Sub btnEnter_Enter(ByVal sender As Object, ByVal e As EventArgs)
         EscreverEmTextEdit(sender)
     End Sub
 

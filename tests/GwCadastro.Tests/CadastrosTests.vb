@@ -184,6 +184,31 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub TecladoTouch_FocoNaTeclaEnterNaoEnviaEnter()
+        ' The client form's touch keyboard (CarregaTecladoTouch: TopLevel False), holding the field it types into.
+        Using tela As New Form With {.ShowInTaskbar = False}
+            Dim campo As New DevExpress.XtraEditors.TextEdit
+            Dim teclado As New GwCadastro.frm_teclado_alfanumerico(tela) With {.TopLevel = False}
+            tela.Controls.AddRange({campo, teclado})
+            tela.Show()
+            teclado.Show()
+            Application.DoEvents()
+            teclado.ReceberCampo(campo)
+            Dim entradas = 0
+            AddHandler campo.Enter, Sub(s, e) entradas += 1
+            ' Tabbing or clicking onto the Enter key moves the focus onto it first: that alone sends nothing to the field.
+            Dim teclaEnter = Teclas.Campo(Of Button)(teclado, "btnEnter")
+            teclaEnter.Focus()
+            Application.DoEvents()
+            Assert.Equal(0, entradas)
+            ' Its click sends Enter to the field, which takes the focus back.
+            teclaEnter.PerformClick()
+            Application.DoEvents()
+            Assert.True(campo.ContainsFocus)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ProdutoPedeALicenca()
         ' cls_produtos reads the licence file as it is made, before any field is set.
         Assert.StartsWith(SemLicenca, Assert.ThrowsAny(Of Exception)(Function() New GwCadastro.cls_produtos()).Message)
