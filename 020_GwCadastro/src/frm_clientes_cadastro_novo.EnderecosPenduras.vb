@@ -29,7 +29,7 @@ Partial Public Class frm_clientes_cadastro_novo
         Exit Sub
       End If
 
-      cadastro.Cliente.CodigoCliente = row.Item("id")
+      cadastro.Cliente.CodigoContato = row.Item("id")
       cadastro.Cliente.IdLoja = licenca.Cliente.Item(0).DadosFiscais.IdLoja
       cadastro.Cliente.NomeOperador = NomeOperadorLogado
       cadastro.Cliente.CodigoOperador = CodigoOperadorLogado

@@ -16,7 +16,7 @@ Public Class CadastrosTests
 
     Public Sub New(a As AmbienteCadastro)
         ambiente = a
-        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco", "gw_produto", "gw_cadastro_onde_conheceu")
+        ambiente.LimpaLoja(Loja, "gw_setoresimpressao", "gw_produto_imposto", "gw_estoque_unidade", "gw_formas_recebimento", "gw_grupo", "gw_clientes", "gw_clientes_endereco", "gw_produto", "gw_cadastro_onde_conheceu", "gw_contatos_gerais")
     End Sub
 
     <Theory>
@@ -181,6 +181,26 @@ Public Class CadastrosTests
         cliente.GravarOndeConheceuCadastrado("PINGO D'AGUA")
         Dim linha = Assert.Single(cliente.CarregaOndeConheceuCadastrado().Rows.Cast(Of DataRow))
         Assert.Equal("PINGO DAGUA ANA SOUZA", linha("onde_conheceu") & " " & linha("nome_operador"))
+    End Sub
+
+    <Fact>
+    Public Sub ContatoAdicionalExcluidoPelaTela()
+        ' The client form's contacts tab deletes the contact picked in its grid (the registry's client object made as its
+        ' constructor makes it).
+        ambiente.Consulta("INSERT INTO gw_contatos_gerais(idloja,codigo_setor,descricao_setor,nome_contato,excluido) VALUES(@p0,'41','CLIENTES','JOSE',0)", Loja)
+        Dim cadastro = TelasAposLicenca.Cadastro(Loja)
+        cadastro.Cliente = New GwCadastro.cls_clientes
+        Using tela = TelasAposLicenca.Tela(Of GwCadastro.frm_clientes_cadastro_novo)(cadastro, Loja, "CriaColunasGrids")
+            tela.CodigoOperadorLogado = 7
+            GetType(GwCadastro.frm_clientes_cadastro_novo).GetField("NomeOperadorLogado", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(tela, "ANA SOUZA")
+            Teclas.Campo(Of Control)(tela, "txtCodigo").Text = "41"
+            tela.CarregaGridContatosAdicionais()
+            Using mensagens As New RespondeMensagens(DialogResult.Yes)
+                tela.ExcluirContato()
+                Assert.True(mensagens.Disse("O contato foi excluído com sucesso!"), mensagens.ToString())
+            End Using
+        End Using
+        Assert.Equal(1, CInt(ambiente.Consulta("SELECT excluido FROM gw_contatos_gerais WHERE idloja=@p0", Loja).Rows(0)(0)))
     End Sub
 
     <Fact>
