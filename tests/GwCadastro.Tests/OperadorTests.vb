@@ -68,6 +68,20 @@ Public Class OperadorTests
     End Sub
 
     <Fact>
+    Public Sub CancelarNaEdicaoNaoDeixaGravar()
+        ' The operator form with an operator loaded for editing (VerificaEdicao); Cancel (F3) clears the fields and the save
+        ' button goes off, so the empty fields cannot overwrite that operator.
+        Using tela = TelasAposLicenca.Tela(Of GwCadastro.frm_operadores_cadastro_novo)(TelasAposLicenca.Cadastro(Loja), Loja, "CriaColunasGridContatos")
+            tela.PerfilGravar = True
+            tela.PerfilEditar = True
+            tela.AcoesBotoesFormulario(GwCadastro.OperacoesFormularioEnum.ALTERAR)
+            tela.NovoCadastro()
+            Assert.False(Teclas.Campo(Of DevExpress.XtraBars.BarItem)(tela, "btnGravar").Enabled)
+            Assert.Equal("Novo" & vbNewLine & "(F3)", Teclas.Campo(Of DevExpress.XtraBars.BarItem)(tela, "btnNovo").Caption)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExclusaoPedeALicenca()
         ' Excluir reads the licence file first: without one it refuses and the operator stays.
         Dim operador = NovoOperador()
