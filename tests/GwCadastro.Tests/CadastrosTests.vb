@@ -204,6 +204,24 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub LimparContatoAdicionalMantemOContatoPrincipal()
+        Dim cadastro = TelasAposLicenca.Cadastro(Loja)
+        cadastro.Cliente = New GwCadastro.cls_clientes
+        Using tela = TelasAposLicenca.Tela(Of GwCadastro.frm_clientes_cadastro_novo)(cadastro, Loja, "CriaColunasGrids")
+            ' The load's combo lists (NovoFormLoad), then the main and the additional contact's phones as typed.
+            tela.CarregarListaDeCombos()
+            Teclas.Campo(Of Control)(tela, "txtTelefoneContato").Text = "33334444"
+            Teclas.Campo(Of Control)(tela, "txtTelefoneContatosAdicionais").Text = "55556666"
+            Using mensagens As New RespondeMensagens(DialogResult.OK)
+                tela.LimparCamposContatosAdicionais()
+                Assert.Empty(mensagens.Textos)
+            End Using
+            Assert.Equal("33334444", Teclas.Campo(Of Control)(tela, "txtTelefoneContato").Text)
+            Assert.Equal("", Teclas.Campo(Of Control)(tela, "txtTelefoneContatosAdicionais").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TecladoTouch_FocoNaTeclaEnterNaoEnviaEnter()
         ' The client form's touch keyboard (CarregaTecladoTouch: TopLevel False), holding the field it types into.
         Using tela As New Form With {.ShowInTaskbar = False}
