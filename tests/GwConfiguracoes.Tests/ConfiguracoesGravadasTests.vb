@@ -13,6 +13,8 @@ Public Class ConfiguracoesGravadasTests
 
     Public Sub New(a As AmbienteAposLicenca)
         ambiente = a
+        ' The pt-BR separators of the machines the code runs on, on the thread that runs the test.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
         ambiente.LimpaLoja(AmbienteAposLicenca.Loja, "gw_mobile_empresas_config", "gw_config_cx")
     End Sub
 
@@ -66,6 +68,26 @@ Public Class ConfiguracoesGravadasTests
         Dim listagem = geral.CarregaGridListagem().Rows.Cast(Of DataRow).ToDictionary(Function(r) r("descricao").ToString, Function(r) r("setor_belnonex").ToString)
         Assert.Equal("SIM", listagem("GARCOM"))
         Assert.Equal("NÃO", listagem("COZINHA"))
+    End Sub
+
+    ''' <summary>
+    ''' frm_controle_vendas_geral's save of a change tolerance and a service value with cents (txtValorTroco "2,50" and
+    ''' txtValorServico "10,5" on the pt-BR machine): CarregaConfiguracoes, which fills those fields again, gives them back.
+    ''' </summary>
+    <Fact>
+    Public Sub TrocoEServicoComCentavosVoltamNaCarga()
+        Dim configuracao = AmbienteAposLicenca.NovaConfiguracao()
+        configuracao.ObtemIdConfiguracao()
+        Dim geral = configuracao.ControleVendasGeral
+        Assert.True(geral.CarregaConfiguracoes(configuracao.IdConfiguracao))
+        geral.ValorAceitavelTroco = 2.5
+        geral.ValorServico = 10.5
+        geral.GravaConfiguracao(configuracao.IdConfiguracao)
+
+        Dim lido = AmbienteAposLicenca.NovaConfiguracao().ControleVendasGeral
+        Assert.True(lido.CarregaConfiguracoes(configuracao.IdConfiguracao))
+        Assert.Equal(2.5, lido.ValorAceitavelTroco)
+        Assert.Equal(10.5, lido.ValorServico)
     End Sub
 
     ''' <summary>The e-commerce screen's week (frm_delivery_ecommerce saves and loads it through cls_configuracao_delivery_ecommerce).</summary>
