@@ -367,7 +367,7 @@ Public Class cls_controle_vendas_geral
                 Me.IdComissionamento = matriz.Rows(0)("id")
                 ' The operator code, name and timestamp are stored on the row, so the last writer
                 ' of an entry is always recorded.
-                UtilitariosGlobal.RealizaConecaoMysqlDataTable("update gw_comissao_setor set descricao='" & EscapaTextoMysql(Me.DescricaoComissionamento) & "',valor='" & Me.ValorComissao & "',setor_belnonex='" & Me.SetorBelnonex & "',codigo_operador='" & Usuario.Codigo & "',nome_operador='" & EscapaTextoMysql(Usuario.NomeCompleto) & "',datahora='" & UtilitariosGlobal.ObterDataHoraPadraoMysql() & "' where id='" & Me.IdComissionamento & "'")
+                UtilitariosGlobal.RealizaConecaoMysqlDataTable("update gw_comissao_setor set descricao='" & EscapaTextoMysql(Me.DescricaoComissionamento) & "',valor='" & UtilitariosDll.FormataMoedaMysql(Me.ValorComissao, 2, True) & "',setor_belnonex='" & Me.SetorBelnonex & "',codigo_operador='" & Usuario.Codigo & "',nome_operador='" & EscapaTextoMysql(Usuario.NomeCompleto) & "',datahora='" & UtilitariosGlobal.ObterDataHoraPadraoMysql() & "' where id='" & Me.IdComissionamento & "'")
             Else
                 Throw New Exception("Não foi possível selecionar o registro!")
             End If

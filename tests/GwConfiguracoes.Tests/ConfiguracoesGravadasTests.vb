@@ -70,6 +70,19 @@ Public Class ConfiguracoesGravadasTests
         Assert.Equal("NÃO", listagem("COZINHA"))
     End Sub
 
+    ''' <summary>A commission sector of 2,5% (txtValorComissao takes a comma) saved by SalvaComissaoGrid lists as 2.5.</summary>
+    <Fact>
+    Public Sub ComissaoComCasaDecimalVoltaNaListagem()
+        Dim geral = AmbienteAposLicenca.NovaConfiguracao().ControleVendasGeral
+        geral.DescricaoComissionamento = "BAR"
+        geral.ValorComissao = CDbl("2,5")
+        geral.SetorBelnonex = 0
+        geral.GravaComissao()
+
+        Dim listagem = geral.CarregaGridListagem().Rows.Cast(Of DataRow).ToDictionary(Function(r) r("descricao").ToString, Function(r) CDec(r("valor")))
+        Assert.Equal(2.5D, listagem("BAR"))
+    End Sub
+
     ''' <summary>
     ''' frm_controle_vendas_geral's save of a change tolerance and a service value with cents (txtValorTroco "2,50" and
     ''' txtValorServico "10,5" on the pt-BR machine): CarregaConfiguracoes, which fills those fields again, gives them back.
