@@ -307,6 +307,7 @@ Partial Public Class frm_balanca
             Else
                 configuracaoDll.Caixa.BalancaExibirTotaisPedido = chkExibirTotaisPedido.Checked
                 configuracaoDll.GravaBalanca(licenca.Cliente(0).DadosFiscais.IdLoja, licenca.Cliente(0).DadosFiscais.NumeroCaixa)
+                _utilitariosDll.ExecutaConsulta("update gw_config_cx set balanca=0 where idloja=@p0 and numero_caixa=@p1", {New Global.MySql.Data.MySqlClient.MySqlParameter("@p0", licenca.Cliente(0).DadosFiscais.IdLoja), New Global.MySql.Data.MySqlClient.MySqlParameter("@p1", licenca.Cliente(0).DadosFiscais.NumeroCaixa)}, "", "evrafen")
             End If
 
             ' This message appears after either branch. It does not appear after a validation

@@ -166,6 +166,39 @@ Public Class TelasRecarregamOQueGravamTests
         Assert.Equal("LAYOUT4", quarto.Geral.LayoutImpressaoPedido.ToString())  ' the screen's Case Else shows the name
     End Sub
 
+    ''' <summary>
+    ''' frm_balanca: the scale saved on (its save behind the licence read, with the screen's defaults), then switched off on the
+    ''' screen and saved: the till's scale comes back off, as the screen's load reads it (chkBalanca from Balanca).
+    ''' </summary>
+    <Fact>
+    Public Sub BalancaDesligadaNaTela()
+        Dim balanca = configuracao.Balanca
+        Assert.True(balanca.CarregaConfiguracao(configuracao.IdConfigCx, configuracao.IdConfiguracao))
+        balanca.Balanca = True
+        balanca.Modelo = "Toledo"
+        balanca.PortaSerial = "1"
+        balanca.Velocidade = 2400
+        balanca.BalancaAutomatica = "BALANCA NORMAL"
+        balanca.GravaConfiguracao(configuracao.IdConfigCx)
+        Dim ligada = Nova().Balanca
+        Assert.True(ligada.CarregaConfiguracao(configuracao.IdConfigCx, configuracao.IdConfiguracao))
+        Assert.True(ligada.Balanca)
+
+        Using tela = AmbienteAposLicenca.ConstroiAteALicenca(Of GwConfiguracoes.frm_balanca)(), mensagens As New RespondeMensagens(DialogResult.OK)
+            CType(GetType(GwConfiguracoes.frm_balanca).GetField("licenca", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(tela), GwLicenca.Gw.Licenca).
+                Cliente.Add(AmbienteAposLicenca.DadosLicenca(AmbienteAposLicenca.Loja, AmbienteAposLicenca.NumeroCaixa))
+            tela.chkBalanca.Checked = True  ' as the screen's load leaves it (behind its licence read)
+            tela.chkBalanca.Checked = False  ' the user switches the scale off
+            tela.GravaConfiguracao()
+            Assert.Equal(1, mensagens.Textos.Count)
+            Assert.Contains("Configuração Salva com Sucesso!", mensagens.Textos(0))
+        End Using
+
+        Dim lido = Nova().Balanca
+        Assert.True(lido.CarregaConfiguracao(configuracao.IdConfigCx, configuracao.IdConfiguracao))
+        Assert.False(lido.Balanca)
+    End Sub
+
     ''' <summary>frm_delivery_bina: two caller-ID devices on COM3 and COM4 are both kept and listed by their ports.</summary>
     <Fact>
     Public Sub BinaPorPorta()
