@@ -103,6 +103,22 @@ Public Class ConfiguracoesGravadasTests
         Assert.Equal(10.5, lido.ValorServico)
     End Sub
 
+    ''' <summary>frm_controle_vendas_mesa_cartao's consumption minimum with cents (CDbl of txtLimiteConsumo "25,50") loads back.</summary>
+    <Fact>
+    Public Sub LimiteConsumoComCentavosVoltaNaCarga()
+        Dim configuracao = AmbienteAposLicenca.NovaConfiguracao()
+        configuracao.ObtemIdConfiguracao()
+        configuracao.ObtemIdConfigCx()
+        Dim cartao = configuracao.ControleVendasMesaCartao
+        Assert.True(cartao.CarregaConfiguracao(configuracao.IdConfiguracao, configuracao.IdConfigCx))
+        cartao.LimiteConsumo = CDbl("25,50")
+        cartao.GravaConfiguracao(configuracao.IdConfiguracao, configuracao.IdConfigCx)
+
+        Dim lido = AmbienteAposLicenca.NovaConfiguracao().ControleVendasMesaCartao
+        Assert.True(lido.CarregaConfiguracao(configuracao.IdConfiguracao, configuracao.IdConfigCx))
+        Assert.Equal(25.5, lido.LimiteConsumo)
+    End Sub
+
     ''' <summary>The e-commerce screen's week (frm_delivery_ecommerce saves and loads it through cls_configuracao_delivery_ecommerce).</summary>
     <Fact>
     Public Sub HorarioDoEcommerceGravadoVoltaNaCarga()
