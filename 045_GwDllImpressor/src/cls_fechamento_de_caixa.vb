@@ -735,7 +735,7 @@ Partial Public Class cls_fechamento_de_caixa
             vendas.Relatorios.PagamentosRetiradas.IdLoja = _idLoja
             vendas.Relatorios.PagamentosRetiradas.NumeroFechamento = _numeroFechamento
 
-            dt = vendas.Relatorios.PagamentosRetiradas.CarregaPagamentosRetiradas(PagamentoRetiradaOpcao.Pagamento, OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoPagamentoRetiradaEnum.PAGAMENTO_LISTAGEM, False)
+            dt = vendas.Relatorios.Troco.CarregaTrocoExtra(OpcaoConsultaRelatorioVendas.NUMERO_FECHAMENTO, OpcaoAgrupamentoReccebimentosEnum.LISTAGEM_SEM_AGRUPAMENTO, False)
 
 
             If dt.Rows.Count > 0 Then

@@ -26,7 +26,7 @@ Public Class RelatorioFechamentoTests
     End Sub
 
     Private Sub Limpa()
-        For Each tabela In {"gw_vendas_acumulado", "gw_caixa_detalha_acumulado", "gw_caixa_detalha", "gw_vendas", "gw_pagamento_caixa"}
+        For Each tabela In {"gw_vendas_acumulado", "gw_caixa_detalha_acumulado", "gw_caixa_detalha", "gw_vendas", "gw_pagamento_caixa", "gw_troco_extra"}
             ambiente.Consulta("DELETE FROM " & tabela & " WHERE idloja=@p0", Loja)
         Next
     End Sub
@@ -71,6 +71,29 @@ Public Class RelatorioFechamentoTests
         Dim linha = relatorio.ConteudoFechamento.Split({vbNewLine}, StringSplitOptions.None).Single(Function(l) l.StartsWith("VALE REFEICAO CONVENIO"))
         Assert.Equal(40, linha.Length)
         Assert.EndsWith(" 10,00", linha)
+    End Sub
+
+    <Fact>
+    Public Sub TrocoExtra_ListaOTrocoDoFechamentoENaoOsPagamentos()
+        ' A payment of 10,00 and an extra change of 25,00 in the same closing, as the till records them.
+        ambiente.Consulta("INSERT INTO gw_pagamento_caixa (idloja, numero_abertura, setor, excluido, forma_pagamento, valor, descricao) VALUES (@p0, @p1, 'PAGAMENTO', 0, 'DINHEIRO', 10, 'FORNECEDOR')",
+                          Loja, Fechamento)
+        ambiente.Consulta("INSERT INTO gw_troco_extra (idloja, numero_caixa, numero_abertura, codigo_operador, nome_operador, datahora, data_base, valor, setor) VALUES (@p0, @p1, @p2, 1, 'OPERADOR', NOW(), CURDATE(), 25, 'BALCAO')",
+                          Loja, NumeroCaixa, Fechamento)
+
+        Dim relatorio = NovoRelatorio()
+        relatorio.IdLoja = Loja
+        relatorio.NumeroFechamento = Fechamento
+        Dim vendas = FormatterServices.GetUninitializedObject(GetType(TorvaBex.Vendas))
+        GetType(TorvaBex.Vendas).GetField("Relatorios").SetValue(vendas, New TorvaBex.cls_relatoiros_ponte)
+        Dim tipo = GetType(GwDllImpressor.cls_fechamento_de_caixa)
+        tipo.GetField("vendas", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(relatorio, vendas)
+        Assert.True(CBool(tipo.GetMethod("ResumoTrocoExtra", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(relatorio, Nothing)))
+
+        Dim linhas = relatorio.ConteudoFechamento.Split({vbNewLine}, StringSplitOptions.None)
+        Assert.Contains("<e>Troco Extra</e></ce>", linhas)
+        Assert.Contains(linhas, Function(l) l.Trim() = "25,00")
+        Assert.DoesNotContain(linhas, Function(l) l.Trim() = "10,00")
     End Sub
 
     ''' <summary>The report as its construction leaves it after a valid licence: the services it makes, its licence holding this store.</summary>
