@@ -542,8 +542,8 @@ Namespace Enuns
     End Enum
 
     Public Enum ModeloImpressoraProducaoEnum
-        NaoDefinido
-        Generica
+        NaoDefinido = -1
+        GENERICA
         Bematech
         BematechMP2800TH
         DarumaDr700

@@ -15,7 +15,7 @@ Public Class TelasRecarregamOQueGravamTests
 
     Public Sub New(a As AmbienteAposLicenca)
         ambiente = a
-        ambiente.LimpaLoja(AmbienteAposLicenca.Loja, "mirevel", "gw_config_cx")
+        ambiente.LimpaLoja(AmbienteAposLicenca.Loja, "mirevel", "gw_config_cx", "gw_config_impressor")
         configuracao = AmbienteAposLicenca.NovaConfiguracao()
         configuracao.ObtemIdConfiguracao()
         configuracao.ObtemIdConfigCx()
@@ -94,6 +94,28 @@ Public Class TelasRecarregamOQueGravamTests
         Assert.True(lido.CarregaConfiguracao(configuracao.IdConfigCx))
         Assert.True(lido.AtivarBoqueta)
         Assert.Equal("SPOOL (WINDOWS)", lido.ComunicacaoBoqueta)
+    End Sub
+
+    ''' <summary>
+    ''' frm_impressora_producao: a sector saved with the GENERICA model and its contingency and copy printers off (the screen's
+    ''' save sets their empty models to -1) loads again with those models, as the screen's load shows them.
+    ''' </summary>
+    <Fact>
+    Public Sub ImpressoraProducaoSemContingenciaNemCopia()
+        Dim impressora = configuracao.ImpressoraProducao
+        impressora.SetorImpressao = "COZINHA"
+        impressora.ComunicacaoProducao = "SPOOL (WINDOWS)"
+        impressora.ModeloProducao = CInt(ModeloImpressoraProducaoEnum.GENERICA)  ' the screen's item "GENERICA"
+        impressora.ModeloContingencia = -1
+        impressora.ModeloCopia = -1
+        impressora.GravaImpressorasProducao(configuracao.IdConfiguracao)
+
+        Dim lido = Nova().ImpressoraProducao
+        Assert.True(lido.CarregaConfiguracoes("COZINHA"))
+        Dim dll = AmbienteAposLicenca.NovaConfiguracaoDll()
+        Assert.Equal("GENERICA", dll.ObterNomeModeloImpressora(True, lido.ModeloProducao, ""))
+        Assert.Equal("", dll.ObterNomeModeloImpressora(True, lido.ModeloCopia, ""))
+        Assert.Equal("", dll.ObterNomeModeloImpressora(True, lido.ModeloContingencia, ""))
     End Sub
 
     ''' <summary>frm_consulta_preco: the price-check terminal's display time.</summary>
